@@ -1,0 +1,56 @@
+Partial Class ctlDocumentosII
+    Inherits DevExpress.XtraEditors.XtraUserControl
+
+    Friend WithEvents GridRemesaViewT As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridRemesaBandT As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents GridCajaViewT As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridCajaBandT As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents GridTalonViewT As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridTalonBandT As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Public WithEvents GridVtosViewT As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridVtosBandT As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents GridAgrupacionesBandT As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents GridAgrupacionesViewT As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridAsientosBandT As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents TileNavCategory2 As DevExpress.XtraBars.Navigation.TileNavCategory
+    Friend WithEvents GridFacturasViewT As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridFacturasBandT As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents GridAsientosViewT As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents TileNavCategory4 As DevExpress.XtraBars.Navigation.TileNavCategory
+    Friend WithEvents pcCli As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents PanelControl10 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents GridBand8 As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Public WithEvents GridControl As DevExpress.XtraGrid.GridControl
+    Friend WithEvents BandedGridView2 As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridBand2 As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents BandedGridView3 As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridBand5 As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents BandedGridView4 As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridBand6 As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents BandedGridView5 As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridBand7 As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents BandedGridView6 As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridBand4 As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents BandedGridView7 As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridBand3 As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents BandedGridView8 As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents BandedGridView9 As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridBand9 As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents BandedGridView10 As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridBand10 As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents BandedGridView11 As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridBand11 As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents BandedGridView12 As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridBand12 As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Public WithEvents BandedGridView1 As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridBand1 As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Public WithEvents nbPreV As DevExpress.XtraBars.Navigation.NavButton
+    Public WithEvents nbPedV As DevExpress.XtraBars.Navigation.NavButton
+    Public WithEvents nbAlbV As DevExpress.XtraBars.Navigation.NavButton
+    Public WithEvents nbFacV As DevExpress.XtraBars.Navigation.NavButton
+    Public WithEvents tnpDocCliente As DevExpress.XtraBars.Navigation.TileNavPane
+    Public WithEvents cmdSoloPend As DevExpress.XtraEditors.SimpleButton
+    Public WithEvents cmdIncluirVinculos As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents chkArchivados As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl3 As DevExpress.XtraEditors.LabelControl
+End Class

@@ -1,0 +1,53 @@
+Partial Class ctlInfoEvento
+    Inherits DevExpress.XtraEditors.XtraUserControl
+
+    Friend WithEvents grdHorariosView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Public WithEvents txtOperario As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents slueTecnicos As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewTecnicos As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents cmdAceptarOper As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents slueOperarios As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewOperarios As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents cmdCancelar As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents txtImporteDia As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtHoraInicio As DevExpress.XtraEditors.TimeEdit
+    Friend WithEvents txtHoraFin As DevExpress.XtraEditors.TimeEdit
+    Friend WithEvents cboTurnos As DevExpress.XtraEditors.ComboBoxEdit
+    Public WithEvents scBuscarPersonal As DevExpress.XtraEditors.SearchControl
+    Friend WithEvents GridTecnicos As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridTecnicoslView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridTecnicosBand As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Public WithEvents slueVehiculo As DevExpress.XtraEditors.SearchLookUpEdit
+    Private WithEvents slueVehiculoView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents cmdAceptarDiaTrabajo As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents chkDiaTrabajo As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GridViewPedV As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridBandPedV As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Public WithEvents grdDocumentos As DevExpress.XtraGrid.GridControl
+    Public WithEvents grdDocumentosView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents grdDocumentosBand As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents memObservacionesEvento As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents NavigationPage3 As DevExpress.XtraBars.Navigation.NavigationPage
+    Friend WithEvents cmdAceptaVehiculo As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents txtImporteVehiculo As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtNotas As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents teHoraIniEntrega As DevExpress.XtraEditors.TimeEdit
+    Friend WithEvents memObservacionesTransporte As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents LabelControl3 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents grdVehiculos As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdVehiculosView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents grdVehiculosBand As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents memLugarDescarga As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents NavigationPage4 As DevExpress.XtraBars.Navigation.NavigationPage
+    Friend WithEvents PanelControl2 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents LabelControl14 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents NavigationPage5 As DevExpress.XtraBars.Navigation.NavigationPage
+    Friend WithEvents NavigationPage6 As DevExpress.XtraBars.Navigation.NavigationPage
+    Friend WithEvents memGoogleMaps As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents NavigationFrame1 As DevExpress.XtraBars.Navigation.NavigationFrame
+    Friend WithEvents NavigationPage1 As DevExpress.XtraBars.Navigation.NavigationPage
+    Friend WithEvents NavigationPage2 As DevExpress.XtraBars.Navigation.NavigationPage
+    Friend WithEvents memDireccion As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents LabelControl4 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmdDescargarDocOpe As DevExpress.XtraEditors.SimpleButton
+End Class

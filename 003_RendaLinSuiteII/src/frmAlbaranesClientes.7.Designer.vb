@@ -1,0 +1,708 @@
+Partial Class frmAlbaranesClientes
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    'NOTA: el Diseñador de Windows Forms necesita el siguiente procedimiento
+    'Se puede modificar usando el Diseñador de Windows Forms.  
+    'No lo modifique con el editor de código.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponentPart7()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmAlbaranesClientes))
+        Dim SuperToolTip54 As DevExpress.Utils.SuperToolTip = New DevExpress.Utils.SuperToolTip()
+        Dim ToolTipTitleItem127 As DevExpress.Utils.ToolTipTitleItem = New DevExpress.Utils.ToolTipTitleItem()
+        Dim ToolTipSeparatorItem127 As DevExpress.Utils.ToolTipSeparatorItem = New DevExpress.Utils.ToolTipSeparatorItem()
+        Dim ToolTipItem127 As DevExpress.Utils.ToolTipItem = New DevExpress.Utils.ToolTipItem()
+        Dim SuperToolTip55 As DevExpress.Utils.SuperToolTip = New DevExpress.Utils.SuperToolTip()
+        Dim ToolTipTitleItem128 As DevExpress.Utils.ToolTipTitleItem = New DevExpress.Utils.ToolTipTitleItem()
+        Dim ToolTipSeparatorItem128 As DevExpress.Utils.ToolTipSeparatorItem = New DevExpress.Utils.ToolTipSeparatorItem()
+        Dim ToolTipItem128 As DevExpress.Utils.ToolTipItem = New DevExpress.Utils.ToolTipItem()
+        Dim SuperToolTip56 As DevExpress.Utils.SuperToolTip = New DevExpress.Utils.SuperToolTip()
+        Dim ToolTipTitleItem129 As DevExpress.Utils.ToolTipTitleItem = New DevExpress.Utils.ToolTipTitleItem()
+        Dim ToolTipSeparatorItem129 As DevExpress.Utils.ToolTipSeparatorItem = New DevExpress.Utils.ToolTipSeparatorItem()
+        Dim ToolTipItem129 As DevExpress.Utils.ToolTipItem = New DevExpress.Utils.ToolTipItem()
+        Dim SuperToolTip57 As DevExpress.Utils.SuperToolTip = New DevExpress.Utils.SuperToolTip()
+        Dim ToolTipTitleItem130 As DevExpress.Utils.ToolTipTitleItem = New DevExpress.Utils.ToolTipTitleItem()
+        Dim ToolTipSeparatorItem130 As DevExpress.Utils.ToolTipSeparatorItem = New DevExpress.Utils.ToolTipSeparatorItem()
+        Dim ToolTipItem130 As DevExpress.Utils.ToolTipItem = New DevExpress.Utils.ToolTipItem()
+        Dim SuperToolTip58 As DevExpress.Utils.SuperToolTip = New DevExpress.Utils.SuperToolTip()
+        Dim ToolTipItem131 As DevExpress.Utils.ToolTipItem = New DevExpress.Utils.ToolTipItem()
+        Dim ToolTipSeparatorItem131 As DevExpress.Utils.ToolTipSeparatorItem = New DevExpress.Utils.ToolTipSeparatorItem()
+        Dim ToolTipItem132 As DevExpress.Utils.ToolTipItem = New DevExpress.Utils.ToolTipItem()
+        Dim SuperToolTip59 As DevExpress.Utils.SuperToolTip = New DevExpress.Utils.SuperToolTip()
+        Dim ToolTipTitleItem131 As DevExpress.Utils.ToolTipTitleItem = New DevExpress.Utils.ToolTipTitleItem()
+        Dim ToolTipSeparatorItem132 As DevExpress.Utils.ToolTipSeparatorItem = New DevExpress.Utils.ToolTipSeparatorItem()
+        Dim ToolTipItem133 As DevExpress.Utils.ToolTipItem = New DevExpress.Utils.ToolTipItem()
+        Dim SuperToolTip60 As DevExpress.Utils.SuperToolTip = New DevExpress.Utils.SuperToolTip()
+        Dim ToolTipTitleItem132 As DevExpress.Utils.ToolTipTitleItem = New DevExpress.Utils.ToolTipTitleItem()
+        Dim ToolTipSeparatorItem133 As DevExpress.Utils.ToolTipSeparatorItem = New DevExpress.Utils.ToolTipSeparatorItem()
+        Dim ToolTipItem134 As DevExpress.Utils.ToolTipItem = New DevExpress.Utils.ToolTipItem()
+        Dim SuperToolTip61 As DevExpress.Utils.SuperToolTip = New DevExpress.Utils.SuperToolTip()
+        Dim ToolTipTitleItem133 As DevExpress.Utils.ToolTipTitleItem = New DevExpress.Utils.ToolTipTitleItem()
+        Dim ToolTipSeparatorItem134 As DevExpress.Utils.ToolTipSeparatorItem = New DevExpress.Utils.ToolTipSeparatorItem()
+        Dim ToolTipItem135 As DevExpress.Utils.ToolTipItem = New DevExpress.Utils.ToolTipItem()
+        '
+        'txtAño
+        '
+        Me.txtAño.Properties.AutoHeight = False
+        Me.txtAño.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.txtAño.Properties.MaskSettings.Set("MaskManagerType", GetType(DevExpress.Data.Mask.NumericMaskManager))
+        Me.txtAño.Properties.MaskSettings.Set("MaskManagerSignature", "allowNull=False")
+        Me.txtAño.Properties.MaskSettings.Set("mask", "d")
+        Me.txtAño.Properties.NullText = "0"
+        Me.txtAño.Properties.UseAdvancedMode = DevExpress.Utils.DefaultBoolean.[True]
+        Me.txtAño.Properties.UseReadOnlyAppearance = False
+        Me.txtAño.Size = New System.Drawing.Size(42, 36)
+        Me.txtAño.TabIndex = 1869
+        Me.txtAño.Tag = ""
+        Me.txtAño.ToolTipTitle = "Año del Documento"
+        '
+        'TileNavPane2
+        '
+        Me.TileNavPane2.Buttons.Add(Me.lblAlquiler)
+        '
+        '
+        '
+        Me.TileNavPane2.DefaultCategory.Name = "TileNavCategory2"
+        '
+        '
+        '
+        Me.TileNavPane2.DefaultCategory.Tile.DropDownOptions.BeakColor = System.Drawing.Color.Empty
+        Me.TileNavPane2.Location = New System.Drawing.Point(519, 78)
+        Me.TileNavPane2.LookAndFeel.UseDefaultLookAndFeel = False
+        Me.TileNavPane2.Name = "TileNavPane2"
+        Me.TileNavPane2.Size = New System.Drawing.Size(155, 25)
+        Me.TileNavPane2.TabIndex = 1865
+        Me.TileNavPane2.Text = "1"
+        '
+        'lblAlquiler
+        '
+        Me.lblAlquiler.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Right
+        Me.lblAlquiler.Appearance.BackColor = System.Drawing.Color.LimeGreen
+        Me.lblAlquiler.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblAlquiler.Appearance.ForeColor = System.Drawing.Color.White
+        Me.lblAlquiler.Appearance.Options.UseBackColor = True
+        Me.lblAlquiler.Appearance.Options.UseFont = True
+        Me.lblAlquiler.Appearance.Options.UseForeColor = True
+        Me.lblAlquiler.AppearanceDisabled.BackColor = System.Drawing.Color.Red
+        Me.lblAlquiler.AppearanceDisabled.Font = New System.Drawing.Font("Segoe UI Semibold", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.lblAlquiler.AppearanceDisabled.ForeColor = System.Drawing.Color.White
+        Me.lblAlquiler.AppearanceDisabled.Options.UseBackColor = True
+        Me.lblAlquiler.AppearanceDisabled.Options.UseFont = True
+        Me.lblAlquiler.AppearanceDisabled.Options.UseForeColor = True
+        Me.lblAlquiler.AppearanceHovered.Font = New System.Drawing.Font("Segoe UI Semibold", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.lblAlquiler.AppearanceHovered.Options.UseFont = True
+        Me.lblAlquiler.AppearanceSelected.Font = New System.Drawing.Font("Segoe UI Semibold", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.lblAlquiler.AppearanceSelected.Options.UseFont = True
+        Me.lblAlquiler.Caption = "ALQUILER"
+        Me.lblAlquiler.Name = "lblAlquiler"
+        '
+        'chkImpreso
+        '
+        Me.chkImpreso.Enabled = False
+        Me.chkImpreso.Location = New System.Drawing.Point(1479, 119)
+        Me.chkImpreso.Name = "chkImpreso"
+        Me.chkImpreso.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!)
+        Me.chkImpreso.Properties.Appearance.Options.UseFont = True
+        Me.chkImpreso.Properties.Appearance.Options.UseTextOptions = True
+        Me.chkImpreso.Properties.Appearance.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
+        Me.chkImpreso.Properties.AutoHeight = False
+        Me.chkImpreso.Properties.Caption = "Documento Impreso"
+        Me.chkImpreso.Properties.CheckBoxOptions.Style = DevExpress.XtraEditors.Controls.CheckBoxStyle.SvgToggle1
+        Me.chkImpreso.Properties.CheckBoxOptions.SvgColorChecked = System.Drawing.Color.LimeGreen
+        Me.chkImpreso.Properties.CheckBoxOptions.SvgColorUnchecked = System.Drawing.Color.Gainsboro
+        Me.chkImpreso.Properties.ReadOnly = True
+        Me.chkImpreso.Size = New System.Drawing.Size(192, 19)
+        Me.chkImpreso.TabIndex = 1857
+        Me.chkImpreso.Tag = "bolImpresa"
+        Me.chkImpreso.ToolTipTitle = "Documento Impreso"
+        Me.chkImpreso.Visible = False
+        '
+        'chkAsistenciaTecnica
+        '
+        Me.chkAsistenciaTecnica.Location = New System.Drawing.Point(875, 159)
+        Me.chkAsistenciaTecnica.Name = "chkAsistenciaTecnica"
+        Me.chkAsistenciaTecnica.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!)
+        Me.chkAsistenciaTecnica.Properties.Appearance.Options.UseFont = True
+        Me.chkAsistenciaTecnica.Properties.AutoHeight = False
+        Me.chkAsistenciaTecnica.Properties.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.Office2003
+        Me.chkAsistenciaTecnica.Properties.Caption = "Asistencia Técnica"
+        Me.chkAsistenciaTecnica.Properties.CheckBoxOptions.Style = DevExpress.XtraEditors.Controls.CheckBoxStyle.SvgToggle1
+        Me.chkAsistenciaTecnica.Properties.CheckBoxOptions.SvgColorChecked = System.Drawing.Color.LimeGreen
+        Me.chkAsistenciaTecnica.Properties.CheckBoxOptions.SvgColorUnchecked = System.Drawing.Color.Gainsboro
+        Me.chkAsistenciaTecnica.Size = New System.Drawing.Size(169, 19)
+        Me.chkAsistenciaTecnica.TabIndex = 1861
+        Me.chkAsistenciaTecnica.Tag = "bolAsisTecnica"
+        Me.chkAsistenciaTecnica.ToolTipTitle = "Asistencia Técnica"
+        '
+        'TileNavPane3
+        '
+        Me.TileNavPane3.Buttons.Add(Me.cmdFicha)
+        Me.TileNavPane3.Buttons.Add(Me.nbCambioEmpresa)
+        Me.TileNavPane3.Buttons.Add(Me.nbAltaCliPro)
+        Me.TileNavPane3.Buttons.Add(Me.nbCliPro)
+        Me.TileNavPane3.Buttons.Add(Me.nbActuNomCliente)
+        '
+        '
+        '
+        Me.TileNavPane3.DefaultCategory.Name = "TileNavCategory6"
+        '
+        '
+        '
+        Me.TileNavPane3.DefaultCategory.Tile.DropDownOptions.BeakColor = System.Drawing.Color.Empty
+        Me.TileNavPane3.Location = New System.Drawing.Point(0, 78)
+        Me.TileNavPane3.Name = "TileNavPane3"
+        Me.TileNavPane3.Size = New System.Drawing.Size(356, 25)
+        Me.TileNavPane3.TabIndex = 1860
+        Me.TileNavPane3.Text = "1"
+        '
+        'cmdFicha
+        '
+        Me.cmdFicha.Caption = Nothing
+        Me.cmdFicha.ImageOptions.SvgImage = CType(resources.GetObject("cmdFicha.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
+        Me.cmdFicha.ImageOptions.SvgImageSize = New System.Drawing.Size(16, 16)
+        Me.cmdFicha.Name = "cmdFicha"
+        Me.cmdFicha.Padding = New System.Windows.Forms.Padding(9)
+        ToolTipTitleItem127.Text = "Acción:"
+        ToolTipItem127.ImageOptions.SvgImage = CType(resources.GetObject("resource.SvgImage12"), DevExpress.Utils.Svg.SvgImage)
+        ToolTipItem127.LeftIndent = 6
+        ToolTipItem127.Text = "Ir a la Ficha"
+        SuperToolTip54.Items.Add(ToolTipTitleItem127)
+        SuperToolTip54.Items.Add(ToolTipSeparatorItem127)
+        SuperToolTip54.Items.Add(ToolTipItem127)
+        Me.cmdFicha.SuperTip = SuperToolTip54
+        '
+        'nbCambioEmpresa
+        '
+        Me.nbCambioEmpresa.Caption = Nothing
+        Me.nbCambioEmpresa.ImageOptions.Image = CType(resources.GetObject("nbCambioEmpresa.ImageOptions.Image"), System.Drawing.Image)
+        Me.nbCambioEmpresa.Name = "nbCambioEmpresa"
+        Me.nbCambioEmpresa.Padding = New System.Windows.Forms.Padding(3)
+        ToolTipTitleItem128.Text = "Acción:"
+        ToolTipItem128.ImageOptions.Image = CType(resources.GetObject("resource.Image1"), System.Drawing.Image)
+        ToolTipItem128.Text = "Cambiar Empresa"
+        SuperToolTip55.Items.Add(ToolTipTitleItem128)
+        SuperToolTip55.Items.Add(ToolTipSeparatorItem128)
+        SuperToolTip55.Items.Add(ToolTipItem128)
+        Me.nbCambioEmpresa.SuperTip = SuperToolTip55
+        '
+        'nbAltaCliPro
+        '
+        Me.nbAltaCliPro.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Left
+        Me.nbAltaCliPro.Caption = Nothing
+        Me.nbAltaCliPro.ImageOptions.SvgImage = CType(resources.GetObject("nbAltaCliPro.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
+        Me.nbAltaCliPro.ImageOptions.SvgImageSize = New System.Drawing.Size(16, 16)
+        Me.nbAltaCliPro.Name = "nbAltaCliPro"
+        ToolTipTitleItem129.Text = "Acción:"
+        ToolTipItem129.ImageOptions.SvgImage = CType(resources.GetObject("resource.SvgImage13"), DevExpress.Utils.Svg.SvgImage)
+        ToolTipItem129.Text = "Dar de Alta Empresa"
+        SuperToolTip56.Items.Add(ToolTipTitleItem129)
+        SuperToolTip56.Items.Add(ToolTipSeparatorItem129)
+        SuperToolTip56.Items.Add(ToolTipItem129)
+        Me.nbAltaCliPro.SuperTip = SuperToolTip56
+        Me.nbAltaCliPro.Visible = False
+        '
+        'nbCliPro
+        '
+        Me.nbCliPro.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Left
+        Me.nbCliPro.Caption = Nothing
+        Me.nbCliPro.ImageOptions.SvgImage = CType(resources.GetObject("nbCliPro.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
+        Me.nbCliPro.ImageOptions.SvgImageSize = New System.Drawing.Size(16, 16)
+        Me.nbCliPro.Name = "nbCliPro"
+        Me.nbCliPro.Padding = New System.Windows.Forms.Padding(9)
+        ToolTipTitleItem130.Text = "Acción:"
+        ToolTipItem130.ImageOptions.SvgImage = CType(resources.GetObject("resource.SvgImage14"), DevExpress.Utils.Svg.SvgImage)
+        ToolTipItem130.LeftIndent = 6
+        ToolTipItem130.Text = "Recargar Nombre de Empresas"
+        SuperToolTip57.Items.Add(ToolTipTitleItem130)
+        SuperToolTip57.Items.Add(ToolTipSeparatorItem130)
+        SuperToolTip57.Items.Add(ToolTipItem130)
+        Me.nbCliPro.SuperTip = SuperToolTip57
+        '
+        'nbActuNomCliente
+        '
+        Me.nbActuNomCliente.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Left
+        Me.nbActuNomCliente.Caption = Nothing
+        Me.nbActuNomCliente.ImageOptions.SvgImage = CType(resources.GetObject("nbActuNomCliente.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
+        Me.nbActuNomCliente.ImageOptions.SvgImageSize = New System.Drawing.Size(16, 16)
+        Me.nbActuNomCliente.Name = "nbActuNomCliente"
+        Me.nbActuNomCliente.Padding = New System.Windows.Forms.Padding(9)
+        ToolTipItem131.Appearance.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        ToolTipItem131.Appearance.Options.UseFont = True
+        ToolTipItem131.Text = "Acción:"
+        ToolTipItem132.ImageOptions.SvgImage = CType(resources.GetObject("resource.SvgImage15"), DevExpress.Utils.Svg.SvgImage)
+        ToolTipItem132.Text = "Unificar Nombres en los Documentos " & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Iguala el Nombre del Documentos al de l" &
+    "a Ficha"
+        SuperToolTip58.Items.Add(ToolTipItem131)
+        SuperToolTip58.Items.Add(ToolTipSeparatorItem131)
+        SuperToolTip58.Items.Add(ToolTipItem132)
+        Me.nbActuNomCliente.SuperTip = SuperToolTip58
+        '
+        'chkEnviado
+        '
+        Me.chkEnviado.Enabled = False
+        Me.chkEnviado.Location = New System.Drawing.Point(1479, 143)
+        Me.chkEnviado.Name = "chkEnviado"
+        Me.chkEnviado.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!)
+        Me.chkEnviado.Properties.Appearance.Options.UseFont = True
+        Me.chkEnviado.Properties.Appearance.Options.UseTextOptions = True
+        Me.chkEnviado.Properties.Appearance.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
+        Me.chkEnviado.Properties.AutoHeight = False
+        Me.chkEnviado.Properties.Caption = "Enviado por Email"
+        Me.chkEnviado.Properties.CheckBoxOptions.Style = DevExpress.XtraEditors.Controls.CheckBoxStyle.SvgToggle1
+        Me.chkEnviado.Properties.CheckBoxOptions.SvgColorChecked = System.Drawing.Color.LimeGreen
+        Me.chkEnviado.Properties.CheckBoxOptions.SvgColorUnchecked = System.Drawing.Color.Gainsboro
+        Me.chkEnviado.Properties.ReadOnly = True
+        Me.chkEnviado.Size = New System.Drawing.Size(192, 19)
+        Me.chkEnviado.TabIndex = 1858
+        Me.chkEnviado.Tag = "bolEnviado"
+        Me.chkEnviado.ToolTipTitle = "Enviado por Email"
+        Me.chkEnviado.Visible = False
+        '
+        'slueEvento
+        '
+        Me.slueEvento.EditValue = " "
+        Me.slueEvento.Location = New System.Drawing.Point(875, 118)
+        Me.slueEvento.Name = "slueEvento"
+        Me.slueEvento.Properties.AdvancedModeOptions.Label = "Tipo Evento"
+        Me.slueEvento.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!)
+        Me.slueEvento.Properties.Appearance.Options.UseFont = True
+        Me.slueEvento.Properties.AutoHeight = False
+        Me.slueEvento.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.slueEvento.Properties.NullText = ""
+        Me.slueEvento.Properties.PopupView = Me.slueEventoView
+        Me.slueEvento.Properties.UseAdvancedMode = DevExpress.Utils.DefaultBoolean.[True]
+        Me.slueEvento.Size = New System.Drawing.Size(170, 36)
+        Me.slueEvento.TabIndex = 1859
+        Me.slueEvento.Tag = "nCdTipoEvento"
+        Me.slueEvento.ToolTipTitle = "Tipo de Evento"
+        '
+        'slueEventoView
+        '
+        Me.slueEventoView.FocusRectStyle = DevExpress.XtraGrid.Views.Grid.DrawFocusRectStyle.RowFocus
+        Me.slueEventoView.Name = "slueEventoView"
+        Me.slueEventoView.OptionsSelection.EnableAppearanceFocusedCell = False
+        Me.slueEventoView.OptionsView.ShowGroupPanel = False
+        '
+        'slueNombre
+        '
+        Me.slueNombre.EditValue = ""
+        Me.slueNombre.Location = New System.Drawing.Point(0, 110)
+        Me.slueNombre.Name = "slueNombre"
+        Me.slueNombre.Properties.AdvancedModeOptions.Label = "Nombre:"
+        Me.slueNombre.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.slueNombre.Properties.Appearance.Options.UseFont = True
+        Me.slueNombre.Properties.AutoHeight = False
+        Me.slueNombre.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.slueNombre.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.slueNombre.Properties.NullText = ""
+        Me.slueNombre.Properties.PopupView = Me.slueViewNombre
+        Me.slueNombre.Properties.UseReadOnlyAppearance = False
+        Me.slueNombre.Size = New System.Drawing.Size(356, 44)
+        Me.slueNombre.TabIndex = 1864
+        Me.slueNombre.Tag = "strNomCliente"
+        Me.slueNombre.ToolTipTitle = "Nombre del Cliente"
+        '
+        'slueViewNombre
+        '
+        Me.slueViewNombre.FocusRectStyle = DevExpress.XtraGrid.Views.Grid.DrawFocusRectStyle.RowFocus
+        Me.slueViewNombre.Name = "slueViewNombre"
+        Me.slueViewNombre.OptionsFind.FindNullPrompt = "Introduzca un Texto a Buscar..."
+        Me.slueViewNombre.OptionsSelection.EnableAppearanceFocusedCell = False
+        Me.slueViewNombre.OptionsView.ShowGroupPanel = False
+        '
+        'memNotas
+        '
+        Me.memNotas.EditValue = ""
+        Me.memNotas.Location = New System.Drawing.Point(400, 159)
+        Me.memNotas.Name = "memNotas"
+        Me.memNotas.Properties.AdvancedModeOptions.AllowCaretAnimation = DevExpress.Utils.DefaultBoolean.[True]
+        Me.memNotas.Properties.AdvancedModeOptions.AllowSelectionAnimation = DevExpress.Utils.DefaultBoolean.[True]
+        Me.memNotas.Properties.AdvancedModeOptions.Label = "Notas:"
+        Me.memNotas.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!)
+        Me.memNotas.Properties.Appearance.Options.UseFont = True
+        Me.memNotas.Properties.UseAdvancedMode = DevExpress.Utils.DefaultBoolean.[True]
+        Me.memNotas.Size = New System.Drawing.Size(430, 60)
+        Me.memNotas.TabIndex = 1856
+        Me.memNotas.Tag = "memNotas"
+        Me.memNotas.ToolTipTitle = "Notas del Documento"
+        '
+        'TileNavPane4
+        '
+        Me.TileNavPane4.Buttons.Add(Me.btnCambiarSerie)
+        Me.TileNavPane4.Buttons.Add(Me.nbDuplicarDoc)
+        '
+        '
+        '
+        Me.TileNavPane4.DefaultCategory.Name = "TileNavCategory7"
+        '
+        '
+        '
+        Me.TileNavPane4.DefaultCategory.Tile.DropDownOptions.BeakColor = System.Drawing.Color.Empty
+        Me.TileNavPane4.Location = New System.Drawing.Point(400, 78)
+        Me.TileNavPane4.Name = "TileNavPane4"
+        Me.TileNavPane4.Size = New System.Drawing.Size(107, 25)
+        Me.TileNavPane4.TabIndex = 1862
+        Me.TileNavPane4.Text = "1"
+        '
+        'btnCambiarSerie
+        '
+        Me.btnCambiarSerie.Caption = Nothing
+        Me.btnCambiarSerie.ImageOptions.Image = CType(resources.GetObject("btnCambiarSerie.ImageOptions.Image"), System.Drawing.Image)
+        Me.btnCambiarSerie.Name = "btnCambiarSerie"
+        Me.btnCambiarSerie.Padding = New System.Windows.Forms.Padding(9)
+        ToolTipTitleItem131.Text = "Acción:"
+        ToolTipItem133.ImageOptions.Image = CType(resources.GetObject("resource.Image2"), System.Drawing.Image)
+        ToolTipItem133.Text = "Permite Cambiar la Serie al Documento"
+        SuperToolTip59.Items.Add(ToolTipTitleItem131)
+        SuperToolTip59.Items.Add(ToolTipSeparatorItem132)
+        SuperToolTip59.Items.Add(ToolTipItem133)
+        Me.btnCambiarSerie.SuperTip = SuperToolTip59
+        '
+        'nbDuplicarDoc
+        '
+        Me.nbDuplicarDoc.Caption = Nothing
+        Me.nbDuplicarDoc.ImageOptions.SvgImage = CType(resources.GetObject("nbDuplicarDoc.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
+        Me.nbDuplicarDoc.ImageOptions.SvgImageSize = New System.Drawing.Size(16, 16)
+        Me.nbDuplicarDoc.Name = "nbDuplicarDoc"
+        Me.nbDuplicarDoc.Padding = New System.Windows.Forms.Padding(3)
+        ToolTipTitleItem132.Text = "Acción:"
+        ToolTipItem134.ImageOptions.Image = CType(resources.GetObject("resource.Image3"), System.Drawing.Image)
+        ToolTipItem134.ImageOptions.SvgImageSize = New System.Drawing.Size(16, 16)
+        ToolTipItem134.Text = "Duplicar Documento"
+        SuperToolTip60.Items.Add(ToolTipTitleItem132)
+        SuperToolTip60.Items.Add(ToolTipSeparatorItem133)
+        SuperToolTip60.Items.Add(ToolTipItem134)
+        Me.nbDuplicarDoc.SuperTip = SuperToolTip60
+        '
+        'memObservaciones
+        '
+        Me.memObservaciones.EditValue = ""
+        Me.memObservaciones.Location = New System.Drawing.Point(0, 159)
+        Me.memObservaciones.Name = "memObservaciones"
+        Me.memObservaciones.Properties.AdvancedModeOptions.AllowCaretAnimation = DevExpress.Utils.DefaultBoolean.[True]
+        Me.memObservaciones.Properties.AdvancedModeOptions.AllowSelectionAnimation = DevExpress.Utils.DefaultBoolean.[True]
+        Me.memObservaciones.Properties.AdvancedModeOptions.Label = "Evento:"
+        Me.memObservaciones.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!)
+        Me.memObservaciones.Properties.Appearance.Options.UseFont = True
+        Me.memObservaciones.Properties.UseAdvancedMode = DevExpress.Utils.DefaultBoolean.[True]
+        Me.memObservaciones.Size = New System.Drawing.Size(356, 60)
+        Me.memObservaciones.TabIndex = 1855
+        Me.memObservaciones.Tag = "strObserva"
+        Me.memObservaciones.ToolTipTitle = "Evento"
+        '
+        'NavigationFrameDatos
+        '
+        Me.NavigationFrameDatos.Controls.Add(Me.NavigationPage12)
+        Me.NavigationFrameDatos.Controls.Add(Me.NavigationPage22)
+        Me.NavigationFrameDatos.Location = New System.Drawing.Point(1069, 77)
+        Me.NavigationFrameDatos.Name = "NavigationFrameDatos"
+        Me.NavigationFrameDatos.Pages.AddRange(New DevExpress.XtraBars.Navigation.NavigationPageBase() {Me.NavigationPage12, Me.NavigationPage22})
+        Me.NavigationFrameDatos.SelectedPage = Me.NavigationPage12
+        Me.NavigationFrameDatos.Size = New System.Drawing.Size(365, 154)
+        Me.NavigationFrameDatos.TabIndex = 1863
+        Me.NavigationFrameDatos.Tag = "HOLA"
+        Me.NavigationFrameDatos.Text = "NavigationFrame3"
+        '
+        '
+        '
+        Me.NavigationFrameDatos.TransitionAnimationProperties.FrameCount = 5
+        Me.NavigationFrameDatos.TransitionAnimationProperties.FrameInterval = 50
+        '
+        'NavigationPage12
+        '
+        Me.NavigationPage12.Caption = "NavigationPage12"
+        Me.NavigationPage12.Controls.Add(Me.TileNavPane6)
+        Me.NavigationPage12.Controls.Add(Me.dtFechaDesmontaje)
+        Me.NavigationPage12.Controls.Add(Me.dtFechaMontaje)
+        Me.NavigationPage12.Controls.Add(Me.deFDevolucion)
+        Me.NavigationPage12.Controls.Add(Me.deFRecogida)
+        Me.NavigationPage12.Controls.Add(Me.memNotasInfo)
+        Me.NavigationPage12.Name = "NavigationPage12"
+        Me.NavigationPage12.Size = New System.Drawing.Size(365, 154)
+        '
+        'TileNavPane6
+        '
+        Me.TileNavPane6.Buttons.Add(Me.nbClasi)
+        '
+        '
+        '
+        Me.TileNavPane6.DefaultCategory.Name = "TileNavCategory8"
+        '
+        '
+        '
+        Me.TileNavPane6.DefaultCategory.Tile.DropDownOptions.BeakColor = System.Drawing.Color.Empty
+        Me.TileNavPane6.Location = New System.Drawing.Point(15, 1)
+        Me.TileNavPane6.Name = "TileNavPane6"
+        Me.TileNavPane6.Size = New System.Drawing.Size(37, 25)
+        Me.TileNavPane6.TabIndex = 1788
+        Me.TileNavPane6.Text = "1"
+        '
+        'nbClasi
+        '
+        Me.nbClasi.Caption = Nothing
+        Me.nbClasi.ImageOptions.SvgImage = CType(resources.GetObject("nbClasi.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
+        Me.nbClasi.ImageOptions.SvgImageSize = New System.Drawing.Size(16, 16)
+        Me.nbClasi.Name = "nbClasi"
+        Me.nbClasi.Padding = New System.Windows.Forms.Padding(3)
+        ToolTipTitleItem133.Text = "Acción:"
+        ToolTipItem135.ImageOptions.SvgImage = CType(resources.GetObject("resource.SvgImage16"), DevExpress.Utils.Svg.SvgImage)
+        ToolTipItem135.ImageOptions.SvgImageSize = New System.Drawing.Size(16, 16)
+        ToolTipItem135.Text = "Clasificación Rodaje"
+        SuperToolTip61.Items.Add(ToolTipTitleItem133)
+        SuperToolTip61.Items.Add(ToolTipSeparatorItem134)
+        SuperToolTip61.Items.Add(ToolTipItem135)
+        Me.nbClasi.SuperTip = SuperToolTip61
+        '
+        'dtFechaDesmontaje
+        '
+        Me.dtFechaDesmontaje.EditValue = ""
+        Me.dtFechaDesmontaje.EnterMoveNextControl = True
+        Me.dtFechaDesmontaje.Location = New System.Drawing.Point(276, 41)
+        Me.dtFechaDesmontaje.Name = "dtFechaDesmontaje"
+        Me.dtFechaDesmontaje.Properties.AdvancedModeOptions.Label = "Desmont.:"
+        Me.dtFechaDesmontaje.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!)
+        Me.dtFechaDesmontaje.Properties.Appearance.Options.UseFont = True
+        Me.dtFechaDesmontaje.Properties.AutoHeight = False
+        Me.dtFechaDesmontaje.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.dtFechaDesmontaje.Properties.CalendarTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.dtFechaDesmontaje.Properties.DisplayFormat.FormatString = ""
+        Me.dtFechaDesmontaje.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.DateTime
+        Me.dtFechaDesmontaje.Properties.EditFormat.FormatString = ""
+        Me.dtFechaDesmontaje.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.dtFechaDesmontaje.Properties.MaskSettings.Set("mask", "dd/MM/yy")
+        Me.dtFechaDesmontaje.Properties.UseAdvancedMode = DevExpress.Utils.DefaultBoolean.[True]
+        Me.dtFechaDesmontaje.Properties.UseReadOnlyAppearance = False
+        Me.dtFechaDesmontaje.Size = New System.Drawing.Size(84, 36)
+        Me.dtFechaDesmontaje.TabIndex = 1396
+        Me.dtFechaDesmontaje.Tag = "fecFechaDesMontaje"
+        Me.dtFechaDesmontaje.ToolTipTitle = "Fecha Desmontaje"
+        '
+        'dtFechaMontaje
+        '
+        Me.dtFechaMontaje.EditValue = ""
+        Me.dtFechaMontaje.EnterMoveNextControl = True
+        Me.dtFechaMontaje.Location = New System.Drawing.Point(189, 41)
+        Me.dtFechaMontaje.Name = "dtFechaMontaje"
+        Me.dtFechaMontaje.Properties.AdvancedModeOptions.Label = "Montaje:"
+        Me.dtFechaMontaje.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!)
+        Me.dtFechaMontaje.Properties.Appearance.Options.UseFont = True
+        Me.dtFechaMontaje.Properties.AutoHeight = False
+        Me.dtFechaMontaje.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.dtFechaMontaje.Properties.CalendarTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.dtFechaMontaje.Properties.DisplayFormat.FormatString = ""
+        Me.dtFechaMontaje.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.DateTime
+        Me.dtFechaMontaje.Properties.EditFormat.FormatString = ""
+        Me.dtFechaMontaje.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.dtFechaMontaje.Properties.MaskSettings.Set("mask", "dd/MM/yy")
+        Me.dtFechaMontaje.Properties.UseAdvancedMode = DevExpress.Utils.DefaultBoolean.[True]
+        Me.dtFechaMontaje.Properties.UseReadOnlyAppearance = False
+        Me.dtFechaMontaje.Size = New System.Drawing.Size(84, 36)
+        Me.dtFechaMontaje.TabIndex = 1393
+        Me.dtFechaMontaje.Tag = "fecFechaMontaje"
+        Me.dtFechaMontaje.ToolTipTitle = "Fecha Montaje"
+        '
+        'deFDevolucion
+        '
+        Me.deFDevolucion.EditValue = ""
+        Me.deFDevolucion.EnterMoveNextControl = True
+        Me.deFDevolucion.Location = New System.Drawing.Point(102, 41)
+        Me.deFDevolucion.Name = "deFDevolucion"
+        Me.deFDevolucion.Properties.AdvancedModeOptions.Label = "Devol.:"
+        Me.deFDevolucion.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!)
+        Me.deFDevolucion.Properties.Appearance.Options.UseFont = True
+        Me.deFDevolucion.Properties.AutoHeight = False
+        Me.deFDevolucion.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.deFDevolucion.Properties.CalendarTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.deFDevolucion.Properties.DisplayFormat.FormatString = ""
+        Me.deFDevolucion.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.DateTime
+        Me.deFDevolucion.Properties.EditFormat.FormatString = ""
+        Me.deFDevolucion.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.deFDevolucion.Properties.MaskSettings.Set("mask", "dd/MM/yy")
+        Me.deFDevolucion.Properties.UseAdvancedMode = DevExpress.Utils.DefaultBoolean.[True]
+        Me.deFDevolucion.Properties.UseReadOnlyAppearance = False
+        Me.deFDevolucion.Size = New System.Drawing.Size(84, 36)
+        Me.deFDevolucion.TabIndex = 1741
+        Me.deFDevolucion.Tag = "fecFechaDevolucion"
+        Me.deFDevolucion.ToolTipTitle = "Fecha Devolución"
+        '
+        'deFRecogida
+        '
+        Me.deFRecogida.EditValue = ""
+        Me.deFRecogida.EnterMoveNextControl = True
+        Me.deFRecogida.Location = New System.Drawing.Point(15, 41)
+        Me.deFRecogida.Name = "deFRecogida"
+        Me.deFRecogida.Properties.AdvancedModeOptions.Label = "Entrega:"
+        Me.deFRecogida.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!)
+        Me.deFRecogida.Properties.Appearance.Options.UseFont = True
+        Me.deFRecogida.Properties.AutoHeight = False
+        Me.deFRecogida.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.deFRecogida.Properties.CalendarTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.deFRecogida.Properties.DisplayFormat.FormatString = ""
+        Me.deFRecogida.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.DateTime
+        Me.deFRecogida.Properties.EditFormat.FormatString = ""
+        Me.deFRecogida.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.deFRecogida.Properties.MaskSettings.Set("mask", "dd/MM/yy")
+        Me.deFRecogida.Properties.UseAdvancedMode = DevExpress.Utils.DefaultBoolean.[True]
+        Me.deFRecogida.Properties.UseReadOnlyAppearance = False
+        Me.deFRecogida.Size = New System.Drawing.Size(84, 36)
+        Me.deFRecogida.TabIndex = 1740
+        Me.deFRecogida.Tag = "fecFechaRecogida"
+        Me.deFRecogida.ToolTipTitle = "Fecha Recogida"
+        '
+        'memNotasInfo
+        '
+        Me.memNotasInfo.Location = New System.Drawing.Point(15, 82)
+        Me.memNotasInfo.Name = "memNotasInfo"
+        Me.memNotasInfo.Properties.AdvancedModeOptions.AllowCaretAnimation = DevExpress.Utils.DefaultBoolean.[True]
+        Me.memNotasInfo.Properties.AdvancedModeOptions.AllowSelectionAnimation = DevExpress.Utils.DefaultBoolean.[True]
+        Me.memNotasInfo.Properties.AdvancedModeOptions.Label = "Información:"
+        Me.memNotasInfo.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!)
+        Me.memNotasInfo.Properties.Appearance.Options.UseFont = True
+        Me.memNotasInfo.Properties.UseAdvancedMode = DevExpress.Utils.DefaultBoolean.[True]
+        Me.memNotasInfo.Size = New System.Drawing.Size(346, 58)
+        Me.memNotasInfo.TabIndex = 1144
+        Me.memNotasInfo.Tag = "strInfo"
+        Me.memNotasInfo.ToolTipTitle = "Información"
+        '
+        'NavigationPage22
+        '
+        Me.NavigationPage22.Caption = "NavigationPage22"
+        Me.NavigationPage22.Controls.Add(Me.txtGafferRO)
+        Me.NavigationPage22.Controls.Add(Me.LabelControl107)
+        Me.NavigationPage22.Controls.Add(Me.txtDopRO)
+        Me.NavigationPage22.Controls.Add(Me.LabelControl106)
+        Me.NavigationPage22.Controls.Add(Me.txtDirectorRO)
+        Me.NavigationPage22.Controls.Add(Me.LabelControl105)
+        Me.NavigationPage22.Controls.Add(Me.LabelControl104)
+        Me.NavigationPage22.Controls.Add(Me.cboTiporRodajeRO)
+        Me.NavigationPage22.Controls.Add(Me.TileNavPane7)
+        Me.NavigationPage22.Controls.Add(Me.LabelControl103)
+        Me.NavigationPage22.Name = "NavigationPage22"
+        Me.NavigationPage22.Size = New System.Drawing.Size(365, 154)
+        '
+        'txtGafferRO
+        '
+        Me.txtGafferRO.EditValue = ""
+        Me.txtGafferRO.EnterMoveNextControl = True
+        Me.txtGafferRO.Location = New System.Drawing.Point(74, 134)
+        Me.txtGafferRO.Name = "txtGafferRO"
+        Me.txtGafferRO.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtGafferRO.Properties.Appearance.Options.UseFont = True
+        Me.txtGafferRO.Properties.AutoHeight = False
+        Me.txtGafferRO.Properties.UseReadOnlyAppearance = False
+        Me.txtGafferRO.Size = New System.Drawing.Size(273, 23)
+        Me.txtGafferRO.TabIndex = 1798
+        Me.txtGafferRO.Tag = "sGafferRO"
+        Me.txtGafferRO.ToolTipTitle = "Su Nº de Documento"
+        '
+        'LabelControl107
+        '
+        Me.LabelControl107.Appearance.BackColor = System.Drawing.Color.Transparent
+        Me.LabelControl107.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl107.Appearance.Options.UseBackColor = True
+        Me.LabelControl107.Appearance.Options.UseFont = True
+        Me.LabelControl107.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.Horizontal
+        Me.LabelControl107.Location = New System.Drawing.Point(3, 138)
+        Me.LabelControl107.Name = "LabelControl107"
+        Me.LabelControl107.Size = New System.Drawing.Size(35, 15)
+        Me.LabelControl107.TabIndex = 1797
+        Me.LabelControl107.Text = "Gaffer:"
+        '
+        'txtDopRO
+        '
+        Me.txtDopRO.EditValue = ""
+        Me.txtDopRO.EnterMoveNextControl = True
+        Me.txtDopRO.Location = New System.Drawing.Point(74, 108)
+        Me.txtDopRO.Name = "txtDopRO"
+        Me.txtDopRO.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDopRO.Properties.Appearance.Options.UseFont = True
+        Me.txtDopRO.Properties.AutoHeight = False
+        Me.txtDopRO.Properties.UseReadOnlyAppearance = False
+        Me.txtDopRO.Size = New System.Drawing.Size(273, 23)
+        Me.txtDopRO.TabIndex = 1796
+        Me.txtDopRO.Tag = "sDopRO"
+        Me.txtDopRO.ToolTipTitle = "Su Nº de Documento"
+        '
+        'LabelControl106
+        '
+        Me.LabelControl106.Appearance.BackColor = System.Drawing.Color.Transparent
+        Me.LabelControl106.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl106.Appearance.Options.UseBackColor = True
+        Me.LabelControl106.Appearance.Options.UseFont = True
+        Me.LabelControl106.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.Horizontal
+        Me.LabelControl106.Location = New System.Drawing.Point(3, 112)
+        Me.LabelControl106.Name = "LabelControl106"
+        Me.LabelControl106.Size = New System.Drawing.Size(25, 15)
+        Me.LabelControl106.TabIndex = 1795
+        Me.LabelControl106.Text = "DoP:"
+        '
+        'txtDirectorRO
+        '
+        Me.txtDirectorRO.EditValue = ""
+        Me.txtDirectorRO.EnterMoveNextControl = True
+        Me.txtDirectorRO.Location = New System.Drawing.Point(74, 82)
+        Me.txtDirectorRO.Name = "txtDirectorRO"
+        Me.txtDirectorRO.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDirectorRO.Properties.Appearance.Options.UseFont = True
+        Me.txtDirectorRO.Properties.AutoHeight = False
+        Me.txtDirectorRO.Properties.UseReadOnlyAppearance = False
+        Me.txtDirectorRO.Size = New System.Drawing.Size(273, 23)
+        Me.txtDirectorRO.TabIndex = 1794
+        Me.txtDirectorRO.Tag = "sDirectorRO"
+        Me.txtDirectorRO.ToolTipTitle = "Su Nº de Documento"
+        '
+        'LabelControl105
+        '
+        Me.LabelControl105.Appearance.BackColor = System.Drawing.Color.Transparent
+        Me.LabelControl105.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl105.Appearance.Options.UseBackColor = True
+        Me.LabelControl105.Appearance.Options.UseFont = True
+        Me.LabelControl105.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.Horizontal
+        Me.LabelControl105.Location = New System.Drawing.Point(3, 86)
+        Me.LabelControl105.Name = "LabelControl105"
+        Me.LabelControl105.Size = New System.Drawing.Size(45, 15)
+        Me.LabelControl105.TabIndex = 1793
+        Me.LabelControl105.Text = "Director:"
+        '
+        'LabelControl104
+        '
+        Me.LabelControl104.Appearance.BackColor = System.Drawing.Color.Transparent
+        Me.LabelControl104.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl104.Appearance.Options.UseBackColor = True
+        Me.LabelControl104.Appearance.Options.UseFont = True
+        Me.LabelControl104.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.Horizontal
+        Me.LabelControl104.Location = New System.Drawing.Point(3, 60)
+        Me.LabelControl104.Name = "LabelControl104"
+        Me.LabelControl104.Size = New System.Drawing.Size(65, 15)
+        Me.LabelControl104.TabIndex = 1792
+        Me.LabelControl104.Text = "Tipo Rodaje:"
+        '
+        'cboTiporRodajeRO
+        '
+        Me.cboTiporRodajeRO.EditValue = ""
+        Me.cboTiporRodajeRO.EnterMoveNextControl = True
+        Me.cboTiporRodajeRO.Location = New System.Drawing.Point(74, 56)
+        Me.cboTiporRodajeRO.Name = "cboTiporRodajeRO"
+        Me.cboTiporRodajeRO.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cboTiporRodajeRO.Properties.Appearance.Options.UseFont = True
+        Me.cboTiporRodajeRO.Properties.AutoHeight = False
+        Me.cboTiporRodajeRO.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cboTiporRodajeRO.Size = New System.Drawing.Size(273, 23)
+        Me.cboTiporRodajeRO.TabIndex = 1791
+        Me.cboTiporRodajeRO.Tag = "sTipoRO"
+        Me.cboTiporRodajeRO.ToolTipTitle = "Regimen de IVA"
+        '
+        'TileNavPane7
+        '
+        Me.TileNavPane7.Appearance.Options.UseFont = True
+        Me.TileNavPane7.Buttons.Add(Me.nbVolverDatos)
+        '
+        '
+        '
+        Me.TileNavPane7.DefaultCategory.Name = "TileNavCategory9"
+        '
+        '
+        '
+        Me.TileNavPane7.DefaultCategory.Tile.DropDownOptions.BeakColor = System.Drawing.Color.Empty
+    End Sub
+
+End Class

@@ -1,0 +1,57 @@
+Partial Class frmAlmacenEAN2
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents GridAvisos As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridAvisosView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridAvisosBand As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents PanelControl10 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents cmdRefrescar As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl15 As DevExpress.XtraEditors.LabelControl
+    Public WithEvents txtDias As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents slueFormatosView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents aceContenedorImprimir As DevExpress.XtraBars.Navigation.AccordionContentContainer
+    Friend WithEvents chkVistaPrevia As DevExpress.XtraEditors.CheckEdit
+    Public WithEvents slueFormatos As DevExpress.XtraEditors.SearchLookUpEdit
+    Public WithEvents txtPatron As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cmdCrearEan As DevExpress.XtraEditors.SimpleButton
+    Public WithEvents txtDescripcion As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents cmdCambiarPatron As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents aceContenedorCrear As DevExpress.XtraBars.Navigation.AccordionContentContainer
+    Public WithEvents txtCantidad As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents AccordionControl1 As DevExpress.XtraBars.Navigation.AccordionControl
+    Friend WithEvents aceActualizar As DevExpress.XtraBars.Navigation.AccordionControlElement
+    Friend WithEvents aceCrear As DevExpress.XtraBars.Navigation.AccordionControlElement
+    Friend WithEvents aceImprimir As DevExpress.XtraBars.Navigation.AccordionControlElement
+    Friend WithEvents aceRecalcular As DevExpress.XtraBars.Navigation.AccordionControlElement
+    Friend WithEvents aceDisponibilidad As DevExpress.XtraBars.Navigation.AccordionControlElement
+    Friend WithEvents grdEan As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdAlquiladosView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents grdAlquiladosBand As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents grdAgendaView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents grdAgendaBand As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents grdReparView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents grdReparBand As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents TileNavCategory2 As DevExpress.XtraBars.Navigation.TileNavCategory
+    Friend WithEvents grdHistoricoView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents PopupMenu1 As DevExpress.XtraBars.PopupMenu
+    Friend WithEvents BarManager1 As DevExpress.XtraBars.BarManager
+    Friend WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlLeft As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlRight As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BarButtonItem1 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem2 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents GridListado As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridListadoView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridBand1 As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents PanelControl6 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents BarButtonItem3 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents AccordionContentContainer1 As DevExpress.XtraBars.Navigation.AccordionContentContainer
+    Friend WithEvents aceControlInven As DevExpress.XtraBars.Navigation.AccordionControlElement
+    Friend WithEvents lblCantidad As DevExpress.XtraEditors.LabelControl
+    Public WithEvents txtCodBarras As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents aceAgrupaciones As DevExpress.XtraBars.Navigation.AccordionControlElement
+    Friend WithEvents PanelControl1 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents slueAlmacen As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewAlmacen As DevExpress.XtraGrid.Views.Grid.GridView
+End Class

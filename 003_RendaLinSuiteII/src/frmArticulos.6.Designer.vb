@@ -1,0 +1,56 @@
+Partial Class frmArticulos
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents lblT0 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl56 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblPrecio As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents chkOfertaCli As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents lblT1 As DevExpress.XtraEditors.LabelControl
+    Private WithEvents txtOferCliCanti As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblT2 As DevExpress.XtraEditors.LabelControl
+    Private WithEvents txtPreOferCli As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblT3 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents dtpOferFinCli As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents dtpOferIniCli As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents lblT4 As DevExpress.XtraEditors.LabelControl
+    Private WithEvents txtMargenTarifa2 As DevExpress.XtraEditors.TextEdit
+    Private WithEvents txtMargenTarifa4 As DevExpress.XtraEditors.TextEdit
+    Private WithEvents txtMargenTarifa3 As DevExpress.XtraEditors.TextEdit
+    Private WithEvents txtMargenTarifa1 As DevExpress.XtraEditors.TextEdit
+    Private WithEvents txtMargenPVP As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl6 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents slueAlmacen As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewAlmacen As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents dtFechaAlta As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents LabelControl44 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl43 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl42 As DevExpress.XtraEditors.LabelControl
+    Private WithEvents txtReferencia As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents CtlRentabilidad1 As ctlRentabilidad
+    Friend WithEvents slueSubFamilias As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewSubFamilias As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueFamilias As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewFamilias As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents sluePartEstad As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewPartEstad As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueProveedor As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewProveedor As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueGrupoRef As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewGrupoRef As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueSubGrupoRef As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewSubGrupoRef As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueTipoCliente As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewTipoCliente As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueTipoIva As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewTipoIva As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents memNotas As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents CtlGraficoRef1 As ctlGraficoRef
+    Friend WithEvents memCodigoQR As DevExpress.XtraEditors.MemoEdit
+    Private WithEvents txtRutaImagen As DevExpress.XtraEditors.TextEdit
+    Public WithEvents txtPVP As DevExpress.XtraEditors.TextEdit
+    Public WithEvents txtTarifa2 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents txtTarifa4 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents txtTarifa3 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents txtTarifa1 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents txtRefFabricante As DevExpress.XtraEditors.TextEdit
+End Class

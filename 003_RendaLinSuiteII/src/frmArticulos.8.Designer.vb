@@ -1,0 +1,54 @@
+Partial Public Class frmArticulos
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents chkNoAplicarCoef As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkConfirCantLaser As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkSinDto As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkObsoleto As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkInactivo As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkGenerico As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkCoefUno As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents PanelControl9 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents LabelControl67 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents TileNavPane5 As DevExpress.XtraBars.Navigation.TileNavPane
+    Friend WithEvents nbModoBarra As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents NavButton4 As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbEvolucion As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbMovimientos As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents lblUltimaRef As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents PanelControl1 As DevExpress.XtraEditors.PanelControl
+    Public WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents PanelControl2 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
+    Public WithEvents LabelControl3 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents NavigationPage6 As DevExpress.XtraBars.Navigation.NavigationPage
+    Friend WithEvents PanelControl5 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents LabelControl11 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents PanelControl4 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents PanelControlTarifas As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents LabelControl12 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl23 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl20 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents nbHistoProves As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents LabelControl37 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnTipoIva As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl64 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnPartEstad As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl54 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl62 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnProveedor As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnAlias As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl52 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl53 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnTipoCli As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnSubGrupoRef As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl50 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl51 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnGrupoRef As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnSubFamilias As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl45 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl38 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnFamilias As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdLote As DevExpress.XtraEditors.SimpleButton
+    Public WithEvents CtlBarraMtoArticulos1 As ctlBarraMtoFicheros
+End Class

@@ -1,0 +1,57 @@
+Partial Class frmCRM_II
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents cmdIrpfTc1 As DevExpress.XtraEditors.SimpleButton
+    Public WithEvents cmdNuevoCliente As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl10 As DevExpress.XtraEditors.LabelControl
+    Dim WithEvents lblOtrosPagosOper As DevExpress.XtraEditors.TextEdit
+    Dim WithEvents lblComision As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cmdVerOtrosPagosOper As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents txtCodServicio As DevExpress.XtraEditors.TextEdit
+    Public WithEvents cmdAltaEspacio As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents memObservacionesEvento As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents MemAnotaciones As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents cmdHojaRuta As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents dtFecAviso As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents PanelOpciones As DevExpress.XtraEditors.PanelControl
+    Public WithEvents lblColorEtapa As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmdGuardar As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdGuardarSalir As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents txtLugar As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents cmdConversaciones As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdAdjuntos As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents BadgeCmdConversa As DevExpress.Utils.VisualEffects.Badge
+    Friend WithEvents BadgeCmdAdjuntos As DevExpress.Utils.VisualEffects.Badge
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents bbPreCli As DevExpress.XtraEditors.DropDownButton
+    Friend WithEvents PopupMenu1 As DevExpress.XtraBars.PopupMenu
+    Friend WithEvents BarManager1 As DevExpress.XtraBars.BarManager
+    Friend WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlLeft As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlRight As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents bbPedCli As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbAlbCli As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbFacCli As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbPrePro As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbPedPro As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbAlbPro As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbFacPro As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents DropDownButton1 As DevExpress.XtraEditors.DropDownButton
+    Friend WithEvents PopupMenu2 As DevExpress.XtraBars.PopupMenu
+    Friend WithEvents bbAvisos As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbIncluirVinculos As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbVistaUsuarios As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbCalendario As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbVistaGantt As DevExpress.XtraBars.BarButtonItem
+    Public WithEvents PanelControl1 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents LabelControl7 As DevExpress.XtraEditors.LabelControl
+    Public WithEvents PanelBodas As DevExpress.XtraEditors.PanelControl
+    Public WithEvents slueWP As DevExpress.XtraEditors.SearchLookUpEdit
+    Public WithEvents slueWPView As DevExpress.XtraGrid.Views.Grid.GridView
+    Public WithEvents chkNoche As DevExpress.XtraEditors.CheckEdit
+    Public WithEvents txtDisckJokey As DevExpress.XtraEditors.TextEdit
+    Public WithEvents chkDia As DevExpress.XtraEditors.CheckEdit
+    Public WithEvents chkCeremonia As DevExpress.XtraEditors.CheckEdit
+    Public WithEvents txtFotografo As DevExpress.XtraEditors.TextEdit
+End Class

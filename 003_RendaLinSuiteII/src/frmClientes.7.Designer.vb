@@ -1,0 +1,55 @@
+Partial Class frmClientes
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Private WithEvents txtImpoPend As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents nbBlanco As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents slueFormaPago As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewFormaPago As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueRepresentante As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewRepresentante As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueTransportista As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewTransportista As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueTipoIva As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewTipoIva As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueGrupos As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewGrupos As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueZona As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewZona As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueClasi As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewClasi As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueTipoCli As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewTipoCli As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueRuta As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewRuta As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueAlmacen As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewAlmacen As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueViewIdBanco As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueViewDomicilio As DevExpress.XtraGrid.Views.Grid.GridView
+    Private WithEvents txtExtension As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents slueSerieOR As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewSerieOR As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueSerieFac As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewSerieFac As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueSerieAlb As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewSerieAlb As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueSeriePed As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewSeriePed As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueSeriePre As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewSeriePre As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueFormatoRec As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewFormatoRec As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueFormatoOR As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewFormatoOR As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueFormatoFac As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewFormatoFac As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueFormatoAlb As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewFormatoAlb As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueFormatoPed As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewFormatoPed As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueFormatoPre As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewFormatoPre As DevExpress.XtraGrid.Views.Grid.GridView
+    Private WithEvents txtNombre As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents slueVtosPendientes As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewVtosPendientes As DevExpress.XtraGrid.Views.Grid.GridView
+    Private WithEvents txtCodigo As DevExpress.XtraEditors.TextEdit
+End Class

@@ -1,0 +1,53 @@
+Partial Class frmClientes
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents CtlMovimientos1 As ctlMovimientos
+    Friend WithEvents nbMovimientos As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents CtlVencimientosII1 As ctlVencimientosII
+    Friend WithEvents picFoto As DevExpress.XtraEditors.PictureEdit
+    Private WithEvents txtGastosGen2 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl15 As DevExpress.XtraEditors.LabelControl
+    Private WithEvents txtGastosGen1 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl11 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents chkGastosGen As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl25 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents NavigationPage5 As DevExpress.XtraBars.Navigation.NavigationPage
+    Friend WithEvents nbArticulos As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents PanelControl9 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents LabelControl32 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtNotas_Arti As DevExpress.XtraEditors.MemoEdit
+    Private WithEvents txtDescripcion_Arti As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl53 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl74 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents slueRef_Arti As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueRef_ArtiView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents LabelControl76 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents slueAlmacen_Arti As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueAlmacen_ArtiView As DevExpress.XtraGrid.Views.Grid.GridView
+    Public WithEvents GridArti As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridArtiView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridArtiBand As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents LabelControl77 As DevExpress.XtraEditors.LabelControl
+    Private WithEvents txtPrecio_Arti As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents PanelControl10 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents LabelControl79 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl78 As DevExpress.XtraEditors.LabelControl
+    Private WithEvents txtCant_Arti As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl75 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents nbEvaluacion As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbContratos As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents NavigationPage8 As DevExpress.XtraBars.Navigation.NavigationPage
+    Friend WithEvents NavigationPage9 As DevExpress.XtraBars.Navigation.NavigationPage
+    Friend WithEvents CtlContratos1 As ctlContratos
+    Friend WithEvents chkNoModelo347 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents nbSaldoPend As DevExpress.XtraBars.Navigation.NavButton
+    Public WithEvents scBuscarArti As DevExpress.XtraEditors.SearchControl
+    Public WithEvents CtlBarraMto As ctlBarraMtoFicheros
+    Friend WithEvents btnFormaPago As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnClasificacion As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnTipo As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnGrupo As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnRuta As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnZona As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnRepre As DevExpress.XtraEditors.SimpleButton
+End Class

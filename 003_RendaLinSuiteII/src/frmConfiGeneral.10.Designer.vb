@@ -1,0 +1,345 @@
+Partial Class frmConfiGeneral
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    'NOTA: el Diseñador de Windows Forms necesita el siguiente procedimiento
+    'Se puede modificar usando el Diseñador de Windows Forms.  
+    'No lo modifique con el editor de código.
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponentPart9()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmConfiGeneral))
+        Me.nbGuardar.AppearanceSelected.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.nbGuardar.AppearanceSelected.Options.UseFont = True
+        Me.nbGuardar.Caption = "Guardar y Salir"
+        Me.nbGuardar.ImageOptions.SvgImage = CType(resources.GetObject("nbGuardar.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
+        Me.nbGuardar.ImageOptions.SvgImageSize = New System.Drawing.Size(32, 32)
+        Me.nbGuardar.Name = "nbGuardar"
+        Me.LabelControl174.Appearance.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Bold)
+        Me.LabelControl174.Appearance.Options.UseFont = True
+        Me.LabelControl174.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
+        Me.LabelControl174.Location = New System.Drawing.Point(84, 12)
+        Me.LabelControl174.Name = "LabelControl174"
+        Me.LabelControl174.Size = New System.Drawing.Size(554, 36)
+        Me.LabelControl174.TabIndex = 1793
+        Me.LabelControl174.Text = "OPCIONES DE CONFIGURACÓN GENERAL"
+        Me.LabelControl180.Appearance.BackColor = System.Drawing.Color.DarkGray
+        Me.LabelControl180.Appearance.ForeColor = System.Drawing.Color.DimGray
+        Me.LabelControl180.Appearance.Options.UseBackColor = True
+        Me.LabelControl180.Appearance.Options.UseFont = True
+        Me.LabelControl180.Appearance.Options.UseForeColor = True
+        Me.LabelControl180.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
+        Me.LabelControl180.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
+        Me.LabelControl180.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.LabelControl180.Location = New System.Drawing.Point(0, 63)
+        Me.LabelControl180.Name = "LabelControl180"
+        Me.LabelControl180.Size = New System.Drawing.Size(1895, 1)
+        Me.LabelControl180.TabIndex = 1698
+        Me.LabelControl180.Tag = ""
+        '
+        'LabelControl181
+        '
+        Me.LabelControl181.Appearance.BackColor = System.Drawing.Color.White
+        Me.LabelControl181.Appearance.Options.UseBackColor = True
+        Me.LabelControl181.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
+        Me.LabelControl181.Location = New System.Drawing.Point(0, 0)
+        Me.LabelControl181.Name = "LabelControl181"
+        Me.LabelControl181.Size = New System.Drawing.Size(1630, 0)
+        Me.LabelControl181.TabIndex = 1394
+        '
+        'NavigationMAIN
+        '
+        Me.NavigationMAIN.Controls.Add(Me.NavigationPage7)
+        Me.NavigationMAIN.Controls.Add(Me.NavigationPage8)
+        Me.NavigationMAIN.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.NavigationMAIN.Location = New System.Drawing.Point(1, 0)
+        Me.NavigationMAIN.Name = "NavigationMAIN"
+        Me.NavigationMAIN.Pages.AddRange(New DevExpress.XtraBars.Navigation.NavigationPageBase() {Me.NavigationPage7, Me.NavigationPage8})
+        Me.NavigationMAIN.SelectedPage = Me.NavigationPage7
+        Me.NavigationMAIN.Size = New System.Drawing.Size(1895, 988)
+        Me.NavigationMAIN.TabIndex = 1732
+        Me.NavigationMAIN.Text = "NavigationFrame2"
+        Me.NavigationMAIN.TransitionAnimationProperties.FrameCount = 100
+        Me.NavigationMAIN.TransitionAnimationProperties.FrameInterval = 1000
+        Me.NavigationMAIN.TransitionType = CType(7, DevExpress.Utils.Animation.Transitions)
+        '
+        'LabelControl27
+        '
+        Me.LabelControl27.Appearance.BackColor = System.Drawing.Color.LimeGreen
+        Me.LabelControl27.Appearance.ForeColor = System.Drawing.Color.DimGray
+        Me.LabelControl27.Appearance.Options.UseBackColor = True
+        Me.LabelControl27.Appearance.Options.UseFont = True
+        Me.LabelControl27.Appearance.Options.UseForeColor = True
+        Me.LabelControl27.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
+        Me.LabelControl27.Dock = System.Windows.Forms.DockStyle.Left
+        Me.LabelControl27.Location = New System.Drawing.Point(0, 0)
+        Me.LabelControl27.Name = "LabelControl27"
+        Me.LabelControl27.Size = New System.Drawing.Size(1, 988)
+        Me.LabelControl27.TabIndex = 1733
+        '
+        'frmConfiGeneral
+        '
+        Me.Appearance.Options.UseFont = True
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(1896, 988)
+        Me.Controls.Add(Me.NavigationMAIN)
+        Me.Controls.Add(Me.LabelControl27)
+        Me.Font = New System.Drawing.Font("Tahoma", 8.25!)
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "frmConfiGeneral"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        CType(Me.txtAño.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewSerie, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PanelControlHuecos, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.PanelControlHuecos.ResumeLayout(False)
+        Me.PanelControlHuecos.PerformLayout()
+        CType(Me.lstSi, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lstHuecos, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.cboTipo.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtClaveAdmin.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueSerie.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.NavigationPage7.ResumeLayout(False)
+        Me.NavigationPage7.PerformLayout()
+        CType(Me.txtVersionBD.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtsLicencia.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkControlDispo.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.NavigationPage8.ResumeLayout(False)
+        CType(Me.TabPane, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.TabPane.ResumeLayout(False)
+        Me.TabOpciones1.ResumeLayout(False)
+        Me.TabOpciones1.PerformLayout()
+        CType(Me.chkAgrupacionesPararArtCant.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtIdioma.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkTagsRfid.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkUtilEan.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkbNoVenderSTcero.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkbCalcularSobreCoste.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtnDecimalPre.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtnDecimalCant.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtnDecimalPorcent.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkMarcaModeloGD.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtDescripcionT0.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtDescripcionT4.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtDescripcionT1.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtDescripcionT3.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtDescripcionT2.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtDiasValidezPresu.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.TabOpciones.ResumeLayout(False)
+        Me.TabOpciones.PerformLayout()
+        CType(Me.chkEanVenCom.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkMultiAlmacen.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkRendalinWeb.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkNoCoeficientes.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkPermitFacSinDevol.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkPedirNumDocCompra.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkAutoCodAso.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkNoImprimirCero.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkConfirmarVersion.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkAvisarCopiaFTP.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkPartEstad.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkPedirNumSeries.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkMayusculas.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkImpClausulas.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkbRedonDiaVto.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkbRestaDiaFebrero.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkEmpresaAlquiler.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.TabDatosEmpresa.ResumeLayout(False)
+        CType(Me.picImgEmpresa.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PanelControl1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.PanelControl1.ResumeLayout(False)
+        Me.PanelControl1.PerformLayout()
+        CType(Me.txtLatitudGPS.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtLongitudGPS.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtNombreEmpresa.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtMovil.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtFax.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtTel.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtDirEmp.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtCodPosEmp.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtEmail.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtPoblacionEmp.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtCif.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtProvinciaEmp.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.TabDatosDefecto.ResumeLayout(False)
+        Me.TabDatosDefecto.PerformLayout()
+        CType(Me.slueBancoC.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueBancoCView, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueSerieAlb.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewSerieAlb, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueSeriePed.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewSeriePed, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueFormatoOR.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewFormatoOR, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueTransportistaC.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewTransportistaC, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueSerieFac.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewSerieFac, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueRepresentanteC.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewRepresentanteC, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueSeriePre.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewSeriePre, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueFormatoRec.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewFormatoRec, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueFormaPagoC.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewFormaPagoC, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueSerieOR.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewSerieOR, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueAlmacenC.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewAlmacenC, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueCaja.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueCajaView, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueFormatoFac.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewFormatoFac, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueBancoRemDoc.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueBancoRemDocView, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueGrupoC.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewGrupoC, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueBancoRem.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueBancoRemView, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueFormatoPed.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewFormatoPed, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueTipoCliente.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewTipoCliente, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueFormatoPre.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewFormatoPre, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.cboRegiIvaP.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueRutaC.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewRutaC, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.cboUndMedida.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueFormatoAlb.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewFormatoAlb, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueZonaP.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewZonaP, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueTipoIvaP.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewTipoIvaP, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueFormatoAlbP.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewFormatoAlbP, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueAlmacenA.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewAlmacenA, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueZonaC.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewZonaC, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtTarifa.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueRutaP.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewRutaP, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueFormatoPedP.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewFormatoPedP, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueTipoIvaA.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewTipoIvaA, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueGrupoP.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewGrupoP, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueFormatoFacP.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewFormatoFacP, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueClasiC.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewClasiC, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueFormaPagoP.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewFormaPagoP, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueSeriePreP.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewSeriePreP, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.cboRegiIvaC.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueRepresentanteP.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewRepresentanteP, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueTransportistaP.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewTransportistaP, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueSubFamilias.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewSubFamilias, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueSeriePedP.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewSeriePedP, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueFamilias.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewFamilias, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueBancoP.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueBancoPView, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.sluePartEstad.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewPartEstad, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueSerieAlbP.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewSerieAlbP, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueProveedor.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewProveedor, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueTipoIvaC.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewTipoIvaC, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueTipoC.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewTipoC, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueSerieFacP.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewSerieFacP, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueFabricante.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewFabricante, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueGrupoRef.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewGrupoRef, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueFormatoPreP.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewFormatoPreP, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueSubGrupoRef.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewSubGrupoRef, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.TabContadores.ResumeLayout(False)
+        Me.TabContadores.PerformLayout()
+        CType(Me.txtNumero.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtContador.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.rgContadores.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.TabUtilidades.ResumeLayout(False)
+        Me.TabUtilidades.PerformLayout()
+        CType(Me.dtFechaGoogle.Properties.CalendarTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dtFechaGoogle.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkNoControlFechasDispo.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkBloqPreDispo.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkBloqPedDispo.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkBloqAlbDispo.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtporBeneCrm4.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtporBeneCrm3.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chlNoCalcuPresuDispoActual.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtporBeneCrm2.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtporBeneCrm1.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.TabConta.ResumeLayout(False)
+        Me.TabConta.PerformLayout()
+        CType(Me.CtaProntoPago.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtCodEmpA3.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtRutaContabilidad.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.CtaPreciosEspe.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtPor21.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtPor10.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtPor4.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtPor0.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtCtaIvaVentas21.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtCtaIvaVentas10.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtCtaIvaVentas4.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtCtaIvaVentas0.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtCtaIvaCompras21.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtCtaIvaCompras10.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtCtaIvaCompras4.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtCtaIvaCompras0.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.CtaRecFinan.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.CtaRectencion.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.CtaCompraPortes.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.CtaVentaPortes.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtDigitosConta.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkbDesgloAsien.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.TabCRM.ResumeLayout(False)
+        Me.TabCRM.PerformLayout()
+        CType(Me.chkNoUsarArtistas.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkUsarEspacio.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueEtapaDiaTrabajo.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueEtapaDiaTrabajoView, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueEventoCalenNotas.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueEventoCalenNotasView, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueEtapaCalenNotas.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueEtapaCalenNotasView, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkCalendarioNotas.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueCambioEtapaCobrado.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueCambioEtapaCobradoView, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkNoBodas.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkCheckList.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtEmailCambioEtapa.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueEtapaAvisoEmail.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueEtapaAvisoEmailView, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueCambioGrupos.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueGruposView, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtDiasDuraEvento.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtCdClienteEA.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkCalgoogleTipEvento.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkIgualarFecCrmDoc.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PanelControl2, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.PanelControl2.ResumeLayout(False)
+        CType(Me.TileNavPane1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.NavigationMAIN, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.NavigationMAIN.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+End Class

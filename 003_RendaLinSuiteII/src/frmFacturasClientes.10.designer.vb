@@ -1,0 +1,51 @@
+Partial Class frmFacturasClientes
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Public WithEvents txtNumPresu As DevExpress.XtraEditors.TextEdit
+    Public WithEvents txtOrdenRep As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cmdActuContrato As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents sluePartida As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents sluePartidaView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueContrato As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueContratoView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents NavigationPage10 As DevExpress.XtraBars.Navigation.NavigationPage
+    Friend WithEvents PanelControl19 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents lblPesoRef As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblUniCaja As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblMinimoVenta As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblMinimoCompra As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblUndMedi As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents NavigationPage7 As DevExpress.XtraBars.Navigation.NavigationPage
+    Private WithEvents txtBiCat As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl53 As DevExpress.XtraEditors.LabelControl
+    Public WithEvents LabelControl36 As DevExpress.XtraEditors.LabelControl
+    Public WithEvents txtNumPresuCat As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cboCategoria As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl20 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents PanelControl5 As DevExpress.XtraEditors.PanelControl
+    Public WithEvents chkContabilizada As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents PanelControl6 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents LabelControl25 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents TileNavPane1 As DevExpress.XtraBars.Navigation.TileNavPane
+    Friend WithEvents lblUltimoNum As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents LabelControl71 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents TileNavPane8 As DevExpress.XtraBars.Navigation.TileNavPane
+    Friend WithEvents nbModoBarra As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents NavButton4 As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbCrm As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbWeb As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbInfoPendientes As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents cmdRegAnterior As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl72 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents TileNavPane9 As DevExpress.XtraBars.Navigation.TileNavPane
+    Friend WithEvents NavButton7 As DevExpress.XtraBars.Navigation.NavButton
+    Public WithEvents LabelControl75 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmdRegSiguiente As DevExpress.XtraEditors.SimpleButton
+    Public WithEvents chkModificado As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents PanelControl7 As DevExpress.XtraEditors.PanelControl
+    Public WithEvents CtlBarraMtoGestion1 As ctlBarraMtoGestion
+    Friend WithEvents LabelControl3 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents SimpleButton1 As DevExpress.XtraEditors.SimpleButton
+    Public WithEvents dtFechaInicio As DevExpress.XtraEditors.DateEdit
+    Private WithEvents txtNumero As DevExpress.XtraEditors.TextEdit
+End Class

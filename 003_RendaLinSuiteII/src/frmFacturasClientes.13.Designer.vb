@@ -1,0 +1,52 @@
+Partial Class frmFacturasClientes
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents slueFormaPago As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewFormaPago As DevExpress.XtraGrid.Views.Grid.GridView
+    Private WithEvents TextEdit2 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents slueTransportistaRec As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewTransportistaRec As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueRepresentante As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewRepresentante As DevExpress.XtraGrid.Views.Grid.GridView
+    Public WithEvents slueDomiEnvio As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewDomicilio As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueTransportista As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewTransportista As DevExpress.XtraGrid.Views.Grid.GridView
+    Public WithEvents cboGrupoDoc As DevExpress.XtraEditors.ComboBoxEdit
+    Public WithEvents txtSolicitadoPor As DevExpress.XtraEditors.TextEdit
+    Private WithEvents txtRealizadoPor As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents slueBancoCobro As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueBancoCobroView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents cmdDescuentos As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents PanelControl13 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents cmdMostrarPanelAltas As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdOcultarPanelAltas As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents tnpAñadir As DevExpress.XtraBars.Navigation.TileNavPane
+    Friend WithEvents cmdAddReferencias As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents cmdAnotacion As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents cmdAddPack As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents PanelControl1 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents cmdF7Ref As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents TabPane1 As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents XtraTabPage2 As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents GridHisto As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridHistoView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridHistoBand As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents PanelGrupos As DevExpress.XtraEditors.PanelControl
+    Public WithEvents txtGrupoRef As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents chkMantener As DevExpress.XtraEditors.CheckEdit
+    Public WithEvents txtSubGrupoRef As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents slueGrupoRef As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewGrupoRef As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueSubGrupoRef As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewSubGrupoRef As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents cmdGruposDoc As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnOK As DevExpress.XtraEditors.SimpleButton
+    Public WithEvents txtReferencia As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblInfoDtos As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtPorDto As DevExpress.XtraEditors.TextEdit
+    Public WithEvents txtCantidad As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents seTarifa As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents txtImporte As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents GrupoDiasAlq As DevExpress.XtraEditors.GroupControl
+End Class

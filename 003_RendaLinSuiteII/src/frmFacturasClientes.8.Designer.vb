@@ -1,0 +1,595 @@
+Partial Class frmFacturasClientes
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    'NOTA: el Diseñador de Windows Forms necesita el siguiente procedimiento
+    'Se puede modificar usando el Diseñador de Windows Forms.  
+    'No lo modifique con el editor de código.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponentPart8()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmFacturasClientes))
+        Dim SuperToolTip3 As DevExpress.Utils.SuperToolTip = New DevExpress.Utils.SuperToolTip()
+        Dim ToolTipTitleItem5 As DevExpress.Utils.ToolTipTitleItem = New DevExpress.Utils.ToolTipTitleItem()
+        Dim ToolTipSeparatorItem5 As DevExpress.Utils.ToolTipSeparatorItem = New DevExpress.Utils.ToolTipSeparatorItem()
+        Dim ToolTipItem13 As DevExpress.Utils.ToolTipItem = New DevExpress.Utils.ToolTipItem()
+        Me.NavigationPage22.Controls.Add(Me.LabelControl103)
+        Me.NavigationPage22.Name = "NavigationPage22"
+        Me.NavigationPage22.Size = New System.Drawing.Size(365, 154)
+        Me.txtGafferRO.EditValue = ""
+        Me.txtGafferRO.EnterMoveNextControl = True
+        Me.txtGafferRO.Location = New System.Drawing.Point(74, 134)
+        Me.txtGafferRO.Name = "txtGafferRO"
+        Me.txtGafferRO.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtGafferRO.Properties.Appearance.Options.UseFont = True
+        Me.txtGafferRO.Properties.AutoHeight = False
+        Me.txtGafferRO.Properties.UseReadOnlyAppearance = False
+        Me.txtGafferRO.Size = New System.Drawing.Size(273, 23)
+        Me.txtGafferRO.TabIndex = 1798
+        Me.txtGafferRO.Tag = "sGafferRO"
+        Me.txtGafferRO.ToolTipTitle = "Su Nº de Documento"
+        Me.LabelControl107.Appearance.BackColor = System.Drawing.Color.Transparent
+        Me.LabelControl107.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl107.Appearance.Options.UseBackColor = True
+        Me.LabelControl107.Appearance.Options.UseFont = True
+        Me.LabelControl107.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.Horizontal
+        Me.LabelControl107.Location = New System.Drawing.Point(3, 138)
+        Me.LabelControl107.Name = "LabelControl107"
+        Me.LabelControl107.Size = New System.Drawing.Size(35, 15)
+        Me.LabelControl107.TabIndex = 1797
+        Me.LabelControl107.Text = "Gaffer:"
+        Me.txtDopRO.EditValue = ""
+        Me.txtDopRO.EnterMoveNextControl = True
+        Me.txtDopRO.Location = New System.Drawing.Point(74, 108)
+        Me.txtDopRO.Name = "txtDopRO"
+        Me.txtDopRO.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDopRO.Properties.Appearance.Options.UseFont = True
+        Me.txtDopRO.Properties.AutoHeight = False
+        Me.txtDopRO.Properties.UseReadOnlyAppearance = False
+        Me.txtDopRO.Size = New System.Drawing.Size(273, 23)
+        Me.txtDopRO.TabIndex = 1796
+        Me.txtDopRO.Tag = "sDopRO"
+        Me.txtDopRO.ToolTipTitle = "Su Nº de Documento"
+        Me.LabelControl106.Appearance.BackColor = System.Drawing.Color.Transparent
+        Me.LabelControl106.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl106.Appearance.Options.UseBackColor = True
+        Me.LabelControl106.Appearance.Options.UseFont = True
+        Me.LabelControl106.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.Horizontal
+        Me.LabelControl106.Location = New System.Drawing.Point(3, 112)
+        Me.LabelControl106.Name = "LabelControl106"
+        Me.LabelControl106.Size = New System.Drawing.Size(25, 15)
+        Me.LabelControl106.TabIndex = 1795
+        Me.LabelControl106.Text = "DoP:"
+        Me.txtDirectorRO.EditValue = ""
+        Me.txtDirectorRO.EnterMoveNextControl = True
+        Me.txtDirectorRO.Location = New System.Drawing.Point(74, 82)
+        Me.txtDirectorRO.Name = "txtDirectorRO"
+        Me.txtDirectorRO.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDirectorRO.Properties.Appearance.Options.UseFont = True
+        Me.txtDirectorRO.Properties.AutoHeight = False
+        Me.txtDirectorRO.Properties.UseReadOnlyAppearance = False
+        Me.txtDirectorRO.Size = New System.Drawing.Size(273, 23)
+        Me.txtDirectorRO.TabIndex = 1794
+        Me.txtDirectorRO.Tag = "sDirectorRO"
+        Me.txtDirectorRO.ToolTipTitle = "Su Nº de Documento"
+        Me.LabelControl105.Appearance.BackColor = System.Drawing.Color.Transparent
+        Me.LabelControl105.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl105.Appearance.Options.UseBackColor = True
+        Me.LabelControl105.Appearance.Options.UseFont = True
+        Me.LabelControl105.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.Horizontal
+        Me.LabelControl105.Location = New System.Drawing.Point(3, 86)
+        Me.LabelControl105.Name = "LabelControl105"
+        Me.LabelControl105.Size = New System.Drawing.Size(45, 15)
+        Me.LabelControl105.TabIndex = 1793
+        Me.LabelControl105.Text = "Director:"
+        Me.LabelControl104.Appearance.BackColor = System.Drawing.Color.Transparent
+        Me.LabelControl104.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl104.Appearance.Options.UseBackColor = True
+        Me.LabelControl104.Appearance.Options.UseFont = True
+        Me.LabelControl104.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.Horizontal
+        Me.LabelControl104.Location = New System.Drawing.Point(3, 60)
+        Me.LabelControl104.Name = "LabelControl104"
+        Me.LabelControl104.Size = New System.Drawing.Size(65, 15)
+        Me.LabelControl104.TabIndex = 1792
+        Me.LabelControl104.Text = "Tipo Rodaje:"
+        Me.cboTiporRodajeRO.EditValue = ""
+        Me.cboTiporRodajeRO.EnterMoveNextControl = True
+        Me.cboTiporRodajeRO.Location = New System.Drawing.Point(74, 56)
+        Me.cboTiporRodajeRO.Name = "cboTiporRodajeRO"
+        Me.cboTiporRodajeRO.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cboTiporRodajeRO.Properties.Appearance.Options.UseFont = True
+        Me.cboTiporRodajeRO.Properties.AutoHeight = False
+        Me.cboTiporRodajeRO.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cboTiporRodajeRO.Size = New System.Drawing.Size(273, 23)
+        Me.cboTiporRodajeRO.TabIndex = 1791
+        Me.cboTiporRodajeRO.Tag = "sTipoRO"
+        Me.cboTiporRodajeRO.ToolTipTitle = "Regimen de IVA"
+        Me.TileNavPane7.Appearance.Options.UseFont = True
+        Me.TileNavPane7.Buttons.Add(Me.nbVolverDatos)
+        Me.TileNavPane7.DefaultCategory.Name = "TileNavCategory9"
+        Me.TileNavPane7.DefaultCategory.Tile.DropDownOptions.BeakColor = System.Drawing.Color.Empty
+        Me.TileNavPane7.Location = New System.Drawing.Point(171, 18)
+        Me.TileNavPane7.Name = "TileNavPane7"
+        Me.TileNavPane7.Size = New System.Drawing.Size(38, 25)
+        Me.TileNavPane7.TabIndex = 1790
+        Me.TileNavPane7.Text = "1"
+        Me.nbVolverDatos.Caption = Nothing
+        Me.nbVolverDatos.ImageOptions.SvgImage = CType(resources.GetObject("nbVolverDatos.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
+        Me.nbVolverDatos.ImageOptions.SvgImageSize = New System.Drawing.Size(16, 16)
+        Me.nbVolverDatos.Name = "nbVolverDatos"
+        Me.nbVolverDatos.Padding = New System.Windows.Forms.Padding(3)
+        ToolTipTitleItem5.Text = "Acción:"
+        ToolTipItem13.ImageOptions.SvgImage = CType(resources.GetObject("resource.SvgImage18"), DevExpress.Utils.Svg.SvgImage)
+        ToolTipItem13.ImageOptions.SvgImageSize = New System.Drawing.Size(16, 16)
+        ToolTipItem13.Text = "Volver a Datos"
+        SuperToolTip3.Items.Add(ToolTipTitleItem5)
+        SuperToolTip3.Items.Add(ToolTipSeparatorItem5)
+        SuperToolTip3.Items.Add(ToolTipItem13)
+        Me.nbVolverDatos.SuperTip = SuperToolTip3
+        Me.LabelControl103.Appearance.Font = New System.Drawing.Font("Segoe UI Semibold", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl103.Appearance.Options.UseFont = True
+        Me.LabelControl103.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.Horizontal
+        Me.LabelControl103.Location = New System.Drawing.Point(9, 23)
+        Me.LabelControl103.Name = "LabelControl103"
+        Me.LabelControl103.Size = New System.Drawing.Size(146, 17)
+        Me.LabelControl103.TabIndex = 1789
+        Me.LabelControl103.Tag = ""
+        Me.LabelControl103.Text = "CLASIFICACIÓN RODAJE"
+        Me.PanelControl6.Appearance.BackColor = System.Drawing.Color.White
+        Me.PanelControl6.Appearance.Options.UseBackColor = True
+        Me.PanelControl6.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
+        Me.PanelControl6.Controls.Add(Me.LabelControl25)
+        Me.PanelControl6.Controls.Add(Me.TileNavPane1)
+        Me.PanelControl6.Controls.Add(Me.LabelControl71)
+        Me.PanelControl6.Controls.Add(Me.TileNavPane8)
+        Me.PanelControl6.Controls.Add(Me.cmdRegAnterior)
+        Me.PanelControl6.Controls.Add(Me.LabelControl72)
+        Me.PanelControl6.Controls.Add(Me.TileNavPane9)
+        Me.PanelControl6.Controls.Add(Me.LabelControl75)
+        Me.PanelControl6.Controls.Add(Me.cmdRegSiguiente)
+        Me.PanelControl6.Dock = System.Windows.Forms.DockStyle.Top
+        Me.PanelControl6.Location = New System.Drawing.Point(2, 2)
+        Me.PanelControl6.Name = "PanelControl6"
+        Me.PanelControl6.Size = New System.Drawing.Size(1764, 70)
+        Me.PanelControl6.TabIndex = 1798
+        Me.LabelControl25.AccessibleName = "NOCAMBIAR"
+        Me.LabelControl25.Appearance.BackColor = System.Drawing.Color.LightBlue
+        Me.LabelControl25.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!)
+        Me.LabelControl25.Appearance.Options.UseBackColor = True
+        Me.LabelControl25.Appearance.Options.UseFont = True
+        Me.LabelControl25.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
+        Me.LabelControl25.Dock = System.Windows.Forms.DockStyle.Top
+        Me.LabelControl25.Location = New System.Drawing.Point(0, 0)
+        Me.LabelControl25.Name = "LabelControl25"
+        Me.LabelControl25.Size = New System.Drawing.Size(1764, 4)
+        Me.LabelControl25.TabIndex = 1793
+        Me.TileNavPane1.Appearance.Options.UseFont = True
+        Me.TileNavPane1.BackColor = System.Drawing.Color.FromArgb(CType(CType(243, Byte), Integer), CType(CType(243, Byte), Integer), CType(CType(243, Byte), Integer))
+        Me.TileNavPane1.Buttons.Add(Me.lblUltimoNum)
+        Me.TileNavPane1.DefaultCategory.Name = "TileNavCategory3"
+        Me.TileNavPane1.DefaultCategory.Tile.DropDownOptions.BeakColor = System.Drawing.Color.Empty
+        Me.TileNavPane1.Location = New System.Drawing.Point(1507, 45)
+        Me.TileNavPane1.Name = "TileNavPane1"
+        Me.TileNavPane1.Size = New System.Drawing.Size(180, 18)
+        Me.TileNavPane1.TabIndex = 1759
+        Me.TileNavPane1.Text = "1"
+        Me.lblUltimoNum.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Right
+        Me.lblUltimoNum.Appearance.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblUltimoNum.Appearance.Options.UseFont = True
+        Me.lblUltimoNum.AppearanceDisabled.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.lblUltimoNum.AppearanceDisabled.Options.UseFont = True
+        Me.lblUltimoNum.AppearanceHovered.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.lblUltimoNum.AppearanceHovered.Options.UseFont = True
+        Me.lblUltimoNum.AppearanceSelected.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.lblUltimoNum.AppearanceSelected.Options.UseFont = True
+        Me.lblUltimoNum.Caption = "Último Número"
+        Me.lblUltimoNum.Name = "lblUltimoNum"
+        Me.lblUltimoNum.Visible = False
+        Me.LabelControl71.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
+        Me.LabelControl71.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.LabelControl71.LineVisible = True
+        Me.LabelControl71.Location = New System.Drawing.Point(0, 63)
+        Me.LabelControl71.Name = "LabelControl71"
+        Me.LabelControl71.Size = New System.Drawing.Size(1764, 6)
+        Me.LabelControl71.TabIndex = 1789
+        Me.TileNavPane8.BackColor = System.Drawing.Color.FromArgb(CType(CType(243, Byte), Integer), CType(CType(243, Byte), Integer), CType(CType(243, Byte), Integer))
+        Me.TileNavPane8.Buttons.Add(Me.nbModoBarra)
+        Me.TileNavPane8.Buttons.Add(Me.NavButton4)
+        Me.TileNavPane8.Buttons.Add(Me.nbCrm)
+        Me.TileNavPane8.Buttons.Add(Me.nbWeb)
+        Me.TileNavPane8.Buttons.Add(Me.nbInfoPendientes)
+        Me.TileNavPane8.DefaultCategory.Name = "TileNavCategory4"
+        Me.TileNavPane8.DefaultCategory.Tile.DropDownOptions.BeakColor = System.Drawing.Color.Empty
+        Me.TileNavPane8.Location = New System.Drawing.Point(8, 10)
+        Me.TileNavPane8.Name = "TileNavPane8"
+        Me.TileNavPane8.Size = New System.Drawing.Size(1333, 36)
+        Me.TileNavPane8.TabIndex = 1702
+        Me.TileNavPane8.Text = "1"
+        Me.nbModoBarra.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Left
+        Me.nbModoBarra.Appearance.BackColor = System.Drawing.Color.LimeGreen
+        Me.nbModoBarra.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.nbModoBarra.Appearance.ForeColor = System.Drawing.Color.White
+        Me.nbModoBarra.Appearance.Options.UseBackColor = True
+        Me.nbModoBarra.Appearance.Options.UseFont = True
+        Me.nbModoBarra.Appearance.Options.UseForeColor = True
+        Me.nbModoBarra.AppearanceDisabled.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.nbModoBarra.AppearanceDisabled.Options.UseFont = True
+        Me.nbModoBarra.AppearanceHovered.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.nbModoBarra.AppearanceHovered.Options.UseFont = True
+        Me.nbModoBarra.AppearanceSelected.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.nbModoBarra.AppearanceSelected.Options.UseFont = True
+        Me.nbModoBarra.Caption = "CONSULTAS"
+        Me.nbModoBarra.Name = "nbModoBarra"
+        Me.NavButton4.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Left
+        Me.NavButton4.Caption = Nothing
+        Me.NavButton4.Enabled = False
+        Me.NavButton4.Name = "NavButton4"
+        Me.NavButton4.Padding = New System.Windows.Forms.Padding(100, -1, -1, -1)
+        Me.nbCrm.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Left
+        Me.nbCrm.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.nbCrm.Appearance.Options.UseFont = True
+        Me.nbCrm.AppearanceDisabled.Font = New System.Drawing.Font("Segoe UI Semibold", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.nbCrm.AppearanceDisabled.Options.UseFont = True
+        Me.nbCrm.AppearanceHovered.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.nbCrm.AppearanceHovered.Options.UseFont = True
+        Me.nbCrm.AppearanceSelected.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.nbCrm.AppearanceSelected.Options.UseFont = True
+        Me.nbCrm.Caption = "C.R.M."
+        Me.nbCrm.ImageOptions.SvgImage = CType(resources.GetObject("nbCrm.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
+        Me.nbCrm.ImageOptions.SvgImageSize = New System.Drawing.Size(16, 16)
+        Me.nbCrm.Name = "nbCrm"
+        Me.nbCrm.Padding = New System.Windows.Forms.Padding(3)
+        Me.nbCrm.Visible = False
+        Me.nbWeb.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Left
+        Me.nbWeb.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.nbWeb.Appearance.Options.UseFont = True
+        Me.nbWeb.AppearanceDisabled.Font = New System.Drawing.Font("Segoe UI Semibold", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.nbWeb.AppearanceDisabled.Options.UseFont = True
+        Me.nbWeb.AppearanceHovered.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.nbWeb.AppearanceHovered.Options.UseFont = True
+        Me.nbWeb.AppearanceSelected.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.nbWeb.AppearanceSelected.Options.UseFont = True
+        Me.nbWeb.Caption = Nothing
+        Me.nbWeb.ImageOptions.SvgImage = CType(resources.GetObject("nbWeb.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
+        Me.nbWeb.ImageOptions.SvgImageSize = New System.Drawing.Size(16, 16)
+        Me.nbWeb.Name = "nbWeb"
+        Me.nbWeb.Padding = New System.Windows.Forms.Padding(9)
+        Me.nbWeb.Visible = False
+        Me.nbInfoPendientes.Appearance.BackColor = System.Drawing.Color.Red
+        Me.nbInfoPendientes.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.nbInfoPendientes.Appearance.ForeColor = System.Drawing.Color.White
+        Me.nbInfoPendientes.Appearance.Options.UseBackColor = True
+        Me.nbInfoPendientes.Appearance.Options.UseFont = True
+        Me.nbInfoPendientes.Appearance.Options.UseForeColor = True
+        Me.nbInfoPendientes.AppearanceHovered.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.nbInfoPendientes.AppearanceHovered.Options.UseFont = True
+        Me.nbInfoPendientes.AppearanceSelected.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.nbInfoPendientes.AppearanceSelected.Options.UseFont = True
+        Me.nbInfoPendientes.Caption = Nothing
+        Me.nbInfoPendientes.Name = "nbInfoPendientes"
+        Me.nbInfoPendientes.Padding = New System.Windows.Forms.Padding(9)
+        Me.nbInfoPendientes.Visible = False
+        Me.cmdRegAnterior.ImageOptions.Location = DevExpress.XtraEditors.ImageLocation.MiddleLeft
+        Me.cmdRegAnterior.ImageOptions.SvgImage = CType(resources.GetObject("cmdRegAnterior.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
+        Me.cmdRegAnterior.ImageOptions.SvgImageSize = New System.Drawing.Size(16, 16)
+        Me.cmdRegAnterior.Location = New System.Drawing.Point(1477, 10)
+        Me.cmdRegAnterior.Name = "cmdRegAnterior"
+        Me.cmdRegAnterior.Size = New System.Drawing.Size(30, 36)
+        Me.cmdRegAnterior.TabIndex = 1784
+        Me.LabelControl72.Appearance.BackColor = System.Drawing.Color.DarkGray
+        Me.LabelControl72.Appearance.ForeColor = System.Drawing.Color.DimGray
+        Me.LabelControl72.Appearance.Options.UseBackColor = True
+        Me.LabelControl72.Appearance.Options.UseFont = True
+        Me.LabelControl72.Appearance.Options.UseForeColor = True
+        Me.LabelControl72.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
+        Me.LabelControl72.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
+        Me.LabelControl72.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.LabelControl72.Location = New System.Drawing.Point(0, 69)
+        Me.LabelControl72.Name = "LabelControl72"
+        Me.LabelControl72.Size = New System.Drawing.Size(1764, 1)
+        Me.LabelControl72.TabIndex = 1698
+        Me.LabelControl72.Tag = ""
+        Me.TileNavPane9.Appearance.Options.UseFont = True
+        Me.TileNavPane9.BackColor = System.Drawing.Color.FromArgb(CType(CType(243, Byte), Integer), CType(CType(243, Byte), Integer), CType(CType(243, Byte), Integer))
+        Me.TileNavPane9.Buttons.Add(Me.NavButton7)
+        Me.TileNavPane9.DefaultCategory.Name = "TileNavCategory5"
+        Me.TileNavPane9.DefaultCategory.Tile.DropDownOptions.BeakColor = System.Drawing.Color.Empty
+        Me.TileNavPane9.Location = New System.Drawing.Point(1507, 10)
+        Me.TileNavPane9.Name = "TileNavPane9"
+        Me.TileNavPane9.Size = New System.Drawing.Size(179, 36)
+        Me.TileNavPane9.TabIndex = 1783
+        Me.TileNavPane9.Text = "1"
+        Me.NavButton7.Alignment = DevExpress.XtraBars.Navigation.NavButtonAlignment.Right
+        Me.NavButton7.Appearance.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.NavButton7.Appearance.Options.UseFont = True
+        Me.NavButton7.AppearanceDisabled.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.NavButton7.AppearanceDisabled.Options.UseFont = True
+        Me.NavButton7.AppearanceHovered.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Bold)
+        Me.NavButton7.AppearanceHovered.Options.UseFont = True
+        Me.NavButton7.AppearanceSelected.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Bold)
+        Me.NavButton7.AppearanceSelected.Options.UseFont = True
+        Me.NavButton7.Caption = "FACTURAS CLIENTES"
+        Me.NavButton7.Name = "NavButton7"
+        Me.LabelControl75.Appearance.BackColor = System.Drawing.Color.White
+        Me.LabelControl75.Appearance.Options.UseBackColor = True
+        Me.LabelControl75.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
+        Me.LabelControl75.Location = New System.Drawing.Point(0, 0)
+        Me.LabelControl75.Name = "LabelControl75"
+        Me.LabelControl75.Size = New System.Drawing.Size(1630, 0)
+        Me.LabelControl75.TabIndex = 1394
+        Me.cmdRegSiguiente.ImageOptions.Location = DevExpress.XtraEditors.ImageLocation.MiddleLeft
+        Me.cmdRegSiguiente.ImageOptions.SvgImage = CType(resources.GetObject("cmdRegSiguiente.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
+        Me.cmdRegSiguiente.ImageOptions.SvgImageSize = New System.Drawing.Size(16, 16)
+        Me.cmdRegSiguiente.Location = New System.Drawing.Point(1686, 10)
+        Me.cmdRegSiguiente.Name = "cmdRegSiguiente"
+        Me.cmdRegSiguiente.Size = New System.Drawing.Size(30, 36)
+        Me.cmdRegSiguiente.TabIndex = 1785
+        Me.PanelControl7.Controls.Add(Me.CtlBarraMtoGestion1)
+        Me.PanelControl7.Controls.Add(Me.LabelControl3)
+        Me.PanelControl7.Controls.Add(Me.SimpleButton1)
+        Me.PanelControl7.Dock = System.Windows.Forms.DockStyle.Left
+        Me.PanelControl7.Location = New System.Drawing.Point(0, 0)
+        Me.PanelControl7.Name = "PanelControl7"
+        Me.PanelControl7.Size = New System.Drawing.Size(160, 939)
+        Me.PanelControl7.TabIndex = 1768
+        Me.CtlBarraMtoGestion1.Appearance.BackColor = System.Drawing.Color.White
+        Me.CtlBarraMtoGestion1.Appearance.Options.UseBackColor = True
+        Me.CtlBarraMtoGestion1.BotonCrearDocDeDoc = False
+        Me.CtlBarraMtoGestion1.BotonGuardar = False
+        Me.CtlBarraMtoGestion1.BotonImprimir = False
+        Me.CtlBarraMtoGestion1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.CtlBarraMtoGestion1.Location = New System.Drawing.Point(2, 6)
+        Me.CtlBarraMtoGestion1.ModoBarra = Nothing
+        Me.CtlBarraMtoGestion1.Name = "CtlBarraMtoGestion1"
+        Me.CtlBarraMtoGestion1.Size = New System.Drawing.Size(156, 931)
+        Me.CtlBarraMtoGestion1.TabIndex = 1721
+        Me.LabelControl3.AccessibleName = "NOCAMBIAR"
+        Me.LabelControl3.Appearance.BackColor = System.Drawing.Color.LightBlue
+        Me.LabelControl3.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!)
+        Me.LabelControl3.Appearance.Options.UseBackColor = True
+        Me.LabelControl3.Appearance.Options.UseFont = True
+        Me.LabelControl3.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
+        Me.LabelControl3.Dock = System.Windows.Forms.DockStyle.Top
+        Me.LabelControl3.Location = New System.Drawing.Point(2, 2)
+        Me.LabelControl3.Name = "LabelControl3"
+        Me.LabelControl3.Size = New System.Drawing.Size(156, 4)
+        Me.LabelControl3.TabIndex = 1794
+        Me.SimpleButton1.Location = New System.Drawing.Point(12, 962)
+        Me.SimpleButton1.Name = "SimpleButton1"
+        Me.SimpleButton1.Size = New System.Drawing.Size(115, 52)
+        Me.SimpleButton1.TabIndex = 1722
+        Me.SimpleButton1.Text = "Botón de TOMÁS"
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(1928, 939)
+        Me.Controls.Add(Me.XtraScrollableControl1)
+        Me.Name = "frmFacturasClientes"
+        Me.Text = "FACTURAS CLIENTES"
+        CType(Me.DxValidationProvider1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.XtraScrollableControl1.ResumeLayout(False)
+        CType(Me.NavigationFrameDetalle, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.NavigationFrameDetalle.ResumeLayout(False)
+        Me.NavigationPage5.ResumeLayout(False)
+        Me.NavigationPage5.PerformLayout()
+        CType(Me.PanelControl11, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.PanelControl11.ResumeLayout(False)
+        CType(Me.PanelControl10, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.PanelControl10.ResumeLayout(False)
+        CType(Me.GridDetalles, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridDetallesView, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PanelBuscar, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.PanelBuscar.ResumeLayout(False)
+        CType(Me.PanelControl13, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.PanelControl13.ResumeLayout(False)
+        CType(Me.tnpAñadir, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.scBuscarDetalles.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkGastosGenerales.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.NavigationPage6.ResumeLayout(False)
+        Me.NavigationPage6.PerformLayout()
+        CType(Me.txtCtaContable.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkMonoIva.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueTipoIva.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewTipoIva, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.cboRegiIva.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.NavigationPage1.ResumeLayout(False)
+        Me.NavigationPage21.ResumeLayout(False)
+        Me.NavigationPage21.PerformLayout()
+        CType(Me.cboMesNcobro.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtDiasCobro2.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtDiasCobro1.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkPortesPagados.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtComiRepre.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtTarifa.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkAlquiler.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PanelControl19, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.PanelControl19.ResumeLayout(False)
+        Me.PanelControl19.PerformLayout()
+        CType(Me.txtNumeroDoc.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtIdEvento.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkModificado.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.NavigationPage11.ResumeLayout(False)
+        CType(Me.PanelControl9, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.PanelControl9.ResumeLayout(False)
+        CType(Me.lstProcesos, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.NavigationFramePie, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.NavigationFramePie.ResumeLayout(False)
+        Me.NavigationPage3.ResumeLayout(False)
+        Me.NavigationPage3.PerformLayout()
+        CType(Me.chkDtoPorImp.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtImporteTotal.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtTotalIva.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtTotalRe.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtBaseImponible.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtImpDtoComercial.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtDtoMaterial.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtPorDtoComerial.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtPortes.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtImpBruto.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtTotVatios.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtBultos.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtPeso.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.NavigationPage4.ResumeLayout(False)
+        Me.NavigationPage4.PerformLayout()
+        CType(Me.txtImpTotalesp.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtIVAesp.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtREesp.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtBIesp.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtImpoTRANSesp.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtImpoPEResp.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtImpoMATesp.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkUtilPREesp.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.NavigationPage17.ResumeLayout(False)
+        Me.NavigationPage17.PerformLayout()
+        CType(Me.chkTachado.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkSubrayado.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkItalica.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkNegrita.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ColorFondo.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ColorFuente.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.feFuenteLinea.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.seTamaño.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.NavigationAltasRef, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.NavigationAltasRef.ResumeLayout(False)
+        Me.NavigationPage9.ResumeLayout(False)
+        CType(Me.PanelControl2, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.PanelControl2.ResumeLayout(False)
+        Me.PanelControl2.PerformLayout()
+        CType(Me.txtNumPresu.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueContrato.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueContratoView, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtInfoDomicilio.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.sluePartida.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.sluePartidaView, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtEnvio.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtRecogida.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtOrdenRep.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtInfoBanco.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtNumeroAux.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dtFechaAux.Properties.CalendarTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dtFechaAux.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtSuDocumento.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtHora.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.sluePreparadoPor.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.sluePreparadoPorView, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtHoraPrep.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtCif.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtCodigo.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.TextEdit1.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ComboBoxEdit1.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueIdBanco.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewIdBanco, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueFormaPago.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewFormaPago, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.TextEdit2.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueTransportistaRec.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewTransportistaRec, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueRepresentante.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewRepresentante, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueDomiEnvio.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewDomicilio, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueTransportista.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewTransportista, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.cboGrupoDoc.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtSolicitadoPor.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtRealizadoPor.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueBancoCobro.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueBancoCobroView, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.NavigationPage10.ResumeLayout(False)
+        CType(Me.PanelControl1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.PanelControl1.ResumeLayout(False)
+        Me.PanelControl1.PerformLayout()
+        CType(Me.txtDescripcion.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PanelGrupos, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.PanelGrupos.ResumeLayout(False)
+        Me.PanelGrupos.PerformLayout()
+        CType(Me.txtGrupoRef.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkMantener.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtSubGrupoRef.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueGrupoRef.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewGrupoRef, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueSubGrupoRef.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewSubGrupoRef, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtReferencia.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtPorDto.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtCantidad.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.seTarifa.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtImporte.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GrupoDiasAlq, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GrupoDiasAlq.ResumeLayout(False)
+        CType(Me.chkAplicarCoef.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dtInicio.Properties.CalendarTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dtInicio.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dtFin.Properties.CalendarTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dtFin.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueCoeficientes.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueCoeficientesView, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtDiasAlq.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtPrecio.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueAlmacen.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewAlmacen, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.picImage.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkLote.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.TabPane1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.TabPane1.ResumeLayout(False)
+        Me.XtraTabPage2.ResumeLayout(False)
+        CType(Me.GridHisto, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridHistoView, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.NavigationPage7.ResumeLayout(False)
+        Me.NavigationPage7.PerformLayout()
+        CType(Me.txtBiCat.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtNumPresuCat.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.cboCategoria.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PanelControl5, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.PanelControl5.ResumeLayout(False)
+        CType(Me.dtFechaInicio.Properties.CalendarTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dtFechaInicio.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkContabilizada.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtNumero.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dtFecha.Properties.CalendarTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dtFecha.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dtFechaDevol.Properties.CalendarTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dtFechaDevol.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueSerie.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewSerie, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtAño.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.TileNavPane2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkImpreso.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkAsistenciaTecnica.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.TileNavPane3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkEnviado.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueEvento.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueEventoView, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueNombre.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.slueViewNombre, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.memNotas.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.TileNavPane4, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.memObservaciones.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.NavigationFrameDatos, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.NavigationFrameDatos.ResumeLayout(False)
+        Me.NavigationPage12.ResumeLayout(False)
+        CType(Me.TileNavPane6, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dtFechaDesmontaje.Properties.CalendarTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dtFechaDesmontaje.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dtFechaMontaje.Properties.CalendarTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dtFechaMontaje.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.deFDevolucion.Properties.CalendarTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.deFDevolucion.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.deFRecogida.Properties.CalendarTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.deFRecogida.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.memNotasInfo.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.NavigationPage22.ResumeLayout(False)
+        Me.NavigationPage22.PerformLayout()
+        CType(Me.txtGafferRO.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtDopRO.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtDirectorRO.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.cboTiporRodajeRO.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.TileNavPane7, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PanelControl6, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.PanelControl6.ResumeLayout(False)
+        CType(Me.TileNavPane1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.TileNavPane8, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.TileNavPane9, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PanelControl7, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.PanelControl7.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+End Class

@@ -1,0 +1,51 @@
+Partial Class frmMain
+    Inherits DevExpress.XtraBars.Ribbon.RibbonForm
+
+    Friend WithEvents BarButtonItem1 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem2 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem3 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem5 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem6 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem7 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnRecodificarRef As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnEstadCliNuevo As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiAvisos As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents TimerMensajeGPS As System.Windows.Forms.Timer
+    Friend WithEvents LabelControl26 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl15 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents bbiInfoVersion As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup10 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnCoef As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnEspacios As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cmdAgendPend As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnEventosActivos As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup24 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnOperariosCRM As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnImportarCRM As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup26 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageGroup27 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnCalendarioCRM As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMultiMedia As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnCalhrOper As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnImpreRec As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnDisponibilidad As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiEliminRegula As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnCerrarDoc As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnGoogleCalendar As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnConcepVaca As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup22 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPage3 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents btnIncidencias As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnTextoBarra As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnTodosDoc As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnTodosMovi As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnInfoDia As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnDatosEconomicos As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonGalleryBarItem1 As DevExpress.XtraBars.RibbonGalleryBarItem
+    Friend WithEvents btnNominaServAlqCRM As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem8 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnIvaRepercutido As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnIvaSoportado As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnDevolMasiva As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnEnRevision As DevExpress.XtraBars.BarButtonItem
+End Class

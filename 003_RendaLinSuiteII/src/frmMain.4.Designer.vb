@@ -1,0 +1,52 @@
+Partial Class frmMain
+    Inherits DevExpress.XtraBars.Ribbon.RibbonForm
+
+    Friend WithEvents RibbonPageGroup11 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents XlsNovedades As DevExpress.XtraSpreadsheet.SpreadsheetControl
+    Friend WithEvents cmdActuualizar As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnImprimirAuto As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnAlmacenArti As DevExpress.XtraBars.BarButtonItem
+    Public WithEvents RibbonControl1 As DevExpress.XtraBars.Ribbon.RibbonControl
+    Public WithEvents BackstageViewControl1 As DevExpress.XtraBars.Ribbon.BackstageViewControl
+    Friend WithEvents SkinPaletteRibbonGalleryBarItem1 As DevExpress.XtraBars.SkinPaletteRibbonGalleryBarItem
+    Friend WithEvents SkinRibbonGalleryBarItem1 As DevExpress.XtraBars.SkinRibbonGalleryBarItem
+    Friend WithEvents SkinPaletteRibbonGalleryBarItem2 As DevExpress.XtraBars.SkinPaletteRibbonGalleryBarItem
+    Public WithEvents rpFicheros As DevExpress.XtraBars.Ribbon.RibbonPage
+    Public WithEvents rpAlmacen As DevExpress.XtraBars.Ribbon.RibbonPage
+    Public WithEvents rpFacturacion As DevExpress.XtraBars.Ribbon.RibbonPage
+    Public WithEvents rpContabilidad As DevExpress.XtraBars.Ribbon.RibbonPage
+    Public WithEvents rpEstadisticas As DevExpress.XtraBars.Ribbon.RibbonPage
+    Public WithEvents rpAplicaciones As DevExpress.XtraBars.Ribbon.RibbonPage
+    Public WithEvents rpUtilidades As DevExpress.XtraBars.Ribbon.RibbonPage
+    Public WithEvents rpHerramientas As DevExpress.XtraBars.Ribbon.RibbonPage
+    Public WithEvents rpCRM As DevExpress.XtraBars.Ribbon.RibbonPage
+    Public WithEvents rpCalendarios As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents btnComparativaAlq As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnFaltasDispo As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup4 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnEliInformes As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup23 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageGroup28 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnHojasRuta As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnEventosRef As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnArchivarDoc As DevExpress.XtraBars.BarButtonItem
+    Public WithEvents rpInformes As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents btnCategorias As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnAvisosEnvioSat As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnComisionesEventos As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup21 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnControlVehiculos As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnAvisos As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnAlertas As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cboSelCalendarios As ComboBox
+    Friend WithEvents btnImpagados As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup30 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnAgrupaciones As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PictureEdit1 As DevExpress.XtraEditors.PictureEdit
+    Friend WithEvents btnEtapas As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btn111 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnTraspasoAsi As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnRenumCli As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnVisorMSGOutlook As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnFactuArtiClientes As DevExpress.XtraBars.BarButtonItem
+End Class

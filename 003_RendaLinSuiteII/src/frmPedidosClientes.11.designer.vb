@@ -1,0 +1,49 @@
+Partial Class frmPedidosClientes
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Public WithEvents chkAlquiler As DevExpress.XtraEditors.CheckEdit
+    Public WithEvents cboOrdenCarga As DevExpress.XtraEditors.ComboBoxEdit
+    Public WithEvents txtNumeroDoc As DevExpress.XtraEditors.TextEdit
+    Public WithEvents txtIdEvento As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents NavigationPage11 As DevExpress.XtraBars.Navigation.NavigationPage
+    Friend WithEvents PanelControl9 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents lstProcesos As DevExpress.XtraEditors.ListBoxControl
+    Friend WithEvents NavigationAltasRef As DevExpress.XtraBars.Navigation.NavigationFrame
+    Friend WithEvents NavigationPage9 As DevExpress.XtraBars.Navigation.NavigationPage
+    Friend WithEvents NavigationPage10 As DevExpress.XtraBars.Navigation.NavigationPage
+    Friend WithEvents PanelControl19 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents lblPesoRef As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblUniCaja As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblMinimoVenta As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblMinimoCompra As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblUndMedi As DevExpress.XtraEditors.LabelControl
+    Public WithEvents chkModificado As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents PanelControl7 As DevExpress.XtraEditors.PanelControl
+    Public WithEvents CtlBarraMtoGestion1 As Modulos_Auxiliares.ctlBarraMtoGestion
+    Friend WithEvents LabelControl3 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents SimpleButton1 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents PanelControl5 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents PanelControl6 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents LabelControl25 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents TileNavPane1 As DevExpress.XtraBars.Navigation.TileNavPane
+    Friend WithEvents lblUltimoNum As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents picCerrado As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents LabelControl71 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents TileNavPane8 As DevExpress.XtraBars.Navigation.TileNavPane
+    Friend WithEvents nbModoBarra As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents NavButton4 As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbCrm As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbLaser As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbVerOrdenCarga As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbFirma As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbWeb As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents nbInfoPendientes As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents cmdFacturarDoc As DevExpress.XtraBars.Navigation.NavButton
+    Friend WithEvents cmdRegAnterior As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl72 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents TileNavPane9 As DevExpress.XtraBars.Navigation.TileNavPane
+    Friend WithEvents NavButton7 As DevExpress.XtraBars.Navigation.NavButton
+    Public WithEvents LabelControl75 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmdRegSiguiente As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents TileNavCategory9 As DevExpress.XtraBars.Navigation.TileNavCategory
+End Class

@@ -1,0 +1,53 @@
+Partial Class frmPedidosClientes
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents cmdGruposDoc As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnOK As DevExpress.XtraEditors.SimpleButton
+    Public WithEvents txtReferencia As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblInfoDtos As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtPorDto As DevExpress.XtraEditors.TextEdit
+    Public WithEvents txtCantidad As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents seTarifa As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents txtImporte As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents GrupoDiasAlq As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents chkAplicarCoef As DevExpress.XtraEditors.CheckEdit
+    Public WithEvents dtInicio As DevExpress.XtraEditors.DateEdit
+    Public WithEvents dtFin As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents slueCoeficientes As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueCoeficientesView As DevExpress.XtraGrid.Views.Grid.GridView
+    Public WithEvents txtDiasAlq As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtPrecio As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cmdCancelAlta As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents slueAlmacen As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewAlmacen As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents cmdSalirDetalles As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents picImage As DevExpress.XtraEditors.PictureEdit
+    Friend WithEvents chkLote As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl4 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents PanelControl2 As DevExpress.XtraEditors.PanelControl
+    Public WithEvents txtInfoDomicilio As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtEnvio As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents txtRecogida As DevExpress.XtraEditors.MemoEdit
+    Private WithEvents txtInfoBanco As DevExpress.XtraEditors.TextEdit
+    Public WithEvents txtNumeroAux As DevExpress.XtraEditors.TextEdit
+    Public WithEvents dtFechaAux As DevExpress.XtraEditors.DateEdit
+    Public WithEvents txtSuDocumento As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents btnTransporte As DevExpress.XtraEditors.SimpleButton
+    Private WithEvents txtHora As DevExpress.XtraEditors.TextEdit
+    Public WithEvents sluePreparadoPor As DevExpress.XtraEditors.SearchLookUpEdit
+    Private WithEvents sluePreparadoPorView As DevExpress.XtraGrid.Views.Grid.GridView
+    Private WithEvents txtHoraPrep As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cmdAnularBanco As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnBanco As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnDomicilios As DevExpress.XtraEditors.SimpleButton
+    Private WithEvents txtCif As DevExpress.XtraEditors.TextEdit
+    Public WithEvents txtCodigo As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnRepre As DevExpress.XtraEditors.SimpleButton
+    Private WithEvents TextEdit1 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents btnFormaPago As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents ComboBoxEdit1 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl5 As DevExpress.XtraEditors.LabelControl
+    Public WithEvents slueIdBanco As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewIdBanco As DevExpress.XtraGrid.Views.Grid.GridView
+End Class

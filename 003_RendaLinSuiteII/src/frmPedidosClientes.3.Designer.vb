@@ -1,0 +1,607 @@
+Partial Class frmPedidosClientes
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponentPart3()
+        Me.txtTarifa.Properties.AccessibleName = "Entero"
+        Me.txtTarifa.Properties.Appearance.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.txtTarifa.Properties.Appearance.BorderColor = System.Drawing.Color.FromArgb(CType(CType(231, Byte), Integer), CType(CType(231, Byte), Integer), CType(CType(231, Byte), Integer))
+        Me.txtTarifa.Properties.Appearance.Options.UseBackColor = True
+        Me.txtTarifa.Properties.Appearance.Options.UseBorderColor = True
+        Me.txtTarifa.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.txtTarifa.Properties.ReadOnly = True
+        Me.txtTarifa.Size = New System.Drawing.Size(37, 22)
+        Me.txtTarifa.TabIndex = 1399
+        Me.txtTarifa.Tag = "numTarifa"
+        Me.txtTarifa.ToolTipTitle = "Tarifa de Ventas"
+        Me.txtTarifa.Visible = False
+        '
+        'chkCerrado
+        '
+        Me.chkCerrado.Enabled = False
+        Me.chkCerrado.Location = New System.Drawing.Point(37, 63)
+        Me.chkCerrado.Name = "chkCerrado"
+        Me.chkCerrado.Properties.Appearance.BackColor = System.Drawing.Color.White
+        Me.chkCerrado.Properties.Appearance.Options.UseBackColor = True
+        Me.chkCerrado.Properties.Appearance.Options.UseFont = True
+        Me.chkCerrado.Properties.AutoWidth = True
+        Me.chkCerrado.Properties.Caption = "Cerrado"
+        Me.chkCerrado.Properties.ReadOnly = True
+        Me.chkCerrado.Size = New System.Drawing.Size(65, 20)
+        Me.chkCerrado.TabIndex = 1398
+        Me.chkCerrado.Tag = "bolFacturado"
+        Me.chkCerrado.Visible = False
+        '
+        'chkAlquiler
+        '
+        Me.chkAlquiler.Enabled = False
+        Me.chkAlquiler.Location = New System.Drawing.Point(37, 32)
+        Me.chkAlquiler.Name = "chkAlquiler"
+        Me.chkAlquiler.Properties.Appearance.Options.UseFont = True
+        Me.chkAlquiler.Properties.Appearance.Options.UseTextOptions = True
+        Me.chkAlquiler.Properties.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.chkAlquiler.Properties.Appearance.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Center
+        Me.chkAlquiler.Properties.Appearance.TextOptions.WordWrap = DevExpress.Utils.WordWrap.Wrap
+        Me.chkAlquiler.Properties.AppearanceDisabled.ForeColor = System.Drawing.Color.Black
+        Me.chkAlquiler.Properties.AppearanceDisabled.Options.UseForeColor = True
+        Me.chkAlquiler.Properties.AutoWidth = True
+        Me.chkAlquiler.Properties.Caption = "ALQUILER"
+        Me.chkAlquiler.Properties.ReadOnly = True
+        Me.chkAlquiler.Size = New System.Drawing.Size(73, 20)
+        Me.chkAlquiler.TabIndex = 1135
+        Me.chkAlquiler.Tag = "bolAlquiler"
+        Me.chkAlquiler.Visible = False
+        '
+        'cboOrdenCarga
+        '
+        Me.cboOrdenCarga.EditValue = ""
+        Me.cboOrdenCarga.Location = New System.Drawing.Point(314, 92)
+        Me.cboOrdenCarga.Name = "cboOrdenCarga"
+        Me.cboOrdenCarga.Properties.Appearance.BorderColor = System.Drawing.Color.WhiteSmoke
+        Me.cboOrdenCarga.Properties.Appearance.Options.UseBorderColor = True
+        Me.cboOrdenCarga.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cboOrdenCarga.Properties.UseReadOnlyAppearance = False
+        Me.cboOrdenCarga.Size = New System.Drawing.Size(114, 22)
+        Me.cboOrdenCarga.TabIndex = 1781
+        Me.cboOrdenCarga.Tag = "strOrdenCarga"
+        Me.cboOrdenCarga.ToolTipTitle = "Orden de Carga"
+        '
+        'txtNumeroDoc
+        '
+        Me.txtNumeroDoc.EditValue = ""
+        Me.txtNumeroDoc.EnterMoveNextControl = True
+        Me.txtNumeroDoc.Location = New System.Drawing.Point(39, 163)
+        Me.txtNumeroDoc.Name = "txtNumeroDoc"
+        Me.txtNumeroDoc.Properties.Appearance.BorderColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.txtNumeroDoc.Properties.Appearance.Options.UseBorderColor = True
+        Me.txtNumeroDoc.Size = New System.Drawing.Size(40, 22)
+        Me.txtNumeroDoc.TabIndex = 1176
+        Me.txtNumeroDoc.Tag = "strNumPedido"
+        Me.txtNumeroDoc.Visible = False
+        '
+        'txtIdEvento
+        '
+        Me.txtIdEvento.EditValue = ""
+        Me.txtIdEvento.Enabled = False
+        Me.txtIdEvento.EnterMoveNextControl = True
+        Me.txtIdEvento.Location = New System.Drawing.Point(37, 135)
+        Me.txtIdEvento.Name = "txtIdEvento"
+        Me.txtIdEvento.Properties.AccessibleName = "Entero"
+        Me.txtIdEvento.Properties.Appearance.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.txtIdEvento.Properties.Appearance.BorderColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.txtIdEvento.Properties.Appearance.Options.UseBackColor = True
+        Me.txtIdEvento.Properties.Appearance.Options.UseBorderColor = True
+        Me.txtIdEvento.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.txtIdEvento.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.txtIdEvento.Properties.ReadOnly = True
+        Me.txtIdEvento.Size = New System.Drawing.Size(42, 22)
+        Me.txtIdEvento.TabIndex = 1395
+        Me.txtIdEvento.Tag = "numIdEvento"
+        Me.txtIdEvento.ToolTipTitle = "Código"
+        Me.txtIdEvento.Visible = False
+        '
+        'chkModificado
+        '
+        Me.chkModificado.Enabled = False
+        Me.chkModificado.Location = New System.Drawing.Point(39, 367)
+        Me.chkModificado.Name = "chkModificado"
+        Me.chkModificado.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkModificado.Properties.Appearance.Options.UseFont = True
+        Me.chkModificado.Properties.Appearance.Options.UseTextOptions = True
+        Me.chkModificado.Properties.Appearance.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Center
+        Me.chkModificado.Properties.Appearance.TextOptions.WordWrap = DevExpress.Utils.WordWrap.Wrap
+        Me.chkModificado.Properties.AutoHeight = False
+        Me.chkModificado.Properties.Caption = "Líneas de Detalle Modificadas"
+        Me.chkModificado.Properties.CheckBoxOptions.SvgColorChecked = System.Drawing.Color.LimeGreen
+        Me.chkModificado.Properties.CheckBoxOptions.SvgColorUnchecked = System.Drawing.Color.Gainsboro
+        Me.chkModificado.Size = New System.Drawing.Size(188, 36)
+        Me.chkModificado.TabIndex = 1785
+        Me.chkModificado.Tag = "bolModificado"
+        Me.chkModificado.ToolTipTitle = "Líneas Modificadas"
+        '
+        'NavigationPage11
+        '
+        Me.NavigationPage11.Caption = "NavigationPage11"
+        Me.NavigationPage11.Controls.Add(Me.PanelControl9)
+        Me.NavigationPage11.Name = "NavigationPage11"
+        Me.NavigationPage11.Size = New System.Drawing.Size(1768, 490)
+        '
+        'PanelControl9
+        '
+        Me.PanelControl9.Appearance.BackColor = System.Drawing.Color.White
+        Me.PanelControl9.Appearance.Options.UseBackColor = True
+        Me.PanelControl9.Controls.Add(Me.lstProcesos)
+        Me.PanelControl9.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.PanelControl9.Location = New System.Drawing.Point(0, 0)
+        Me.PanelControl9.Name = "PanelControl9"
+        Me.PanelControl9.Size = New System.Drawing.Size(1768, 490)
+        Me.PanelControl9.TabIndex = 1850
+        '
+        'lstProcesos
+        '
+        Me.lstProcesos.Appearance.BorderColor = System.Drawing.Color.Gainsboro
+        Me.lstProcesos.Appearance.Font = New System.Drawing.Font("Tahoma", 14.25!, System.Drawing.FontStyle.Bold)
+        Me.lstProcesos.Appearance.Options.UseBorderColor = True
+        Me.lstProcesos.Appearance.Options.UseFont = True
+        Me.lstProcesos.Location = New System.Drawing.Point(37, 28)
+        Me.lstProcesos.Name = "lstProcesos"
+        Me.lstProcesos.Size = New System.Drawing.Size(1680, 431)
+        Me.lstProcesos.TabIndex = 1845
+        '
+        'NavigationFramePie
+        '
+        Me.NavigationFramePie.Controls.Add(Me.NavigationPage3)
+        Me.NavigationFramePie.Controls.Add(Me.NavigationPage4)
+        Me.NavigationFramePie.Controls.Add(Me.NavigationPage17)
+        Me.NavigationFramePie.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.NavigationFramePie.Location = New System.Drawing.Point(160, 902)
+        Me.NavigationFramePie.Name = "NavigationFramePie"
+        Me.NavigationFramePie.Pages.AddRange(New DevExpress.XtraBars.Navigation.NavigationPageBase() {Me.NavigationPage3, Me.NavigationPage4, Me.NavigationPage17})
+        Me.NavigationFramePie.SelectedPage = Me.NavigationPage3
+        Me.NavigationFramePie.Size = New System.Drawing.Size(1768, 65)
+        Me.NavigationFramePie.TabIndex = 1807
+        Me.NavigationFramePie.Tag = "HOLA"
+        Me.NavigationFramePie.Text = "NavigationFrame2"
+        Me.NavigationFramePie.TransitionAnimationProperties.FrameCount = 250
+        Me.NavigationFramePie.TransitionAnimationProperties.FrameInterval = 2500
+        Me.NavigationFramePie.Visible = False
+        '
+        'NavigationPage3
+        '
+        Me.NavigationPage3.Caption = "NavigationPage3"
+        Me.NavigationPage3.Controls.Add(Me.chkDtoPorImp)
+        Me.NavigationPage3.Controls.Add(Me.txtImporteTotal)
+        Me.NavigationPage3.Controls.Add(Me.txtTotalIva)
+        Me.NavigationPage3.Controls.Add(Me.txtTotalRe)
+        Me.NavigationPage3.Controls.Add(Me.txtBaseImponible)
+        Me.NavigationPage3.Controls.Add(Me.txtImpDtoComercial)
+        Me.NavigationPage3.Controls.Add(Me.txtDtoMaterial)
+        Me.NavigationPage3.Controls.Add(Me.txtPorDtoComerial)
+        Me.NavigationPage3.Controls.Add(Me.txtPortes)
+        Me.NavigationPage3.Controls.Add(Me.txtImpBruto)
+        Me.NavigationPage3.Controls.Add(Me.txtTotVatios)
+        Me.NavigationPage3.Controls.Add(Me.txtBultos)
+        Me.NavigationPage3.Controls.Add(Me.txtPeso)
+        Me.NavigationPage3.Name = "NavigationPage3"
+        Me.NavigationPage3.Size = New System.Drawing.Size(1768, 65)
+        '
+        'chkDtoPorImp
+        '
+        Me.chkDtoPorImp.Location = New System.Drawing.Point(1015, 27)
+        Me.chkDtoPorImp.Name = "chkDtoPorImp"
+        Me.chkDtoPorImp.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!)
+        Me.chkDtoPorImp.Properties.Appearance.Options.UseFont = True
+        Me.chkDtoPorImp.Properties.Appearance.Options.UseTextOptions = True
+        Me.chkDtoPorImp.Properties.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.chkDtoPorImp.Properties.Appearance.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Center
+        Me.chkDtoPorImp.Properties.Appearance.TextOptions.WordWrap = DevExpress.Utils.WordWrap.Wrap
+        Me.chkDtoPorImp.Properties.AutoHeight = False
+        Me.chkDtoPorImp.Properties.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.[Default]
+        Me.chkDtoPorImp.Properties.Caption = ""
+        Me.chkDtoPorImp.Properties.CheckBoxOptions.Style = DevExpress.XtraEditors.Controls.CheckBoxStyle.Custom
+        Me.chkDtoPorImp.Properties.CheckBoxOptions.SvgColorChecked = System.Drawing.Color.LimeGreen
+        Me.chkDtoPorImp.Properties.CheckBoxOptions.SvgColorUnchecked = System.Drawing.Color.Gainsboro
+        Me.chkDtoPorImp.Properties.CheckBoxOptions.SvgImageSize = New System.Drawing.Size(24, 23)
+        Me.chkDtoPorImp.Size = New System.Drawing.Size(20, 23)
+        Me.chkDtoPorImp.TabIndex = 2301
+        Me.chkDtoPorImp.Tag = "bDtoPorImp"
+        '
+        'txtImporteTotal
+        '
+        Me.txtImporteTotal.EditValue = ""
+        Me.txtImporteTotal.Enabled = False
+        Me.txtImporteTotal.Location = New System.Drawing.Point(1574, 6)
+        Me.txtImporteTotal.Name = "txtImporteTotal"
+        Me.txtImporteTotal.Properties.AccessibleName = "Importe"
+        Me.txtImporteTotal.Properties.AdvancedModeOptions.Label = "Total Pedido:"
+        Me.txtImporteTotal.Properties.AdvancedModeOptions.LabelAppearance.Font = New System.Drawing.Font("Segoe UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtImporteTotal.Properties.AdvancedModeOptions.LabelAppearance.Options.UseFont = True
+        Me.txtImporteTotal.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtImporteTotal.Properties.Appearance.Options.UseFont = True
+        Me.txtImporteTotal.Properties.Appearance.Options.UseTextOptions = True
+        Me.txtImporteTotal.Properties.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.txtImporteTotal.Properties.AutoHeight = False
+        Me.txtImporteTotal.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.txtImporteTotal.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        Me.txtImporteTotal.Properties.MaskSettings.Set("MaskManagerType", GetType(DevExpress.Data.Mask.NumericMaskManager))
+        Me.txtImporteTotal.Properties.MaskSettings.Set("MaskManagerSignature", "allowNull=False")
+        Me.txtImporteTotal.Properties.MaskSettings.Set("mask", "c")
+        Me.txtImporteTotal.Properties.NullText = "0"
+        Me.txtImporteTotal.Properties.ReadOnly = True
+        Me.txtImporteTotal.Properties.UseAdvancedMode = DevExpress.Utils.DefaultBoolean.[True]
+        Me.txtImporteTotal.Properties.UseMaskAsDisplayFormat = True
+        Me.txtImporteTotal.Size = New System.Drawing.Size(165, 53)
+        Me.txtImporteTotal.TabIndex = 472
+        Me.txtImporteTotal.Tag = "numTotalPedido"
+        Me.txtImporteTotal.ToolTipTitle = "Importe Total Pedido"
+        '
+        'txtTotalIva
+        '
+        Me.txtTotalIva.EditValue = ""
+        Me.txtTotalIva.Enabled = False
+        Me.txtTotalIva.Location = New System.Drawing.Point(1440, 10)
+        Me.txtTotalIva.Name = "txtTotalIva"
+        Me.txtTotalIva.Properties.AccessibleName = "Importe"
+        Me.txtTotalIva.Properties.AdvancedModeOptions.Label = "Total IVA:"
+        Me.txtTotalIva.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtTotalIva.Properties.Appearance.Options.UseFont = True
+        Me.txtTotalIva.Properties.Appearance.Options.UseTextOptions = True
+        Me.txtTotalIva.Properties.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.txtTotalIva.Properties.AutoHeight = False
+        Me.txtTotalIva.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.txtTotalIva.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        Me.txtTotalIva.Properties.MaskSettings.Set("MaskManagerType", GetType(DevExpress.Data.Mask.NumericMaskManager))
+        Me.txtTotalIva.Properties.MaskSettings.Set("MaskManagerSignature", "allowNull=False")
+        Me.txtTotalIva.Properties.MaskSettings.Set("mask", "c")
+        Me.txtTotalIva.Properties.NullText = "0"
+        Me.txtTotalIva.Properties.ReadOnly = True
+        Me.txtTotalIva.Properties.UseAdvancedMode = DevExpress.Utils.DefaultBoolean.[True]
+        Me.txtTotalIva.Properties.UseMaskAsDisplayFormat = True
+        Me.txtTotalIva.Size = New System.Drawing.Size(99, 44)
+        Me.txtTotalIva.TabIndex = 472
+        Me.txtTotalIva.Tag = "numTotalIva"
+        Me.txtTotalIva.ToolTipTitle = "Total I.V.A."
+        '
+        'txtTotalRe
+        '
+        Me.txtTotalRe.EditValue = ""
+        Me.txtTotalRe.Enabled = False
+        Me.txtTotalRe.Location = New System.Drawing.Point(1335, 10)
+        Me.txtTotalRe.Name = "txtTotalRe"
+        Me.txtTotalRe.Properties.AccessibleName = "Importe"
+        Me.txtTotalRe.Properties.AdvancedModeOptions.Label = "Total RE:"
+        Me.txtTotalRe.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtTotalRe.Properties.Appearance.Options.UseFont = True
+        Me.txtTotalRe.Properties.Appearance.Options.UseTextOptions = True
+        Me.txtTotalRe.Properties.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.txtTotalRe.Properties.AutoHeight = False
+        Me.txtTotalRe.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.txtTotalRe.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        Me.txtTotalRe.Properties.MaskSettings.Set("MaskManagerType", GetType(DevExpress.Data.Mask.NumericMaskManager))
+        Me.txtTotalRe.Properties.MaskSettings.Set("MaskManagerSignature", "allowNull=False")
+        Me.txtTotalRe.Properties.MaskSettings.Set("mask", "c")
+        Me.txtTotalRe.Properties.NullText = "0"
+        Me.txtTotalRe.Properties.ReadOnly = True
+        Me.txtTotalRe.Properties.UseAdvancedMode = DevExpress.Utils.DefaultBoolean.[True]
+        Me.txtTotalRe.Properties.UseMaskAsDisplayFormat = True
+        Me.txtTotalRe.Size = New System.Drawing.Size(99, 44)
+        Me.txtTotalRe.TabIndex = 472
+        Me.txtTotalRe.Tag = "numTotalRE"
+        Me.txtTotalRe.ToolTipTitle = "Total R.E."
+        '
+        'txtBaseImponible
+        '
+        Me.txtBaseImponible.EditValue = ""
+        Me.txtBaseImponible.Enabled = False
+        Me.txtBaseImponible.Location = New System.Drawing.Point(1230, 10)
+        Me.txtBaseImponible.Name = "txtBaseImponible"
+        Me.txtBaseImponible.Properties.AccessibleName = "Importe"
+        Me.txtBaseImponible.Properties.AdvancedModeOptions.Label = "Base Imponible:"
+        Me.txtBaseImponible.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtBaseImponible.Properties.Appearance.Options.UseFont = True
+        Me.txtBaseImponible.Properties.Appearance.Options.UseTextOptions = True
+        Me.txtBaseImponible.Properties.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.txtBaseImponible.Properties.AutoHeight = False
+        Me.txtBaseImponible.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.txtBaseImponible.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        Me.txtBaseImponible.Properties.MaskSettings.Set("MaskManagerType", GetType(DevExpress.Data.Mask.NumericMaskManager))
+        Me.txtBaseImponible.Properties.MaskSettings.Set("MaskManagerSignature", "allowNull=False")
+        Me.txtBaseImponible.Properties.MaskSettings.Set("mask", "c")
+        Me.txtBaseImponible.Properties.NullText = "0"
+        Me.txtBaseImponible.Properties.ReadOnly = True
+        Me.txtBaseImponible.Properties.UseAdvancedMode = DevExpress.Utils.DefaultBoolean.[True]
+        Me.txtBaseImponible.Properties.UseMaskAsDisplayFormat = True
+        Me.txtBaseImponible.Size = New System.Drawing.Size(99, 44)
+        Me.txtBaseImponible.TabIndex = 472
+        Me.txtBaseImponible.Tag = "numTotalImporte"
+        Me.txtBaseImponible.ToolTipTitle = "Base Imponible"
+        '
+        'txtImpDtoComercial
+        '
+        Me.txtImpDtoComercial.EditValue = ""
+        Me.txtImpDtoComercial.Enabled = False
+        Me.txtImpDtoComercial.Location = New System.Drawing.Point(929, 14)
+        Me.txtImpDtoComercial.Name = "txtImpDtoComercial"
+        Me.txtImpDtoComercial.Properties.AccessibleName = "Importe"
+        Me.txtImpDtoComercial.Properties.AdvancedModeOptions.Label = "Importe Dto.:"
+        Me.txtImpDtoComercial.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!)
+        Me.txtImpDtoComercial.Properties.Appearance.Options.UseFont = True
+        Me.txtImpDtoComercial.Properties.Appearance.Options.UseTextOptions = True
+        Me.txtImpDtoComercial.Properties.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.txtImpDtoComercial.Properties.AutoHeight = False
+        Me.txtImpDtoComercial.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.txtImpDtoComercial.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        Me.txtImpDtoComercial.Properties.MaskSettings.Set("MaskManagerType", GetType(DevExpress.Data.Mask.NumericMaskManager))
+        Me.txtImpDtoComercial.Properties.MaskSettings.Set("MaskManagerSignature", "allowNull=False")
+        Me.txtImpDtoComercial.Properties.MaskSettings.Set("mask", "c")
+        Me.txtImpDtoComercial.Properties.NullText = "0"
+        Me.txtImpDtoComercial.Properties.ReadOnly = True
+        Me.txtImpDtoComercial.Properties.UseAdvancedMode = DevExpress.Utils.DefaultBoolean.[True]
+        Me.txtImpDtoComercial.Properties.UseMaskAsDisplayFormat = True
+        Me.txtImpDtoComercial.Size = New System.Drawing.Size(80, 36)
+        Me.txtImpDtoComercial.TabIndex = 474
+        Me.txtImpDtoComercial.Tag = "numDescuentoPP"
+        Me.txtImpDtoComercial.ToolTipTitle = "Importe Descuento Comercial"
+        '
+        'txtDtoMaterial
+        '
+        Me.txtDtoMaterial.EditValue = ""
+        Me.txtDtoMaterial.Enabled = False
+        Me.txtDtoMaterial.Location = New System.Drawing.Point(722, 14)
+        Me.txtDtoMaterial.Name = "txtDtoMaterial"
+        Me.txtDtoMaterial.Properties.AccessibleName = "Importe"
+        Me.txtDtoMaterial.Properties.AdvancedModeOptions.Label = "Dto. Artículos:"
+        Me.txtDtoMaterial.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!)
+        Me.txtDtoMaterial.Properties.Appearance.Options.UseFont = True
+        Me.txtDtoMaterial.Properties.Appearance.Options.UseTextOptions = True
+        Me.txtDtoMaterial.Properties.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.txtDtoMaterial.Properties.AutoHeight = False
+        Me.txtDtoMaterial.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.txtDtoMaterial.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        Me.txtDtoMaterial.Properties.MaskSettings.Set("MaskManagerType", GetType(DevExpress.Data.Mask.NumericMaskManager))
+        Me.txtDtoMaterial.Properties.MaskSettings.Set("MaskManagerSignature", "allowNull=False")
+        Me.txtDtoMaterial.Properties.MaskSettings.Set("mask", "c")
+        Me.txtDtoMaterial.Properties.NullText = "0"
+        Me.txtDtoMaterial.Properties.ReadOnly = True
+        Me.txtDtoMaterial.Properties.UseAdvancedMode = DevExpress.Utils.DefaultBoolean.[True]
+        Me.txtDtoMaterial.Properties.UseMaskAsDisplayFormat = True
+        Me.txtDtoMaterial.Size = New System.Drawing.Size(90, 36)
+        Me.txtDtoMaterial.TabIndex = 472
+        Me.txtDtoMaterial.Tag = "numDtoTotal"
+        Me.txtDtoMaterial.ToolTipTitle = "Importe Descuento Material"
+        '
+        'txtPorDtoComerial
+        '
+        Me.txtPorDtoComerial.EditValue = ""
+        Me.txtPorDtoComerial.Location = New System.Drawing.Point(863, 14)
+        Me.txtPorDtoComerial.Name = "txtPorDtoComerial"
+        Me.txtPorDtoComerial.Properties.AccessibleName = "Porcentaje"
+        Me.txtPorDtoComerial.Properties.AdvancedModeOptions.Label = "% Dto."
+        Me.txtPorDtoComerial.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!)
+        Me.txtPorDtoComerial.Properties.Appearance.Options.UseFont = True
+        Me.txtPorDtoComerial.Properties.Appearance.Options.UseTextOptions = True
+        Me.txtPorDtoComerial.Properties.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.txtPorDtoComerial.Properties.AutoHeight = False
+        Me.txtPorDtoComerial.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.txtPorDtoComerial.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        Me.txtPorDtoComerial.Properties.MaskSettings.Set("mask", "P")
+        Me.txtPorDtoComerial.Properties.MaskSettings.Set("MaskManagerSignature", "allowNull=False")
+        Me.txtPorDtoComerial.Properties.MaskSettings.Set("MaskManagerType", GetType(DevExpress.Data.Mask.NumericMaskManager))
+        Me.txtPorDtoComerial.Properties.NullText = "0"
+        Me.txtPorDtoComerial.Properties.UseAdvancedMode = DevExpress.Utils.DefaultBoolean.[True]
+        Me.txtPorDtoComerial.Properties.UseMaskAsDisplayFormat = True
+        Me.txtPorDtoComerial.Size = New System.Drawing.Size(60, 36)
+        Me.txtPorDtoComerial.TabIndex = 472
+        Me.txtPorDtoComerial.Tag = "numPorDtoPP"
+        Me.txtPorDtoComerial.ToolTipTitle = "Porcentaje Descuento Comercial"
+        '
+        'txtPortes
+        '
+        Me.txtPortes.EditValue = ""
+        Me.txtPortes.Location = New System.Drawing.Point(633, 14)
+        Me.txtPortes.Name = "txtPortes"
+        Me.txtPortes.Properties.AccessibleName = "Importe"
+        Me.txtPortes.Properties.AdvancedModeOptions.Label = "Portes:"
+        Me.txtPortes.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!)
+        Me.txtPortes.Properties.Appearance.Options.UseFont = True
+        Me.txtPortes.Properties.Appearance.Options.UseTextOptions = True
+        Me.txtPortes.Properties.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.txtPortes.Properties.AutoHeight = False
+        Me.txtPortes.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.txtPortes.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        Me.txtPortes.Properties.MaskSettings.Set("MaskManagerType", GetType(DevExpress.Data.Mask.NumericMaskManager))
+        Me.txtPortes.Properties.MaskSettings.Set("MaskManagerSignature", "allowNull=False")
+        Me.txtPortes.Properties.MaskSettings.Set("mask", "c")
+        Me.txtPortes.Properties.NullText = "0"
+        Me.txtPortes.Properties.UseAdvancedMode = DevExpress.Utils.DefaultBoolean.[True]
+        Me.txtPortes.Properties.UseMaskAsDisplayFormat = True
+        Me.txtPortes.Size = New System.Drawing.Size(76, 36)
+        Me.txtPortes.TabIndex = 472
+        Me.txtPortes.Tag = "numPortes"
+        Me.txtPortes.ToolTipTitle = "Portes"
+        '
+        'txtImpBruto
+        '
+        Me.txtImpBruto.EditValue = ""
+        Me.txtImpBruto.Enabled = False
+        Me.txtImpBruto.Location = New System.Drawing.Point(521, 14)
+        Me.txtImpBruto.Name = "txtImpBruto"
+        Me.txtImpBruto.Properties.AccessibleName = "Importe"
+        Me.txtImpBruto.Properties.AdvancedModeOptions.Label = "Importe Bruto:"
+        Me.txtImpBruto.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!)
+        Me.txtImpBruto.Properties.Appearance.Options.UseFont = True
+        Me.txtImpBruto.Properties.Appearance.Options.UseTextOptions = True
+        Me.txtImpBruto.Properties.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.txtImpBruto.Properties.AutoHeight = False
+        Me.txtImpBruto.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.txtImpBruto.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        Me.txtImpBruto.Properties.MaskSettings.Set("MaskManagerType", GetType(DevExpress.Data.Mask.NumericMaskManager))
+        Me.txtImpBruto.Properties.MaskSettings.Set("MaskManagerSignature", "allowNull=False")
+        Me.txtImpBruto.Properties.MaskSettings.Set("mask", "c")
+        Me.txtImpBruto.Properties.NullText = "0"
+        Me.txtImpBruto.Properties.ReadOnly = True
+        Me.txtImpBruto.Properties.UseAdvancedMode = DevExpress.Utils.DefaultBoolean.[True]
+        Me.txtImpBruto.Properties.UseMaskAsDisplayFormat = True
+        Me.txtImpBruto.Size = New System.Drawing.Size(99, 36)
+        Me.txtImpBruto.TabIndex = 472
+        Me.txtImpBruto.Tag = "numImpBruto"
+        Me.txtImpBruto.ToolTipTitle = "Importe Bruto"
+        '
+        'txtTotVatios
+        '
+        Me.txtTotVatios.EditValue = "0"
+        Me.txtTotVatios.Enabled = False
+        Me.txtTotVatios.EnterMoveNextControl = True
+        Me.txtTotVatios.Location = New System.Drawing.Point(114, 14)
+        Me.txtTotVatios.Name = "txtTotVatios"
+        Me.txtTotVatios.Properties.AccessibleName = "Entero"
+        Me.txtTotVatios.Properties.AdvancedModeOptions.Label = "Vatios:"
+        Me.txtTotVatios.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!)
+        Me.txtTotVatios.Properties.Appearance.Options.UseFont = True
+        Me.txtTotVatios.Properties.Appearance.Options.UseTextOptions = True
+        Me.txtTotVatios.Properties.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.txtTotVatios.Properties.AutoHeight = False
+        Me.txtTotVatios.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        Me.txtTotVatios.Properties.MaskSettings.Set("MaskManagerType", GetType(DevExpress.Data.Mask.NumericMaskManager))
+        Me.txtTotVatios.Properties.MaskSettings.Set("MaskManagerSignature", "allowNull=False")
+        Me.txtTotVatios.Properties.MaskSettings.Set("mask", "d")
+        Me.txtTotVatios.Properties.MaskSettings.Set("autoHideDecimalSeparator", True)
+        Me.txtTotVatios.Properties.NullText = "0"
+        Me.txtTotVatios.Properties.ReadOnly = True
+        Me.txtTotVatios.Properties.UseAdvancedMode = DevExpress.Utils.DefaultBoolean.[True]
+        Me.txtTotVatios.Size = New System.Drawing.Size(53, 36)
+        Me.txtTotVatios.TabIndex = 1210
+        Me.txtTotVatios.Tag = "numVatios"
+        Me.txtTotVatios.ToolTipTitle = "Total Vatios"
+        '
+        'txtBultos
+        '
+        Me.txtBultos.EditValue = "0"
+        Me.txtBultos.Enabled = False
+        Me.txtBultos.EnterMoveNextControl = True
+        Me.txtBultos.Location = New System.Drawing.Point(57, 14)
+        Me.txtBultos.Name = "txtBultos"
+        Me.txtBultos.Properties.AccessibleName = "Cantidad"
+        Me.txtBultos.Properties.AdvancedModeOptions.Label = "Pallets:"
+        Me.txtBultos.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!)
+        Me.txtBultos.Properties.Appearance.Options.UseFont = True
+        Me.txtBultos.Properties.Appearance.Options.UseTextOptions = True
+        Me.txtBultos.Properties.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.txtBultos.Properties.AutoHeight = False
+        Me.txtBultos.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.txtBultos.Properties.NullText = "0"
+        Me.txtBultos.Properties.ReadOnly = True
+        Me.txtBultos.Properties.UseAdvancedMode = DevExpress.Utils.DefaultBoolean.[True]
+        Me.txtBultos.Size = New System.Drawing.Size(53, 36)
+        Me.txtBultos.TabIndex = 1201
+        Me.txtBultos.Tag = "numBultos"
+        Me.txtBultos.ToolTipTitle = "Pallets"
+        '
+        'txtPeso
+        '
+        Me.txtPeso.EditValue = "0"
+        Me.txtPeso.Enabled = False
+        Me.txtPeso.EnterMoveNextControl = True
+        Me.txtPeso.Location = New System.Drawing.Point(0, 14)
+        Me.txtPeso.Name = "txtPeso"
+        Me.txtPeso.Properties.AccessibleName = "Cantidad"
+        Me.txtPeso.Properties.AdvancedModeOptions.Label = "Kilos:"
+        Me.txtPeso.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!)
+        Me.txtPeso.Properties.Appearance.Options.UseFont = True
+        Me.txtPeso.Properties.Appearance.Options.UseTextOptions = True
+        Me.txtPeso.Properties.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.txtPeso.Properties.AutoHeight = False
+        Me.txtPeso.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.txtPeso.Properties.NullText = "0"
+        Me.txtPeso.Properties.ReadOnly = True
+        Me.txtPeso.Properties.UseAdvancedMode = DevExpress.Utils.DefaultBoolean.[True]
+        Me.txtPeso.Size = New System.Drawing.Size(53, 36)
+        Me.txtPeso.TabIndex = 1202
+        Me.txtPeso.Tag = "numPeso"
+        Me.txtPeso.ToolTipTitle = "Bultos"
+        '
+        'NavigationPage4
+        '
+        Me.NavigationPage4.Caption = "NavigationPage4"
+        Me.NavigationPage4.Controls.Add(Me.txtImpTotalesp)
+        Me.NavigationPage4.Controls.Add(Me.txtIVAesp)
+        Me.NavigationPage4.Controls.Add(Me.txtREesp)
+        Me.NavigationPage4.Controls.Add(Me.txtBIesp)
+        Me.NavigationPage4.Controls.Add(Me.txtImpoTRANSesp)
+        Me.NavigationPage4.Controls.Add(Me.txtImpoPEResp)
+        Me.NavigationPage4.Controls.Add(Me.txtImpoMATesp)
+        Me.NavigationPage4.Controls.Add(Me.chkUtilPREesp)
+        Me.NavigationPage4.Controls.Add(Me.LabelControl17)
+        Me.NavigationPage4.Controls.Add(Me.LabelControl63)
+        Me.NavigationPage4.Name = "NavigationPage4"
+        Me.NavigationPage4.Size = New System.Drawing.Size(1768, 65)
+        '
+        'txtImpTotalesp
+        '
+        Me.txtImpTotalesp.EditValue = ""
+        Me.txtImpTotalesp.Enabled = False
+        Me.txtImpTotalesp.Location = New System.Drawing.Point(1574, 6)
+        Me.txtImpTotalesp.Name = "txtImpTotalesp"
+        Me.txtImpTotalesp.Properties.AccessibleName = "Importe"
+        Me.txtImpTotalesp.Properties.AdvancedModeOptions.Label = "Total Pedido:"
+        Me.txtImpTotalesp.Properties.AdvancedModeOptions.LabelAppearance.Font = New System.Drawing.Font("Segoe UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtImpTotalesp.Properties.AdvancedModeOptions.LabelAppearance.Options.UseFont = True
+        Me.txtImpTotalesp.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtImpTotalesp.Properties.Appearance.Options.UseFont = True
+        Me.txtImpTotalesp.Properties.Appearance.Options.UseTextOptions = True
+        Me.txtImpTotalesp.Properties.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.txtImpTotalesp.Properties.AutoHeight = False
+        Me.txtImpTotalesp.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.txtImpTotalesp.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        Me.txtImpTotalesp.Properties.MaskSettings.Set("MaskManagerType", GetType(DevExpress.Data.Mask.NumericMaskManager))
+        Me.txtImpTotalesp.Properties.MaskSettings.Set("MaskManagerSignature", "allowNull=False")
+        Me.txtImpTotalesp.Properties.MaskSettings.Set("mask", "c")
+        Me.txtImpTotalesp.Properties.NullText = "0"
+        Me.txtImpTotalesp.Properties.ReadOnly = True
+        Me.txtImpTotalesp.Properties.UseAdvancedMode = DevExpress.Utils.DefaultBoolean.[True]
+        Me.txtImpTotalesp.Properties.UseMaskAsDisplayFormat = True
+        Me.txtImpTotalesp.Size = New System.Drawing.Size(165, 53)
+        Me.txtImpTotalesp.TabIndex = 472
+        Me.txtImpTotalesp.Tag = "numIMPTOTALesp"
+        Me.txtImpTotalesp.ToolTipTitle = "Importe Total Pedido (Precios Especiales)"
+        '
+        'txtIVAesp
+        '
+        Me.txtIVAesp.EditValue = ""
+        Me.txtIVAesp.Enabled = False
+        Me.txtIVAesp.Location = New System.Drawing.Point(1440, 10)
+        Me.txtIVAesp.Name = "txtIVAesp"
+        Me.txtIVAesp.Properties.AccessibleName = "Importe"
+        Me.txtIVAesp.Properties.AdvancedModeOptions.Label = "Total IVA:"
+        Me.txtIVAesp.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtIVAesp.Properties.Appearance.Options.UseFont = True
+        Me.txtIVAesp.Properties.Appearance.Options.UseTextOptions = True
+        Me.txtIVAesp.Properties.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.txtIVAesp.Properties.AutoHeight = False
+        Me.txtIVAesp.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.txtIVAesp.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        Me.txtIVAesp.Properties.MaskSettings.Set("MaskManagerType", GetType(DevExpress.Data.Mask.NumericMaskManager))
+        Me.txtIVAesp.Properties.MaskSettings.Set("MaskManagerSignature", "allowNull=False")
+        Me.txtIVAesp.Properties.MaskSettings.Set("mask", "c")
+        Me.txtIVAesp.Properties.NullText = "0"
+        Me.txtIVAesp.Properties.ReadOnly = True
+        Me.txtIVAesp.Properties.UseAdvancedMode = DevExpress.Utils.DefaultBoolean.[True]
+        Me.txtIVAesp.Properties.UseMaskAsDisplayFormat = True
+        Me.txtIVAesp.Size = New System.Drawing.Size(99, 44)
+        Me.txtIVAesp.TabIndex = 472
+        Me.txtIVAesp.Tag = "numIVAesp"
+        Me.txtIVAesp.ToolTipTitle = "Total I.V.A. (Precios Especiales)"
+        '
+        'txtREesp
+        '
+        Me.txtREesp.EditValue = ""
+        Me.txtREesp.Enabled = False
+        Me.txtREesp.Location = New System.Drawing.Point(1335, 10)
+        Me.txtREesp.Name = "txtREesp"
+        Me.txtREesp.Properties.AccessibleName = "Importe"
+        Me.txtREesp.Properties.AdvancedModeOptions.Label = "Total RE:"
+        Me.txtREesp.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtREesp.Properties.Appearance.Options.UseFont = True
+    End Sub
+
+End Class

@@ -1,0 +1,51 @@
+Partial Class frmPedidosProve
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents cmdF7Ref As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents lblInfoNoControlDisp As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents PanelGrupos As DevExpress.XtraEditors.PanelControl
+    Public WithEvents txtGrupoRef As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents chkMantener As DevExpress.XtraEditors.CheckEdit
+    Public WithEvents txtSubGrupoRef As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents slueGrupoRef As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewGrupoRef As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents slueSubGrupoRef As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewSubGrupoRef As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents cmdGruposDoc As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnOK As DevExpress.XtraEditors.SimpleButton
+    Public WithEvents txtReferencia As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblInfoDtos As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtPorDto As DevExpress.XtraEditors.TextEdit
+    Public WithEvents txtCantidad As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents seTarifa As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents txtImporte As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents GrupoDiasAlq As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents chkAplicarCoef As DevExpress.XtraEditors.CheckEdit
+    Public WithEvents dtInicio As DevExpress.XtraEditors.DateEdit
+    Public WithEvents dtFin As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents slueCoeficientes As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueCoeficientesView As DevExpress.XtraGrid.Views.Grid.GridView
+    Public WithEvents txtDiasAlq As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtPrecio As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cmdCancelAlta As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents slueAlmacen As DevExpress.XtraEditors.SearchLookUpEdit
+    Friend WithEvents slueViewAlmacen As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents cmdSalirDetalles As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents picImage As DevExpress.XtraEditors.PictureEdit
+    Friend WithEvents chkLote As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl4 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents TabPane1 As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents XtraTabPage1 As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents grdDisponibilidad As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdDisponibilidadView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents lblStock As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents XtraTabPage2 As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents GridHisto As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridHistoView As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents GridHistoBand As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+    Friend WithEvents cmdDescuentos As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents PanelControl13 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents cmdMostrarPanelAltas As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdOcultarPanelAltas As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents tnpAñadir As DevExpress.XtraBars.Navigation.TileNavPane
+End Class
