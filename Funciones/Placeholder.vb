@@ -1,0 +1,2 @@
+Namespace Global.Funciones
+End Namespace
