@@ -334,14 +334,14 @@ Partial Public Class ctlAsignarOperarios
                 If dtOpe.Rows.Count > 0 Then
                     For Each drOpe In dtOpe.Rows
 
-                        sNomProyecto = objFunciones.Vinculo("CRM_Eventos_Info", "sDescriProyecto", "numIdEvento", dr("nIdEvento"), TipoDato.Numerico, Funciones.NumTipoDato.Entero, " AND CRM_Eventos_Info.numIdProyecto=" & drOpe("numIdProyecto"))
+                        sNomProyecto = objFunciones.Vinculo("CRM_Eventos_Info", "sDescriProyecto", "numIdEvento", dr("nIdEvento"), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Entero, " AND CRM_Eventos_Info.numIdProyecto=" & drOpe("numIdProyecto"))
 
                         ' NuevoProyecto inserts only when the event has no CRM_Eventos_Info row at
                         ' all, so this retry can fill in the name only when the missing project is
                         ' number 1.
                         If sNomProyecto = "" Then
                             NuevoProyecto(dr("nIdEvento"), dr("strNombreCliente"))
-                            sNomProyecto = objFunciones.Vinculo("CRM_Eventos_Info", "sDescriProyecto", "numIdEvento", dr("nIdEvento"), TipoDato.Numerico, Funciones.NumTipoDato.Entero, " AND CRM_Eventos_Info.numIdProyecto=" & drOpe("numIdProyecto"))
+                            sNomProyecto = objFunciones.Vinculo("CRM_Eventos_Info", "sDescriProyecto", "numIdEvento", dr("nIdEvento"), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Entero, " AND CRM_Eventos_Info.numIdProyecto=" & drOpe("numIdProyecto"))
                         End If
 
                         ' Later markers override earlier ones: confirmed replaces notified, and a

@@ -312,4 +312,15 @@ Partial Public Class ctlEstrategiaComercial
             scPresupuestos.Visible = True
         End If
     End Sub
+
+    ' Objetivos conseguidos y por conseguir: todo en negrita; los meses (numEne a numDic) con valor
+    ' mayor que cero van en verde si están conseguidos y en rojo si aún faltan por conseguir.
+    Private Sub grdObjConseguidosView_RowCellStyle(sender As Object, e As RowCellStyleEventArgs) Handles grdObjFacConseguidosView.RowCellStyle, grdObjMBConseguidosView.RowCellStyle, grdFacFaltaConseguirView.RowCellStyle, grdMBFaltaConseguirView.RowCellStyle
+        e.Appearance.FontStyleDelta = FontStyle.Bold
+        If Array.IndexOf({"numEne", "numFeb", "numMar", "numAbr", "numMay", "numJun", "numJul", "numAgo", "numSep", "numOct", "numNov", "numDic"}, e.Column.FieldName) < 0 Then Exit Sub
+        If modInicio.objFunciones.QuitarNuloN(CType(sender, GridView).GetRowCellValue(e.RowHandle, e.Column.FieldName)) > 0 Then
+            e.Appearance.BackColor = If(sender Is grdFacFaltaConseguirView OrElse sender Is grdMBFaltaConseguirView, Color.Red, Color.LimeGreen)
+            e.Appearance.ForeColor = Color.White
+        End If
+    End Sub
 End Class

@@ -47,38 +47,38 @@ Partial Class ctlMovimientos
 
             ' There is no WHERE clause, so every delivery note line is loaded. Only the Level2
             ' relation limits what shows under each invoice line.
-            Cadena = "SELECT " & sTablaAlb & "." & sNombreCampoCliPro & ", " & sTablaConAlb & ".strNumAlbaran, " & sTablaConAlb & ".strReferencia, " & sTablaConAlb & ".strDescripcion, " & sTablaConAlb & ".numCdAlmacen, " & sTablaConAlb & ".numDto, " & sTablaConAlb & ".numCantidad, " & sTablaConAlb & ".numServidas, " & sTablaConAlb & ".numImporte, " & sTablaConAlb & "." & sNombrePrecio & ", " & sTablaConAlb & "." & sIdLineaAlb & ", " & sTablaAlb & ".fecFecha, " & sTablaAlb & "." & sNombreCampoCdCliPro & ", " & sTablaConAlb & ".numDiasAlq," & sTablaConAlb & ".numCoeficiente, " & sTablaConAlb & ".fecFechaInicio, " & sTablaConAlb & ".fecFechaFin,   " & sTablaConAlb & ".strGrupoRef, " & sTablaConAlb & ".strSubGrupoRef," & sTablaConAlb & "." & sIdLineaPed & " FROM " & sTablaConAlb & " INNER JOIN " & sTablaAlb & " ON " & sTablaConAlb & ".strNumAlbaran = " & sTablaAlb & ".strNumAlbaran "
+            Cadena = "SELECT " & IniCtlDoc.sTablaAlb & "." & IniCtlDoc.sNombreCampoCliPro & ", " & IniCtlDoc.sTablaConAlb & ".strNumAlbaran, " & IniCtlDoc.sTablaConAlb & ".strReferencia, " & IniCtlDoc.sTablaConAlb & ".strDescripcion, " & IniCtlDoc.sTablaConAlb & ".numCdAlmacen, " & IniCtlDoc.sTablaConAlb & ".numDto, " & IniCtlDoc.sTablaConAlb & ".numCantidad, " & IniCtlDoc.sTablaConAlb & ".numServidas, " & IniCtlDoc.sTablaConAlb & ".numImporte, " & IniCtlDoc.sTablaConAlb & "." & IniCtlDoc.sNombrePrecio & ", " & IniCtlDoc.sTablaConAlb & "." & IniCtlDoc.sIdLineaAlb & ", " & IniCtlDoc.sTablaAlb & ".fecFecha, " & IniCtlDoc.sTablaAlb & "." & IniCtlDoc.sNombreCampoCdCliPro & ", " & IniCtlDoc.sTablaConAlb & ".numDiasAlq," & IniCtlDoc.sTablaConAlb & ".numCoeficiente, " & IniCtlDoc.sTablaConAlb & ".fecFechaInicio, " & IniCtlDoc.sTablaConAlb & ".fecFechaFin,   " & IniCtlDoc.sTablaConAlb & ".strGrupoRef, " & IniCtlDoc.sTablaConAlb & ".strSubGrupoRef," & IniCtlDoc.sTablaConAlb & "." & IniCtlDoc.sIdLineaPed & " FROM " & IniCtlDoc.sTablaConAlb & " INNER JOIN " & IniCtlDoc.sTablaAlb & " ON " & IniCtlDoc.sTablaConAlb & ".strNumAlbaran = " & IniCtlDoc.sTablaAlb & ".strNumAlbaran "
 
             Dim ds5 As Funciones.DiseñoGrid
 
-            ds5 = MovimientosGrid("Albaranes", "strNumAlbaran", sNombreCampoCdCliPro, sNombreCampoCliPro, sNombrePrecio)
+            ds5 = MovimientosGrid("Albaranes", "strNumAlbaran", IniCtlDoc.sNombreCampoCdCliPro, IniCtlDoc.sNombreCampoCliPro, IniCtlDoc.sNombrePrecio)
 
             Dim dtAlb As DataTable
 
             'Creamos las subtablas del Grid
-            dtAlb = objDesignerGridBand.CrearColumnasGrid(GridControl, BandedGridView2, "Referencias", ds5.sDatosGridView, "Albaranes Vinculados", sTablaConAlb, Cadena)
+            dtAlb = objDesignerGridBand.CrearColumnasGrid(GridControl, BandedGridView2, "Referencias", ds5.sDatosGridView, "Albaranes Vinculados", IniCtlDoc.sTablaConAlb, Cadena)
             ' dtAlb must be added before Level2 and before Level3, which uses it as parent.
             ds.Tables.Add(dtAlb)
 
             'Relacionamos Pres -> Ped -> Alb -> Fac
-            ds.Relations.Add("Level2", ds.Tables(dtFacturaC.TableName).Columns(sIdLineaAlb), ds.Tables(dtAlb.TableName).Columns(sIdLineaAlb), False)
+            ds.Relations.Add("Level2", ds.Tables(dtFacturaC.TableName).Columns(IniCtlDoc.sIdLineaAlb), ds.Tables(dtAlb.TableName).Columns(IniCtlDoc.sIdLineaAlb), False)
 
             'Llenamos los Sluegrid de las subtablas
             Cadena = "SELECT numCdAlmacen, strNomAlmacen FROM Almacenes"
             objDesignerGridBand.LlenarSlueEnGrid(Cadena, BandedGridView2, "numCdAlmacen", "Almacen", 80, "strNomAlmacen", "Almacen", 150, "numCdAlmacen")
 
             ' Relaciona las tablas y devuelve los pedidos de la compra
-            Cadena = "SELECT " & sTablaPed & "." & sNombreCampoCliPro & ", " & sTablaConPed & ".strNumPedido, " & sTablaConPed & ".strReferencia, " & sTablaConPed & ".strDescripcion, " & sTablaConPed & ".numCdAlmacen, " & sTablaConPed & ".numDto, " & sTablaConPed & ".numCantidad, " & sTablaConPed & ".numServidas, " & sTablaConPed & ".numImporte, " & sTablaConPed & "." & sNombrePrecio & ", " & sTablaConPed & "." & sIdLineaPed & ", " & sTablaPed & ".fecFecha, " & sTablaPed & "." & sNombreCampoCdCliPro & ", " & sTablaConPed & ".numDiasAlq," & sTablaConPed & ".numCoeficiente, " & sTablaConPed & ".fecFechaInicio, " & sTablaConPed & ".fecFechaFin,   " & sTablaConPed & ".strGrupoRef, " & sTablaConPed & ".strSubGrupoRef," & sTablaConPed & "." & sIdLineaPre & " FROM " & sTablaConPed & " INNER JOIN " & sTablaPed & " ON " & sTablaConPed & ".strNumPedido = " & sTablaPed & ".strNumPedido "
+            Cadena = "SELECT " & IniCtlDoc.sTablaPed & "." & IniCtlDoc.sNombreCampoCliPro & ", " & IniCtlDoc.sTablaConPed & ".strNumPedido, " & IniCtlDoc.sTablaConPed & ".strReferencia, " & IniCtlDoc.sTablaConPed & ".strDescripcion, " & IniCtlDoc.sTablaConPed & ".numCdAlmacen, " & IniCtlDoc.sTablaConPed & ".numDto, " & IniCtlDoc.sTablaConPed & ".numCantidad, " & IniCtlDoc.sTablaConPed & ".numServidas, " & IniCtlDoc.sTablaConPed & ".numImporte, " & IniCtlDoc.sTablaConPed & "." & IniCtlDoc.sNombrePrecio & ", " & IniCtlDoc.sTablaConPed & "." & IniCtlDoc.sIdLineaPed & ", " & IniCtlDoc.sTablaPed & ".fecFecha, " & IniCtlDoc.sTablaPed & "." & IniCtlDoc.sNombreCampoCdCliPro & ", " & IniCtlDoc.sTablaConPed & ".numDiasAlq," & IniCtlDoc.sTablaConPed & ".numCoeficiente, " & IniCtlDoc.sTablaConPed & ".fecFechaInicio, " & IniCtlDoc.sTablaConPed & ".fecFechaFin,   " & IniCtlDoc.sTablaConPed & ".strGrupoRef, " & IniCtlDoc.sTablaConPed & ".strSubGrupoRef," & IniCtlDoc.sTablaConPed & "." & IniCtlDoc.sIdLineaPre & " FROM " & IniCtlDoc.sTablaConPed & " INNER JOIN " & IniCtlDoc.sTablaPed & " ON " & IniCtlDoc.sTablaConPed & ".strNumPedido = " & IniCtlDoc.sTablaPed & ".strNumPedido "
             Dim ds3 As Funciones.DiseñoGrid
 
-            ds3 = MovimientosGrid("Pedidos", "strNumPedido", sNombreCampoCdCliPro, sNombreCampoCliPro, sNombrePrecio)
+            ds3 = MovimientosGrid("Pedidos", "strNumPedido", IniCtlDoc.sNombreCampoCdCliPro, IniCtlDoc.sNombreCampoCliPro, IniCtlDoc.sNombrePrecio)
 
 
             Dim dtPed As DataTable
 
 
             'Creamos las subtablas del Grid
-            dtPed = objDesignerGridBand.CrearColumnasGrid(GridControl, BandedGridView3, "Referencias", ds3.sDatosGridView, "Pedidos Vinculados", sTablaConPed, Cadena)
+            dtPed = objDesignerGridBand.CrearColumnasGrid(GridControl, BandedGridView3, "Referencias", ds3.sDatosGridView, "Pedidos Vinculados", IniCtlDoc.sTablaConPed, Cadena)
             ds.Tables.Add(dtPed)
 
             'Llenamos los Sluegrid de las subtablas
@@ -86,22 +86,22 @@ Partial Class ctlMovimientos
             objDesignerGridBand.LlenarSlueEnGrid(Cadena, BandedGridView3, "numCdAlmacen", "Almacen", 80, "strNomAlmacen", "Almacen", 150, "numCdAlmacen")
 
             'Relacionamos Pres -> Ped -> Alb -> Fac
-            ds.Relations.Add("Level3", ds.Tables(dtAlb.TableName).Columns(sIdLineaPed), ds.Tables(dtPed.TableName).Columns(sIdLineaPed), False)
+            ds.Relations.Add("Level3", ds.Tables(dtAlb.TableName).Columns(IniCtlDoc.sIdLineaPed), ds.Tables(dtPed.TableName).Columns(IniCtlDoc.sIdLineaPed), False)
 
             ' Relaciona las tablas y devuelve los presupuestos de la compra
-            Cadena = "SELECT " & sTablaPre & "." & sNombreCampoCliPro & ", " & sTablaConPre & ".strNumPresupuesto, " & sTablaConPre & ".strReferencia, " & sTablaConPre & ".strDescripcion, " & sTablaConPre & ".numCdAlmacen, " & sTablaConPre & ".numDto, " & sTablaConPre & ".numCantidad, " & sTablaConPre & ".numServidas, " & sTablaConPre & ".numImporte, " & sTablaConPre & "." & sNombrePrecio & ", " & sIdLineaPre & ", " & sTablaPre & ".fecFecha, " & sTablaPre & "." & sNombreCampoCdCliPro & ", " & sTablaConPre & ".numDiasAlq," & sTablaConPre & ".numCoeficiente, " & sTablaConPre & ".fecFechaInicio, " & sTablaConPre & ".fecFechaFin,   " & sTablaConPre & ".strGrupoRef, " & sTablaConPre & ".strSubGrupoRef FROM " & sTablaConPre & " INNER JOIN " & sTablaPre & " ON " & sTablaConPre & ".strNumPresupuesto = " & sTablaPre & ".strNumPresupuesto "
+            Cadena = "SELECT " & IniCtlDoc.sTablaPre & "." & IniCtlDoc.sNombreCampoCliPro & ", " & IniCtlDoc.sTablaConPre & ".strNumPresupuesto, " & IniCtlDoc.sTablaConPre & ".strReferencia, " & IniCtlDoc.sTablaConPre & ".strDescripcion, " & IniCtlDoc.sTablaConPre & ".numCdAlmacen, " & IniCtlDoc.sTablaConPre & ".numDto, " & IniCtlDoc.sTablaConPre & ".numCantidad, " & IniCtlDoc.sTablaConPre & ".numServidas, " & IniCtlDoc.sTablaConPre & ".numImporte, " & IniCtlDoc.sTablaConPre & "." & IniCtlDoc.sNombrePrecio & ", " & IniCtlDoc.sIdLineaPre & ", " & IniCtlDoc.sTablaPre & ".fecFecha, " & IniCtlDoc.sTablaPre & "." & IniCtlDoc.sNombreCampoCdCliPro & ", " & IniCtlDoc.sTablaConPre & ".numDiasAlq," & IniCtlDoc.sTablaConPre & ".numCoeficiente, " & IniCtlDoc.sTablaConPre & ".fecFechaInicio, " & IniCtlDoc.sTablaConPre & ".fecFechaFin,   " & IniCtlDoc.sTablaConPre & ".strGrupoRef, " & IniCtlDoc.sTablaConPre & ".strSubGrupoRef FROM " & IniCtlDoc.sTablaConPre & " INNER JOIN " & IniCtlDoc.sTablaPre & " ON " & IniCtlDoc.sTablaConPre & ".strNumPresupuesto = " & IniCtlDoc.sTablaPre & ".strNumPresupuesto "
             Dim ds4 As Funciones.DiseñoGrid
-            ds4 = MovimientosGrid("Presupuestos", "strNumPresupuesto", sNombreCampoCdCliPro, sNombreCampoCliPro, sNombrePrecio)
+            ds4 = MovimientosGrid("Presupuestos", "strNumPresupuesto", IniCtlDoc.sNombreCampoCdCliPro, IniCtlDoc.sNombreCampoCliPro, IniCtlDoc.sNombrePrecio)
 
 
             Dim dtPre As DataTable
 
             'Creamos las subtablas del Grid
-            dtPre = objDesignerGridBand.CrearColumnasGrid(GridControl, BandedGridView4, "Referencias", ds4.sDatosGridView, "Presupuestos Vinculados", sTablaConPre, Cadena)
+            dtPre = objDesignerGridBand.CrearColumnasGrid(GridControl, BandedGridView4, "Referencias", ds4.sDatosGridView, "Presupuestos Vinculados", IniCtlDoc.sTablaConPre, Cadena)
             ds.Tables.Add(dtPre)
 
             'Relacionamos Pres -> Ped -> Alb -> Fac
-            ds.Relations.Add("Level4", ds.Tables(dtPed.TableName).Columns(sIdLineaPre), ds.Tables(dtPre.TableName).Columns(sIdLineaPre), False)
+            ds.Relations.Add("Level4", ds.Tables(dtPed.TableName).Columns(IniCtlDoc.sIdLineaPre), ds.Tables(dtPre.TableName).Columns(IniCtlDoc.sIdLineaPre), False)
 
             'Llenamos los Sluegrid de las subtablas
             Cadena = "SELECT numCdAlmacen, strNomAlmacen FROM Almacenes"

@@ -423,12 +423,4 @@ Partial Public Class ctlVencimientosII
 
     End Sub
 
-    ''' <summary>
-    ''' Doubles single quotes so the value can sit inside a '...' SQL literal. For example, it's
-    ''' becomes it''s, and Nothing becomes an empty string.
-    ''' </summary>
-    Private Function TextoSql(ByVal oValor As Object) As String
-        Return Replace(Convert.ToString(oValor), "'", "''")
-    End Function
-
 End Class

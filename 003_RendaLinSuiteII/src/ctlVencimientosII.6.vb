@@ -275,4 +275,43 @@ Partial Public Class ctlVencimientosII
         End If
     End Sub
 
+    ' Botones de listado: cada uno queda marcado y carga los vencimientos que le corresponden.
+    Private Sub nbListado_ElementClick(sender As Object, e As DevExpress.XtraBars.Navigation.NavElementEventArgs) Handles nbTodos.ElementClick, nbPendientes.ElementClick, nbRemesados.ElementClick, nbAgrupados.ElementClick, nbDevueltos.ElementClick, nbCobrosPagos.ElementClick, nbAgrupaciones.ElementClick, nbDocumentos.ElementClick
+        SeñalarBoton(DirectCast(sender, DevExpress.XtraBars.Navigation.NavButton).Name.Substring(2))
+        CompruebaDocSelec(False)
+    End Sub
+
+    ' Pinta de verde el botón del listado mostrado (de naranja el control de fechas) y quita el color a los demás.
+    Private Sub SeñalarBoton(ByVal sBoton As String)
+        For Each nb In {nbTodos, nbPendientes, nbRemesados, nbAgrupados, nbDevueltos, nbCobrosPagos, nbAgrupaciones, nbDocumentos, nbEstado}
+            nb.Appearance.BackColor = If(nb.Name = "nb" & sBoton, Color.LimeGreen, Color.Empty)
+        Next
+        If sBoton = "Control Pendientes" Then nbEstado.Appearance.BackColor = Color.DarkOrange
+    End Sub
+
+    ' Carga el listado del botón marcado; con bTodos, o sin botón marcado, muestra todos los vencimientos.
+    Public Sub CompruebaDocSelec(ByVal bTodos As Boolean)
+        Dim sVtos As String = " WHERE " & sTablaVtos
+        Dim sBoton As String = "Todos"
+        If Not bTodos Then
+            For Each nb In {nbPendientes, nbRemesados, nbAgrupados, nbDevueltos, nbCobrosPagos, nbAgrupaciones, nbDocumentos}
+                If nb.Appearance.BackColor = Color.LimeGreen Then sBoton = nb.Name.Substring(2)
+            Next
+            If nbEstado.Appearance.BackColor = Color.DarkOrange Then sBoton = "Control Pendientes"
+        End If
+        Select Case sBoton
+            Case "Pendientes" : Vencimientos(" WHERE numPendienteVto<>0  ", "Listado de Vencimientos Pendientes", True, False)
+            Case "Control Pendientes" : Vencimientos(" WHERE numPendienteVto<>0  ", "Estado de los Vencimientos Pendientes con Fecha de Vencimiento es Menor ó igual al " & Format(Now, "dd/MM/yyyy"), True, True)
+            Case "Remesados" : Vencimientos(sVtos & ".bolRemesado=1", "Listado de Vencimientos Remesados")
+            Case "Agrupados" : Vencimientos(sVtos & ".bolAgrupado=1", "Listado de Vencimientos Agrupados")
+            Case "Devueltos" : Vencimientos(sVtos & ".bolDevolucion=1", "Listado de Vencimientos Devueltos")
+            Case "CobrosPagos" : Vencimientos(sVtos & ".bolCobrado=1", "Listado de " & nbCobrosPagos.Caption)
+            Case "Agrupaciones" : Vencimientos(sVtos & ".strNumFactura LIKE 'AG/%'", "Listado de Agrupaciones")
+            Case "Documentos" : Vencimientos(sVtos & ".strNumRecibo IN (SELECT strNumRecibo FROM Caja_Docu)", "Listado de Vencimientos con Talones")
+            Case Else : Vencimientos("", "Listado de Vencimientos")
+        End Select
+        EditarColumnas(sBoton.EndsWith("Pendientes"))
+        SeñalarBoton(sBoton)
+    End Sub
+
 End Class

@@ -374,13 +374,5 @@ Partial Public Class frmAlbaranesProve
 
     End Sub
 
-    ''' <summary>
-    ''' Doubles single quotes so the value can sit inside a SQL string literal. Nothing becomes an
-    ''' empty string.
-    ''' </summary>
-    Private Function TextoSql(ByVal valor As Object) As String
-        Return Convert.ToString(valor).Replace("'", "''")
-    End Function
-
 
 End Class

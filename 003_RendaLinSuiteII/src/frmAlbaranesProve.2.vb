@@ -13,8 +13,6 @@ Imports Funciones
 Partial Public Class frmAlbaranesProve
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Private Property DropTargetRowHandle As Integer
-
     Private Sub frmAlbaranesProve_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         If objConfiguracion.struConfiUsuarios.UsarScrollsForm = True Then objFunciones.ScrollForm(Me, 840, 1880, XtraScrollableControl1)
         objFunciones.InicializaForm(Me, "")

@@ -141,7 +141,7 @@ Partial Public Class frmAlbaranesProve
             CalcularIva()
         End If
     End Sub
-    Private Sub btnTipoIva_Click()
+    Private Sub btnTipoIva_Click() Handles btnTipoIva.Click
         objSlueGrid.CargarTipoIva(slueViewTipoIva, slueTipoIva)
     End Sub
     Private Sub cmdGruposDoc_Click(sender As Object, e As EventArgs) Handles cmdGruposDoc.Click

@@ -91,10 +91,6 @@ Partial Public Class frmAlmacenEAN2
         objFunciones.ExecuteSql(sSql)
     End Sub
 
-    Private Function TextoSql(valor As Object) As String
-        Return Convert.ToString(valor).Replace("'", "''")
-    End Function
-
     Private Sub aceRecalcular_Click(sender As Object, e As EventArgs) Handles aceRecalcular.Click
         AbrirFrmEspere()
         lblInfoRecalcular.Visible = False

@@ -5,14 +5,6 @@ Partial Public Class frmAvisosAlquilerNEW
     Inherits DevExpress.XtraEditors.XtraForm
 
     ''' <summary>
-    ''' Changes the Windows default printer for the current user, so the change outlasts this
-    ''' window. The ANSI entry point is used, so printer names outside the system code page may not
-    ''' match.
-    ''' </summary>
-    Public Declare Function SetDefaultPrinter Lib "winspool.drv" _
-                    Alias "SetDefaultPrinterA" (ByVal pszPrinter As String) As Boolean
-
-    ''' <summary>
     ''' Starts an EAN load order for a pending outgoing order, or a receipt order for a pending
     ''' return. The two flags are checked separately, so a row with both set opens both dialogs in
     ''' turn.
@@ -351,6 +343,219 @@ Partial Public Class frmAvisosAlquilerNEW
     ''' </summary>
     Private Sub lblInfoAvisos_Click(sender As Object, e As EventArgs) Handles lblInfoAvisos.Click
         CargarAvisos("WHERE bAvisos = 1 ")
+    End Sub
+
+    ' Filtro (WHERE con su palabra clave) de la lista de avisos que se muestra; vacío muestra todos.
+    Private sFiltroAvisos As String = ""
+
+    Private Sub frmAvisosAlquilerNEW_Load(sender As Object, e As EventArgs) Handles Me.Load
+        objFunciones.InicializaForm(Me, "")
+        objBuscarGrid.InicializaControlBuscar(grdEventos, grdEventosView, Me.Name, SearchControl1, False)
+        bPrimeraCarga = True
+        Timer1.Start()
+    End Sub
+
+    Private Sub frmAvisosAlquilerNEW_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+        If bNoActivatedForm Then Exit Sub
+        CargarAvisos(sFiltroAvisos)
+    End Sub
+
+    ' Cada minuto se vuelven a leer los avisos con el filtro en uso.
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
+        nSegundos += 1
+        If nSegundos < 60 Then Exit Sub
+        nSegundos = 0
+        CargarAvisos(sFiltroAvisos)
+    End Sub
+
+    ' Filtro de cada contador del panel, el mismo que usa su OnClick.
+    Private Function FiltrosAvisos() As Dictionary(Of DevExpress.XtraEditors.LabelControl, String)
+        Return New Dictionary(Of DevExpress.XtraEditors.LabelControl, String) From {
+            {lblInfoAvisos, "WHERE bAvisos = 1 "}, {lblInfoPresu, " WHERE bPresuConfirmados = 1 "},
+            {lblInfoOrdenCargaLeidaTotal, " WHERE bSalidasPend = 1 AND bLeidos = 1 "}, {lblInfoOrdenCargaLeidaParcial, " WHERE bFaltanLeer = 1 "},
+            {lblInfoOrdenCargaSinLeer, " WHERE bSalidasPend = 1 AND bLeidos = 0 AND bFaltanLeer = 0 "}, {lblInfoDevoluciones, " WHERE bDevolPend = 1 "},
+            {lblInfoEntregas, " WHERE bEntregasPend = 1 "}, {lblInfoRecogidas, " WHERE bRecogidasPend = 1 "},
+            {lblInfoFechaDevol, " WHERE bFecDevRecoPend = 1 "}, {lblInfoFaltaStock, " WHERE bFaltaStock = 1 "}, {lblInfoCargarTodo, ""}}
+    End Function
+
+    ' Carga en la rejilla los avisos que cumplen sFiltro y pone en cada contador su número de avisos.
+    Private Sub CargarAvisos(ByVal sFiltro As String)
+        sFiltroAvisos = sFiltro
+        grdEventos.DataSource = objFunciones.LlenarDataTable("SELECT * FROM AvisosAlquiler " & sFiltro & " ORDER BY fFecha")
+        For Each kv In FiltrosAvisos()
+            kv.Key.Text = objFunciones.LlenarDataTable("SELECT COUNT(*) FROM AvisosAlquiler " & kv.Value).Rows(0)(0).ToString()
+        Next
+        lblInfo.Text = grdEventosView.RowCount & " Avisos"
+        bPrimeraCarga = False
+        If NavigationFrame1.SelectedPage Is NavigationPage2 Then CargarCalendario()
+    End Sub
+
+    Private Sub lblInfo_Click(sender As Object, e As EventArgs) Handles lblInfoPresu.Click, lblInfoOrdenCargaLeidaTotal.Click, lblInfoOrdenCargaLeidaParcial.Click, lblInfoOrdenCargaSinLeer.Click, lblInfoDevoluciones.Click, lblInfoEntregas.Click, lblInfoRecogidas.Click, lblInfoFechaDevol.Click, lblInfoFaltaStock.Click, lblInfoCargarTodo.Click
+        CargarAvisos(FiltrosAvisos()(DirectCast(sender, DevExpress.XtraEditors.LabelControl)))
+    End Sub
+
+    ' Colores guardados en el aviso (nBackColor/nForeColor, 0 = sin color).
+    Private Sub OnTileViewItemCustomize(sender As Object, e As TileViewItemCustomizeEventArgs)
+        Dim nFondo As Integer = objFunciones.QuitarNuloN(grdEventosView.GetRowCellValue(e.RowHandle, "nBackColor"))
+        Dim nTexto As Integer = objFunciones.QuitarNuloN(grdEventosView.GetRowCellValue(e.RowHandle, "nForeColor"))
+        If nFondo <> 0 Then e.Item.AppearanceItem.Normal.BackColor = Color.FromArgb(nFondo)
+        If nTexto <> 0 Then e.Item.AppearanceItem.Normal.ForeColor = Color.FromArgb(nTexto)
+    End Sub
+
+    Private Sub grdEventosView_ItemClick(sender As Object, e As TileViewItemClickEventArgs) Handles grdEventosView.ItemClick
+        memNotas.EditValue = grdEventosView.GetFocusedRowCellValue("strNotas")
+        memNotasInfo.EditValue = grdEventosView.GetFocusedRowCellValue("sTexto")
+        If bcPanelArti.Checked Then CargarArticulos()
+    End Sub
+
+    Private Sub grdEventosView_MouseDown(sender As Object, e As MouseEventArgs) Handles grdEventosView.MouseDown
+        If e.Button <> MouseButtons.Right Then Exit Sub
+        Dim hi = grdEventosView.CalcHitInfo(e.Location)
+        If Not hi.InItem Then Exit Sub
+        grdEventosView.FocusedRowHandle = hi.RowHandle
+        PopupMenu1.ShowPopup(grdEventos.PointToScreen(e.Location))
+    End Sub
+
+    ' Formulario, tabla de líneas y campo del número del documento del aviso enfocado, según sus indicadores.
+    Private Function DocumentoAviso(ByRef sTablaCon As String, ByRef sCampoDoc As String) As Form
+        Dim n As Integer = grdEventosView.FocusedRowHandle
+        If grdEventosView.GetRowCellValue(n, "bEntregasPend") = True Then sTablaCon = "ConAlbProveedores" : sCampoDoc = "strNumAlbaran" : Return frmAlbaranesProve
+        If grdEventosView.GetRowCellValue(n, "bRecogidasPend") = True Then sTablaCon = "ConPedProveedores" : sCampoDoc = "strNumPedido" : Return frmPedidosProve
+        If grdEventosView.GetRowCellValue(n, "bDevolPend") = True Then sTablaCon = "ConAlbClientes" : sCampoDoc = "strNumAlbaran" : Return frmAlbaranesClientes
+        If grdEventosView.GetRowCellValue(n, "bPresuConfirmados") = True Then sTablaCon = "ConPreClientes" : sCampoDoc = "strNumPresupuesto" : Return frmPresupuestosClientes
+        If grdEventosView.GetRowCellValue(n, "bSalidasPend") = True OrElse grdEventosView.GetRowCellValue(n, "bFaltanLeer") = True Then sTablaCon = "ConPedClientes" : sCampoDoc = "strNumPedido" : Return frmPedidosClientes
+        Return Nothing
+    End Function
+
+    ' Abre el documento del aviso enfocado (BarButtonItem2 lo llama con e = Nothing).
+    Private Sub grdEventosView_ItemDoubleClick(sender As Object, e As TileViewItemClickEventArgs) Handles grdEventosView.ItemDoubleClick
+        Dim sNumDoc As String = objFunciones.QuitarNulo(grdEventosView.GetFocusedRowCellValue("strNumDocumento"))
+        Dim frmDoc As Object = DocumentoAviso("", "")
+        If sNumDoc = "" OrElse frmDoc Is Nothing Then Exit Sub
+        Funciones.clsFunciones.sItemBuscarKeyDown = sNumDoc
+        frmDoc.MdiParent = frmPrincipal
+        frmDoc.Show()
+        frmDoc.CargarDocumento()
+        frmDoc.Focus()
+    End Sub
+
+    ' Panel de artículos: líneas del documento del aviso enfocado.
+    Private Sub CargarArticulos()
+        Dim sTablaCon As String = "", sCampoDoc As String = ""
+        grdAuxiliar.DataSource = Nothing
+        If DocumentoAviso(sTablaCon, sCampoDoc) Is Nothing Then Exit Sub
+        Dim cmd As New System.Data.SqlClient.SqlCommand("SELECT strReferencia, strDescripcion, numCantidad, numServidas FROM " & sTablaCon & " WHERE " & sCampoDoc & "=@sNumDoc", Conexion)
+        cmd.Parameters.AddWithValue("@sNumDoc", objFunciones.QuitarNulo(grdEventosView.GetFocusedRowCellValue("strNumDocumento")))
+        Dim dt As New DataTable
+        Using da As New System.Data.SqlClient.SqlDataAdapter(cmd)
+            da.Fill(dt)
+        End Using
+        If grdAuxiliarView.Columns.Count = 0 Then
+            For Each sCampo In {"strReferencia", "strDescripcion", "numCantidad", "numServidas", "imgImagen"}
+                Dim col = grdAuxiliarView.Columns.AddField(sCampo)
+                col.OwnerBand = GridBand13
+                col.Visible = True
+                If sCampo = "imgImagen" Then col.UnboundType = DevExpress.Data.UnboundColumnType.Object
+            Next
+        End If
+        grdAuxiliar.DataSource = dt
+        grdAuxiliar.Visible = True
+    End Sub
+
+    ' Marca de cada línea: completada si ya se sirvió toda la cantidad, pendiente si no.
+    Private Sub grdAuxiliarView_CustomUnboundColumnData(sender As Object, e As DevExpress.XtraGrid.Views.Base.CustomColumnDataEventArgs) Handles grdAuxiliarView.CustomUnboundColumnData
+        If Not e.IsGetData OrElse e.Column.FieldName <> "imgImagen" Then Exit Sub
+        Dim nCantidad As Double = objFunciones.QuitarNuloN(grdAuxiliarView.GetListSourceRowCellValue(e.ListSourceRowIndex, "numCantidad"))
+        Dim nServidas As Double = objFunciones.QuitarNuloN(grdAuxiliarView.GetListSourceRowCellValue(e.ListSourceRowIndex, "numServidas"))
+        e.Value = If(nServidas >= nCantidad, My.Resources.Completado, My.Resources.high)
+    End Sub
+
+    ' Abre la ficha del artículo de la línea.
+    Private Sub grdAuxiliarView_DoubleClick(sender As Object, e As EventArgs) Handles grdAuxiliarView.DoubleClick
+        Dim sRef As String = objFunciones.QuitarNulo(grdAuxiliarView.GetFocusedRowCellValue("strReferencia"))
+        If sRef = "" Then Exit Sub
+        Funciones.clsFunciones.sItemBuscarKeyDown = sRef
+        frmArticulos.MdiParent = frmPrincipal
+        frmArticulos.Show()
+        frmArticulos.CargarDocumento()
+        frmArticulos.Focus()
+    End Sub
+
+    Private Sub bcPanelArti_CheckedChanged(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bcPanelArti.CheckedChanged
+        SplitContainerControl1.PanelVisibility = If(bcPanelArti.Checked, DevExpress.XtraEditors.SplitPanelVisibility.Both, DevExpress.XtraEditors.SplitPanelVisibility.Panel1)
+        If bcPanelArti.Checked Then CargarArticulos()
+    End Sub
+
+    ' Una columna de avisos por día: los avisos se agrupan por su fecha.
+    Private Sub bcUnaColumna_CheckedChanged(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bcUnaColumna.CheckedChanged
+        grdEventosView.ColumnSet.GroupColumn = If(bcUnaColumna.Checked, colFecha, Nothing)
+    End Sub
+
+    Private Sub bbReiniciar_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbReiniciar.ItemClick
+        Using frm As New frmIniciarAvisosAlquiler
+            frm.ShowDialog()
+        End Using
+        CargarAvisos(sFiltroAvisos)
+    End Sub
+
+    Private Sub BarButtonItem7_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem7.ItemClick
+        Dim sNumPedido As String = objFunciones.QuitarNulo(grdEventosView.GetFocusedRowCellValue("strNumDocumento"))
+        If sNumPedido = "" Then Exit Sub
+        Dim frm As New frmVerOrdenCarga
+        frm.CrearColumnas()
+        frm.CargarControlOrden(sNumPedido, True)
+        frm.ShowDialog()
+    End Sub
+
+    ' Alterna entre la lista de avisos y su vista de calendario.
+    Private Sub cmdCalendario_Click(sender As Object, e As EventArgs) Handles cmdCalendario.Click
+        If NavigationFrame1.SelectedPage Is NavigationPage2 Then
+            NavigationFrame1.SelectedPage = NavigationPage1
+            cmdCalendario.Text = "Mostrar Vista Calendario"
+        Else
+            CargarCalendario()
+            cmdCalendario.Text = "Mostrar Vista Avisos"
+        End If
+    End Sub
+
+    ' Los avisos de la lista en uso como citas de un día en el calendario.
+    Private Sub CargarCalendario()
+        With SchedulerStorage1.Appointments
+            If .CustomFieldMappings.Count = 0 Then
+                .CustomFieldMappings.Add(New DevExpress.XtraScheduler.AppointmentCustomFieldMapping("BackColor", "nBackColor"))
+                .CustomFieldMappings.Add(New DevExpress.XtraScheduler.AppointmentCustomFieldMapping("ForeColor", "nForeColor"))
+            End If
+            .Mappings.AppointmentId = "numID"
+            .Mappings.Start = "fFecha"
+            .Mappings.End = "fFechaFin"
+            .Mappings.Subject = "strNombre"
+            .Mappings.Description = "sTexto"
+            .DataSource = objFunciones.LlenarDataTable("SELECT numID, fFecha, DATEADD(day, 1, fFecha) AS fFechaFin, strNombre, sTexto, nBackColor, nForeColor FROM AvisosAlquiler " & sFiltroAvisos)
+        End With
+        NavigationFrame1.SelectedPage = NavigationPage2
+    End Sub
+
+    Private Sub SchedulerControl1_AppointmentViewInfoCustomizing(sender As Object, e As DevExpress.XtraScheduler.AppointmentViewInfoCustomizingEventArgs) Handles SchedulerControl1.AppointmentViewInfoCustomizing
+        Dim nFondo As Integer = objFunciones.QuitarNuloN(e.ViewInfo.Appointment.CustomFields("BackColor"))
+        Dim nTexto As Integer = objFunciones.QuitarNuloN(e.ViewInfo.Appointment.CustomFields("ForeColor"))
+        If nFondo <> 0 Then e.ViewInfo.Appearance.BackColor = Color.FromArgb(nFondo)
+        If nTexto <> 0 Then e.ViewInfo.Appearance.ForeColor = Color.FromArgb(nTexto)
+    End Sub
+
+    Private Sub cmd31_Click(sender As Object, e As EventArgs) Handles cmd31.Click
+        SchedulerControl1.ActiveViewType = DevExpress.XtraScheduler.SchedulerViewType.Month
+    End Sub
+
+    Private Sub cmdSiete_Click(sender As Object, e As EventArgs) Handles cmdSiete.Click
+        SchedulerControl1.ActiveViewType = DevExpress.XtraScheduler.SchedulerViewType.FullWeek
+    End Sub
+
+    Private Sub cmdAgenda_Click(sender As Object, e As EventArgs) Handles cmdAgenda.Click
+        SchedulerControl1.ActiveViewType = DevExpress.XtraScheduler.SchedulerViewType.Agenda
+    End Sub
+
+    Private Sub cmdGant_Click(sender As Object, e As EventArgs) Handles cmdGant.Click
+        SchedulerControl1.ActiveViewType = DevExpress.XtraScheduler.SchedulerViewType.Gantt
     End Sub
 
 End Class

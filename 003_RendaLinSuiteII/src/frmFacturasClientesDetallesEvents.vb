@@ -74,13 +74,13 @@ Partial Public Class frmFacturasClientes
                 ' the row exists. An empty result means no match and falls back to an exact model
                 ' lookup.
                 If dr.Item("sContiene") = False Then 'Buscar con la clave
-                    StrRef = objFunciones.Vinculo("Articulos", "strReferencia", dr.Item("sCampo"), txtReferencia.Text, vbText, vbText, "")
+                    StrRef = objFunciones.Vinculo("Articulos", "strReferencia", dr.Item("sCampo"), txtReferencia.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "")
                     If StrRef <> "" Then
                         txtReferencia.Text = StrRef
                         InformacionRef(txtReferencia.Text, False)
                         Exit Sub
                     Else
-                        StrRef = objFunciones.Vinculo("Articulos", "strReferencia", "strModelo", txtReferencia.Text, vbText, vbText, "")
+                        StrRef = objFunciones.Vinculo("Articulos", "strReferencia", "strModelo", txtReferencia.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "")
                         If StrRef <> "" Then
                             txtReferencia.Text = StrRef
                             InformacionRef(txtReferencia.Text, False)

@@ -320,11 +320,4 @@ Partial Public Class frmFacturasProve
 
     End Sub
 
-    ''' <summary>
-    ''' Doubles single quotes so the value can sit inside a SQL string literal, so A'B becomes A''B.
-    ''' Nothing becomes an empty string.
-    ''' </summary>
-    Private Shared Function TextoSql(valor As Object) As String
-        Return Replace(Convert.ToString(valor), "'", "''")
-    End Function
 End Class

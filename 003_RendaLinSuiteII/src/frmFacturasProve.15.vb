@@ -92,10 +92,6 @@ Partial Public Class frmFacturasProve
 
     End Sub
 
-    Private Function TextoSql(ByVal valor As Object) As String
-        Return Replace(objFunciones.QuitarNulo(valor), "'", "''")
-    End Function
-
     Private Sub ControlCheckAlquiler(sSerie As String)
         Dim sDato As String
 

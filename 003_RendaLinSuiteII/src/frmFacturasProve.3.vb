@@ -340,7 +340,6 @@ Partial Public Class frmFacturasProve
             End Try
         End If
     End Sub
-    Private Property DropTargetRowHandle As Integer
     Private Sub GridDetalles_DragOver(ByVal sender As Object, ByVal e As DragEventArgs) Handles GridDetalles.DragOver
         If bMoverLineasActivado = True Then
             Dim c As GridControl = CType(sender, GridControl)

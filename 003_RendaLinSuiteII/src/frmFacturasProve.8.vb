@@ -35,7 +35,7 @@ Partial Public Class frmFacturasProve
                 If InfoRef <> MsgBoxResult.Yes Then Exit Sub
             End If
 
-            If bMoverLineasActivado = True Then RenumerarLineas(bNuevaColumna:=True)
+            If bMoverLineasActivado = True Then RenumerarLineas(bNoSalirModo:=True)
 
             For iBucle = 0 To .SelectedRowsCount - 1
                 ' Negative handles are group rows in the grid and are skipped.

@@ -14,13 +14,6 @@ Partial Public Class frmMain
     Inherits DevExpress.XtraBars.Ribbon.RibbonForm
 
 #Region " Barra Progreso "
-    ''' <summary>
-    ''' Declares the kernel32 call the timer uses to trim the working set. SetLastError allows a
-    ''' failure code to be read through Marshal.GetLastWin32Error.
-    ''' </summary>
-    <System.Runtime.InteropServices.DllImport("kernel32.dll", EntryPoint:="SetProcessWorkingSetSize", ExactSpelling:=True, CharSet:=System.Runtime.InteropServices.CharSet.Ansi, SetLastError:=True)>
-    Private Shared Function SetProcessWorkingSetSize(ByVal process As IntPtr, ByVal minimumWorkingSetSize As Integer, ByVal maximumWorkingSetSize As Integer) As Integer
-    End Function
 #End Region
 
 #Region " Botones de Procesos "

@@ -19,7 +19,7 @@ Partial Class frmOperariosCRM_II
     'No lo modifique con el editor de código.
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponent()
-        Me.CtlOperariosCRM1 = New Auxiliares.ctlOperariosCRM()
+        Me.CtlOperariosCRM1 = New ctlOperariosCRM()
         Me.SuspendLayout()
         '
         'CtlOperariosCRM1
@@ -42,5 +42,5 @@ Partial Class frmOperariosCRM_II
 
     End Sub
 
-    Friend WithEvents CtlOperariosCRM1 As Auxiliares.ctlOperariosCRM
+    Friend WithEvents CtlOperariosCRM1 As ctlOperariosCRM
 End Class

@@ -416,11 +416,4 @@ Partial Public Class frmPedidosProve
 
     End Sub
 
-    ''' <summary>
-    ''' Returns the value as text with single quotes doubled, for use inside a quoted SQL literal.
-    ''' Nothing becomes an empty string.
-    ''' </summary>
-    Private Shared Function TextoSql(valor As Object) As String
-        Return Replace(Convert.ToString(valor), "'", "''")
-    End Function
 End Class

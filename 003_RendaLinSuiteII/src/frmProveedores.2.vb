@@ -16,7 +16,7 @@ Partial Public Class frmProveedores
     Public WithEvents scBuscar As DevExpress.XtraEditors.SearchControl
     Private WithEvents txtPorIrpf As DevExpress.XtraEditors.TextEdit
 
-    Dim lSql As String = "", sTabla As String = ""
+    Dim lSql As String = ""
 
     Public Sub New()
 

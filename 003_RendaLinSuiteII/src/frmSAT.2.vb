@@ -28,7 +28,6 @@ Partial Public Class frmSAT
     Dim sNombreCampoDoc As String = "strNumOrden"
     Dim sNombreContador As String = "ORDENREPARACION"
     Dim sNombreDocIncidencia As String = "ORDENREPARACION"
-    Dim lSql = ""
     ''' <summary>
     ''' Cells are identified by row handle and column. CellExists searches this list.
     ''' </summary>

@@ -18,8 +18,6 @@ Imports Funciones
 Partial Public Class frmSAT
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Private lSql As String
-
     Private Sub txtNumeroDoc_EditValueChanged(sender As Object, e As EventArgs) Handles txtNumeroDoc.EditValueChanged
         If txtNumeroDoc.Text = "" Then Exit Sub
         ' Only in CONSULTAS is the number split back into its parts. In other modes the series,

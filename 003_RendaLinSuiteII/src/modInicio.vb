@@ -267,7 +267,7 @@ Module modInicio
         End If
     End Function
     Public Sub CargarBancos(ByVal sTabla As String, ByVal Id As String, ByVal nId As Long, ByVal sTipoInciden As String, ByVal sNomRegistro As String,
-                         ByVal sArticulo As String, ByVal nCodigo As Long, ByVal sNombre As String, ByVal sFiltro As String, ByVal frmQueLlama)
+                         ByVal sArticulo As String, ByVal nCodigo As Long, ByVal sNombre As String, ByVal sFiltro As String, ByVal frmQueLlama As Object)
         ' A new dialog instance is created on every call, and ShowDialog blocks the caller until
         ' it closes.
         Dim frmBan As New frmBancos
@@ -286,7 +286,7 @@ Module modInicio
 
     Public Sub CargarDomicilios(ByVal sTabla As String, ByVal Id As String, ByVal nId As Long, ByVal sTipoInciden As String, ByVal sNomRegistro As String,
                              ByVal sArticulo As String, ByVal nCodigo As Long, ByVal sNombre As String, ByVal sFiltro As String, ByVal sIdCodigo As String,
-                             ByVal frmQueLlama)
+                             ByVal frmQueLlama As Object)
         Dim frmDomi As New frmDomicilios
         frmDomi.sNomTabla = sTabla
         frmDomi.nIdTabla = Id

@@ -1,0 +1,75 @@
+Imports System.Data.SqlClient
+
+' Consultas con los valores como parámetros (@p0, @p1...) sobre la conexión común, para las
+' ventanas que escriben SQL nuevo, y apertura de un documento desde sus listados.
+Module modSqlVentanas
+
+    Private Function ComandoPar(ByVal sSql As String, ByVal aValores() As Object) As SqlCommand
+        If Conexion.State = ConnectionState.Broken Then Conexion.Close()
+        If Conexion.State = ConnectionState.Closed Then
+            If Conexion.ConnectionString = "" Then Conexion.ConnectionString = sConexionString
+            Conexion.Open()
+        End If
+        Dim cmd As New SqlCommand(sSql, Conexion)
+        For i As Integer = 0 To aValores.Length - 1
+            cmd.Parameters.AddWithValue("@p" & i, If(aValores(i) Is Nothing, DBNull.Value, aValores(i)))
+        Next
+        Return cmd
+    End Function
+
+    Function TablaPar(ByVal sSql As String, ByVal ParamArray aValores() As Object) As DataTable
+        Dim dt As New DataTable
+        Using da As New SqlDataAdapter(ComandoPar(sSql, aValores))
+            da.Fill(dt)
+        End Using
+        Return dt
+    End Function
+
+    Function EjecutarPar(ByVal sSql As String, ByVal ParamArray aValores() As Object) As Integer
+        Using cmd As SqlCommand = ComandoPar(sSql, aValores)
+            Return cmd.ExecuteNonQuery()
+        End Using
+    End Function
+
+    Function ValorPar(ByVal sSql As String, ByVal ParamArray aValores() As Object) As Object
+        Using cmd As SqlCommand = ComandoPar(sSql, aValores)
+            Dim v As Object = cmd.ExecuteScalar()
+            Return If(IsDBNull(v), Nothing, v)
+        End Using
+    End Function
+
+    ' Valor de un editor para un parámetro: vacío o sin fecha pasa como NULL.
+    Function ValorEditor(ByVal v As Object) As Object
+        If v Is Nothing OrElse IsDBNull(v) OrElse (TypeOf v Is String AndAlso CStr(v) = "") Then Return Nothing
+        Return v
+    End Function
+
+    ' Abre el documento sNum en su ventana. sTipo empieza por Presupuesto, Pedido, Albarán o
+    ' Factura, y si lleva "Prove" o "Compra" es de proveedor.
+    Sub AbrirDocumento(ByVal sTipo As String, ByVal sNum As String)
+        Dim bCompra As Boolean = sTipo.IndexOf("Prove", StringComparison.OrdinalIgnoreCase) >= 0 OrElse sTipo.IndexOf("Compra", StringComparison.OrdinalIgnoreCase) >= 0
+        Dim frm As Object
+        If sTipo.StartsWith("Presupuesto") Then
+            frm = If(bCompra, CObj(frmPresupuestosProve), frmPresupuestosClientes)
+        ElseIf sTipo.StartsWith("Pedido") Then
+            frm = If(bCompra, CObj(frmPedidosProve), frmPedidosClientes)
+        ElseIf sTipo.StartsWith("Albar") Then
+            frm = If(bCompra, CObj(frmAlbaranesProve), frmAlbaranesClientes)
+        ElseIf sTipo.StartsWith("Factura") Then
+            frm = If(bCompra, CObj(frmFacturasProve), frmFacturasClientes)
+        Else
+            Exit Sub
+        End If
+        Dim sModo As String = objFunciones.QuitarNulo(frm.CtlBarraMtoGestion1.ModoBarra)
+        If sModo <> "" AndAlso sModo <> "CONSULTAS" Then
+            objMsgBoxVoz.Show("No se puede Consultar el Documento", False, False, False, "Hay uno en MODO " & sModo, "")
+            frm.Focus()
+            Exit Sub
+        End If
+        Funciones.clsFunciones.sItemBuscarKeyDown = sNum
+        frm.MdiParent = frmPrincipal
+        frm.Show()
+        frm.CargarDocumento()
+        frm.Focus()
+    End Sub
+End Module
