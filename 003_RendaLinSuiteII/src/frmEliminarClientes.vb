@@ -16,9 +16,7 @@ Public Class frmEliminarClientes
         Dim sSql As String = "SELECT t." & sClave & ", t." & sNombre & " FROM " & sTabla & " t WHERE " &
             String.Join(" AND ", aUsos.Select(Function(u) "NOT EXISTS (SELECT " & u.Split("."c)(1) & " FROM " & u.Split("."c)(0) & " x WHERE x." & u.Split("."c)(1) & "=t." & sClave & ")")) &
             " ORDER BY t." & sClave
-        dtDatos = TablaPar(sSql)
-        dtDatos.Columns.Add("bolSelected", GetType(Boolean)).SetOrdinal(0)
-        For Each r As DataRow In dtDatos.Rows : r("bolSelected") = False : Next
+        dtDatos = ConMarca(TablaPar(sSql), False)
         GridDatos.DataSource = dtDatos
         lblInfo.Text = dtDatos.Rows.Count & " " & sQue & " sin Movimientos"
     End Sub

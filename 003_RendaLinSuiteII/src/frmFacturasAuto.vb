@@ -19,14 +19,12 @@ Public Class frmFacturasAuto
 
     Private Sub btnCargar_Click(sender As Object, e As EventArgs) Handles btnCargar.Click
         Dim dIni As New Date(CInt(txtAño.EditValue), cboMes.SelectedIndex + 1, 1)
-        dtArticulos = TablaPar("SELECT ca.numID, ca.numCdCliente, c.strNombre, ca.numCdAlmacen, ca.strReferencia, ca.strDescripcion, ca.numPrecio, t.numTpcIva AS numTipoIVA, ca.bAlquiler, ca.bFianza, ca.bolAnual " &
+        dtArticulos = ConMarca(TablaPar("SELECT ca.numID, ca.numCdCliente, c.strNombre, ca.numCdAlmacen, ca.strReferencia, ca.strDescripcion, ca.numPrecio, t.numTpcIva AS numTipoIVA, ca.bAlquiler, ca.bFianza, ca.bolAnual " &
             "FROM ClientesArticulos ca INNER JOIN Clientes c ON c.numCdCliente=ca.numCdCliente LEFT JOIN Articulos a ON a.strReferencia=ca.strReferencia LEFT JOIN TiposIva t ON t.numCodigo=a.numCdTipoIva " &
             "WHERE (ca.fFechaInicio IS NULL OR ca.fFechaInicio<=@p1) AND (ca.fFechaFin IS NULL OR ca.fFechaFin>=@p0) " &
             "AND NOT (ISNULL(ca.bFianza,0)=1 AND ISNULL(ca.bFacturada,0)=1) AND NOT (ISNULL(ca.bolAnual,0)=1 AND ISNULL(ca.numAño,0)>=@p2) " &
             "AND NOT EXISTS (SELECT strNumFactura FROM FacClientes f WHERE f.numCdCliente=ca.numCdCliente AND f.strInfo=@p3) ORDER BY ca.numCdCliente, ca.numIdGrupo, ca.numID",
-            dIni, dIni.AddMonths(1).AddDays(-1), dIni.Year, MarcaMes())
-        dtArticulos.Columns.Add("bolSelected", GetType(Boolean)).SetOrdinal(0)
-        For Each r As DataRow In dtArticulos.Rows : r("bolSelected") = True : Next
+            dIni, dIni.AddMonths(1).AddDays(-1), dIni.Year, MarcaMes()), True)
         GridArticulos.DataSource = dtArticulos
     End Sub
 

@@ -10,10 +10,8 @@ Public Class frmFusionarPresuCli
     End Sub
 
     Private Sub slueCliente_EditValueChanged(sender As Object, e As EventArgs) Handles slueCliente.EditValueChanged
-        dtPresu = TablaPar("SELECT strNumPresupuesto, fecFecha, strObserva, strEstado, numTotalPresupuesto FROM PreClientes WHERE numCdCliente=@p0 ORDER BY fecFecha, strNumPresupuesto",
-                           objFunciones.QuitarNuloN(slueCliente.EditValue))
-        dtPresu.Columns.Add("bolSelected", GetType(Boolean)).SetOrdinal(0)
-        For Each r As DataRow In dtPresu.Rows : r("bolSelected") = False : Next
+        dtPresu = ConMarca(TablaPar("SELECT strNumPresupuesto, fecFecha, strObserva, strEstado, numTotalPresupuesto FROM PreClientes WHERE numCdCliente=@p0 ORDER BY fecFecha, strNumPresupuesto",
+                           objFunciones.QuitarNuloN(slueCliente.EditValue)), False)
         GridPresupuestos.DataSource = dtPresu
     End Sub
 

@@ -15,9 +15,7 @@ Public Class frmLlamamientosOperarios
 
     Private Sub cboTipo_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboTipo.SelectedIndexChanged
         Dim sCampo As String = {"bolFreelance", "bolAutonomo", "bolActivo"}(Math.Max(cboTipo.SelectedIndex, 0))
-        dtOperarios = TablaPar("SELECT numCodigo, strNombre, strApellidos, strNif, strSS FROM Operarios WHERE " & sCampo & "=1 ORDER BY strNombre")
-        dtOperarios.Columns.Add("bolSelected", GetType(Boolean)).SetOrdinal(0)
-        For Each r As DataRow In dtOperarios.Rows : r("bolSelected") = False : Next
+        dtOperarios = ConMarca(TablaPar("SELECT numCodigo, strNombre, strApellidos, strNif, strSS FROM Operarios WHERE " & sCampo & "=1 ORDER BY strNombre"), False)
         GridOperarios.DataSource = dtOperarios
     End Sub
 

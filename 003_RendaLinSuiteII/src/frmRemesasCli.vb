@@ -28,11 +28,9 @@ Public Class frmRemesasCli
 
     Private Sub btnPendientes_Click(sender As Object, e As EventArgs) Handles btnPendientes.Click
         If Not IsDate(dtHastaVto.EditValue) Then Exit Sub
-        dtRecibos = TablaPar("SELECT v.strNumRecibo, v.numCdCliente, v.strNombre, v.fecFechaFactura, v.fecFechaVto, v.numPendienteVto AS numImporteVto, v.numCdCtaBancaria, v.numCdFormaPago, v.strNumAgrupacion " &
+        dtRecibos = ConMarca(TablaPar("SELECT v.strNumRecibo, v.numCdCliente, v.strNombre, v.fecFechaFactura, v.fecFechaVto, v.numPendienteVto AS numImporteVto, v.numCdCtaBancaria, v.numCdFormaPago, v.strNumAgrupacion " &
                              "FROM VtosClientes v WHERE v.bolPendiente=1 AND v.numPendienteVto<>0 AND v.fecFechaVto<=@p0 AND " & FiltroPagare() &
-                             " AND NOT EXISTS (SELECT strNumRecibo FROM RemesasCli r WHERE r.strNumRecibo=v.strNumRecibo) ORDER BY v.fecFechaVto, v.strNumRecibo", CDate(dtHastaVto.EditValue))
-        dtRecibos.Columns.Add("bolSelected", GetType(Boolean)).SetOrdinal(0)
-        For Each r As DataRow In dtRecibos.Rows : r("bolSelected") = True : Next
+                             " AND NOT EXISTS (SELECT strNumRecibo FROM RemesasCli r WHERE r.strNumRecibo=v.strNumRecibo) ORDER BY v.fecFechaVto, v.strNumRecibo", CDate(dtHastaVto.EditValue)), True)
         AddHandler dtRecibos.ColumnChanged, Sub() MostrarTotal()
         GridRecibos.DataSource = dtRecibos
         MostrarTotal()

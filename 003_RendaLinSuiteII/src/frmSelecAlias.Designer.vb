@@ -12,41 +12,37 @@ Partial Class frmSelecAlias
 
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponent()
-        Me.grdAlias = New DevExpress.XtraGrid.GridControl()
-        Me.grdAliasView = New DevExpress.XtraGrid.Views.Grid.GridView()
-        Me.cmdAceptar = New DevExpress.XtraEditors.SimpleButton()
+        Me.GridAlias = New DevExpress.XtraGrid.GridControl()
+        Me.GridAliasView = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.pnlBotones = New DevExpress.XtraEditors.PanelControl()
+        Me.btnAceptar = New DevExpress.XtraEditors.SimpleButton()
+        Me.btnCancelar = New DevExpress.XtraEditors.SimpleButton()
         Me.SuspendLayout()
-        '
-        'grdAlias
-        '
-        Me.grdAlias.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.grdAlias.MainView = Me.grdAliasView
-        Me.grdAlias.Name = "grdAlias"
-        Me.grdAliasView.GridControl = Me.grdAlias
-        Me.grdAliasView.OptionsBehavior.Editable = False
-        Me.grdAliasView.OptionsView.ShowGroupPanel = False
-        '
-        'cmdAceptar
-        '
-        Me.cmdAceptar.Dock = System.Windows.Forms.DockStyle.Bottom
-        Me.cmdAceptar.Name = "cmdAceptar"
-        Me.cmdAceptar.Size = New System.Drawing.Size(520, 30)
-        Me.cmdAceptar.Text = "Aceptar"
-        '
-        'frmSelecAlias
-        '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(520, 320)
-        Me.Controls.Add(Me.grdAlias)
-        Me.Controls.Add(Me.cmdAceptar)
+        Me.GridAlias.MainView = Me.GridAliasView
+        Me.GridAliasView.GridControl = Me.GridAlias
+        Me.GridAlias.Name = "GridAlias"
+        Me.GridAlias.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.pnlBotones.Name = "pnlBotones"
+        Me.pnlBotones.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.pnlBotones.Height = 44
+        Me.btnAceptar.Name = "btnAceptar"
+        Me.btnAceptar.SetBounds(330, 10, 105, 24)
+        Me.btnAceptar.Text = "Aceptar"
+        Me.pnlBotones.Controls.Add(Me.btnAceptar)
+        Me.btnCancelar.Name = "btnCancelar"
+        Me.btnCancelar.SetBounds(445, 10, 105, 24)
+        Me.btnCancelar.Text = "Cancelar"
+        Me.pnlBotones.Controls.Add(Me.btnCancelar)
+        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.GridAlias, Me.pnlBotones})
+        Me.ClientSize = New System.Drawing.Size(560, 400)
         Me.Name = "frmSelecAlias"
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "Seleccione la Referencia"
+        Me.Text = "SELECCIONAR REFERENCIA DEL ALIAS"
         Me.ResumeLayout(False)
     End Sub
 
-    Friend WithEvents grdAlias As DevExpress.XtraGrid.GridControl
-    Friend WithEvents grdAliasView As DevExpress.XtraGrid.Views.Grid.GridView
-    Friend WithEvents cmdAceptar As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents GridAliasView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents GridAlias As DevExpress.XtraGrid.GridControl
+    Friend WithEvents pnlBotones As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents btnAceptar As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnCancelar As DevExpress.XtraEditors.SimpleButton
 End Class

@@ -1,7 +1,8 @@
 Imports System.Data.SqlClient
 
 ' Consultas con los valores como parámetros (@p0, @p1...) sobre la conexión común, para las
-' ventanas que escriben SQL nuevo, y apertura de un documento desde sus listados.
+' ventanas que escriben SQL nuevo, con lo que comparten sus rejillas (columna de marca, columnas
+' editables) y la apertura de un documento desde sus listados.
 Module modSqlVentanas
 
     Private Function ComandoPar(ByVal sSql As String, ByVal aValores() As Object) As SqlCommand
@@ -43,6 +44,23 @@ Module modSqlVentanas
         If v Is Nothing OrElse IsDBNull(v) OrElse (TypeOf v Is String AndAlso CStr(v) = "") Then Return Nothing
         Return v
     End Function
+
+    ' Añade al principio la columna de marca bolSelected con todas las filas a bMarcado.
+    Function ConMarca(ByVal dt As DataTable, ByVal bMarcado As Boolean) As DataTable
+        dt.Columns.Add("bolSelected", GetType(Boolean)).SetOrdinal(0)
+        For Each r As DataRow In dt.Rows
+            r("bolSelected") = bMarcado
+        Next
+        Return dt
+    End Function
+
+    ' Crea las columnas de la vista y deja editables sólo las que bEditable acepta.
+    Sub ColumnasEditables(ByVal view As DevExpress.XtraGrid.Views.Grid.GridView, ByVal bEditable As Func(Of String, Boolean))
+        view.PopulateColumns()
+        For Each col As DevExpress.XtraGrid.Columns.GridColumn In view.Columns
+            col.OptionsColumn.AllowEdit = bEditable(col.FieldName)
+        Next
+    End Sub
 
     ' Abre el documento sNum en su ventana. sTipo empieza por Presupuesto, Pedido, Albarán o
     ' Factura, y si lleva "Prove" o "Compra" es de proveedor.

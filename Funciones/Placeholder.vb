@@ -1,2 +1,0 @@
-Namespace Global.Funciones
-End Namespace

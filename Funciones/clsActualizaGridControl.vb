@@ -1,0 +1,3 @@
+' Objeto común del programa (modInicio.objActuGridControl); no tiene miembros que se llamen.
+Public Class clsActualizaGridControl
+End Class
