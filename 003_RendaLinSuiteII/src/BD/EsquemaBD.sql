@@ -484,11 +484,11 @@ GO
 CREATE TABLE [dbo].[Asistencias](
 [nCd] int NOT NULL,
 [sNombre] nvarchar(150),
-[nColor] int DEFAULT 0,
+[nColor] int CONSTRAINT [DF_Asistencias_nColor] DEFAULT 0,
 [bBloquearDia] bit DEFAULT 0,
 [ColorFondo] nvarchar(255),
 [ColorTexto] nvarchar(255),
-[nColorF] int DEFAULT 0,
+[nColorF] int CONSTRAINT [DF_Asistencias_nColorF] DEFAULT 0,
  CONSTRAINT [PK_Asistencias] PRIMARY KEY CLUSTERED ([nCd] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[AvisosAlquiler](
@@ -551,46 +551,197 @@ CREATE TABLE [dbo].[AvisosAlquiler_tmp](
  CONSTRAINT [PK_AvisosAlquiler_tmp] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[BancosClientes](
+[bolCtaRemesa] bit DEFAULT 0,
+[fecFechaAlta] datetime,
+[fecFechaMandato] datetime,
 [numCPRTA] float DEFAULT 0,
 [numID] int DEFAULT 0,
-[strIBAN] nvarchar(255),
-[strNomBan] nvarchar(255),
-[strTipo] nvarchar(255)) ON [PRIMARY]
-GO
-CREATE TABLE [dbo].[BancosOperarios](
-[numID] int DEFAULT 0,
-[strIBAN] nvarchar(255),
-[strTipo] nvarchar(255)) ON [PRIMARY]
-GO
-CREATE TABLE [dbo].[BancosProveedores](
-[numCPRTA] float DEFAULT 0,
-[numID] int DEFAULT 0,
-[strIBAN] nvarchar(255),
-[strTipo] nvarchar(255)) ON [PRIMARY]
-GO
-CREATE TABLE [dbo].[BancosRemesas](
-[numID] int DEFAULT 0,
+[numLimitePapelFisico] float DEFAULT 0,
+[numRiesgo] float DEFAULT 0,
 [strCpBanco] nvarchar(255),
+[strCtaAsterisco] nvarchar(255),
+[strCtaBanc] nvarchar(255),
 [strCtaContaReme] nvarchar(255),
+[strCtaExtran] nvarchar(255),
+[strDc] nvarchar(255),
 [strDomBanco] nvarchar(255),
 [strEmailBan] nvarchar(255),
 [strEntidad] nvarchar(255),
+[strFaxBan] nvarchar(255),
 [strIBAN] nvarchar(255),
 [strNomBan] nvarchar(255),
+[strNomCPRTA] nvarchar(255),
 [strPaisBanco] nvarchar(255),
 [strPobBanco] nvarchar(255),
 [strProvBanco] nvarchar(255),
 [strSucursal] nvarchar(255),
-[strTipo] nvarchar(255)) ON [PRIMARY]
+[strSufijo] nvarchar(255),
+[strSwift] nvarchar(255),
+[strTelBan] nvarchar(255),
+[strTipo] nvarchar(255),
+[strWebBan] nvarchar(255)) ON [PRIMARY]
+GO
+CREATE TABLE [dbo].[BancosOperarios](
+[bolCtaRemesa] bit DEFAULT 0,
+[fecFechaAlta] datetime,
+[fecFechaMandato] datetime,
+[numCPRTA] float DEFAULT 0,
+[numID] int DEFAULT 0,
+[numLimitePapelFisico] float DEFAULT 0,
+[numRiesgo] float DEFAULT 0,
+[strCpBanco] nvarchar(255),
+[strCtaAsterisco] nvarchar(255),
+[strCtaBanc] nvarchar(255),
+[strCtaContaReme] nvarchar(255),
+[strCtaExtran] nvarchar(255),
+[strDc] nvarchar(255),
+[strDomBanco] nvarchar(255),
+[strEmailBan] nvarchar(255),
+[strEntidad] nvarchar(255),
+[strFaxBan] nvarchar(255),
+[strIBAN] nvarchar(255),
+[strNomBan] nvarchar(255),
+[strNomCPRTA] nvarchar(255),
+[strPaisBanco] nvarchar(255),
+[strPobBanco] nvarchar(255),
+[strProvBanco] nvarchar(255),
+[strSucursal] nvarchar(255),
+[strSufijo] nvarchar(255),
+[strSwift] nvarchar(255),
+[strTelBan] nvarchar(255),
+[strTipo] nvarchar(255),
+[strWebBan] nvarchar(255)) ON [PRIMARY]
+GO
+CREATE TABLE [dbo].[BancosProveedores](
+[bolCtaRemesa] bit DEFAULT 0,
+[fecFechaAlta] datetime,
+[fecFechaMandato] datetime,
+[numCPRTA] float DEFAULT 0,
+[numID] int DEFAULT 0,
+[numLimitePapelFisico] float DEFAULT 0,
+[numRiesgo] float DEFAULT 0,
+[strCpBanco] nvarchar(255),
+[strCtaAsterisco] nvarchar(255),
+[strCtaBanc] nvarchar(255),
+[strCtaContaReme] nvarchar(255),
+[strCtaExtran] nvarchar(255),
+[strDc] nvarchar(255),
+[strDomBanco] nvarchar(255),
+[strEmailBan] nvarchar(255),
+[strEntidad] nvarchar(255),
+[strFaxBan] nvarchar(255),
+[strIBAN] nvarchar(255),
+[strNomBan] nvarchar(255),
+[strNomCPRTA] nvarchar(255),
+[strPaisBanco] nvarchar(255),
+[strPobBanco] nvarchar(255),
+[strProvBanco] nvarchar(255),
+[strSucursal] nvarchar(255),
+[strSufijo] nvarchar(255),
+[strSwift] nvarchar(255),
+[strTelBan] nvarchar(255),
+[strTipo] nvarchar(255),
+[strWebBan] nvarchar(255)) ON [PRIMARY]
+GO
+CREATE TABLE [dbo].[BancosRemesas](
+[bolCtaRemesa] bit DEFAULT 0,
+[fecFechaAlta] datetime,
+[fecFechaMandato] datetime,
+[numCPRTA] float DEFAULT 0,
+[numID] int DEFAULT 0,
+[numLimitePapelFisico] float DEFAULT 0,
+[numRiesgo] float DEFAULT 0,
+[strCpBanco] nvarchar(255),
+[strCtaAsterisco] nvarchar(255),
+[strCtaBanc] nvarchar(255),
+[strCtaContaReme] nvarchar(255),
+[strCtaExtran] nvarchar(255),
+[strDc] nvarchar(255),
+[strDomBanco] nvarchar(255),
+[strEmailBan] nvarchar(255),
+[strEntidad] nvarchar(255),
+[strFaxBan] nvarchar(255),
+[strIBAN] nvarchar(255),
+[strNomBan] nvarchar(255),
+[strNomCPRTA] nvarchar(255),
+[strPaisBanco] nvarchar(255),
+[strPobBanco] nvarchar(255),
+[strProvBanco] nvarchar(255),
+[strSucursal] nvarchar(255),
+[strSufijo] nvarchar(255),
+[strSwift] nvarchar(255),
+[strTelBan] nvarchar(255),
+[strTipo] nvarchar(255),
+[strWebBan] nvarchar(255)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[BancosRepresentantes](
-[strTipo] nvarchar(255)) ON [PRIMARY]
+[bolCtaRemesa] bit DEFAULT 0,
+[fecFechaAlta] datetime,
+[fecFechaMandato] datetime,
+[numCPRTA] float DEFAULT 0,
+[numID] int DEFAULT 0,
+[numLimitePapelFisico] float DEFAULT 0,
+[numRiesgo] float DEFAULT 0,
+[strCpBanco] nvarchar(255),
+[strCtaAsterisco] nvarchar(255),
+[strCtaBanc] nvarchar(255),
+[strCtaContaReme] nvarchar(255),
+[strCtaExtran] nvarchar(255),
+[strDc] nvarchar(255),
+[strDomBanco] nvarchar(255),
+[strEmailBan] nvarchar(255),
+[strEntidad] nvarchar(255),
+[strFaxBan] nvarchar(255),
+[strIBAN] nvarchar(255),
+[strNomBan] nvarchar(255),
+[strNomCPRTA] nvarchar(255),
+[strPaisBanco] nvarchar(255),
+[strPobBanco] nvarchar(255),
+[strProvBanco] nvarchar(255),
+[strSucursal] nvarchar(255),
+[strSufijo] nvarchar(255),
+[strSwift] nvarchar(255),
+[strTelBan] nvarchar(255),
+[strTipo] nvarchar(255),
+[strWebBan] nvarchar(255)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[BancosTransportistas](
-[strTipo] nvarchar(255)) ON [PRIMARY]
+[bolCtaRemesa] bit DEFAULT 0,
+[fecFechaAlta] datetime,
+[fecFechaMandato] datetime,
+[numCPRTA] float DEFAULT 0,
+[numID] int DEFAULT 0,
+[numLimitePapelFisico] float DEFAULT 0,
+[numRiesgo] float DEFAULT 0,
+[strCpBanco] nvarchar(255),
+[strCtaAsterisco] nvarchar(255),
+[strCtaBanc] nvarchar(255),
+[strCtaContaReme] nvarchar(255),
+[strCtaExtran] nvarchar(255),
+[strDc] nvarchar(255),
+[strDomBanco] nvarchar(255),
+[strEmailBan] nvarchar(255),
+[strEntidad] nvarchar(255),
+[strFaxBan] nvarchar(255),
+[strIBAN] nvarchar(255),
+[strNomBan] nvarchar(255),
+[strNomCPRTA] nvarchar(255),
+[strPaisBanco] nvarchar(255),
+[strPobBanco] nvarchar(255),
+[strProvBanco] nvarchar(255),
+[strSucursal] nvarchar(255),
+[strSufijo] nvarchar(255),
+[strSwift] nvarchar(255),
+[strTelBan] nvarchar(255),
+[strTipo] nvarchar(255),
+[strWebBan] nvarchar(255)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[Bloqueos](
-[IdUsuario] int DEFAULT 0) ON [PRIMARY]
+[fecFecha] datetime,
+[IdUsuario] int DEFAULT 0,
+[strRegistro] nvarchar(50),
+[strTabla] nvarchar(50),
+[strUsuario] nvarchar(50)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[Busquedas](
 [numID] int NOT NULL,
@@ -1564,11 +1715,10 @@ CREATE TABLE [dbo].[ConfiguracionUsuarios](
 [bCalGralCobros] bit DEFAULT 0,
 [bCalGralOperEvento] bit DEFAULT 0,
 [bCalGralPagos] bit DEFAULT 0,
-[bCopiarEan] bit DEFAULT 0,
+[bCopiarEan] bit CONSTRAINT [DF_ConfiguracionUsuarios_bCopiarEan] DEFAULT 0,
 [bEmimRefPendSalir] bit DEFAULT 0,
 [bGoogleCalendario] bit DEFAULT 0,
 [bGoogleDrive] bit DEFAULT 0,
-[bIconosColor] bit DEFAULT 0,
 [bImprimirCompoLoteAlb] bit DEFAULT 0,
 [bImprimirCompoLoteFac] bit DEFAULT 0,
 [bImprimirCompoLotePed] bit DEFAULT 0,
@@ -2222,6 +2372,7 @@ CREATE TABLE [dbo].[ControlVehiculosRevisiones](
  CONSTRAINT [PK_ControlVehiculosRevisiones] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[CRM](
+[ID] int DEFAULT 0,
 [IdEtapa] int DEFAULT 0,
 [sNombreEtapa] nvarchar(50),
 [nCdUsuario] int DEFAULT 0,
@@ -3148,8 +3299,14 @@ GO
 CREATE TABLE [dbo].[DomRecoProv](
 [numIdDomReco] int DEFAULT 0,
 [numIdProve] int DEFAULT 0,
+[strCodPos] nvarchar(255),
+[strDomici] nvarchar(max),
 [strNif] nvarchar(255),
-[strNombre] nvarchar(255)) ON [PRIMARY]
+[strNombre] nvarchar(255),
+[strPais] nvarchar(255),
+[strPoblaci] nvarchar(255),
+[strProvinc] nvarchar(255),
+[strTelefo] nvarchar(255)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[DtosEspeciales](
 [numCodigo] int DEFAULT 0,
@@ -3717,7 +3874,7 @@ CREATE TABLE [dbo].[ImagenesLineasDoc](
 GO
 CREATE TABLE [dbo].[Inciden](
 [fecFecha] datetime,
-[nNumDocumento] int DEFAULT 0,
+[nNumDocumento] nvarchar(50),
 [sHora] nvarchar(255),
 [strDatos] nvarchar(255),
 [strTipoDocumento] nvarchar(255),
@@ -3996,6 +4153,23 @@ CREATE TABLE [dbo].[MaterialPedidoDocs_tmp](
 [fFechaFin] smalldatetime,
 [numCdAlma] int DEFAULT 0,
  CONSTRAINT [PK_MaterialPedidoDocs_tmp] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
+GO
+CREATE TABLE [dbo].[Modelo347](
+[numId] int NOT NULL,
+[numCodigo] int DEFAULT 0,
+[strNombre] nvarchar(150),
+[strNif] nvarchar(50),
+[strCodPos] nvarchar(50),
+[strPoblaci] nvarchar(150),
+[strEmail] nvarchar(150),
+[num1Tr] money DEFAULT 0,
+[num2Tr] money DEFAULT 0,
+[num3Tr] money DEFAULT 0,
+[num4Tr] money DEFAULT 0,
+[numTotal] money DEFAULT 0,
+[strTipo] nvarchar(50),
+[strYear] nvarchar(10),
+ CONSTRAINT [PK_Modelo347] PRIMARY KEY CLUSTERED ([numId] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[NotasAlquier](
 [numId] int NOT NULL,
@@ -5276,9 +5450,11 @@ CREATE TABLE [dbo].[XDiario](
 [DOCUMENTO] nvarchar(255),
 [EURODEBE] nvarchar(255),
 [EUROHABER] nvarchar(255),
+[FACTURA] nvarchar(255),
 [fecFechaDoc] datetime,
 [FECHA] nvarchar(255),
 [IVA] float DEFAULT 0,
+[MONEDAUSO] float DEFAULT 0,
 [numAsiento] float DEFAULT 0,
 [numIdCaja] int DEFAULT 0,
 [numImporte] float DEFAULT 0,
@@ -5287,6 +5463,7 @@ CREATE TABLE [dbo].[XDiario](
 [RECEQUIV] nvarchar(255),
 [sCLAVE] nvarchar(255),
 [sDOCUMENTO] nvarchar(255),
+[SERIE] nvarchar(255),
 [strFormaPago] nvarchar(255),
 [strFormaPagoCobro] nvarchar(100),
 [strNombre] nvarchar(255),
@@ -5317,5 +5494,5 @@ INSERT INTO ConfiguracionGeneral (Id, strVersionBD, sNombreEmpresa, nDecimalPre,
 GO
 INSERT INTO Almacenes (numCdAlmacen, strNomAlmacen) VALUES (1, 'Almacén 1')
 GO
-INSERT INTO ConfiguracionUsuarios (numIdUsuario, strUsuario, strDepartamento, strCategoria, strClave, numAlmaPredetV, bMostrarSTGrid, bOCIgualarAlPedido, sOrdenDocuRejilla, numCdCaja, sRutaPDF, sOrdenDetailDoc, strFuenteRejilla, numFuenteSizeRejilla, sSkinGPM, strOrdenador, bolConectado, bolTabFicheros, bolTabAlmacen, bolTabFacturacion, bolTabContabilidad, bolTabEstadisticas, bolTabUtilidades, bolTabHerramientas, bolTabCalendarios, bolTabGPS, bolTabCRM, bolTabInformes) VALUES (1, 'Administrador', '', 'ADMINISTRADOR', '1', 1, 1, 1, 'Número Documento', 1, 'C:\Temp', 'Renumeración', 'Segoe UI', 9, 'Calmness', '', 0, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1)
+INSERT INTO ConfiguracionUsuarios (numIdUsuario, strUsuario, strDepartamento, strCategoria, strClave, numAlmaPredetV, bMostrarSTGrid, bOCIgualarAlPedido, sOrdenDocuRejilla, numCdCaja, sRutaPDF, sOrdenDetailDoc, strFuenteRejilla, numFuenteSizeRejilla, sSkinGPM, strOrdenador, bolConectado, bolTabFicheros, bolTabAlmacen, bolTabFacturacion, bolTabContabilidad, bolTabEstadisticas, bolTabUtilidades, bolTabHerramientas, bolTabCalendarios, bolTabGPS, bolTabCRM, bolTabInformes, sCuentaEmailUsuario, sSMTP, nPuerto, bSSL, sCuentaEmailUsuarioGM, sSMTPGM, nPuertoGM, bSSLGM) VALUES (1, 'Administrador', '', 'ADMINISTRADOR', '1', 1, 1, 1, 'Número Documento', 1, 'C:\Temp', 'Renumeración', 'Segoe UI', 9, 'Calmness', '', 0, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 'administrador@rendalin.local', '127.0.0.1', 2525, 0, 'administrador@rendalin.local', '127.0.0.1', 2525, 0)
 GO
