@@ -1,31 +1,26 @@
+Imports DevExpress.XtraEditors
+Imports DevExpress.XtraGrid
+Imports DevExpress.XtraGrid.Views.Grid
+
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class frmAvisos
     Inherits DevExpress.XtraEditors.XtraForm
 
-    <System.Diagnostics.DebuggerNonUserCode()>
-    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-        If disposing AndAlso components IsNot Nothing Then components.Dispose()
-        MyBase.Dispose(disposing)
-    End Sub
-
-    Private components As System.ComponentModel.IContainer
-
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponent()
-        Me.GridAvisos = New DevExpress.XtraGrid.GridControl()
-        Me.GridAvisosView = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.GridAvisos = New GridControl()
+        Me.GridAvisosView = New GridView()
         Me.SuspendLayout()
         Me.GridAvisos.MainView = Me.GridAvisosView
         Me.GridAvisosView.GridControl = Me.GridAvisos
-        Me.GridAvisos.Name = "GridAvisos"
-        Me.GridAvisos.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.GridAvisos})
-        Me.ClientSize = New System.Drawing.Size(820, 480)
+        Me.GridAvisos.Dock = DockStyle.Fill
+        Me.Controls.AddRange(New Control() {Me.GridAvisos})
+        Me.ClientSize = New Size(820, 480)
         Me.Name = "frmAvisos"
         Me.Text = "AVISOS"
         Me.ResumeLayout(False)
     End Sub
 
-    Friend WithEvents GridAvisosView As DevExpress.XtraGrid.Views.Grid.GridView
-    Friend WithEvents GridAvisos As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridAvisosView As GridView
+    Friend WithEvents GridAvisos As GridControl
 End Class

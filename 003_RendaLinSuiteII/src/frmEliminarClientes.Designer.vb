@@ -1,54 +1,45 @@
+Imports DevExpress.XtraEditors
+Imports DevExpress.XtraGrid
+Imports DevExpress.XtraGrid.Views.Grid
+
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class frmEliminarClientes
     Inherits DevExpress.XtraEditors.XtraForm
 
-    <System.Diagnostics.DebuggerNonUserCode()>
-    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-        If disposing AndAlso components IsNot Nothing Then components.Dispose()
-        MyBase.Dispose(disposing)
-    End Sub
-
-    Private components As System.ComponentModel.IContainer
-
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponent()
-        Me.pnlFiltro = New DevExpress.XtraEditors.PanelControl()
-        Me.btnBuscar = New DevExpress.XtraEditors.SimpleButton()
-        Me.btnEliminar = New DevExpress.XtraEditors.SimpleButton()
-        Me.GridDatos = New DevExpress.XtraGrid.GridControl()
-        Me.GridDatosView = New DevExpress.XtraGrid.Views.Grid.GridView()
-        Me.lblInfo = New DevExpress.XtraEditors.LabelControl()
+        Me.pnlFiltro = New PanelControl()
+        Me.btnBuscar = New SimpleButton()
+        Me.btnEliminar = New SimpleButton()
+        Me.GridDatos = New GridControl()
+        Me.GridDatosView = New GridView()
+        Me.lblInfo = New LabelControl()
         Me.SuspendLayout()
-        Me.pnlFiltro.Name = "pnlFiltro"
-        Me.pnlFiltro.Dock = System.Windows.Forms.DockStyle.Top
+        Me.pnlFiltro.Dock = DockStyle.Top
         Me.pnlFiltro.Height = 44
-        Me.btnBuscar.Name = "btnBuscar"
         Me.btnBuscar.SetBounds(10, 10, 170, 24)
         Me.btnBuscar.Text = "Buscar sin Movimientos"
         Me.pnlFiltro.Controls.Add(Me.btnBuscar)
-        Me.btnEliminar.Name = "btnEliminar"
         Me.btnEliminar.SetBounds(190, 10, 150, 24)
         Me.btnEliminar.Text = "Eliminar Marcados"
         Me.pnlFiltro.Controls.Add(Me.btnEliminar)
         Me.GridDatos.MainView = Me.GridDatosView
         Me.GridDatosView.GridControl = Me.GridDatos
-        Me.GridDatos.Name = "GridDatos"
-        Me.GridDatos.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.lblInfo.Name = "lblInfo"
-        Me.lblInfo.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.GridDatos.Dock = DockStyle.Fill
+        Me.lblInfo.Dock = DockStyle.Bottom
         Me.lblInfo.Height = 24
-        Me.lblInfo.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
-        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.GridDatos, Me.pnlFiltro, Me.lblInfo})
-        Me.ClientSize = New System.Drawing.Size(760, 540)
+        Me.lblInfo.AutoSizeMode = LabelAutoSizeMode.None
+        Me.Controls.AddRange(New Control() {Me.GridDatos, Me.pnlFiltro, Me.lblInfo})
+        Me.ClientSize = New Size(760, 540)
         Me.Name = "frmEliminarClientes"
         Me.Text = "ELIMINAR CLIENTES SIN MOVIMIENTOS"
         Me.ResumeLayout(False)
     End Sub
 
-    Friend WithEvents pnlFiltro As DevExpress.XtraEditors.PanelControl
-    Friend WithEvents btnBuscar As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents btnEliminar As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents GridDatosView As DevExpress.XtraGrid.Views.Grid.GridView
-    Friend WithEvents GridDatos As DevExpress.XtraGrid.GridControl
-    Friend WithEvents lblInfo As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents pnlFiltro As PanelControl
+    Friend WithEvents btnBuscar As SimpleButton
+    Friend WithEvents btnEliminar As SimpleButton
+    Friend WithEvents GridDatosView As GridView
+    Friend WithEvents GridDatos As GridControl
+    Friend WithEvents lblInfo As LabelControl
 End Class

@@ -31,6 +31,8 @@ Public Class frmPresupuestosProve
         dtLineas = TablaPar(sSelLineas, sNum)
         AddHandler dtLineas.ColumnChanged, AddressOf Lineas_ColumnChanged
         GridDetalles.DataSource = dtLineas
+        ColumnasEditables(GridDetallesView, Function(c) c <> "nIdConPreProve" AndAlso c <> "numImporte")
+        GridDetallesView.Columns("nIdConPreProve").Visible = False
         CalcularTotales()
     End Sub
 

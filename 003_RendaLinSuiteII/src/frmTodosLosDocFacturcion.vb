@@ -30,11 +30,11 @@ Public Class frmTodosLosDocFacturcion
             If (cboTipo.SelectedIndex = 1 AndAlso i > 3) OrElse (cboTipo.SelectedIndex = 2 AndAlso i < 4) Then Continue For
             Dim sNum As String = "h." & aDocs(i, 3)
             If bLineas Then
-                lSelects.Add("SELECT '" & aDocs(i, 0) & "' AS strTipo, " & sNum & " AS strNumDoc, h.fecFecha, h." & aDocs(i, 4) & " AS numCodigo, h." & aDocs(i, 5) & " AS strNombre, " &
+                lSelects.Add("SELECT '" & aDocs(i, 0) & "' AS strTipo, " & sNum & " AS strNumDoc, h.fecFecha AS fecFecha, h." & aDocs(i, 4) & " AS numCodigo, h." & aDocs(i, 5) & " AS strNombre, " &
                              "c.strReferencia, c.strDescripcion, c.numCantidad, c." & aDocs(i, 7) & " AS numPrecio, c.numImporte FROM " & aDocs(i, 2) & " c INNER JOIN " & aDocs(i, 1) &
                              " h ON c." & aDocs(i, 3) & "=" & sNum & " WHERE h.fecFecha>=@p0 AND h.fecFecha<@p1 AND (@p2='' OR c.strReferencia=@p2)")
             Else
-                lSelects.Add("SELECT '" & aDocs(i, 0) & "' AS strTipo, " & sNum & " AS strNumDoc, h.fecFecha, h." & aDocs(i, 4) & " AS numCodigo, h." & aDocs(i, 5) & " AS strNombre, " &
+                lSelects.Add("SELECT '" & aDocs(i, 0) & "' AS strTipo, " & sNum & " AS strNumDoc, h.fecFecha AS fecFecha, h." & aDocs(i, 4) & " AS numCodigo, h." & aDocs(i, 5) & " AS strNombre, " &
                              "h.numTotalImporte AS numBase, h.numTotalIva AS numIva, h." & aDocs(i, 6) & " AS numTotal FROM " & aDocs(i, 1) & " h WHERE h.fecFecha>=@p0 AND h.fecFecha<@p1")
             End If
         Next

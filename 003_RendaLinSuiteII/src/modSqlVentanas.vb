@@ -66,28 +66,15 @@ Module modSqlVentanas
     ' Factura, y si lleva "Prove" o "Compra" es de proveedor.
     Sub AbrirDocumento(ByVal sTipo As String, ByVal sNum As String)
         Dim bCompra As Boolean = sTipo.IndexOf("Prove", StringComparison.OrdinalIgnoreCase) >= 0 OrElse sTipo.IndexOf("Compra", StringComparison.OrdinalIgnoreCase) >= 0
-        Dim frm As Object
-        If sTipo.StartsWith("Presupuesto") Then
-            frm = If(bCompra, CObj(frmPresupuestosProve), frmPresupuestosClientes)
-        ElseIf sTipo.StartsWith("Pedido") Then
-            frm = If(bCompra, CObj(frmPedidosProve), frmPedidosClientes)
-        ElseIf sTipo.StartsWith("Albar") Then
-            frm = If(bCompra, CObj(frmAlbaranesProve), frmAlbaranesClientes)
-        ElseIf sTipo.StartsWith("Factura") Then
-            frm = If(bCompra, CObj(frmFacturasProve), frmFacturasClientes)
-        Else
-            Exit Sub
-        End If
-        Dim sModo As String = objFunciones.QuitarNulo(frm.CtlBarraMtoGestion1.ModoBarra)
-        If sModo <> "" AndAlso sModo <> "CONSULTAS" Then
-            objMsgBoxVoz.Show("No se puede Consultar el Documento", False, False, False, "Hay uno en MODO " & sModo, "")
-            frm.Focus()
-            Exit Sub
-        End If
         Funciones.clsFunciones.sItemBuscarKeyDown = sNum
-        frm.MdiParent = frmPrincipal
-        frm.Show()
-        frm.CargarDocumento()
-        frm.Focus()
+        If sTipo.StartsWith("Presupuesto") Then
+            If bCompra Then AbrirPresupuestoCompra(frmPresupuestosProve, True) Else AbrirPresupuestoVenta(frmPresupuestosClientes, True)
+        ElseIf sTipo.StartsWith("Pedido") Then
+            If bCompra Then AbrirPedidoCompra(frmPedidosProve, True) Else AbrirPedidoVenta(frmPedidosClientes, True)
+        ElseIf sTipo.StartsWith("Albar") Then
+            If bCompra Then AbrirAlbaranCompra(frmAlbaranesProve, True) Else AbrirAlbaranVenta(frmAlbaranesClientes, True)
+        ElseIf sTipo.StartsWith("Factura") Then
+            If bCompra Then AbrirFacturaCompra(frmFacturasProve, True) Else AbrirFacturaVenta(frmFacturasClientes, True)
+        End If
     End Sub
 End Module
