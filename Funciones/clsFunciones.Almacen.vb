@@ -210,12 +210,12 @@ Partial Public Class clsFunciones
         ControlDescuentosClientes(frm, lblInfo, sRef, txtPorDto, txtPrecio, sFamilia, sSubFamilia, nCodigo, bDtoComercial, sTipo, sTablaCliPro, sCampoCodigo, bSoloInformar)
     End Sub
 
-    ' Línea del diario (XDiario) de un asiento.
+    ' Línea del diario (XDiario) de un asiento; la fecha va como dd/MM/yyyy y los importes con punto decimal.
     Public Sub insertaLineaAsi(ByVal nDebe As Object, ByVal nHaber As Object, ByVal fFecha As Object, ByVal nAsiento As Object, ByVal sDocumento As Object,
                                ByVal sSubCta As Object, ByVal sConcepto As Object, ByVal sTitulo As Object, ByVal sTabla As String, ByVal sSerie As String)
         Ejecutar("INSERT INTO XDiario (ASIEN,FECHA,sDOCUMENTO,SUBCTA,TITULO,CONCEPTO,EURODEBE,EUROHABER,MONEDAUSO,sCLAVE,SERIE,TABLA) " &
-                 "VALUES (@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7,2,@p8,@p8,@p9)", CLng(QuitarNuloN(nAsiento)), QuitarNuloFecha(fFecha), QuitarNulo(sDocumento),
-                 QuitarNulo(sSubCta), Left(QuitarNulo(sTitulo), 138), QuitarNulo(sConcepto), CDec(QuitarNuloN(nDebe)), CDec(QuitarNuloN(nHaber)), sSerie, sTabla)
+                 "VALUES (@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7,2,@p8,@p8,@p9)", CLng(QuitarNuloN(nAsiento)), QuitarNuloFecha(fFecha).ToString("dd/MM/yyyy"),
+                 QuitarNulo(sDocumento), QuitarNulo(sSubCta), Left(QuitarNulo(sTitulo), 138), QuitarNulo(sConcepto), PuntosXComas(nDebe), PuntosXComas(nHaber), sSerie, sTabla)
     End Sub
 
 End Class

@@ -29,8 +29,26 @@ Namespace DevExpress.XtraBars.Ribbon
         Public Property Tag As Object
         Public Property Checked As Boolean
         Public Property Visible As Boolean = True
+        Public Property ImageIndex As Integer = -1
+        Public Property HoverImageIndex As Integer = -1
+        Public Property HoverImage As Image
         Public ReadOnly Property ImageOptions As New XtraEditors.Controls.EditorButtonImageOptions
         Public Event ItemClick As EventHandler
+        Public Sub New()
+        End Sub
+        Public Sub New(ByVal imagen As Image, ByVal imagenHover As Image, ByVal caption As String, ByVal description As String, ByVal imageIndex As Integer,
+                       ByVal hoverImageIndex As Integer, ByVal tag As Object, ByVal hint As String)
+            ImageOptions.Image = imagen : HoverImage = imagenHover : Me.Caption = caption : Me.Description = description
+            Me.ImageIndex = imageIndex : Me.HoverImageIndex = hoverImageIndex : Me.Tag = tag : Me.Hint = hint
+        End Sub
+        Public Property Image As Image
+            Get
+                Return ImageOptions.Image
+            End Get
+            Set(value As Image)
+                ImageOptions.Image = value
+            End Set
+        End Property
         Public Sub PerformClick()
             RaiseEvent ItemClick(Me, EventArgs.Empty)
         End Sub
@@ -57,10 +75,37 @@ Namespace DevExpress.XtraBars.Ribbon
             Show
             Auto
         End Enum
+        Public Enum ItemCheckMode
+            None
+            SingleCheck
+            SingleRadio
+            Multiple
+            SingleCheckInGroup
+            SingleRadioInGroup
+        End Enum
     End Class
 
+    ' Galería: avisa cuando cambian sus grupos o los elementos de ellos
     Partial Public Class GalleryControlGallery
         Public ReadOnly Property Groups As New DXCollection(Of GalleryItemGroup)
+        Public Property AllowHoverImages As Boolean
+        Public Property ItemCheckMode As Gallery.ItemCheckMode
+        Friend Event Cambiado As EventHandler
+        Public Sub New()
+            AddHandler Groups.CollectionChanged, Sub()
+                                                     For Each g In Groups
+                                                         RemoveHandler g.Items.CollectionChanged, AddressOf AvisarCambio
+                                                         AddHandler g.Items.CollectionChanged, AddressOf AvisarCambio
+                                                     Next
+                                                     AvisarCambio(Me, EventArgs.Empty)
+                                                 End Sub
+        End Sub
+        Private Sub AvisarCambio(ByVal sender As Object, ByVal e As EventArgs)
+            RaiseEvent Cambiado(Me, EventArgs.Empty)
+        End Sub
+        Public Function GetCheckedItem() As GalleryItem
+            Return Groups.SelectMany(Function(g) g.Items).FirstOrDefault(Function(i) i.Checked)
+        End Function
         Public ReadOnly Property Appearance As New GalleryAppearances
         Public Property AllowFilter As Boolean = True
         Public Property ColumnCount As Integer

@@ -10,6 +10,19 @@ Namespace DevExpress.XtraBars.Navigation
         Right
         Near
         Opposite
+        Far
+    End Enum
+    Public Enum ExpandElementMode
+        [Single]
+        Multiple
+    End Enum
+    Public Enum AccordionControlState
+        Normal
+        Minimized
+    End Enum
+    Public Enum AccordionControlViewType
+        Standard
+        HamburgerMenu
     End Enum
     Public Enum ElementStyle
         Group
@@ -20,6 +33,7 @@ Namespace DevExpress.XtraBars.Navigation
         Image
         Text
         ImageAndText
+        InPopup
     End Enum
     Public Enum ScrollBarMode
         [Default]
@@ -27,10 +41,12 @@ Namespace DevExpress.XtraBars.Navigation
         Fluent
         Auto
         Hidden
+        ScrollButtons
     End Enum
 
     Public Class NavElementImageOptions
         Inherits XtraEditors.Controls.EditorButtonImageOptions
+        Public Property SvgImageColorizationMode As SvgImageColorizationMode
     End Class
 
     Public Class NavElementEventArgs
@@ -103,11 +119,8 @@ Namespace DevExpress.XtraBars.Navigation
         Public Property Padding As Padding
     End Class
 
-    Public Class TileNavDropDownOptions
-        Public Property BeakColor As Color
-    End Class
     Public Class TileNavTile
-        Public ReadOnly Property DropDownOptions As New TileNavDropDownOptions
+        Inherits TileBarItem
     End Class
     Partial Public Class TileNavCategory
         Inherits NavElement
@@ -126,6 +139,7 @@ Namespace DevExpress.XtraBars.Navigation
         Private nBloqueo As Integer
         Public ReadOnly Property Buttons As New NavElementCollection
         Public ReadOnly Property DefaultCategory As New TileNavCategory
+        Public ReadOnly Property LookAndFeel As New LookAndFeel.UserLookAndFeel
         Public ReadOnly Property Appearance As New AppearanceObject
         Public ReadOnly Property AppearanceHovered As New AppearanceObject
         Public ReadOnly Property AppearanceSelected As New AppearanceObject
@@ -146,16 +160,28 @@ Namespace DevExpress.XtraBars.Navigation
                     .TextImageRelation = TextImageRelation.ImageBeforeText, .Dock = If(el.Alignment = NavButtonAlignment.Right OrElse el.Alignment = NavButtonAlignment.Opposite, DockStyle.Right, DockStyle.Left)}
                 If TypeOf el Is NavButton Then CType(el, NavButton).Appearance.AplicarA(btn)
                 btn.FlatAppearance.BorderSize = 0
-                AddHandler btn.Click, Sub()
-                                          b.PerformClick()
-                                          RaiseEvent ElementClick(Me, New NavElementEventArgs(b))
-                                      End Sub
+                AddHandler btn.Click, Sub() Pulsar(b, btn)
                 Controls.Add(btn)
             Next
             For Each el In Buttons
                 RemoveHandler el.Cambiado, AddressOf AlCambiar
                 AddHandler el.Cambiado, AddressOf AlCambiar
             Next
+        End Sub
+        ' Una categoría con elementos los despliega; cada elemento pulsado avisa como un botón
+        Private Sub Pulsar(ByVal el As NavElement, ByVal btn As Control)
+            el.PerformClick()
+            RaiseEvent ElementClick(Me, New NavElementEventArgs(el))
+            Dim cat = TryCast(el, TileNavCategory)
+            If cat Is Nothing OrElse cat.Items.Count = 0 Then Return
+            Dim cms As New ContextMenuStrip
+            For Each it In cat.Items.Where(Function(x) x.Visible)
+                Dim i = it
+                Dim m = cms.Items.Add(it.Caption, it.ImageOptions.Image)
+                m.Enabled = it.Enabled
+                AddHandler m.Click, Sub() Pulsar(i, Nothing)
+            Next
+            cms.Show(btn, New Point(0, btn.Height))
         End Sub
         Private Sub AlCambiar(ByVal sender As Object, ByVal e As EventArgs)
             Reconstruir()
@@ -209,6 +235,7 @@ Namespace DevExpress.XtraBars.Navigation
 
     Public Class AccordionOptionsMinimizing
         Public Property NormalWidth As Integer
+        Public Property State As AccordionControlState
     End Class
 
     Partial Public Class AccordionControl
@@ -223,6 +250,8 @@ Namespace DevExpress.XtraBars.Navigation
         Public Property ExpandItemOnHeaderClick As Boolean = True
         Public Property ExpandGroupOnHeaderClick As Boolean = True
         Public Property ScrollBarMode As ScrollBarMode
+        Public Property ExpandElementMode As ExpandElementMode
+        Public Property ViewType As AccordionControlViewType
         Public Property SelectedElement As AccordionControlElement
         Public Event ElementClick As NavElementClickEventHandler
         Public Sub New()
@@ -297,6 +326,7 @@ Namespace DevExpress.XtraBars.Navigation
     Partial Public Class TabNavigationPage
         Inherits NavigationPageBase
         Public ReadOnly Property Properties As New PageProperties
+        Public Property ItemShowMode As ItemShowMode
     End Class
 
     Public Class NavigationPageCollection
@@ -316,6 +346,11 @@ Namespace DevExpress.XtraBars.Navigation
     End Class
     Public Delegate Sub SelectedPageChangedEventHandler(ByVal sender As Object, ByVal e As SelectedPageChangedEventArgs)
 
+    Public Class TransitionAnimationProperties
+        Public Property FrameCount As Integer
+        Public Property FrameInterval As Integer
+    End Class
+
     ' Marco de páginas: solo la página elegida queda visible
     Partial Public Class NavigationFrame
         Inherits Control
@@ -325,7 +360,10 @@ Namespace DevExpress.XtraBars.Navigation
         Public ReadOnly Property Appearance As New AppearanceObject
         Public Property RegularSize As Size
         Public Property AllowTransitionAnimation As DefaultBoolean
+        Public Property TransitionType As Utils.Animation.Transitions
+        Public ReadOnly Property TransitionAnimationProperties As New TransitionAnimationProperties
         Public Event SelectedPageChanged As SelectedPageChangedEventHandler
+        Public Event SelectedPageIndexChanged As EventHandler
         Public Sub New()
             AddHandler Pages.CollectionChanged, Sub()
                                                     For Each p In Pages
@@ -351,6 +389,7 @@ Namespace DevExpress.XtraBars.Navigation
                 If value IsNot Nothing AndAlso Not Pages.Contains(value) Then Pages.Add(value)
                 Mostrar()
                 RaiseEvent SelectedPageChanged(Me, New SelectedPageChangedEventArgs(ant, value))
+                RaiseEvent SelectedPageIndexChanged(Me, EventArgs.Empty)
             End Set
         End Property
         Public Property SelectedPageIndex As Integer

@@ -69,6 +69,9 @@ Namespace DevExpress.XtraEditors.Controls
         DropDown
         Clear
         Search
+        [Default]
+        CloseLink1
+        DateTimeToday
     End Enum
     Public Enum CheckBoxStyle
         [Default]
@@ -78,6 +81,14 @@ Namespace DevExpress.XtraEditors.Controls
         SvgToggle1
         SvgToggle2
         SvgToggle3
+        SvgToggle4
+        SvgToggleSwitch
+        SvgToggleSwitch1
+        SvgToggleSwitch2
+        SwitchToggle
+        SvgSwitch1
+        DefaultStyle
+        Custom
     End Enum
     Public Enum TextEditStyles
         Standard
@@ -88,6 +99,7 @@ Namespace DevExpress.XtraEditors.Controls
         Auto
         Always
         Never
+        Disabled
     End Enum
     Public Enum PopupCloseMode
         Normal
@@ -103,6 +115,8 @@ Namespace DevExpress.XtraEditors.Controls
         Public Property SvgImageSize As Size
         Public Property ImageUri As New ImageUri
         Public Property AllowGlyphSkinning As DefaultBoolean = DefaultBoolean.Default
+        Public Property Alignment As StringAlignment
+        Public Property SvgImageColorizationMode As SvgImageColorizationMode
     End Class
 
     Partial Public Class EditorButton
@@ -118,6 +132,7 @@ Namespace DevExpress.XtraEditors.Controls
         Public Property Tag As Object
         Public Property SuperTip As SuperToolTip
         Public Property Appearance As New AppearanceObject
+        Public Property Index As Integer = -1
         Public Sub New()
         End Sub
         Public Sub New(ByVal k As ButtonPredefines)
@@ -133,6 +148,12 @@ Namespace DevExpress.XtraEditors.Controls
 
     Public Class EditorButtonCollection
         Inherits DXCollection(Of EditorButton)
+        Protected Overrides Sub OnCambio()
+            For i = 0 To Count - 1
+                Me(i).Index = i
+            Next
+            MyBase.OnCambio()
+        End Sub
     End Class
 
     Public Class RadioGroupItem
@@ -142,8 +163,8 @@ Namespace DevExpress.XtraEditors.Controls
         Public Property Tag As Object
         Public Sub New()
         End Sub
-        Public Sub New(ByVal valor As Object, ByVal descripcion As String)
-            Value = valor : Description = descripcion
+        Public Sub New(ByVal valor As Object, ByVal descripcion As String, Optional ByVal bEnabled As Boolean = True, Optional ByVal oTag As Object = Nothing)
+            Value = valor : Description = descripcion : Enabled = bEnabled : Tag = oTag
         End Sub
         Public Overrides Function ToString() As String
             Return Description

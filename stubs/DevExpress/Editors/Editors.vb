@@ -47,6 +47,8 @@ Namespace DevExpress.XtraEditors
         Public Property ToolTipTitle As String = ""
         Public Property SuperTip As SuperToolTip
         Public ReadOnly Property LookAndFeel As New LookAndFeel.UserLookAndFeel
+        Public Property ToolTipIconType As ToolTipIconType
+        Public Property MenuManager As Object
         Public Overridable Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
         Public Overridable Sub EndInit() Implements ISupportInitialize.EndInit
@@ -303,6 +305,7 @@ Namespace DevExpress.XtraEditors
         Inherits TextEdit
         Private ReadOnly lstBotones As New List(Of Control)
         Public Event ButtonClick As ButtonPressedEventHandler
+        Public Event ButtonPressed As ButtonPressedEventHandler
         Public Shadows ReadOnly Property Properties As RepositoryItemButtonEdit
             Get
                 Return CType(oProps, RepositoryItemButtonEdit)
@@ -333,8 +336,12 @@ Namespace DevExpress.XtraEditors
                 lstBotones.Add(btn) : Controls.Add(btn)
             Next
         End Sub
+        Protected Sub AvisarPulsado(ByVal b As EditorButton)
+            RaiseEvent ButtonPressed(Me, New ButtonPressedEventArgs(b))
+        End Sub
         Public Overridable Sub PerformClick(ByVal b As EditorButton)
             Dim e As New ButtonPressedEventArgs(b)
+            RaiseEvent ButtonPressed(Me, e)
             RaiseEvent ButtonClick(Me, e)
             Properties.AvisarButtonClick(Me, e)
         End Sub
@@ -357,6 +364,7 @@ Namespace DevExpress.XtraEditors
             If b.Kind = ButtonPredefines.Combo OrElse b.Kind = ButtonPredefines.DropDown Then ShowPopup() Else MyBase.PerformClick(b)
         End Sub
         Public Overridable Sub ShowPopup()
+            AvisarPulsado(If(Properties.Buttons.FirstOrDefault(Function(x) x.Kind = ButtonPredefines.Combo OrElse x.Kind = ButtonPredefines.DropDown), New EditorButton(ButtonPredefines.Combo)))
             Dim e As New CancelEventArgs
             RaiseEvent QueryPopUp(Me, e)
             If e.Cancel OrElse Properties.ReadOnly Then Return
@@ -771,7 +779,7 @@ Namespace DevExpress.XtraEditors
             Return New PictureBox With {.SizeMode = PictureBoxSizeMode.Zoom}
         End Function
         Protected Overrides Sub MostrarValor()
-            CType(Editor, PictureBox).SizeMode = Properties.SizeMode
+            CType(Editor, PictureBox).SizeMode = {PictureBoxSizeMode.Normal, PictureBoxSizeMode.StretchImage, PictureBoxSizeMode.Zoom, PictureBoxSizeMode.Zoom, PictureBoxSizeMode.StretchImage, PictureBoxSizeMode.StretchImage}(Properties.SizeMode)
             CType(Editor, PictureBox).Image = Image
         End Sub
         Protected Overrides Sub OnTextoEditor()
@@ -910,7 +918,9 @@ Namespace DevExpress.XtraEditors
         Public Property ButtonStyle As BorderStyles
         Public Property ToolTip As String = ""
         Public Property ToolTipTitle As String = ""
+        Public Property ToolTipIconType As ToolTipIconType
         Public Property SuperTip As SuperToolTip
+        Public Property PaintStyle As PaintStyles
         Public Sub New()
             AddHandler Appearance.Changed, Sub() Appearance.AplicarA(Me)
         End Sub
@@ -927,8 +937,10 @@ Namespace DevExpress.XtraEditors
         Public ReadOnly Property AppearanceHovered As New AppearanceObject
         Public ReadOnly Property AppearancePressed As New AppearanceObject
         Public ReadOnly Property AppearanceDisabled As New AppearanceObject
-        Public ReadOnly Property ImageOptions As New EditorButtonImageOptions
+        Public ReadOnly Property ImageOptions As New LabelControlImageOptions
         Public Property ImageAlignToText As ImageAlignToText
+        Public Property LineLocation As LineLocation
+        Public Property LineOrientation As LabelLineOrientation
         Public Property LineVisible As Boolean
         Public Property AllowHtmlString As Boolean
         Public Property ShowLineShadow As Boolean = True

@@ -55,11 +55,16 @@ Namespace DevExpress.XtraLayout
         Public ReadOnly Property AppearanceGroup As New AppearanceObject
     End Class
 
+    Public Class OptionsCustomizationForm
+        Public Property DesignTimeCustomizationFormPositionAndSize As Rectangle
+    End Class
+
     ' Coloca cada control en el sitio de su LayoutControlItem, bajo la cabecera del grupo raíz
     Partial Public Class LayoutControl
         Inherits Control
         Implements ISupportInitialize
         Private oRaiz As LayoutControlGroup
+        Public ReadOnly Property OptionsCustomizationForm As New OptionsCustomizationForm
         Public Sub New()
             Size = New Size(300, 200)
         End Sub

@@ -43,6 +43,21 @@ Namespace DevExpress.XtraEditors.Repository
         AutoChangeSearchToClear
         AutoShowClear
         [False]
+        Never
+        InvisibleInEditor
+        Inplace
+        DeletePromptButton
+        AutoHighlight
+        AutoChangeEditValue
+        AppearInEditor
+        Smart
+        SearchButton
+        Inactive
+        InSearchControl
+        AutomaticDefaultGlyph
+        AutoHide
+        AlwaysShowDefaultButtons
+        AlwaysShowClearButton
     End Enum
 
     ' Ajustes comunes de un editor; el editor escucha PropertiesChanged para refrescarse
@@ -114,7 +129,7 @@ Namespace DevExpress.XtraEditors.Repository
         Inherits RepositoryItem
         Private nMax As Integer
         Public ReadOnly Property Mask As New Mask.MaskProperties
-        Public ReadOnly Property MaskSettings As New Mask.MaskSettings
+        Public ReadOnly Property MaskSettings As Mask.MaskSettings = New Global.DevExpress.Data.Mask.Internal.MaskSettings(Of Mask.MaskType)
         Public Property CharacterCasing As CharacterCasing
         Public Property PasswordChar As Char
         Public Property ValidateOnEnterKey As Boolean
@@ -365,7 +380,7 @@ Namespace DevExpress.XtraEditors.Repository
     Partial Public Class RepositoryItemPictureEdit
         Inherits RepositoryItem
         Public Property ShowCameraMenuItem As CameraMenuItemVisibility
-        Public Property SizeMode As PictureBoxSizeMode = PictureBoxSizeMode.Zoom
+        Public Property SizeMode As PictureSizeMode = PictureSizeMode.Zoom
         Public Property ShowMenu As Boolean = True
         Public Overrides ReadOnly Property EditorTypeName As String
             Get

@@ -84,6 +84,8 @@ Namespace DevExpress.Utils
         Public Property UseBorderColor As Boolean
         Public Property UseTextOptions As Boolean
         Public Property UseImage As Boolean
+        Public Property UseImageAlign As Boolean
+        Public Property UseLinkColor As Boolean
     End Class
 
     Partial Public Class AppearanceObject
@@ -93,10 +95,15 @@ Namespace DevExpress.Utils
         Public Property BackColor2 As Color
         Public Property GradientMode As LinearGradientMode
         Public Property Image As Image
+        Public Property ImageAlign As HorzAlignment
+        Public Property LinkColor As Color
+        Public Property FontStyleDelta As FontStyle
+        Public Property FontSizeDelta As Integer
+        Public Shared Property DefaultFont As Font
         Public Event Changed As EventHandler
         Public Property Font As Font
             Get
-                Return If(oFont, Control.DefaultFont)
+                Return If(oFont, If(DefaultFont, Control.DefaultFont))
             End Get
             Set(value As Font)
                 oFont = value : Options.UseFont = True : OnChanged()
@@ -137,11 +144,17 @@ Namespace DevExpress.Utils
         ' Pasa a un control lo que se ha marcado en Options
         Public Sub AplicarA(ByVal ctl As Control)
             If Options.UseFont AndAlso oFont IsNot Nothing Then ctl.Font = oFont
+            If FontStyleDelta <> FontStyle.Regular OrElse FontSizeDelta <> 0 Then ctl.Font = New Font(ctl.Font.FontFamily, Math.Max(1, ctl.Font.Size + FontSizeDelta), ctl.Font.Style Or FontStyleDelta)
             Try
                 If Options.UseBackColor AndAlso Not cBack.IsEmpty Then ctl.BackColor = cBack
             Catch ex As ArgumentException ' control sin fondo transparente
             End Try
             If Options.UseForeColor AndAlso Not cFore.IsEmpty Then ctl.ForeColor = cFore
+        End Sub
+        Public Sub FillRectangle(ByVal cache As Drawing.GraphicsCache, ByVal r As Rectangle)
+            Using b As New SolidBrush(If(cBack.IsEmpty, SystemColors.Window, cBack))
+                cache.Graphics.FillRectangle(b, r)
+            End Using
         End Sub
         Public Function GetFont() As Font
             Return Font
@@ -164,6 +177,7 @@ Namespace DevExpress.Utils
         Public ReadOnly Property Hovered As New AppearanceObject
         Public ReadOnly Property Pressed As New AppearanceObject
         Public ReadOnly Property Disabled As New AppearanceObject
+        Public ReadOnly Property Selected As New AppearanceObject
         Public ReadOnly Property [Default] As New AppearanceObject
     End Class
 
@@ -191,8 +205,14 @@ Namespace DevExpress.Utils
     Public Class ToolTipSeparatorItem
         Inherits BaseToolTipItem
     End Class
+    Public Class ToolTipItemCollection
+        Inherits List(Of BaseToolTipItem)
+        Public Overloads Sub Add(ByVal texto As String)
+            Add(New ToolTipItem With {.Text = texto})
+        End Sub
+    End Class
     Public Class SuperToolTip
-        Public ReadOnly Property Items As New List(Of BaseToolTipItem)
+        Public ReadOnly Property Items As New ToolTipItemCollection
     End Class
 
     Public Class ImageUri
@@ -238,6 +258,35 @@ Namespace DevExpress.Utils.Drawing
         End Function
         Public Sub FillRectangle(ByVal b As Brush, ByVal r As Rectangle)
             Graphics.FillRectangle(b, r)
+        End Sub
+        Public Sub DrawImage(ByVal img As Image, ByVal x As Integer, ByVal y As Integer)
+            If img IsNot Nothing Then Graphics.DrawImage(img, x, y, img.Width, img.Height)
+        End Sub
+        Public Sub DrawImage(ByVal img As Image, ByVal p As Point)
+            DrawImage(img, p.X, p.Y)
+        End Sub
+        Public Sub DrawImage(ByVal img As Image, ByVal r As Rectangle)
+            If img IsNot Nothing Then Graphics.DrawImage(img, r)
+        End Sub
+        Public ReadOnly Property Paint As New XPaint
+    End Class
+
+    ' Texto con un trozo resaltado (búsqueda)
+    Public Class XPaint
+        Public Sub DrawMultiColorString(ByVal cache As GraphicsCache, ByVal r As Rectangle, ByVal texto As String, ByVal resaltar As String, ByVal apariencia As AppearanceObject,
+                                        ByVal cTexto As Color, ByVal cFondo As Color, ByVal bIgnorarMayus As Boolean, ByVal nDesde As Integer)
+            Dim f = apariencia.Font, g = cache.Graphics, fmt = TextFormatFlags.NoPadding Or TextFormatFlags.VerticalCenter Or TextFormatFlags.SingleLine
+            Dim i = If(String.IsNullOrEmpty(resaltar) OrElse texto Is Nothing, -1, texto.IndexOf(resaltar, Math.Max(0, Math.Min(nDesde, texto.Length)), If(bIgnorarMayus, StringComparison.CurrentCultureIgnoreCase, StringComparison.CurrentCulture)))
+            If i < 0 Then
+                TextRenderer.DrawText(g, texto, f, r, cTexto, fmt) : Return
+            End If
+            Dim x = r.X
+            For Each par In {(texto.Substring(0, i), False), (texto.Substring(i, resaltar.Length), True), (texto.Substring(i + resaltar.Length), False)}
+                Dim w = TextRenderer.MeasureText(g, par.Item1, f, r.Size, fmt).Width
+                If par.Item2 Then g.FillRectangle(New SolidBrush(cFondo), x, r.Y, w, r.Height)
+                TextRenderer.DrawText(g, par.Item1, f, New Rectangle(x, r.Y, Math.Max(0, r.Right - x), r.Height), cTexto, fmt)
+                x += w
+            Next
         End Sub
     End Class
 
@@ -345,5 +394,11 @@ End Namespace
 
 Namespace DevExpress.Data.Mask
     Public Class NumericMaskManager
+    End Class
+End Namespace
+
+Namespace DevExpress.Data.Mask.Internal
+    Public Class MaskSettings(Of T)
+        Inherits XtraEditors.Mask.MaskSettings
     End Class
 End Namespace

@@ -56,7 +56,7 @@ Namespace DevExpress.XtraGrid
             AddHandler Tabla.CurrentCellChanged, Sub() If Vista IsNot Nothing AndAlso Tabla.CurrentCell IsNot Nothing Then Vista.FocusedColumn = ColDe(Tabla.CurrentCell.ColumnIndex)
             AddHandler Tabla.CellBeginEdit, Sub(s, e)
                                                 Dim c = ColDe(e.ColumnIndex)
-                                                e.Cancel = Vista Is Nothing OrElse c Is Nothing OrElse TypeOf c.ColumnEdit Is XtraEditors.Repository.RepositoryItemColorEdit OrElse Not (Vista.OptionsBehavior.Editable AndAlso Not Vista.OptionsBehavior.ReadOnly AndAlso c.OptionsColumn.AllowEdit AndAlso Not c.OptionsColumn.ReadOnly)
+                                                e.Cancel = Vista Is Nothing OrElse c Is Nothing OrElse TypeOf c.ColumnEdit Is XtraEditors.Repository.RepositoryItemColorEdit OrElse Not (Vista.OptionsBehavior.Editable AndAlso Not Vista.OptionsBehavior.ReadOnly AndAlso c.OptionsColumn.AllowEdit AndAlso Not c.OptionsColumn.ReadOnly) OrElse Not Vista.AvisarEditor()
                                             End Sub
             AddHandler Tabla.CellDoubleClick, Sub(s, e)
                                                   Dim c = ColDe(e.ColumnIndex)
@@ -69,6 +69,7 @@ Namespace DevExpress.XtraGrid
             AddHandler Tabla.ColumnWidthChanged, Sub() pnlPie.Invalidate()
             AddHandler Tabla.Scroll, Sub() pnlPie.Invalidate()
             AddHandler pnlPie.Paint, AddressOf Pie_Paint
+            EnlazarRaton()
             Size = New Size(400, 200)
         End Sub
 
@@ -266,7 +267,10 @@ Namespace DevExpress.XtraGrid
 
         Private Sub Tabla_CellMouseClick(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs)
             Dim gv = TryCast(oVista, GridView), col = ColDe(e.ColumnIndex)
-            If gv Is Nothing OrElse e.RowIndex < 0 OrElse col Is Nothing Then Return
+            If gv Is Nothing OrElse e.RowIndex < 0 Then Return
+            Dim p = Tabla.PointToClient(Control.MousePosition)
+            gv.AvisarRowClick(New RowClickEventArgs(New MouseEventArgs(e.Button, e.Clicks, p.X, p.Y, e.Delta), Localizar(p)))
+            If col Is Nothing Then Return
             gv.AvisarRowCellClick(New Views.Grid.RowCellClickEventArgs(e, e.RowIndex, col, gv.GetRowCellValue(e.RowIndex, col)))
         End Sub
 

@@ -4,6 +4,7 @@ Imports System.ComponentModel
 Imports DevExpress.Data
 Imports DevExpress.Utils
 Imports DevExpress.XtraGrid.Columns
+Imports DevExpress.XtraGrid.Views.Base
 
 Namespace DevExpress.XtraGrid.Views.Base
     Public Enum ShowFilterPanelMode
@@ -184,7 +185,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public ReadOnly Property OptionsFilter As New ColumnViewOptionsFilter
         Public ReadOnly Property OptionsEditForm As New ColumnViewOptionsEditForm
         Public Event FocusedRowChanged As FocusedRowChangedEventHandler
-        Public Event FocusedColumnChanged As EventHandler
+        Public Event FocusedColumnChanged As FocusedColumnChangedEventHandler
         Public Event CellValueChanged As CellValueChangedEventHandler
         Public Event CellValueChanging As CellValueChangedEventHandler
         Public Event CustomUnboundColumnData As CustomColumnDataEventHandler
@@ -312,9 +313,10 @@ Namespace DevExpress.XtraGrid.Views.Base
             End Get
             Set(value As GridColumn)
                 If value Is oColFoco Then Return
+                Dim ant = oColFoco
                 oColFoco = value
                 If GridControl IsNot Nothing Then GridControl.EnfocarCelda(FocusedRowHandle, value)
-                RaiseEvent FocusedColumnChanged(Me, EventArgs.Empty)
+                RaiseEvent FocusedColumnChanged(Me, New FocusedColumnChangedEventArgs(ant, value))
             End Set
         End Property
         Private Sub AlCambiarPosicion() Handles bs.PositionChanged
@@ -323,6 +325,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             Dim ant = nAnterior
             nAnterior = h
             RaiseEvent FocusedRowChanged(Me, New FocusedRowChangedEventArgs(ant, h))
+            AvisarObjetoFila(h)
         End Sub
         Private Sub bs_ListChanged(ByVal sender As Object, ByVal e As ListChangedEventArgs) Handles bs.ListChanged
             If e.ListChangedType = ListChangedType.ItemAdded OrElse e.ListChangedType = ListChangedType.ItemDeleted OrElse e.ListChangedType = ListChangedType.Reset Then
@@ -691,18 +694,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
     End Class
     Public Delegate Sub FooterCellCustomDrawEventHandler(ByVal sender As Object, ByVal e As FooterCellCustomDrawEventArgs)
 
-    Public Class RowCellCustomDrawEventArgs
-        Inherits Base.CustomDrawEventArgs
-        Public ReadOnly Property RowHandle As Integer
-        Public ReadOnly Property Column As GridColumn
-        Public ReadOnly Property CellValue As Object
-        Public Property DisplayText As String
-        Public Sub New(ByVal c As Utils.Drawing.GraphicsCache, ByVal r As Rectangle, ByVal ap As AppearanceObject, ByVal h As Integer, ByVal col As GridColumn, ByVal valor As Object, ByVal texto As String)
-            MyBase.New(c, r, ap)
-            RowHandle = h : Column = col : CellValue = valor : DisplayText = texto
-        End Sub
-    End Class
-    Public Delegate Sub RowCellCustomDrawEventHandler(ByVal sender As Object, ByVal e As RowCellCustomDrawEventArgs)
 
     Partial Public Class GridView
         Inherits Base.ColumnView

@@ -1,30 +1,244 @@
-' Stand-in for DevExpress (area Office): DevExpress.Spreadsheet (workbook, worksheets, cells) and XtraSpreadsheet.SpreadsheetControl,
-' shown in a DataGridView. Documents are read and written as plain .xlsx (first sheet values only).
+' Stand-in for DevExpress (area Office): DevExpress.Spreadsheet (workbook, worksheets, cells, ranges, formats) and
+' XtraSpreadsheet.SpreadsheetControl, shown in a DataGridView. Documents are read and written as plain .xlsx (values only).
 Imports System.IO
 Imports System.IO.Compression
 
 Namespace DevExpress.Spreadsheet
-    Partial Public Class Cell
-        Private ReadOnly hoja As Worksheet
-        Private oValor As Object
-        Public ReadOnly Property RowIndex As Integer
-        Public ReadOnly Property ColumnIndex As Integer
-        Friend Sub New(ByVal h As Worksheet, ByVal fila As Integer, ByVal col As Integer)
-            hoja = h : RowIndex = fila : ColumnIndex = col
+    Public Enum SpreadsheetHorizontalAlignment
+        General
+        Left
+        Center
+        Right
+        Fill
+        Justify
+        CenterContinuous
+        Distributed
+    End Enum
+
+    ' Valor de una celda: texto, número, fecha o lógico
+    Public Class CellValue
+        Private ReadOnly oValor As Object
+        Public Shared ReadOnly Empty As New CellValue(Nothing)
+        Private Sub New(ByVal v As Object)
+            oValor = If(IsDBNull(v), Nothing, v)
         End Sub
-        Public Property Value As Object
+        Public Shared Function FromObject(ByVal v As Object) As CellValue
+            If TypeOf v Is CellValue Then Return CType(v, CellValue)
+            If v Is Nothing OrElse IsDBNull(v) Then Return Empty
+            If TypeOf v Is String OrElse TypeOf v Is Boolean OrElse TypeOf v Is Date Then Return New CellValue(v)
+            If TypeOf v Is IConvertible AndAlso Information.IsNumeric(v) Then Return New CellValue(Convert.ToDouble(v))
+            Return New CellValue(Convert.ToString(v))
+        End Function
+        Public ReadOnly Property IsEmpty As Boolean
+            Get
+                Return oValor Is Nothing
+            End Get
+        End Property
+        Public ReadOnly Property IsText As Boolean
+            Get
+                Return TypeOf oValor Is String
+            End Get
+        End Property
+        Public ReadOnly Property IsNumeric As Boolean
+            Get
+                Return TypeOf oValor Is Double
+            End Get
+        End Property
+        Public ReadOnly Property IsBoolean As Boolean
+            Get
+                Return TypeOf oValor Is Boolean
+            End Get
+        End Property
+        Public ReadOnly Property IsDateTime As Boolean
+            Get
+                Return TypeOf oValor Is Date
+            End Get
+        End Property
+        Public ReadOnly Property TextValue As String
+            Get
+                Return If(IsText, CStr(oValor), Nothing)
+            End Get
+        End Property
+        Public ReadOnly Property NumericValue As Double
+            Get
+                Return If(IsNumeric, CDbl(oValor), If(IsDateTime, CDate(oValor).ToOADate(), 0))
+            End Get
+        End Property
+        Public ReadOnly Property BooleanValue As Boolean
+            Get
+                Return IsBoolean AndAlso CBool(oValor)
+            End Get
+        End Property
+        Public ReadOnly Property DateTimeValue As Date
+            Get
+                Return If(IsDateTime, CDate(oValor), If(IsNumeric, Date.FromOADate(CDbl(oValor)), Date.MinValue))
+            End Get
+        End Property
+        Friend ReadOnly Property Dato As Object
             Get
                 Return oValor
             End Get
-            Set(value As Object)
-                Dim anterior = oValor
-                oValor = value
-                hoja.AvisarCambio(Me, anterior)
+        End Property
+        Public Overrides Function ToString() As String
+            Return Convert.ToString(oValor)
+        End Function
+        Public Shared Widening Operator CType(ByVal v As String) As CellValue
+            Return FromObject(v)
+        End Operator
+        Public Shared Widening Operator CType(ByVal v As Double) As CellValue
+            Return FromObject(v)
+        End Operator
+        Public Shared Widening Operator CType(ByVal v As Boolean) As CellValue
+            Return FromObject(v)
+        End Operator
+        Public Shared Widening Operator CType(ByVal v As Date) As CellValue
+            Return FromObject(v)
+        End Operator
+        Public Shared Narrowing Operator CType(ByVal v As CellValue) As String
+            Return v?.ToString()
+        End Operator
+        Public Shared Narrowing Operator CType(ByVal v As CellValue) As Double
+            Return If(v Is Nothing, 0, v.NumericValue)
+        End Operator
+    End Class
+
+    Public Class SpreadsheetFont
+        Public Property Name As String = "Calibri"
+        Public Property Size As Double = 11
+        Public Property Color As Color = Color.Black
+        Public Property Bold As Boolean
+        Public Property Italic As Boolean
+    End Class
+    Public Class Fill
+        Public Property BackgroundColor As Color = Color.White
+    End Class
+    Public Class Alignment
+        Public Property Horizontal As SpreadsheetHorizontalAlignment
+    End Class
+
+    ' Rango rectangular de una hoja; Name lo da de alta como rango con nombre
+    Public Class CellRange
+        Friend ReadOnly hoja As Worksheet
+        Private sNombre As String = "", sFormato As String
+        Private oFont As SpreadsheetFont, oFill As Fill, oAlineacion As Alignment
+        Public ReadOnly Property TopRowIndex As Integer
+        Public ReadOnly Property LeftColumnIndex As Integer
+        Public ReadOnly Property BottomRowIndex As Integer
+        Public ReadOnly Property RightColumnIndex As Integer
+        Friend Sub New(ByVal h As Worksheet, ByVal fila1 As Integer, ByVal col1 As Integer, ByVal fila2 As Integer, ByVal col2 As Integer)
+            hoja = h : TopRowIndex = fila1 : LeftColumnIndex = col1 : BottomRowIndex = fila2 : RightColumnIndex = col2
+        End Sub
+        Public ReadOnly Property RowCount As Integer
+            Get
+                Return BottomRowIndex - TopRowIndex + 1
+            End Get
+        End Property
+        Public ReadOnly Property ColumnCount As Integer
+            Get
+                Return RightColumnIndex - LeftColumnIndex + 1
+            End Get
+        End Property
+        Public Property Name As String
+            Get
+                Return sNombre
+            End Get
+            Set(value As String)
+                sNombre = value
+                If hoja IsNot Nothing Then hoja.Nombres(value) = Me
             End Set
         End Property
+        Public Property NumberFormat As String
+            Get
+                Return sFormato
+            End Get
+            Set(value As String)
+                sFormato = value
+                hoja?.AvisarCambio()
+            End Set
+        End Property
+        Public ReadOnly Property Font As SpreadsheetFont
+            Get
+                If oFont Is Nothing Then oFont = New SpreadsheetFont
+                Return oFont
+            End Get
+        End Property
+        Public ReadOnly Property Fill As Fill
+            Get
+                If oFill Is Nothing Then oFill = New Fill
+                Return oFill
+            End Get
+        End Property
+        Public ReadOnly Property Alignment As Alignment
+            Get
+                If oAlineacion Is Nothing Then oAlineacion = New Alignment
+                Return oAlineacion
+            End Get
+        End Property
+        Friend ReadOnly Property TieneFormato As Boolean
+            Get
+                Return oFont IsNot Nothing OrElse oFill IsNot Nothing OrElse oAlineacion IsNot Nothing OrElse sFormato IsNot Nothing
+            End Get
+        End Property
+        Public Function IsIntersecting(ByVal r As CellRange) As Boolean
+            Return r IsNot Nothing AndAlso r.hoja Is hoja AndAlso r.TopRowIndex <= BottomRowIndex AndAlso r.BottomRowIndex >= TopRowIndex AndAlso r.LeftColumnIndex <= RightColumnIndex AndAlso r.RightColumnIndex >= LeftColumnIndex
+        End Function
+    End Class
+    Public Class Column
+        Inherits CellRange
+        Friend Sub New(ByVal h As Worksheet, ByVal col As Integer)
+            MyBase.New(h, 0, col, 1048575, col)
+        End Sub
+    End Class
+    Public Class ColumnCollection
+        Private ReadOnly hoja As Worksheet
+        Private ReadOnly dic As New Dictionary(Of Integer, Column)
+        Friend Sub New(ByVal h As Worksheet)
+            hoja = h
+        End Sub
+        Default Public ReadOnly Property Item(ByVal col As Integer) As Column
+            Get
+                If Not dic.ContainsKey(col) Then dic(col) = New Column(hoja, col)
+                Return dic(col)
+            End Get
+        End Property
+        Friend Function Buscar(ByVal col As Integer) As Column
+            Return If(dic.ContainsKey(col), dic(col), Nothing)
+        End Function
+    End Class
+
+    Partial Public Class Cell
+        Inherits CellRange
+        Private oValor As CellValue = CellValue.Empty
+        Friend Sub New(ByVal h As Worksheet, ByVal fila As Integer, ByVal col As Integer)
+            MyBase.New(h, fila, col, fila, col)
+        End Sub
+        Public ReadOnly Property RowIndex As Integer
+            Get
+                Return TopRowIndex
+            End Get
+        End Property
+        Public ReadOnly Property ColumnIndex As Integer
+            Get
+                Return LeftColumnIndex
+            End Get
+        End Property
+        Public Property Value As CellValue
+            Get
+                Return oValor
+            End Get
+            Set(value As CellValue)
+                oValor = If(value, CellValue.Empty)
+                hoja.AvisarCambio()
+            End Set
+        End Property
+        ' Texto mostrado: con el formato de la celda o el de su columna
         Public ReadOnly Property DisplayText As String
             Get
-                Return Convert.ToString(oValor)
+                Dim fmt = If(NumberFormat, hoja.Columns.Buscar(ColumnIndex)?.NumberFormat)
+                If fmt IsNot Nothing AndAlso fmt <> "@" AndAlso fmt <> "General" AndAlso (oValor.IsNumeric OrElse oValor.IsDateTime) Then
+                    Return If(oValor.IsNumeric, oValor.NumericValue.ToString(fmt), oValor.DateTimeValue.ToString(fmt))
+                End If
+                Return oValor.ToString()
             End Get
         End Property
         Public Property ColumnWidth As Double
@@ -35,14 +249,11 @@ Namespace DevExpress.Spreadsheet
                 hoja.AnchoColumna(ColumnIndex) = value
             End Set
         End Property
-    End Class
-
-    Public Class CellRange
-        Public ReadOnly Property RowCount As Integer
-        Public ReadOnly Property ColumnCount As Integer
-        Public Sub New(ByVal filas As Integer, ByVal columnas As Integer)
-            RowCount = filas : ColumnCount = columnas
-        End Sub
+        Friend ReadOnly Property Formato As CellRange
+            Get
+                Return If(TieneFormato, Me, hoja.Columns.Buscar(ColumnIndex))
+            End Get
+        End Property
     End Class
 
     Public Class CellCollection
@@ -55,17 +266,29 @@ Namespace DevExpress.Spreadsheet
                 Return hoja.Celda(fila, col)
             End Get
         End Property
+        Default Public ReadOnly Property Item(ByVal indice As Integer) As Cell
+            Get
+                Return hoja.Celda(indice \ 16384, indice Mod 16384)
+            End Get
+        End Property
     End Class
 
     Partial Public Class Worksheet
         Private ReadOnly dicCeldas As New Dictionary(Of Long, Cell)
         Friend ReadOnly Anchos As New Dictionary(Of Integer, Double)
-        Friend Event CeldaCambiada(ByVal c As Cell, ByVal anterior As Object)
+        Friend ReadOnly Nombres As New Dictionary(Of String, CellRange)(StringComparer.OrdinalIgnoreCase)
+        Friend Event CeldaCambiada()
         Public Property Name As String = "Hoja1"
         Public ReadOnly Property Cells As CellCollection
+        Public ReadOnly Property Columns As ColumnCollection
         Public Sub New()
-            Cells = New CellCollection(Me)
+            Cells = New CellCollection(Me) : Columns = New ColumnCollection(Me)
         End Sub
+        Default Public ReadOnly Property Item(ByVal nombre As String) As CellRange
+            Get
+                Return If(Nombres.ContainsKey(nombre), Nombres(nombre), Nothing)
+            End Get
+        End Property
         Friend Function Celda(ByVal fila As Integer, ByVal col As Integer) As Cell
             Dim k = CLng(fila) * 16384 + col
             If Not dicCeldas.ContainsKey(k) Then dicCeldas(k) = New Cell(Me, fila, col)
@@ -77,33 +300,44 @@ Namespace DevExpress.Spreadsheet
             End Get
             Set(value As Double)
                 Anchos(col) = value
-                AvisarCambio(Nothing, Nothing)
+                AvisarCambio()
             End Set
         End Property
-        Friend Sub AvisarCambio(ByVal c As Cell, ByVal anterior As Object)
-            RaiseEvent CeldaCambiada(c, anterior)
+        Friend Sub AvisarCambio()
+            RaiseEvent CeldaCambiada()
         End Sub
         Friend ReadOnly Property Usadas As IEnumerable(Of Cell)
             Get
-                Return dicCeldas.Values.Where(Function(c) c.Value IsNot Nothing AndAlso c.DisplayText <> "")
+                Return dicCeldas.Values.Where(Function(c) Not c.Value.IsEmpty AndAlso c.DisplayText <> "")
             End Get
         End Property
         Public Function GetUsedRange() As CellRange
             Dim u = Usadas.ToList()
-            Return If(u.Count = 0, New CellRange(0, 0), New CellRange(u.Max(Function(c) c.RowIndex) + 1, u.Max(Function(c) c.ColumnIndex) + 1))
+            Return If(u.Count = 0, New CellRange(Me, 0, 0, -1, -1), New CellRange(Me, 0, 0, u.Max(Function(c) c.RowIndex), u.Max(Function(c) c.ColumnIndex)))
         End Function
         Public Sub Clear()
             dicCeldas.Clear()
-            AvisarCambio(Nothing, Nothing)
+            AvisarCambio()
         End Sub
     End Class
 
     Public Class WorksheetCollection
         Inherits Utils.DXCollection(Of Worksheet)
+        Private oActiva As Worksheet
         Default Public Overloads ReadOnly Property Item(ByVal nombre As String) As Worksheet
             Get
                 Return Me.FirstOrDefault(Function(h) h.Name = nombre)
             End Get
+        End Property
+        Public Property ActiveWorksheet As Worksheet
+            Get
+                If oActiva Is Nothing OrElse Not Contains(oActiva) Then oActiva = Me.FirstOrDefault()
+                Return oActiva
+            End Get
+            Set(value As Worksheet)
+                oActiva = value
+                OnCambio()
+            End Set
         End Property
     End Class
 
@@ -154,7 +388,7 @@ Namespace DevExpress.Spreadsheet
                                     Dim d As Double
                                     If v IsNot Nothing AndAlso Double.TryParse(v, Globalization.NumberStyles.Any, Globalization.CultureInfo.InvariantCulture, d) Then valor = d
                             End Select
-                            hoja.Celda(CInt(r.Substring(i)) - 1, col - 1).Value = valor
+                            hoja.Celda(CInt(r.Substring(i)) - 1, col - 1).Value = CellValue.FromObject(valor)
                         Next
                     End If
                     Worksheets.Add(hoja)
@@ -189,10 +423,10 @@ Namespace DevExpress.Spreadsheet
                         Dim xf As New XElement(ns + "row", New XAttribute("r", fila.Key + 1))
                         For Each c In fila.OrderBy(Function(x) x.ColumnIndex)
                             Dim ref = NombreColumna(c.ColumnIndex) & (c.RowIndex + 1)
-                            If TypeOf c.Value Is String OrElse TypeOf c.Value Is Date OrElse Not IsNumeric(c.Value) Then
+                            If Not c.Value.IsNumeric Then
                                 xf.Add(New XElement(ns + "c", New XAttribute("r", ref), New XAttribute("t", "inlineStr"), New XElement(ns + "is", New XElement(ns + "t", c.DisplayText))))
                             Else
-                                xf.Add(New XElement(ns + "c", New XAttribute("r", ref), New XElement(ns + "v", Convert.ToDouble(c.Value).ToString(Globalization.CultureInfo.InvariantCulture))))
+                                xf.Add(New XElement(ns + "c", New XAttribute("r", ref), New XElement(ns + "v", c.Value.NumericValue.ToString(Globalization.CultureInfo.InvariantCulture))))
                             End If
                         Next
                         datos.Add(xf)
@@ -222,15 +456,15 @@ Namespace DevExpress.XtraSpreadsheet
     Public Class SpreadsheetCellEventArgs
         Inherits EventArgs
         Public ReadOnly Property Cell As Spreadsheet.Cell
-        Public ReadOnly Property OldValue As Object
+        Public ReadOnly Property OldValue As Spreadsheet.CellValue
         Public ReadOnly Property RowIndex As Integer
         Public ReadOnly Property ColumnIndex As Integer
-        Public ReadOnly Property Value As Object
+        Public ReadOnly Property Value As Spreadsheet.CellValue
             Get
                 Return Cell.Value
             End Get
         End Property
-        Public Sub New(ByVal c As Spreadsheet.Cell, ByVal anterior As Object)
+        Public Sub New(ByVal c As Spreadsheet.Cell, ByVal anterior As Spreadsheet.CellValue)
             Cell = c : OldValue = anterior : RowIndex = c.RowIndex : ColumnIndex = c.ColumnIndex
         End Sub
     End Class
@@ -264,30 +498,51 @@ Namespace DevExpress.XtraSpreadsheet
         Implements ComponentModel.ISupportInitialize
         Private ReadOnly tabla As New DataGridView With {.Dock = DockStyle.Fill, .VirtualMode = True, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False, .RowHeadersWidth = 50}
         Private WithEvents hoja As Spreadsheet.Worksheet
+        Private WithEvents hojas As Spreadsheet.WorksheetCollection
         Public ReadOnly Property Document As New Spreadsheet.Workbook
         Public Event CellBeginEdit As SpreadsheetCellCancelEventHandler
         Public Event CellValueChanged As SpreadsheetCellEventHandler
         Public Event CustomDrawCellBackground As CustomDrawCellBackgroundEventHandler
+        Public Event SelectionChanged As EventHandler
         Public Sub New()
             Controls.Add(tabla)
+            hojas = Document.Worksheets
             AddHandler tabla.CellValueNeeded, Sub(s, e) e.Value = ActiveWorksheet.Cells(e.RowIndex, e.ColumnIndex).DisplayText
-            AddHandler tabla.CellValuePushed, Sub(s, e) ActiveWorksheet.Cells(e.RowIndex, e.ColumnIndex).Value = e.Value
+            AddHandler tabla.CellValuePushed, Sub(s, e)
+                                                  Dim d As Double, txt = Convert.ToString(e.Value), c = ActiveWorksheet.Cells(e.RowIndex, e.ColumnIndex), anterior = c.Value
+                                                  c.Value = If(Double.TryParse(txt, d), Spreadsheet.CellValue.FromObject(d), Spreadsheet.CellValue.FromObject(txt))
+                                                  RaiseEvent CellValueChanged(Me, New SpreadsheetCellEventArgs(c, anterior))
+                                              End Sub
             AddHandler tabla.CellBeginEdit, Sub(s, e)
                                                 Dim a As New SpreadsheetCellCancelEventArgs(ActiveWorksheet.Cells(e.RowIndex, e.ColumnIndex))
                                                 RaiseEvent CellBeginEdit(Me, a)
                                                 e.Cancel = a.Cancel
                                             End Sub
-            AddHandler tabla.CellFormatting, Sub(s, e)
-                                                 If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
-                                                 Dim a As New CustomDrawCellBackgroundEventArgs(ActiveWorksheet.Cells(e.RowIndex, e.ColumnIndex), e.CellStyle.BackColor)
-                                                 RaiseEvent CustomDrawCellBackground(Me, a)
-                                                 e.CellStyle.BackColor = a.BackColor
-                                             End Sub
+            AddHandler tabla.CellFormatting, AddressOf Tabla_CellFormatting
+            AddHandler tabla.CurrentCellChanged, Sub() RaiseEvent SelectionChanged(Me, EventArgs.Empty)
+            AddHandler tabla.MouseWheel, Sub(s, e) OnMouseWheel(e)
             Mostrar()
+        End Sub
+        Private Sub Tabla_CellFormatting(ByVal sender As Object, ByVal e As DataGridViewCellFormattingEventArgs)
+            If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
+            Dim c = ActiveWorksheet.Cells(e.RowIndex, e.ColumnIndex), f = c.Formato
+            If f IsNot Nothing Then
+                e.CellStyle.BackColor = f.Fill.BackgroundColor
+                e.CellStyle.ForeColor = f.Font.Color
+                e.CellStyle.Font = New Font(f.Font.Name, CSng(f.Font.Size), If(f.Font.Bold, FontStyle.Bold, FontStyle.Regular) Or If(f.Font.Italic, FontStyle.Italic, FontStyle.Regular))
+                Select Case f.Alignment.Horizontal
+                    Case Spreadsheet.SpreadsheetHorizontalAlignment.Right : e.CellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+                    Case Spreadsheet.SpreadsheetHorizontalAlignment.Center : e.CellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+                    Case Spreadsheet.SpreadsheetHorizontalAlignment.Left : e.CellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
+                End Select
+            End If
+            Dim a As New CustomDrawCellBackgroundEventArgs(c, e.CellStyle.BackColor)
+            RaiseEvent CustomDrawCellBackground(Me, a)
+            e.CellStyle.BackColor = a.BackColor
         End Sub
         Public ReadOnly Property ActiveWorksheet As Spreadsheet.Worksheet
             Get
-                Return Document.Worksheets(0)
+                Return Document.Worksheets.ActiveWorksheet
             End Get
         End Property
         Public ReadOnly Property ActiveCell As Spreadsheet.Cell
@@ -296,11 +551,19 @@ Namespace DevExpress.XtraSpreadsheet
                 Return ActiveWorksheet.Cells(If(c Is Nothing, 0, c.RowIndex), If(c Is Nothing, 0, c.ColumnIndex))
             End Get
         End Property
-        Private Sub hoja_CeldaCambiada(ByVal c As Spreadsheet.Cell, ByVal anterior As Object) Handles hoja.CeldaCambiada
-            If c IsNot Nothing Then RaiseEvent CellValueChanged(Me, New SpreadsheetCellEventArgs(c, anterior))
+        Public Function GetCellBounds(ByVal fila As Integer, ByVal col As Integer) As Rectangle
+            If fila >= tabla.RowCount OrElse col >= tabla.ColumnCount Then Return Rectangle.Empty
+            Return tabla.GetCellDisplayRectangle(col, fila, False)
+        End Function
+        ' Los cambios hechos por código solo repintan; CellValueChanged es para lo que escribe el usuario
+        Private Sub hoja_CeldaCambiada() Handles hoja.CeldaCambiada
+            Mostrar()
+        End Sub
+        Private Sub hojas_CollectionChanged(ByVal sender As Object, ByVal e As EventArgs) Handles hojas.CollectionChanged
             Mostrar()
         End Sub
         Private Sub Mostrar()
+            If ActiveWorksheet Is Nothing Then Return
             If hoja IsNot ActiveWorksheet Then hoja = ActiveWorksheet
             Dim r = hoja.GetUsedRange()
             If tabla.ColumnCount < r.ColumnCount + 10 Then
@@ -319,13 +582,49 @@ Namespace DevExpress.XtraSpreadsheet
             tabla.RowCount = 0
             Mostrar()
         End Sub
+        Public Sub LoadDocument()
+            Using dlg As New OpenFileDialog With {.Filter = "Libros Excel (*.xlsx)|*.xlsx|Todos (*.*)|*.*"}
+                If dlg.ShowDialog() = DialogResult.OK Then LoadDocument(dlg.FileName)
+            End Using
+        End Sub
         Public Sub SaveDocument(ByVal fichero As String)
             tabla.EndEdit()
             Document.SaveDocument(fichero)
         End Sub
+        Public Sub SaveDocumentAs()
+            Using dlg As New SaveFileDialog With {.Filter = "Libros Excel (*.xlsx)|*.xlsx", .DefaultExt = "xlsx"}
+                If dlg.ShowDialog() = DialogResult.OK Then SaveDocument(dlg.FileName)
+            End Using
+        End Sub
         Public Sub BeginInit() Implements ComponentModel.ISupportInitialize.BeginInit
         End Sub
         Public Sub EndInit() Implements ComponentModel.ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+    ' Barra de fórmulas: muestra y cambia el valor de la celda activa
+    Public Class SpreadsheetFormulaBarControl
+        Inherits Control
+        Private ReadOnly txt As New TextBox With {.Dock = DockStyle.Fill}
+        Private WithEvents hoja As SpreadsheetControl
+        Public Sub New()
+            Controls.Add(txt)
+            Height = txt.PreferredHeight
+            AddHandler txt.KeyDown, Sub(s, e)
+                                        If e.KeyCode = Keys.Enter AndAlso hoja IsNot Nothing Then hoja.ActiveCell.Value = txt.Text : e.Handled = True
+                                    End Sub
+        End Sub
+        Public Property SpreadsheetControl As SpreadsheetControl
+            Get
+                Return hoja
+            End Get
+            Set(value As SpreadsheetControl)
+                hoja = value
+                Actualizar()
+            End Set
+        End Property
+        Private Sub Actualizar() Handles hoja.SelectionChanged
+            txt.Text = If(hoja Is Nothing, "", hoja.ActiveCell.DisplayText)
         End Sub
     End Class
 End Namespace
