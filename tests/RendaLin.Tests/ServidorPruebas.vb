@@ -1,0 +1,64 @@
+Imports System.Data.SqlClient
+Imports System.IO
+Imports System.Net
+Imports System.Net.Sockets
+
+' Starts the SQL Server stand-in on a free port of 127.0.0.1, with a new database made from the
+' program's schema (003_RendaLinSuiteII/src/BD/EsquemaBD.sql), for the tests that need the database.
+Public Class ServidorPruebas
+    Implements IDisposable
+
+    Public Const Clave As String = "RendaLin.1"
+    Public ReadOnly Puerto As Integer
+    Public ReadOnly Raiz As String
+    Private ReadOnly proceso As Process
+    Private ReadOnly strDirDatos As String
+
+    Public Sub New()
+        Raiz = AppDomain.CurrentDomain.BaseDirectory
+        Do Until File.Exists(Path.Combine(Raiz, "RendaLinSuiteII.slnx"))
+            Raiz = Path.GetDirectoryName(Raiz.TrimEnd("/"c))
+        Loop
+        Dim l As New TcpListener(IPAddress.Loopback, 0)
+        l.Start() : Puerto = CType(l.LocalEndpoint, IPEndPoint).Port : l.Stop()
+        strDirDatos = Path.Combine(Path.GetTempPath(), "rendalin-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(strDirDatos)
+        Dim sDll = Path.Combine(Raiz, "stubs/SqlServer/bin/Debug/net10.0/SqlServer.dll")
+        Dim sEsquema = Path.Combine(Raiz, "003_RendaLinSuiteII/src/BD/EsquemaBD.sql")
+        Dim psi As New ProcessStartInfo("dotnet", $"""{sDll}"" --port {Puerto} --data ""{strDirDatos}"" --user sa --password {Clave} --create RendaLin=""{sEsquema}""") With {
+            .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
+        proceso = Process.Start(psi)
+        proceso.BeginErrorReadLine()
+        Dim sLinea As String
+        Do
+            sLinea = proceso.StandardOutput.ReadLine()
+            If sLinea Is Nothing Then Throw New InvalidOperationException("El servidor SQL de pruebas no arrancó")
+        Loop Until sLinea.Contains("listening")
+        Task.Run(Function() proceso.StandardOutput.ReadToEnd())
+    End Sub
+
+    Public Function CadenaConexion(Optional sClave As String = Clave) As String
+        Return $"data source=127.0.0.1,{Puerto};user id=sa;password={sClave};initial catalog=RendaLin"
+    End Function
+
+    Public Function Abrir() As SqlConnection
+        Dim cn As New SqlConnection(CadenaConexion())
+        cn.Open()
+        Return cn
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Try
+            If Not proceso.HasExited Then proceso.Kill()
+            proceso.WaitForExit(5000)
+            Directory.Delete(strDirDatos, True)
+        Catch
+        End Try
+    End Sub
+End Class
+
+' The test classes that use the database share one server.
+<CollectionDefinition("BD")>
+Public Class ColeccionBD
+    Implements ICollectionFixture(Of ServidorPruebas)
+End Class
