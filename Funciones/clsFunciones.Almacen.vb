@@ -116,7 +116,7 @@ Partial Public Class clsFunciones
         Try
             Dim sRuta As String = If(objConfig Is Nothing OrElse objConfig.struConfiUsuarios.RutaPDF = "", "C:\Temp", objConfig.struConfiUsuarios.RutaPDF)
             Directory.CreateDirectory(sRuta)
-            File.WriteAllText(Path.Combine(sRuta, sFichero), sb.ToString())
+            File.WriteAllText(sRuta & "\" & sFichero, sb.ToString())
         Catch
         End Try
         Return bHay

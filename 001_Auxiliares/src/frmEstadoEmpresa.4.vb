@@ -179,7 +179,7 @@ Partial Public Class frmEstadoEmpresa
 
                 ' Accounts starting with 6 accumulate the Haber column and are stored as 'Gastos'.
                 ' Every other account accumulates Debe and is stored as 'Entradas'.
-                If Left(Cuenta, 1) = "6" Then
+                If Strings.Left(Cuenta, 1) = "6" Then
                     ' DATEPART(mm) yields 1 to 12, which matches the month slots of Importes. Slot
                     ' 0 is never used.
                     Importes(CInt(drTmp("Mes"))) += objFunciones.QuitarNuloN(drTmp("Haber"))
@@ -246,7 +246,7 @@ Partial Public Class frmEstadoEmpresa
             sInsertValues = sInsertValues & ",'" & Replace(objFunciones.QuitarNulo(Titulo), "'", "''") & "'"
 
             sInsertFields = sInsertFields & ",strTipo"
-            If Left(Cuenta, 1) = "6" Then
+            If Strings.Left(Cuenta, 1) = "6" Then
                 sInsertValues = sInsertValues & ",'Gastos'"
             Else
                 sInsertValues = sInsertValues & ",'Entradas'"
@@ -260,7 +260,7 @@ Partial Public Class frmEstadoEmpresa
             ' together with the year.
             sInsertValues = sInsertValues & ",'" & Replace(objFunciones.QuitarNulo(slueSerie.EditValue), "'", "''") & "'"
 
-            If Left(Cuenta, 1) = "7" Or Left(Cuenta, 1) = "6" Then
+            If Strings.Left(Cuenta, 1) = "7" Or Strings.Left(Cuenta, 1) = "6" Then
                 lSql = "INSERT INTO SituacionEmp (" & sInsertFields & ") VALUES (" & sInsertValues & ")"
                 objFunciones.ExecuteSql(lSql)
             End If

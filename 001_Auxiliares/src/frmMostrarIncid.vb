@@ -41,6 +41,7 @@ Public Class frmMostrarIncid
 
         'rellemos el grid
         Me.grdIncidencias.DataSource = objDesignerGridBand.CrearColumnasGrid(Me.grdIncidencias, Me.grdIncidenciasView, " ", mvarGrid.sDatosGridView, "Listado de Incidencias", "Inciden", strSQL, False, False, False, False, False, Nothing)
+        If sNumDocumento <> "" OrElse sTipoDocumento <> "" Then Me.grdIncidencias.DataSource = IncidenciasDocumento()
 
         'Realizamos las agrupaciones de las Columnas del Grid
         objFunciones.CrearDOSGruposGRID(Me.grdIncidencias, Me.grdIncidenciasView, "fecFecha", "strUsuario", False, 2, 2)

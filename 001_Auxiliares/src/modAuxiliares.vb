@@ -57,7 +57,7 @@ Module modAuxiliares
 
     Public Sub MostrarIncidencias(ByVal sTipoDoc As String, ByVal sNumDoc As String, ByVal sTitulo As String, Optional ByVal sFiltro As String = "", Optional ByVal bVerOpciones As Boolean = False)
 
-        Dim frm As New frmMostrarIncidencias
+        Dim frm As New frmMostrarIncid
         frm.bVerOpciones = bVerOpciones
         ' Takes the number before the type, the reverse of this routine's parameters.
         frm.VerIncidencias(sNumDoc, sTipoDoc, sTitulo, sFiltro)

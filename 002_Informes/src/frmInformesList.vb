@@ -322,7 +322,7 @@ Public Class frmInformesList
         End If
 
         strTipoCampo = cboTipoCampo.Text
-        If Left(cboCampoReal.Text, 1) = LCase("b") Then
+        If Strings.Left(cboCampoReal.Text, 1) = LCase("b") Then
             strTipoCampo = "Boolean"
         End If
         Select Case strTipoCampo
@@ -576,7 +576,7 @@ Public Class frmInformesList
         chkSiNo.Visible = False
 
         strTipoCampo = cboTipoCampo.Text
-        If Left(cboCampoReal.Text, 1) = LCase("b") Then
+        If Strings.Left(cboCampoReal.Text, 1) = LCase("b") Then
             strTipoCampo = "Boolean"
         End If
 

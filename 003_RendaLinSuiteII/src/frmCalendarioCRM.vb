@@ -99,7 +99,7 @@ Public Class frmCalendarioCRM
     ''' </summary>
     Private Sub IrCrearPresu_Click(ByVal sender As Object, ByVal e As EventArgs)
         If SchedulerControl1.SelectedAppointments(0).Id = 0 Then Exit Sub
-        If SchedulerControl1.SelectedAppointments(0).CustomFields(3).ToString = "" Then
+        If SchedulerControl1.SelectedAppointments(0).CustomFields("CdCliente").ToString = "" Then
             objMsgBoxVoz.Show("Antes debe Seleccionar un Cliente", False, False, False, "", "")
             Exit Sub
         End If
@@ -123,8 +123,8 @@ Public Class frmCalendarioCRM
         ' values below are written.
         frmPresupuestosClientes.MdiParent = frmPrincipal
         frmPresupuestosClientes.Show()
-        Dim sNombre As String = objFunciones.Vinculo("Clientes", "strNombre", "numCdCliente", SchedulerControl1.SelectedAppointments(0).CustomFields(3).ToString, NumTipoDato.Numero, NumTipoDato.Texto, "")
-        frmPresupuestosClientes.AutoAltas(sNombre, CLng(SchedulerControl1.SelectedAppointments(0).CustomFields(3).ToString))
+        Dim sNombre As String = objFunciones.Vinculo("Clientes", "strNombre", "numCdCliente", SchedulerControl1.SelectedAppointments(0).CustomFields("CdCliente").ToString, NumTipoDato.Numero, NumTipoDato.Texto, "")
+        frmPresupuestosClientes.AutoAltas(sNombre, CLng(SchedulerControl1.SelectedAppointments(0).CustomFields("CdCliente").ToString))
         fFechaEvento = SchedulerControl1.SelectedAppointments(0).Start
         frmPresupuestosClientes.dtFecha.EditValue = Now
         ' Answering Yes copies the event's Start and End into start and return dates. Any other
@@ -141,13 +141,13 @@ Public Class frmCalendarioCRM
         frmPresupuestosClientes.memNotas.Text = SchedulerControl1.SelectedAppointments(0).Description
         ' These custom fields are read by position, unlike the name-based reads elsewhere. Keep
         ' the mapping list in CargarCalendario in step with these positions.
-        frmPresupuestosClientes.txtSolicitadoPor.Text = SchedulerControl1.SelectedAppointments(0).CustomFields(1).ToString
-        frmPresupuestosClientes.slueEvento.EditValue = SchedulerControl1.SelectedAppointments(0).CustomFields(4).ToString
-        frmPresupuestosClientes.slueDomiEnvio.EditValue = SchedulerControl1.SelectedAppointments(0).CustomFields(25).ToString
-        frmPresupuestosClientes.txtInfoDomicilio.Text = SchedulerControl1.SelectedAppointments(0).CustomFields(26).ToString
+        frmPresupuestosClientes.txtSolicitadoPor.Text = SchedulerControl1.SelectedAppointments(0).CustomFields("Contacto").ToString
+        frmPresupuestosClientes.slueEvento.EditValue = SchedulerControl1.SelectedAppointments(0).CustomFields("Evento").ToString
+        frmPresupuestosClientes.slueDomiEnvio.EditValue = SchedulerControl1.SelectedAppointments(0).CustomFields("IdDomEnvio").ToString
+        frmPresupuestosClientes.txtInfoDomicilio.Text = SchedulerControl1.SelectedAppointments(0).CustomFields("Domicilio").ToString
         ' The quote series comes from the event type's sSeriePreTipoEvento and is upper-cased.
         ' When it is empty, the form's own series is left alone.
-        Dim sSerie As String = objFunciones.Vinculo("Eventos", "sSeriePreTipoEvento", "nCdEvento", SchedulerControl1.SelectedAppointments(0).CustomFields(4).ToString, NumTipoDato.Numero, NumTipoDato.Texto, "")
+        Dim sSerie As String = objFunciones.Vinculo("Eventos", "sSeriePreTipoEvento", "nCdEvento", SchedulerControl1.SelectedAppointments(0).CustomFields("Evento").ToString, NumTipoDato.Numero, NumTipoDato.Texto, "")
         If sSerie <> "" Then frmPresupuestosClientes.slueSerie.Text = UCase(sSerie)
     End Sub
 

@@ -94,9 +94,10 @@ Namespace DevExpress.XtraBars.Docking2010.Views.Tabbed
         End Property
         Friend Overrides Sub Enganchar(ByVal frm As Form)
             MyBase.Enganchar(frm)
+            ' Las pestañas quedan bajo las demás barras de arriba (se acoplan después que ellas)
             frm.Controls.Add(pnl)
-            Dim mdi = frm.Controls.OfType(Of MdiClient).FirstOrDefault()
-            If mdi IsNot Nothing Then frm.Controls.SetChildIndex(pnl, frm.Controls.GetChildIndex(mdi) + 1)
+            Dim arriba = frm.Controls.Cast(Of Control).Where(Function(c) c IsNot pnl AndAlso c.Dock = DockStyle.Top).Select(Function(c) frm.Controls.GetChildIndex(c)).ToList()
+            If arriba.Count > 0 Then frm.Controls.SetChildIndex(pnl, arriba.Min())
             AddHandler frm.MdiChildActivate, AddressOf Sincronizar
         End Sub
         Friend Overrides Sub Desenganchar()

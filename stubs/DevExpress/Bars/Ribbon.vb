@@ -129,7 +129,7 @@ Namespace DevExpress.XtraBars.Ribbon
             End Set
         End Property
         Private Sub Ajustar()
-            Height = If(bMinimizada, 26, 128)
+            Height = If(bMinimizada, 26, 140)
         End Sub
         Public Property SelectedPage As RibbonPage
             Get
