@@ -29,24 +29,24 @@ Partial Public Class ctlEstrategiaComercial
         Call objBuscarGrid.InicializaControlBuscar(grdPresupuestos, grdPresupuestosView, Name, scPresupuestos, False)
 
         '----------------------Objetivos Facturación------------------------------------------
-        clsColorearRejilla = New Auxiliares.clsEventosBANDEDGRID(grdEstrategiaView, False)
+        clsColorearRejilla = New clsEventosBANDEDGRID(grdEstrategiaView, False)
         ' Each line builds a new clsEventosBANDEDGRID for one view. The field keeps only the
         ' newest instance, so after Load it holds the one for grdPresupuestosView.
-        clsColorearRejilla = New Auxiliares.clsEventosBANDEDGRID(grdObjetivosFacView, False)
-        clsColorearRejilla = New Auxiliares.clsEventosBANDEDGRID(grdFacConseguidaView, False)
-        clsColorearRejilla = New Auxiliares.clsEventosBANDEDGRID(grdObjFacConseguidosView, False)
-        clsColorearRejilla = New Auxiliares.clsEventosBANDEDGRID(grdFacFaltaConseguirView, False)
-        clsColorearRejilla = New Auxiliares.clsEventosBANDEDGRID(grdObjFacSuperView, False)
+        clsColorearRejilla = New clsEventosBANDEDGRID(grdObjetivosFacView, False)
+        clsColorearRejilla = New clsEventosBANDEDGRID(grdFacConseguidaView, False)
+        clsColorearRejilla = New clsEventosBANDEDGRID(grdObjFacConseguidosView, False)
+        clsColorearRejilla = New clsEventosBANDEDGRID(grdFacFaltaConseguirView, False)
+        clsColorearRejilla = New clsEventosBANDEDGRID(grdObjFacSuperView, False)
         '----------------------Objetivos Margen Bruto------------------------------------------
-        clsColorearRejilla = New Auxiliares.clsEventosBANDEDGRID(grdObjetivosMBView, False)
-        clsColorearRejilla = New Auxiliares.clsEventosBANDEDGRID(grdMBConseguidoView, False)
-        clsColorearRejilla = New Auxiliares.clsEventosBANDEDGRID(grdObjMBConseguidosView, False)
-        clsColorearRejilla = New Auxiliares.clsEventosBANDEDGRID(grdMBFaltaConseguirView, False)
-        clsColorearRejilla = New Auxiliares.clsEventosBANDEDGRID(grdObjMBSuperView, False)
+        clsColorearRejilla = New clsEventosBANDEDGRID(grdObjetivosMBView, False)
+        clsColorearRejilla = New clsEventosBANDEDGRID(grdMBConseguidoView, False)
+        clsColorearRejilla = New clsEventosBANDEDGRID(grdObjMBConseguidosView, False)
+        clsColorearRejilla = New clsEventosBANDEDGRID(grdMBFaltaConseguirView, False)
+        clsColorearRejilla = New clsEventosBANDEDGRID(grdObjMBSuperView, False)
         '-------------------------Representantes--------------------------------
-        clsColorearRejilla = New Auxiliares.clsEventosBANDEDGRID(grdRepresView, False)
+        clsColorearRejilla = New clsEventosBANDEDGRID(grdRepresView, False)
         '-------------------------Presupuestos--------------------------------
-        clsColorearRejilla = New Auxiliares.clsEventosBANDEDGRID(grdPresupuestosView, False)
+        clsColorearRejilla = New clsEventosBANDEDGRID(grdPresupuestosView, False)
         ' The summary loads last, but it only writes the four text boxes. It does not rely on the
         ' grid setup above.
         CargarResumen()

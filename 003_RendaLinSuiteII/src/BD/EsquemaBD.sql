@@ -3913,7 +3913,7 @@ CREATE TABLE [dbo].[InformesNew](
 [sDescripcion] nvarchar(max),
 [sGrupo] nvarchar(255),
 [sNombreReport] nvarchar(255),
-[sSql] nvarchar(255),
+[sSql] nvarchar(max),
 [sTodoEnteroXml] ntext) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[Inventario](
