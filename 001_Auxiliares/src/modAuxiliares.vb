@@ -29,7 +29,7 @@ Imports DevExpress.DXperience.Demos
 ''' Members of a module are shared across the whole application, so each object below exists once
 ''' and every form uses the same instance.
 ''' </summary>
-Module modAuxiliares
+Public Module modAuxiliares
 
 
     ''' <summary>
