@@ -23,5 +23,5 @@ Partial Class ctlMapaNEW
     End Sub
 
     Friend WithEvents MapControl As DevExpress.XtraMap.MapControl
-    Friend WithEvents AccordionControl1 As DevExpress.XtraBars.Navigation.AccordionControl
+    Public WithEvents AccordionControl1 As DevExpress.XtraBars.Navigation.AccordionControl
 End Class

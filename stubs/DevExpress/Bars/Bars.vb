@@ -114,7 +114,7 @@ Namespace DevExpress.XtraBars.Ribbon
         Public Property ShowScrollBar As Gallery.ShowScrollBar
         Public Property ShowGroupCaption As Boolean = True
         Public Property ShowItemText As Boolean
-        Public Property ItemImageLayout As Drawing.ImageLayoutMode
+        Public Property ItemImageLayout As Utils.Drawing.ImageLayoutMode
         Public Property ItemImageLocation As Locations
         Public Property ItemImagePadding As Skins.SkinPaddingEdges
         Public Property ItemTextPadding As Skins.SkinPaddingEdges

@@ -86,12 +86,6 @@ Namespace DevExpress.XtraBars.Docking2010.Views.Tabbed
                                         End Sub
             AddHandler btnCerrar.Click, Sub() If tabs.SelectedTab IsNot Nothing Then CType(tabs.SelectedTab.Tag, Form).Close()
         End Sub
-        ' Documentos abiertos: los hijos MDI del formulario, en el orden de sus pestañas
-        Public ReadOnly Property Documentos As Form()
-            Get
-                Return tabs.TabPages.Cast(Of TabPage).Select(Function(t) CType(t.Tag, Form)).ToArray()
-            End Get
-        End Property
         Friend Overrides Sub Enganchar(ByVal frm As Form)
             MyBase.Enganchar(frm)
             ' Las pestañas quedan bajo las demás barras de arriba (se acoplan después que ellas)

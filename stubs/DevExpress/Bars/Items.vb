@@ -10,18 +10,6 @@ Namespace DevExpress.XtraBars
         OnlyInCustomizing
         OnlyInRuntime
     End Enum
-    Public Enum BarItemPaintStyle
-        Standard
-        Caption
-        CaptionInMenu
-        CaptionGlyph
-    End Enum
-    Public Enum BarButtonStyle
-        [Default]
-        Check
-        DropDown
-        CheckDropDown
-    End Enum
 
     Public Class ItemClickEventArgs
         Inherits EventArgs
@@ -45,19 +33,10 @@ Namespace DevExpress.XtraBars
         Private sCaption As String = "", eVisibilidad As BarItemVisibility, bEnabled As Boolean = True
         Private ReadOnly lstVistas As New List(Of Object)
         Public Property Name As String = ""
-        Public Property Tag As Object
         Public Property Id As Integer
-        Public Property Hint As String = ""
-        Public Property Description As String = ""
-        Public Property SuperTip As SuperToolTip
-        Public Property PaintStyle As BarItemPaintStyle
-        Public Property Manager As BarManager
         Public ReadOnly Property ImageOptions As New BarItemImageOptions
         Public ReadOnly Property ItemAppearance As New StateAppearances
-        Public ReadOnly Property Appearance As New AppearanceObject
         Public Event ItemClick As ItemClickEventHandler
-        Public Event ItemPress As ItemClickEventHandler
-        Friend Event Cambiado As EventHandler
         Public Property Caption As String
             Get
                 Return sCaption
@@ -82,7 +61,7 @@ Namespace DevExpress.XtraBars
                 eVisibilidad = value : Refrescar()
             End Set
         End Property
-        Public ReadOnly Property Visible As Boolean
+        Friend ReadOnly Property EsVisible As Boolean
             Get
                 Return eVisibilidad = BarItemVisibility.Always OrElse eVisibilidad = BarItemVisibility.OnlyInRuntime
             End Get
@@ -93,10 +72,7 @@ Namespace DevExpress.XtraBars
         End Sub
         Friend Overridable Sub Clic(ByVal link As BarItemLink)
             If Not bEnabled Then Return
-            Dim e As New ItemClickEventArgs(Me, link)
-            RaiseEvent ItemPress(Me, e)
-            RaiseEvent ItemClick(Me, e)
-            If Manager IsNot Nothing Then Manager.AvisarClic(Me, e)
+            RaiseEvent ItemClick(Me, New ItemClickEventArgs(Me, link))
         End Sub
         ' Vistas: un control para cinta/barra de estado y una entrada para menús
         Friend Function CrearControl(ByVal link As BarItemLink) As Control
@@ -129,41 +105,21 @@ Namespace DevExpress.XtraBars
         Protected Overridable Sub AplicarA(ByVal vista As Object)
             If TypeOf vista Is Control Then
                 Dim c = CType(vista, Control)
-                c.Text = sCaption : c.Enabled = bEnabled : c.Visible = Visible
+                c.Text = sCaption : c.Enabled = bEnabled : c.Visible = EsVisible
             Else
                 Dim t = CType(vista, ToolStripItem)
-                t.Text = sCaption : t.Enabled = bEnabled : t.Visible = Visible
+                t.Text = sCaption : t.Enabled = bEnabled : t.Visible = EsVisible
             End If
         End Sub
         Protected Sub Refrescar()
             For Each v In lstVistas.ToArray()
                 AplicarA(v)
             Next
-            RaiseEvent Cambiado(Me, EventArgs.Empty)
         End Sub
     End Class
 
     Partial Public Class BarButtonItem
         Inherits BarItem
-        Public Property ButtonStyle As BarButtonStyle
-        Public Property ActAsDropDown As Boolean
-        Public Property DropDownControl As PopupMenu
-        Public Property DropDownEnabled As Boolean = True
-        Public Property Down As Boolean
-        Public Sub New()
-        End Sub
-        Public Sub New(ByVal manager As BarManager, ByVal caption As String)
-            Me.Manager = manager : Me.Caption = caption
-            If manager IsNot Nothing Then manager.Items.Add(Me)
-        End Sub
-        Friend Overrides Sub Clic(ByVal link As BarItemLink)
-            If ActAsDropDown AndAlso DropDownControl IsNot Nothing Then
-                DropDownControl.ShowPopup(Cursor.Position)
-                Return
-            End If
-            If ButtonStyle = BarButtonStyle.Check OrElse ButtonStyle = BarButtonStyle.CheckDropDown Then Down = Not Down
-            MyBase.Clic(link)
-        End Sub
     End Class
 
     Partial Public Class BarCheckItem
@@ -197,21 +153,11 @@ Namespace DevExpress.XtraBars
         End Sub
     End Class
 
-    Partial Public Class BarStaticItem
-        Inherits BarItem
-        Protected Overrides Function NuevoControl(ByVal link As BarItemLink) As Control
-            Return New Label With {.AutoSize = True, .Margin = New Padding(3, 6, 3, 3), .Name = Name}
-        End Function
-    End Class
-
     ' Elemento con editor: guarda EditValue; una barra de progreso si el editor es RepositoryItemProgressBar
     Partial Public Class BarEditItem
         Inherits BarItem
         Private oValor As Object
         Public Property Edit As XtraEditors.Repository.RepositoryItem
-        Public Property EditWidth As Integer = 150
-        Public Property EditHeight As Integer
-        Public Event EditValueChanged As EventHandler
         Public Property EditValue As Object
             Get
                 Return oValor
@@ -219,7 +165,6 @@ Namespace DevExpress.XtraBars
             Set(value As Object)
                 If Equals(value, oValor) Then Return
                 oValor = value : Refrescar()
-                RaiseEvent EditValueChanged(Me, EventArgs.Empty)
             End Set
         End Property
         Private ReadOnly Property EsProgreso As Boolean
@@ -231,9 +176,9 @@ Namespace DevExpress.XtraBars
             Dim pnl As New FlowLayoutPanel With {.AutoSize = True, .WrapContents = False, .Margin = New Padding(1), .Name = Name}
             pnl.Controls.Add(New Label With {.AutoSize = True, .Margin = New Padding(3, 6, 3, 3)})
             If EsProgreso Then
-                pnl.Controls.Add(New ProgressBar With {.Width = EditWidth, .Height = 18})
+                pnl.Controls.Add(New ProgressBar With {.Width = 150, .Height = 18})
             Else
-                Dim t As New TextBox With {.Width = EditWidth}
+                Dim t As New TextBox With {.Width = 150}
                 AddHandler t.TextChanged, Sub() If t.Focused Then EditValue = t.Text
                 pnl.Controls.Add(t)
             End If
@@ -258,50 +203,11 @@ Namespace DevExpress.XtraBars
         End Sub
     End Class
 
-    ' Submenú: al pulsarlo despliega sus enlaces
     Partial Public Class BarSubItem
         Inherits BarItem
-        Public ReadOnly Property ItemLinks As New BarItemLinkCollection
-        Public ReadOnly Property LinksPersistInfo As New LinksInfo
-        Public Property MenuDrawMode As Integer
-        Public Sub AddItem(ByVal item As BarItem)
-            ItemLinks.Add(item)
-        End Sub
-        Public Sub AddItems(ByVal items As BarItem())
-            For Each i In items
-                ItemLinks.Add(i)
-            Next
-        End Sub
-        Friend Overrides Sub Clic(ByVal link As BarItemLink)
-            If Not Enabled Then Return
-            MyBase.Clic(link)
-            Call PopupMenu.CrearMenu(ItemLinks, LinksPersistInfo).Show(Cursor.Position)
-        End Sub
-        Protected Overrides Function NuevoMenuItem(ByVal link As BarItemLink) As ToolStripItem
-            Dim m As New ToolStripMenuItem With {.Image = ImageOptions.Image, .Name = Name}
-            For Each l In PopupMenu.Enlaces(ItemLinks, LinksPersistInfo)
-                If l.BeginGroup AndAlso m.DropDownItems.Count > 0 Then m.DropDownItems.Add(New ToolStripSeparator)
-                m.DropDownItems.Add(l.Item.CrearMenuItem(l))
-            Next
-            Return m
-        End Function
     End Class
-
-    ' Grupo de botones: sus enlaces en fila
     Partial Public Class BarButtonGroup
         Inherits BarItem
-        Public ReadOnly Property ItemLinks As New BarItemLinkCollection
-        Protected Overrides Function NuevoControl(ByVal link As BarItemLink) As Control
-            Dim pnl As New FlowLayoutPanel With {.AutoSize = True, .WrapContents = False, .Margin = New Padding(1), .Name = Name}
-            For Each l In ItemLinks
-                pnl.Controls.Add(l.Item.CrearControl(l))
-            Next
-            Return pnl
-        End Function
-        Protected Overrides Sub AplicarA(ByVal vista As Object)
-            MyBase.AplicarA(vista)
-            If TypeOf vista Is FlowLayoutPanel Then CType(vista, Control).Text = ""
-        End Sub
     End Class
 
     ' Galerías de aspectos: botones que guardan lo elegido
@@ -325,16 +231,6 @@ Namespace DevExpress.XtraBars
         Public Sub New(ByVal item As BarItem, Optional ByVal beginGroup As Boolean = False)
             Me.Item = item : Me.BeginGroup = beginGroup
         End Sub
-        Public ReadOnly Property Caption As String
-            Get
-                Return Item.Caption
-            End Get
-        End Property
-        Public ReadOnly Property Visible As Boolean
-            Get
-                Return Item.Visible
-            End Get
-        End Property
     End Class
 
     Public Class BarItemLinkCollection
@@ -347,11 +243,6 @@ Namespace DevExpress.XtraBars
             Add(l)
             Return l
         End Function
-        Public Overloads Sub AddRange(ByVal items As BarItem())
-            For Each i In items
-                Add(i)
-            Next
-        End Sub
     End Class
 
     Public Class LinkPersistInfo
@@ -379,10 +270,6 @@ Namespace DevExpress.XtraBars
         Public ReadOnly Property Items As New BarItems
         Public ReadOnly Property DockControls As New DXCollection(Of BarDockControl)
         Public Property MaxItemId As Integer
-        Public Event ItemClick As ItemClickEventHandler
-        Friend Sub AvisarClic(ByVal item As BarItem, ByVal e As ItemClickEventArgs)
-            RaiseEvent ItemClick(item, e)
-        End Sub
     End Class
 
     Partial Public Class BarDockControl
@@ -399,60 +286,20 @@ Namespace DevExpress.XtraBars
         Implements ISupportInitialize
         Public Property Name As String = ""
         Public Property Manager As BarManager
-        Public Property Ribbon As Ribbon.RibbonControl
-        Public ReadOnly Property ItemLinks As New BarItemLinkCollection
         Public ReadOnly Property LinksPersistInfo As New LinksInfo
-        Public Event BeforePopup As CancelEventHandler
-        Public Event Popup As EventHandler
-        Public Event CloseUp As EventHandler
-        Private cmsActual As ContextMenuStrip
         Public Sub New()
         End Sub
         Public Sub New(ByVal contenedor As IContainer)
             If contenedor IsNot Nothing Then contenedor.Add(Me)
         End Sub
-        Public Sub AddItem(ByVal item As BarItem)
-            ItemLinks.Add(item)
-        End Sub
-        Public Sub AddItems(ByVal items As BarItem())
-            ItemLinks.AddRange(items)
-        End Sub
-        Public Sub ClearLinks()
-            ItemLinks.Clear() : LinksPersistInfo.Clear()
-        End Sub
-        Public ReadOnly Property Visible As Boolean
-            Get
-                Return cmsActual IsNot Nothing AndAlso cmsActual.Visible
-            End Get
-        End Property
-        Friend Shared Function Enlaces(ByVal links As BarItemLinkCollection, ByVal info As LinksInfo) As List(Of BarItemLink)
-            Dim lst = links.ToList()
-            lst.AddRange(info.Where(Function(i) i.Item IsNot Nothing).Select(Function(i) New BarItemLink(i.Item, i.BeginGroup)))
-            Return lst
-        End Function
-        Friend Shared Function CrearMenu(ByVal links As BarItemLinkCollection, ByVal info As LinksInfo) As ContextMenuStrip
-            Dim cms As New ContextMenuStrip
-            For Each l In Enlaces(links, info)
-                If l.BeginGroup AndAlso cms.Items.Count > 0 Then cms.Items.Add(New ToolStripSeparator)
-                cms.Items.Add(l.Item.CrearMenuItem(l))
-            Next
-            Return cms
-        End Function
         Public Sub ShowPopup(ByVal punto As Point)
-            Dim e As New CancelEventArgs
-            RaiseEvent BeforePopup(Me, e)
-            If e.Cancel Then Return
-            HidePopup()
-            cmsActual = CrearMenu(ItemLinks, LinksPersistInfo)
-            AddHandler cmsActual.Closed, Sub() RaiseEvent CloseUp(Me, EventArgs.Empty)
-            cmsActual.Show(punto)
-            RaiseEvent Popup(Me, EventArgs.Empty)
-        End Sub
-        Public Sub ShowPopup(ByVal manager As BarManager, ByVal punto As Point)
-            ShowPopup(punto)
-        End Sub
-        Public Sub HidePopup()
-            If cmsActual IsNot Nothing AndAlso cmsActual.Visible Then cmsActual.Close()
+            Dim cms As New ContextMenuStrip
+            For Each i In LinksPersistInfo.Where(Function(x) x.Item IsNot Nothing)
+                If i.BeginGroup AndAlso cms.Items.Count > 0 Then cms.Items.Add(New ToolStripSeparator)
+                cms.Items.Add(i.Item.CrearMenuItem(New BarItemLink(i.Item, i.BeginGroup)))
+            Next
+            AddHandler cms.Closed, Sub() cms.BeginInvoke(New MethodInvoker(AddressOf cms.Dispose))
+            cms.Show(punto)
         End Sub
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub

@@ -46,8 +46,8 @@ Namespace DevExpress.XtraBars.Navigation
 
     ' Elemento de una categoría de TileNavPane: se despliega al pulsar la categoría
     Partial Public Class TileNavItem
-        Inherits NavElement
-        Public ReadOnly Property Tile As New TileNavTile
+        Inherits TileNavElement
+        Public ReadOnly Property TileImageOptions As New NavElementImageOptions
     End Class
     Public Class TileNavItemCollection
         Inherits DXCollection(Of TileNavItem)

@@ -68,6 +68,7 @@ Namespace DevExpress.XtraBars.Navigation
         Public Property SuperTip As SuperToolTip
         Public Property Alignment As NavButtonAlignment
         Public ReadOnly Property ImageOptions As New NavElementImageOptions
+        Public ReadOnly Property Appearance As New AppearanceObject
         Public ReadOnly Property AppearanceHovered As New AppearanceObject
         Public ReadOnly Property AppearanceSelected As New AppearanceObject
         Public ReadOnly Property AppearanceDisabled As New AppearanceObject
@@ -114,7 +115,6 @@ Namespace DevExpress.XtraBars.Navigation
 
     Partial Public Class NavButton
         Inherits NavElement
-        Public ReadOnly Property Appearance As New AppearanceObject
         Public Property IsMain As Boolean
         Public Property Padding As Padding
     End Class
@@ -122,10 +122,12 @@ Namespace DevExpress.XtraBars.Navigation
     Public Class TileNavTile
         Inherits TileBarItem
     End Class
-    Partial Public Class TileNavCategory
+    Partial Public Class TileNavElement
         Inherits NavElement
-        Public ReadOnly Property Appearance As New AppearanceObject
         Public ReadOnly Property Tile As New TileNavTile
+    End Class
+    Partial Public Class TileNavCategory
+        Inherits TileNavElement
     End Class
 
     Public Class NavElementCollection
@@ -158,7 +160,7 @@ Namespace DevExpress.XtraBars.Navigation
                 If Not el.Visible Then Continue For
                 Dim btn As New Button With {.Text = el.Caption, .AutoSize = True, .Enabled = el.Enabled, .Image = el.ImageOptions.Image, .FlatStyle = FlatStyle.Flat,
                     .TextImageRelation = TextImageRelation.ImageBeforeText, .Dock = If(el.Alignment = NavButtonAlignment.Right OrElse el.Alignment = NavButtonAlignment.Opposite, DockStyle.Right, DockStyle.Left)}
-                If TypeOf el Is NavButton Then CType(el, NavButton).Appearance.AplicarA(btn)
+                el.Appearance.AplicarA(btn)
                 btn.FlatAppearance.BorderSize = 0
                 AddHandler btn.Click, Sub() Pulsar(b, btn)
                 Controls.Add(btn)
@@ -206,7 +208,7 @@ Namespace DevExpress.XtraBars.Navigation
         Public Property Style As ElementStyle
         Public Property ContentContainer As AccordionContentContainer
         Public Property Hint As String = ""
-        Public ReadOnly Property Appearance As New StateAppearances
+        Public Shadows ReadOnly Property Appearance As New StateAppearances
         Public ReadOnly Property Elements As New AccordionControlElementCollection
         Public Sub New()
             AddHandler Elements.CollectionChanged, Sub() OnCambio()
@@ -327,6 +329,16 @@ Namespace DevExpress.XtraBars.Navigation
         Inherits NavigationPageBase
         Public ReadOnly Property Properties As New PageProperties
         Public Property ItemShowMode As ItemShowMode
+        Private bPageVisible As Boolean = True
+        Public Property PageVisible As Boolean
+            Get
+                Return bPageVisible
+            End Get
+            Set(value As Boolean)
+                bPageVisible = value
+                If TypeOf Parent Is NavigationFrame Then CType(Parent, NavigationFrame).RefrescarCabecera()
+            End Set
+        End Property
     End Class
 
     Public Class NavigationPageCollection
@@ -428,6 +440,7 @@ Namespace DevExpress.XtraBars.Navigation
             cabecera.Controls.Clear()
             For Each p In Pages
                 Dim pg = p
+                If TypeOf p Is TabNavigationPage AndAlso Not CType(p, TabNavigationPage).PageVisible Then Continue For
                 Dim b As New Button With {.Text = If(p.Caption <> "", p.Caption, p.Text), .AutoSize = True, .FlatStyle = FlatStyle.Flat, .Image = p.ImageOptions.Image,
                     .TextImageRelation = TextImageRelation.ImageBeforeText, .Font = New Font(Font, If(p Is SelectedPage, FontStyle.Bold, FontStyle.Regular))}
                 AddHandler b.Click, Sub() SelectedPage = pg

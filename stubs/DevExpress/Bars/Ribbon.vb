@@ -4,23 +4,6 @@ Imports System.ComponentModel
 Imports DevExpress.Utils
 
 Namespace DevExpress.XtraBars.Ribbon
-    Public Enum RibbonControlStyle
-        [Default]
-        Office2007
-        Office2010
-        Office2013
-        Office2019
-        MacOffice
-        TabletOffice
-        OfficeUniversal
-    End Enum
-    Public Enum RibbonQuickAccessToolbarLocation
-        [Default]
-        Above
-        Below
-        Hidden
-    End Enum
-
     ' Parte de la cinta que avisa de sus cambios a quien la contiene
     Public Class RibbonElemento
         Inherits Component
@@ -62,13 +45,8 @@ Namespace DevExpress.XtraBars.Ribbon
     Partial Public Class RibbonPageGroup
         Inherits RibbonElemento
         Public ReadOnly Property ItemLinks As New BarItemLinkCollection
-        Public Property AllowTextClipping As Boolean = True
-        Public Property ShowCaptionButton As Boolean = True
         Public Sub New()
             AddHandler ItemLinks.CollectionChanged, Sub() OnCambio()
-        End Sub
-        Public Sub New(ByVal texto As String)
-            Me.New() : Text = texto
         End Sub
     End Class
 
@@ -77,9 +55,6 @@ Namespace DevExpress.XtraBars.Ribbon
         Public ReadOnly Property Groups As New DXCollection(Of RibbonPageGroup)
         Public Sub New()
             Vigilar(Groups, Sub() OnCambio())
-        End Sub
-        Public Sub New(ByVal texto As String)
-            Me.New() : Text = texto
         End Sub
     End Class
 
@@ -96,30 +71,16 @@ Namespace DevExpress.XtraBars.Ribbon
         Public ReadOnly Property Items As New RibbonBarItems
         Public ReadOnly Property Pages As New DXCollection(Of RibbonPage)
         Public Property ApplicationButtonDropDownControl As Object
-        Public Property ApplicationButtonText As String
         Public Property AllowGlyphSkinning As Boolean
-        Public Property RibbonStyle As RibbonControlStyle
-        Public Property ToolbarLocation As RibbonQuickAccessToolbarLocation
-        Public Property ShowApplicationButton As DefaultBoolean
-        Public Property StatusBar As RibbonStatusBar
-        Public Property MaxItemId As Integer
-        Public Event SelectedPageChanged As EventHandler
         Public Sub New()
             Dock = DockStyle.Top
             Controls.Add(tabs) : Controls.Add(btnApp)
-            AddHandler Items.CollectionChanged, Sub()
-                                                    For Each i In Items
-                                                        If i.Manager Is Nothing Then i.Manager = Manager
-                                                    Next
-                                                End Sub
             RibbonElemento.Vigilar(Pages, Sub() Reconstruir())
             AddHandler btnApp.Click, Sub() MostrarMenuAplicacion()
-            AddHandler tabs.SelectedIndexChanged, Sub() If nBloqueo = 0 Then RaiseEvent SelectedPageChanged(Me, EventArgs.Empty)
             AddHandler tabs.MouseClick, Sub() If bMinimizada Then Minimized = False
             AddHandler tabs.MouseDoubleClick, Sub() Minimized = Not bMinimizada
             Ajustar()
         End Sub
-        Public ReadOnly Property Manager As New BarManager
         Public Property Minimized As Boolean
             Get
                 Return bMinimizada
@@ -129,7 +90,7 @@ Namespace DevExpress.XtraBars.Ribbon
             End Set
         End Property
         Private Sub Ajustar()
-            Height = If(bMinimizada, 26, 140)
+            Height = If(bMinimizada, 26, 156)
         End Sub
         Public Property SelectedPage As RibbonPage
             Get
@@ -150,7 +111,7 @@ Namespace DevExpress.XtraBars.Ribbon
         End Sub
         ' Vuelve a crear pestañas, grupos y botones a partir de Pages
         Friend Sub Reconstruir()
-            If nBloqueo > 0 Then bPendiente = True : Return
+            If nBloqueo > 0 OrElse Not IsHandleCreated Then bPendiente = True : Return
             bPendiente = False
             nBloqueo += 1
             Dim sel = SelectedPage
@@ -181,6 +142,10 @@ Namespace DevExpress.XtraBars.Ribbon
             tabs.ResumeLayout()
             If sel IsNot Nothing Then SelectedPage = sel
             nBloqueo -= 1
+        End Sub
+        Protected Overrides Sub OnHandleCreated(ByVal e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            If bPendiente Then Reconstruir()
         End Sub
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
             nBloqueo += 1

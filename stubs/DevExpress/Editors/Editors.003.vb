@@ -96,8 +96,7 @@ Namespace DevExpress.XtraEditors
         End Sub
         Protected Overrides Function LeerTexto(ByVal s As String) As Object
             Dim d As Decimal
-            If Decimal.TryParse(s, NumberStyles.Any, CultureInfo.CurrentCulture, d) Then Return Properties.Ajustar(d)
-            Return If(Properties.AllowNullInput = DefaultBoolean.True, Nothing, CObj(0D))
+            Return Properties.Ajustar(If(Decimal.TryParse(s, NumberStyles.Any, CultureInfo.CurrentCulture, d), d, 0D))
         End Function
         Public Property Value As Decimal
             Get
@@ -121,10 +120,6 @@ Namespace DevExpress.XtraEditors
                 MyBase.PerformClick(b)
             End If
         End Sub
-    End Class
-
-    Partial Public Class CalcEdit
-        Inherits SpinEdit
     End Class
 
     ' Hora: EditValue es un Date; el texto se lee con la máscara o la hora corta
@@ -151,14 +146,6 @@ Namespace DevExpress.XtraEditors
         Protected Overrides Sub MostrarValor()
             Editor.Text = Properties.GetDisplayText(oValor)
         End Sub
-        Public Property Time As Date
-            Get
-                Return If(TypeOf oValor Is Date, CDate(oValor), Date.MinValue)
-            End Get
-            Set(value As Date)
-                EditValue = value
-            End Set
-        End Property
     End Class
 
     ' Color: el botón abre el ColorDialog de Windows Forms
@@ -349,14 +336,10 @@ Namespace DevExpress.XtraEditors
         Public ReadOnly Property Panel1 As New SplitGroupPanel
         Public ReadOnly Property Panel2 As New SplitGroupPanel
         Public Property FixedPanel As SplitFixedPanel
-        Public Event SplitterPositionChanged As EventHandler
         Public Sub New()
             Panel2.Dock = DockStyle.Fill
             Controls.Add(Panel2) : Controls.Add(barra) : Controls.Add(Panel1)
-            AddHandler barra.SplitterMoved, Sub()
-                                                nPos = If(bHorizontal, Panel1.Width, Panel1.Height)
-                                                RaiseEvent SplitterPositionChanged(Me, EventArgs.Empty)
-                                            End Sub
+            AddHandler barra.SplitterMoved, Sub() nPos = If(bHorizontal, Panel1.Width, Panel1.Height)
             Colocar()
         End Sub
         Private Sub Colocar()
@@ -392,14 +375,6 @@ Namespace DevExpress.XtraEditors
                 eVisible = value : Colocar()
             End Set
         End Property
-        Public Property Collapsed As Boolean
-            Get
-                Return eVisible <> SplitPanelVisibility.Both
-            End Get
-            Set(value As Boolean)
-                PanelVisibility = If(value, If(FixedPanel = SplitFixedPanel.Panel2, SplitPanelVisibility.Panel1, SplitPanelVisibility.Panel2), SplitPanelVisibility.Both)
-            End Set
-        End Property
     End Class
 
     Partial Public Class SplitGroupPanel
@@ -410,8 +385,6 @@ Namespace DevExpress.XtraEditors
     Public Class DropDownButton
         Inherits SimpleButton
         Public Property DropDownControl As Object
-        Public Property DropDownArrowStyle As Integer
-        Public Property ShowArrowButton As Boolean = True
         ' El menú enlazado se abre debajo del botón al pulsarlo
         Protected Overrides Sub OnClick(ByVal e As EventArgs)
             MyBase.OnClick(e)
@@ -444,7 +417,6 @@ Namespace DevExpress.XtraEditors
         Public Property Symbology As Object
         Public Property AutoModule As Boolean
         Public Property ShowText As Boolean = True
-        Public Property [Module] As Double = 1
         Public Shadows Property BorderStyle As BorderStyles
     End Class
 
@@ -546,7 +518,20 @@ Namespace DevExpress.XtraEditors
         Public Event ItemPress As TileItemClickEventHandler
         Public Sub New()
             AutoScroll = True
-            AddHandler Groups.CollectionChanged, Sub() Mostrar()
+            AddHandler Groups.CollectionChanged, Sub()
+                                                     For Each g In Groups
+                                                         RemoveHandler g.Items.CollectionChanged, AddressOf AlCambiar
+                                                         AddHandler g.Items.CollectionChanged, AddressOf AlCambiar
+                                                     Next
+                                                     Mostrar()
+                                                 End Sub
+        End Sub
+        Private Sub AlCambiar(ByVal sender As Object, ByVal e As EventArgs)
+            Mostrar()
+        End Sub
+        Protected Overrides Sub OnCreateControl()
+            MyBase.OnCreateControl()
+            Mostrar()
         End Sub
         ' Un botón por elemento visible de cada grupo
         Public Sub Mostrar()

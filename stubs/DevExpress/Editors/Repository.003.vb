@@ -163,10 +163,7 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property Increment As Decimal = 1D
         Public Property MinValue As Decimal
         Public Property MaxValue As Decimal
-        Public Property IsFloatValue As Boolean = True
-        Public Property AllowNullInput As DefaultBoolean = DefaultBoolean.Default
         Public Function Ajustar(ByVal d As Decimal) As Decimal
-            If Not IsFloatValue Then d = Math.Round(d)
             If MaxValue > MinValue Then d = Math.Max(MinValue, Math.Min(MaxValue, d))
             Return d
         End Function
@@ -175,10 +172,6 @@ Namespace DevExpress.XtraEditors.Repository
                 Return "SpinEdit"
             End Get
         End Property
-    End Class
-
-    Partial Public Class RepositoryItemCalcEdit
-        Inherits RepositoryItemSpinEdit
     End Class
 
     Partial Public Class RepositoryItemTimeEdit

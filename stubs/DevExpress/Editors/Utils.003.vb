@@ -1,6 +1,7 @@
 ' Stand-in for DevExpress (area Editors): what part 003 adds from DevExpress.Utils (Html, VisualEffects, DragDrop, Behaviors,
 ' tool tips, svg collections, auto scroll), Data.Filtering, XtraTab, XtraWaitForm, XtraSplashScreen, DirectXForm and the demo bases.
 Imports System.ComponentModel
+Imports System.Text.RegularExpressions
 Imports DevExpress.Utils
 Imports DevExpress.Utils.Html
 
@@ -32,7 +33,6 @@ Namespace DevExpress.Utils.Html
         Private ReadOnly dicHijos As New Dictionary(Of String, DxHtmlElement)
         Public ReadOnly Property Id As String
         Public Property Hidden As Boolean
-        Public Property InnerText As String = ""
         Public ReadOnly Property Style As New CssStyle
         Public Sub New(ByVal sId As String)
             Id = sId
@@ -119,16 +119,6 @@ Namespace DevExpress.Utils.Menu
             AddHandler t.Click, Sub() OnClick()
             Return t
         End Function
-    End Class
-    Public Class DXMenuCheckItem
-        Inherits DXMenuItem
-        Public Property Checked As Boolean
-        Public Event CheckedChanged As EventHandler
-        Public Overrides Sub OnClick()
-            Checked = Not Checked
-            RaiseEvent CheckedChanged(Me, EventArgs.Empty)
-            MyBase.OnClick()
-        End Sub
     End Class
     Public Class DXMenuItemCollection
         Inherits DXCollection(Of DXMenuItem)
@@ -237,8 +227,6 @@ Namespace DevExpress.LookAndFeel
             Name = sNombre
         End Sub
         Public Shared ReadOnly Property WXI As New SkinStyle("WXI")
-        Public Shared ReadOnly Property Basic As New SkinStyle("Basic")
-        Public Shared ReadOnly Property Bezier As New SkinStyle("The Bezier")
         Public Overrides Function ToString() As String
             Return Name
         End Function
@@ -254,11 +242,6 @@ Namespace DevExpress.ExpressApp
     Public Enum FrameworkSettingsCompatibilityMode
         Latest
         v17_2
-        v18_1
-        v18_2
-        v19_1
-        v19_2
-        v20_1
     End Enum
     Public Class FrameworkSettings
         Public Shared Property DefaultSettingsCompatibilityMode As FrameworkSettingsCompatibilityMode
@@ -385,13 +368,7 @@ Namespace DevExpress.Utils
         Inherits Component
         Private ReadOnly tip As New ToolTip
         Private oUltimo As Object
-        Public Property AllowHtmlText As Boolean
-        Public Property ToolTipType As Integer
-        Public Property InitialDelay As Integer = 500
         Public Property AutoPopDelay As Integer = 5000
-        Public Property Rounded As Boolean
-        Public Property ShowBeak As Boolean
-        Public ReadOnly Property Appearance As New AppearanceObject
         Public Event GetActiveObjectInfo As ToolTipControllerGetActiveObjectInfoEventHandler
         Public Sub New()
         End Sub
@@ -539,12 +516,6 @@ Namespace DevExpress.Utils.DragDrop
         Copy
         All
     End Enum
-    Public Enum InsertType
-        None
-        Before
-        After
-        AsChild
-    End Enum
 
     Public Class DragDropEventArgs
         Inherits EventArgs
@@ -553,32 +524,20 @@ Namespace DevExpress.Utils.DragDrop
         Public Property Data As Object
         Public Property Location As Point
         Public Property Action As DragDropActions = DragDropActions.Move
-        Public Property InsertType As InsertType
         Public Property Handled As Boolean
-        Public Property KeyState As Keys
-    End Class
-    Public Class DragOverEventArgs
-        Inherits DragDropEventArgs
-        Public Property Cursor As Cursor
     End Class
     Public Class DragEnterEventArgs
-        Inherits DragDropEventArgs
-    End Class
-    Public Class DragLeaveEventArgs
         Inherits DragDropEventArgs
     End Class
     Public Class BeginDragDropEventArgs
         Inherits DragDropEventArgs
         Public Property Cancel As Boolean
-        Public Property PreviewImage As Image
     End Class
     Public Class EndDragDropEventArgs
         Inherits DragDropEventArgs
     End Class
     Public Delegate Sub DragDropEventHandler(ByVal sender As Object, ByVal e As DragDropEventArgs)
-    Public Delegate Sub DragOverEventHandler(ByVal sender As Object, ByVal e As DragOverEventArgs)
     Public Delegate Sub DragEnterEventHandler(ByVal sender As Object, ByVal e As DragEnterEventArgs)
-    Public Delegate Sub DragLeaveEventHandler(ByVal sender As Object, ByVal e As DragLeaveEventArgs)
     Public Delegate Sub BeginDragDropEventHandler(ByVal sender As Object, ByVal e As BeginDragDropEventArgs)
     Public Delegate Sub EndDragDropEventHandler(ByVal sender As Object, ByVal e As EndDragDropEventArgs)
 
@@ -587,8 +546,6 @@ Namespace DevExpress.Utils.DragDrop
         Inherits Component
         Public Event BeginDragDrop As BeginDragDropEventHandler
         Public Event DragEnter As DragEnterEventHandler
-        Public Event DragOver As DragOverEventHandler
-        Public Event DragLeave As DragLeaveEventHandler
         Public Event DragDrop As DragDropEventHandler
         Public Event EndDragDrop As EndDragDropEventHandler
         Public Sub New()
@@ -600,8 +557,6 @@ Namespace DevExpress.Utils.DragDrop
             Select Case fase
                 Case 0 : RaiseEvent BeginDragDrop(Me, CType(e, BeginDragDropEventArgs))
                 Case 1 : RaiseEvent DragEnter(Me, CType(e, DragEnterEventArgs))
-                Case 2 : RaiseEvent DragOver(Me, CType(e, DragOverEventArgs))
-                Case 3 : RaiseEvent DragLeave(Me, CType(e, DragLeaveEventArgs))
                 Case 4 : RaiseEvent DragDrop(Me, e)
                 Case 5 : RaiseEvent EndDragDrop(Me, CType(e, EndDragDropEventArgs))
             End Select
@@ -629,12 +584,13 @@ Namespace DevExpress.Utils.DragDrop
                 If p IsNot Nothing Then ctl = TryCast(p.GetValue(destino), Control)
             End If
             If ctl Is Nothing OrElse Eventos Is Nothing Then Return
+            ctl = If(ctl.Controls.OfType(Of DataGridView).FirstOrDefault(), ctl)
             ctl.AllowDrop = AllowDrop
             Dim pOrigen As Point? = Nothing
             AddHandler ctl.MouseDown, Sub(s, e) pOrigen = If(e.Button = MouseButtons.Left AndAlso AllowDrag, e.Location, CType(Nothing, Point?))
             AddHandler ctl.MouseMove, Sub(s, e)
                                           If pOrigen Is Nothing OrElse Math.Abs(e.X - pOrigen.Value.X) + Math.Abs(e.Y - pOrigen.Value.Y) < 6 Then Return
-                                          Dim b As New BeginDragDropEventArgs With {.Source = destino, .Location = pOrigen.Value}
+                                          Dim b As New BeginDragDropEventArgs With {.Source = destino, .Location = ctl.PointToScreen(pOrigen.Value)}
                                           pOrigen = Nothing
                                           Eventos.Avisar(0, b)
                                           If b.Cancel Then Return
@@ -642,12 +598,11 @@ Namespace DevExpress.Utils.DragDrop
                                           Eventos.Avisar(5, New EndDragDropEventArgs With {.Source = destino, .Data = b.Data, .Action = If(r = DragDropEffects.None, DragDropActions.None, DragDropActions.Move)})
                                       End Sub
             AddHandler ctl.DragEnter, Sub(s, e) Fase(1, New DragEnterEventArgs, ctl, destino, e)
-            AddHandler ctl.DragOver, Sub(s, e) Fase(2, New DragOverEventArgs, ctl, destino, e)
-            AddHandler ctl.DragLeave, Sub() Eventos.Avisar(3, New DragLeaveEventArgs With {.Target = destino})
+            AddHandler ctl.DragOver, Sub(s, e) Fase(2, New DragDropEventArgs, ctl, destino, e)
             AddHandler ctl.DragDrop, Sub(s, e) Fase(4, New DragDropEventArgs, ctl, destino, e)
         End Sub
         Private Sub Fase(ByVal n As Integer, ByVal a As DragDropEventArgs, ByVal ctl As Control, ByVal destino As Object, ByVal e As DragEventArgs)
-            a.Target = destino : a.Location = ctl.PointToClient(New Point(e.X, e.Y)) : a.KeyState = CType(e.KeyState, Keys)
+            a.Target = destino : a.Location = New Point(e.X, e.Y)
             a.Data = e.Data.GetData(GetType(DragDropBehavior).FullName)
             Eventos.Avisar(n, a)
             e.Effect = If(a.Action = DragDropActions.None, DragDropEffects.None, If(a.Action = DragDropActions.Copy, DragDropEffects.Copy, DragDropEffects.Move))
@@ -711,11 +666,6 @@ Namespace DevExpress.XtraEditors
         Public Sub New(ByVal contenedor As IContainer)
             If contenedor IsNot Nothing Then contenedor.Add(Me)
         End Sub
-        Public ReadOnly Property IsVisible As Boolean
-            Get
-                Return bVisible
-            End Get
-        End Property
         Public Sub Show(ByVal owner As Control, ByVal r As Rectangle)
             Bounds = r : bVisible = True
             RaiseEvent ElementLoad(Me, New DxHtmlElementEventArgs(oRaiz))
@@ -736,16 +686,9 @@ Namespace DevExpress.XtraEditors
     ' Ventana que muestra los controles que se le añaden, con una plantilla html guardada
     Partial Public Class DirectXForm
         Inherits XtraForm
-        Private ReadOnly oRaiz As New DxHtmlElement("")
         Public ReadOnly Property HtmlTemplate As New HtmlTemplate
         Public Property HtmlImages As Object
         Public Event HtmlElementMouseClick As DxHtmlElementMouseEventHandler
-        Public Function FindElementById(ByVal sId As String) As DxHtmlElement
-            Return oRaiz.FindElementById(sId)
-        End Function
-        Public Sub PerformElementClick(ByVal sId As String)
-            RaiseEvent HtmlElementMouseClick(Me, New DxHtmlElementMouseEventArgs(FindElementById(sId), New DXMouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
-        End Sub
     End Class
 
     Public Class DemoDirectXForm
@@ -772,7 +715,7 @@ Namespace DevExpress.XtraEditors
         End Sub
     End Class
 
-    ' La lista avisa de cada elemento al pintarse y del clic sobre él
+    ' La lista muestra los campos ${...} de su plantilla y avisa del clic; el elemento pulsado es el de id="${campo}"
     Partial Public Class ListBoxControl
         Private ReadOnly dicElementos As New Dictionary(Of Integer, DxHtmlElement)
         Public ReadOnly Property HtmlTemplates As New HtmlTemplateCollection
@@ -780,13 +723,33 @@ Namespace DevExpress.XtraEditors
         Public Property HtmlImages As Object
         Public Event HtmlElementMouseClick(ByVal sender As Object, ByVal e As ListBoxHtmlElementMouseEventArgs)
         Public Event CustomizeItem(ByVal sender As Object, ByVal e As CustomizeTemplatedItemEventArgs)
+        Public Sub New()
+            FormattingEnabled = True
+        End Sub
+        Private ReadOnly Property Plantilla As String
+            Get
+                Return If(ItemTemplate.Template <> "", ItemTemplate.Template, If(HtmlTemplates.Count > 0, HtmlTemplates(0).Template, ""))
+            End Get
+        End Property
+        Private Function Campo(ByVal it As Object, ByVal sCampo As String) As String
+            Dim pd = If(it Is Nothing, Nothing, TypeDescriptor.GetProperties(it).Find(sCampo, True))
+            Return If(pd Is Nothing, "", Convert.ToString(pd.GetValue(it)))
+        End Function
         Private Function Elemento(ByVal i As Integer) As DxHtmlElement
-            If Not dicElementos.ContainsKey(i) Then dicElementos(i) = New DxHtmlElement("")
+            If Not dicElementos.ContainsKey(i) Then
+                Dim m = Regex.Match(Plantilla, "id=""\$\{(\w+)\}""")
+                dicElementos(i) = New DxHtmlElement(If(m.Success, Campo(Items(i), m.Groups(1).Value), ""))
+            End If
             Return dicElementos(i)
         End Function
-        Protected Overrides Sub OnDrawItem(ByVal e As DrawItemEventArgs)
-            MyBase.OnDrawItem(e)
-            If e.Index >= 0 AndAlso e.Index < Items.Count Then RaiseEvent CustomizeItem(Me, New CustomizeTemplatedItemEventArgs(Elemento(e.Index), e.Index, Items(e.Index)))
+        Protected Overrides Sub OnFormat(ByVal e As ListControlConvertEventArgs)
+            MyBase.OnFormat(e)
+            Dim campos = Regex.Matches(Plantilla, "\$\{(\w+)\}").Cast(Of Match).Select(Function(x) x.Groups(1).Value).Distinct()
+            If DisplayMember = "" AndAlso campos.Any() Then e.Value = String.Join("  ", campos.Select(Function(c) Campo(e.ListItem, c)).Where(Function(x) x <> ""))
+        End Sub
+        Protected Overrides Sub OnDataSourceChanged(ByVal e As EventArgs)
+            dicElementos.Clear()
+            MyBase.OnDataSourceChanged(e)
         End Sub
         Protected Overrides Sub OnMouseClick(ByVal e As MouseEventArgs)
             MyBase.OnMouseClick(e)
@@ -818,12 +781,6 @@ Namespace DevExpress.XtraEditors.Events
 End Namespace
 
 Namespace DevExpress.XtraTab
-    Public Enum TabHeaderLocation
-        Top
-        Bottom
-        Left
-        Right
-    End Enum
     Public Class TabPageChangedEventArgs
         Inherits EventArgs
         Public ReadOnly Property PrevPage As XtraTabPage
@@ -839,19 +796,15 @@ Namespace DevExpress.XtraTab
         Public ReadOnly Property Appearance As New XtraEditors.Controls.PageAppearance
         Public Property PageVisible As Boolean = True
         Public Property ImageOptions As New XtraEditors.Controls.EditorButtonImageOptions
-        Public Property Tooltip As String = ""
     End Class
 
     Partial Public Class XtraTabControl
         Inherits TabControl
         Implements ISupportInitialize
         Private oAnterior As XtraTabPage
-        Public ReadOnly Property AppearancePage As New XtraEditors.Controls.PageAppearance
         Public ReadOnly Property LookAndFeel As New LookAndFeel.UserLookAndFeel
         Public Property BorderStyle As XtraEditors.Controls.BorderStyles
         Public Property BorderStylePage As XtraEditors.Controls.BorderStyles
-        Public Property HeaderLocation As TabHeaderLocation
-        Public Property ShowTabHeader As DefaultBoolean = DefaultBoolean.Default
         Public Event SelectedPageChanged As TabPageChangedEventHandler
         Public Property SelectedTabPage As XtraTabPage
             Get
@@ -958,8 +911,6 @@ Namespace DevExpress.XtraSplashScreen
         Public Sub New()
             FormBorderStyle = FormBorderStyle.None : StartPosition = FormStartPosition.CenterScreen : ShowInTaskbar = False
         End Sub
-        Public Overridable Sub ProcessCommand(ByVal cmd As [Enum], ByVal arg As Object)
-        End Sub
     End Class
 
     Public Class OverlayWindowOptions
@@ -999,11 +950,6 @@ Namespace DevExpress.XtraSplashScreen
     Public Class SplashScreenManager
         Inherits Component
         Private Shared frmAbierto As Form
-        Public Shared ReadOnly Property IsSplashFormVisible As Boolean
-            Get
-                Return frmAbierto IsNot Nothing AndAlso frmAbierto.Visible
-            End Get
-        End Property
         Public Shared Sub ShowForm(ByVal parent As Form, ByVal tipo As Type, Optional ByVal useFadeIn As Boolean = False, Optional ByVal useFadeOut As Boolean = False,
                                    Optional ByVal throwIfOpen As Boolean = False, Optional ByVal bWait As Boolean = True)
             If frmAbierto IsNot Nothing AndAlso Not frmAbierto.IsDisposed Then
@@ -1013,9 +959,6 @@ Namespace DevExpress.XtraSplashScreen
             frmAbierto = CType(Activator.CreateInstance(tipo), Form)
             frmAbierto.Show(parent)
             frmAbierto.Refresh()
-        End Sub
-        Public Shared Sub ShowForm(ByVal tipo As Type)
-            ShowForm(Nothing, tipo)
         End Sub
         Public Shared Sub CloseForm(Optional ByVal throwIfNotOpen As Boolean = False)
             If frmAbierto Is Nothing OrElse frmAbierto.IsDisposed Then
@@ -1036,7 +979,6 @@ End Namespace
 Namespace DevExpress.DXperience.Demos
     Partial Public Class TutorialControlBase
         Inherits XtraEditors.XtraUserControl
-        Public Property TutorialName As String = ""
     End Class
 End Namespace
 

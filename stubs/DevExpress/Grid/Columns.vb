@@ -18,6 +18,12 @@ Namespace DevExpress.XtraGrid.Columns
         Left
         Right
     End Enum
+    Public Enum ColumnFilterPopupMode
+        [Default]
+        Classic
+        Excel
+        Text
+    End Enum
 
     Public Class OptionsColumn
         Public Property AllowEdit As Boolean = True
@@ -54,6 +60,7 @@ Namespace DevExpress.XtraGrid.Columns
         Public Property MaxWidth As Integer
         Public Property Fixed As FixedStyle
         Public Property SortIndex As Integer = -1
+        Public Property SortMode As XtraGrid.ColumnSortMode
         Public ReadOnly Property DisplayFormat As New FormatInfo
         Public ReadOnly Property OptionsColumn As New OptionsColumn
         Public ReadOnly Property OptionsFilter As New OptionsColumnFilter
@@ -156,6 +163,9 @@ Namespace DevExpress.XtraGrid.Columns
         End Property
         Public Sub BestFit()
         End Sub
+        Public Sub UnGroup()
+            GroupIndex = -1
+        End Sub
         Protected Sub OnChanged()
             RaiseEvent Changed(Me, EventArgs.Empty)
             If View IsNot Nothing Then View.ColumnasCambiadas()
@@ -240,6 +250,12 @@ Namespace DevExpress.XtraGrid.Columns
 End Namespace
 
 Namespace DevExpress.XtraGrid
+    Public Enum ColumnSortMode
+        [Default]
+        Value
+        DisplayText
+        Custom
+    End Enum
     ' Total de una columna; la vista calcula SummaryValue sobre sus filas
     Partial Public Class GridSummaryItem
         Private sFormato As String = ""
@@ -266,19 +282,20 @@ Namespace DevExpress.XtraGrid
         End Function
         Public Sub Calcular(ByVal vista As ColumnView)
             If SummaryType = SummaryItemType.None OrElse SummaryType = SummaryItemType.Custom Then Return
-            Dim valores As New List(Of Object)
-            For h = 0 To vista.RowCount - 1
-                valores.Add(vista.GetRowCellValue(h, FieldName))
-            Next
+            SummaryValue = CalcularFilas(vista, Enumerable.Range(0, vista.RowCount))
+        End Sub
+        Friend Function CalcularFilas(ByVal vista As ColumnView, ByVal filas As IEnumerable(Of Integer)) As Object
+            Dim valores = filas.Select(Function(h) vista.GetRowCellValue(h, FieldName)).ToList()
             Dim nums = valores.Where(Function(v) v IsNot Nothing AndAlso Not IsDBNull(v) AndAlso IsNumeric(v)).Select(Function(v) Convert.ToDecimal(v)).ToList()
             Select Case SummaryType
-                Case SummaryItemType.Count : SummaryValue = valores.Count
-                Case SummaryItemType.Sum : SummaryValue = nums.Sum()
-                Case SummaryItemType.Average : SummaryValue = If(nums.Count = 0, 0D, nums.Average())
-                Case SummaryItemType.Min : SummaryValue = If(nums.Count = 0, Nothing, CObj(nums.Min()))
-                Case SummaryItemType.Max : SummaryValue = If(nums.Count = 0, Nothing, CObj(nums.Max()))
+                Case SummaryItemType.Count : Return valores.Count
+                Case SummaryItemType.Sum : Return nums.Sum()
+                Case SummaryItemType.Average : Return If(nums.Count = 0, 0D, nums.Average())
+                Case SummaryItemType.Min : Return If(nums.Count = 0, Nothing, CObj(nums.Min()))
+                Case SummaryItemType.Max : Return If(nums.Count = 0, Nothing, CObj(nums.Max()))
             End Select
-        End Sub
+            Return Nothing
+        End Function
     End Class
 
     Public Class GridColumnSummaryItem
@@ -330,6 +347,9 @@ Namespace DevExpress.XtraGrid.Views.BandedGrid
         Public Sub New(ByVal v As BandedGridView)
             MyBase.New(v)
         End Sub
+        Public Shadows Function AddField(ByVal campo As String) As BandedGridColumn
+            Return CType(MyBase.AddField(campo), BandedGridColumn)
+        End Function
         Default Public Overloads ReadOnly Property Item(ByVal campo As String) As BandedGridColumn
             Get
                 Return TryCast(ColumnByFieldName(campo), BandedGridColumn)
@@ -363,6 +383,7 @@ Namespace DevExpress.XtraGrid.Views.BandedGrid
         Public Property Width As Integer = 75
         Public Property MinWidth As Integer
         Public Property RowCount As Integer = 1
+        Public Property Fixed As Columns.FixedStyle
         Public Property Tag As Object
         Public Property ParentBand As GridBand
         Public Property View As BandedGridView

@@ -56,6 +56,7 @@ Namespace DevExpress.XtraGrid
             AddHandler Tabla.CurrentCellChanged, Sub() If Vista IsNot Nothing AndAlso Tabla.CurrentCell IsNot Nothing Then Vista.FocusedColumn = ColDe(Tabla.CurrentCell.ColumnIndex)
             AddHandler Tabla.CellBeginEdit, Sub(s, e)
                                                 Dim c = ColDe(e.ColumnIndex)
+                                                ValorAnterior = If(Vista Is Nothing OrElse c Is Nothing, Nothing, Vista.GetRowCellValue(e.RowIndex, c))
                                                 e.Cancel = Vista Is Nothing OrElse c Is Nothing OrElse TypeOf c.ColumnEdit Is XtraEditors.Repository.RepositoryItemColorEdit OrElse Not (Vista.OptionsBehavior.Editable AndAlso Not Vista.OptionsBehavior.ReadOnly AndAlso c.OptionsColumn.AllowEdit AndAlso Not c.OptionsColumn.ReadOnly) OrElse Not Vista.AvisarEditor()
                                             End Sub
             AddHandler Tabla.CellDoubleClick, Sub(s, e)

@@ -1,6 +1,7 @@
 ' Stand-in for DevExpress (area Grid): DevExpress.XtraGrid.Views.Tile (TileView), with TileViewColumn.
 ' A tile view is a column view: GridControl lists its rows as it does a grid's; a click on a row raises the tile events.
 Imports DevExpress.Utils
+Imports DevExpress.Utils.Html
 Imports DevExpress.XtraGrid.Columns
 
 Namespace DevExpress.XtraGrid.Columns
@@ -21,6 +22,8 @@ Namespace DevExpress.XtraGrid.Views.Tile
         Border
         Content
         UseTemplate
+        UseFocusBorderColor
+        Fill
     End Enum
 
     Public Class TileViewOptionsTiles
@@ -82,22 +85,35 @@ Namespace DevExpress.XtraGrid.Views.Tile
         Inherits EventArgs
         Public ReadOnly Property RowHandle As Integer
         Public ReadOnly Property Item As TileViewItem
-        Public Property HtmlElement As Object
-        Public Sub New(ByVal it As TileViewItem, ByVal elemento As Object)
+        Public Property HtmlElement As DxHtmlElement
+        Public Sub New(ByVal it As TileViewItem, ByVal elemento As DxHtmlElement)
             Item = it : RowHandle = it.RowHandle : HtmlElement = elemento
         End Sub
     End Class
     Public Delegate Sub TileViewItemCustomizeEventHandler(ByVal sender As Object, ByVal e As TileViewItemCustomizeEventArgs)
 
     Public Class TileViewHtmlElementMouseEventArgs
-        Inherits EventArgs
+        Inherits DxHtmlElementMouseEventArgs
         Public ReadOnly Property RowHandle As Integer
-        Public ReadOnly Property HtmlElement As Object
-        Public ReadOnly Property MouseArgs As MouseEventArgs
-        Public Sub New(ByVal h As Integer, ByVal elemento As Object, ByVal e As MouseEventArgs)
-            RowHandle = h : HtmlElement = elemento : MouseArgs = e
+        Public ReadOnly Property HtmlElement As DxHtmlElement
+        Public ReadOnly Property Row As Object
+        Public Sub New(ByVal h As Integer, ByVal fila As Object, ByVal elemento As DxHtmlElement, ByVal e As MouseEventArgs)
+            MyBase.New(elemento, e)
+            RowHandle = h : Row = fila : HtmlElement = elemento
         End Sub
     End Class
+
+    Namespace ViewInfo
+        Public Class TileViewHitInfo
+            Public Property RowHandle As Integer = GridControl.InvalidRowHandle
+            Public Property HitPoint As Point
+            Public ReadOnly Property InItem As Boolean
+                Get
+                    Return RowHandle >= 0
+                End Get
+            End Property
+        End Class
+    End Namespace
 
     Partial Public Class TileView
         Inherits Base.ColumnView
@@ -108,11 +124,25 @@ Namespace DevExpress.XtraGrid.Views.Tile
         Public ReadOnly Property ColumnSet As New TileViewColumns
         Public ReadOnly Property TileTemplate As New DXCollection(Of TileViewItemElement)
         Public ReadOnly Property Appearance As New Grid.GridViewAppearances
+        Public ReadOnly Property TileHtmlTemplate As New HtmlTemplate
+        Public ReadOnly Property TileRows As New DXCollection(Of XtraEditors.TableLayout.TableRowDefinition)
+        Public ReadOnly Property TileColumns As New DXCollection(Of XtraEditors.TableLayout.TableColumnDefinition)
+        Public Property HtmlImages As Object
         Public Event ItemClick As TileViewItemClickEventHandler
         Public Event ItemDoubleClick As TileViewItemClickEventHandler
         Public Event ItemRightClick As TileViewItemClickEventHandler
         Public Event ItemPress As TileViewItemClickEventHandler
         Public Event ItemCustomize As TileViewItemCustomizeEventHandler
+        Public Shadows Function CalcHitInfo(ByVal p As Point) As ViewInfo.TileViewHitInfo
+            Return New ViewInfo.TileViewHitInfo With {.HitPoint = p, .RowHandle = MyBase.CalcHitInfo(p).RowHandle}
+        End Function
+        Public Shadows Function CalcHitInfo(ByVal x As Integer, ByVal y As Integer) As ViewInfo.TileViewHitInfo
+            Return CalcHitInfo(New Point(x, y))
+        End Function
+        ' Cada fila que se muestra es un mosaico: se avisa para que el formulario lo personalice
+        Friend Sub AvisarMosaico(ByVal h As Integer)
+            RaiseEvent ItemCustomize(Me, New TileViewItemCustomizeEventArgs(New TileViewItem(h), New DxHtmlElement("")))
+        End Sub
         Friend Overrides Function CrearColumna() As GridColumn
             Return New TileViewColumn
         End Function

@@ -78,6 +78,9 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public Property AllowDeleteRows As DefaultBoolean = DefaultBoolean.Default
         Public Property AutoPopulateColumns As Boolean = True
         Public Property AllowIncrementalSearch As Boolean
+        Public Property AllowFixedGroups As DefaultBoolean = DefaultBoolean.Default
+        Public Property AllowSortAnimation As DefaultBoolean = DefaultBoolean.Default
+        Public Property AllowGroupExpandAnimation As DefaultBoolean = DefaultBoolean.Default
     End Class
     Public Class ColumnViewOptionsSelection
         Public Property MultiSelect As Boolean
@@ -97,10 +100,14 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public Property ShowClearButton As Boolean = True
         Public Property ShowCloseButton As Boolean = True
         Public Property FindFilterColumns As String = "*"
+        Public Property ParserKind As Data.Filtering.FindPanelParserKind
+        Public Property AllowFindInExpandedDetails As DefaultBoolean = DefaultBoolean.Default
     End Class
     Public Class ColumnViewOptionsFilter
         Public Property AllowFilterEditor As Boolean = True
         Public Property AllowColumnMRUFilterList As Boolean = True
+        Public Property ColumnFilterPopupMode As ColumnFilterPopupMode
+        Public Property DefaultFilterEditorView As XtraEditors.FilterEditorViewMode
     End Class
     Public Class ColumnViewOptionsEditForm
         Public Property FormCaptionFormat As String = ""
@@ -121,26 +128,19 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public ReadOnly Property RowHandle As Integer
         Public ReadOnly Property Column As GridColumn
         Public ReadOnly Property Value As Object
-        Public Sub New(ByVal h As Integer, ByVal col As GridColumn, ByVal valor As Object)
-            RowHandle = h : Column = col : Value = valor
+        Public ReadOnly Property OldValue As Object
+        Public Sub New(ByVal h As Integer, ByVal col As GridColumn, ByVal valor As Object, Optional ByVal anterior As Object = Nothing)
+            RowHandle = h : Column = col : Value = valor : OldValue = anterior
         End Sub
     End Class
     Public Delegate Sub CellValueChangedEventHandler(ByVal sender As Object, ByVal e As CellValueChangedEventArgs)
 
     Public Class CustomColumnDataEventArgs
-        Inherits EventArgs
+        Inherits UnboundColumnDataEventArgs
         Public ReadOnly Property Column As GridColumn
-        Public ReadOnly Property ListSourceRowIndex As Integer
-        Public ReadOnly Property IsGetData As Boolean
-        Public ReadOnly Property Row As Object
-        Public Property Value As Object
-        Public ReadOnly Property IsSetData As Boolean
-            Get
-                Return Not IsGetData
-            End Get
-        End Property
         Public Sub New(ByVal col As GridColumn, ByVal indice As Integer, ByVal fila As Object, ByVal valor As Object, ByVal bLeer As Boolean)
-            Column = col : ListSourceRowIndex = indice : Row = fila : Value = valor : IsGetData = bLeer
+            MyBase.New(indice, fila, valor, bLeer)
+            Column = col
         End Sub
     End Class
     Public Delegate Sub CustomColumnDataEventHandler(ByVal sender As Object, ByVal e As CustomColumnDataEventArgs)
@@ -148,6 +148,11 @@ Namespace DevExpress.XtraGrid.Views.Base
     Public Class GridCell
         Public Property RowHandle As Integer
         Public Property Column As GridColumn
+        Public ReadOnly Property RowIndex As Integer
+            Get
+                Return RowHandle
+            End Get
+        End Property
         Public Sub New(ByVal h As Integer, ByVal col As GridColumn)
             RowHandle = h : Column = col
         End Sub
@@ -401,10 +406,12 @@ Namespace DevExpress.XtraGrid.Views.Base
         End Function
         Public Sub SetRowCellValue(ByVal h As Integer, ByVal col As GridColumn, ByVal valor As Object)
             If col Is Nothing OrElse Not IsValidRowHandle(h) Then Return
+            Dim anterior As Object = Nothing
             If col.UnboundType <> UnboundColumnType.Bound Then
                 ValorUnbound(h, col, False, valor)
             Else
                 Dim fila = GetRow(h), drv = TryCast(fila, DataRowView)
+                anterior = GetRowCellValue(h, col)
                 If drv IsNot Nothing Then
                     drv.Row(col.FieldName) = If(valor Is Nothing, DBNull.Value, valor)
                 Else
@@ -412,7 +419,7 @@ Namespace DevExpress.XtraGrid.Views.Base
                     If pd IsNot Nothing Then pd.SetValue(fila, valor)
                 End If
             End If
-            RaiseEvent CellValueChanged(Me, New CellValueChangedEventArgs(h, col, valor))
+            RaiseEvent CellValueChanged(Me, New CellValueChangedEventArgs(h, col, valor, anterior))
             If GridControl IsNot Nothing Then GridControl.Invalidar()
         End Sub
         Public Sub SetRowCellValue(ByVal h As Integer, ByVal campo As String, ByVal valor As Object)
@@ -429,7 +436,7 @@ Namespace DevExpress.XtraGrid.Views.Base
                 RaiseEvent CellValueChanging(Me, New CellValueChangedEventArgs(h, col, valor))
             Else
                 If col.UnboundType <> UnboundColumnType.Bound Then ValorUnbound(h, col, False, valor)
-                RaiseEvent CellValueChanged(Me, New CellValueChangedEventArgs(h, col, valor))
+                RaiseEvent CellValueChanged(Me, New CellValueChangedEventArgs(h, col, valor, GridControl?.ValorAnterior))
             End If
         End Sub
 
@@ -532,6 +539,7 @@ Namespace DevExpress.XtraGrid.Views.Base
 
         ' Orden y filtros (sintaxis de DataView)
         Friend Sub AplicarOrden()
+            If nOrdenBloqueo > 0 Then Return
             Dim props = bs.GetItemProperties(Nothing)
             Dim cols = Columns.Where(Function(c) c.SortOrder <> ColumnSortOrder.None AndAlso c.UnboundType = UnboundColumnType.Bound AndAlso props.Find(c.FieldName, True) IsNot Nothing).
                 OrderBy(Function(c) If(c.GroupIndex >= 0, c.GroupIndex, 1000)).ThenBy(Function(c) c.SortIndex)
@@ -555,10 +563,13 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public Sub ClearColumnsFilter()
             ActiveFilterString = ""
         End Sub
-        Public ReadOnly Property FindFilterText As String
+        Public Property FindFilterText As String
             Get
                 Return sBusqueda
             End Get
+            Set(value As String)
+                ApplyFindFilter(value)
+            End Set
         End Property
         ' Filtro de búsqueda sobre las columnas de texto visibles
         Public Sub ApplyFindFilter(ByVal texto As String)
@@ -612,6 +623,12 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Property AllowCellMerge As Boolean
         Public Property NewItemRowPosition As NewItemRowPosition
         Public Property ShowDetailButtons As Boolean = True
+        Public Property ShowBands As Boolean = True
+        Public Property ShowPreview As Boolean
+        Public Property ShowPreviewRowLines As DefaultBoolean = DefaultBoolean.Default
+        Public Property ShowGroupExpandCollapseButtons As Boolean = True
+        Public Property ShowErrorPanel As DefaultBoolean = DefaultBoolean.Default
+        Public Property ColumnHeaderAutoHeight As DefaultBoolean = DefaultBoolean.Default
     End Class
 
     Public Class GridViewAppearances
@@ -628,6 +645,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public ReadOnly Property ViewCaption As New AppearanceObject
         Public ReadOnly Property Empty As New AppearanceObject
         Public ReadOnly Property Preview As New AppearanceObject
+        Public ReadOnly Property RowSeparator As New AppearanceObject
+        Public ReadOnly Property VertLine As New AppearanceObject
+        Public ReadOnly Property HorzLine As New AppearanceObject
+        Public ReadOnly Property FixedLine As New AppearanceObject
     End Class
 
     Public Class RowCellStyleEventArgs
