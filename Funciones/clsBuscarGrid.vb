@@ -12,7 +12,7 @@ Public Class clsBuscarGrid
 
     ' Enlaza el buscador con la rejilla. Con bGuardarDiseño, el diseño de columnas de la vista se
     ' guarda para el usuario al cerrar la ventana.
-    Public Sub InicializaControlBuscar(ByVal grid As GridControl, ByVal view As GridView, ByVal sNombreVentana As String,
+    Public Sub InicializaControlBuscar(ByVal grid As GridControl, ByVal view As DevExpress.XtraGrid.Views.Base.ColumnView, ByVal sNombreVentana As String,
                                        ByVal ctlBuscar As SearchControl, Optional ByVal bGuardarDiseño As Boolean = False)
         ctlBuscar.Client = grid
         view.OptionsFind.AllowFindPanel = True
@@ -22,19 +22,19 @@ Public Class clsBuscarGrid
         If frm IsNot Nothing Then AddHandler frm.FormClosing, Sub() GuardaConfiguracionPosicionColGrid(grid, view)
     End Sub
 
-    Public Sub InicializaControlBuscar2(ByVal grid As GridControl, ByVal view As GridView, ByVal sNombreVentana As String,
+    Public Sub InicializaControlBuscar2(ByVal grid As GridControl, ByVal view As DevExpress.XtraGrid.Views.Base.ColumnView, ByVal sNombreVentana As String,
                                         ByVal ctlBuscar As SearchControl, Optional ByVal bGuardarDiseño As Boolean = False)
         InicializaControlBuscar(grid, view, sNombreVentana, ctlBuscar, bGuardarDiseño)
     End Sub
 
-    Private Function Ventana(ByVal grid As GridControl, ByVal view As GridView) As String
+    Private Function Ventana(ByVal grid As GridControl, ByVal view As DevExpress.XtraGrid.Views.Base.ColumnView) As String
         If dicVentanas.ContainsKey(view) Then Return dicVentanas(view)
         Dim frm As Form = grid.FindForm()
         Return If(frm Is Nothing, "", frm.Name)
     End Function
 
     ' Aplica a la vista el diseño de columnas que el usuario guardó.
-    Public Sub CargaConfiguracionPosicionColGrid(ByVal grid As GridControl, ByVal view As GridView)
+    Public Sub CargaConfiguracionPosicionColGrid(ByVal grid As GridControl, ByVal view As DevExpress.XtraGrid.Views.Base.ColumnView)
         Dim sDiseño As String = objFun.QuitarNulo(objFun.Escalar("SELECT sLayoutGrid FROM Configuracion_ColsGrid WHERE sNombreVentana=@p0 AND sNombreGrid=@p1 AND sNombreGridView=@p2 AND nCdUsuario=@p3",
                                                                  Ventana(grid, view), grid.Name, view.Name, nUsuario()))
         If sDiseño = "" Then Exit Sub
@@ -43,7 +43,7 @@ Public Class clsBuscarGrid
         End Using
     End Sub
 
-    Private Sub GuardaConfiguracionPosicionColGrid(ByVal grid As GridControl, ByVal view As GridView)
+    Private Sub GuardaConfiguracionPosicionColGrid(ByVal grid As GridControl, ByVal view As DevExpress.XtraGrid.Views.Base.ColumnView)
         Dim sVentana As String = Ventana(grid, view)
         Using ms As New MemoryStream
             view.SaveLayoutToStream(ms)

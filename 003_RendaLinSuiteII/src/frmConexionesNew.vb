@@ -26,7 +26,7 @@ Public Class frmConexionesNew
 
         InitializeComponent()
         form.Text = "Control de Acceso a usuarios"
-        form.Size = New Drawing.Size(900, 650)
+        form.Size = New System.Drawing.Size(900, 650)
         form.HtmlImages = svgImages
         form.HtmlTemplate.Assign(htmlTemplateForm.HtmlTemplate)
         AddHandler form.Load, AddressOf frmConexionesNew_Load

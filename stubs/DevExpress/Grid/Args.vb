@@ -42,10 +42,9 @@ Namespace DevExpress.XtraGrid.Views.Base
 
     Public Class FocusedColumnChangedEventArgs
         Inherits EventArgs
-        Public ReadOnly Property PrevFocusedColumn As GridColumn
         Public ReadOnly Property FocusedColumn As GridColumn
-        Public Sub New(ByVal anterior As GridColumn, ByVal actual As GridColumn)
-            PrevFocusedColumn = anterior : FocusedColumn = actual
+        Public Sub New(ByVal actual As GridColumn)
+            FocusedColumn = actual
         End Sub
     End Class
     Public Delegate Sub FocusedColumnChangedEventHandler(ByVal sender As Object, ByVal e As FocusedColumnChangedEventArgs)
@@ -63,15 +62,13 @@ Namespace DevExpress.XtraGrid.Views.Base
     Public Class CustomColumnSortEventArgs
         Inherits EventArgs
         Public ReadOnly Property Column As GridColumn
-        Public ReadOnly Property Value1 As Object
-        Public ReadOnly Property Value2 As Object
         Public ReadOnly Property ListSourceRowIndex1 As Integer
         Public ReadOnly Property ListSourceRowIndex2 As Integer
         Public ReadOnly Property SortOrder As ColumnSortOrder
         Public Property Result As Integer
         Public Property Handled As Boolean
-        Public Sub New(ByVal col As GridColumn, ByVal v1 As Object, ByVal v2 As Object, ByVal i1 As Integer, ByVal i2 As Integer)
-            Column = col : Value1 = v1 : Value2 = v2 : ListSourceRowIndex1 = i1 : ListSourceRowIndex2 = i2 : SortOrder = col.SortOrder
+        Public Sub New(ByVal col As GridColumn, ByVal i1 As Integer, ByVal i2 As Integer)
+            Column = col : ListSourceRowIndex1 = i1 : ListSourceRowIndex2 = i2 : SortOrder = col.SortOrder
         End Sub
     End Class
     Public Delegate Sub CustomColumnSortEventHandler(ByVal sender As Object, ByVal e As CustomColumnSortEventArgs)
@@ -105,39 +102,9 @@ Namespace DevExpress.XtraGrid.Views.Grid.ViewInfo
         Public Property Column As GridColumn
         Public Property HitPoint As Point
         Public Property View As Base.BaseView
-        Public ReadOnly Property IsValid As Boolean
-            Get
-                Return HitTest <> GridHitTest.None
-            End Get
-        End Property
         Public ReadOnly Property InRow As Boolean
             Get
                 Return HitTest = GridHitTest.Row OrElse HitTest = GridHitTest.RowCell OrElse HitTest = GridHitTest.RowIndicator OrElse HitTest = GridHitTest.RowPreview
-            End Get
-        End Property
-        Public ReadOnly Property InRowCell As Boolean
-            Get
-                Return HitTest = GridHitTest.RowCell
-            End Get
-        End Property
-        Public ReadOnly Property InColumn As Boolean
-            Get
-                Return HitTest = GridHitTest.Column
-            End Get
-        End Property
-        Public ReadOnly Property InColumnPanel As Boolean
-            Get
-                Return HitTest = GridHitTest.Column OrElse HitTest = GridHitTest.ColumnPanel
-            End Get
-        End Property
-        Public ReadOnly Property InFooter As Boolean
-            Get
-                Return HitTest = GridHitTest.Footer
-            End Get
-        End Property
-        Public ReadOnly Property InGroupRow As Boolean
-            Get
-                Return HitTest = GridHitTest.RowGroupButton
             End Get
         End Property
     End Class
@@ -209,22 +176,9 @@ Namespace DevExpress.Data
     Public Class CustomSummaryEventArgs
         Inherits EventArgs
         Public Property SummaryProcess As CustomSummaryProcess
-        Public Property FieldValue As Object
         Public Property TotalValue As Object
-        Public Property TotalValueReady As Boolean
         Public Property Item As Object
         Public Property RowHandle As Integer
-        Public Property GroupRowHandle As Integer
-        Public ReadOnly Property IsTotalSummary As Boolean
-            Get
-                Return TypeOf Item Is XtraGrid.GridColumnSummaryItem
-            End Get
-        End Property
-        Public ReadOnly Property IsGroupSummary As Boolean
-            Get
-                Return TypeOf Item Is XtraGrid.GridGroupSummaryItem
-            End Get
-        End Property
     End Class
     Public Delegate Sub CustomSummaryEventHandler(ByVal sender As Object, ByVal e As CustomSummaryEventArgs)
 End Namespace

@@ -281,10 +281,11 @@ Namespace DevExpress.XtraGrid
             Return If(sFormato.Contains("{"), String.Format(sFormato, valor), String.Format("{0:" & sFormato & "}", valor))
         End Function
         Public Sub Calcular(ByVal vista As ColumnView)
-            If SummaryType = SummaryItemType.None OrElse SummaryType = SummaryItemType.Custom Then Return
+            If SummaryType = SummaryItemType.None Then Return
             SummaryValue = CalcularFilas(vista, Enumerable.Range(0, vista.RowCount))
         End Sub
         Friend Function CalcularFilas(ByVal vista As ColumnView, ByVal filas As IEnumerable(Of Integer)) As Object
+            If SummaryType = SummaryItemType.Custom Then Return vista.CalcularTotal(Me, filas)
             Dim valores = filas.Select(Function(h) vista.GetRowCellValue(h, FieldName)).ToList()
             Dim nums = valores.Where(Function(v) v IsNot Nothing AndAlso Not IsDBNull(v) AndAlso IsNumeric(v)).Select(Function(v) Convert.ToDecimal(v)).ToList()
             Select Case SummaryType

@@ -31,7 +31,8 @@ Namespace DevExpress.XtraGrid
         End Sub
         ' Punto de la tabla -> fila y columna de la vista
         Friend Function Localizar(ByVal p As Point) As GridHitInfo
-            Dim hi As New GridHitInfo With {.HitPoint = p, .View = oVista}
+            Dim hi = If(TypeOf oVista Is Views.BandedGrid.BandedGridView, New Views.BandedGrid.ViewInfo.BandedGridHitInfo, New GridHitInfo)
+            hi.HitPoint = p : hi.View = oVista
             Dim ht = Tabla.HitTest(p.X, p.Y)
             hi.Column = ColDe(ht.ColumnIndex)
             Select Case ht.Type
@@ -80,6 +81,9 @@ Namespace DevExpress.XtraGrid.Views.Base
             If GridControl Is Nothing Then Return New GridHitInfo With {.HitPoint = p, .View = Me}
             Return GridControl.Localizar(p)
         End Function
+        Friend Overridable Function CalcularTotal(ByVal item As GridSummaryItem, ByVal filas As IEnumerable(Of Integer)) As Object
+            Return Nothing
+        End Function
         Public Function CalcHitInfo(ByVal x As Integer, ByVal y As Integer) As GridHitInfo
             Return CalcHitInfo(New Point(x, y))
         End Function
@@ -102,6 +106,18 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Event CalcPreviewText As CalcPreviewTextEventHandler
         Public Event MasterRowExpanded As CustomMasterRowEventHandler
         Public Event CustomSummaryCalculate As CustomSummaryEventHandler
+        ' Total personalizado: Start, Calculate por fila y Finalize, como lo pide el formulario
+        Friend Overrides Function CalcularTotal(ByVal item As GridSummaryItem, ByVal filas As IEnumerable(Of Integer)) As Object
+            Dim e As New CustomSummaryEventArgs With {.Item = item, .SummaryProcess = CustomSummaryProcess.Start}
+            RaiseEvent CustomSummaryCalculate(Me, e)
+            For Each h In filas
+                e.SummaryProcess = CustomSummaryProcess.Calculate : e.RowHandle = h
+                RaiseEvent CustomSummaryCalculate(Me, e)
+            Next
+            e.SummaryProcess = CustomSummaryProcess.Finalize
+            RaiseEvent CustomSummaryCalculate(Me, e)
+            Return e.TotalValue
+        End Function
         Friend Sub AvisarRowClick(ByVal e As RowClickEventArgs)
             RaiseEvent RowClick(Me, e)
         End Sub
@@ -174,7 +190,6 @@ Namespace DevExpress.XtraGrid.Views.Base
     End Class
     Public Class ColumnViewOptionsNavigation
         Public Property AutoMoveRowFocus As Boolean = True
-        Public Property EnterMoveNextColumn As Boolean
     End Class
 
     Partial Public Class ColumnView
@@ -326,13 +341,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Dim filas = FilasGrupo(h)
             Return If(col Is Nothing OrElse filas.Count = 0, "", col.GetCaption() & ": " & GetRowCellDisplayText(filas(0), col))
         End Function
-        Public Function GetChildRowCount(ByVal h As Integer) As Integer
-            Return FilasGrupo(h).Count
-        End Function
-        Public Function GetChildRowHandle(ByVal h As Integer, ByVal i As Integer) As Integer
-            Dim filas = FilasGrupo(h)
-            Return If(i >= 0 AndAlso i < filas.Count, filas(i), GridControl.InvalidRowHandle)
-        End Function
         ' Totales de grupo: elemento -> valor calculado sobre las filas del grupo
         Public Function GetGroupSummaryValues(ByVal h As Integer) As Hashtable
             Dim t As New Hashtable
@@ -341,9 +349,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 t(item) = item.CalcularFilas(Me, filas)
             Next
             Return t
-        End Function
-        Public Function GetGroupSummaryValue(ByVal h As Integer, ByVal item As GridGroupSummaryItem) As Object
-            Return item.CalcularFilas(Me, FilasGrupo(h))
         End Function
         ' Detalle de una fila maestra: la vista plantilla del nivel, sobre las filas hijas de la relación
         Public Function GetDetailView(ByVal h As Integer, ByVal nRelacion As Integer) As BaseView
@@ -368,5 +373,35 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Friend Sub AvisarDibujoPieFila(ByVal e As FooterCellCustomDrawEventArgs)
             RaiseEvent CustomDrawRowFooterCell(Me, e)
         End Sub
+    End Class
+End Namespace
+
+Namespace DevExpress.XtraGrid.Views.BandedGrid.ViewInfo
+    Public Class BandedGridHitInfo
+        Inherits GridHitInfo
+    End Class
+End Namespace
+
+Namespace DevExpress.XtraGrid.Views.BandedGrid
+    Partial Public Class BandedGridView
+        Public Shadows Function CalcHitInfo(ByVal p As Point) As ViewInfo.BandedGridHitInfo
+            Return If(TryCast(MyBase.CalcHitInfo(p), ViewInfo.BandedGridHitInfo), New ViewInfo.BandedGridHitInfo With {.HitPoint = p, .View = Me})
+        End Function
+        Public Shadows Function CalcHitInfo(ByVal x As Integer, ByVal y As Integer) As ViewInfo.BandedGridHitInfo
+            Return CalcHitInfo(New Point(x, y))
+        End Function
+    End Class
+End Namespace
+
+Namespace DevExpress.XtraGrid.Controls
+    ' Panel de búsqueda de la rejilla
+    Public Class FindControl
+        Inherits UserControl
+    End Class
+End Namespace
+
+Namespace DevExpress.XtraGrid.Extensions
+    ' Origen de arrastre de las vistas de columnas (lo nombran los comportamientos de arrastrar y soltar)
+    Public Class ColumnViewDragDropSource
     End Class
 End Namespace

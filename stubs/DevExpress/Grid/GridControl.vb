@@ -269,7 +269,8 @@ Namespace DevExpress.XtraGrid
         Private Sub Tabla_CellMouseClick(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs)
             Dim gv = TryCast(oVista, GridView), col = ColDe(e.ColumnIndex)
             If gv Is Nothing OrElse e.RowIndex < 0 Then Return
-            Dim p = Tabla.PointToClient(Control.MousePosition)
+            Dim r = If(e.ColumnIndex >= 0, Tabla.GetCellDisplayRectangle(e.ColumnIndex, e.RowIndex, False), Tabla.GetRowDisplayRectangle(e.RowIndex, False))
+            Dim p As New Point(r.X + e.X, r.Y + e.Y)
             gv.AvisarRowClick(New RowClickEventArgs(New MouseEventArgs(e.Button, e.Clicks, p.X, p.Y, e.Delta), Localizar(p)))
             If col Is Nothing Then Return
             gv.AvisarRowCellClick(New Views.Grid.RowCellClickEventArgs(e, e.RowIndex, col, gv.GetRowCellValue(e.RowIndex, col)))

@@ -15,6 +15,7 @@ Namespace DevExpress.XtraGrid.Views.Tile
         [Default]
         List
         Kanban
+        Table
     End Enum
     Public Enum HighlightFocusedTileStyle
         [Default]
@@ -23,6 +24,7 @@ Namespace DevExpress.XtraGrid.Views.Tile
         Content
         UseTemplate
         UseFocusBorderColor
+        UseFocusedStateAppearance
         Fill
     End Enum
 
@@ -48,8 +50,6 @@ Namespace DevExpress.XtraGrid.Views.Tile
     End Class
     Public Class TileViewColumns
         Public Property GroupColumn As GridColumn
-        Public Property CheckedColumn As GridColumn
-        Public Property BackgroundImageColumn As GridColumn
     End Class
 
     Public Class TileViewItemElement

@@ -318,10 +318,9 @@ Namespace DevExpress.XtraGrid.Views.Base
             End Get
             Set(value As GridColumn)
                 If value Is oColFoco Then Return
-                Dim ant = oColFoco
                 oColFoco = value
                 If GridControl IsNot Nothing Then GridControl.EnfocarCelda(FocusedRowHandle, value)
-                RaiseEvent FocusedColumnChanged(Me, New FocusedColumnChangedEventArgs(ant, value))
+                RaiseEvent FocusedColumnChanged(Me, New FocusedColumnChangedEventArgs(value))
             End Set
         End Property
         Private Sub AlCambiarPosicion() Handles bs.PositionChanged
