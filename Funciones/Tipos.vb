@@ -46,3 +46,27 @@ End Structure
 Public Structure DiseñoGrid
     Public sDatosGridView(,) As String
 End Structure
+
+' Nombres de columnas y de tablas para componer consultas.
+Public NotInheritable Class Campos
+    Public Const Hora As String = "Hora", bolAlquiler As String = "bolAlquiler", bolArchivado As String = "bolArchivado"
+    Public Const bolEnviado As String = "bolEnviado", fecFecha As String = "fecFecha", fecFechaEntrega As String = "fecFechaEntrega"
+    Public Const fecFechaSolicitud As String = "fecFechaSolicitud", memNotas As String = "memNotas", nAño As String = "nAño"
+    Public Const numBIesp As String = "numBIesp", numCantidad As String = "numCantidad", numCdAlmacen As String = "numCdAlmacen"
+    Public Const numCdFormaPago As String = "numCdFormaPago", numCdProvedor As String = "numCdProvedor", numCdRepresentante As String = "numCdRepresentante"
+    Public Const numDescuentoPP As String = "numDescuentoPP", numDtoTotal As String = "numDtoTotal", numIdDomReco As String = "numIdDomReco"
+    Public Const numImpBruto As String = "numImpBruto", numPorDtoPP As String = "numPorDtoPP", numPortes As String = "numPortes"
+    Public Const numServidas As String = "numServidas", numTotalImporte As String = "numTotalImporte", numTotalIva As String = "numTotalIva"
+    Public Const numTotalPedido As String = "numTotalPedido", numTotalPresupuesto As String = "numTotalPresupuesto"
+    Public Const numTotalRE As String = "numTotalRE", strEstado As String = "strEstado", strEstadoContrato As String = "strEstadoContrato"
+    Public Const strGrupoMat As String = "strGrupoMat", strIdOperario As String = "strIdOperario", strInfo As String = "strInfo"
+    Public Const strNomAlmacen As String = "strNomAlmacen", strNomProve As String = "strNomProve", strNomSolicita As String = "strNomSolicita"
+    Public Const strNombre As String = "strNombre", strNumPedido As String = "strNumPedido", strNumPresupuesto As String = "strNumPresupuesto"
+    Public Const strObserva As String = "strObserva", strSerie As String = "strSerie", strSuDocumento As String = "strSuDocumento"
+End Class
+
+Public NotInheritable Class Tablas
+    Public Const Almacenes As String = "Almacenes", ConPedProveedores As String = "ConPedProveedores", ConPreProveedores As String = "ConPreProveedores"
+    Public Const DomRecoProv As String = "DomRecoProv", FormasPago As String = "FormasPago", PedProveedores As String = "PedProveedores"
+    Public Const PreProveedores As String = "PreProveedores"
+End Class

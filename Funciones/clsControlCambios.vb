@@ -46,7 +46,7 @@ Public Class clsControlCambios
 
     ' Anota una incidencia. Sin número de documento (documento aún sin número) se anota con el
     ' número del usuario, que el formulario cambia por el del documento al validarlo.
-    Public Sub IncidenciaDirecta(ByVal sUsuario As String, ByVal sTipoDoc As String, ByVal sNumDoc As Object, ByVal sTexto As String)
+    Public Sub IncidenciaDirecta(ByVal sUsuario As String, ByVal sTipoDoc As String, Optional ByVal sNumDoc As Object = Nothing, Optional ByVal sTexto As String = "")
         Dim sNum As String = objFun.QuitarNulo(sNumDoc)
         If sNum = "" Then sNum = CStr(nUsuario())
         objFun.Ejecutar("INSERT INTO Inciden (fecFecha, sHora, strUsuario, strTipoDocumento, nNumDocumento, strDatos) VALUES (@p0, @p1, @p2, @p3, @p4, @p5)",

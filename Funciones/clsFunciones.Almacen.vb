@@ -114,9 +114,9 @@ Partial Public Class clsFunciones
             Next
         Next
         Try
-            Dim sRuta As String = If(objConfig Is Nothing OrElse objConfig.struConfiUsuarios.RutaPDF = "", "C:\Temp", objConfig.struConfiUsuarios.RutaPDF)
+            Dim sRuta As String = RutaLocal(If(objConfig Is Nothing OrElse objConfig.struConfiUsuarios.RutaPDF = "", "C:\Temp", objConfig.struConfiUsuarios.RutaPDF))
             Directory.CreateDirectory(sRuta)
-            File.WriteAllText(sRuta & "\" & sFichero, sb.ToString())
+            File.WriteAllText(Path.Combine(sRuta, sFichero), sb.ToString())
         Catch
         End Try
         Return bHay

@@ -39,7 +39,7 @@ Partial Public Class clsFunciones
             Return If(col.MaxLength > 0 AndAlso s.Length > col.MaxLength, s.Substring(0, col.MaxLength), s)
         End If
         If t Is GetType(Boolean) Then Return If(Not EsNulo(v) AndAlso CStr(v) <> "" AndAlso CBool(v), 1, 0)
-        If t Is GetType(Date) Then Return If(Not EsNulo(v) AndAlso IsDate(v), CDate(v), Nothing)
+        If t Is GetType(Date) Then Return If(Not EsNulo(v) AndAlso IsDate(v), CObj(CDate(v)), Nothing)
         If t Is GetType(Byte()) Then Return If(TypeOf v Is Byte(), v, Nothing)
         If t Is GetType(Guid) OrElse t Is GetType(Object) Then Return If(EsNulo(v), Nothing, v)
         If TypeOf v Is Boolean Then Return If(CBool(v), 1, 0)

@@ -51,6 +51,7 @@ Partial Public Class clsFunciones
         For i As Integer = 0 To valores.Length - 1
             Dim v As Object = valores(i)
             If TypeOf v Is Image Then v = ImagenABytes(v)
+            If TypeOf v Is Date AndAlso CDate(v) = Date.MinValue Then v = Nothing
             cmd.Parameters.AddWithValue("@p" & i, If(v Is Nothing, DBNull.Value, v))
         Next
         Return cmd
@@ -135,8 +136,13 @@ Partial Public Class clsFunciones
     End Function
 
     Public Function existeTabla(ByVal sTabla As String) As Boolean
+        Return SeEjecuta("SELECT COUNT(*) FROM " & sTabla & " WHERE 1=0")
+    End Function
+
+    ' Ejecuta sin mostrar errores; True si el servidor la acepta.
+    Friend Function SeEjecuta(ByVal sSql As String) As Boolean
         Try
-            Using cmd As SqlCommand = Comando("SELECT COUNT(*) FROM " & sTabla & " WHERE 1=0")
+            Using cmd As SqlCommand = Comando(sSql)
                 cmd.ExecuteScalar()
             End Using
             Return True
@@ -219,23 +225,29 @@ Partial Public Class clsFunciones
         End If
     End Sub
 
+    ' Ruta con el separador del sistema (las rutas del programa llevan "\").
+    Friend Shared Function RutaLocal(ByVal sRuta As String) As String
+        Return If(sRuta, "").Replace("\"c, Path.DirectorySeparatorChar)
+    End Function
+
     ' Guarda el archivo sRuta en Docu_Fotos.memFichero de la fila numID.
     Public Sub GuardarArchivo(ByVal numID As Object, ByVal sRuta As String)
-        If File.Exists(sRuta) Then Ejecutar("UPDATE Docu_Fotos SET memFichero=@p1 WHERE numID=@p0", numID, File.ReadAllBytes(sRuta))
+        If File.Exists(RutaLocal(sRuta)) Then Ejecutar("UPDATE Docu_Fotos SET memFichero=@p1 WHERE numID=@p0", numID, File.ReadAllBytes(RutaLocal(sRuta)))
     End Sub
 
     ' Escribe el contenido en sRuta y devuelve la ruta.
     Public Function AbrirArchivo(ByVal sRuta As String, ByVal bContenido As Object) As String
         If TypeOf bContenido Is Byte() Then BytesAArchivo(bContenido, sRuta)
-        Return sRuta
+        Return RutaLocal(sRuta)
     End Function
 
     Public Function ArchivoABytes(ByVal sRuta As String) As Byte()
-        Return File.ReadAllBytes(sRuta)
+        Return File.ReadAllBytes(RutaLocal(sRuta))
     End Function
 
     Public Sub BytesAArchivo(ByVal bDatos As Object, ByVal sRuta As String)
         If Not TypeOf bDatos Is Byte() Then Exit Sub
+        sRuta = RutaLocal(sRuta)
         Dim sDir As String = Path.GetDirectoryName(sRuta)
         If sDir <> "" Then Directory.CreateDirectory(sDir)
         File.WriteAllBytes(sRuta, bDatos)

@@ -22,6 +22,6 @@ Partial Class ctlHojaCalculo
         InitializeComponent()
     End Sub
 
-    Friend WithEvents SpreadsheetControl1 As DevExpress.XtraSpreadsheet.SpreadsheetControl
+    Public WithEvents SpreadsheetControl1 As DevExpress.XtraSpreadsheet.SpreadsheetControl
     Friend WithEvents btnGuardar As DevExpress.XtraEditors.SimpleButton
 End Class

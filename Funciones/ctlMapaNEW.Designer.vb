@@ -22,6 +22,6 @@ Partial Class ctlMapaNEW
         InitializeComponent()
     End Sub
 
-    Friend WithEvents MapControl As DevExpress.XtraMap.MapControl
+    Public WithEvents MapControl As DevExpress.XtraMap.MapControl
     Public WithEvents AccordionControl1 As DevExpress.XtraBars.Navigation.AccordionControl
 End Class

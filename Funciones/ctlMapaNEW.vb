@@ -3,6 +3,9 @@ Imports DevExpress.XtraMap
 ' Mapa con el panel de opciones (AccordionControl1).
 Public Class ctlMapaNEW
 
+    ' Imagen de fondo del mapa (dirección web); los diseñadores la dejan vacía.
+    Public Property URLimagen As String
+
     ' Origen y destino como "latitud,longitud": el mapa se centra entre los dos.
     Public Sub CalcularDestino(ByVal sOrigen As String, ByVal sDestino As String)
         Dim o As GeoPoint = Punto(sOrigen), d As GeoPoint = Punto(sDestino)

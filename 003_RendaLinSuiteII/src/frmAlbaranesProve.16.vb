@@ -32,7 +32,7 @@ Partial Public Class frmAlbaranesProve
             ' In ALTAS mode the composed number is only checked for duplicates. If it already
             ' exists nothing is inserted; otherwise the line is still stored under UsuarioNum.
             sAlbaran = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, txtAño.EditValue, txtNumero.EditValue)
-            Dim arrResultado As ResultadoSQL = objFunciones.ConsultarRegistroNew("AlbProveedores", "strNumAlbaran", sAlbaran, 1)
+            Dim arrResultado As Funciones.struDatos = objFunciones.ConsultarRegistroNew("AlbProveedores", "strNumAlbaran", sAlbaran, 1)
             If arrResultado.dsDatos IsNot Nothing Then
                 objMsgBoxVoz.Show("El Número para Crear este Albarán ya existe, Introduzca otro Número")
                 txtNumero.Enabled = True

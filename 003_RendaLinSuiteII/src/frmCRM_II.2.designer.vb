@@ -702,8 +702,6 @@ Partial Class frmCRM_II
         Me.AcceptButton = Me.cmdAceptarFechas
         Me.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!)
         Me.Appearance.Options.UseFont = True
-        Me.AppearanceCaption.Options.UseTextOptions = True
-        Me.AppearanceCaption.TextOptions.WordWrap = DevExpress.Utils.WordWrap.Wrap
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(1938, 904)
         Me.DoubleBuffered = True

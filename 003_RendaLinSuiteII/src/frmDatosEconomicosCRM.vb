@@ -48,7 +48,7 @@ Public Class frmDatosEconomicosCRM
         dtTablas.Columns.Add("strNombreEtapa", GetType(String))
         Dim ColEtapa As DevExpress.XtraGrid.Columns.GridColumn
         ColEtapa = GridPrevisionView.Columns.AddVisible("strNombreEtapa")  'strNombreEtapa
-        ColEtapa.UnboundType = Data.UnboundColumnType.String
+        ColEtapa.UnboundType = DevExpress.Data.UnboundColumnType.String
         GridPrevisionView.Columns.Item("strNombreEtapa").Width = 110
         GridPrevisionView.Columns.Add(ColEtapa)
         GridPrevisionView.Columns.Item("strNombreEtapa").Caption = " "
@@ -58,7 +58,7 @@ Public Class frmDatosEconomicosCRM
         dtTablas.Columns.Add("strNumero", GetType(String))
         Dim ColNum As DevExpress.XtraGrid.Columns.GridColumn
         ColNum = GridPrevisionView.Columns.AddVisible("strNumero")  'strNumero
-        ColNum.UnboundType = Data.UnboundColumnType.String
+        ColNum.UnboundType = DevExpress.Data.UnboundColumnType.String
         GridPrevisionView.Columns.Item("strNumero").Width = 110
         GridPrevisionView.Columns.Add(ColNum)
         GridPrevisionView.Columns.Item("strNumero").Caption = "Número"
@@ -68,7 +68,7 @@ Public Class frmDatosEconomicosCRM
         dtTablas.Columns.Add("bolSelected", GetType(Boolean))
         Dim colBolSelected As DevExpress.XtraGrid.Columns.GridColumn
         colBolSelected = GridPrevisionView.Columns.AddVisible("bolSelected")
-        colBolSelected.UnboundType = Data.UnboundColumnType.Boolean
+        colBolSelected.UnboundType = DevExpress.Data.UnboundColumnType.Boolean
         GridPrevisionView.Columns.Item("bolSelected").Width = 10
         GridPrevisionView.Columns.Add(colBolSelected)
         GridPrevisionView.Columns.Item("bolSelected").Caption = " "
@@ -78,7 +78,7 @@ Public Class frmDatosEconomicosCRM
         dtTablas.Columns.Add("strNombre", GetType(String))
         Dim ColNombre As DevExpress.XtraGrid.Columns.GridColumn
         ColNombre = GridPrevisionView.Columns.AddVisible("strNombre")  'strNombre
-        ColNombre.UnboundType = Data.UnboundColumnType.String
+        ColNombre.UnboundType = DevExpress.Data.UnboundColumnType.String
         GridPrevisionView.Columns.Item("strNombre").Width = 150
         GridPrevisionView.Columns.Add(ColNombre)
         GridPrevisionView.Columns.Item("strNombre").Caption = "Nombre"
@@ -88,7 +88,7 @@ Public Class frmDatosEconomicosCRM
         dtTablas.Columns.Add("strFecha", GetType(Date))
         Dim ColFecha As DevExpress.XtraGrid.Columns.GridColumn
         ColFecha = GridPrevisionView.Columns.AddVisible("strFecha")  'strFecha
-        ColFecha.UnboundType = Data.UnboundColumnType.DateTime
+        ColFecha.UnboundType = DevExpress.Data.UnboundColumnType.DateTime
         GridPrevisionView.Columns.Item("strFecha").Width = 80
         GridPrevisionView.Columns.Add(ColFecha)
         GridPrevisionView.Columns.Item("strFecha").Caption = "F. Inicio (C.R.M.)"
@@ -98,7 +98,7 @@ Public Class frmDatosEconomicosCRM
         dtTablas.Columns.Add("strEvento", GetType(String))
         Dim ColEvento As DevExpress.XtraGrid.Columns.GridColumn
         ColEvento = GridPrevisionView.Columns.AddVisible("strEvento")  'strEvento
-        ColEvento.UnboundType = Data.UnboundColumnType.String
+        ColEvento.UnboundType = DevExpress.Data.UnboundColumnType.String
         GridPrevisionView.Columns.Item("strEvento").Width = 150
         GridPrevisionView.Columns.Add(ColEvento)
         GridPrevisionView.Columns.Item("strEvento").Caption = "Evento"
@@ -108,7 +108,7 @@ Public Class frmDatosEconomicosCRM
         dtTablas.Columns.Add("numBaseImpo", GetType(Single))
         Dim ColImporte As DevExpress.XtraGrid.Columns.GridColumn
         ColImporte = GridPrevisionView.Columns.AddVisible("numBaseImpo") 'numBaseImpo
-        ColImporte.UnboundType = Data.UnboundColumnType.Decimal
+        ColImporte.UnboundType = DevExpress.Data.UnboundColumnType.Decimal
         GridPrevisionView.Columns.Item("numBaseImpo").Width = 100
         GridPrevisionView.Columns.Add(ColImporte)
         GridPrevisionView.Columns.Item("numBaseImpo").Caption = "Base Imponible"
@@ -128,7 +128,7 @@ Public Class frmDatosEconomicosCRM
         dtTablas.Columns.Add("strOperario", GetType(String))
         Dim ColOperario As DevExpress.XtraGrid.Columns.GridColumn
         ColOperario = GridPrevisionView.Columns.AddVisible("strOperario") 'strOperario
-        ColOperario.UnboundType = Data.UnboundColumnType.String
+        ColOperario.UnboundType = DevExpress.Data.UnboundColumnType.String
         GridPrevisionView.Columns.Item("strOperario").Width = 90
         GridPrevisionView.Columns.Add(ColOperario)
         GridPrevisionView.Columns.Item("strOperario").Caption = "Operario"
@@ -138,7 +138,7 @@ Public Class frmDatosEconomicosCRM
         dtTablas.Columns.Add("strHora", GetType(String))
         Dim ColHora As DevExpress.XtraGrid.Columns.GridColumn
         ColHora = GridPrevisionView.Columns.AddVisible("strHora")  'strHora
-        ColHora.UnboundType = Data.UnboundColumnType.String
+        ColHora.UnboundType = DevExpress.Data.UnboundColumnType.String
         GridPrevisionView.Columns.Item("strHora").Width = 80
         GridPrevisionView.Columns.Add(ColHora)
         GridPrevisionView.Columns.Item("strHora").Caption = "Hora"
@@ -148,7 +148,7 @@ Public Class frmDatosEconomicosCRM
         dtTablas.Columns.Add("strNotas", GetType(String))
         Dim ColNotas As DevExpress.XtraGrid.Columns.GridColumn
         ColNotas = GridPrevisionView.Columns.AddVisible("strNotas")  'strNotas
-        ColNotas.UnboundType = Data.UnboundColumnType.String
+        ColNotas.UnboundType = DevExpress.Data.UnboundColumnType.String
         GridPrevisionView.Columns.Item("strNotas").Width = 300
         GridPrevisionView.Columns.Add(ColNotas)
         GridPrevisionView.Columns.Item("strNotas").Caption = "Notas"
@@ -158,7 +158,7 @@ Public Class frmDatosEconomicosCRM
         dtTablas.Columns.Add("IdEtapa", GetType(Integer))
         Dim ColIdEtapa As DevExpress.XtraGrid.Columns.GridColumn
         ColIdEtapa = GridPrevisionView.Columns.AddVisible("IdEtapa")  'IdEtapa
-        ColIdEtapa.UnboundType = Data.UnboundColumnType.Integer
+        ColIdEtapa.UnboundType = DevExpress.Data.UnboundColumnType.Integer
         GridPrevisionView.Columns.Item("IdEtapa").Width = 150
         GridPrevisionView.Columns.Add(ColIdEtapa)
         GridPrevisionView.Columns.Item("IdEtapa").Caption = "IdEtapa"
@@ -168,7 +168,7 @@ Public Class frmDatosEconomicosCRM
         dtTablas.Columns.Add("nCdEvento", GetType(Integer))
         Dim ColnCdEvento As DevExpress.XtraGrid.Columns.GridColumn
         ColnCdEvento = GridPrevisionView.Columns.AddVisible("nCdEvento")
-        ColnCdEvento.UnboundType = Data.UnboundColumnType.Integer
+        ColnCdEvento.UnboundType = DevExpress.Data.UnboundColumnType.Integer
         GridPrevisionView.Columns.Item("nCdEvento").Width = 150
         GridPrevisionView.Columns.Add(ColnCdEvento)
         GridPrevisionView.Columns.Item("nCdEvento").Caption = "Tipo Evento"

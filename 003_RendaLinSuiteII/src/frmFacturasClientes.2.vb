@@ -72,7 +72,7 @@ Partial Public Class frmFacturasClientes
                 Call ComprobarBotonDoc()
             Else
                 If txtNumeroDoc.Text <> "" Then
-                    sItemBuscarKeyDown = txtNumeroDoc.Text
+                    clsFunciones.sItemBuscarKeyDown = txtNumeroDoc.Text
 
                     CargarDocumento()
                 End If

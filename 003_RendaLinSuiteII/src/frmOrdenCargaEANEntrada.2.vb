@@ -11,7 +11,7 @@ Partial Public Class frmOrdenCargaEANEntrada
     Private WithEvents htmlContentPopup As DevExpress.XtraEditors.HtmlContentPopup
 
 #Region "Declaraciones"
-    WithEvents dep As Object = Nothing
+    WithEvents dep As SqlClient.SqlDependency = Nothing
     Dim Eventos As New List(Of cEventos)
 
 #End Region

@@ -238,7 +238,7 @@ Partial Public Class frmPedidosProve
                 If chkAlquiler.Checked Then
                     modCalculos.DuplicarLineasDocumentoVenta("Pedido Compra", "SELECT * FROM ConPedProveedores WHERE strNumPedido='" & TextoSql(sDocOriginal) & "' ORDER BY nNumLineaDocumento ", "nIdConPedProve", txtAño.EditValue, slueSerie.EditValue, "strNumPedido", txtNumeroDoc.Text, chkAlquiler.Checked, "ConPedProveedores", dtFechaInicio.EditValue, dtFechaDevol.EditValue, "numCoste", chkAlquiler.Checked,, lstProcesos)
                 Else
-                    modCalculos.DuplicarLineasDocumentoVenta("Pedido Compra", "SELECT * FROM ConPedProveedores WHERE strNumPedido='" & TextoSql(sDocOriginal) & "' ORDER BY nNumLineaDocumento ", "nIdConPedProve", txtAño.EditValue, slueSerie.EditValue, "strNumPedido", txtNumeroDoc.Text,, "ConPedProveedores", dtFecha.EditValue, dtFecha.EditValue, "numCoste", chkAlquiler.Checked,, lstProcesos)
+                    modCalculos.DuplicarLineasDocumentoVenta("Pedido Compra", "SELECT * FROM ConPedProveedores WHERE strNumPedido='" & TextoSql(sDocOriginal) & "' ORDER BY nNumLineaDocumento ", "nIdConPedProve", txtAño.EditValue, slueSerie.EditValue, "strNumPedido", txtNumeroDoc.Text, False, "ConPedProveedores", dtFecha.EditValue, dtFecha.EditValue, "numCoste", chkAlquiler.Checked,, lstProcesos)
                 End If
 
                 MostrarDetalles()

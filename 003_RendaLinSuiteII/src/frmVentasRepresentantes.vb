@@ -375,7 +375,7 @@ Public Class frmVentasRepresentantes
                             ' becomes "Norte".
                             ssZona = Replace(s, "Zona: ", "")
                             ChartZonas.Series(0).Points.Add(New DevExpress.XtraCharts.SeriesPoint(ssZona,
-                                                                                              {val.ToString()}))
+                                                                                              {CDbl(val)}))
                         End If
                     End While
 
@@ -435,7 +435,7 @@ Public Class frmVentasRepresentantes
                         If key.FieldName = "numImporte" Then
                             ssVendedor = Replace(s, "Representante: ", "")
                             ChartZonas.Series(0).Points.Add(New DevExpress.XtraCharts.SeriesPoint(ssVendedor,
-                                                                                              {val.ToString()}))
+                                                                                              {CDbl(val)}))
                         End If
                     End While
                 End If

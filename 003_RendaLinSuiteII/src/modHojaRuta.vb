@@ -69,7 +69,7 @@ Module modHojaRuta
                 If dtblOpe.Rows.Count > 0 Then
                     For Each drowOpe In dtblOpe.Rows
                         '//Borramos de la nomina los operarios
-                        nDia = Day(drowOpe("fecFechaDia"))
+                        nDia = DateAndTime.Day(drowOpe("fecFechaDia"))
                         nMes = Month(drowOpe("fecFechaDia"))
                         nAño = Year(drowOpe("fecFechaDia"))
 

@@ -20,6 +20,7 @@ Namespace DevExpress.XtraCharts
     End Enum
     Public Enum ChartAnimationMode
         OnLoad
+        OnDataLoad
         OnDataChanged
         OnZoom
         Disabled
@@ -57,6 +58,8 @@ Namespace DevExpress.XtraCharts
         Public Property View As ViewType
         Public Property LabelsVisibility As DefaultBoolean = DefaultBoolean.Default
         Public Property Visible As Boolean = True
+        Public Property LegendText As String = ""
+        Public Property CheckedInLegend As Boolean = True
         Public Property ArgumentDataMember As String = ""
         Public Property DataSource As Object
         Public ReadOnly Property Points As New DXCollection(Of SeriesPoint)
@@ -68,8 +71,18 @@ Namespace DevExpress.XtraCharts
     End Class
 
     Public Class ChartTitle
+        Private oDXFont As Global.DevExpress.Drawing.DXFont
         Public Property Text As String = ""
         Public Property Font As Font
+        Public Property TitleID As Integer
+        Public Property DXFont As Global.DevExpress.Drawing.DXFont
+            Get
+                Return oDXFont
+            End Get
+            Set(value As Global.DevExpress.Drawing.DXFont)
+                oDXFont = value : Font = value?.ToFont()
+            End Set
+        End Property
         Public Property Alignment As StringAlignment = StringAlignment.Center
         Public Property Dock As ChartTitleDockStyle
         Public Property Visibility As DefaultBoolean = DefaultBoolean.Default
@@ -78,6 +91,7 @@ Namespace DevExpress.XtraCharts
 
     Public Class Legend
         Public Property Name As String = ""
+        Public Property LegendID As Integer
         Public Property Font As Font
         Public Property Visibility As DefaultBoolean = DefaultBoolean.Default
         Public Property MarkerMode As LegendMarkerMode
@@ -142,7 +156,7 @@ Namespace DevExpress.XtraCharts
                 TextRenderer.DrawText(g, t.Text, f, New Rectangle(0, y0, Width, f.Height), ForeColor, TextFormatFlags.HorizontalCenter)
                 y0 += f.Height + 2
             Next
-            Dim visibles = Series.Where(Function(s) s.Visible).ToList()
+            Dim visibles = Series.Where(Function(s) s.Visible AndAlso s.CheckedInLegend).ToList()
             Dim args = visibles.SelectMany(Function(s) s.Points.Select(Function(p) p.Argument)).Distinct().ToList()
             If args.Count = 0 Then Return
             Dim vals = visibles.SelectMany(Function(s) s.Points.Select(Function(p) p.Value)).ToList()
@@ -255,6 +269,7 @@ Namespace DevExpress.XtraCharts.UI
     Public Class CreateFullStackedAreaChartItem : Inherits ChartCommandGalleryItem : End Class
     Public Class CreateFullStackedBar3DChartItem : Inherits ChartCommandGalleryItem : End Class
     Public Class CreateFullStackedBarChartItem : Inherits ChartCommandGalleryItem : End Class
+    Public Class CreateFullStackedStepAreaChartItem : Inherits ChartCommandGalleryItem : End Class
     Public Class CreateFullStackedLine3DChartItem : Inherits ChartCommandGalleryItem : End Class
     Public Class CreateFullStackedLineChartItem : Inherits ChartCommandGalleryItem : End Class
     Public Class CreateFullStackedSplineArea3DChartItem : Inherits ChartCommandGalleryItem : End Class
@@ -270,6 +285,7 @@ Namespace DevExpress.XtraCharts.UI
     Public Class CreatePieChartItem : Inherits ChartCommandGalleryItem : End Class
     Public Class CreatePointChartItem : Inherits ChartCommandGalleryItem : End Class
     Public Class CreatePolarAreaChartItem : Inherits ChartCommandGalleryItem : End Class
+    Public Class CreatePolarRangeAreaChartItem : Inherits ChartCommandGalleryItem : End Class
     Public Class CreatePolarLineChartItem : Inherits ChartCommandGalleryItem : End Class
     Public Class CreatePolarPointChartItem : Inherits ChartCommandGalleryItem : End Class
     Public Class CreatePyramidBar3DChartItem : Inherits ChartCommandGalleryItem : End Class
@@ -279,6 +295,7 @@ Namespace DevExpress.XtraCharts.UI
     Public Class CreatePyramidSideBySideStackedBar3DChartItem : Inherits ChartCommandGalleryItem : End Class
     Public Class CreatePyramidStackedBar3DChartItem : Inherits ChartCommandGalleryItem : End Class
     Public Class CreateRadarAreaChartItem : Inherits ChartCommandGalleryItem : End Class
+    Public Class CreateRadarRangeAreaChartItem : Inherits ChartCommandGalleryItem : End Class
     Public Class CreateRadarLineChartItem : Inherits ChartCommandGalleryItem : End Class
     Public Class CreateRadarPointChartItem : Inherits ChartCommandGalleryItem : End Class
     Public Class CreateRangeArea3DChartItem : Inherits ChartCommandGalleryItem : End Class
@@ -308,6 +325,7 @@ Namespace DevExpress.XtraCharts.UI
     Public Class CreateStackedBarChartItem : Inherits ChartCommandGalleryItem : End Class
     Public Class CreateStackedLine3DChartItem : Inherits ChartCommandGalleryItem : End Class
     Public Class CreateStackedLineChartItem : Inherits ChartCommandGalleryItem : End Class
+    Public Class CreateStackedStepAreaChartItem : Inherits ChartCommandGalleryItem : End Class
     Public Class CreateStackedSplineArea3DChartItem : Inherits ChartCommandGalleryItem : End Class
     Public Class CreateStackedSplineAreaChartItem : Inherits ChartCommandGalleryItem : End Class
     Public Class CreateStepArea3DChartItem : Inherits ChartCommandGalleryItem : End Class

@@ -1,5 +1,6 @@
 ' Stand-in for DevExpress (area Office): XtraPrinting.BarCode symbologies (QRCodeGenerator keeps its settings for the
-' BarCodeControl that shows the code) and ChartControl.ExportToPdf (the chart as drawn, as an image in a PDF page).
+' BarCodeControl that shows the code) and ChartControl.ExportToPdf (the chart as drawn, as an image in a PDF page) and ExportToXlsx (its series' points
+' as a table: one row per argument, one column per series).
 Imports System.IO
 
 Namespace DevExpress.XtraPrinting.BarCode
@@ -43,6 +44,20 @@ Namespace DevExpress.XtraCharts
                     doc.Close()
                 End Using
             End Using
+        End Sub
+        Public Sub ExportToXlsx(ByVal fichero As String)
+            Dim libro As New Spreadsheet.Workbook, hoja = libro.Worksheets(0)
+            Dim args = Series.SelectMany(Function(s) s.Points.Select(Function(p) p.Argument)).Distinct().ToList()
+            For i = 0 To args.Count - 1
+                hoja.Cells(i + 1, 0).Value = args(i)
+            Next
+            For n = 0 To Series.Count - 1
+                hoja.Cells(0, n + 1).Value = If(Series(n).LegendText <> "", Series(n).LegendText, Series(n).Name)
+                For Each p In Series(n).Points
+                    hoja.Cells(args.IndexOf(p.Argument) + 1, n + 1).Value = p.Value
+                Next
+            Next
+            libro.SaveDocument(fichero)
         End Sub
     End Class
 End Namespace

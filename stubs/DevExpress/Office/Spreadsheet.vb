@@ -1,5 +1,5 @@
 ' Stand-in for DevExpress (area Office): DevExpress.Spreadsheet (workbook, worksheets, cells, ranges, formats) and
-' XtraSpreadsheet.SpreadsheetControl, shown in a DataGridView. Documents are read and written as plain .xlsx (values only).
+' XtraSpreadsheet.SpreadsheetControl, shown in a DataGridView. Documents are read and written as plain .xlsx (values only); cells keep fill colours and comments (shown as tool tips).
 Imports System.IO
 Imports System.IO.Compression
 
@@ -182,6 +182,36 @@ Namespace DevExpress.Spreadsheet
         Public Function IsIntersecting(ByVal r As CellRange) As Boolean
             Return r IsNot Nothing AndAlso r.hoja Is hoja AndAlso r.TopRowIndex <= BottomRowIndex AndAlso r.BottomRowIndex >= TopRowIndex AndAlso r.LeftColumnIndex <= RightColumnIndex AndAlso r.RightColumnIndex >= LeftColumnIndex
         End Function
+        Public Property FillColor As Color
+            Get
+                Return Fill.BackgroundColor
+            End Get
+            Set(value As Color)
+                Fill.BackgroundColor = value
+                hoja?.AvisarCambio()
+            End Set
+        End Property
+        Public Sub ClearComments()
+            For Each c In hoja.Comments.Where(Function(x) IsIntersecting(x.Range)).ToList()
+                hoja.Comments.Remove(c)
+            Next
+        End Sub
+    End Class
+    Public Class Comment
+        Public ReadOnly Property Range As CellRange
+        Public Property Author As String
+        Public Property Text As String
+        Friend Sub New(ByVal r As CellRange, ByVal sAutor As String, ByVal sTexto As String)
+            Range = r : Author = sAutor : Text = sTexto
+        End Sub
+    End Class
+    Public Class CommentCollection
+        Inherits Utils.DXCollection(Of Comment)
+        Public Overloads Function Add(ByVal r As CellRange, ByVal sAutor As String, ByVal sTexto As String) As Comment
+            Dim c As New Comment(r, sAutor, sTexto)
+            Add(c)
+            Return c
+        End Function
     End Class
     Public Class Column
         Inherits CellRange
@@ -279,6 +309,7 @@ Namespace DevExpress.Spreadsheet
         Friend ReadOnly Nombres As New Dictionary(Of String, CellRange)(StringComparer.OrdinalIgnoreCase)
         Friend Event CeldaCambiada()
         Public Property Name As String = "Hoja1"
+        Public ReadOnly Property Comments As New CommentCollection
         Public ReadOnly Property Cells As CellCollection
         Public ReadOnly Property Columns As ColumnCollection
         Public Sub New()
@@ -519,6 +550,7 @@ Namespace DevExpress.XtraSpreadsheet
                                                 e.Cancel = a.Cancel
                                             End Sub
             AddHandler tabla.CellFormatting, AddressOf Tabla_CellFormatting
+            AddHandler tabla.CellToolTipTextNeeded, Sub(s, e) e.ToolTipText = String.Join(vbNewLine, ActiveWorksheet.Comments.Where(Function(c) c.Range.TopRowIndex = e.RowIndex AndAlso c.Range.LeftColumnIndex = e.ColumnIndex).Select(Function(c) c.Author & ": " & c.Text))
             AddHandler tabla.CurrentCellChanged, Sub() RaiseEvent SelectionChanged(Me, EventArgs.Empty)
             AddHandler tabla.MouseWheel, Sub(s, e) OnMouseWheel(e)
             Mostrar()

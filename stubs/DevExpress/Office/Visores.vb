@@ -19,6 +19,7 @@ Namespace DevExpress.XtraMap
         Inherits Control
         Implements ISupportInitialize
         Private oCentro As New GeoPoint
+        Public Property ZoomLevel As Double = 1
         Public Sub New()
             DoubleBuffered = True
             BackColor = Color.AliceBlue
