@@ -14,7 +14,7 @@ Public Module modFunciones
                             ByVal sDefecto As String, Optional ByVal bNulos As Boolean = True)
         If Not objBD.existeTabla(sTabla) OrElse ExisteCampo(sTabla, sCampo) Then Exit Sub
         If objBD.ExecuteSql("ALTER TABLE " & sTabla & " ADD " & sCampo & " " & sTipo & If(bNulos, " NULL", " NOT NULL") &
-                             If(bDefecto, " DEFAULT " & sDefecto, "")) AndAlso bDefecto Then
+                             If(bDefecto, " CONSTRAINT DF_" & sTabla & "_" & sCampo & " DEFAULT " & sDefecto, "")) AndAlso bDefecto Then
             objBD.ExecuteSql("UPDATE " & sTabla & " SET " & sCampo & "=" & sDefecto & " WHERE " & sCampo & " IS NULL")
         End If
     End Sub
@@ -26,8 +26,8 @@ Public Module modFunciones
 
     ' Texto de sLongitud caracteres (sin longitud, el tipo tal cual: ntext).
     Public Sub AñadirCampoTexto(ByVal sTabla As String, ByVal sCampo As String, ByVal sLongitud As String, Optional ByVal bDefecto As Boolean = False,
-                                Optional ByVal sDefecto As String = "", Optional ByVal sTipo As String = "nvarchar")
-        AñadirCampo(sTabla, sCampo, sTipo & If(sLongitud = "", "", "(" & sLongitud & ")"), bDefecto, "'" & Replace(sDefecto, "'", "''") & "'")
+                                Optional ByVal sDefecto As String = "", Optional ByVal sTipo As String = "nvarchar", Optional ByVal bNulos As Boolean = True)
+        AñadirCampo(sTabla, sCampo, sTipo & If(sLongitud = "", "", "(" & sLongitud & ")"), bDefecto, "'" & Replace(sDefecto, "'", "''") & "'", bNulos)
     End Sub
 
     Public Sub AñadirCampoFecha(ByVal sTabla As String, ByVal sCampo As String, Optional ByVal sTipo As String = "datetime")

@@ -323,7 +323,7 @@ Partial Public Class frmBancos
         ' With entity 2100, branch 0418, DC 45 and account 0200051332, the part after the
         ' IBAN_DigitoControl result is " 2100 0418 4502 0005 1332". The DC and the first two
         ' account digits form one group, and the account's last eight digits split 0005 and 1332.
-        Iban_original = Iban_original & " " & Me.txtEntidad.Text & " " & Me.txtSucursal.Text & " " & Me.txtDc.Text & Left(Me.txtCuenta.Text, 2) & " " & Left(Right(Me.txtCuenta.Text, 8), 4) & " " & Right(Me.txtCuenta.Text, 4)
+        Iban_original = Iban_original & " " & Me.txtEntidad.Text & " " & Me.txtSucursal.Text & " " & Me.txtDc.Text & Strings.Left(Me.txtCuenta.Text, 2) & " " & Strings.Left(Strings.Right(Me.txtCuenta.Text, 8), 4) & " " & Strings.Right(Me.txtCuenta.Text, 4)
 
         ' The IBAN and masked account are filled before the save below so the stored record and
         ' the incidence text carry them.
@@ -333,7 +333,7 @@ Partial Public Class frmBancos
         ' The first 20 characters are kept and eight asterisks are added. With a four-character
         ' prefix, "XXXX 2100 0418 4502 " is kept and the last two groups are hidden. A prefix of
         ' another length moves that cut.
-        Dim Cuenta_Asteriscos = Left(Iban_original, 20) & "********"
+        Dim Cuenta_Asteriscos = Strings.Left(Iban_original, 20) & "********"
 
         Me.txtCtaAsteriscos.Text = Cuenta_Asteriscos
 

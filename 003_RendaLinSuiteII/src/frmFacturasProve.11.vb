@@ -53,9 +53,9 @@ Partial Public Class frmFacturasProve
             ' The special-prices flag picks the amount for the due dates: txtImpTotalesp instead
             ' of txtImporteTotal. The same flag picks the entry routine below.
             If chkUtilPREesp.Checked = False Then
-                GeneraVencimientos("VtosProveedores", slueFormaPago.EditValue, txtDiasCobro1.EditValue, txtDiasCobro2.EditValue, CByte(Left(cboMesNcobro.Text, 2)), txtNumeroDoc.Text, txtImporteTotal.EditValue, dtFecha.EditValue, txtCodigo.EditValue, slueNombre.EditValue, objFunciones.QuitarNuloN(slueIdBanco.EditValue))
+                GeneraVencimientos("VtosProveedores", slueFormaPago.EditValue, txtDiasCobro1.EditValue, txtDiasCobro2.EditValue, CByte(Strings.Left(cboMesNcobro.Text, 2)), txtNumeroDoc.Text, txtImporteTotal.EditValue, dtFecha.EditValue, txtCodigo.EditValue, slueNombre.EditValue, objFunciones.QuitarNuloN(slueIdBanco.EditValue))
             Else
-                GeneraVencimientos("VtosProveedores", slueFormaPago.EditValue, txtDiasCobro1.EditValue, txtDiasCobro2.EditValue, CByte(Left(cboMesNcobro.Text, 2)), txtNumeroDoc.Text, txtImpTotalesp.EditValue, dtFecha.EditValue, txtCodigo.EditValue, slueNombre.EditValue, objFunciones.QuitarNuloN(slueIdBanco.EditValue))
+                GeneraVencimientos("VtosProveedores", slueFormaPago.EditValue, txtDiasCobro1.EditValue, txtDiasCobro2.EditValue, CByte(Strings.Left(cboMesNcobro.Text, 2)), txtNumeroDoc.Text, txtImpTotalesp.EditValue, dtFecha.EditValue, txtCodigo.EditValue, slueNombre.EditValue, objFunciones.QuitarNuloN(slueIdBanco.EditValue))
             End If
 
             ' The entry is generated only while the invoice is not marked as posted. Due dates are

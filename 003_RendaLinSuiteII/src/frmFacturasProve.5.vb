@@ -94,9 +94,9 @@ Partial Public Class frmFacturasProve
         ' as one series character, four year characters and six number characters. CInt throws if
         ' the last six characters are not numeric.
         If CtlBarraMtoGestion1.ModoBarra = "CONSULTAS" Then
-            slueSerie.EditValue = Left(txtNumeroDoc.Text, 1)
+            slueSerie.EditValue = Strings.Left(txtNumeroDoc.Text, 1)
             txtAño.EditValue = Mid(txtNumeroDoc.Text, 2, 4)
-            txtNumero.EditValue = CInt(Right(txtNumeroDoc.Text, 6))
+            txtNumero.EditValue = CInt(Strings.Right(txtNumeroDoc.Text, 6))
         End If
     End Sub
 

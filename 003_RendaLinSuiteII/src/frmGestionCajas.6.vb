@@ -58,7 +58,7 @@ Partial Public Class frmGestionCajas
                     If txtEntidad.Text <> "" And txtSucursal.Text <> "" And txtDc.Text <> "" And txtCuenta.Text <> "" Then
                         If txtDc.Text <> "**" Then
                             Dim sControlDc As String = objFunciones.BancoControlDigito(Me.txtEntidad.Text, Me.txtSucursal.Text, Me.txtDc.Text, Me.txtCuenta.Text)
-                            If sControlDc <> Me.txtDc.Text Then
+                            If sControlDc <> "Correcto" Then
                                 objMsgBoxVoz.Show("La cuenta es incorrecta, revísela", False, False, False, "", "")
                                 Me.txtEntidad.Focus()
                                 Exit Sub

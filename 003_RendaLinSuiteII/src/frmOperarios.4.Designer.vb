@@ -2,7 +2,7 @@ Partial Class frmOperarios
     Inherits DevExpress.XtraEditors.XtraForm
 
     Friend WithEvents LabelControl63 As DevExpress.XtraEditors.LabelControl
-    Friend WithEvents cboPlataformaApp As DevExpress.XtraEditors.LookUpEdit
+    Friend WithEvents cboPlataformaApp As DevExpress.XtraEditors.ComboBoxEdit
     Friend WithEvents chkAdminAppMovil As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents chkModificarCP As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents chkCRM As DevExpress.XtraEditors.CheckEdit

@@ -56,7 +56,7 @@ Partial Class frmPresupuestosClientes
 
                     ' The series is the first character of the document number, so "A123" gives
                     ' series "A".
-                    slueSerie.EditValue = Left(txtNumeroDoc.Text, 1)
+                    slueSerie.EditValue = Strings.Left(txtNumeroDoc.Text, 1)
                     ControlCheckAlquiler(slueSerie.EditValue)
 
                     Dim laFilaBanco As Object = slueIdBanco.Properties.GetRowByKeyValue(slueIdBanco.EditValue)
