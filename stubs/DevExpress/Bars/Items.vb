@@ -273,7 +273,7 @@ Namespace DevExpress.XtraBars
     End Class
 
     Partial Public Class BarDockControl
-        Inherits Control
+        Inherits Global.DevExpress.Utils.ControlTransparente
         Public Property Manager As BarManager
         Public Sub New()
             Size = New Size(0, 0)

@@ -59,7 +59,7 @@ End Namespace
 
 Namespace DevExpress.XtraBars.Ribbon
     Partial Public Class GalleryControl
-        Inherits Control
+        Inherits Global.DevExpress.Utils.ControlTransparente
         Implements ISupportInitialize
         Private ReadOnly flp As New FlowLayoutPanel With {.Dock = DockStyle.Fill, .AutoScroll = True}
         Public ReadOnly Property Gallery As New GalleryControlGallery
@@ -119,7 +119,7 @@ Namespace DevExpress.XtraBars.Ribbon
         End Sub
     End Class
     Partial Public Class GalleryControlClient
-        Inherits Control
+        Inherits Global.DevExpress.Utils.ControlTransparente
         Public Property GalleryControl As GalleryControl
     End Class
 End Namespace

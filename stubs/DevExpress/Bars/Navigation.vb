@@ -136,7 +136,7 @@ Namespace DevExpress.XtraBars.Navigation
 
     ' Barra de botones: un Button de Windows Forms por NavButton visible
     Partial Public Class TileNavPane
-        Inherits Control
+        Inherits Global.DevExpress.Utils.ControlTransparente
         Implements ISupportInitialize
         Private nBloqueo As Integer
         Public ReadOnly Property Buttons As New NavElementCollection
@@ -365,7 +365,7 @@ Namespace DevExpress.XtraBars.Navigation
 
     ' Marco de páginas: solo la página elegida queda visible
     Partial Public Class NavigationFrame
-        Inherits Control
+        Inherits Global.DevExpress.Utils.ControlTransparente
         Implements ISupportInitialize
         Private oPagina As NavigationPageBase
         Public ReadOnly Property Pages As New NavigationPageCollection

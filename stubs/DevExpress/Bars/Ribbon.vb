@@ -63,7 +63,7 @@ Namespace DevExpress.XtraBars.Ribbon
     End Class
 
     Partial Public Class RibbonControl
-        Inherits Control
+        Inherits Global.DevExpress.Utils.ControlTransparente
         Implements ISupportInitialize
         Private nBloqueo As Integer, bMinimizada As Boolean, bPendiente As Boolean
         Private ReadOnly tabs As New TabControl With {.Dock = DockStyle.Fill}
@@ -164,7 +164,7 @@ Namespace DevExpress.XtraBars.Ribbon
 
     ' Barra de estado: los elementos enlazados en fila
     Partial Public Class RibbonStatusBar
-        Inherits Control
+        Inherits Global.DevExpress.Utils.ControlTransparente
         Private ReadOnly flp As New FlowLayoutPanel With {.Dock = DockStyle.Fill, .WrapContents = False}
         Public Property Ribbon As RibbonControl
         Public ReadOnly Property ItemLinks As New BarItemLinkCollection
@@ -219,7 +219,7 @@ Namespace DevExpress.XtraBars.Ribbon
     End Class
 
     Partial Public Class BackstageViewControl
-        Inherits Control
+        Inherits Global.DevExpress.Utils.ControlTransparente
         Private ReadOnly pnlMenu As New FlowLayoutPanel With {.Dock = DockStyle.Left, .Width = 180, .FlowDirection = FlowDirection.TopDown, .WrapContents = False}
         Private ReadOnly pnlContenido As New Panel With {.Dock = DockStyle.Fill}
         Private oTab As BackstageViewTabItem

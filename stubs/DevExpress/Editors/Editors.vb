@@ -41,7 +41,7 @@ Namespace DevExpress.XtraEditors
     End Enum
 
     Partial Public Class BaseControl
-        Inherits Control
+        Inherits Global.DevExpress.Utils.ControlTransparente
         Implements ISupportInitialize
         Public Property ToolTip As String = ""
         Public Property ToolTipTitle As String = ""

@@ -61,7 +61,7 @@ Namespace DevExpress.XtraLayout
 
     ' Coloca cada control en el sitio de su LayoutControlItem, bajo la cabecera del grupo raíz
     Partial Public Class LayoutControl
-        Inherits Control
+        Inherits Global.DevExpress.Utils.ControlTransparente
         Implements ISupportInitialize
         Private oRaiz As LayoutControlGroup
         Public ReadOnly Property OptionsCustomizationForm As New OptionsCustomizationForm

@@ -634,6 +634,11 @@ Namespace DevExpress.XtraEditors
     ' Control que guarda una plantilla html; sus elementos se piden por Id
     Partial Public Class HtmlContentControl
         Inherits XtraScrollableControl
+        Implements ISupportInitialize
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
         Private ReadOnly oRaiz As New DxHtmlElement("")
         Public ReadOnly Property HtmlTemplate As New HtmlTemplate With {.Contenedor = Me}
         Public Property HtmlImages As Object
@@ -654,6 +659,11 @@ Namespace DevExpress.XtraEditors
 
     Partial Public Class HtmlContentPopup
         Inherits Component
+        Implements ISupportInitialize
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
         Private ReadOnly oRaiz As New DxHtmlElement("")
         Private bVisible As Boolean
         Public ReadOnly Property HtmlTemplate As New HtmlTemplate

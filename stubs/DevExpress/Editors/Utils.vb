@@ -402,3 +402,13 @@ Namespace DevExpress.Data.Mask.Internal
         Inherits XtraEditors.Mask.MaskSettings
     End Class
 End Namespace
+
+Namespace DevExpress.Utils
+    ' Base of the stand-in's own controls: like the controls it replaces, it takes a transparent background.
+    Public Class ControlTransparente
+        Inherits System.Windows.Forms.Control
+        Public Sub New()
+            SetStyle(ControlStyles.SupportsTransparentBackColor, True)
+        End Sub
+    End Class
+End Namespace

@@ -10,7 +10,7 @@ Imports DevExpress.XtraGrid.Views.Grid
 
 Namespace DevExpress.XtraGrid
     Partial Public Class GridControl
-        Inherits Control
+        Inherits Global.DevExpress.Utils.ControlTransparente
         Implements ISupportInitialize
         Public Const InvalidRowHandle As Integer = -2147483648
         Public Const NewItemRowHandle As Integer = -2147483647

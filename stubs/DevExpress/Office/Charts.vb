@@ -108,7 +108,7 @@ Namespace DevExpress.XtraCharts
 
     ' Gráfico: repinta al cambiar series o puntos
     Partial Public Class ChartControl
-        Inherits Control
+        Inherits Global.DevExpress.Utils.ControlTransparente
         Implements ISupportInitialize
         Private Shared ReadOnly colores As Color() = {Color.SteelBlue, Color.IndianRed, Color.SeaGreen, Color.Goldenrod, Color.MediumPurple, Color.Teal}
         Public ReadOnly Property Series As New DXCollection(Of Series)

@@ -66,7 +66,7 @@ Namespace DevExpress.XtraGantt
     Public Delegate Sub CustomDrawTaskEventHandler(ByVal sender As Object, ByVal e As CustomDrawTaskEventArgs)
 
     Partial Public Class GanttControl
-        Inherits Control
+        Inherits Global.DevExpress.Utils.ControlTransparente
         Implements ISupportInitialize
         Private ReadOnly division As New SplitContainer With {.Dock = DockStyle.Fill, .SplitterDistance = 300}
         Private ReadOnly tabla As New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .RowHeadersVisible = False, .AutoGenerateColumns = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect}

@@ -287,7 +287,7 @@ Namespace DevExpress.XtraGauges.Win
         Public Property TargetElements As TargetElement
     End Class
     Partial Public Class GaugeControl
-        Inherits Control
+        Inherits Global.DevExpress.Utils.ControlTransparente
         Implements ISupportInitialize
         Public ReadOnly Property Gauges As New Utils.DXCollection(Of XtraGauges.Base.IGauge)
         Public ReadOnly Property ColorScheme As New ColorScheme

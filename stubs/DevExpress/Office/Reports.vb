@@ -121,7 +121,7 @@ End Namespace
 
 Namespace DevExpress.XtraPrinting.Preview
     Partial Public Class DocumentViewer
-        Inherits Control
+        Inherits Global.DevExpress.Utils.ControlTransparente
         Private ReadOnly vista As New PrintPreviewControl With {.Dock = DockStyle.Fill}
         Private oOrigen As Object
         Public Sub New()

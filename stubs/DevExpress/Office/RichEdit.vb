@@ -16,7 +16,7 @@ Namespace DevExpress.XtraRichEdit
     End Enum
 
     Partial Public Class RichEditControl
-        Inherits Control
+        Inherits Global.DevExpress.Utils.ControlTransparente
         Private ReadOnly caja As New RichTextBox With {.Dock = DockStyle.Fill, .BorderStyle = BorderStyle.None}
         Private sFichero As String = "", eFormato As DocumentFormat = DocumentFormat.Rtf
         Public ReadOnly Property Document As API.Native.Document

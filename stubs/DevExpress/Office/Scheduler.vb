@@ -346,7 +346,7 @@ Namespace DevExpress.XtraScheduler
 
     ' Calendario: una fila por día del intervalo de la vista activa y una por cada cita de ese día
     Partial Public Class SchedulerControl
-        Inherits Control
+        Inherits Global.DevExpress.Utils.ControlTransparente
         Implements ISupportInitialize
         Private WithEvents almacen As SchedulerStorage
         Private tipoVista As SchedulerViewType = SchedulerViewType.Day
@@ -558,7 +558,7 @@ Namespace DevExpress.XtraScheduler
         Public ReadOnly Property DayCellSpecial As New CalendarAppearanceObject
     End Class
     Partial Public Class DateNavigator
-        Inherits Control
+        Inherits Global.DevExpress.Utils.ControlTransparente
         Implements ISupportInitialize
         Private ReadOnly mes As New MonthCalendar With {.Dock = DockStyle.Fill, .MaxSelectionCount = 1}
         Private WithEvents calendario As SchedulerControl

@@ -525,7 +525,7 @@ Namespace DevExpress.XtraSpreadsheet
 
     ' Hoja activa en un DataGridView en modo virtual
     Partial Public Class SpreadsheetControl
-        Inherits Control
+        Inherits Global.DevExpress.Utils.ControlTransparente
         Implements ComponentModel.ISupportInitialize
         Private ReadOnly tabla As New DataGridView With {.Dock = DockStyle.Fill, .VirtualMode = True, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False, .RowHeadersWidth = 50}
         Private WithEvents hoja As Spreadsheet.Worksheet
@@ -636,7 +636,7 @@ Namespace DevExpress.XtraSpreadsheet
 
     ' Barra de fórmulas: muestra y cambia el valor de la celda activa
     Public Class SpreadsheetFormulaBarControl
-        Inherits Control
+        Inherits Global.DevExpress.Utils.ControlTransparente
         Private ReadOnly txt As New TextBox With {.Dock = DockStyle.Fill}
         Private WithEvents hoja As SpreadsheetControl
         Public Sub New()

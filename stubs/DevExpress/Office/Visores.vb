@@ -16,7 +16,7 @@ Namespace DevExpress.XtraMap
         End Function
     End Class
     Partial Public Class MapControl
-        Inherits Control
+        Inherits Global.DevExpress.Utils.ControlTransparente
         Implements ISupportInitialize
         Private oCentro As New GeoPoint
         Public Property ZoomLevel As Double = 1
@@ -47,7 +47,7 @@ End Namespace
 
 Namespace DevExpress.XtraPdfViewer
     Partial Public Class PdfViewer
-        Inherits Control
+        Inherits Global.DevExpress.Utils.ControlTransparente
         Private ReadOnly etiqueta As New Label With {.Dock = DockStyle.Fill, .TextAlign = ContentAlignment.MiddleCenter}
         Public ReadOnly Property DocumentFilePath As String = ""
         Public ReadOnly Property PageCount As Integer
@@ -66,6 +66,6 @@ End Namespace
 
 Namespace DevExpress.XtraDiagram
     Partial Public Class DiagramControl
-        Inherits Control
+        Inherits Global.DevExpress.Utils.ControlTransparente
     End Class
 End Namespace
