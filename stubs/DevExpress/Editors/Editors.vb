@@ -502,19 +502,22 @@ Namespace DevExpress.XtraEditors
             If i < Combo.Items.Count Then Combo.SelectedIndex = i
             If i < 0 AndAlso Combo.DropDownStyle = ComboBoxStyle.DropDown Then Combo.Text = oProps.GetDisplayText(oValor)
         End Sub
+        Private nIndice As Integer = -1
         Private Sub AlCambiarIndice()
             If Not Cargando AndAlso Combo.SelectedIndex >= 0 Then FijarValor(Combo.SelectedItem, False)
-            If Not Cargando Then
-                RaiseEvent SelectedIndexChanged(Me, EventArgs.Empty)
-                RaiseEvent SelectedValueChanged(Me, EventArgs.Empty)
-            End If
         End Sub
         Protected Overrides Sub OnTextoEditor()
             If Not Cargando AndAlso Combo.SelectedIndex < 0 AndAlso Combo.DropDownStyle = ComboBoxStyle.DropDown Then FijarValor(Combo.Text, False)
             OnTextChanged(EventArgs.Empty)
         End Sub
+        ' A new value that moves the selection (typed, picked or set by code) raises SelectedIndexChanged.
         Protected Overrides Sub OnEditValueChanged()
             MyBase.OnEditValueChanged()
+            If SelectedIndex <> nIndice Then
+                nIndice = SelectedIndex
+                RaiseEvent SelectedIndexChanged(Me, EventArgs.Empty)
+                RaiseEvent SelectedValueChanged(Me, EventArgs.Empty)
+            End If
         End Sub
         Public Property SelectedIndex As Integer
             Get
@@ -522,7 +525,6 @@ Namespace DevExpress.XtraEditors
             End Get
             Set(value As Integer)
                 EditValue = If(value >= 0 AndAlso value < Properties.Items.Count, Properties.Items(value), Nothing)
-                RaiseEvent SelectedIndexChanged(Me, EventArgs.Empty)
             End Set
         End Property
         Public Property SelectedItem As Object

@@ -49,8 +49,6 @@ Namespace DevExpress.Utils.Html
         Public Property Name As String = ""
         Public Property Tag As Object
         Public Property PreviewType As Type
-        ' Control que muestra la plantilla con sus controles; una DirectXForm que la copia lo muestra.
-        Public Property Contenedor As Control
         Public Sub New()
         End Sub
         Public Sub New(ByVal sTemplate As String, ByVal sStyles As String)
@@ -58,7 +56,6 @@ Namespace DevExpress.Utils.Html
         End Sub
         Public Sub Assign(ByVal origen As HtmlTemplate)
             Template = origen.Template : Styles = origen.Styles : Name = origen.Name : Tag = origen.Tag
-            Contenedor = origen.Contenedor
         End Sub
     End Class
     Public Class HtmlTemplateCollection
@@ -640,7 +637,7 @@ Namespace DevExpress.XtraEditors
         Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
         Private ReadOnly oRaiz As New DxHtmlElement("")
-        Public ReadOnly Property HtmlTemplate As New HtmlTemplate With {.Contenedor = Me}
+        Public ReadOnly Property HtmlTemplate As New HtmlTemplate
         Public Property HtmlImages As Object
         Public Property DataContext As Object
         Public Event ElementMouseClick As DxHtmlElementMouseEventHandler
@@ -702,15 +699,6 @@ Namespace DevExpress.XtraEditors
         Public ReadOnly Property HtmlTemplate As New HtmlTemplate
         Public Property HtmlImages As Object
         Public Event HtmlElementMouseClick As DxHtmlElementMouseEventHandler
-        ' La plantilla copiada de un control que tiene controles dentro: la ventana los muestra.
-        Protected Overrides Sub OnLoad(e As EventArgs)
-            Dim c As Control = HtmlTemplate.Contenedor
-            If c IsNot Nothing AndAlso c.Parent IsNot Me Then
-                c.Dock = DockStyle.Fill
-                Controls.Add(c)
-            End If
-            MyBase.OnLoad(e)
-        End Sub
     End Class
 
     Public Class DemoDirectXForm

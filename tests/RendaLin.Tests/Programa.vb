@@ -1,0 +1,149 @@
+Imports System.Globalization
+Imports System.IO
+Imports System.Reflection
+Imports System.Threading
+Imports RendaLin.Suite.II
+
+' The program as its start brings it up: the SQL Server stand-in, Conexiones.xml and the version file
+' in place, then frmMain built on a window thread of its own. A timer on that thread acts on the
+' windows that open as a user would: it answers message boxes and runs the steps a test queues.
+Public Class Programa
+    Implements IDisposable
+
+    Public ReadOnly Servidor As New ServidorPruebas
+    Public ReadOnly Mensajes As New List(Of String)
+    Public ReadOnly Errores As New List(Of String)
+    Public Property Respuesta As DialogResult = DialogResult.Yes
+    Public Principal As frmMain
+    Private ReadOnly pasos As New Queue(Of Func(Of Form, Boolean))
+    Private hilo As Thread
+    Private marshal As Control
+
+    Public Sub New()
+        Dim sDir As String = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c)
+        File.WriteAllText(Path.Combine(sDir, "Conexiones.xml"),
+            $"<?xml version=""1.0"" encoding=""ISO-8859-1""?><Conexiones><Conexion><ConexionID>1</ConexionID><Empresa>RendaLin</Empresa><Server>127.0.0.1,{Servidor.Puerto}</Server><UseWinAuth>False</UseWinAuth><Login>sa</Login><Password>{ServidorPruebas.Clave}</Password><DbName>RendaLin</DbName></Conexion></Conexiones>")
+        File.WriteAllText(Path.Combine(sDir, "UltimoInicio.xml"), File.ReadAllText(Path.Combine(sDir, "UltimoInicio.xml")).Replace("127.0.0.1,1433", "127.0.0.1," & Servidor.Puerto))
+        Dim sExe As String = Path.Combine(sDir, "RendaLin.Suite.II.exe")
+        ' The program looks for its exe beside the host that runs it.
+        Dim sJunto As String = Path.Combine(Application.StartupPath, "RendaLin.Suite.II.exe")
+        If Not File.Exists(sJunto) Then File.Copy(sExe, sJunto)
+        ' The file that the update check's download leaves, with the exe's own version.
+        Directory.CreateDirectory("C:/Temp")
+        File.WriteAllText("C:/Temp/VersionGPSII.ini", New Scripting.FileSystemObject().GetFileVersion(sJunto) & vbCrLf)
+        Dim listo As New ManualResetEventSlim
+        hilo = New Thread(Sub()
+                              AddHandler Application.ThreadException, Sub(o, e) Errores.Add(e.Exception.ToString())
+                              marshal = New Control()
+                              marshal.CreateControl()
+                              Dim h = marshal.Handle
+                              Dim t As New System.Windows.Forms.Timer With {.Interval = 100}
+                              AddHandler t.Tick, AddressOf Revisar
+                              t.Start()
+                              listo.Set()
+                              Application.Run()
+                          End Sub) With {.IsBackground = True}
+        hilo.SetApartmentState(ApartmentState.STA)
+        hilo.Start()
+        listo.Wait()
+        Ejecutar(Sub()
+                     Dim c As CultureInfo = CultureInfo.CreateSpecificCulture("es-ES")
+                     Thread.CurrentThread.CurrentCulture = c
+                     Thread.CurrentThread.CurrentUICulture = c
+                     modInicio.sRutaExeRendaLin = sDir
+                 End Sub)
+    End Sub
+
+    ' Runs the action on the window thread and waits for it (a modal window inside it is answered by the steps).
+    Public Sub Ejecutar(accion As Action, Optional nSegundos As Integer = 120)
+        Dim ex As Exception = Nothing
+        Dim r As IAsyncResult = marshal.BeginInvoke(Sub()
+                                                       Try
+                                                           accion()
+                                                       Catch e As Exception
+                                                           ex = e
+                                                       End Try
+                                                   End Sub)
+        If Not r.AsyncWaitHandle.WaitOne(nSegundos * 1000) Then Throw New TimeoutException("La ventana no terminó. Abiertas: " &
+            String.Join("; ", Application.OpenForms.Cast(Of Form).Select(Function(f) f.GetType().Name & " '" & f.Text & "'")) & ". Mensajes: " & String.Join(" | ", Mensajes) & ". Errores: " & String.Join(vbLf, Errores))
+        If ex IsNot Nothing Then Throw New Exception(ex.Message & vbLf & String.Join(vbLf, Errores), ex)
+    End Sub
+
+    ' Queues a step: it runs on the first open window for which it returns True.
+    Public Sub Cuando(paso As Func(Of Form, Boolean))
+        SyncLock pasos
+            pasos.Enqueue(paso)
+        End SyncLock
+    End Sub
+
+    ' Waits for the queued steps to run; those still waiting after nSegundos are dropped.
+    Public Function EsperarPasos(Optional nSegundos As Integer = 20) As Boolean
+        Dim t As Date = Now.AddSeconds(nSegundos)
+        Do While PasosPendientes() > 0 AndAlso Now < t
+            Thread.Sleep(100)
+        Loop
+        SyncLock pasos
+            Dim bHechos As Boolean = pasos.Count = 0
+            pasos.Clear()
+            Return bHechos
+        End SyncLock
+    End Function
+
+    Public Function PasosPendientes() As Integer
+        SyncLock pasos
+            Return pasos.Count
+        End SyncLock
+    End Function
+
+    Private Sub Revisar(sender As Object, e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If Not f.Visible Then Continue For
+            If f.GetType().Name.Contains("MessageBox") Then
+                Dim campo As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                Mensajes.Add(If(campo IsNot Nothing, CStr(campo.GetValue(f)), f.Text))
+                f.DialogResult = Respuesta
+                Exit Sub
+            End If
+            SyncLock pasos
+                If pasos.Count > 0 AndAlso pasos.Peek()(f) Then pasos.Dequeue() : Exit Sub
+            End SyncLock
+        Next
+    End Sub
+
+    Public Shared Function Buscar(Of T As Control)(raiz As Control, sNombre As String) As T
+        For Each c As Control In raiz.Controls
+            If c.Name = sNombre AndAlso TypeOf c Is T Then Return CType(c, T)
+            Dim r As T = Buscar(Of T)(c, sNombre)
+            If r IsNot Nothing Then Return r
+        Next
+        Return Nothing
+    End Function
+
+    ' Types into an editor and presses a key there, as the user does (after the step returns, since
+    ' what the key starts may open a modal window).
+    Public Shared Sub Teclear(ctl As Control, sTexto As String, Optional tecla As Keys = Keys.Enter)
+        ctl.Text = sTexto
+        ctl.BeginInvoke(Sub() ctl.GetType().GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ctl, {New KeyEventArgs(tecla)}))
+    End Sub
+
+    ' The start's login: the password typed in frmConexionNew's window.
+    Public Sub Entrar(ParamArray claves() As String)
+        For Each sClave In claves
+            Cuando(Function(f)
+                       ' Once the start has loaded the user list.
+                       If f.Text <> "Control de Acceso a usuarios" OrElse Buscar(Of DevExpress.XtraEditors.ListBoxControl)(f, "listBoxControl").ItemCount = 0 Then Return False
+                       Teclear(Buscar(Of Control)(f, "txtClave"), sClave)
+                       Return True
+                   End Function)
+        Next
+        Ejecutar(Sub() Principal = New frmMain())
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Try
+            marshal.BeginInvoke(Sub() Application.ExitThread())
+        Catch
+        End Try
+        Servidor.Dispose()
+    End Sub
+End Class
