@@ -198,8 +198,12 @@ Public Class InicioTests
                      f.Close()
                      Return True
                  End Function)
-        p.Ejecutar(Sub() p.Principal.RibbonControl1.Items(sBoton).PerformClick())
-        p.EsperarPasos()
-        Assert.True(abierta IsNot Nothing, sBoton & " no abrió " & sVentanas)
+        Try
+            p.Ejecutar(Sub() p.Principal.RibbonControl1.Items(sBoton).PerformClick(), 60)
+            p.EsperarPasos()
+            Assert.True(abierta IsNot Nothing, sBoton & " no abrió " & sVentanas & ". " & String.Join(vbLf, p.Errores))
+        Finally
+            p.Recoger()
+        End Try
     End Sub
 End Class

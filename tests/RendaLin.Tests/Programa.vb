@@ -57,6 +57,7 @@ Public Class Programa
     ' Runs the action on the window thread and waits for it (a modal window inside it is answered by the steps).
     Public Sub Ejecutar(accion As Action, Optional nSegundos As Integer = 120)
         Dim ex As Exception = Nothing
+        Errores.Clear()
         Dim r As IAsyncResult = marshal.BeginInvoke(Sub()
                                                        Try
                                                            accion()
@@ -108,6 +109,16 @@ Public Class Programa
                 If pasos.Count > 0 AndAlso pasos.Peek()(f) Then pasos.Dequeue() : Exit Sub
             End SyncLock
         Next
+    End Sub
+
+    ' Closes the windows a test left open (all but the main window), and drops its pending steps.
+    Public Sub Recoger()
+        EsperarPasos(0)
+        Ejecutar(Sub()
+                     For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                         If f IsNot Principal AndAlso f IsNot marshal Then f.Close()
+                     Next
+                 End Sub)
     End Sub
 
     Public Shared Function Buscar(Of T As Control)(raiz As Control, sNombre As String) As T

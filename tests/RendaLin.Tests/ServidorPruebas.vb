@@ -15,15 +15,14 @@ Public Class ServidorPruebas
     Private ReadOnly strDirDatos As String
 
     Public Sub New()
-        Raiz = AppDomain.CurrentDomain.BaseDirectory
-        Do Until File.Exists(Path.Combine(Raiz, "RendaLinSuiteII.slnx"))
-            Raiz = Path.GetDirectoryName(Raiz.TrimEnd("/"c))
-        Loop
+        Raiz = Path.GetFullPath(Path.Combine(Path.GetDirectoryName(FicheroFuente()), "../.."))
         Dim l As New TcpListener(IPAddress.Loopback, 0)
         l.Start() : Puerto = CType(l.LocalEndpoint, IPEndPoint).Port : l.Stop()
         strDirDatos = Path.Combine(Path.GetTempPath(), "rendalin-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(strDirDatos)
-        Dim sDll = Path.Combine(Raiz, "stubs/SqlServer/bin/Debug/net10.0/SqlServer.dll")
+        ' Built beside the tests (dotnet test --artifacts-path) or in its own folder.
+        Dim sDll = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../SqlServer/debug/SqlServer.dll")
+        If Not File.Exists(sDll) Then sDll = Path.Combine(Raiz, "stubs/SqlServer/bin/Debug/net10.0/SqlServer.dll")
         Dim sEsquema = Path.Combine(Raiz, "003_RendaLinSuiteII/src/BD/EsquemaBD.sql")
         Dim psi As New ProcessStartInfo("dotnet", $"""{sDll}"" --port {Puerto} --data ""{strDirDatos}"" --user sa --password {Clave} --create RendaLin=""{sEsquema}""") With {
             .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
@@ -36,6 +35,10 @@ Public Class ServidorPruebas
         Loop Until sLinea.Contains("listening")
         Task.Run(Function() proceso.StandardOutput.ReadToEnd())
     End Sub
+
+    Private Shared Function FicheroFuente(<Runtime.CompilerServices.CallerFilePath> Optional sRuta As String = "") As String
+        Return sRuta
+    End Function
 
     Public Function CadenaConexion(Optional sClave As String = Clave) As String
         Return $"data source=127.0.0.1,{Puerto};user id=sa;password={sClave};initial catalog=RendaLin"
