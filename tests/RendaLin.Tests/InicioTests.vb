@@ -145,7 +145,7 @@ Public Class InicioTests
     <InlineData("btnConcepVaca", "frmAuxiliar")>
     <InlineData("btnCerrarDoc", "frmBloquearDoc")>
     <InlineData("btiTareas", "frmTareas")>
-    <InlineData("bbiCambioConexion", "frmConexionNew")>
+    <InlineData("bbiCambioConexion", "DemoDirectXForm")>
     <InlineData("bbiAvisos", "frmAvisos")>
     <InlineData("bbiInfoVersion", "*")>
     <InlineData("btnNominaServAlqCRM", "frmNominaServAlqCRM")>
