@@ -115,7 +115,8 @@ Partial Public Class clsFunciones
     ' Vacía todos los editores del formulario.
     Public Sub BorrarPantalla(ByVal frm As Control)
         For Each e As BaseEdit In Controles(frm).OfType(Of BaseEdit)()
-            If TypeOf e Is CheckEdit Then CType(e, CheckEdit).Checked = False Else e.EditValue = Nothing
+            ' Los editores numéricos (su AccessibleName da el tipo) vuelven a 0
+            If TypeOf e Is CheckEdit Then CType(e, CheckEdit).Checked = False Else e.EditValue = If({"Importe", "Entero", "Porcentaje", "Cantidad", "Precio"}.Contains(e.Properties.AccessibleName), CObj(0), Nothing)
         Next
     End Sub
 
@@ -148,6 +149,10 @@ Partial Public Class clsFunciones
                 g.Font = f
             Next
         End If
+        ' Los editores numéricos (su AccessibleName da el tipo) que el diseño deja en "" empiezan en 0
+        For Each e As BaseEdit In Controles(frm).OfType(Of BaseEdit)()
+            If TypeOf e.EditValue Is String AndAlso CStr(e.EditValue) = "" AndAlso {"Importe", "Entero", "Porcentaje", "Cantidad", "Precio"}.Contains(e.Properties.AccessibleName) Then e.EditValue = 0
+        Next
         If sTabla = "" Then Exit Sub
         Dim dt As DataTable = Esquema(sTabla)
         For Each par In EditoresDatos(frm)

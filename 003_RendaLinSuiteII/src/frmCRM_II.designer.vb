@@ -445,6 +445,15 @@ Partial Class frmCRM_II
         Me.grdEventos.TabIndex = 1753
         Me.grdEventos.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.grdEventosView})
         '
+        'GridGastos
+        '
+        Me.GridGastos.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.GridGastos.MainView = Me.GridGastosView
+        Me.GridGastos.Name = "GridGastos"
+        Me.GridGastos.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GridGastosView})
+        Me.GridGastosView.GridControl = Me.GridGastos
+        Me.GridGastosView.Name = "GridGastosView"
+        '
         'grdEventosView
         '
         Me.grdEventosView.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.colNombreCliente, Me.colnumID, Me.colColorTexto, Me.colColor1})

@@ -15,7 +15,7 @@ Partial Public Class frmConfiGeneral
     Public WithEvents slueEtapaDiaTrabajo As DevExpress.XtraEditors.SearchLookUpEdit
     Private WithEvents slueEtapaDiaTrabajoView As DevExpress.XtraGrid.Views.Grid.GridView
 
-    Private Sub frmConfiGeneral_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmConfiGeneral_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         objFunciones.InicializaForm(Me, "")
         CargarControlesConfiGen()

@@ -108,6 +108,8 @@ CREATE TABLE [dbo].[AlbClientes](
 [strSuDocumento] nvarchar(255)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[AlbProveedores](
+[numImporteIrpf] float DEFAULT 0,
+[numPorIrpf] float DEFAULT 0,
 [bDtoPorImp] bit DEFAULT 0,
 [bGastosGenerales] bit DEFAULT 0,
 [bolAlquiler] bit DEFAULT 0,
@@ -1181,6 +1183,9 @@ CREATE TABLE [dbo].[Compras_Proveedores](
 [numCdProvedor] int DEFAULT 0) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[ConAlbClientes](
+[bolAnotacion] bit DEFAULT 0,
+[numIva] float DEFAULT 0,
+[numRE] float DEFAULT 0,
 [bNoImprimirLinea] bit DEFAULT 0,
 [bolItalica] bit DEFAULT 0,
 [bolLote] bit DEFAULT 0,
@@ -1284,6 +1289,9 @@ CREATE TABLE [dbo].[ConAlbClientes_Seg](
 [strReferencia] nvarchar(255)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[ConAlbProveedores](
+[bolAnotacion] bit DEFAULT 0,
+[numIva] float DEFAULT 0,
+[numRE] float DEFAULT 0,
 [bNoImprimirLinea] bit DEFAULT 0,
 [bolItalica] bit DEFAULT 0,
 [bolLote] bit DEFAULT 0,
@@ -1368,6 +1376,9 @@ CREATE TABLE [dbo].[ConCliente](
 [strTipo] nvarchar(255)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[ConFacClientes](
+[bolAnotacion] bit DEFAULT 0,
+[numIva] float DEFAULT 0,
+[numRE] float DEFAULT 0,
 [Base5] nvarchar(255),
 [bNoImprimirLinea] bit DEFAULT 0,
 [bolItalica] bit DEFAULT 0,
@@ -1451,6 +1462,9 @@ CREATE TABLE [dbo].[ConFacClientes](
 [strSuDocumento] nvarchar(255)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[ConFacProveedores](
+[bolAnotacion] bit DEFAULT 0,
+[numIva] float DEFAULT 0,
+[numRE] float DEFAULT 0,
 [Base5] nvarchar(255),
 [bNoImprimirLinea] bit DEFAULT 0,
 [bolItalica] bit DEFAULT 0,
@@ -1825,6 +1839,7 @@ CREATE TABLE [dbo].[ConPedCliente_Reservas](
  CONSTRAINT [PK_ConPedCliente_Reservas] PRIMARY KEY CLUSTERED ([nId] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[ConPedClientes](
+[bolAnotacion] bit DEFAULT 0,
 [bNoImprimirLinea] bit DEFAULT 0,
 [bolItalica] bit DEFAULT 0,
 [bolLote] bit DEFAULT 0,
@@ -1923,6 +1938,9 @@ CREATE TABLE [dbo].[ConPedClientes_ResPedAlba](
  CONSTRAINT [PK_ConPedClientes_ResPedAlba] PRIMARY KEY CLUSTERED ([nId] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[ConPedProveedores](
+[bolAnotacion] bit DEFAULT 0,
+[numIva] float DEFAULT 0,
+[numRE] float DEFAULT 0,
 [bNoImprimirLinea] bit DEFAULT 0,
 [bolItalica] bit DEFAULT 0,
 [bolLote] bit DEFAULT 0,
@@ -1987,6 +2005,9 @@ CREATE TABLE [dbo].[ConPedProveedores](
 [strSuDocumento] nvarchar(255)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[ConPreClientes](
+[bolAnotacion] bit DEFAULT 0,
+[numIva] float DEFAULT 0,
+[numRE] float DEFAULT 0,
 [bNoImprimirLinea] bit DEFAULT 0,
 [bolItalica] bit DEFAULT 0,
 [bolLote] bit DEFAULT 0,
@@ -2129,6 +2150,9 @@ CREATE TABLE [dbo].[ConPreClientes_Versiones](
  CONSTRAINT [PK_ConPreClientes_Versiones] PRIMARY KEY CLUSTERED ([numId] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[ConPreProveedores](
+[bolAnotacion] bit DEFAULT 0,
+[numIva] float DEFAULT 0,
+[numRE] float DEFAULT 0,
 [bNoImprimirLinea] bit DEFAULT 0,
 [bolItalica] bit DEFAULT 0,
 [bolLote] bit DEFAULT 0,
@@ -4559,6 +4583,8 @@ CREATE TABLE [dbo].[PedClientes](
 [strTieneOrden] nvarchar(12)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[PedProveedores](
+[numImporteIrpf] float DEFAULT 0,
+[numPorIrpf] float DEFAULT 0,
 [bDtoPorImp] bit DEFAULT 0,
 [bGastosGenerales] bit DEFAULT 0,
 [bolAlquiler] bit DEFAULT 0,
@@ -4739,6 +4765,8 @@ CREATE TABLE [dbo].[PreClientes](
 [strSuDocumento] nvarchar(255)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[PreProveedores](
+[numImporteIrpf] float DEFAULT 0,
+[numPorIrpf] float DEFAULT 0,
 [bDtoPorImp] bit DEFAULT 0,
 [bGastosGenerales] bit DEFAULT 0,
 [bolAlquiler] bit DEFAULT 0,
@@ -4973,19 +5001,45 @@ CREATE TABLE [dbo].[ResumenGastosEventoTemp](
  CONSTRAINT [PK_ResumenGastosEventoTemp] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[ResumenIva](
-[Base1] nvarchar(255),
-[Base2] nvarchar(255),
-[Base3] nvarchar(255),
-[Base4] nvarchar(255),
-[Iva1] nvarchar(255),
+[Base1] float DEFAULT 0,
+[Base2] float DEFAULT 0,
+[Base3] float DEFAULT 0,
+[Base4] float DEFAULT 0,
+[Base5] float DEFAULT 0,
+[Iva1] float DEFAULT 0,
+[Iva2] float DEFAULT 0,
+[Iva3] float DEFAULT 0,
+[Iva4] float DEFAULT 0,
+[Iva5] float DEFAULT 0,
+[ImpoIva1] float DEFAULT 0,
+[ImpoIva2] float DEFAULT 0,
+[ImpoIva3] float DEFAULT 0,
+[ImpoIva4] float DEFAULT 0,
+[ImpoIva5] float DEFAULT 0,
+[Re1] float DEFAULT 0,
+[Re2] float DEFAULT 0,
+[Re3] float DEFAULT 0,
+[Re4] float DEFAULT 0,
+[ImpoRe1] float DEFAULT 0,
+[ImpoRe2] float DEFAULT 0,
+[ImpoRe3] float DEFAULT 0,
+[ImpoRe4] float DEFAULT 0,
+[TotalBase1] float DEFAULT 0,
+[TotalBase2] float DEFAULT 0,
+[TotalBase3] float DEFAULT 0,
+[TotalBase4] float DEFAULT 0,
+[TotalBase5] float DEFAULT 0,
+[TotalBruto1] float DEFAULT 0,
+[TotalBruto2] float DEFAULT 0,
+[TotalBruto3] float DEFAULT 0,
+[TotalBruto4] float DEFAULT 0,
+[ImporteDtoPP1] float DEFAULT 0,
+[ImporteDtoPP2] float DEFAULT 0,
+[ImporteDtoPP3] float DEFAULT 0,
+[ImporteDtoPP4] float DEFAULT 0,
 [numPorReP] float DEFAULT 0,
 [strNumDocumento] nvarchar(255),
-[strTipoDocumento] nvarchar(255),
-[TotalBase1] nvarchar(255),
-[TotalBase2] nvarchar(255),
-[TotalBase3] nvarchar(255),
-[TotalBase4] nvarchar(255),
-[TotalBase5] nvarchar(255)) ON [PRIMARY]
+[strTipoDocumento] nvarchar(255)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[Revisiones](
 [numId] int NOT NULL,
@@ -5380,7 +5434,12 @@ CREATE TABLE [dbo].[VtosAgruPro](
 [numCodigo] int DEFAULT 0) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[VtosClientes](
+[bolAgrupado] bit DEFAULT 0,
 [bolCobrado] bit DEFAULT 0,
+[bolRemesado] bit DEFAULT 0,
+[bolSeleccionTMP] bit DEFAULT 0,
+[numIdVencimiento] int DEFAULT 0,
+[strControl] nvarchar(255),
 [bolDevolucion] bit DEFAULT 0,
 [bolPendiente] bit DEFAULT 0,
 [fecFechaFactura] datetime,
@@ -5399,7 +5458,13 @@ CREATE TABLE [dbo].[VtosClientes](
 [strNumRecibo] nvarchar(255)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[VtosProveedores](
+[bolAgrupado] bit DEFAULT 0,
 [bolCobrado] bit DEFAULT 0,
+[bolRemesado] bit DEFAULT 0,
+[bolSeleccionTMP] bit DEFAULT 0,
+[numIdVencimiento] int DEFAULT 0,
+[strControl] nvarchar(255),
+[strConcepto] nvarchar(255),
 [bolDevolucion] bit DEFAULT 0,
 [bolPendiente] bit DEFAULT 0,
 [fecFechaFactura] datetime,

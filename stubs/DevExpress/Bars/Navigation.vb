@@ -309,6 +309,11 @@ Namespace DevExpress.XtraBars.Navigation
 
     Partial Public Class NavigationPageBase
         Inherits XtraEditors.XtraUserControl
+        Implements ISupportInitialize
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
         Private sCaption As String = ""
         Public Property PageText As String = ""
         Public ReadOnly Property ImageOptions As New NavElementImageOptions

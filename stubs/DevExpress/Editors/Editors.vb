@@ -128,7 +128,8 @@ Namespace DevExpress.XtraEditors
             _OldEditValue = oValor
             oValor = v
             If actualizarEditor Then MostrarValorCargando()
-            OnEditValueChanged()
+            ' Durante la inicialización (BeginInit/EndInit de Properties) no se avisa
+            If Not oProps.IsLoading Then OnEditValueChanged()
         End Sub
         Protected Overridable Sub OnEditValueChanged()
             RaiseEvent EditValueChanged(Me, EventArgs.Empty)
@@ -909,6 +910,11 @@ Namespace DevExpress.XtraEditors
 
     Partial Public Class SimpleButton
         Inherits Button
+        Implements ISupportInitialize
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
         Public ReadOnly Property Appearance As New AppearanceObject
         Public ReadOnly Property AppearanceHovered As New AppearanceObject
         Public ReadOnly Property AppearancePressed As New AppearanceObject
@@ -934,6 +940,11 @@ Namespace DevExpress.XtraEditors
 
     Partial Public Class LabelControl
         Inherits Label
+        Implements ISupportInitialize
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
         Private eAuto As LabelAutoSizeMode = LabelAutoSizeMode.Horizontal
         Public ReadOnly Property Appearance As New AppearanceObject
         Public ReadOnly Property AppearanceHovered As New AppearanceObject
@@ -1036,6 +1047,17 @@ Namespace DevExpress.XtraEditors
         Public Property AllowFormGlass As DefaultBoolean
         Public Property ShowMdiChildCaptionInParentTitle As Boolean
         Public ReadOnly Property IconOptions As New FormIconOptions(Me)
+        ' Un formulario ya cerrado no se desactiva (Mono lo desactiva al cerrar el último hijo MDI)
+        Private bCerrado As Boolean
+        Protected Overrides Sub OnLoad(ByVal e As EventArgs)
+            bCerrado = False : MyBase.OnLoad(e)
+        End Sub
+        Protected Overrides Sub OnClosed(ByVal e As EventArgs)
+            bCerrado = True : MyBase.OnClosed(e)
+        End Sub
+        Protected Overrides Sub OnDeactivate(ByVal e As EventArgs)
+            If Not bCerrado Then MyBase.OnDeactivate(e)
+        End Sub
     End Class
 
     Public Class FormIconOptions

@@ -133,7 +133,8 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property GlyphAlignment As HorzAlignment
     End Class
     Public Class BaseRepositoryItemCheckEdit
-        Inherits RepositoryItemCheckEdit
+        Inherits RepositoryItem
+        Public Property AutoWidth As Boolean
     End Class
 
     Partial Public Class RepositoryItemColorEdit

@@ -24,7 +24,12 @@ Namespace DevExpress.XtraEditors.Mask
         Public Property ShowPlaceHolders As Boolean = True
     End Class
     Public Class MaskSettings
+        Implements ISupportInitialize
         Private ReadOnly dic As New Dictionary(Of String, Object)
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
         Public Sub [Set](ByVal nombre As String, ByVal valor As Object)
             dic(nombre) = valor
         End Sub
@@ -113,9 +118,17 @@ Namespace DevExpress.XtraEditors.Repository
             If valor Is Nothing OrElse IsDBNull(valor) Then Return ""
             Return DisplayFormat.GetDisplayText(valor)
         End Function
+        Private nCargando As Integer
+        Public ReadOnly Property IsLoading As Boolean
+            Get
+                Return nCargando > 0
+            End Get
+        End Property
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+            nCargando += 1
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+            nCargando = Math.Max(0, nCargando - 1)
             OnPropertiesChanged()
         End Sub
         Public Sub BeginUpdate()
@@ -210,7 +223,7 @@ Namespace DevExpress.XtraEditors.Repository
 
     Partial Public Class RepositoryItemDateEdit
         Inherits RepositoryItemPopupBase
-        Public ReadOnly Property CalendarTimeProperties As New RepositoryItemButtonEdit
+        Public ReadOnly Property CalendarTimeProperties As New RepositoryItemCalendarTimeEdit
         Public Property MinValue As Date
         Public Property MaxValue As Date
         Public Overrides ReadOnly Property EditorTypeName As String
@@ -309,6 +322,7 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property ShowClearButton As Boolean = True
         Public Property PopupView As XtraGrid.Views.Grid.GridView
             Get
+                If oVista Is Nothing Then Me.PopupView = New XtraGrid.Views.Grid.GridView
                 Return oVista
             End Get
             Set(value As XtraGrid.Views.Grid.GridView)
@@ -341,11 +355,10 @@ Namespace DevExpress.XtraEditors.Repository
     End Class
 
     Partial Public Class RepositoryItemCheckEdit
-        Inherits RepositoryItem
+        Inherits BaseRepositoryItemCheckEdit
         Private sCaption As String = ""
         Public ReadOnly Property CheckBoxOptions As New CheckBoxOptions
         Public Property AllowGrayed As Boolean
-        Public Property AutoWidth As Boolean
         Public Property ValueChecked As Object = True
         Public Property ValueUnchecked As Object = False
         Public Property Caption As String
@@ -409,7 +422,7 @@ Namespace DevExpress.XtraEditors.Repository
 
     Partial Public Class RepositoryItemSparklineEdit
         Inherits RepositoryItem
-        Public Property View As Sparkline.SparklineViewBase
+        Public Property View As New Sparkline.SparklineViewBase
     End Class
 End Namespace
 

@@ -89,7 +89,12 @@ Namespace DevExpress.Utils
     End Class
 
     Partial Public Class AppearanceObject
+        Implements ISupportInitialize
         Private oFont As Font, cBack As Color, cFore As Color, cBorder As Color
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
         Public ReadOnly Property Options As New AppearanceOptions
         Public ReadOnly Property TextOptions As New TextOptions
         Public Property BackColor2 As Color

@@ -63,6 +63,7 @@ Namespace DevExpress.XtraEditors.DXErrorProvider
     ' Reglas por control; Validate marca los controles que no las cumplen
     Partial Public Class DXValidationProvider
         Inherits Component
+        Implements ISupportInitialize
         Private ReadOnly dicReglas As New Dictionary(Of Control, ValidationRuleBase)
         Private ReadOnly errores As New ErrorProvider With {.BlinkStyle = ErrorBlinkStyle.NeverBlink}
         Public Property ValidationMode As ValidationMode
@@ -70,6 +71,10 @@ Namespace DevExpress.XtraEditors.DXErrorProvider
         End Sub
         Public Sub New(ByVal contenedor As IContainer)
             If contenedor IsNot Nothing Then contenedor.Add(Me)
+        End Sub
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
         Public Sub SetValidationRule(ByVal ctl As Control, ByVal regla As ValidationRuleBase)
             If regla Is Nothing Then dicReglas.Remove(ctl) Else dicReglas(ctl) = regla

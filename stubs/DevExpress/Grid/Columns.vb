@@ -309,6 +309,11 @@ Namespace DevExpress.XtraGrid
     End Class
     Public Class GridColumnSummaryItemCollection
         Inherits DXCollection(Of GridColumnSummaryItem)
+        Public Shadows Sub AddRange(ByVal elementos As GridSummaryItem())
+            For Each e In elementos
+                Add(DirectCast(e, GridColumnSummaryItem))
+            Next
+        End Sub
     End Class
 
     Public Class GridGroupSummaryItem
