@@ -1,0 +1,101 @@
+Imports System.Data.SqlClient
+Imports DevExpress.XtraEditors
+
+' Jobs of the sales, purchase, accounting and treasury items, checked on the database.
+<Collection("Programa")>
+Public Class TrabajosFacturacionTests
+    Private ReadOnly p As Programa
+
+    Public Sub New(programa As Programa)
+        p = programa
+        If p.Principal Is Nothing Then p.Entrar("1")
+    End Sub
+
+    Private Function Consultar(sSql As String) As Object
+        Using cn = p.Servidor.Abrir(), cmd As New SqlCommand(sSql, cn)
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    ' The search window's "new" button opens a new sales invoice in entry mode, with no error on the way.
+    <Fact>
+    Public Sub LaBusquedaDeFacturasAbreUnaFacturaNueva()
+        Dim sModo As String = Nothing
+        p.Mensajes.Clear()
+        p.Cuando(Function(f)
+                     If f.GetType().Name <> "frmBusquedasDocs" Then Return False
+                     Dim nb = f.GetType().GetProperty("nbNuevo", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
+                     f.BeginInvoke(Sub() nb.PerformClick())
+                     Return True
+                 End Function)
+        Try
+            p.Ejecutar(Sub() p.Principal.RibbonControl1.Items("btnFacturasV").PerformClick())
+            Assert.True(p.EsperarPasos())
+            p.Ejecutar(Sub() sModo = Application.OpenForms.OfType(Of RendaLin.Suite.II.frmFacturasClientes).First().CtlBarraMtoGestion1.ModoBarra)
+            Assert.Equal("ALTAS", sModo)
+            Assert.Empty(p.Mensajes)
+            Assert.Empty(p.Errores)
+        Finally
+            p.Recoger()
+        End Try
+    End Sub
+
+    ' Two balanced lines typed in the manual entry window and validated land in the journal (XDiario).
+    <Fact>
+    Public Sub UnAsientoManualCuadradoPasaAlDiario()
+        p.Cuando(Function(f)
+                     If f.GetType().Name <> "frmAsientosManual" Then Return False
+                     Dim c = Function(s As String) Programa.Buscar(Of Control)(f, s)
+                     c("slueSerie").Text = "A" : c("txtConcepto").Text = "Asiento de prueba"
+                     For Each l In {({"57000000", "Caja", "100", "0"}), ({"70000000", "Ventas", "0", "100"})}
+                         c("slueCuenta").Text = l(0) : c("txtTitulo").Text = l(1)
+                         CType(c("txtImpDebe"), BaseEdit).EditValue = CDbl(l(2)) : CType(c("txtImpHaber"), BaseEdit).EditValue = CDbl(l(3))
+                         CType(c("cmdAceptar"), SimpleButton).PerformClick()
+                     Next
+                     CType(c("cmdValidar"), SimpleButton).PerformClick()
+                     f.Close()
+                     Return True
+                 End Function)
+        Try
+            p.Ejecutar(Sub() p.Principal.RibbonControl1.Items("btnIntroAsientos").PerformClick())
+            Assert.True(p.EsperarPasos(), "No se abrió frmAsientosManual. " & String.Join(vbLf, p.Errores))
+            Assert.Equal(2, CInt(Consultar("SELECT COUNT(*) FROM XDiario WHERE CONCEPTO='Asiento de prueba' AND TABLA='Manual'")))
+            Assert.Equal(100.0, CDbl(Consultar("SELECT SUM(EUROHABER) FROM XDiario WHERE CONCEPTO='Asiento de prueba' AND SUBCTA='70000000'")))
+        Finally
+            p.Recoger()
+        End Try
+    End Sub
+
+    ' The VAT model 303 sums the quarter's sales and purchase invoices: VAT to pay = output VAT - input VAT.
+    <Fact>
+    Public Sub ElModelo303CalculaElIvaDelTrimestre()
+        Using cn = p.Servidor.Abrir()
+            For Each s In {"INSERT INTO FacClientes (strNumFactura, strSerie, fecFecha, numCdCliente, strNomCliente, numTotalImporte, numTotalIva, numTotalRE, numTotalFactura) VALUES ('T303C', 'A', @f, 1, 'Cliente 303', 1000, 210, 0, 1210)",
+                           "INSERT INTO FacProveedores (strNumFactura, strSerie, fecFecha, numCdProvedor, strNomProve, numTotalImporte, numTotalIva, numTotalRE, numTotalFactura) VALUES ('T303P', 'A', @f, 1, 'Proveedor 303', 400, 84, 0, 484)"}
+                Using cmd As New SqlCommand(s, cn)
+                    cmd.Parameters.AddWithValue("@f", New Date(Now.Year, 2, 15))
+                    cmd.ExecuteNonQuery()
+                End Using
+            Next
+        End Using
+        Dim v As New Dictionary(Of String, Double)
+        Try
+            p.Ejecutar(Sub()
+                           p.Principal.RibbonControl1.Items("btn303").PerformClick()
+                           Dim f = Application.OpenForms.OfType(Of RendaLin.Suite.II.frmMod303).First()
+                           f.Ventas()
+                           For Each s In {"txtIvaVen0", "txtIvaCom0", "txtPagarIva0", "txtTotalIva"}
+                               v(s) = CDbl(Programa.Buscar(Of BaseEdit)(f, s).EditValue)
+                           Next
+                       End Sub)
+            Assert.Equal(210.0, v("txtIvaVen0"))
+            Assert.Equal(84.0, v("txtIvaCom0"))
+            Assert.Equal(126.0, v("txtPagarIva0"))
+            Assert.Equal(126.0, v("txtTotalIva"))
+        Finally
+            p.Recoger()
+            Consultar("DELETE FROM FacClientes WHERE strNumFactura='T303C'")
+            Consultar("DELETE FROM FacProveedores WHERE strNumFactura='T303P'")
+        End Try
+    End Sub
+End Class
