@@ -1,0 +1,81 @@
+' CRM: an event made in the CRM calendar, a task sent to a user, and the change of connection.
+<Collection("Programa")>
+Public Class TrabajosCRMTests
+    Private ReadOnly p As Programa
+
+    Public Sub New(programa As Programa)
+        p = programa
+        If p.Principal Is Nothing Then p.Entrar("1")
+    End Sub
+
+    Private Function Sql(s As String) As Object
+        Using cn = p.Servidor.Abrir()
+            Return New SqlClient.SqlCommand(s, cn).ExecuteScalar()
+        End Using
+    End Function
+
+    ' Clicks the ribbon item and runs the steps queued for the windows that open.
+    Private Sub Pulsar(sBoton As String)
+        Try
+            p.Ejecutar(Sub() p.Principal.RibbonControl1.Items(sBoton).PerformClick())
+            Assert.True(p.EsperarPasos(), sBoton & ": " & String.Join(" | ", p.Mensajes) & String.Join(vbLf, p.Errores))
+        Finally
+            p.Recoger()
+        End Try
+    End Sub
+
+    Private Shared Sub Clic(f As Form, sBoton As String)
+        Dim b = Programa.Buscar(Of DevExpress.XtraEditors.SimpleButton)(f, sBoton)
+        b.BeginInvoke(Sub() b.PerformClick())
+    End Sub
+
+    <Fact>
+    Public Sub UnEventoNuevoDelCalendarioQuedaEnCRM_Eventos()
+        p.Cuando(Function(f)
+                     If f.GetType().Name <> "frmCalendarioCRM" Then Return False
+                     Dim sch = Programa.Buscar(Of DevExpress.XtraScheduler.SchedulerControl)(f, "SchedulerControl1")
+                     sch.BeginInvoke(Sub() sch.ShowEditAppointmentForm(New DevExpress.XtraScheduler.Appointment With {.Start = #6/20/2027#, .End = #6/21/2027#, .AllDay = True}))
+                     Return True
+                 End Function)
+        p.Cuando(Function(f)
+                     If f.GetType().Name <> "CustomAppointmentForm" Then Return False
+                     Programa.Buscar(Of Control)(f, "txtNombre").Text = "Boda Prueba"
+                     Clic(f, "cmdGuardar")
+                     Return True
+                 End Function)
+        Pulsar("btnCalendarioCRM")
+        Assert.Equal("2027-06-20", CDate(Sql("SELECT fFechaEvento FROM CRM_Eventos WHERE strNombreCliente='Boda Prueba'")).ToString("yyyy-MM-dd"))
+    End Sub
+
+    <Fact>
+    Public Sub UnaTareaEnviadaQuedaEnTareasUsuarios()
+        p.Cuando(Function(f)
+                     If f.GetType().Name <> "frmTareas" Then Return False
+                     ' frmTareas names none of its controls: they are reached as its members.
+                     Dim m = Function(s As String) f.GetType().GetProperty(s, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
+                     CType(m("slueUsuario"), DevExpress.XtraEditors.BaseEdit).EditValue = 1
+                     CType(m("memTarea"), Control).Text = "Llamar al cliente"
+                     Dim b = CType(m("btnEnviar"), DevExpress.XtraEditors.SimpleButton)
+                     b.BeginInvoke(Sub()
+                                       b.PerformClick()
+                                       f.Close()
+                                   End Sub)
+                     Return True
+                 End Function)
+        Pulsar("btiTareas")
+        Assert.Equal("Administrador", Sql("SELECT strNombreUsuRecibe FROM TareasUsuarios WHERE strTarea='Llamar al cliente' AND nIdUsuarioEnvia=1 AND strPrioridad='Normal' AND bolRealizada=0"))
+    End Sub
+
+    <Fact>
+    Public Sub ElCambioDeConexionVuelveAEntrar()
+        p.Cuando(Function(f)
+                     If f.Text <> "Control de Acceso a usuarios" OrElse Programa.Buscar(Of DevExpress.XtraEditors.ListBoxControl)(f, "listBoxControl").ItemCount = 0 Then Return False
+                     Programa.Teclear(Programa.Buscar(Of Control)(f, "txtClave"), "1")
+                     Return True
+                 End Function)
+        Pulsar("bbiCambioConexion")
+        Dim sTitulo As String = Nothing
+        p.Ejecutar(Sub() sTitulo = p.Principal.bbiCambioConexion.Caption)
+        Assert.Contains("Usuario: Administrador", sTitulo)
+    End Sub
+End Class
