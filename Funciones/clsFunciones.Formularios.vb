@@ -114,7 +114,8 @@ Partial Public Class clsFunciones
 
     ' Vacía todos los editores del formulario.
     Public Sub BorrarPantalla(ByVal frm As Control)
-        For Each e As BaseEdit In Controles(frm).OfType(Of BaseEdit)()
+        ' Solo los editores de datos (su Tag nombra el campo); los de opciones de la pantalla se quedan
+        For Each e As BaseEdit In Controles(frm).OfType(Of BaseEdit)().Where(Function(c) Not String.IsNullOrEmpty(TryCast(c.Tag, String)))
             ' Los editores numéricos (su AccessibleName da el tipo) vuelven a 0
             If TypeOf e Is CheckEdit Then CType(e, CheckEdit).Checked = False Else e.EditValue = If({"Importe", "Entero", "Porcentaje", "Cantidad", "Precio"}.Contains(e.Properties.AccessibleName), CObj(0), Nothing)
         Next
