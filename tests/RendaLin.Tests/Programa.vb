@@ -52,6 +52,8 @@ Public Class Programa
                      Thread.CurrentThread.CurrentUICulture = c
                      modInicio.sRutaExeRendaLin = sDir
                  End Sub)
+        ' The start, as the user does it: a wrong password first, then the first-run user's.
+        Entrar("clave mala", "1")
     End Sub
 
     ' Runs the action on the window thread and waits for it (a modal window inside it is answered by the steps).

@@ -1,0 +1,121 @@
+Imports System.Reflection
+
+' Users, general settings, clocking in and the windows that the user's own settings open.
+<Collection("Programa")>
+Public Class TrabajosConfiguracionTests
+    Private ReadOnly p As Programa
+
+    Public Sub New(programa As Programa)
+        p = programa
+        If p.Principal Is Nothing Then p.Entrar("1")
+    End Sub
+
+    Private Function Sql(s As String) As Object
+        Using cn = p.Servidor.Abrir()
+            Return New SqlClient.SqlCommand(s, cn).ExecuteScalar()
+        End Using
+    End Function
+
+    ' Clicks the ribbon item; paso acts in the window that opens (name sVentana) and closes it.
+    Private Sub Abrir(sBoton As String, sVentana As String, Optional paso As Action(Of Form) = Nothing)
+        p.Cuando(Function(f)
+                     If f.Name <> sVentana Then Return False
+                     If paso IsNot Nothing Then paso(f) Else f.Close()
+                     Return True
+                 End Function)
+        Try
+            p.Ejecutar(Sub() p.Principal.RibbonControl1.Items(sBoton).PerformClick())
+            Assert.True(p.EsperarPasos(), sBoton & " no abrió " & sVentana & ". " & String.Join(" | ", p.Mensajes) & String.Join(vbLf, p.Errores))
+        Finally
+            p.Recoger()
+        End Try
+    End Sub
+
+    Private Shared Function Miembro(f As Form, sNombre As String) As Object
+        Return f.GetType().GetProperty(sNombre, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(f)
+    End Function
+
+    <Fact>
+    Public Sub CreaUnUsuario()
+        Abrir("btnCrearUsu", "frmNuevoUsuario", Sub(f)
+                                                     Programa.Buscar(Of Control)(f, "txtUsuario").Text = "Usuario Nuevo"
+                                                     Programa.Buscar(Of Control)(f, "txtContraUsu").Text = "clave"
+                                                     Programa.Buscar(Of DevExpress.XtraEditors.SearchLookUpEdit)(f, "slueAlmacen").EditValue = 1
+                                                     Dim b = Programa.Buscar(Of DevExpress.XtraEditors.SimpleButton)(f, "nbGuardar")
+                                                     b.BeginInvoke(Sub() b.PerformClick())
+                                                 End Sub)
+        Assert.Equal("ADMINISTRACIÓN", Sql("SELECT strDepartamento FROM ConfiguracionUsuarios WHERE strUsuario='Usuario Nuevo' AND strClave='clave' AND numAlmaPredetV=1"))
+    End Sub
+
+    <Fact>
+    Public Sub GuardaLaConfiguracionGeneral()
+        Abrir("btnConfigGral", "frmConfiGeneral", Sub(f)
+                                                      Programa.Teclear(Programa.Buscar(Of Control)(f, "txtClaveAdmin"), "1")
+                                                      f.BeginInvoke(Sub()
+                                                                        Programa.Buscar(Of Control)(f, "txtPoblacionEmp").Text = "Villanueva"
+                                                                        CType(Miembro(f, "nbGuardar"), DevExpress.XtraBars.Navigation.NavElement).PerformClick()
+                                                                    End Sub)
+                                                  End Sub)
+        Assert.Equal("Villanueva", Sql("SELECT sPoblacionEmp FROM ConfiguracionGeneral WHERE Id=1"))
+        Assert.Equal("RendaLin", Sql("SELECT sNombreEmpresa FROM ConfiguracionGeneral WHERE Id=1"))
+    End Sub
+
+    <Fact>
+    Public Sub GuardaLaConfiguracionDelUsuario()
+        Abrir("btnConfigUsu", "frmConfiUsuarios", Sub(f)
+                                                      Dim txt = CType(Miembro(f, "pnlCampos"), Control).Controls.OfType(Of FlowLayoutPanel)().First(Function(c) CStr(c.Tag) = "strDepartamento").Controls(1)
+                                                      txt.Text = "VENTAS"
+                                                      Dim b = CType(Miembro(f, "btnGuardar"), DevExpress.XtraEditors.SimpleButton)
+                                                      b.BeginInvoke(Sub()
+                                                                        b.PerformClick()
+                                                                        f.Close()
+                                                                    End Sub)
+                                                  End Sub)
+        Assert.Equal("VENTAS", Sql("SELECT strDepartamento FROM ConfiguracionUsuarios WHERE numIdUsuario=1"))
+    End Sub
+
+    ' The user's operator clocks in, then out.
+    <Fact>
+    Public Sub FichaEntradaYSalida()
+        If Sql("SELECT COUNT(*) FROM Operarios WHERE numCdUsuario=1") = 0 Then Sql("INSERT INTO Operarios (numCodigo, strNombre, numCdUsuario) VALUES (9501, 'Operario Uno', 1)")
+        Abrir("btnFichar", "frmFicharNew", Sub(f)
+                                               Dim b = CType(Miembro(f, "btnFichar"), DevExpress.XtraEditors.SimpleButton)
+                                               b.PerformClick()
+                                               b.PerformClick()
+                                               f.Close()
+                                           End Sub)
+        Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM HorarioLaboral WHERE strNombre='Operario Uno' AND sHoraSalida IS NOT NULL")))
+    End Sub
+
+    ' Each window opens for a user whose settings allow it: a lock password, the finance access, a linked operator.
+    <Fact>
+    Public Sub AbreLasVentanasQueElUsuarioTienePermitidas()
+        Sql("UPDATE ConfiguracionUsuarios SET sClaveBlocSalidasAlma='77', bAccesoEstraFinan=1 WHERE numIdUsuario=1")
+        If Sql("SELECT COUNT(*) FROM Operarios WHERE numCdUsuario=1") = 0 Then Sql("INSERT INTO Operarios (numCodigo, strNombre, numCdUsuario) VALUES (9501, 'Operario Uno', 1)")
+        ' The lock window stays until its password unlocks it.
+        Dim bBloqueado As Boolean
+        Abrir("btnBloqueoAlmacen", "frmBloqueoAlmacen", Sub(f)
+                                                           bBloqueado = CBool(Sql("SELECT bBlocSalidasAlma FROM ConfiguracionUsuarios WHERE numIdUsuario=1"))
+                                                           Programa.Teclear(Programa.Buscar(Of Control)(f, "txtDesbloqueo"), "77")
+                                                       End Sub)
+        Assert.True(bBloqueado)
+        Assert.False(CBool(Sql("SELECT bBlocSalidasAlma FROM ConfiguracionUsuarios WHERE numIdUsuario=1")))
+        Abrir("btnCierreGastosMes", "frmEstratComerFinanciera")
+        Abrir("btnCalenGeral", "frmCalendarioGeneral")
+    End Sub
+
+    <Fact>
+    Public Sub CierraLasVentanasAbiertas()
+        Dim n As Integer
+        p.Ejecutar(Sub()
+                       p.Principal.RibbonControl1.Items("btnFactuPorAños").PerformClick()
+                       p.Principal.RibbonControl1.Items("btnResumenDispoPed").PerformClick()
+                       n = Application.OpenForms.Count
+                       p.Principal.RibbonControl1.Items("btnCerrarVentanas").PerformClick()
+                   End Sub)
+        Dim abiertas As New List(Of String)
+        p.Ejecutar(Sub() abiertas = Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot p.Principal).Select(Function(f) f.Name).ToList())
+        Assert.True(n >= 3)
+        Assert.Empty(abiertas)
+    End Sub
+End Class
