@@ -13,6 +13,7 @@ Public Class Programa
     Public ReadOnly Servidor As New ServidorPruebas
     Public ReadOnly Mensajes As New List(Of String)
     Public ReadOnly Errores As New List(Of String)
+    Public MensajesInicio As List(Of String)
     Public Property Respuesta As DialogResult = DialogResult.Yes
     Public Principal As frmMain
     Private ReadOnly pasos As New Queue(Of Func(Of Form, Boolean))
@@ -54,6 +55,7 @@ Public Class Programa
                  End Sub)
         ' The start, as the user does it: a wrong password first, then the first-run user's.
         Entrar("clave mala", "1")
+        MensajesInicio = Mensajes.ToList()
     End Sub
 
     ' Runs the action on the window thread and waits for it (a modal window inside it is answered by the steps).
