@@ -117,7 +117,7 @@ Partial Public Class clsFunciones
         ' Solo los editores de datos (su Tag nombra el campo); los de opciones de la pantalla se quedan
         For Each e As BaseEdit In Controles(frm).OfType(Of BaseEdit)().Where(Function(c) Not String.IsNullOrEmpty(TryCast(c.Tag, String)))
             ' Los editores numéricos (su AccessibleName da el tipo) vuelven a 0
-            If TypeOf e Is CheckEdit Then CType(e, CheckEdit).Checked = False Else e.EditValue = If({"Importe", "Entero", "Porcentaje", "Cantidad", "Precio"}.Contains(e.Properties.AccessibleName), CObj(0), Nothing)
+            If TypeOf e Is CheckEdit Then CType(e, CheckEdit).Checked = False Else e.EditValue = If(EsNumerico(e), CObj(0), Nothing)
         Next
     End Sub
 
@@ -152,7 +152,7 @@ Partial Public Class clsFunciones
         End If
         ' Los editores numéricos (su AccessibleName da el tipo) que el diseño deja en "" empiezan en 0
         For Each e As BaseEdit In Controles(frm).OfType(Of BaseEdit)()
-            If TypeOf e.EditValue Is String AndAlso CStr(e.EditValue) = "" AndAlso {"Importe", "Entero", "Porcentaje", "Cantidad", "Precio"}.Contains(e.Properties.AccessibleName) Then e.EditValue = 0
+            If TypeOf e.EditValue Is String AndAlso CStr(e.EditValue) = "" AndAlso EsNumerico(e) Then e.EditValue = 0
         Next
         If sTabla = "" Then Exit Sub
         Dim dt As DataTable = Esquema(sTabla)
@@ -296,5 +296,10 @@ Partial Public Class clsFunciones
         Dim v As ColumnView = TryCast(If(grid.FocusedView, grid.MainView), ColumnView)
         If v IsNot Nothing AndAlso v.IsValidRowHandle(v.FocusedRowHandle) Then v.DeleteRow(v.FocusedRowHandle)
     End Sub
+
+    ' Editor de un número: su AccessibleName (tipo del campo en el diseñador) lo marca.
+    Private Shared Function EsNumerico(ByVal e As BaseEdit) As Boolean
+        Return {"Importe", "Entero", "Porcentaje", "Cantidad", "Precio"}.Contains(e.Properties.AccessibleName)
+    End Function
 
 End Class
