@@ -18,6 +18,7 @@ Public Class Programa
     Public Principal As frmMain
     Private ReadOnly pasos As New Queue(Of Func(Of Form, Boolean))
     Private hilo As Thread
+    Private pasoFallido As Exception
     Private marshal As Control
 
     Public Sub New()
@@ -90,6 +91,9 @@ Public Class Programa
         SyncLock pasos
             Dim bHechos As Boolean = pasos.Count = 0
             pasos.Clear()
+            Dim ex = pasoFallido
+            pasoFallido = Nothing
+            If ex IsNot Nothing Then Throw New Exception("Un paso falló: " & ex.Message, ex)
             Return bHechos
         End SyncLock
     End Function
@@ -110,7 +114,12 @@ Public Class Programa
                 Exit Sub
             End If
             SyncLock pasos
-                If pasos.Count > 0 AndAlso pasos.Peek()(f) Then pasos.Dequeue() : Exit Sub
+                Try
+                    If pasos.Count > 0 AndAlso pasos.Peek()(f) Then pasos.Dequeue() : Exit Sub
+                Catch ex As Exception
+                    ' A step that fails is dropped, and EsperarPasos reports it.
+                    pasoFallido = ex : pasos.Dequeue() : Exit Sub
+                End Try
             End SyncLock
         Next
     End Sub
@@ -126,6 +135,9 @@ Public Class Programa
     End Sub
 
     Public Shared Function Buscar(Of T As Control)(raiz As Control, sNombre As String) As T
+        ' Designer files that set no Name: the form's own field.
+        Dim campo = raiz.GetType().GetProperty(sNombre, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance)
+        If TypeOf raiz Is Form AndAlso campo IsNot Nothing AndAlso TypeOf campo.GetValue(raiz) Is T Then Return CType(campo.GetValue(raiz), T)
         For Each c As Control In raiz.Controls
             If c.Name = sNombre AndAlso TypeOf c Is T Then Return CType(c, T)
             Dim r As T = Buscar(Of T)(c, sNombre)

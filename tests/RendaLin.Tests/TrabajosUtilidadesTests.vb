@@ -10,7 +10,7 @@ Public Class TrabajosUtilidadesTests
     End Sub
 
     ' Eliminar clientes sin movimientos: the customer that no document names is listed, marked and deleted.
-    <Fact(Skip:="Pending: the window thread hangs in the search once the list holds a row")>
+    <Fact>
     Public Sub EliminaUnClienteSinMovimientos()
         Using cn = p.Servidor.Abrir()
             Dim cmd As New SqlClient.SqlCommand("INSERT INTO Clientes (numCdCliente, strNombre) VALUES (9301, 'Sin movimientos')", cn)
@@ -43,7 +43,7 @@ Public Class TrabajosUtilidadesTests
     End Sub
 
     ' Mailing: the mail goes to the marked customer through the user's SMTP server (the stand-in).
-    <Fact(Skip:="Pending: the window thread hangs in the search once the list holds a row")>
+    <Fact>
     Public Sub ElMailingEnviaElCorreoAlClienteMarcado()
         Dim sDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "smtp-" & Guid.NewGuid().ToString("N"))
         Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
