@@ -49,7 +49,7 @@ Partial Public Class frmFacturasClientes
     ''' Only the variable is declared here; the List is not created. It stays Nothing until a New
     ''' List is assigned, and calling Add or Count before then throws NullReferenceException.
     ''' </summary>
-    Private modifiedCells As List(Of GridCell)
+    Private modifiedCells As New List(Of GridCell)
     Private obRegistros As struDatos
     Private iPos As Int32
     ''' <summary>

@@ -50,7 +50,7 @@ Partial Public Class frmPedidosClientes
     ''' Declared without New, so this is Nothing until a list is assigned. Adding cells before then
     ''' throws a NullReferenceException.
     ''' </summary>
-    Dim modifiedCells As List(Of GridCell)
+    Dim modifiedCells As New List(Of GridCell)
     Dim obRegistros As Funciones.struDatos
     Dim iPos As Integer
     ''' <summary>

@@ -36,6 +36,10 @@ Public Class Programa
         Dim listo As New ManualResetEventSlim
         hilo = New Thread(Sub()
                               AddHandler Application.ThreadException, Sub(o, e) Errores.Add(e.Exception.ToString())
+                              ' As Program.Main does on its thread (set inside an Invoke, Mono undoes it on return).
+                              Dim c As CultureInfo = CultureInfo.CreateSpecificCulture("es-ES")
+                              Thread.CurrentThread.CurrentCulture = c
+                              Thread.CurrentThread.CurrentUICulture = c
                               marshal = New Control()
                               marshal.CreateControl()
                               Dim h = marshal.Handle
@@ -48,12 +52,7 @@ Public Class Programa
         hilo.SetApartmentState(ApartmentState.STA)
         hilo.Start()
         listo.Wait()
-        Ejecutar(Sub()
-                     Dim c As CultureInfo = CultureInfo.CreateSpecificCulture("es-ES")
-                     Thread.CurrentThread.CurrentCulture = c
-                     Thread.CurrentThread.CurrentUICulture = c
-                     modInicio.sRutaExeRendaLin = sDir
-                 End Sub)
+        Ejecutar(Sub() modInicio.sRutaExeRendaLin = sDir)
         ' The start, as the user does it: a wrong password first, then the first-run user's.
         Entrar("clave mala", "1")
         MensajesInicio = Mensajes.ToList()

@@ -1,0 +1,410 @@
+Imports System.Data.SqlClient
+Imports DevExpress.XtraEditors
+Imports RendaLin.Suite.II
+
+' Jobs of the warehouse and reference windows, checked on the database (rows 9700-9799).
+<Collection("Programa")>
+Public Class TrabajosAlmacenTests
+    Private ReadOnly p As Programa
+
+    Public Sub New(programa As Programa)
+        p = programa
+        If p.Principal Is Nothing Then p.Entrar("1")
+    End Sub
+
+    Private Function Sql(sSql As String, ParamArray aValores() As Object) As Object
+        Using cn = p.Servidor.Abrir(), cmd As New SqlCommand(sSql, cn)
+            For i = 0 To aValores.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, aValores(i))
+            Next
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    ' The rows of a window's grid, by one column.
+    Private Shared Function Filas(f As Form, sGrid As String, sCampo As String) As List(Of String)
+        Dim dt = CType(Programa.Buscar(Of DevExpress.XtraGrid.GridControl)(f, sGrid).DataSource, DataTable)
+        Return dt.AsEnumerable().Select(Function(r) CStr(If(IsDBNull(r(sCampo)), "", r(sCampo)))).ToList()
+    End Function
+
+    ' Opens a ribbon item's MDI window and acts in it on the window thread.
+    Private Sub EnVentana(Of T As Form)(sBoton As String, accion As Action(Of T))
+        Try
+            p.Ejecutar(Sub()
+                           p.Principal.RibbonControl1.Items(sBoton).PerformClick()
+                           accion(Application.OpenForms.OfType(Of T)().First())
+                       End Sub)
+        Finally
+            p.Recoger()
+        End Try
+    End Sub
+
+    ' Faltas de disponibilidad: the shortage of the dates asked is listed, not outside them; a double click opens its order.
+    <Fact>
+    Public Sub LasFaltasDeDisponibilidadListanLasDeLasFechas()
+        Sql("INSERT INTO PedClientes (strNumPedido, fecFecha, numCdCliente, strNomCliente) VALUES ('A2026009700', @p0, 1, 'Cliente 9700')", Today)
+        Sql("INSERT INTO Disponibilidad_Incid (numID, strReferencia, strDescripcion, nIdAlmacen, nCanti, sDispo, strTipoDoc, strNumDoc, fInicio, fFin) VALUES (9700, 'R9700', 'Falta de prueba', 1, 3, '-2', 'Pedido Cliente', 'A2026009700', @p0, @p0)", Today)
+        Dim antes As List(Of String) = Nothing, despues As List(Of String) = Nothing, sAbierto As String = Nothing
+        EnVentana(Of frmFaltasDisponibilidad)("btnFaltasDispo", Sub(f)
+                                                                  antes = Filas(f, "GridFaltas", "strReferencia")
+                                                                  f.GridFaltasView.FocusedRowHandle = f.GridFaltasView.LocateByValue("strReferencia", "R9700")
+                                                                  GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.GridFaltas.Controls.OfType(Of DataGridView)().First(), {EventArgs.Empty})
+                                                                  sAbierto = Application.OpenForms.OfType(Of frmPedidosClientes)().First().txtNumeroDoc.Text
+                                                                  f.dtDeFecha.EditValue = Today.AddDays(40)
+                                                                  f.dtAFecha.EditValue = Today.AddDays(60)
+                                                                  f.btnFiltrar.PerformClick()
+                                                                  despues = Filas(f, "GridFaltas", "strReferencia")
+                                                              End Sub)
+        Assert.Contains("R9700", antes)
+        Assert.Equal("A2026009700", sAbierto)
+        Assert.DoesNotContain("R9700", despues)
+    End Sub
+
+    ' Información del día: the day's invoice and due receipt are listed with their totals; another day shows neither.
+    <Fact>
+    Public Sub LaInformacionDelDiaListaSusDocumentos()
+        Sql("INSERT INTO FacClientes (strNumFactura, strSerie, fecFecha, numCdCliente, strNomCliente, numTotalFactura) VALUES ('F9701', 'A', @p0, 1, 'Cliente 9701', 121)", Today)
+        Sql("INSERT INTO VtosClientes (strNumRecibo, fecFechaVto, strNombre, numImporteVto) VALUES ('V9701', @p0, 'Cliente 9701', 50)", Today)
+        Dim hoy As List(Of String) = Nothing, otro As List(Of String) = Nothing, sTotales As String = Nothing
+        EnVentana(Of frmInfoDia)("btnInfoDia", Sub(f)
+                                                   hoy = Filas(f, "GridInfo", "strNumDoc")
+                                                   sTotales = f.lblTotales.Text
+                                                   f.dtDia.EditValue = Today.AddDays(-400)
+                                                   f.btnVer.PerformClick()
+                                                   otro = Filas(f, "GridInfo", "strNumDoc")
+                                               End Sub)
+        Assert.Contains("F9701", hoy)
+        Assert.Contains("V9701", hoy)
+        Assert.Contains("Facturas: ", sTotales)
+        Assert.Contains("Vencimientos: ", sTotales)
+        Assert.DoesNotContain("F9701", otro)
+    End Sub
+
+    ' Almacén de artículos: each warehouse's stock comes from its own table; all are listed, one can be chosen, and a
+    ' location typed in the grid is saved in that warehouse's table.
+    <Fact>
+    Public Sub ElAlmacenGuardaLaUbicacion()
+        Sql("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES ('R9702', 'Artículo 9702')")
+        Sql("INSERT INTO Almacen1 (IdArticulo, numIdAlmacen, numStock) VALUES ('R9702', 1, 5)")
+        Sql("CREATE TABLE Almacen97 (IdArticulo nvarchar(50) NOT NULL PRIMARY KEY, numIdAlmacen smallint DEFAULT 0, strUbica1 nvarchar(20), strUbica2 nvarchar(20), strUbica3 nvarchar(20), strUbica4 nvarchar(20), " &
+            "numStock money DEFAULT 0, numAlquiladasVen real DEFAULT 0, numAlquiladasCom real DEFAULT 0, nReparaciones real DEFAULT 0, numEnRevision real DEFAULT 0)")
+        Sql("INSERT INTO Almacen97 (IdArticulo, numIdAlmacen, numStock) VALUES ('R9702', 97, 4)")
+        Sql("INSERT INTO Almacenes (numCdAlmacen, strNomAlmacen) VALUES (97, 'Almacén 9702')")
+        Dim todos As List(Of String) = Nothing, uno As List(Of String) = Nothing
+        Try
+            EnVentana(Of frmAlmacen)("btnAlmacenArti", Sub(f)
+                                                           todos = Filas(f, "GridAlmacen", "IdArticulo")
+                                                           f.slueAlmacen.EditValue = 97
+                                                           f.btnVer.PerformClick()
+                                                           uno = Filas(f, "GridAlmacen", "numStock")
+                                                           f.GridAlmacenView.SetRowCellValue(f.GridAlmacenView.LocateByValue("IdArticulo", "R9702"), "strUbica1", "P97")
+                                                       End Sub)
+        Finally
+            Sql("DELETE FROM Almacenes WHERE numCdAlmacen=97")
+        End Try
+        Assert.Equal(2, todos.Where(Function(x) x = "R9702").Count())
+        Assert.Equal({"4"}, uno.Select(Function(x) CStr(CDbl(x))))
+        Assert.Equal("P97", Sql("SELECT strUbica1 FROM Almacen97 WHERE IdArticulo='R9702'"))
+        Assert.True(IsDBNull(Sql("SELECT strUbica1 FROM Almacen1 WHERE IdArticulo='R9702'")))
+    End Sub
+
+    ' Eventos por referencia: with no reference it asks for one; the event's order carrying the reference is listed.
+    <Fact>
+    Public Sub LosEventosPorReferenciaListanSuPedido()
+        Sql("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES ('R9703', 'Artículo 9703')")
+        Sql("INSERT INTO CRM_Eventos (numID, sLugar, fFechaEvento) VALUES (9703, 'Lugar 9703', @p0)", Today)
+        Sql("INSERT INTO PedClientes (strNumPedido, fecFecha, numCdCliente, strNomCliente, numIdEvento) VALUES ('P9703', @p0, 1, 'Cliente 9703', 9703)", Today)
+        Sql("INSERT INTO ConPedClientes (nIdConPedCliente, strNumPedido, strReferencia, strDescripcion, numCantidad, fecFechaInicio, fecFechaFin) VALUES (9703, 'P9703', 'R9703', 'Artículo 9703', 2, @p0, @p1)", Today, Today.AddDays(1))
+        Dim lista As List(Of String) = Nothing, bPideRef As Boolean
+        EnVentana(Of frmEventosPorRef)("btnEventosRef", Sub(f)
+                                                            f.btnVer.PerformClick()
+                                                            bPideRef = f.slueReferencia.IsPopupOpen AndAlso f.GridEventos.DataSource Is Nothing
+                                                            f.slueReferencia.ClosePopup()
+                                                            f.slueReferencia.EditValue = "R9703"
+                                                            f.btnVer.PerformClick()
+                                                            lista = Filas(f, "GridEventos", "strNumPedido")
+                                                        End Sub)
+        Assert.True(bPideRef)
+        Assert.Equal({"P9703"}, lista)
+    End Sub
+
+    ' Alertas de alquiler: an empty note is not added; a note is added, listed, and deleted.
+    <Fact>
+    Public Sub UnaAlertaDeAlquilerSeAñadeYSeElimina()
+        Dim lista As List(Of String) = Nothing, nVacia As Integer = -1
+        p.Cuando(Function(f)
+                     If f.GetType().Name <> "frmNotasAlquier" Then Return False
+                     Dim fn = CType(f, frmNotasAlquier)
+                     f.BeginInvoke(Sub()
+                                       fn.btnAñadir.PerformClick()
+                                       nVacia = Filas(f, "GridNotas", "memNotas").Count
+                                       fn.memNota.Text = "Alerta 9704"
+                                       fn.btnAñadir.PerformClick()
+                                       lista = Filas(f, "GridNotas", "memNotas")
+                                       fn.GridNotasView.FocusedRowHandle = fn.GridNotasView.LocateByValue("memNotas", "Alerta 9704")
+                                       fn.btnEliminar.PerformClick()
+                                       f.Close()
+                                   End Sub)
+                     Return True
+                 End Function)
+        Try
+            p.Ejecutar(Sub() p.Principal.RibbonControl1.Items("btnAlertas").PerformClick())
+            Assert.True(p.EsperarPasos())
+        Finally
+            p.Recoger()
+        End Try
+        Assert.Equal(nVacia + 1, lista.Count)
+        Assert.Contains("Alerta 9704", lista)
+        Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM NotasAlquier WHERE CAST(memNotas AS nvarchar(100))='Alerta 9704'")))
+    End Sub
+
+    ' Fusionar referencias: the same reference twice is refused; then the origin's stock, order line and EAN pass to
+    ' the destination and the origin is deleted.
+    <Fact>
+    Public Sub FusionarDosReferenciasPasaSusDatosALaDestino()
+        Sql("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES ('R9705', 'Origen 9705')")
+        Sql("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES ('R9706', 'Destino 9706')")
+        Sql("INSERT INTO Almacen1 (IdArticulo, numIdAlmacen, numStock) VALUES ('R9705', 1, 2)")
+        Sql("INSERT INTO Almacen1 (IdArticulo, numIdAlmacen, numStock) VALUES ('R9706', 1, 3)")
+        Sql("INSERT INTO ConPedClientes (nIdConPedCliente, strNumPedido, strReferencia, numCantidad) VALUES (9705, 'P9705', 'R9705', 1)")
+        Sql("INSERT INTO Articulos_Ean (strReferencia, strEan) VALUES ('R9705', '9705000000001')")
+        p.Mensajes.Clear()
+        p.Cuando(Function(f)
+                     If f.Name <> "frmFusionarRef" Then Return False
+                     Dim o = Programa.Buscar(Of SearchLookUpEdit)(f, "slueRefOrigen"), d = Programa.Buscar(Of SearchLookUpEdit)(f, "slueRefDestino")
+                     Dim b = Programa.Buscar(Of SimpleButton)(f, "cmdFusionar")
+                     b.BeginInvoke(Sub()
+                                       o.EditValue = "R9706" : d.EditValue = "R9706"
+                                       b.PerformClick()
+                                       o.EditValue = "R9705"
+                                       b.PerformClick()
+                                       f.Close()
+                                   End Sub)
+                     Return True
+                 End Function)
+        Try
+            p.Ejecutar(Sub() p.Principal.RibbonControl1.Items("btnFusionarRef").PerformClick())
+            Assert.True(p.EsperarPasos())
+        Finally
+            p.Recoger()
+        End Try
+        Assert.Contains("Seleccione dos Referencias distintas", p.Mensajes)
+        Assert.Contains("Referencias fusionadas", p.Mensajes)
+        Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM Articulos WHERE strReferencia='R9705'")))
+        Assert.Equal(5.0, CDbl(Sql("SELECT SUM(numStock) FROM Almacen1 WHERE IdArticulo IN ('R9705', 'R9706')")))
+        Assert.Equal("R9706", Sql("SELECT strReferencia FROM ConPedClientes WHERE nIdConPedCliente=9705"))
+        Assert.Equal("R9706", Sql("SELECT strReferencia FROM Articulos_Ean WHERE strEan='9705000000001'"))
+    End Sub
+
+    ' Referencias and proveedores sin movimientos: each lists the unused one, not the one a document uses, and deletes
+    ' the marked one with its own data (EAN; collection address).
+    <Fact>
+    Public Sub EliminaReferenciaYProveedorSinMovimientos()
+        Sql("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES ('R9707', 'Sin uso 9707')")
+        Sql("INSERT INTO Articulos_Ean (strReferencia, strEan) VALUES ('R9707', '9707000000001')")
+        Sql("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES ('R9708', 'En uso 9708')")
+        Sql("INSERT INTO ConAlbClientes (nIdConAlbCliente, strNumAlbaran, strReferencia, numCantidad) VALUES (9708, 'A9708', 'R9708', 1)")
+        Sql("INSERT INTO Proveedores (numCdProveedor, strNombre) VALUES (9707, 'Sin uso 9707')")
+        Sql("INSERT INTO DomRecoProv (numIdDomReco, numIdProve, strNombre) VALUES (1, 9707, 'Almacén 9707')")
+        Sql("INSERT INTO Proveedores (numCdProveedor, strNombre) VALUES (9708, 'En uso 9708')")
+        Sql("INSERT INTO FacProveedores (strNumFactura, numCdProvedor) VALUES ('F9708', 9708)")
+        Dim listas As New List(Of List(Of String)), hecho As New Threading.ManualResetEventSlim
+        For Each c In {({"btnEliminaRef", "frmRefSinMovimientos", "strReferencia", "R9707"}), ({"btnEliminaPro", "frmEliminarProveedores", "numCdProveedor", "9707"})}
+            p.Cuando(Function(f)
+                         If f.GetType().Name <> c(1) Then Return False
+                         Dim fe = CType(f, frmEliminarClientes)
+                         fe.btnBuscar.PerformClick()
+                         listas.Add(Filas(f, "GridDatos", c(2)))
+                         CType(fe.GridDatos.DataSource, DataTable).Select(c(2) & "='" & c(3) & "'")(0)("bolSelected") = True
+                         fe.btnEliminar.BeginInvoke(Sub()
+                                                        fe.btnEliminar.PerformClick()
+                                                        f.Close()
+                                                        hecho.Set()
+                                                    End Sub)
+                         Return True
+                     End Function)
+            Try
+                hecho.Reset()
+                p.Ejecutar(Sub() p.Principal.RibbonControl1.Items(c(0)).PerformClick())
+                Assert.True(p.EsperarPasos() AndAlso hecho.Wait(20000))
+            Finally
+                p.Recoger()
+            End Try
+        Next
+        Assert.Contains("R9707", listas(0)) : Assert.DoesNotContain("R9708", listas(0))
+        Assert.Contains("9707", listas(1)) : Assert.DoesNotContain("9708", listas(1))
+        Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM Articulos WHERE strReferencia='R9707'") + Sql("SELECT COUNT(*) FROM Articulos_Ean WHERE strReferencia='R9707'")))
+        Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM Proveedores WHERE numCdProveedor=9707") + Sql("SELECT COUNT(*) FROM DomRecoProv WHERE numIdProve=9707")))
+        Assert.Equal(2, CInt(Sql("SELECT COUNT(*) FROM Articulos WHERE strReferencia='R9708'") + Sql("SELECT COUNT(*) FROM Proveedores WHERE numCdProveedor=9708")))
+    End Sub
+
+    ' Incidencias: the ribbon's list shows all; a carrier's window shows only its own.
+    <Fact>
+    Public Sub LasIncidenciasSeListanTodasOLasDelDocumento()
+        Sql("INSERT INTO Inciden (nNumDocumento, strTipoDocumento, strDatos, fecFecha, strUsuario) VALUES ('9709', 'TRANSPORTISTAS', 'Incidencia 9709', @p0, 'Administrador')", Today)
+        Sql("INSERT INTO Inciden (nNumDocumento, strTipoDocumento, strDatos, fecFecha, strUsuario) VALUES ('9710', 'TRANSPORTISTAS', 'Incidencia 9710', @p0, 'Administrador')", Today)
+        Dim listas As New List(Of List(Of String))
+        For i = 1 To 2
+            p.Cuando(Function(f)
+                         If f.GetType().Name <> "frmMostrarIncid" Then Return False
+                         listas.Add(Filas(f, "grdIncidencias", "strDatos"))
+                         f.Close()
+                         Return True
+                     End Function)
+        Next
+        Try
+            p.Ejecutar(Sub() p.Principal.RibbonControl1.Items("btnIncidencias").PerformClick())
+            p.Ejecutar(Sub()
+                           p.Principal.RibbonControl1.Items("btnTransportistas").PerformClick()
+                           Dim f = Application.OpenForms.OfType(Of frmTransportistas)().First()
+                           Programa.Buscar(Of BaseEdit)(f, "txtCodigo").EditValue = 9709
+                           f.CtlBarraMto.aceIncidencias.PerformClick()
+                       End Sub)
+            Assert.True(p.EsperarPasos())
+        Finally
+            p.Recoger()
+        End Try
+        Assert.Contains("Incidencia 9709", listas(0)) : Assert.Contains("Incidencia 9710", listas(0))
+        Assert.Equal({"Incidencia 9709"}, listas(1))
+    End Sub
+
+    ' Incidencias of a quote (shown with options): Insert asks for a new one, which is saved to the quote and listed.
+    <Fact>
+    Public Sub UnaIncidenciaNuevaSeAñadeAlPresupuesto()
+        Sql("INSERT INTO PreClientes (strNumPresupuesto, fecFecha, numCdCliente, strNomCliente) VALUES ('A2026009716', @p0, 1, 'Cliente 9716')", Today)
+        Sql("INSERT INTO Inciden (nNumDocumento, strTipoDocumento, strDatos, fecFecha) VALUES ('A2026009716', 'PRESUPUESTOS VENTAS', 'Previa 9716', @p0)", Today)
+        Dim lista As List(Of String) = Nothing
+        p.Cuando(Function(f)
+                     If f.GetType().Name <> "frmMostrarIncid" Then Return False
+                     Dim g = Programa.Buscar(Of DevExpress.XtraGrid.GridControl)(f, "grdIncidencias")
+                     f.BeginInvoke(Sub()
+                                       GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g.Controls.OfType(Of DataGridView)().First(), {New KeyEventArgs(Keys.Insert)})
+                                       lista = Filas(f, "grdIncidencias", "strDatos")
+                                       f.Close()
+                                   End Sub)
+                     Return True
+                 End Function)
+        p.Cuando(Function(f)
+                     If f.GetType().Name = "frmMostrarIncid" OrElse Not f.Text.StartsWith("Listado de Incidencias") Then Return False
+                     Programa.Buscar(Of TextBox)(f, "").Text = "Nueva 9716"
+                     f.AcceptButton.PerformClick()
+                     Return True
+                 End Function)
+        Try
+            p.Ejecutar(Sub() AbrirDocumento("Presupuesto Cliente", "A2026009716"))
+            p.Ejecutar(Sub() Application.OpenForms.OfType(Of frmPresupuestosClientes)().First().CtlBarraMtoGestion1.aceIncidencias.PerformClick())
+            Assert.True(p.EsperarPasos())
+        Finally
+            p.Recoger()
+        End Try
+        Assert.Equal({"Previa 9716", "Nueva 9716"}, lista.OrderByDescending(Function(x) x))
+        Assert.Equal("Nueva 9716", Sql("SELECT strDatos FROM Inciden WHERE nNumDocumento='A2026009716' AND strTipoDocumento='PRESUPUESTOS VENTAS' AND strUsuario='Administrador'"))
+    End Sub
+
+    ' Check list of a CRM event: its incidences (as the check list writes them) are listed.
+    <Fact>
+    Public Sub LasIncidenciasDelCheckListSeListan()
+        Sql("INSERT INTO CRM_CheckList_Incid (numIdEvento, nIdCheckList, sDescripcionCL, bEstado, fFecha, Hora, Usuario) VALUES (9711, 1, 'Montaje 9711', 1, @p0, @p1, 'Administrador')",
+            Format(Now, "dd/MM/yyyy"), Format(Now, "HH:mm:ss"))
+        Dim lista As List(Of String) = Nothing
+        p.Cuando(Function(f)
+                     If f.GetType().Name <> "frmIncidCheckList" Then Return False
+                     lista = Filas(f, "GridIncid", "sDescripcionCL")
+                     f.Close()
+                     Return True
+                 End Function)
+        Try
+            p.Ejecutar(Sub()
+                           p.Principal.RibbonControl1.Items("btnCRM").PerformClick()
+                           Dim c = Application.OpenForms.OfType(Of frmCRM_II)().First().CtlCheckList1
+                           c.nCdEvento = 9711 : c.Visible = True
+                           c.cmdInfo.PerformClick()
+                       End Sub)
+            Assert.True(p.EsperarPasos())
+        Finally
+            p.Recoger()
+        End Try
+        Assert.Equal({"Montaje 9711"}, lista)
+    End Sub
+
+    ' Salida de material (from the order's laser button): an EAN and a quantity article are read against the load
+    ' order; a code read twice, an unknown code and an article not in the order are refused until the order is
+    ' updated, which then adds it to the order's lines and load order.
+    <Fact>
+    Public Sub LaSalidaDeMaterialLeeLaOrdenDeCarga()
+        For Each r In {({"R9712", "0"}), ({"R9713", "1"}), ({"R9714", "0"})}
+            Sql("INSERT INTO Articulos (strReferencia, strDescripcion, bolConfirCantLaser) VALUES (@p0, 'Artículo ' + @p0, @p1)", r(0), r(1))
+        Next
+        Sql("INSERT INTO Articulos_Ean (strReferencia, strEan, numCdAlmacen) VALUES ('R9712', '9712000000001', 1)")
+        Sql("INSERT INTO Articulos_Ean (strReferencia, strEan, numCdAlmacen) VALUES ('R9714', '9714000000001', 1)")
+        Sql("INSERT INTO PedClientes (strNumPedido, fecFecha, numCdCliente, strNomCliente, strOrdenCarga) VALUES ('A2026009712', @p0, 1, 'Cliente 9712', 'Independiente')", Today)
+        Sql("INSERT INTO ConPedClientes (nIdConPedCliente, strNumPedido, strReferencia, strDescripcion, numCdAlmacen, numCantidad) VALUES (9712, 'A2026009712', 'R9712', 'Artículo R9712', 1, 2)")
+        Sql("INSERT INTO ConPedClientes (nIdConPedCliente, strNumPedido, strReferencia, strDescripcion, numCdAlmacen, numCantidad) VALUES (9713, 'A2026009712', 'R9713', 'Artículo R9713', 1, 3)")
+        p.Mensajes.Clear()
+        p.Cuando(Function(f)
+                     If f.GetType().Name <> "frmOrdenCargaEANSalida" Then Return False
+                     Dim fo = CType(f, frmOrdenCargaEANSalida)
+                     Dim Leer = Sub(sCodigo As String)
+                                    fo.txtCodBarras.Text = sCodigo
+                                    GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(fo.txtCodBarras, {New KeyEventArgs(Keys.Enter)})
+                                End Sub
+                     f.BeginInvoke(Sub()
+                                       Leer("9712000000001") : Leer("9712000000001")
+                                       fo.txtCantidad.EditValue = 2 : Leer("R9713")
+                                       Leer("X9799") : Leer("9714000000001")
+                                       fo.chkActuPedido.Checked = True : Leer("9714000000001")
+                                       f.Close()
+                                   End Sub)
+                     Return True
+                 End Function)
+        Try
+            p.Ejecutar(Sub() AbrirDocumento("Pedido Cliente", "A2026009712"))
+            p.Ejecutar(Sub() Application.OpenForms.OfType(Of frmPedidosClientes)().First().nbLaser.PerformClick())
+            Assert.True(p.EsperarPasos())
+        Finally
+            p.Recoger()
+        End Try
+        Assert.Equal({"El Código 9712000000001 ya está Leído", "Código no Encontrado: X9799", "R9714 no está en la Orden de Carga"}, p.Mensajes)
+        Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM OrdenesCargaEAN WHERE strNumPedido='A2026009712' AND strEan='9712000000001' AND numLeidos=1")))
+        Assert.Equal(2, CInt(Sql("SELECT numLeidos FROM OrdenesCargaEAN WHERE strNumPedido='A2026009712' AND strReferencia='R9713'")))
+        Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM OrdenesCargaEAN WHERE strNumPedido='A2026009712' AND strEan='9714000000001' AND numLeidos=1")))
+        Assert.Equal(1.0, CDbl(Sql("SELECT numCantidad FROM ConPedClientes WHERE strNumPedido='A2026009712' AND strReferencia='R9714'")))
+    End Sub
+
+    ' Listados (from a file window's "Informes"): with no filter, after the warning, the viewer shows the report
+    ' over the group's rows.
+    <Fact>
+    Public Sub ElVisorDeInformesMuestraElListado()
+        Sql("INSERT INTO InformesNew (sNombreReport, sGrupo, bFormato, sSql, sDescripcion) VALUES ('Listado 9715', 'Transportistas', 0, 'SELECT numCdTransportista, strNombre FROM Transportistas', 'Prueba')")
+        Sql("INSERT INTO Transportistas (numCdTransportista, strNombre) VALUES (9715, 'Transportes 9715')")
+        Dim sTitulo As String = Nothing, lista As List(Of String) = Nothing
+        p.Mensajes.Clear()
+        p.Cuando(Function(f)
+                     If f.GetType().Name <> "frmVisorInfoNew" Then Return False
+                     sTitulo = f.Text
+                     Dim rpt = CType(Programa.Buscar(Of DevExpress.XtraPrinting.Preview.DocumentViewer)(f, "DocumentViewer1").DocumentSource, DevExpress.XtraReports.UI.XtraReport)
+                     lista = CType(rpt.DataSource, DataTable).AsEnumerable().Select(Function(r) CStr(r("strNombre"))).ToList()
+                     f.Close()
+                     Return True
+                 End Function)
+        Try
+            p.Ejecutar(Sub()
+                           p.Principal.RibbonControl1.Items("btnTransportistas").PerformClick()
+                           Application.OpenForms.OfType(Of frmTransportistas)().First().CtlBarraMto.aceInformes.PerformClick()
+                           Dim f = Application.OpenForms.Cast(Of Form)().First(Function(x) x.Name = "frmInformesList")
+                           Dim slue = Programa.Buscar(Of SearchLookUpEdit)(f, "slueInformes")
+                           slue.ShowPopup()
+                           slue.EditValue = "Listado 9715"
+                           slue.ClosePopup()
+                           Dim nb = CType(f.GetType().GetProperty("nbVistaPrevia", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), DevExpress.XtraBars.Navigation.NavButton)
+                           f.BeginInvoke(Sub() nb.PerformClick())
+                       End Sub)
+            Assert.True(p.EsperarPasos())
+        Finally
+            p.Recoger()
+        End Try
+        Assert.Contains(p.Mensajes, Function(m) m.StartsWith("No ha introducido ningún Filtro"))
+        Assert.Equal("Transportistas: Listado 9715", sTitulo)
+        Assert.Contains("Transportes 9715", lista)
+    End Sub
+End Class

@@ -1,0 +1,126 @@
+Imports Google.Apis.Calendar.v3.Data
+Imports RendaLin.Suite.II
+
+' Google: a CRM event's appointment in its calendar, and a sales document kept in the event's Drive folder
+' (both in the local stand-in the program connects to).
+<Collection("Programa")>
+Public Class TrabajosGoogleTests
+    Private ReadOnly p As Programa
+
+    Public Sub New(programa As Programa)
+        p = programa
+        If p.Principal Is Nothing Then p.Entrar("1")
+    End Sub
+
+    Private Function Sql(s As String) As Object
+        Using cn = p.Servidor.Abrir()
+            Return New SqlClient.SqlCommand(s, cn).ExecuteScalar()
+        End Using
+    End Function
+
+    ' Moving an event's card to another stage in the events view writes its appointment in the event type's
+    ' calendar; moving it again deletes that appointment and writes it anew.
+    <Fact>
+    Public Sub CambiarLaEtapaEscribeLaCitaEnElCalendario()
+        For Each s In {"INSERT INTO Clientes (numCdCliente, strNombre) VALUES (9500, 'Cliente Google')",
+                       "INSERT INTO Eventos (nCdEvento, sNombreEvento, strCalendarioGoogle) VALUES (9500, 'Boda', 'Calendario 9500')",
+                       "INSERT INTO CRM (ID, IdEtapa, sNombreEtapa) VALUES (9500, 9500, 'Etapa 9500')",
+                       "INSERT INTO CRM (ID, IdEtapa, sNombreEtapa) VALUES (9501, 9501, 'Etapa 9501')",
+                       "INSERT INTO CRM_Eventos (numID, IdEtapa, numIdUsuario, nCdCliente, nCdEvento, strNombreCliente, sLugar, fFechaEvento, fFechaEventoFin, bolArchivado) VALUES (9500, 9500, 1, 9500, 9500, 'Evento Google', 'Finca', '2030-05-10', '2030-05-11', 0)"}
+            Sql(s)
+        Next
+        Dim Cambiar = Sub(sEtapa As String) p.Cuando(Function(f)
+                                                         If f.Name <> "frmVistaEventos" Then Return False
+                                                         Dim v = CType(Programa.Buscar(Of DevExpress.XtraGrid.GridControl)(f, "grdEventos").MainView, DevExpress.XtraGrid.Views.Base.ColumnView)
+                                                         Dim h As Integer = v.LocateByValue("numID", 9500L)
+                                                         v.FocusedRowHandle = h
+                                                         v.SetRowCellValue(h, "sNombreEtapa", sEtapa)
+                                                         Return True
+                                                     End Function)
+        Dim Citas = Function() As IList(Of [Event])
+                        Dim l As IList(Of [Event]) = Nothing
+                        p.Ejecutar(Sub() l = CalendarService1.Events.List(CalendarService1.CalendarList.List().Execute().Items.First(Function(c) c.Summary = "Calendario 9500").Id).Execute().Items)
+                        Return l
+                    End Function
+        p.Ejecutar(Sub()
+                       objConfiguracion.struConfiUsuarios.GoogleCalendario = True
+                       objConfiguracion.struConfiGeneral.CalGoogleTipoEvento = True
+                   End Sub)
+        Try
+            Cambiar("Etapa 9501")
+            p.Ejecutar(Sub() p.Principal.RibbonControl1.Items("btnCrmVistaEventos").PerformClick())
+            Assert.True(p.EsperarPasos(), String.Join(" | ", p.Mensajes) & String.Join(vbLf, p.Errores))
+            Dim sId1 As String = Sql("SELECT strIdEventoCalendario FROM CRM_Eventos WHERE numID=9500")
+            Assert.Equal("Evento Google", Citas().Single(Function(ev) ev.Id = sId1).Summary)
+            Assert.Equal(9501, CInt(Sql("SELECT IdEtapa FROM CRM_Eventos WHERE numID=9500")))
+            Cambiar("Etapa 9500")
+            Assert.True(p.EsperarPasos(), String.Join(" | ", p.Mensajes) & String.Join(vbLf, p.Errores))
+            Dim sId2 As String = Sql("SELECT strIdEventoCalendario FROM CRM_Eventos WHERE numID=9500")
+            Assert.NotEqual(sId1, sId2)
+            Dim l = Citas()
+            Assert.DoesNotContain(l, Function(ev) ev.Id = sId1)
+            Assert.Equal("2030-05-10", l.Single(Function(ev) ev.Id = sId2).Start.Date)
+        Finally
+            p.Ejecutar(Sub()
+                           objConfiguracion.struConfiUsuarios.GoogleCalendario = False
+                           objConfiguracion.struConfiGeneral.CalGoogleTipoEvento = False
+                       End Sub)
+            p.Recoger()
+        End Try
+    End Sub
+
+    ' Saving an order linked to an event whose documents go to Drive puts the order's PDF, in the customer's
+    ' format, in the event's Drive folder (the order is opened from its search, edited and validated).
+    <Fact>
+    Public Sub GuardarElPedidoLoSubeALaCarpetaDelEvento()
+        Dim sCarpeta As String = Nothing, sRutaPdf As String = Nothing
+        p.Ejecutar(Sub()
+                       sRutaPdf = objConfiguracion.struConfiUsuarios.RutaPDF
+                       objConfiguracion.struConfiUsuarios.RutaPDF = IO.Path.GetTempPath().TrimEnd("/"c)
+                       objConfiguracion.struConfiUsuarios.bGoogleDrive = True
+                       objGoogleDrive.ConectarGoogleDrive()
+                       sCarpeta = objGoogleDrive.service.Files.Create(New Google.Apis.Drive.v3.Data.File With {.Name = "Evento 9501", .MimeType = "application/vnd.google-apps.folder"}).Execute().Id
+                   End Sub)
+        For Each s In {"INSERT INTO Clientes (numCdCliente, strNombre, strFormatoPedi) VALUES (9501, 'Cliente Drive', 'Pedido 9500')",
+                       "INSERT INTO InformesNew (sNombreReport, sGrupo, bFormato, sSql) VALUES ('Pedido 9500', 'Pedido de Ventas', 1, 'SELECT * FROM PedClientes')",
+                       "INSERT INTO CRM_Eventos (numID, IdEtapa, numIdUsuario, nCdCliente, strNombreCliente, strIdCarpetaDrive) VALUES (9501, 9500, 1, 9501, 'Evento Drive', '" & sCarpeta & "')",
+                       "INSERT INTO PedClientes (strNumPedido, strSerie, fecFecha, numCdCliente, strNomCliente, numIdEvento, bSubidoDrive) VALUES ('P2026009500', 'P', '2026-12-01', 9501, 'Cliente Drive', 9501, 1)",
+                       "INSERT INTO ConPedClientes (nIdConPedCliente, strNumPedido, strReferencia, strDescripcion, numCantidad, numPrecio, numImporte) VALUES (9500, 'P2026009500', 'REF9500', 'Linea 9500', 1, 100, 100)"}
+            Sql(s)
+        Next
+        p.Cuando(Function(f)
+                     If f.GetType().Name <> "frmBusquedasDocs" Then Return False
+                     Dim grid = Programa.Buscar(Of DevExpress.XtraGrid.GridControl)(f, "GridControl")
+                     Dim v = CType(grid.MainView, DevExpress.XtraGrid.Views.Base.ColumnView)
+                     v.FocusedRowHandle = v.LocateByValue("strNumPedido", "P2026009500")
+                     Dim tabla = grid.Controls.OfType(Of DataGridView).First()
+                     f.BeginInvoke(Sub() GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(tabla, {EventArgs.Empty}))
+                     Return True
+                 End Function)
+        Try
+            p.Ejecutar(Sub() p.Principal.RibbonControl1.Items("btnPedidosV").PerformClick())
+            Assert.True(p.EsperarPasos(), String.Join(" | ", p.Mensajes) & String.Join(vbLf, p.Errores))
+            p.Ejecutar(Sub()
+                           Dim f = Application.OpenForms.OfType(Of frmPedidosClientes).First()
+                           Assert.Equal("P2026009500", f.txtNumeroDoc.Text)
+                           CType(CallByName(f.CtlBarraMtoGestion1, "aceEditar", CallType.Get), DevExpress.XtraBars.Navigation.AccordionControlElement).PerformClick()
+                           CType(CallByName(f.CtlBarraMtoGestion1, "aceValidar", CallType.Get), DevExpress.XtraBars.Navigation.AccordionControlElement).PerformClick()
+                       End Sub)
+            Dim l As IList(Of Google.Apis.Drive.v3.Data.File) = Nothing
+            p.Ejecutar(Sub()
+                           Dim lista = objGoogleDrive.service.Files.List()
+                           lista.Q = "'" & sCarpeta & "' in parents"
+                           l = lista.Execute().Files
+                       End Sub)
+            Dim fich = l.Single()
+            Assert.Equal("P2026009500 - Pedido Cliente.pdf", fich.Name)
+            Assert.True(fich.Size > 0, String.Join(" | ", p.Mensajes) & String.Join(vbLf, p.Errores))
+        Finally
+            p.Ejecutar(Sub()
+                           objConfiguracion.struConfiUsuarios.RutaPDF = sRutaPdf
+                           objConfiguracion.struConfiUsuarios.bGoogleDrive = False
+                       End Sub)
+            p.Recoger()
+        End Try
+    End Sub
+End Class
