@@ -24,7 +24,8 @@ Public Class AppointmentGeneral
         If CLng(aValores(7)) > 0 Then
             EjecutarPar("UPDATE CalendarioGeneral SET fFechaIni=@p0, fFechaFin=@p1, numCdOperario=@p2, strTitulo=@p3, strDescripcion=@p4, bTodoDiaCalendario=@p5, numCdAsistencia=@p6 WHERE numId=@p7", aValores)
         Else
-            EjecutarPar("INSERT INTO CalendarioGeneral (fFechaIni, fFechaFin, numCdOperario, strTitulo, strDescripcion, bTodoDiaCalendario, numCdAsistencia, sTipoCita) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, 'CITAS')", aValores)
+            aValores(7) = objFunciones.Contador("CalendarioGeneral", "A")
+            EjecutarPar("INSERT INTO CalendarioGeneral (numId, fFechaIni, fFechaFin, numCdOperario, strTitulo, strDescripcion, bTodoDiaCalendario, numCdAsistencia, sTipoCita) VALUES (@p7, @p0, @p1, @p2, @p3, @p4, @p5, @p6, 'CITAS')", aValores)
         End If
         Close()
     End Sub

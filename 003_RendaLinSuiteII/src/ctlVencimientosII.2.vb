@@ -60,6 +60,8 @@ Partial Public Class ctlVencimientosII
                                         Optional ByVal bSoloPendientes As Boolean = False)
 
         sTablaVtos = sTablaVtos1
+        ' La rejilla de vencimientos se reconoce por su tabla (clsEventosBANDEDGRID lee el Tag de la vista).
+        GridVtosViewT.Tag = sTablaVtos
         sNombreCdCliPro = sNombreCdCliPro1
         sNomTablaBanco = sNomTablaBanco1
 

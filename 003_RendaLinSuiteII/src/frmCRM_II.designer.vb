@@ -423,6 +423,14 @@ Partial Class frmCRM_II
         Me.PanelControl5.Size = New System.Drawing.Size(1908, 884)
         Me.PanelControl5.TabIndex = 1746
         '
+        'grdGrupos
+        '
+        Me.grdGrupos.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.grdGrupos.MainView = Me.grdGruposView
+        Me.grdGrupos.Name = "grdGrupos"
+        Me.grdGrupos.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.grdGruposView})
+        Me.grdGruposView.GridControl = Me.grdGrupos
+        '
         'PanelControl8
         '
         Me.PanelControl8.Controls.Add(Me.grdEventos)

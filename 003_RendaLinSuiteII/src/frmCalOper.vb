@@ -36,7 +36,7 @@ Public Class frmCalOper
             Dim fila As DataRow = Nothing
             If Not dicFilas.TryGetValue(CInt(objFunciones.QuitarNuloN(r("numCdOperario"))), fila) Then Continue For
             Dim sDia As String = CStr(CDate(r("fecFechaDia")).Day)
-            fila(sDia) = Trim(objFunciones.QuitarNulo(fila(sDia)) & vbCrLf & objFunciones.QuitarNulo(r("strEvento")))
+            fila(sDia) = (objFunciones.QuitarNulo(fila(sDia)) & vbCrLf & objFunciones.QuitarNulo(r("strEvento"))).Trim()
         Next
         GridCalendario.DataSource = dt
         GridCalendarioView.OptionsBehavior.Editable = False

@@ -39,8 +39,8 @@ Public Class frmCalendarioGeneral
         Dim dIni As Date = CDate(dtInicio.EditValue)
         Dim dFin As Date = If(IsDate(dtFin.EditValue), CDate(dtFin.EditValue), dIni)
         If dFin < dIni Then objMsgBoxVoz.Show("La Fecha Fin no puede ser Menor a la de Inicio") : Exit Sub
-        EjecutarPar("INSERT INTO CalendarioGeneral (fFechaIni, fFechaFin, numCdOperario, strTitulo, strDescripcion, bTodoDiaCalendario, sTipoCita) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, 'Cita')",
-                    dIni, dFin, nOperario, txtTitulo.Text, memDescripcion.Text, chkTodoDia.Checked)
+        EjecutarPar("INSERT INTO CalendarioGeneral (numId, fFechaIni, fFechaFin, numCdOperario, strTitulo, strDescripcion, bTodoDiaCalendario, sTipoCita) VALUES (@p6, @p0, @p1, @p2, @p3, @p4, @p5, 'Cita')",
+                    dIni, dFin, nOperario, txtTitulo.Text, memDescripcion.Text, chkTodoDia.Checked, objFunciones.Contador("CalendarioGeneral", "A"))
         txtTitulo.Text = "" : memDescripcion.Text = ""
         Cargar()
     End Sub

@@ -52,8 +52,8 @@ Public Class frmFacturasAuto
         For Each r As DataRow In aLineas
             Dim nId As Long = objFunciones.Contador("ContadorLineasDocs", "A")
             Dim nPrecio As Double = objFunciones.QuitarNuloN(r("numPrecio"))
-            EjecutarPar("INSERT INTO ConFacClientes (nIdConFacCliente, strNumFactura, nNumLineaDocumento, strReferencia, strDescripcion, numCdAlmacen, numCantidad, numPrecio, numImporte, numTipoIVA, strSerie, fecFecha, fecFechaInicio, fecFechaFin, numDiasAlq, numCoeficiente) " &
-                        "VALUES (@p0, @p1, @p0, @p2, @p3, @p4, 1, @p5, @p5, @p6, @p7, @p8, @p8, @p8, 1, 1)",
+            EjecutarPar("INSERT INTO ConFacClientes (nIdConFacCliente, strNumFactura, nNumLineaDocumento, strReferencia, strDescripcion, numCdAlmacen, numCantidad, numPrecio, numImporte, numTipoIVA, strSerie, fecFecha, fecFechaInicio, fecFechaFin, numDiasAlq, numCoeficiente, numTotal, numIva) " &
+                        "VALUES (@p0, @p1, @p0, @p2, @p3, @p4, 1, @p5, @p5, @p6, @p7, @p8, @p8, @p8, 1, 1, @p5, @p5*@p6/100)",
                         nId, sFac, r("strReferencia"), r("strDescripcion"), objFunciones.QuitarNuloN(r("numCdAlmacen")), nPrecio, objFunciones.QuitarNuloN(r("numTipoIVA")), sSerie, fFecha)
             EjecutarPar("UPDATE ClientesArticulos SET bFacturada=CASE WHEN bFianza=1 THEN 1 ELSE bFacturada END, strMesFactuFianza=CASE WHEN bFianza=1 THEN @p1 ELSE strMesFactuFianza END, " &
                         "numAño=CASE WHEN bolAnual=1 THEN @p2 ELSE numAño END WHERE numID=@p0", r("numID"), Format(fFecha, "MM/yyyy"), fFecha.Year)

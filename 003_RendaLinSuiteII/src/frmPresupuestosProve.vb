@@ -162,7 +162,7 @@ Public Class frmPresupuestosProve
                 Case DataRowState.Unchanged
                     Continue For
             End Select
-            EjecutarPar("UPDATE ConPreProveedores SET strReferencia=@p2, strDescripcion=@p3, numCantidad=@p4, numCoste=@p5, numDto=@p6, numImporte=@p7, numTipoIVA=@p8, " &
+            EjecutarPar("UPDATE ConPreProveedores SET strReferencia=@p2, strDescripcion=@p3, numCantidad=@p4, numCoste=@p5, numDto=@p6, numImporte=@p7, numTipoIVA=@p8, numTotal=@p4*@p5, numDescuento=@p4*@p5*@p6/100, numIva=@p7*@p8/100, " &
                         "strSerie=@p9, fecFecha=@p10, fecFechaInicio=@p11, fecFechaFin=@p12 WHERE nIdConPreProve=@p0 AND strNumPresupuesto=@p1",
                         r("nIdConPreProve"), sNum, r("strReferencia"), r("strDescripcion"), objFunciones.QuitarNuloN(r("numCantidad")), objFunciones.QuitarNuloN(r("numCoste")),
                         objFunciones.QuitarNuloN(r("numDto")), objFunciones.QuitarNuloN(r("numImporte")), objFunciones.QuitarNuloN(r("numTipoIVA")), txtSerie.Text,

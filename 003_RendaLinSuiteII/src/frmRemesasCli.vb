@@ -57,7 +57,7 @@ Public Class frmRemesasCli
             EjecutarPar("INSERT INTO RemesasCli (strNumRemesa, strNumRecibo, numCdCliente, strNombre, fecFechaRemesa, fecFechaVto, numImporteVto, numCdCtaBancaria, numCdCtaBancariaCli, numCdFormaPago, strNumAgrupacion, bolContabilizada) " &
                         "VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10, 0)", sRemesa, r("strNumRecibo"), r("numCdCliente"), r("strNombre"), fRemesa, r("fecFechaVto"),
                         r("numImporteVto"), slueBanco.EditValue, r("numCdCtaBancaria"), r("numCdFormaPago"), r("strNumAgrupacion"))
-            EjecutarPar("UPDATE VtosClientes SET bolPendiente=0, bolCobrado=1, numPendienteVto=0 WHERE strNumRecibo=@p0", r("strNumRecibo"))
+            EjecutarPar("UPDATE VtosClientes SET bolPendiente=0, bolCobrado=1, bolRemesado=1, numPendienteVto=0 WHERE strNumRecibo=@p0", r("strNumRecibo"))
         Next
         If bPagare Then
             For Each nCli In aSel.Select(Function(r) r("numCdCliente")).Distinct()

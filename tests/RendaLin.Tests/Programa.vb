@@ -18,6 +18,7 @@ Public Class Programa
     Public Principal As frmMain
     Private ReadOnly pasos As New Queue(Of Func(Of Form, Boolean))
     Private hilo As Thread
+    Private Shared ReadOnly Cultura As CultureInfo = CultureInfo.CreateSpecificCulture("es-ES")
     Private pasoFallido As Exception
     Private marshal As Control
 
@@ -37,9 +38,8 @@ Public Class Programa
         hilo = New Thread(Sub()
                               AddHandler Application.ThreadException, Sub(o, e) Errores.Add(e.Exception.ToString())
                               ' As Program.Main does on its thread (set inside an Invoke, Mono undoes it on return).
-                              Dim c As CultureInfo = CultureInfo.CreateSpecificCulture("es-ES")
-                              Thread.CurrentThread.CurrentCulture = c
-                              Thread.CurrentThread.CurrentUICulture = c
+                              Thread.CurrentThread.CurrentCulture = Cultura
+                              Thread.CurrentThread.CurrentUICulture = Cultura
                               marshal = New Control()
                               marshal.CreateControl()
                               Dim h = marshal.Handle
@@ -64,6 +64,8 @@ Public Class Programa
         Errores.Clear()
         Dim r As IAsyncResult = marshal.BeginInvoke(Sub()
                                                        Try
+                                                           ' Mono runs the invoked code in the caller's culture.
+                                                           Thread.CurrentThread.CurrentCulture = Cultura
                                                            accion()
                                                        Catch e As Exception
                                                            ex = e

@@ -24,7 +24,7 @@ Public Class TrabajosAlmacenTests
     ' The rows of a window's grid, by one column.
     Private Shared Function Filas(f As Form, sGrid As String, sCampo As String) As List(Of String)
         Dim dt = CType(Programa.Buscar(Of DevExpress.XtraGrid.GridControl)(f, sGrid).DataSource, DataTable)
-        Return dt.AsEnumerable().Select(Function(r) CStr(If(IsDBNull(r(sCampo)), "", r(sCampo)))).ToList()
+        Return dt.AsEnumerable().Select(Function(r) Convert.ToString(r(sCampo), Globalization.CultureInfo.InvariantCulture)).ToList()
     End Function
 
     ' Opens a ribbon item's MDI window and acts in it on the window thread.
@@ -103,7 +103,7 @@ Public Class TrabajosAlmacenTests
             Sql("DELETE FROM Almacenes WHERE numCdAlmacen=97")
         End Try
         Assert.Equal(2, todos.Where(Function(x) x = "R9702").Count())
-        Assert.Equal({"4"}, uno.Select(Function(x) CStr(CDbl(x))))
+        Assert.Equal({"4"}, uno.Select(Function(x) CStr(Val(x))))
         Assert.Equal("P97", Sql("SELECT strUbica1 FROM Almacen97 WHERE IdArticulo='R9702'"))
         Assert.True(IsDBNull(Sql("SELECT strUbica1 FROM Almacen1 WHERE IdArticulo='R9702'")))
     End Sub

@@ -65,6 +65,7 @@ CREATE TABLE [dbo].[AlbClientes](
 [numImpoPEResp] float DEFAULT 0,
 [numImpoTRANSesp] float DEFAULT 0,
 [numImpRecFin] money DEFAULT 0,
+[numImpRectencion] float DEFAULT 0,
 [numIMPTOTALesp] float DEFAULT 0,
 [numIVAesp] float DEFAULT 0,
 [numOrdenAvisosAlq] int DEFAULT 0,
@@ -891,7 +892,7 @@ CREATE TABLE [dbo].[CalenAgenda](
  CONSTRAINT [PK_CalenAgenda] PRIMARY KEY CLUSTERED ([Id] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[CalendarioGeneral](
-[numId] int IDENTITY(1,1) NOT NULL,
+[numId] int NOT NULL,
 [fFechaIni] datetime,
 [fFechaFin] datetime,
 [numCdOperario] int DEFAULT 0,
@@ -2653,7 +2654,7 @@ CREATE TABLE [dbo].[CRM_Eventos_Hospitalidad](
  CONSTRAINT [PK_CRM_Eventos_Hospitalidad] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[CRM_Eventos_Info](
-[numID] int IDENTITY(1,1) NOT NULL,
+[numID] int NOT NULL,
 [numIdEvento] int DEFAULT 0,
 [strEvento] nvarchar(150),
 [fFechaInicio] smalldatetime,
@@ -4540,6 +4541,7 @@ CREATE TABLE [dbo].[PedClientes](
 [numImpoPEResp] float DEFAULT 0,
 [numImpoTRANSesp] float DEFAULT 0,
 [numImpRecFin] money DEFAULT 0,
+[numImpRectencion] float DEFAULT 0,
 [numIMPTOTALesp] float DEFAULT 0,
 [numIVAesp] float DEFAULT 0,
 [numOrdenAvisosAlq] int DEFAULT 0,
@@ -4717,6 +4719,7 @@ CREATE TABLE [dbo].[PreClientes](
 [numImpoPEResp] float DEFAULT 0,
 [numImpoTRANSesp] float DEFAULT 0,
 [numImpRecFin] money DEFAULT 0,
+[numImpRectencion] float DEFAULT 0,
 [numIMPTOTALesp] float DEFAULT 0,
 [numIVAesp] float DEFAULT 0,
 [numOrdenAvisosAlq] int DEFAULT 0,

@@ -19,7 +19,7 @@ Namespace DevExpress.XtraGrid
             .RowHeadersWidth = 24, .BackgroundColor = SystemColors.Window, .BorderStyle = BorderStyle.None}
         Private ReadOnly pnlPie As New Panel With {.Dock = DockStyle.Bottom, .Height = 22, .Visible = False}
         Private oOrigen As Object, sMiembro As String = "", oVista As BaseView, nBloqueo As Integer
-        Public ReadOnly Property ViewCollection As New DXCollection(Of BaseView)
+        Public ReadOnly Property ViewCollection As New ColeccionVistas
         Public ReadOnly Property RepositoryItems As New DXCollection(Of XtraEditors.Repository.RepositoryItem)
         Public ReadOnly Property LookAndFeel As New LookAndFeel.UserLookAndFeel
         Public Property UseEmbeddedNavigator As Boolean
@@ -92,6 +92,13 @@ Namespace DevExpress.XtraGrid
                 Enlazar()
             End Set
         End Property
+        ' Como en DevExpress, la vista ya registrada (la MainView que el diseñador repite en AddRange) no se añade dos veces.
+        Public Class ColeccionVistas
+            Inherits DXCollection(Of BaseView)
+            Protected Overrides Sub InsertItem(ByVal index As Integer, ByVal item As BaseView)
+                If Not Contains(item) Then MyBase.InsertItem(index, item)
+            End Sub
+        End Class
         Public ReadOnly Property FocusedView As BaseView
             Get
                 Return oVista
