@@ -135,6 +135,49 @@ Public Class Programa
                  End Sub)
     End Sub
 
+    ' A value read, or a statement run, on the program's database, with the values as parameters @p0, @p1...
+    Public Function Sql(sSql As String, ParamArray valores() As Object) As Object
+        Using cn = Servidor.Abrir(), cmd As New SqlClient.SqlCommand(sSql, cn)
+            For i = 0 To valores.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, valores(i))
+            Next
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    ' Clicks the ribbon item and runs the steps queued for the windows that open.
+    Public Sub Pulsar(sBoton As String)
+        Try
+            Ejecutar(Sub() Principal.RibbonControl1.Items(sBoton).PerformClick())
+            Assert.True(EsperarPasos(), sBoton & ": " & String.Join(" | ", Mensajes) & String.Join(vbLf, Errores))
+        Finally
+            Recoger()
+        End Try
+    End Sub
+
+    ' Clicks the ribbon item and hands its window (the open form of that type) to the action.
+    Public Sub EnVentana(Of T As Form)(sBoton As String, accion As Action(Of T))
+        Try
+            Mensajes.Clear()
+            Ejecutar(Sub()
+                         Principal.RibbonControl1.Items(sBoton).PerformClick()
+                         accion(Application.OpenForms.OfType(Of T).First(Function(f) f.GetType() Is GetType(T)))
+                     End Sub)
+        Finally
+            Recoger()
+        End Try
+    End Sub
+
+    ' Clicks a button; bDespues: after the step returns, since what it starts may open a modal window.
+    Public Shared Sub Clic(f As Control, sBoton As String, Optional bDespues As Boolean = True)
+        Dim b = Buscar(Of DevExpress.XtraEditors.SimpleButton)(f, sBoton)
+        If bDespues Then b.BeginInvoke(Sub() b.PerformClick()) Else b.PerformClick()
+    End Sub
+
+    Public Shared Function Tabla(f As Control, sGrid As String) As DataTable
+        Return CType(Buscar(Of DevExpress.XtraGrid.GridControl)(f, sGrid).DataSource, DataTable)
+    End Function
+
     Public Shared Function Buscar(Of T As Control)(raiz As Control, sNombre As String) As T
         ' Designer files that set no Name: the form's own field.
         Dim campo = raiz.GetType().GetProperty(sNombre, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance)

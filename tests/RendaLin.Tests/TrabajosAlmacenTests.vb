@@ -12,40 +12,19 @@ Public Class TrabajosAlmacenTests
         If p.Principal Is Nothing Then p.Entrar("1")
     End Sub
 
-    Private Function Sql(sSql As String, ParamArray aValores() As Object) As Object
-        Using cn = p.Servidor.Abrir(), cmd As New SqlCommand(sSql, cn)
-            For i = 0 To aValores.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, aValores(i))
-            Next
-            Return cmd.ExecuteScalar()
-        End Using
-    End Function
-
     ' The rows of a window's grid, by one column.
     Private Shared Function Filas(f As Form, sGrid As String, sCampo As String) As List(Of String)
         Dim dt = CType(Programa.Buscar(Of DevExpress.XtraGrid.GridControl)(f, sGrid).DataSource, DataTable)
         Return dt.AsEnumerable().Select(Function(r) Convert.ToString(r(sCampo), Globalization.CultureInfo.InvariantCulture)).ToList()
     End Function
 
-    ' Opens a ribbon item's MDI window and acts in it on the window thread.
-    Private Sub EnVentana(Of T As Form)(sBoton As String, accion As Action(Of T))
-        Try
-            p.Ejecutar(Sub()
-                           p.Principal.RibbonControl1.Items(sBoton).PerformClick()
-                           accion(Application.OpenForms.OfType(Of T)().First())
-                       End Sub)
-        Finally
-            p.Recoger()
-        End Try
-    End Sub
-
     ' Faltas de disponibilidad: the shortage of the dates asked is listed, not outside them; a double click opens its order.
     <Fact>
     Public Sub LasFaltasDeDisponibilidadListanLasDeLasFechas()
-        Sql("INSERT INTO PedClientes (strNumPedido, fecFecha, numCdCliente, strNomCliente) VALUES ('A2026009700', @p0, 1, 'Cliente 9700')", Today)
-        Sql("INSERT INTO Disponibilidad_Incid (numID, strReferencia, strDescripcion, nIdAlmacen, nCanti, sDispo, strTipoDoc, strNumDoc, fInicio, fFin) VALUES (9700, 'R9700', 'Falta de prueba', 1, 3, '-2', 'Pedido Cliente', 'A2026009700', @p0, @p0)", Today)
+        p.Sql("INSERT INTO PedClientes (strNumPedido, fecFecha, numCdCliente, strNomCliente) VALUES ('A2026009700', @p0, 1, 'Cliente 9700')", Today)
+        p.Sql("INSERT INTO Disponibilidad_Incid (numID, strReferencia, strDescripcion, nIdAlmacen, nCanti, sDispo, strTipoDoc, strNumDoc, fInicio, fFin) VALUES (9700, 'R9700', 'Falta de prueba', 1, 3, '-2', 'Pedido Cliente', 'A2026009700', @p0, @p0)", Today)
         Dim antes As List(Of String) = Nothing, despues As List(Of String) = Nothing, sAbierto As String = Nothing
-        EnVentana(Of frmFaltasDisponibilidad)("btnFaltasDispo", Sub(f)
+        p.EnVentana(Of frmFaltasDisponibilidad)("btnFaltasDispo", Sub(f)
                                                                   antes = Filas(f, "GridFaltas", "strReferencia")
                                                                   f.GridFaltasView.FocusedRowHandle = f.GridFaltasView.LocateByValue("strReferencia", "R9700")
                                                                   GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.GridFaltas.Controls.OfType(Of DataGridView)().First(), {EventArgs.Empty})
@@ -63,10 +42,10 @@ Public Class TrabajosAlmacenTests
     ' Información del día: the day's invoice and due receipt are listed with their totals; another day shows neither.
     <Fact>
     Public Sub LaInformacionDelDiaListaSusDocumentos()
-        Sql("INSERT INTO FacClientes (strNumFactura, strSerie, fecFecha, numCdCliente, strNomCliente, numTotalFactura) VALUES ('F9701', 'A', @p0, 1, 'Cliente 9701', 121)", Today)
-        Sql("INSERT INTO VtosClientes (strNumRecibo, fecFechaVto, strNombre, numImporteVto) VALUES ('V9701', @p0, 'Cliente 9701', 50)", Today)
+        p.Sql("INSERT INTO FacClientes (strNumFactura, strSerie, fecFecha, numCdCliente, strNomCliente, numTotalFactura) VALUES ('F9701', 'A', @p0, 1, 'Cliente 9701', 121)", Today)
+        p.Sql("INSERT INTO VtosClientes (strNumRecibo, fecFechaVto, strNombre, numImporteVto) VALUES ('V9701', @p0, 'Cliente 9701', 50)", Today)
         Dim hoy As List(Of String) = Nothing, otro As List(Of String) = Nothing, sTotales As String = Nothing
-        EnVentana(Of frmInfoDia)("btnInfoDia", Sub(f)
+        p.EnVentana(Of frmInfoDia)("btnInfoDia", Sub(f)
                                                    hoy = Filas(f, "GridInfo", "strNumDoc")
                                                    sTotales = f.lblTotales.Text
                                                    f.dtDia.EditValue = Today.AddDays(-400)
@@ -84,15 +63,15 @@ Public Class TrabajosAlmacenTests
     ' location typed in the grid is saved in that warehouse's table.
     <Fact>
     Public Sub ElAlmacenGuardaLaUbicacion()
-        Sql("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES ('R9702', 'Artículo 9702')")
-        Sql("INSERT INTO Almacen1 (IdArticulo, numIdAlmacen, numStock) VALUES ('R9702', 1, 5)")
-        Sql("CREATE TABLE Almacen97 (IdArticulo nvarchar(50) NOT NULL PRIMARY KEY, numIdAlmacen smallint DEFAULT 0, strUbica1 nvarchar(20), strUbica2 nvarchar(20), strUbica3 nvarchar(20), strUbica4 nvarchar(20), " &
+        p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES ('R9702', 'Artículo 9702')")
+        p.Sql("INSERT INTO Almacen1 (IdArticulo, numIdAlmacen, numStock) VALUES ('R9702', 1, 5)")
+        p.Sql("CREATE TABLE Almacen97 (IdArticulo nvarchar(50) NOT NULL PRIMARY KEY, numIdAlmacen smallint DEFAULT 0, strUbica1 nvarchar(20), strUbica2 nvarchar(20), strUbica3 nvarchar(20), strUbica4 nvarchar(20), " &
             "numStock money DEFAULT 0, numAlquiladasVen real DEFAULT 0, numAlquiladasCom real DEFAULT 0, nReparaciones real DEFAULT 0, numEnRevision real DEFAULT 0)")
-        Sql("INSERT INTO Almacen97 (IdArticulo, numIdAlmacen, numStock) VALUES ('R9702', 97, 4)")
-        Sql("INSERT INTO Almacenes (numCdAlmacen, strNomAlmacen) VALUES (97, 'Almacén 9702')")
+        p.Sql("INSERT INTO Almacen97 (IdArticulo, numIdAlmacen, numStock) VALUES ('R9702', 97, 4)")
+        p.Sql("INSERT INTO Almacenes (numCdAlmacen, strNomAlmacen) VALUES (97, 'Almacén 9702')")
         Dim todos As List(Of String) = Nothing, uno As List(Of String) = Nothing
         Try
-            EnVentana(Of frmAlmacen)("btnAlmacenArti", Sub(f)
+            p.EnVentana(Of frmAlmacen)("btnAlmacenArti", Sub(f)
                                                            todos = Filas(f, "GridAlmacen", "IdArticulo")
                                                            f.slueAlmacen.EditValue = 97
                                                            f.btnVer.PerformClick()
@@ -100,23 +79,23 @@ Public Class TrabajosAlmacenTests
                                                            f.GridAlmacenView.SetRowCellValue(f.GridAlmacenView.LocateByValue("IdArticulo", "R9702"), "strUbica1", "P97")
                                                        End Sub)
         Finally
-            Sql("DELETE FROM Almacenes WHERE numCdAlmacen=97")
+            p.Sql("DELETE FROM Almacenes WHERE numCdAlmacen=97")
         End Try
         Assert.Equal(2, todos.Where(Function(x) x = "R9702").Count())
         Assert.Equal({"4"}, uno.Select(Function(x) CStr(Val(x))))
-        Assert.Equal("P97", Sql("SELECT strUbica1 FROM Almacen97 WHERE IdArticulo='R9702'"))
-        Assert.True(IsDBNull(Sql("SELECT strUbica1 FROM Almacen1 WHERE IdArticulo='R9702'")))
+        Assert.Equal("P97", p.Sql("SELECT strUbica1 FROM Almacen97 WHERE IdArticulo='R9702'"))
+        Assert.True(IsDBNull(p.Sql("SELECT strUbica1 FROM Almacen1 WHERE IdArticulo='R9702'")))
     End Sub
 
     ' Eventos por referencia: with no reference it asks for one; the event's order carrying the reference is listed.
     <Fact>
     Public Sub LosEventosPorReferenciaListanSuPedido()
-        Sql("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES ('R9703', 'Artículo 9703')")
-        Sql("INSERT INTO CRM_Eventos (numID, sLugar, fFechaEvento) VALUES (9703, 'Lugar 9703', @p0)", Today)
-        Sql("INSERT INTO PedClientes (strNumPedido, fecFecha, numCdCliente, strNomCliente, numIdEvento) VALUES ('P9703', @p0, 1, 'Cliente 9703', 9703)", Today)
-        Sql("INSERT INTO ConPedClientes (nIdConPedCliente, strNumPedido, strReferencia, strDescripcion, numCantidad, fecFechaInicio, fecFechaFin) VALUES (9703, 'P9703', 'R9703', 'Artículo 9703', 2, @p0, @p1)", Today, Today.AddDays(1))
+        p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES ('R9703', 'Artículo 9703')")
+        p.Sql("INSERT INTO CRM_Eventos (numID, sLugar, fFechaEvento) VALUES (9703, 'Lugar 9703', @p0)", Today)
+        p.Sql("INSERT INTO PedClientes (strNumPedido, fecFecha, numCdCliente, strNomCliente, numIdEvento) VALUES ('P9703', @p0, 1, 'Cliente 9703', 9703)", Today)
+        p.Sql("INSERT INTO ConPedClientes (nIdConPedCliente, strNumPedido, strReferencia, strDescripcion, numCantidad, fecFechaInicio, fecFechaFin) VALUES (9703, 'P9703', 'R9703', 'Artículo 9703', 2, @p0, @p1)", Today, Today.AddDays(1))
         Dim lista As List(Of String) = Nothing, bPideRef As Boolean
-        EnVentana(Of frmEventosPorRef)("btnEventosRef", Sub(f)
+        p.EnVentana(Of frmEventosPorRef)("btnEventosRef", Sub(f)
                                                             f.btnVer.PerformClick()
                                                             bPideRef = f.slueReferencia.IsPopupOpen AndAlso f.GridEventos.DataSource Is Nothing
                                                             f.slueReferencia.ClosePopup()
@@ -147,27 +126,22 @@ Public Class TrabajosAlmacenTests
                                    End Sub)
                      Return True
                  End Function)
-        Try
-            p.Ejecutar(Sub() p.Principal.RibbonControl1.Items("btnAlertas").PerformClick())
-            Assert.True(p.EsperarPasos())
-        Finally
-            p.Recoger()
-        End Try
+        p.Pulsar("btnAlertas")
         Assert.Equal(nVacia + 1, lista.Count)
         Assert.Contains("Alerta 9704", lista)
-        Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM NotasAlquier WHERE CAST(memNotas AS nvarchar(100))='Alerta 9704'")))
+        Assert.Equal(0, CInt(p.Sql("SELECT COUNT(*) FROM NotasAlquier WHERE CAST(memNotas AS nvarchar(100))='Alerta 9704'")))
     End Sub
 
     ' Fusionar referencias: the same reference twice is refused; then the origin's stock, order line and EAN pass to
     ' the destination and the origin is deleted.
     <Fact>
     Public Sub FusionarDosReferenciasPasaSusDatosALaDestino()
-        Sql("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES ('R9705', 'Origen 9705')")
-        Sql("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES ('R9706', 'Destino 9706')")
-        Sql("INSERT INTO Almacen1 (IdArticulo, numIdAlmacen, numStock) VALUES ('R9705', 1, 2)")
-        Sql("INSERT INTO Almacen1 (IdArticulo, numIdAlmacen, numStock) VALUES ('R9706', 1, 3)")
-        Sql("INSERT INTO ConPedClientes (nIdConPedCliente, strNumPedido, strReferencia, numCantidad) VALUES (9705, 'P9705', 'R9705', 1)")
-        Sql("INSERT INTO Articulos_Ean (strReferencia, strEan) VALUES ('R9705', '9705000000001')")
+        p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES ('R9705', 'Origen 9705')")
+        p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES ('R9706', 'Destino 9706')")
+        p.Sql("INSERT INTO Almacen1 (IdArticulo, numIdAlmacen, numStock) VALUES ('R9705', 1, 2)")
+        p.Sql("INSERT INTO Almacen1 (IdArticulo, numIdAlmacen, numStock) VALUES ('R9706', 1, 3)")
+        p.Sql("INSERT INTO ConPedClientes (nIdConPedCliente, strNumPedido, strReferencia, numCantidad) VALUES (9705, 'P9705', 'R9705', 1)")
+        p.Sql("INSERT INTO Articulos_Ean (strReferencia, strEan) VALUES ('R9705', '9705000000001')")
         p.Mensajes.Clear()
         p.Cuando(Function(f)
                      If f.Name <> "frmFusionarRef" Then Return False
@@ -182,32 +156,27 @@ Public Class TrabajosAlmacenTests
                                    End Sub)
                      Return True
                  End Function)
-        Try
-            p.Ejecutar(Sub() p.Principal.RibbonControl1.Items("btnFusionarRef").PerformClick())
-            Assert.True(p.EsperarPasos())
-        Finally
-            p.Recoger()
-        End Try
+        p.Pulsar("btnFusionarRef")
         Assert.Contains("Seleccione dos Referencias distintas", p.Mensajes)
         Assert.Contains("Referencias fusionadas", p.Mensajes)
-        Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM Articulos WHERE strReferencia='R9705'")))
-        Assert.Equal(5.0, CDbl(Sql("SELECT SUM(numStock) FROM Almacen1 WHERE IdArticulo IN ('R9705', 'R9706')")))
-        Assert.Equal("R9706", Sql("SELECT strReferencia FROM ConPedClientes WHERE nIdConPedCliente=9705"))
-        Assert.Equal("R9706", Sql("SELECT strReferencia FROM Articulos_Ean WHERE strEan='9705000000001'"))
+        Assert.Equal(0, CInt(p.Sql("SELECT COUNT(*) FROM Articulos WHERE strReferencia='R9705'")))
+        Assert.Equal(5.0, CDbl(p.Sql("SELECT SUM(numStock) FROM Almacen1 WHERE IdArticulo IN ('R9705', 'R9706')")))
+        Assert.Equal("R9706", p.Sql("SELECT strReferencia FROM ConPedClientes WHERE nIdConPedCliente=9705"))
+        Assert.Equal("R9706", p.Sql("SELECT strReferencia FROM Articulos_Ean WHERE strEan='9705000000001'"))
     End Sub
 
     ' Referencias and proveedores sin movimientos: each lists the unused one, not the one a document uses, and deletes
     ' the marked one with its own data (EAN; collection address).
     <Fact>
     Public Sub EliminaReferenciaYProveedorSinMovimientos()
-        Sql("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES ('R9707', 'Sin uso 9707')")
-        Sql("INSERT INTO Articulos_Ean (strReferencia, strEan) VALUES ('R9707', '9707000000001')")
-        Sql("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES ('R9708', 'En uso 9708')")
-        Sql("INSERT INTO ConAlbClientes (nIdConAlbCliente, strNumAlbaran, strReferencia, numCantidad) VALUES (9708, 'A9708', 'R9708', 1)")
-        Sql("INSERT INTO Proveedores (numCdProveedor, strNombre) VALUES (9707, 'Sin uso 9707')")
-        Sql("INSERT INTO DomRecoProv (numIdDomReco, numIdProve, strNombre) VALUES (1, 9707, 'Almacén 9707')")
-        Sql("INSERT INTO Proveedores (numCdProveedor, strNombre) VALUES (9708, 'En uso 9708')")
-        Sql("INSERT INTO FacProveedores (strNumFactura, numCdProvedor) VALUES ('F9708', 9708)")
+        p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES ('R9707', 'Sin uso 9707')")
+        p.Sql("INSERT INTO Articulos_Ean (strReferencia, strEan) VALUES ('R9707', '9707000000001')")
+        p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES ('R9708', 'En uso 9708')")
+        p.Sql("INSERT INTO ConAlbClientes (nIdConAlbCliente, strNumAlbaran, strReferencia, numCantidad) VALUES (9708, 'A9708', 'R9708', 1)")
+        p.Sql("INSERT INTO Proveedores (numCdProveedor, strNombre) VALUES (9707, 'Sin uso 9707')")
+        p.Sql("INSERT INTO DomRecoProv (numIdDomReco, numIdProve, strNombre) VALUES (1, 9707, 'Almacén 9707')")
+        p.Sql("INSERT INTO Proveedores (numCdProveedor, strNombre) VALUES (9708, 'En uso 9708')")
+        p.Sql("INSERT INTO FacProveedores (strNumFactura, numCdProvedor) VALUES ('F9708', 9708)")
         Dim listas As New List(Of List(Of String)), hecho As New Threading.ManualResetEventSlim
         For Each c In {({"btnEliminaRef", "frmRefSinMovimientos", "strReferencia", "R9707"}), ({"btnEliminaPro", "frmEliminarProveedores", "numCdProveedor", "9707"})}
             p.Cuando(Function(f)
@@ -233,16 +202,16 @@ Public Class TrabajosAlmacenTests
         Next
         Assert.Contains("R9707", listas(0)) : Assert.DoesNotContain("R9708", listas(0))
         Assert.Contains("9707", listas(1)) : Assert.DoesNotContain("9708", listas(1))
-        Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM Articulos WHERE strReferencia='R9707'") + Sql("SELECT COUNT(*) FROM Articulos_Ean WHERE strReferencia='R9707'")))
-        Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM Proveedores WHERE numCdProveedor=9707") + Sql("SELECT COUNT(*) FROM DomRecoProv WHERE numIdProve=9707")))
-        Assert.Equal(2, CInt(Sql("SELECT COUNT(*) FROM Articulos WHERE strReferencia='R9708'") + Sql("SELECT COUNT(*) FROM Proveedores WHERE numCdProveedor=9708")))
+        Assert.Equal(0, CInt(p.Sql("SELECT COUNT(*) FROM Articulos WHERE strReferencia='R9707'") + p.Sql("SELECT COUNT(*) FROM Articulos_Ean WHERE strReferencia='R9707'")))
+        Assert.Equal(0, CInt(p.Sql("SELECT COUNT(*) FROM Proveedores WHERE numCdProveedor=9707") + p.Sql("SELECT COUNT(*) FROM DomRecoProv WHERE numIdProve=9707")))
+        Assert.Equal(2, CInt(p.Sql("SELECT COUNT(*) FROM Articulos WHERE strReferencia='R9708'") + p.Sql("SELECT COUNT(*) FROM Proveedores WHERE numCdProveedor=9708")))
     End Sub
 
     ' Incidencias: the ribbon's list shows all; a carrier's window shows only its own.
     <Fact>
     Public Sub LasIncidenciasSeListanTodasOLasDelDocumento()
-        Sql("INSERT INTO Inciden (nNumDocumento, strTipoDocumento, strDatos, fecFecha, strUsuario) VALUES ('9709', 'TRANSPORTISTAS', 'Incidencia 9709', @p0, 'Administrador')", Today)
-        Sql("INSERT INTO Inciden (nNumDocumento, strTipoDocumento, strDatos, fecFecha, strUsuario) VALUES ('9710', 'TRANSPORTISTAS', 'Incidencia 9710', @p0, 'Administrador')", Today)
+        p.Sql("INSERT INTO Inciden (nNumDocumento, strTipoDocumento, strDatos, fecFecha, strUsuario) VALUES ('9709', 'TRANSPORTISTAS', 'Incidencia 9709', @p0, 'Administrador')", Today)
+        p.Sql("INSERT INTO Inciden (nNumDocumento, strTipoDocumento, strDatos, fecFecha, strUsuario) VALUES ('9710', 'TRANSPORTISTAS', 'Incidencia 9710', @p0, 'Administrador')", Today)
         Dim listas As New List(Of List(Of String))
         For i = 1 To 2
             p.Cuando(Function(f)
@@ -271,8 +240,8 @@ Public Class TrabajosAlmacenTests
     ' Incidencias of a quote (shown with options): Insert asks for a new one, which is saved to the quote and listed.
     <Fact>
     Public Sub UnaIncidenciaNuevaSeAñadeAlPresupuesto()
-        Sql("INSERT INTO PreClientes (strNumPresupuesto, fecFecha, numCdCliente, strNomCliente) VALUES ('A2026009716', @p0, 1, 'Cliente 9716')", Today)
-        Sql("INSERT INTO Inciden (nNumDocumento, strTipoDocumento, strDatos, fecFecha) VALUES ('A2026009716', 'PRESUPUESTOS VENTAS', 'Previa 9716', @p0)", Today)
+        p.Sql("INSERT INTO PreClientes (strNumPresupuesto, fecFecha, numCdCliente, strNomCliente) VALUES ('A2026009716', @p0, 1, 'Cliente 9716')", Today)
+        p.Sql("INSERT INTO Inciden (nNumDocumento, strTipoDocumento, strDatos, fecFecha) VALUES ('A2026009716', 'PRESUPUESTOS VENTAS', 'Previa 9716', @p0)", Today)
         Dim lista As List(Of String) = Nothing
         p.Cuando(Function(f)
                      If f.GetType().Name <> "frmMostrarIncid" Then Return False
@@ -298,13 +267,13 @@ Public Class TrabajosAlmacenTests
             p.Recoger()
         End Try
         Assert.Equal({"Previa 9716", "Nueva 9716"}, lista.OrderByDescending(Function(x) x))
-        Assert.Equal("Nueva 9716", Sql("SELECT strDatos FROM Inciden WHERE nNumDocumento='A2026009716' AND strTipoDocumento='PRESUPUESTOS VENTAS' AND strUsuario='Administrador'"))
+        Assert.Equal("Nueva 9716", p.Sql("SELECT strDatos FROM Inciden WHERE nNumDocumento='A2026009716' AND strTipoDocumento='PRESUPUESTOS VENTAS' AND strUsuario='Administrador'"))
     End Sub
 
     ' Check list of a CRM event: its incidences (as the check list writes them) are listed.
     <Fact>
     Public Sub LasIncidenciasDelCheckListSeListan()
-        Sql("INSERT INTO CRM_CheckList_Incid (numIdEvento, nIdCheckList, sDescripcionCL, bEstado, fFecha, Hora, Usuario) VALUES (9711, 1, 'Montaje 9711', 1, @p0, @p1, 'Administrador')",
+        p.Sql("INSERT INTO CRM_CheckList_Incid (numIdEvento, nIdCheckList, sDescripcionCL, bEstado, fFecha, Hora, Usuario) VALUES (9711, 1, 'Montaje 9711', 1, @p0, @p1, 'Administrador')",
             Format(Now, "dd/MM/yyyy"), Format(Now, "HH:mm:ss"))
         Dim lista As List(Of String) = Nothing
         p.Cuando(Function(f)
@@ -333,13 +302,13 @@ Public Class TrabajosAlmacenTests
     <Fact>
     Public Sub LaSalidaDeMaterialLeeLaOrdenDeCarga()
         For Each r In {({"R9712", "0"}), ({"R9713", "1"}), ({"R9714", "0"})}
-            Sql("INSERT INTO Articulos (strReferencia, strDescripcion, bolConfirCantLaser) VALUES (@p0, 'Artículo ' + @p0, @p1)", r(0), r(1))
+            p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion, bolConfirCantLaser) VALUES (@p0, 'Artículo ' + @p0, @p1)", r(0), r(1))
         Next
-        Sql("INSERT INTO Articulos_Ean (strReferencia, strEan, numCdAlmacen) VALUES ('R9712', '9712000000001', 1)")
-        Sql("INSERT INTO Articulos_Ean (strReferencia, strEan, numCdAlmacen) VALUES ('R9714', '9714000000001', 1)")
-        Sql("INSERT INTO PedClientes (strNumPedido, fecFecha, numCdCliente, strNomCliente, strOrdenCarga) VALUES ('A2026009712', @p0, 1, 'Cliente 9712', 'Independiente')", Today)
-        Sql("INSERT INTO ConPedClientes (nIdConPedCliente, strNumPedido, strReferencia, strDescripcion, numCdAlmacen, numCantidad) VALUES (9712, 'A2026009712', 'R9712', 'Artículo R9712', 1, 2)")
-        Sql("INSERT INTO ConPedClientes (nIdConPedCliente, strNumPedido, strReferencia, strDescripcion, numCdAlmacen, numCantidad) VALUES (9713, 'A2026009712', 'R9713', 'Artículo R9713', 1, 3)")
+        p.Sql("INSERT INTO Articulos_Ean (strReferencia, strEan, numCdAlmacen) VALUES ('R9712', '9712000000001', 1)")
+        p.Sql("INSERT INTO Articulos_Ean (strReferencia, strEan, numCdAlmacen) VALUES ('R9714', '9714000000001', 1)")
+        p.Sql("INSERT INTO PedClientes (strNumPedido, fecFecha, numCdCliente, strNomCliente, strOrdenCarga) VALUES ('A2026009712', @p0, 1, 'Cliente 9712', 'Independiente')", Today)
+        p.Sql("INSERT INTO ConPedClientes (nIdConPedCliente, strNumPedido, strReferencia, strDescripcion, numCdAlmacen, numCantidad) VALUES (9712, 'A2026009712', 'R9712', 'Artículo R9712', 1, 2)")
+        p.Sql("INSERT INTO ConPedClientes (nIdConPedCliente, strNumPedido, strReferencia, strDescripcion, numCdAlmacen, numCantidad) VALUES (9713, 'A2026009712', 'R9713', 'Artículo R9713', 1, 3)")
         p.Mensajes.Clear()
         p.Cuando(Function(f)
                      If f.GetType().Name <> "frmOrdenCargaEANSalida" Then Return False
@@ -365,18 +334,18 @@ Public Class TrabajosAlmacenTests
             p.Recoger()
         End Try
         Assert.Equal({"El Código 9712000000001 ya está Leído", "Código no Encontrado: X9799", "R9714 no está en la Orden de Carga"}, p.Mensajes)
-        Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM OrdenesCargaEAN WHERE strNumPedido='A2026009712' AND strEan='9712000000001' AND numLeidos=1")))
-        Assert.Equal(2, CInt(Sql("SELECT numLeidos FROM OrdenesCargaEAN WHERE strNumPedido='A2026009712' AND strReferencia='R9713'")))
-        Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM OrdenesCargaEAN WHERE strNumPedido='A2026009712' AND strEan='9714000000001' AND numLeidos=1")))
-        Assert.Equal(1.0, CDbl(Sql("SELECT numCantidad FROM ConPedClientes WHERE strNumPedido='A2026009712' AND strReferencia='R9714'")))
+        Assert.Equal(1, CInt(p.Sql("SELECT COUNT(*) FROM OrdenesCargaEAN WHERE strNumPedido='A2026009712' AND strEan='9712000000001' AND numLeidos=1")))
+        Assert.Equal(2, CInt(p.Sql("SELECT numLeidos FROM OrdenesCargaEAN WHERE strNumPedido='A2026009712' AND strReferencia='R9713'")))
+        Assert.Equal(1, CInt(p.Sql("SELECT COUNT(*) FROM OrdenesCargaEAN WHERE strNumPedido='A2026009712' AND strEan='9714000000001' AND numLeidos=1")))
+        Assert.Equal(1.0, CDbl(p.Sql("SELECT numCantidad FROM ConPedClientes WHERE strNumPedido='A2026009712' AND strReferencia='R9714'")))
     End Sub
 
     ' Listados (from a file window's "Informes"): with no filter, after the warning, the viewer shows the report
     ' over the group's rows.
     <Fact>
     Public Sub ElVisorDeInformesMuestraElListado()
-        Sql("INSERT INTO InformesNew (sNombreReport, sGrupo, bFormato, sSql, sDescripcion) VALUES ('Listado 9715', 'Transportistas', 0, 'SELECT numCdTransportista, strNombre FROM Transportistas', 'Prueba')")
-        Sql("INSERT INTO Transportistas (numCdTransportista, strNombre) VALUES (9715, 'Transportes 9715')")
+        p.Sql("INSERT INTO InformesNew (sNombreReport, sGrupo, bFormato, sSql, sDescripcion) VALUES ('Listado 9715', 'Transportistas', 0, 'SELECT numCdTransportista, strNombre FROM Transportistas', 'Prueba')")
+        p.Sql("INSERT INTO Transportistas (numCdTransportista, strNombre) VALUES (9715, 'Transportes 9715')")
         Dim sTitulo As String = Nothing, lista As List(Of String) = Nothing
         p.Mensajes.Clear()
         p.Cuando(Function(f)

@@ -8,27 +8,6 @@ Public Class TrabajosCRMTests
         If p.Principal Is Nothing Then p.Entrar("1")
     End Sub
 
-    Private Function Sql(s As String) As Object
-        Using cn = p.Servidor.Abrir()
-            Return New SqlClient.SqlCommand(s, cn).ExecuteScalar()
-        End Using
-    End Function
-
-    ' Clicks the ribbon item and runs the steps queued for the windows that open.
-    Private Sub Pulsar(sBoton As String)
-        Try
-            p.Ejecutar(Sub() p.Principal.RibbonControl1.Items(sBoton).PerformClick())
-            Assert.True(p.EsperarPasos(), sBoton & ": " & String.Join(" | ", p.Mensajes) & String.Join(vbLf, p.Errores))
-        Finally
-            p.Recoger()
-        End Try
-    End Sub
-
-    Private Shared Sub Clic(f As Form, sBoton As String)
-        Dim b = Programa.Buscar(Of DevExpress.XtraEditors.SimpleButton)(f, sBoton)
-        b.BeginInvoke(Sub() b.PerformClick())
-    End Sub
-
     <Fact>
     Public Sub UnEventoNuevoDelCalendarioQuedaEnCRM_Eventos()
         p.Cuando(Function(f)
@@ -40,11 +19,11 @@ Public Class TrabajosCRMTests
         p.Cuando(Function(f)
                      If f.GetType().Name <> "CustomAppointmentForm" Then Return False
                      Programa.Buscar(Of Control)(f, "txtNombre").Text = "Boda Prueba"
-                     Clic(f, "cmdGuardar")
+                     Programa.Clic(f, "cmdGuardar")
                      Return True
                  End Function)
-        Pulsar("btnCalendarioCRM")
-        Assert.Equal("2027-06-20", CDate(Sql("SELECT fFechaEvento FROM CRM_Eventos WHERE strNombreCliente='Boda Prueba'")).ToString("yyyy-MM-dd"))
+        p.Pulsar("btnCalendarioCRM")
+        Assert.Equal("2027-06-20", CDate(p.Sql("SELECT fFechaEvento FROM CRM_Eventos WHERE strNombreCliente='Boda Prueba'")).ToString("yyyy-MM-dd"))
     End Sub
 
     <Fact>
@@ -62,8 +41,8 @@ Public Class TrabajosCRMTests
                                    End Sub)
                      Return True
                  End Function)
-        Pulsar("btiTareas")
-        Assert.Equal("Administrador", Sql("SELECT strNombreUsuRecibe FROM TareasUsuarios WHERE strTarea='Llamar al cliente' AND nIdUsuarioEnvia=1 AND strPrioridad='Normal' AND bolRealizada=0"))
+        p.Pulsar("btiTareas")
+        Assert.Equal("Administrador", p.Sql("SELECT strNombreUsuRecibe FROM TareasUsuarios WHERE strTarea='Llamar al cliente' AND nIdUsuarioEnvia=1 AND strPrioridad='Normal' AND bolRealizada=0"))
     End Sub
 
     <Fact>
@@ -73,7 +52,7 @@ Public Class TrabajosCRMTests
                      Programa.Teclear(Programa.Buscar(Of Control)(f, "txtClave"), "1")
                      Return True
                  End Function)
-        Pulsar("bbiCambioConexion")
+        p.Pulsar("bbiCambioConexion")
         Dim sTitulo As String = Nothing
         p.Ejecutar(Sub() sTitulo = p.Principal.bbiCambioConexion.Caption)
         Assert.Contains("Usuario: Administrador", sTitulo)

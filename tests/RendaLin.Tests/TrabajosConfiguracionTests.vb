@@ -10,12 +10,6 @@ Public Class TrabajosConfiguracionTests
         If p.Principal Is Nothing Then p.Entrar("1")
     End Sub
 
-    Private Function Sql(s As String) As Object
-        Using cn = p.Servidor.Abrir()
-            Return New SqlClient.SqlCommand(s, cn).ExecuteScalar()
-        End Using
-    End Function
-
     ' Clicks the ribbon item; paso acts in the window that opens (name sVentana) and closes it.
     Private Sub Abrir(sBoton As String, sVentana As String, Optional paso As Action(Of Form) = Nothing)
         p.Cuando(Function(f)
@@ -44,7 +38,7 @@ Public Class TrabajosConfiguracionTests
                                                      Dim b = Programa.Buscar(Of DevExpress.XtraEditors.SimpleButton)(f, "nbGuardar")
                                                      b.BeginInvoke(Sub() b.PerformClick())
                                                  End Sub)
-        Assert.Equal("ADMINISTRACIÓN", Sql("SELECT strDepartamento FROM ConfiguracionUsuarios WHERE strUsuario='Usuario Nuevo' AND strClave='clave' AND numAlmaPredetV=1"))
+        Assert.Equal("ADMINISTRACIÓN", p.Sql("SELECT strDepartamento FROM ConfiguracionUsuarios WHERE strUsuario='Usuario Nuevo' AND strClave='clave' AND numAlmaPredetV=1"))
     End Sub
 
     <Fact>
@@ -56,8 +50,8 @@ Public Class TrabajosConfiguracionTests
                                                                         CType(Miembro(f, "nbGuardar"), DevExpress.XtraBars.Navigation.NavElement).PerformClick()
                                                                     End Sub)
                                                   End Sub)
-        Assert.Equal("Villanueva", Sql("SELECT sPoblacionEmp FROM ConfiguracionGeneral WHERE Id=1"))
-        Assert.Equal("RendaLin", Sql("SELECT sNombreEmpresa FROM ConfiguracionGeneral WHERE Id=1"))
+        Assert.Equal("Villanueva", p.Sql("SELECT sPoblacionEmp FROM ConfiguracionGeneral WHERE Id=1"))
+        Assert.Equal("RendaLin", p.Sql("SELECT sNombreEmpresa FROM ConfiguracionGeneral WHERE Id=1"))
     End Sub
 
     <Fact>
@@ -71,35 +65,35 @@ Public Class TrabajosConfiguracionTests
                                                                         f.Close()
                                                                     End Sub)
                                                   End Sub)
-        Assert.Equal("VENTAS", Sql("SELECT strDepartamento FROM ConfiguracionUsuarios WHERE numIdUsuario=1"))
+        Assert.Equal("VENTAS", p.Sql("SELECT strDepartamento FROM ConfiguracionUsuarios WHERE numIdUsuario=1"))
     End Sub
 
     ' The user's operator clocks in, then out.
     <Fact>
     Public Sub FichaEntradaYSalida()
-        If Sql("SELECT COUNT(*) FROM Operarios WHERE numCdUsuario=1") = 0 Then Sql("INSERT INTO Operarios (numCodigo, strNombre, numCdUsuario) VALUES (9501, 'Operario Uno', 1)")
+        If p.Sql("SELECT COUNT(*) FROM Operarios WHERE numCdUsuario=1") = 0 Then p.Sql("INSERT INTO Operarios (numCodigo, strNombre, numCdUsuario) VALUES (9501, 'Operario Uno', 1)")
         Abrir("btnFichar", "frmFicharNew", Sub(f)
                                                Dim b = CType(Miembro(f, "btnFichar"), DevExpress.XtraEditors.SimpleButton)
                                                b.PerformClick()
                                                b.PerformClick()
                                                f.Close()
                                            End Sub)
-        Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM HorarioLaboral WHERE strNombre='Operario Uno' AND sHoraSalida IS NOT NULL")))
+        Assert.Equal(1, CInt(p.Sql("SELECT COUNT(*) FROM HorarioLaboral WHERE strNombre='Operario Uno' AND sHoraSalida IS NOT NULL")))
     End Sub
 
     ' Each window opens for a user whose settings allow it: a lock password, the finance access, a linked operator.
     <Fact>
     Public Sub AbreLasVentanasQueElUsuarioTienePermitidas()
-        Sql("UPDATE ConfiguracionUsuarios SET sClaveBlocSalidasAlma='77', bAccesoEstraFinan=1 WHERE numIdUsuario=1")
-        If Sql("SELECT COUNT(*) FROM Operarios WHERE numCdUsuario=1") = 0 Then Sql("INSERT INTO Operarios (numCodigo, strNombre, numCdUsuario) VALUES (9501, 'Operario Uno', 1)")
+        p.Sql("UPDATE ConfiguracionUsuarios SET sClaveBlocSalidasAlma='77', bAccesoEstraFinan=1 WHERE numIdUsuario=1")
+        If p.Sql("SELECT COUNT(*) FROM Operarios WHERE numCdUsuario=1") = 0 Then p.Sql("INSERT INTO Operarios (numCodigo, strNombre, numCdUsuario) VALUES (9501, 'Operario Uno', 1)")
         ' The lock window stays until its password unlocks it.
         Dim bBloqueado As Boolean
         Abrir("btnBloqueoAlmacen", "frmBloqueoAlmacen", Sub(f)
-                                                           bBloqueado = CBool(Sql("SELECT bBlocSalidasAlma FROM ConfiguracionUsuarios WHERE numIdUsuario=1"))
+                                                           bBloqueado = CBool(p.Sql("SELECT bBlocSalidasAlma FROM ConfiguracionUsuarios WHERE numIdUsuario=1"))
                                                            Programa.Teclear(Programa.Buscar(Of Control)(f, "txtDesbloqueo"), "77")
                                                        End Sub)
         Assert.True(bBloqueado)
-        Assert.False(CBool(Sql("SELECT bBlocSalidasAlma FROM ConfiguracionUsuarios WHERE numIdUsuario=1")))
+        Assert.False(CBool(p.Sql("SELECT bBlocSalidasAlma FROM ConfiguracionUsuarios WHERE numIdUsuario=1")))
         Abrir("btnCierreGastosMes", "frmEstratComerFinanciera")
         Abrir("btnCalenGeral", "frmCalendarioGeneral")
     End Sub

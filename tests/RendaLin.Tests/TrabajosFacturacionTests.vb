@@ -11,12 +11,6 @@ Public Class TrabajosFacturacionTests
         If p.Principal Is Nothing Then p.Entrar("1")
     End Sub
 
-    Private Function Consultar(sSql As String) As Object
-        Using cn = p.Servidor.Abrir(), cmd As New SqlCommand(sSql, cn)
-            Return cmd.ExecuteScalar()
-        End Using
-    End Function
-
     ' The search window's "new" button opens a new sales invoice in entry mode, with no error on the way.
     <Fact>
     Public Sub LaBusquedaDeFacturasAbreUnaFacturaNueva()
@@ -59,8 +53,8 @@ Public Class TrabajosFacturacionTests
         Try
             p.Ejecutar(Sub() p.Principal.RibbonControl1.Items("btnIntroAsientos").PerformClick())
             Assert.True(p.EsperarPasos(), "No se abrió frmAsientosManual. " & String.Join(vbLf, p.Errores))
-            Assert.Equal(2, CInt(Consultar("SELECT COUNT(*) FROM XDiario WHERE CONCEPTO='Asiento de prueba' AND TABLA='Manual'")))
-            Assert.Equal(100.0, CDbl(Consultar("SELECT SUM(EUROHABER) FROM XDiario WHERE CONCEPTO='Asiento de prueba' AND SUBCTA='70000000'")))
+            Assert.Equal(2, CInt(p.Sql("SELECT COUNT(*) FROM XDiario WHERE CONCEPTO='Asiento de prueba' AND TABLA='Manual'")))
+            Assert.Equal(100.0, CDbl(p.Sql("SELECT SUM(EUROHABER) FROM XDiario WHERE CONCEPTO='Asiento de prueba' AND SUBCTA='70000000'")))
         Finally
             p.Recoger()
         End Try
@@ -94,8 +88,8 @@ Public Class TrabajosFacturacionTests
             Assert.Equal(126.0, v("txtTotalIva"))
         Finally
             p.Recoger()
-            Consultar("DELETE FROM FacClientes WHERE strNumFactura='T303C'")
-            Consultar("DELETE FROM FacProveedores WHERE strNumFactura='T303P'")
+            p.Sql("DELETE FROM FacClientes WHERE strNumFactura='T303C'")
+            p.Sql("DELETE FROM FacProveedores WHERE strNumFactura='T303P'")
         End Try
     End Sub
 End Class

@@ -11,15 +11,6 @@ Public Class TrabajosFicherosTests
         If p.Principal Is Nothing Then p.Entrar("1")
     End Sub
 
-    Private Function Consultar(sSql As String, ParamArray valores() As Object) As Object
-        Using cn = p.Servidor.Abrir(), cmd As New SqlCommand(sSql, cn)
-            For i = 0 To valores.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, valores(i))
-            Next
-            Return cmd.ExecuteScalar()
-        End Using
-    End Function
-
     ' The visible bar option (a button) with that text.
     Private Shared Function Opcion(raiz As Control, sTexto As String) As Button
         For Each c As Control In raiz.Controls
@@ -81,7 +72,7 @@ Public Class TrabajosFicherosTests
     <Fact>
     Public Sub UnAlmacenNuevoSeGrabaEnAlmacenes()
         Alta("btnAlmacenes", "frmAuxiliar", "", Sub(f) Poner(f, "txtNombreAlma", "Almacén de pruebas"))
-        Assert.Equal(1, CInt(Consultar("SELECT COUNT(*) FROM Almacenes WHERE strNomAlmacen=@p0", "Almacén de pruebas")))
+        Assert.Equal(1, CInt(p.Sql("SELECT COUNT(*) FROM Almacenes WHERE strNomAlmacen=@p0", "Almacén de pruebas")))
     End Sub
 
     <Fact>
@@ -97,6 +88,6 @@ Public Class TrabajosFicherosTests
                      Poner(f, sCampo, 1)
                  Next
              End Sub)
-        Assert.True(1 = CInt(Consultar("SELECT COUNT(*) FROM Clientes WHERE strNombre=@p0", "Cliente de pruebas")), sInfo & " n=" & CStr(Consultar("SELECT COUNT(*) FROM Clientes")) & " " & Convert.ToString(Consultar("SELECT MAX(strNombre) FROM Clientes")))
+        Assert.True(1 = CInt(p.Sql("SELECT COUNT(*) FROM Clientes WHERE strNombre=@p0", "Cliente de pruebas")), sInfo & " n=" & CStr(p.Sql("SELECT COUNT(*) FROM Clientes")) & " " & Convert.ToString(p.Sql("SELECT MAX(strNombre) FROM Clientes")))
     End Sub
 End Class

@@ -12,12 +12,6 @@ Public Class TrabajosGoogleTests
         If p.Principal Is Nothing Then p.Entrar("1")
     End Sub
 
-    Private Function Sql(s As String) As Object
-        Using cn = p.Servidor.Abrir()
-            Return New SqlClient.SqlCommand(s, cn).ExecuteScalar()
-        End Using
-    End Function
-
     ' Moving an event's card to another stage in the events view writes its appointment in the event type's
     ' calendar; moving it again deletes that appointment and writes it anew.
     <Fact>
@@ -27,7 +21,7 @@ Public Class TrabajosGoogleTests
                        "INSERT INTO CRM (ID, IdEtapa, sNombreEtapa) VALUES (9500, 9500, 'Etapa 9500')",
                        "INSERT INTO CRM (ID, IdEtapa, sNombreEtapa) VALUES (9501, 9501, 'Etapa 9501')",
                        "INSERT INTO CRM_Eventos (numID, IdEtapa, numIdUsuario, nCdCliente, nCdEvento, strNombreCliente, sLugar, fFechaEvento, fFechaEventoFin, bolArchivado) VALUES (9500, 9500, 1, 9500, 9500, 'Evento Google', 'Finca', '2030-05-10', '2030-05-11', 0)"}
-            Sql(s)
+            p.Sql(s)
         Next
         Dim Cambiar = Sub(sEtapa As String) p.Cuando(Function(f)
                                                          If f.Name <> "frmVistaEventos" Then Return False
@@ -50,12 +44,12 @@ Public Class TrabajosGoogleTests
             Cambiar("Etapa 9501")
             p.Ejecutar(Sub() p.Principal.RibbonControl1.Items("btnCrmVistaEventos").PerformClick())
             Assert.True(p.EsperarPasos(), String.Join(" | ", p.Mensajes) & String.Join(vbLf, p.Errores))
-            Dim sId1 As String = Sql("SELECT strIdEventoCalendario FROM CRM_Eventos WHERE numID=9500")
+            Dim sId1 As String = p.Sql("SELECT strIdEventoCalendario FROM CRM_Eventos WHERE numID=9500")
             Assert.Equal("Evento Google", Citas().Single(Function(ev) ev.Id = sId1).Summary)
-            Assert.Equal(9501, CInt(Sql("SELECT IdEtapa FROM CRM_Eventos WHERE numID=9500")))
+            Assert.Equal(9501, CInt(p.Sql("SELECT IdEtapa FROM CRM_Eventos WHERE numID=9500")))
             Cambiar("Etapa 9500")
             Assert.True(p.EsperarPasos(), String.Join(" | ", p.Mensajes) & String.Join(vbLf, p.Errores))
-            Dim sId2 As String = Sql("SELECT strIdEventoCalendario FROM CRM_Eventos WHERE numID=9500")
+            Dim sId2 As String = p.Sql("SELECT strIdEventoCalendario FROM CRM_Eventos WHERE numID=9500")
             Assert.NotEqual(sId1, sId2)
             Dim l = Citas()
             Assert.DoesNotContain(l, Function(ev) ev.Id = sId1)
@@ -86,7 +80,7 @@ Public Class TrabajosGoogleTests
                        "INSERT INTO CRM_Eventos (numID, IdEtapa, numIdUsuario, nCdCliente, strNombreCliente, strIdCarpetaDrive) VALUES (9501, 9500, 1, 9501, 'Evento Drive', '" & sCarpeta & "')",
                        "INSERT INTO PedClientes (strNumPedido, strSerie, fecFecha, numCdCliente, strNomCliente, numIdEvento, bSubidoDrive) VALUES ('P2026009500', 'P', '2026-12-01', 9501, 'Cliente Drive', 9501, 1)",
                        "INSERT INTO ConPedClientes (nIdConPedCliente, strNumPedido, strReferencia, strDescripcion, numCantidad, numPrecio, numImporte) VALUES (9500, 'P2026009500', 'REF9500', 'Linea 9500', 1, 100, 100)"}
-            Sql(s)
+            p.Sql(s)
         Next
         p.Cuando(Function(f)
                      If f.GetType().Name <> "frmBusquedasDocs" Then Return False

@@ -12,36 +12,11 @@ Public Class TrabajosOperariosTests
         If p.Principal Is Nothing Then p.Entrar("1")
     End Sub
 
-    Private Function Sql(s As String, ParamArray v() As Object) As Object
-        Using cn = p.Servidor.Abrir()
-            Dim cmd As New SqlClient.SqlCommand(s, cn)
-            For i = 0 To v.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, v(i))
-            Next
-            Return cmd.ExecuteScalar()
-        End Using
-    End Function
-
     ' Operario activo y freelance (una vez por ejecución).
     Private Sub Operario(n As Integer, sNombre As String)
-        If CInt(Sql("SELECT COUNT(*) FROM Operarios WHERE numCodigo=@p0", n)) = 0 Then
-            Sql("INSERT INTO Operarios (numCodigo, strNombre, strApellidos, strNif, bolActivo, bolFreelance) VALUES (@p0, @p1, 'Prueba', '9800X', 1, 1)", n, sNombre)
+        If CInt(p.Sql("SELECT COUNT(*) FROM Operarios WHERE numCodigo=@p0", n)) = 0 Then
+            p.Sql("INSERT INTO Operarios (numCodigo, strNombre, strApellidos, strNif, bolActivo, bolFreelance) VALUES (@p0, @p1, 'Prueba', '9800X', 1, 1)", n, sNombre)
         End If
-    End Sub
-
-    ' Pulsa el elemento de la cinta y corre los pasos puestos.
-    Private Sub Pulsar(sBoton As String)
-        Try
-            p.Ejecutar(Sub() p.Principal.RibbonControl1.Items(sBoton).PerformClick())
-            Assert.True(p.EsperarPasos(), sBoton & ": " & String.Join(" | ", p.Mensajes) & String.Join(vbLf, p.Errores))
-        Finally
-            p.Recoger()
-        End Try
-    End Sub
-
-    Private Shared Sub Clic(f As Control, sBoton As String)
-        Dim b = Programa.Buscar(Of SimpleButton)(f, sBoton)
-        b.BeginInvoke(Sub() b.PerformClick())
     End Sub
 
     ' La primera rejilla de la ventana (las de los controles de usuario no llevan nombre).
@@ -49,19 +24,15 @@ Public Class TrabajosOperariosTests
         Return If(TryCast(c, GridControl), c.Controls.Cast(Of Control).Select(Function(h) Rejilla(h)).FirstOrDefault(Function(g) g IsNot Nothing))
     End Function
 
-    Private Shared Function Tabla(f As Control, sGrid As String) As DataTable
-        Return CType(Programa.Buscar(Of GridControl)(f, sGrid).DataSource, DataTable)
-    End Function
-
     ' Evento del CRM (etapa 9800, cliente 9800, espacio 9800) de dos días, del 10 de marzo de 2027 en adelante.
     Private Sub EventoCRM(nId As Integer, sNombre As String)
-        If CInt(Sql("SELECT COUNT(*) FROM CRM WHERE ID=9800")) = 0 Then
-            Sql("INSERT INTO Clientes (numCdCliente, strNombre) VALUES (9800, 'Cliente 9800')")
-            Sql("INSERT INTO CRM (ID, IdEtapa, sNombreEtapa) VALUES (9800, 9800, 'Etapa 9800')")
-            Sql("INSERT INTO Eventos (nCdEvento, sNombreEvento, bNoGenerarHR) VALUES (9801, 'Tipo 9801', 0)")
-            Sql("INSERT INTO CRM_Espacios (numIdEspacio, strEspacio) VALUES (9800, 'Finca 9800')")
+        If CInt(p.Sql("SELECT COUNT(*) FROM CRM WHERE ID=9800")) = 0 Then
+            p.Sql("INSERT INTO Clientes (numCdCliente, strNombre) VALUES (9800, 'Cliente 9800')")
+            p.Sql("INSERT INTO CRM (ID, IdEtapa, sNombreEtapa) VALUES (9800, 9800, 'Etapa 9800')")
+            p.Sql("INSERT INTO Eventos (nCdEvento, sNombreEvento, bNoGenerarHR) VALUES (9801, 'Tipo 9801', 0)")
+            p.Sql("INSERT INTO CRM_Espacios (numIdEspacio, strEspacio) VALUES (9800, 'Finca 9800')")
         End If
-        Sql("INSERT INTO CRM_Eventos (numID, IdEtapa, numIdUsuario, nCdCliente, nCdEvento, strNombreCliente, numIdEspacio, sLugar, fFechaEvento, fFechaEventoFin, bolArchivado) " &
+        p.Sql("INSERT INTO CRM_Eventos (numID, IdEtapa, numIdUsuario, nCdCliente, nCdEvento, strNombreCliente, numIdEspacio, sLugar, fFechaEvento, fFechaEventoFin, bolArchivado) " &
             "VALUES (@p0, 9800, 1, 9800, 9801, @p1, 9800, 'Finca 9800', @p2, @p3, 0)", nId, sNombre, New Date(2027, 3, 10), New Date(2027, 3, 11))
     End Sub
 
@@ -105,19 +76,19 @@ Public Class TrabajosOperariosTests
     Public Sub ElCalendarioDeOperariosMuestraSuEvento()
         Operario(9800, "Ana")
         Dim d As New Date(Now.Year, Now.Month, 15)
-        Sql("INSERT INTO CRM_HojasRuta (strNumHojaRuta, nIdEvento, fecDiaEvento, strEvento) VALUES ('HR9800', 9800, @p0, 'Boda 9800')", d)
-        Sql("INSERT INTO CRM_HojasRuta_Operarios (numID, strNumHojaRuta, numCdOperario, fecFechaDia, numIdEvento) VALUES (9800, 'HR9800', 9800, @p0, 9800)", d)
+        p.Sql("INSERT INTO CRM_HojasRuta (strNumHojaRuta, nIdEvento, fecDiaEvento, strEvento) VALUES ('HR9800', 9800, @p0, 'Boda 9800')", d)
+        p.Sql("INSERT INTO CRM_HojasRuta_Operarios (numID, strNumHojaRuta, numCdOperario, fecFechaDia, numIdEvento) VALUES (9800, 'HR9800', 9800, @p0, 9800)", d)
         Dim sCelda As String = Nothing
         p.Cuando(Function(f)
                    If f.Name <> "frmCalOper" Then Return False
-                   sCelda = CStr(Tabla(f, "GridCalendario").Select("numCdOperario=9800")(0)("15"))
+                   sCelda = CStr(Programa.Tabla(f, "GridCalendario").Select("numCdOperario=9800")(0)("15"))
                    ' Un año que no lo es no recarga: sigue el mes mostrado.
                    Programa.Buscar(Of BaseEdit)(f, "txtAño").EditValue = "x"
                    Programa.Buscar(Of SimpleButton)(f, "btnVer").PerformClick()
-                   sCelda &= "|" & CStr(Tabla(f, "GridCalendario").Select("numCdOperario=9800")(0)("15"))
+                   sCelda &= "|" & CStr(Programa.Tabla(f, "GridCalendario").Select("numCdOperario=9800")(0)("15"))
                    Return True
                End Function)
-        Pulsar("btnCalendarioHR")
+        p.Pulsar("btnCalendarioHR")
         Assert.Equal("Boda 9800|Boda 9800", sCelda)
     End Sub
 
@@ -125,16 +96,16 @@ Public Class TrabajosOperariosTests
     <Fact>
     Public Sub LosAvisosListanLoQueVencePronto()
         Operario(9801, "Benito")
-        Sql("INSERT INTO ControlVehiculos (numId, strMarca, strTipoCV, strMatricula, fecFechaITV) VALUES (9800, 'Iveco', 'Camión', '9800ABC', @p0)", Now.Date.AddDays(10))
-        Sql("INSERT INTO Revisiones (numId, strRevision) VALUES (9800, 'Reconocimiento')")
-        Sql("INSERT INTO Operarios_Revisiones (numID, numCdOperario, numIdRevision, fecFecha, bAvisar, strNotas) VALUES (9800, 9801, 9800, @p0, 1, 'anual')", Now.Date.AddDays(5))
+        p.Sql("INSERT INTO ControlVehiculos (numId, strMarca, strTipoCV, strMatricula, fecFechaITV) VALUES (9800, 'Iveco', 'Camión', '9800ABC', @p0)", Now.Date.AddDays(10))
+        p.Sql("INSERT INTO Revisiones (numId, strRevision) VALUES (9800, 'Reconocimiento')")
+        p.Sql("INSERT INTO Operarios_Revisiones (numID, numCdOperario, numIdRevision, fecFecha, bAvisar, strNotas) VALUES (9800, 9801, 9800, @p0, 1, 'anual')", Now.Date.AddDays(5))
         Dim aAvisos As String() = Nothing
         p.Cuando(Function(f)
                    If f.Name <> "frmAvisos" Then Return False
-                   aAvisos = Tabla(f, "GridAvisos").AsEnumerable().Select(Function(r) $"{r("strTipo")}: {r("strDescripcion")}").ToArray()
+                   aAvisos = Programa.Tabla(f, "GridAvisos").AsEnumerable().Select(Function(r) $"{r("strTipo")}: {r("strDescripcion")}").ToArray()
                    Return True
                End Function)
-        Pulsar("btnAvisos")
+        p.Pulsar("btnAvisos")
         Assert.Contains("ITV: Iveco Camión 9800ABC", aAvisos)
         Assert.Contains("Revisión Operario: Benito Prueba: Reconocimiento anual", aAvisos)
     End Sub
@@ -147,35 +118,35 @@ Public Class TrabajosOperariosTests
         Dim nListados As Integer = -1
         p.Cuando(Function(f)
                    If f.Name <> "frmLlamamientosOperarios" Then Return False
-                   Clic(f, "btnCrear")
+                   Programa.Clic(f, "btnCrear")
                    Return True
                End Function)
         p.Cuando(Function(f)
                    If f.Name <> "frmLlamamientosOperarios" OrElse p.Mensajes.Count = n0 Then Return False
-                   Tabla(f, "GridOperarios").Select("numCodigo=9802")(0)("bolSelected") = True
-                   Clic(f, "btnCrear")
+                   Programa.Tabla(f, "GridOperarios").Select("numCodigo=9802")(0)("bolSelected") = True
+                   Programa.Clic(f, "btnCrear")
                    Return True
                End Function)
         p.Cuando(Function(f)
                    If f.Name <> "frmLlamamientosOperarios" OrElse p.Mensajes.Count < n0 + 2 Then Return False
-                   nListados = Tabla(f, "GridLlamamientos").Select("numCodigo=9802").Length
+                   nListados = Programa.Tabla(f, "GridLlamamientos").Select("numCodigo=9802").Length
                    Return True
                End Function)
-        Pulsar("btnLlamamientos")
+        p.Pulsar("btnLlamamientos")
         Assert.Equal("Marque los Operarios", p.Mensajes(n0))
         Assert.Equal(1, nListados)
-        Assert.Equal("Carmen Prueba", Sql("SELECT strNombre FROM Operarios_Llamamientos WHERE numCodigo=9802 AND fLlamamiento=@p0 AND bAceptado=0", Now.Date))
+        Assert.Equal("Carmen Prueba", p.Sql("SELECT strNombre FROM Operarios_Llamamientos WHERE numCodigo=9802 AND fLlamamiento=@p0 AND bAceptado=0", Now.Date))
     End Sub
 
     ' Asignar operarios: pulsado el día del evento, el clic en el operario lo pone en la hoja de ruta, sus
     ' gastos y su calendario; otra vez el mismo día avisa de que ya trabaja y, con No, no lo repite.
     <Fact>
     Public Sub ElOperarioPulsadoQuedaAsignadoAlDiaDelEvento()
-        Sql("INSERT INTO Tecnicos (numCdTecnico, strDescripcion) VALUES (9800, 'Sonido')")
-        Sql("INSERT INTO Operarios (numCodigo, strNombre, strApellidos, numCdTecnico, numPrecioDia, bolActivo) VALUES (9810, 'Diego', 'Prueba', 9800, 120, 1)")
-        Sql("INSERT INTO Eventos (nCdEvento, sNombreEvento, bNoGenerarHR) VALUES (9800, 'Tipo 9800', 0)")
-        Sql("INSERT INTO CRM_Eventos (numID, nCdEvento, IdEtapa, numIdUsuario, strNombreCliente, fFechaEvento, fFechaEventoFin) VALUES (9810, 9800, 1, 1, 'Gala 9810', @p0, @p0)", Now.Date)
-        Sql("INSERT INTO CRM_HojasRuta (strNumHojaRuta, nIdEvento, fecDiaEvento) VALUES ('HR9810', 9810, @p0)", Now.Date)
+        p.Sql("INSERT INTO Tecnicos (numCdTecnico, strDescripcion) VALUES (9800, 'Sonido')")
+        p.Sql("INSERT INTO Operarios (numCodigo, strNombre, strApellidos, numCdTecnico, numPrecioDia, bolActivo) VALUES (9810, 'Diego', 'Prueba', 9800, 120, 1)")
+        p.Sql("INSERT INTO Eventos (nCdEvento, sNombreEvento, bNoGenerarHR) VALUES (9800, 'Tipo 9800', 0)")
+        p.Sql("INSERT INTO CRM_Eventos (numID, nCdEvento, IdEtapa, numIdUsuario, strNombreCliente, fFechaEvento, fFechaEventoFin) VALUES (9810, 9800, 1, 1, 'Gala 9810', @p0, @p0)", Now.Date)
+        p.Sql("INSERT INTO CRM_HojasRuta (strNumHojaRuta, nIdEvento, fecDiaEvento) VALUES ('HR9810', 9810, @p0)", Now.Date)
         Dim n0 = p.Mensajes.Count
         p.Cuando(Function(f)
                    If f.Name <> "frmAsignarOperariosEvento" Then Return False
@@ -188,21 +159,21 @@ Public Class TrabajosOperariosTests
                    Return True
                End Function)
         p.Cuando(Function(f)
-                   If f.Name <> "frmAsignarOperariosEvento" OrElse CInt(Sql("SELECT COUNT(*) FROM CRM_HojasRuta_Operarios WHERE numCdOperario=9810")) = 0 Then Return False
+                   If f.Name <> "frmAsignarOperariosEvento" OrElse CInt(p.Sql("SELECT COUNT(*) FROM CRM_HojasRuta_Operarios WHERE numCdOperario=9810")) = 0 Then Return False
                    p.Respuesta = DialogResult.No
                    ClicFila(Programa.Buscar(Of GridControl)(f, "TileOperarios"), "numCdOperario", 9810)
                    Return True
                End Function)
         p.Cuando(Function(f) p.Mensajes.Count > n0)
         Try
-            Pulsar("btnHojasRuta")
+            p.Pulsar("btnHojasRuta")
         Finally
             p.Respuesta = DialogResult.Yes
         End Try
         Assert.Contains("Trabaja ese día en el Evento", p.Mensajes(n0))
-        Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM CRM_HojasRuta_Operarios WHERE numCdOperario=9810 AND numIdEvento=9810 AND strNumHojaRuta='HR9810' AND numCdCalidad=9800")))
-        Assert.Equal(120D, CDec(Sql("SELECT numGastos FROM CRM_GastosEvento WHERE numCdOperario=9810 AND numIdEvento=9810")))
-        Assert.Equal("OPERARIO EVENTO", Sql("SELECT sTipoCita FROM CalendarioGeneral WHERE numCdOperario=9810"))
+        Assert.Equal(1, CInt(p.Sql("SELECT COUNT(*) FROM CRM_HojasRuta_Operarios WHERE numCdOperario=9810 AND numIdEvento=9810 AND strNumHojaRuta='HR9810' AND numCdCalidad=9800")))
+        Assert.Equal(120D, CDec(p.Sql("SELECT numGastos FROM CRM_GastosEvento WHERE numCdOperario=9810 AND numIdEvento=9810")))
+        Assert.Equal("OPERARIO EVENTO", p.Sql("SELECT sTipoCita FROM CalendarioGeneral WHERE numCdOperario=9810"))
     End Sub
 
     ' Hojas de ruta del evento: sin fecha de devolución avisa; con ella crea una hoja por día con la
@@ -215,13 +186,13 @@ Public Class TrabajosOperariosTests
         p.Cuando(Function(f)
                    If f.Name <> "frmCRM_II" OrElse Pagina(f) <> 1 Then Return False
                    Programa.Buscar(Of BaseEdit)(f, "dtFechaFin").EditValue = Nothing
-                   Clic(f, "cmdHojaRuta")
+                   Programa.Clic(f, "cmdHojaRuta")
                    Return True
                End Function)
         p.Cuando(Function(f)
                    If f.Name <> "frmCRM_II" OrElse p.Mensajes.Count = n0 Then Return False
                    Programa.Buscar(Of BaseEdit)(f, "dtFechaFin").EditValue = New Date(2027, 3, 11)
-                   Clic(f, "cmdHojaRuta")
+                   Programa.Clic(f, "cmdHojaRuta")
                    Return True
                End Function)
         p.Cuando(Function(f)
@@ -231,10 +202,10 @@ Public Class TrabajosOperariosTests
                    f.Close()
                    Return True
                End Function)
-        Pulsar("btnCRM")
+        p.Pulsar("btnCRM")
         Assert.Equal("No se Pueden crear Hojas de Ruta SIN la Fecha de Devolución", p.Mensajes(n0))
-        Assert.Equal(2, CInt(Sql("SELECT COUNT(*) FROM CRM_HojasRuta WHERE nIdEvento=9820 AND strEvento='Boda 9820' AND strNombreCliente='Cliente 9800' AND strDireccion='Finca 9800'")))
-        Assert.Equal("08:00", Sql("SELECT strCargaAlmacen FROM CRM_HojasRuta WHERE nIdEvento=9820 AND fecDiaEvento=@p0", New Date(2027, 3, 10)))
+        Assert.Equal(2, CInt(p.Sql("SELECT COUNT(*) FROM CRM_HojasRuta WHERE nIdEvento=9820 AND strEvento='Boda 9820' AND strNombreCliente='Cliente 9800' AND strDireccion='Finca 9800'")))
+        Assert.Equal("08:00", p.Sql("SELECT strCargaAlmacen FROM CRM_HojasRuta WHERE nIdEvento=9820 AND fecDiaEvento=@p0", New Date(2027, 3, 10)))
     End Sub
 
     ' Otros pagos del evento (visor): lista los pagos de todos sus operarios con su total, sin alta ni baja.
@@ -242,7 +213,7 @@ Public Class TrabajosOperariosTests
     Public Sub ElVisorListaLosOtrosPagosDelEvento()
         EventoCRM(9840, "Congreso 9840")
         For Each n In {9840, 9841}
-            Sql("INSERT INTO CRM_GrupoPagos_Operarios (numID, numIdEvento, strOperario, fecDia, strGrupoGasto, numImporte) VALUES (@p0, 9840, 'Ana Prueba', @p1, 'Parking', 50)", n, New Date(2027, 3, 10))
+            p.Sql("INSERT INTO CRM_GrupoPagos_Operarios (numID, numIdEvento, strOperario, fecDia, strGrupoGasto, numImporte) VALUES (@p0, 9840, 'Ana Prueba', @p1, 'Parking', 50)", n, New Date(2027, 3, 10))
         Next
         Dim sVisto As String = Nothing
         AbrirEventoCRM(9840)
@@ -250,16 +221,16 @@ Public Class TrabajosOperariosTests
                    If f.Name <> "frmCRM_II" OrElse Pagina(f) <> 1 Then Return False
                    Dim t = Programa.Buscar(Of DevExpress.XtraBars.Navigation.TabPane)(f, "TabPane1")
                    t.SelectedPage = Programa.Buscar(Of DevExpress.XtraBars.Navigation.TabNavigationPage)(f, "TabPageResumenGastos")
-                   Clic(f, "cmdVerOtrosPagosOper")
+                   Programa.Clic(f, "cmdVerOtrosPagosOper")
                    Return True
                End Function)
         p.Cuando(Function(f)
                    If f.GetType().Name <> "frmGruposPagosOperHR_Visor" Then Return False
-                   sVisto = Tabla(f, "GridPagos").Rows.Count & " " & Programa.Buscar(Of Control)(f, "lblTotal").Text & " " & Programa.Buscar(Of Control)(f, "btnAñadir").Visible
+                   sVisto = Programa.Tabla(f, "GridPagos").Rows.Count & " " & Programa.Buscar(Of Control)(f, "lblTotal").Text & " " & Programa.Buscar(Of Control)(f, "btnAñadir").Visible
                    f.Close()
                    Return True
                End Function)
-        Pulsar("btnCRM")
+        p.Pulsar("btnCRM")
         Assert.Equal("2 Total: 100,00 False", sVisto)
     End Sub
 
@@ -269,13 +240,13 @@ Public Class TrabajosOperariosTests
     Public Sub ElOperarioElegidoOcupaElDiaVacio()
         EventoCRM(9830, "Feria 9830")
         Operario(9830, "Elena")
-        Sql("INSERT INTO CRM_Eventos_Info (numID, numIdEvento, numIdProyecto, sDescriProyecto) VALUES (9830, 9830, 1, 'PROYECTO Nº 1')")
-        Sql("INSERT INTO CRM_HojasRuta (strNumHojaRuta, nIdEvento, fecDiaEvento) VALUES ('HR9830', 9830, @p0)", New Date(2027, 3, 10))
-        Sql("INSERT INTO CRM_HojasRuta_Operarios (numID, strNumHojaRuta, numCdOperario, fecFechaDia, numIdEvento, numIdProyecto) VALUES (9830, 'HR9830', 0, @p0, 9830, 1)", New Date(2027, 3, 10))
+        p.Sql("INSERT INTO CRM_Eventos_Info (numID, numIdEvento, numIdProyecto, sDescriProyecto) VALUES (9830, 9830, 1, 'PROYECTO Nº 1')")
+        p.Sql("INSERT INTO CRM_HojasRuta (strNumHojaRuta, nIdEvento, fecDiaEvento) VALUES ('HR9830', 9830, @p0)", New Date(2027, 3, 10))
+        p.Sql("INSERT INTO CRM_HojasRuta_Operarios (numID, strNumHojaRuta, numCdOperario, fecFechaDia, numIdEvento, numIdProyecto) VALUES (9830, 'HR9830', 0, @p0, 9830, 1)", New Date(2027, 3, 10))
         AbrirEventoCRM(9830)
         p.Cuando(Function(f)
                    If f.Name <> "frmCRM_II" OrElse Pagina(f) <> 1 Then Return False
-                   Clic(f, "cmdInfoEvento")
+                   Programa.Clic(f, "cmdInfoEvento")
                    Return True
                End Function)
         p.Cuando(Function(f)
@@ -291,12 +262,12 @@ Public Class TrabajosOperariosTests
                    If f.Name <> "frmSeleccionarOperario" Then Return False
                    Dim v = CType(Programa.Buscar(Of GridControl)(f, "GridOperarios").MainView, DevExpress.XtraGrid.Views.Grid.GridView)
                    v.FocusedRowHandle = v.LocateByValue("numCodigo", 9830)
-                   Clic(f, "btnAceptar")
+                   Programa.Clic(f, "btnAceptar")
                    Return True
                End Function)
-        p.Cuando(Function(f) CInt(Sql("SELECT numCdOperario FROM CRM_HojasRuta_Operarios WHERE numID=9830")) <> 0)
-        Pulsar("btnCRM")
-        Assert.Equal(9830, CInt(Sql("SELECT numCdOperario FROM CRM_HojasRuta_Operarios WHERE numID=9830")))
+        p.Cuando(Function(f) CInt(p.Sql("SELECT numCdOperario FROM CRM_HojasRuta_Operarios WHERE numID=9830")) <> 0)
+        p.Pulsar("btnCRM")
+        Assert.Equal(9830, CInt(p.Sql("SELECT numCdOperario FROM CRM_HojasRuta_Operarios WHERE numID=9830")))
     End Sub
 
     ' Hoja de ruta de las actuaciones: un presupuesto sin líneas avisa; con ellas lista sus actuaciones
@@ -304,15 +275,15 @@ Public Class TrabajosOperariosTests
     <Fact>
     Public Sub LaHojaDeActuacionSeGuardaPorLinea()
         For Each s In {"A2027009850", "A2027009851"}
-            Sql("INSERT INTO PreClientes (strNumPresupuesto, strSerie, fecFecha, numCdCliente, strNomCliente) VALUES (@p0, 'A', @p1, 9800, 'Cliente 9800')", s, New Date(2027, 3, 1))
+            p.Sql("INSERT INTO PreClientes (strNumPresupuesto, strSerie, fecFecha, numCdCliente, strNomCliente) VALUES (@p0, 'A', @p1, 9800, 'Cliente 9800')", s, New Date(2027, 3, 1))
         Next
-        Sql("INSERT INTO ConPreClientes (nIdConPreCliente, strNumPresupuesto, strReferencia, strDescripcion, numCantidad) VALUES (9850, 'A2027009850', 'ACT9850', 'Orquesta', 1)")
-        Sql("INSERT INTO ConPreClientes (nIdConPreCliente, strNumPresupuesto, strReferencia, strDescripcion, numCantidad) VALUES (9851, 'A2027009850', '.', 'Texto', 0)")
+        p.Sql("INSERT INTO ConPreClientes (nIdConPreCliente, strNumPresupuesto, strReferencia, strDescripcion, numCantidad) VALUES (9850, 'A2027009850', 'ACT9850', 'Orquesta', 1)")
+        p.Sql("INSERT INTO ConPreClientes (nIdConPreCliente, strNumPresupuesto, strReferencia, strDescripcion, numCantidad) VALUES (9851, 'A2027009850', '.', 'Texto', 0)")
         Dim n0 = p.Mensajes.Count
         Dim aRefs As String() = Nothing
         p.Cuando(Function(f)
                    If f.Name <> "frmHojaRutaActuaciones" Then Return False
-                   aRefs = Tabla(f, "GridActuaciones").AsEnumerable().Select(Function(r) CStr(r("strReferencia"))).ToArray()
+                   aRefs = Programa.Tabla(f, "GridActuaciones").AsEnumerable().Select(Function(r) CStr(r("strReferencia"))).ToArray()
                    CType(Programa.Buscar(Of GridControl)(f, "GridActuaciones").MainView, DevExpress.XtraGrid.Views.Grid.GridView).SetRowCellValue(0, "strLugar", "Plaza Mayor")
                    f.Close()
                    Return True
@@ -334,7 +305,7 @@ Public Class TrabajosOperariosTests
         End Try
         Assert.Equal("No se han Encontrado Actuaciones", p.Mensajes(n0))
         Assert.Equal({"ACT9850"}, aRefs)
-        Assert.Equal("Plaza Mayor", Sql("SELECT strLugar FROM HojaRutaActuacion WHERE nIdConPreCliente=9850"))
+        Assert.Equal("Plaza Mayor", p.Sql("SELECT strLugar FROM HojaRutaActuacion WHERE nIdConPreCliente=9850"))
     End Sub
 
     ' Otros pagos del operario en un día: sin grupo de pago no se añade; con él queda el pago en ese día
@@ -344,15 +315,15 @@ Public Class TrabajosOperariosTests
     Public Sub UnOtroPagoQuedaEnElDiaDelOperario()
         EventoCRM(9860, "Mitin 9860")
         Operario(9860, "Fran")
-        Sql("INSERT INTO GruposPagosHR (numCdGrupo, strDescripcion) VALUES (9860, 'Parking 9860')")
-        Sql("INSERT INTO CRM_Eventos_Info (numID, numIdEvento, numIdProyecto, sDescriProyecto) VALUES (9860, 9860, 1, 'PROYECTO Nº 1')")
-        Sql("INSERT INTO CRM_HojasRuta (strNumHojaRuta, nIdEvento, fecDiaEvento) VALUES ('HR9860', 9860, @p0)", New Date(2027, 3, 10))
-        Sql("INSERT INTO CRM_HojasRuta_Operarios (numID, strNumHojaRuta, numCdOperario, strNomOperario, fecFechaDia, numIdEvento, numIdProyecto) VALUES (9860, 'HR9860', 9860, 'Fran', @p0, 9860, 1)", New Date(2027, 3, 10))
+        p.Sql("INSERT INTO GruposPagosHR (numCdGrupo, strDescripcion) VALUES (9860, 'Parking 9860')")
+        p.Sql("INSERT INTO CRM_Eventos_Info (numID, numIdEvento, numIdProyecto, sDescriProyecto) VALUES (9860, 9860, 1, 'PROYECTO Nº 1')")
+        p.Sql("INSERT INTO CRM_HojasRuta (strNumHojaRuta, nIdEvento, fecDiaEvento) VALUES ('HR9860', 9860, @p0)", New Date(2027, 3, 10))
+        p.Sql("INSERT INTO CRM_HojasRuta_Operarios (numID, strNumHojaRuta, numCdOperario, strNomOperario, fecFechaDia, numIdEvento, numIdProyecto) VALUES (9860, 'HR9860', 9860, 'Fran', @p0, 9860, 1)", New Date(2027, 3, 10))
         Dim nSinGrupo As Integer = -1
         AbrirEventoCRM(9860)
         p.Cuando(Function(f)
                    If f.Name <> "frmCRM_II" OrElse Pagina(f) <> 1 Then Return False
-                   Clic(f, "cmdInfoEvento")
+                   Programa.Clic(f, "cmdInfoEvento")
                    Return True
                End Function)
         p.Cuando(Function(f)
@@ -368,17 +339,17 @@ Public Class TrabajosOperariosTests
                    f.BeginInvoke(Sub()
                                      Programa.Buscar(Of BaseEdit)(f, "txtImporte").EditValue = 30
                                      Programa.Buscar(Of SimpleButton)(f, "btnAñadir").PerformClick()
-                                     nSinGrupo = Tabla(f, "GridPagos").Rows.Count
+                                     nSinGrupo = Programa.Tabla(f, "GridPagos").Rows.Count
                                      Programa.Buscar(Of BaseEdit)(f, "slueGrupo").EditValue = 9860
                                      Programa.Buscar(Of SimpleButton)(f, "btnAñadir").PerformClick()
                                      f.Close()
                                  End Sub)
                    Return True
                End Function)
-        p.Cuando(Function(f) CInt(Sql("SELECT numOtrosPagos FROM CRM_HojasRuta_Operarios WHERE numID=9860")) <> 0)
-        Pulsar("btnCRM")
+        p.Cuando(Function(f) CInt(p.Sql("SELECT numOtrosPagos FROM CRM_HojasRuta_Operarios WHERE numID=9860")) <> 0)
+        p.Pulsar("btnCRM")
         Assert.Equal(0, nSinGrupo)
-        Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM CRM_GrupoPagos_Operarios WHERE numIdHojaRuta=9860 AND numIdEvento=9860 AND numCdOperario=9860 AND strNumHojaRuta='HR9860' AND strGrupoGasto='Parking 9860' AND numImporte=30 AND fecDia=@p0", New Date(2027, 3, 10))))
-        Assert.Equal(30, CInt(Sql("SELECT numOtrosPagos FROM CRM_HojasRuta_Operarios WHERE numID=9860")))
+        Assert.Equal(1, CInt(p.Sql("SELECT COUNT(*) FROM CRM_GrupoPagos_Operarios WHERE numIdHojaRuta=9860 AND numIdEvento=9860 AND numCdOperario=9860 AND strNumHojaRuta='HR9860' AND strGrupoGasto='Parking 9860' AND numImporte=30 AND fecDia=@p0", New Date(2027, 3, 10))))
+        Assert.Equal(30, CInt(p.Sql("SELECT numOtrosPagos FROM CRM_HojasRuta_Operarios WHERE numID=9860")))
     End Sub
 End Class
