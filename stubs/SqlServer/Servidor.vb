@@ -133,7 +133,8 @@ Public Class Sesion
                     End Try
                     oCanal.Enviar(4, r.ms.ToArray())
                 Loop
-            Catch ex As IOException
+            Catch ex As Exception
+                ' A session that fails ends alone, as on a real server.
             Finally
                 oBD?.Close()
             End Try
