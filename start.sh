@@ -12,9 +12,6 @@ dotnet build stubs/SmtpServer/SmtpServer.vbproj -v q -nologo
 BIN=$PWD/003_RendaLinSuiteII/src/bin/Debug/net48
 mkdir -p run/C:/Temp run/correo
 cd run
-# Without a sound card Mono's message-box sounds spin a core each; ALSA's null device takes them.
-printf 'pcm.!default { type null }\nctl.!default { type null }\n' > asound.conf
-export ALSA_CONFIG_PATH=$PWD/asound.conf
 dotnet ../stubs/SqlServer/bin/Debug/net10.0/SqlServer.dll --port 1433 --data bd --user sa --password RendaLin.1 \
   --create RendaLin="$BIN/BD/EsquemaBD.sql" > sqlserver.log 2>&1 &
 SQL=$!
