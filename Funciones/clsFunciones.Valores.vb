@@ -53,7 +53,8 @@ Partial Public Class clsFunciones
     ' Redondeo comercial (la mitad se aleja del cero): Redondear(2.675, 2) = 2.68, Redondear(-1.005, 2) = -1.01.
     Public Function Redondear(ByVal n As Object, Optional ByVal nDecimales As Integer = 2) As Double
         ' Un cociente por cero (infinito o NaN) no cabe en Decimal: se devuelve tal cual.
-        If Double.IsNaN(QuitarNuloN(n)) OrElse Double.IsInfinity(QuitarNuloN(n)) Then Return QuitarNuloN(n)
+        Dim nValor As Double = QuitarNuloN(n)
+        If Double.IsNaN(nValor) OrElse Double.IsInfinity(nValor) Then Return nValor
         Return CDbl(RedondearDec(n, nDecimales))
     End Function
 

@@ -45,10 +45,6 @@ Partial Public Class frmFacturasClientes
     Private _biHelper As BackgroundImageHelper
     Private autoScrollHelper As AutoScrollHelper
     Private GridCheckGroup As GridCheckMarksSelection
-    ''' <summary>
-    ''' Only the variable is declared here; the List is not created. It stays Nothing until a New
-    ''' List is assigned, and calling Add or Count before then throws NullReferenceException.
-    ''' </summary>
     Private modifiedCells As New List(Of GridCell)
     Private obRegistros As struDatos
     Private iPos As Int32

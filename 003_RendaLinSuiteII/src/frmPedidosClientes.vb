@@ -46,10 +46,6 @@ Partial Public Class frmPedidosClientes
     Dim _biHelper As BackgroundImageHelper
     Private autoScrollHelper As AutoScrollHelper
     Private GridCheckGroup As Funciones.GridCheckMarksSelection
-    ''' <summary>
-    ''' Declared without New, so this is Nothing until a list is assigned. Adding cells before then
-    ''' throws a NullReferenceException.
-    ''' </summary>
     Dim modifiedCells As New List(Of GridCell)
     Dim obRegistros As Funciones.struDatos
     Dim iPos As Integer

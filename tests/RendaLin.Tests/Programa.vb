@@ -180,8 +180,8 @@ Public Class Programa
 
     Public Shared Function Buscar(Of T As Control)(raiz As Control, sNombre As String) As T
         ' Designer files that set no Name: the form's own field.
-        Dim campo = raiz.GetType().GetProperty(sNombre, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance)
-        If TypeOf raiz Is Form AndAlso campo IsNot Nothing AndAlso TypeOf campo.GetValue(raiz) Is T Then Return CType(campo.GetValue(raiz), T)
+        Dim campo = If(TypeOf raiz Is Form, raiz.GetType().GetProperty(sNombre, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance)?.GetValue(raiz), Nothing)
+        If TypeOf campo Is T Then Return CType(campo, T)
         For Each c As Control In raiz.Controls
             If c.Name = sNombre AndAlso TypeOf c Is T Then Return CType(c, T)
             Dim r As T = Buscar(Of T)(c, sNombre)

@@ -14,8 +14,7 @@ Public Class TrabajosAlmacenTests
 
     ' The rows of a window's grid, by one column.
     Private Shared Function Filas(f As Form, sGrid As String, sCampo As String) As List(Of String)
-        Dim dt = CType(Programa.Buscar(Of DevExpress.XtraGrid.GridControl)(f, sGrid).DataSource, DataTable)
-        Return dt.AsEnumerable().Select(Function(r) Convert.ToString(r(sCampo), Globalization.CultureInfo.InvariantCulture)).ToList()
+        Return Programa.Tabla(f, sGrid).AsEnumerable().Select(Function(r) Convert.ToString(r(sCampo), Globalization.CultureInfo.InvariantCulture)).ToList()
     End Function
 
     ' Faltas de disponibilidad: the shortage of the dates asked is listed, not outside them; a double click opens its order.

@@ -30,11 +30,9 @@ Public Class TrabajosCRMTests
     Public Sub UnaTareaEnviadaQuedaEnTareasUsuarios()
         p.Cuando(Function(f)
                      If f.GetType().Name <> "frmTareas" Then Return False
-                     ' frmTareas names none of its controls: they are reached as its members.
-                     Dim m = Function(s As String) f.GetType().GetProperty(s, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
-                     CType(m("slueUsuario"), DevExpress.XtraEditors.BaseEdit).EditValue = 1
-                     CType(m("memTarea"), Control).Text = "Llamar al cliente"
-                     Dim b = CType(m("btnEnviar"), DevExpress.XtraEditors.SimpleButton)
+                     Programa.Buscar(Of DevExpress.XtraEditors.BaseEdit)(f, "slueUsuario").EditValue = 1
+                     Programa.Buscar(Of Control)(f, "memTarea").Text = "Llamar al cliente"
+                     Dim b = Programa.Buscar(Of DevExpress.XtraEditors.SimpleButton)(f, "btnEnviar")
                      b.BeginInvoke(Sub()
                                        b.PerformClick()
                                        f.Close()

@@ -19,7 +19,7 @@ Public Class TrabajosUtilidadesTests
         p.Cuando(Function(f)
                      If f.Name <> "frmEliminarClientes" Then Return False
                      Programa.Buscar(Of Button)(f, "btnBuscar").PerformClick()
-                     Dim dt = CType(Programa.Buscar(Of DevExpress.XtraGrid.GridControl)(f, "GridDatos").DataSource, DataTable)
+                     Dim dt = Programa.Tabla(f, "GridDatos")
                      dt.Select("numCdCliente=9301")(0)("bolSelected") = True
                      Dim b = Programa.Buscar(Of Button)(f, "btnEliminar")
                      b.BeginInvoke(Sub() b.PerformClick())
@@ -66,7 +66,7 @@ Public Class TrabajosUtilidadesTests
             p.Ejecutar(Sub() modInicio.objConfiguracion.struConfiUsuarios.nPuerto = nPuerto)
             p.Cuando(Function(f)
                          If f.Name <> "frmMailingNew" Then Return False
-                         Dim dt = CType(Programa.Buscar(Of DevExpress.XtraGrid.GridControl)(f, "GridDestinatarios").DataSource, DataTable)
+                         Dim dt = Programa.Tabla(f, "GridDestinatarios")
                          dt.Select("numCodigo=9302")(0)("bolSelected") = True
                          Programa.Buscar(Of Control)(f, "txtAsunto").Text = "Oferta de prueba"
                          Programa.Buscar(Of Control)(f, "memCuerpo").Text = "Texto del mailing"

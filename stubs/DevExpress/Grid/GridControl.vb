@@ -87,7 +87,7 @@ Namespace DevExpress.XtraGrid
                 oVista = value
                 If value IsNot Nothing Then
                     value.GridControl = Me
-                    If Not ViewCollection.Contains(value) Then ViewCollection.Add(value)
+                    ViewCollection.Add(value)
                 End If
                 Enlazar()
             End Set
