@@ -75,6 +75,8 @@ Public Class Sesion
     Private strBD As String = "master", numTrans As Integer, bSoloFormato As Boolean, bSinCuenta As Boolean
     Private r As TdsRespuesta, lErrores As List(Of String), bClaves As Boolean
     Private numVersionEsquema As Long = -1, dicTipos As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
+    ' The request's query notification (SqlDependency), and the tables written while a transaction is open.
+    Private strAvisoId As String, strAvisoOpciones As String, dicCambios As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
     Private Shared numTransGlobal As Long
 
     Public Sub Abrir(strRuta As String)
@@ -113,6 +115,7 @@ Public Class Sesion
                     Dim numTipo = oCanal.LeerMensaje(bDatos)
                     If numTipo < 0 Then Exit Do
                     r = New TdsRespuesta
+                    If numTipo = &H1 OrElse numTipo = &H3 Then LeerAviso(bDatos)
                     Try
                         Select Case numTipo
                             Case &H12 : PreLogin()
@@ -181,6 +184,21 @@ Public Class Sesion
         Return True
     End Function
 
+    ' ALL_HEADERS: the query notification header (type 1) holds the subscription's id and its service.
+    Private Sub LeerAviso(b As Byte())
+        strAvisoId = Nothing
+        Dim p = 4, numFin = BitConverter.ToInt32(b, 0)
+        While p < numFin
+            If BitConverter.ToUInt16(b, p + 4) = 1 Then
+                Dim q = p + 6, n = BitConverter.ToUInt16(b, q)
+                strAvisoId = Encoding.Unicode.GetString(b, q + 2, n)
+                q += 2 + n
+                strAvisoOpciones = Encoding.Unicode.GetString(b, q + 2, BitConverter.ToUInt16(b, q))
+            End If
+            p += BitConverter.ToInt32(b, p)
+        End While
+    End Sub
+
     Private Sub Rpc(b As Byte())
         Dim br As New BinaryReader(New MemoryStream(b))
         br.ReadBytes(br.ReadInt32() - 4)
@@ -191,10 +209,10 @@ Public Class Sesion
             strProc = Encoding.Unicode.GetString(br.ReadBytes(numLong * 2))
         End If
         br.ReadUInt16()
-        Dim lPars As New List(Of KeyValuePair(Of String, Object))
+        Dim lPars As New List(Of KeyValuePair(Of String, Object)), lSalida As New List(Of String)
         While br.BaseStream.Position < br.BaseStream.Length
             Dim strNom = Encoding.Unicode.GetString(br.ReadBytes(br.ReadByte() * 2))
-            br.ReadByte()
+            If (br.ReadByte() And 1) = 1 Then lSalida.Add(strNom)
             lPars.Add(New KeyValuePair(Of String, Object)(strNom, TdsRespuesta.LeerValor(br)))
         End While
         If Not strProc.Equals("sp_executesql", StringComparison.OrdinalIgnoreCase) Then
@@ -206,6 +224,9 @@ Public Class Sesion
         For Each p In lPars.Skip(2) : dicPars(p.Key) = p.Value : Next
         Dim bError = EjecutarLote(CStr(lPars(0).Value), dicPars, True, r).Count > 0
         r.ReturnStatus(0)
+        For Each strNom In lSalida
+            If TypeOf dicPars(strNom) Is Guid Then r.ValorGuid(CUShort(lPars.FindIndex(Function(x) x.Key = strNom)), strNom, CType(dicPars(strNom), Guid))
+        Next
         r.Done(&HFE, If(bError, 2, 0), 0, 0)
     End Sub
 
@@ -244,19 +265,57 @@ Public Class Sesion
     Private Sub Confirmar()
         If numTrans = 0 Then Throw New ErrorTsql(3902, 16, "The COMMIT TRANSACTION request has no corresponding BEGIN TRANSACTION.", True)
         numTrans -= 1
-        If numTrans = 0 Then NoConsulta("COMMIT") : r.EnvChangeBytes(9, {}, Descriptor())
+        If numTrans = 0 Then NoConsulta("COMMIT") : r.EnvChangeBytes(9, {}, Descriptor()) : Avisar()
     End Sub
 
     Private Sub Deshacer()
         If numTrans = 0 Then Throw New ErrorTsql(3903, 16, "The ROLLBACK TRANSACTION request has no corresponding BEGIN TRANSACTION.", True)
-        numTrans = 0 : NoConsulta("ROLLBACK") : r.EnvChangeBytes(10, {}, Descriptor())
+        numTrans = 0 : NoConsulta("ROLLBACK") : r.EnvChangeBytes(10, {}, Descriptor()) : dicCambios.Clear()
     End Sub
+
+    ' Outside a transaction, the subscriptions on the tables written are notified.
+    Private Sub Avisar()
+        If numTrans > 0 OrElse dicCambios.Count = 0 Then Return
+        Notificaciones.Cambios(dicCambios)
+        dicCambios = New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
+    End Sub
+
+    ' ---- SqlDependency's listener: its Service Broker statements, answered through Notificaciones ----
+    Private Function Broker(strSql As String, dicPars As Dictionary(Of String, Object), numTok As Byte, numMas As Integer) As Boolean
+        Dim Tiene = Function(p As String) Regex.IsMatch(strSql, p, RegexOptions.IgnoreCase)
+        If Tiene("^\s*select is_broker_enabled from sys\.databases") Then
+            Dim c As New List(Of Columna) From {New Columna With {.strNombre = "is_broker_enabled", .strTipo = "bit"}}
+            r.ColMetadata(c, New List(Of String)) : r.Fila(c, {True}) : r.Done(numTok, numMas Or &H10, &HC1, 1)
+            Return True
+        End If
+        Dim m = Regex.Match(strSql, "\[(SqlQueryNotificationService-[^\]]+)\]", RegexOptions.IgnoreCase)
+        If Not m.Success AndAlso Not Tiene("^\s*END CONVERSATION") Then Return False
+        If Tiene("^\s*CREATE PROCEDURE") Then
+        ElseIf Tiene("CREATE QUEUE") Then
+            Notificaciones.CrearCola(m.Groups(1).Value)
+            dicPars("@dialog_handle") = Guid.NewGuid()
+        ElseIf Tiene("DROP QUEUE") Then
+            Notificaciones.BorrarCola(m.Groups(1).Value)
+        ElseIf Tiene("WAITFOR\s*\(\s*RECEIVE") Then
+            ' At most 20 s, under the client's 30 s command timeout; an empty answer makes the listener ask again.
+            Dim strMensaje = Notificaciones.Recibir(m.Groups(1).Value, Math.Min(20000, CInt(dicPars("@p2"))))
+            Dim c As New List(Of Columna) From {New Columna With {.strNombre = "message_type_name", .strTipo = "nvarchar", .numLong = 256},
+                New Columna With {.strNombre = "conversation_handle", .strTipo = "uniqueidentifier"}, New Columna With {.strNombre = "message_body", .strTipo = "xml"}}
+            r.ColMetadata(c, New List(Of String))
+            If strMensaje IsNot Nothing Then r.Fila(c, {"http://schemas.microsoft.com/SQL/Notifications/QueryNotification", Guid.NewGuid(), strMensaje})
+            r.Done(numTok, numMas Or &H10, &HC1, If(strMensaje Is Nothing, 0, 1))
+            Return True
+        End If
+        r.Done(numTok, numMas, 0, 0)
+        Return True
+    End Function
 
     ' ---- Batches ----
     ' Runs every statement of a batch, writing its tokens to resp; returns the error messages.
     Public Function EjecutarLote(strSql As String, dicPars As Dictionary(Of String, Object), bRpc As Boolean, resp As TdsRespuesta) As List(Of String)
         r = resp : lErrores = New List(Of String)
         Dim numTok As Byte = If(bRpc, &HFF, &HFD)
+        If Broker(strSql, dicPars, numTok, If(bRpc, 1, 0)) Then Return lErrores
         Dim lSent = Traductor.Sentencias(Traductor.Tokens(strSql))
         If lSent.Count = 0 AndAlso Not bRpc Then r.Done(numTok, 0, 0, 0)
         For i = 0 To lSent.Count - 1
@@ -272,6 +331,7 @@ Public Class Sesion
                 If Not e.bSigue Then r.Done(numTok, If(bRpc, 3, 2), 0, 0) : Exit For
                 r.Done(numTok, numMas Or 2, 0, 0)
             End Try
+            Avisar()
         Next
         Return lErrores
     End Function
@@ -375,7 +435,13 @@ Public Class Sesion
                     End If
                 Next
         End Select
-        Return Consulta(Traductor.Texto(l), dicPars, numCmd = &HC1)
+        Dim numFilas = Consulta(Traductor.Texto(l), dicPars, numCmd = &HC1)
+        If numCmd = &HC1 AndAlso strAvisoId IsNot Nothing Then
+            Notificaciones.Suscribir(strAvisoId, strAvisoOpciones, l.Where(Function(t, i) i > 0 AndAlso t.EsNombre AndAlso l(i - 1).Es("FROM", "JOIN")).Select(Function(t) t.strTexto))
+        ElseIf numCmd > &HC1 AndAlso numFilas > 0 Then
+            dicCambios(l(If(numCmd = &HC5, 1, 2)).strTexto) = If(numCmd = &HC3, "insert", If(numCmd = &HC4, "delete", "update"))
+        End If
+        Return numFilas
     End Function
 
     Private Function Existe(strTabla As String) As Boolean

@@ -6,7 +6,7 @@ Imports System.Text
 
 Public Class Columna
     Public strNombre As String
-    Public strTipo As String        ' tinyint smallint int bigint bit real float decimal money datetime nvarchar ntext varbinary
+    Public strTipo As String        ' tinyint smallint int bigint bit real float decimal money datetime nvarchar ntext varbinary uniqueidentifier xml
     Public numLong As Integer       ' nvarchar: characters
     Public numPrecision As Byte = 18
     Public numEscala As Byte
@@ -121,6 +121,13 @@ Public Class TdsRespuesta
         bw.Write(CByte(&H79)) : bw.Write(n)
     End Sub
 
+    ' RETURNVALUE of an output parameter of type uniqueidentifier.
+    Public Sub ValorGuid(numOrdinal As UShort, strNombre As String, g As Guid)
+        bw.Write(CByte(&HAC)) : bw.Write(numOrdinal) : BVarchar(strNombre) : bw.Write(CByte(1))
+        bw.Write(0) : bw.Write(CUShort(1)) : bw.Write(CByte(&H24)) : bw.Write(CByte(16))
+        bw.Write(CByte(16)) : bw.Write(g.ToByteArray())
+    End Sub
+
     ' COLMETADATA; with lTablas (SET NO_BROWSETABLE ON) also TABNAME and COLINFO for the key columns.
     Public Sub ColMetadata(cols As List(Of Columna), lTablas As List(Of String))
         bw.Write(CByte(&H81)) : bw.Write(CUShort(cols.Count))
@@ -135,6 +142,8 @@ Public Class TdsRespuesta
                 Case "decimal" : bw.Write(CByte(&H6A)) : bw.Write(CByte(17)) : bw.Write(c.numPrecision) : bw.Write(c.numEscala)
                 Case "nvarchar" : bw.Write(CByte(&HE7)) : bw.Write(CUShort(c.numLong * 2)) : bw.Write(bCollation)
                 Case "ntext" : bw.Write(CByte(&HE7)) : bw.Write(UShort.MaxValue) : bw.Write(bCollation)
+                Case "uniqueidentifier" : bw.Write(CByte(&H24)) : bw.Write(CByte(16))
+                Case "xml" : bw.Write(CByte(&HF1)) : bw.Write(CByte(0))
                 Case Else : bw.Write(CByte(&HA5)) : bw.Write(UShort.MaxValue)
             End Select
             BVarchar(c.strNombre)
@@ -170,7 +179,7 @@ Public Class TdsRespuesta
             Select Case c.strTipo
                 Case "nvarchar"
                     If bNulo Then bw.Write(UShort.MaxValue) Else Dim b = Encoding.Unicode.GetBytes(CStr(v)) : bw.Write(CUShort(b.Length)) : bw.Write(b)
-                Case "ntext", "varbinary"
+                Case "ntext", "varbinary", "xml"
                     If bNulo Then
                         bw.Write(ULong.MaxValue)
                     Else
@@ -187,6 +196,7 @@ Public Class TdsRespuesta
                         Case "int" : bw.Write(CByte(4)) : bw.Write(CInt(v))
                         Case "bigint" : bw.Write(CByte(8)) : bw.Write(CLng(v))
                         Case "bit" : bw.Write(CByte(1)) : bw.Write(CByte(If(CBool(v), 1, 0)))
+                        Case "uniqueidentifier" : bw.Write(CByte(16)) : bw.Write(CType(v, Guid).ToByteArray())
                         Case "real" : bw.Write(CByte(4)) : bw.Write(CSng(v))
                         Case "float" : bw.Write(CByte(8)) : bw.Write(CDbl(v))
                         Case "money"

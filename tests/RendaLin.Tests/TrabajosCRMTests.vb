@@ -1,4 +1,5 @@
-' CRM: an event made in the CRM calendar, a task sent to a user, and the change of connection.
+' CRM: an event made in the CRM calendar, another user's event reaching the open CRM window, a task sent
+' to a user, and the change of connection.
 <Collection("Programa")>
 Public Class TrabajosCRMTests
     Private ReadOnly p As Programa
@@ -24,6 +25,31 @@ Public Class TrabajosCRMTests
                  End Function)
         p.Pulsar("btnCalendarioCRM")
         Assert.Equal("2027-06-20", CDate(p.Sql("SELECT fFechaEvento FROM CRM_Eventos WHERE strNombreCliente='Boda Prueba'")).ToString("yyyy-MM-dd"))
+    End Sub
+
+    ' The CRM window subscribes to its events (SqlDependency): an event that another user adds is in its grid
+    ' without anyone refreshing it.
+    <Fact>
+    Public Sub UnEventoDeOtroUsuarioLlegaALaVentanaDelCRM()
+        Dim f As RendaLin.Suite.II.frmCRM_II = Nothing
+        Try
+            p.Ejecutar(Sub()
+                           p.Principal.RibbonControl1.Items("btnCRM").PerformClick()
+                           f = Application.OpenForms.OfType(Of RendaLin.Suite.II.frmCRM_II).First()
+                       End Sub)
+            ' The window shows the user's first stage, which must stand in CRM.
+            Dim numEtapa = CInt(p.Sql("SELECT ISNULL(nEtapaInicioCRM, 0) FROM ConfiguracionUsuarios WHERE numIdUsuario=1"))
+            p.Sql("INSERT INTO CRM (ID, IdEtapa, sNombreEtapa) SELECT 9310, @p0, 'Etapa 9310' WHERE NOT EXISTS (SELECT 1 FROM CRM WHERE IdEtapa=@p0)", numEtapa)
+            p.Sql("INSERT INTO CRM_Eventos (numID, IdEtapa, numIdUsuario, strNombreCliente, bolArchivado) VALUES (9310, @p0, 1, 'Evento 9310', 0)", numEtapa)
+            Dim bLlega = False, t = Now.AddSeconds(20)
+            Do Until bLlega OrElse Now > t
+                Threading.Thread.Sleep(200)
+                p.Ejecutar(Sub() bLlega = Programa.Tabla(f, "grdGrupos").Select("numID=9310").Length > 0)
+            Loop
+            Assert.True(bLlega)
+        Finally
+            p.Recoger()
+        End Try
     End Sub
 
     <Fact>
