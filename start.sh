@@ -6,6 +6,8 @@
 set -euo pipefail
 cd "$(dirname "$0")"
 export MONO_IOMAP=all DOTNET_CLI_TELEMETRY_OPTOUT=1 DOTNET_NOLOGO=1
+# Without a sound card Mono never ends a message box's sound, which keeps a pool thread (see README).
+export MONO_THREADS_PER_CPU=50
 dotnet build 003_RendaLinSuiteII/src/RendaLinSuiteII.vbproj -v q -nologo
 dotnet build stubs/SqlServer/SqlServer.vbproj -v q -nologo
 dotnet build stubs/SmtpServer/SmtpServer.vbproj -v q -nologo
