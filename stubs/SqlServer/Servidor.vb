@@ -291,6 +291,7 @@ Public Class Sesion
         Dim m = Regex.Match(strSql, "\[(SqlQueryNotificationService-[^\]]+)\]", RegexOptions.IgnoreCase)
         If Not m.Success AndAlso Not Tiene("^\s*END CONVERSATION") Then Return False
         If Tiene("^\s*CREATE PROCEDURE") Then
+            ' The queue's activation procedure, whose body names DROP QUEUE: nothing to keep.
         ElseIf Tiene("CREATE QUEUE") Then
             Notificaciones.CrearCola(m.Groups(1).Value)
             dicPars("@dialog_handle") = Guid.NewGuid()
