@@ -174,6 +174,13 @@ Public Class Programa
         If bDespues Then b.BeginInvoke(Sub() b.PerformClick()) Else b.PerformClick()
     End Sub
 
+    ' Double-clicks the grid's focused row; bDespues as in Clic.
+    Public Shared Sub DobleClic(g As DevExpress.XtraGrid.GridControl, Optional bDespues As Boolean = True)
+        Dim t = g.Controls.OfType(Of DataGridView)().First()
+        Dim a As Action = Sub() GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(t, {EventArgs.Empty})
+        If bDespues Then g.BeginInvoke(a) Else a()
+    End Sub
+
     Public Shared Function Tabla(f As Control, sGrid As String) As DataTable
         Return CType(Buscar(Of DevExpress.XtraGrid.GridControl)(f, sGrid).DataSource, DataTable)
     End Function

@@ -26,7 +26,7 @@ Public Class TrabajosAlmacenTests
         p.EnVentana(Of frmFaltasDisponibilidad)("btnFaltasDispo", Sub(f)
                                                                   antes = Filas(f, "GridFaltas", "strReferencia")
                                                                   f.GridFaltasView.FocusedRowHandle = f.GridFaltasView.LocateByValue("strReferencia", "R9700")
-                                                                  GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.GridFaltas.Controls.OfType(Of DataGridView)().First(), {EventArgs.Empty})
+                                                                  Programa.DobleClic(f.GridFaltas, False)
                                                                   sAbierto = Application.OpenForms.OfType(Of frmPedidosClientes)().First().txtNumeroDoc.Text
                                                                   f.dtDeFecha.EditValue = Today.AddDays(40)
                                                                   f.dtAFecha.EditValue = Today.AddDays(60)

@@ -40,13 +40,9 @@ Public Class TrabajosCRMTests
             ' The window shows the user's first stage, which must stand in CRM.
             Dim numEtapa = CInt(p.Sql("SELECT ISNULL(nEtapaInicioCRM, 0) FROM ConfiguracionUsuarios WHERE numIdUsuario=1"))
             p.Sql("INSERT INTO CRM (ID, IdEtapa, sNombreEtapa) SELECT 9310, @p0, 'Etapa 9310' WHERE NOT EXISTS (SELECT 1 FROM CRM WHERE IdEtapa=@p0)", numEtapa)
+            p.Cuando(Function(w) w Is f AndAlso Programa.Tabla(f, "grdGrupos").Select("numID=9310").Length > 0)
             p.Sql("INSERT INTO CRM_Eventos (numID, IdEtapa, numIdUsuario, strNombreCliente, bolArchivado) VALUES (9310, @p0, 1, 'Evento 9310', 0)", numEtapa)
-            Dim bLlega = False, t = Now.AddSeconds(20)
-            Do Until bLlega OrElse Now > t
-                Threading.Thread.Sleep(200)
-                p.Ejecutar(Sub() bLlega = Programa.Tabla(f, "grdGrupos").Select("numID=9310").Length > 0)
-            Loop
-            Assert.True(bLlega)
+            Assert.True(p.EsperarPasos())
         Finally
             p.Recoger()
         End Try

@@ -26,7 +26,7 @@ Public Class TrabajosDocumentosTests
         Dim v = Vista(f, "GridTesoreria")
         v.FocusedRowHandle = v.LocateByValue("strNumRecibo", sRecibo)
         v.FocusedColumn = v.Columns("imgVto")
-        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(v.GridControl.Controls.OfType(Of DataGridView).First(), {EventArgs.Empty})
+        Programa.DobleClic(v.GridControl, False)
     End Sub
 
     Private Shared Function Vista(f As Form, sGrid As String) As GridView

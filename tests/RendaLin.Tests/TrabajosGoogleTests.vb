@@ -87,8 +87,7 @@ Public Class TrabajosGoogleTests
                      Dim grid = Programa.Buscar(Of DevExpress.XtraGrid.GridControl)(f, "GridControl")
                      Dim v = CType(grid.MainView, DevExpress.XtraGrid.Views.Base.ColumnView)
                      v.FocusedRowHandle = v.LocateByValue("strNumPedido", "P2026009500")
-                     Dim tabla = grid.Controls.OfType(Of DataGridView).First()
-                     f.BeginInvoke(Sub() GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(tabla, {EventArgs.Empty}))
+                     Programa.DobleClic(grid)
                      Return True
                  End Function)
         Try

@@ -49,8 +49,7 @@ Public Class TrabajosOperariosTests
                    Dim v = CType(g.MainView, DevExpress.XtraGrid.Views.Grid.GridView)
                    If v.FocusedRowHandle < 0 OrElse CInt(v.GetFocusedRowCellValue("numID")) <> nId Then Return False
                    v.FocusedColumn = v.Columns("strNombreCliente")
-                   Dim t = g.Controls.OfType(Of DataGridView)().First()
-                   g.BeginInvoke(Sub() GetType(DataGridView).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(t, {EventArgs.Empty}))
+                   Programa.DobleClic(g)
                    Return True
                End Function)
     End Sub
