@@ -171,14 +171,25 @@ Public Class Programa
     ' Clicks a button; bDespues: after the step returns, since what it starts may open a modal window.
     Public Shared Sub Clic(f As Control, sBoton As String, Optional bDespues As Boolean = True)
         Dim b = Buscar(Of DevExpress.XtraEditors.SimpleButton)(f, sBoton)
-        If bDespues Then b.BeginInvoke(Sub() b.PerformClick()) Else b.PerformClick()
+        If bDespues Then Despues(b, Sub() b.PerformClick()) Else b.PerformClick()
+    End Sub
+
+    ' Runs the action once the current step returns; what it throws reaches Errores, as the program's own errors do.
+    Private Shared Sub Despues(c As Control, accion As Action)
+        c.BeginInvoke(Sub()
+                          Try
+                              accion()
+                          Catch ex As Exception
+                              Application.OnThreadException(ex)
+                          End Try
+                      End Sub)
     End Sub
 
     ' Double-clicks the grid's focused row; bDespues as in Clic.
     Public Shared Sub DobleClic(g As DevExpress.XtraGrid.GridControl, Optional bDespues As Boolean = True)
         Dim t = g.Controls.OfType(Of DataGridView)().First()
         Dim a As Action = Sub() GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(t, {EventArgs.Empty})
-        If bDespues Then g.BeginInvoke(a) Else a()
+        If bDespues Then Despues(g, a) Else a()
     End Sub
 
     Public Shared Function Tabla(f As Control, sGrid As String) As DataTable
@@ -201,7 +212,7 @@ Public Class Programa
     ' what the key starts may open a modal window).
     Public Shared Sub Teclear(ctl As Control, sTexto As String, Optional tecla As Keys = Keys.Enter)
         ctl.Text = sTexto
-        ctl.BeginInvoke(Sub() ctl.GetType().GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ctl, {New KeyEventArgs(tecla)}))
+        Despues(ctl, Sub() ctl.GetType().GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ctl, {New KeyEventArgs(tecla)}))
     End Sub
 
     ' The start's login: the password typed in frmConexionNew's window.
