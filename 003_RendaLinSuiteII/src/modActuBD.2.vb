@@ -391,7 +391,7 @@ Partial Module modActuBD
                     vbTab & "[txtJunio] [ntext] NULL," & vbCrLf &
                     vbTab & "[txtJulio] [ntext] NULL," & vbCrLf &
                     vbTab & "[txtAgosto] [ntext] NULL," & vbCrLf &
-                    vbTab & "[txtSeptirmbre] [ntext] NULL," & vbCrLf &
+                    vbTab & "[txtSeptiembre] [ntext] NULL," & vbCrLf &
                     vbTab & "[txtOctubre] [ntext] NULL," & vbCrLf &
                     vbTab & "[txtNoviembre] [ntext] NULL," & vbCrLf &
                     vbTab & "[txtDiciembre] [ntext] NULL," & vbCrLf &

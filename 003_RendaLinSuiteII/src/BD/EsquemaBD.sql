@@ -221,7 +221,7 @@ CREATE TABLE [dbo].[Almacenes](
 [imgNoDisponibles] image,
 [nDispo] float DEFAULT 0,
 [nStock] float DEFAULT 0,
-[numCdAlmacen] int DEFAULT 0,
+[numCdAlmacen] int NOT NULL,
 [numMes] int DEFAULT 0,
 [numValorInven] float DEFAULT 0,
 [strCodPosAlma] nvarchar(255),
@@ -233,7 +233,8 @@ CREATE TABLE [dbo].[Almacenes](
 [strPaisAlma] nvarchar(255),
 [strPoblaciAlma] nvarchar(255),
 [strProviAlma] nvarchar(255),
-[strTelefonoAlma] nvarchar(255)) ON [PRIMARY]
+[strTelefonoAlma] nvarchar(255),
+ CONSTRAINT [PK_Almacenes] PRIMARY KEY CLUSTERED ([numCdAlmacen] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[Analisis_Alquiler](
 [numId] int NOT NULL,
@@ -254,6 +255,7 @@ CREATE TABLE [dbo].[Analisis_Alquiler](
 [numMes11] money DEFAULT 0,
 [numMes12] money DEFAULT 0,
 [numTotal] money DEFAULT 0,
+[nImporte] money DEFAULT 0,
 [fUltAnalisis] smalldatetime,
 [numCantidad] float DEFAULT 0,
 [numImporte] float DEFAULT 0,
@@ -270,6 +272,8 @@ CREATE TABLE [dbo].[Analisis_Alquiler_Docs](
 [nImporte] money DEFAULT 0,
 [sTipoDoc] nvarchar(50),
 [strNumeroDoc] nvarchar(12),
+[fDia] smalldatetime,
+[nCanti] int DEFAULT 0,
 [memNotas] nvarchar(max),
 [nIdLinea] int DEFAULT 0,
 [strNomCliente] nvarchar(255),
@@ -277,8 +281,20 @@ CREATE TABLE [dbo].[Analisis_Alquiler_Docs](
  CONSTRAINT [PK_Analisis_Alquiler_Docs] PRIMARY KEY CLUSTERED ([numId] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[Anulaciones_Docu](
+[fecFechaAnulacion] datetime,
+[fecFechadocumento] datetime,
+[numCantiAnulada] float DEFAULT 0,
+[numCantPedida] float DEFAULT 0,
+[numCantServida] float DEFAULT 0,
+[numCdAlmacen] int DEFAULT 0,
 [numCodCliPro] int DEFAULT 0,
-[strTipoDocu] nvarchar(255)) ON [PRIMARY]
+[numPrecio] float DEFAULT 0,
+[strDescripcion] nvarchar(255),
+[strNombreCliPro] nvarchar(255),
+[strNumDocumento] nvarchar(255),
+[strReferencia] nvarchar(255),
+[strTipoDocu] nvarchar(255),
+[strUsuario] nvarchar(255)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[Arti](
 [bolConfirCantLaser] bit DEFAULT 0,
@@ -288,15 +304,16 @@ GO
 CREATE TABLE [dbo].[Arti_Prove](
 [fecEntrada] datetime,
 [numCdProve] int DEFAULT 0,
-[numCodigo] int DEFAULT 0,
+[numCodigo] int NOT NULL,
 [numDto] float DEFAULT 0,
 [numNetoCoste] float DEFAULT 0,
 [numPreCoste] float DEFAULT 0,
 [strNomProve] nvarchar(255),
-[strReferencia] nvarchar(255)) ON [PRIMARY]
+[strReferencia] nvarchar(255),
+ CONSTRAINT [PK_Arti_Prove] PRIMARY KEY CLUSTERED ([numCodigo] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[ArtiBloqueoAlmacen](
-[numID] int IDENTITY(1,1) NOT NULL,
+[numID] int NOT NULL,
 [fecFecha] smalldatetime,
 [Hora] smalldatetime,
 [strEan] nvarchar(50),
@@ -304,8 +321,7 @@ CREATE TABLE [dbo].[ArtiBloqueoAlmacen](
 [sDescri] nvarchar(255),
 [nCanti] int DEFAULT 0,
 [strNombre] nvarchar(150),
-[sLugar] nvarchar(150),
- CONSTRAINT [PK_ArtiBloqueoAlmacen] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
+[sLugar] nvarchar(150)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[Articulos](
 [bAdjuntarDocsEmail] bit DEFAULT 0,
@@ -413,7 +429,7 @@ CREATE TABLE [dbo].[Articulos](
 [Ultimo] nvarchar(255)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[Articulos_Ean](
-[numID] int IDENTITY(1,1) NOT NULL,
+[numID] int NOT NULL,
 [strReferencia] nvarchar(50),
 [strDescripcion] nvarchar(255),
 [strEan] nvarchar(50),
@@ -454,7 +470,7 @@ CREATE TABLE [dbo].[ArticulosAgrupacionEan](
  CONSTRAINT [PK_ArticulosAgrupacionEan] PRIMARY KEY CLUSTERED ([strCodBarrasAgrupacion] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[ArticulosAgrupacionEanDetail](
-[numID] int IDENTITY(1,1) NOT NULL,
+[numID] int NOT NULL,
 [strReferencia] nvarchar(50),
 [strDescripcion] nvarchar(255),
 [strEan] nvarchar(50),
@@ -495,7 +511,7 @@ CREATE TABLE [dbo].[Asistencias](
  CONSTRAINT [PK_Asistencias] PRIMARY KEY CLUSTERED ([nCd] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[AvisosAlquiler](
-[numID] int DEFAULT 0,
+[numID] int NOT NULL,
 [strNumDocumento] nvarchar(12),
 [fFecha] smalldatetime,
 [strEvento] ntext,
@@ -521,7 +537,8 @@ CREATE TABLE [dbo].[AvisosAlquiler](
 [nBackColor] int DEFAULT 0,
 [nForeColor] int DEFAULT 0,
 [nCdEvento] real DEFAULT 0,
-[strTipoEvento] nvarchar(100)) ON [PRIMARY]
+[strTipoEvento] nvarchar(100),
+ CONSTRAINT [PK_AvisosAlquiler] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[AvisosAlquiler_tmp](
 [numID] int NOT NULL,
@@ -752,7 +769,7 @@ CREATE TABLE [dbo].[Busquedas](
 [sCaption] nvarchar(50),
 [sCampo] nvarchar(50),
 [sContiene] bit DEFAULT 0,
-[bActivo] bit DEFAULT 0,
+[bActivo] bit DEFAULT 1,
  CONSTRAINT [PK_Busquedas] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[Caja_Docu](
@@ -875,9 +892,10 @@ CREATE TABLE [dbo].[CajaNEW](
  CONSTRAINT [PK_CajaNEW] PRIMARY KEY CLUSTERED ([numIdCaja] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[Cajas](
-[numCodigo] int DEFAULT 0,
+[numCodigo] int NOT NULL,
 [strCtaContable] nvarchar(255),
-[strNombre] nvarchar(255)) ON [PRIMARY]
+[strNombre] nvarchar(255),
+ CONSTRAINT [PK_Cajas] PRIMARY KEY CLUSTERED ([numCodigo] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[CalenAgenda](
 [Id] int NOT NULL,
@@ -942,7 +960,7 @@ CREATE TABLE [dbo].[Categorias](
  CONSTRAINT [PK_Categorias] PRIMARY KEY CLUSTERED ([numCodigo] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[CategoriasAyto](
-[numId] int IDENTITY(1,1) NOT NULL,
+[numId] int NOT NULL,
 [numCdCliente] int DEFAULT 0,
 [strCategoria] nvarchar(150),
 [strReferencia] nvarchar(50),
@@ -963,7 +981,7 @@ CREATE TABLE [dbo].[CategoriasAyto_Detall](
  CONSTRAINT [PK_CategoriasAyto_Detall] PRIMARY KEY CLUSTERED ([numId] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[CategoriasAyto_Hucha](
-[numId] int IDENTITY(1,1) NOT NULL,
+[numId] int NOT NULL,
 [numCdCliente] int DEFAULT 0,
 [strNumPreOrigen] nvarchar(12),
 [numBiOrigen] money DEFAULT 0,
@@ -995,7 +1013,7 @@ CREATE TABLE [dbo].[Chat](
  CONSTRAINT [PK_Chat] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[CierreGastosMensuales](
-[numID] int IDENTITY(1,1) NOT NULL,
+[numID] int NOT NULL,
 [numAño] int DEFAULT 0,
 [numCdGrupo] int DEFAULT 0,
 [strConcepto] nvarchar(250),
@@ -1028,11 +1046,12 @@ CREATE TABLE [dbo].[CierreGastosMensuales](
  CONSTRAINT [PK_CierreGastosMensuales] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[CierreGastosMensuales_Grupos](
-[numCdGrupo] int DEFAULT 0,
-[strDescripcion] nvarchar(250)) ON [PRIMARY]
+[numCdGrupo] int NOT NULL,
+[strDescripcion] nvarchar(250),
+ CONSTRAINT [PK_CierreGastosMensuales_Grupos] PRIMARY KEY CLUSTERED ([numCdGrupo] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[CierreGastosMensuales_Notas](
-[numId] int IDENTITY(1,1) NOT NULL,
+[numId] int NOT NULL,
 [numIdCierre] int DEFAULT 0,
 [numAño] int DEFAULT 0,
 [txtEnero] ntext,
@@ -1043,15 +1062,16 @@ CREATE TABLE [dbo].[CierreGastosMensuales_Notas](
 [txtJunio] ntext,
 [txtJulio] ntext,
 [txtAgosto] ntext,
-[txtSeptirmbre] ntext,
+[txtSeptiembre] ntext,
 [txtOctubre] ntext,
 [txtNoviembre] ntext,
 [txtDiciembre] ntext,
  CONSTRAINT [PK_CierreGastosMensuales_Notas] PRIMARY KEY CLUSTERED ([numId] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[ClasificaCli](
-[numCdClasifica] int DEFAULT 0,
-[strNombre] nvarchar(255)) ON [PRIMARY]
+[numCdClasifica] int NOT NULL,
+[strNombre] nvarchar(255),
+ CONSTRAINT [PK_ClasificaCli] PRIMARY KEY CLUSTERED ([numCdClasifica] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[Clientes](
 [bGastosGenerales] bit DEFAULT 0,
@@ -1145,7 +1165,7 @@ CREATE TABLE [dbo].[Clientes](
 [strWEB] nvarchar(255)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[ClientesArticulos](
-[numID] int IDENTITY(1,1) NOT NULL,
+[numID] int NOT NULL,
 [numIdGrupo] int DEFAULT 0,
 [numCdCliente] int DEFAULT 0,
 [numCdAlmacen] int DEFAULT 0,
@@ -1181,7 +1201,25 @@ CREATE TABLE [dbo].[Coeficientes](
  CONSTRAINT [PK_Coeficientes] PRIMARY KEY CLUSTERED ([numDia] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[Compras_Proveedores](
-[numCdProvedor] int DEFAULT 0) ON [PRIMARY]
+[bolAlbaran] bit DEFAULT 0,
+[nAbril] float DEFAULT 0,
+[nAgosto] float DEFAULT 0,
+[nDiciembre] float DEFAULT 0,
+[nEnero] float DEFAULT 0,
+[nFebrero] float DEFAULT 0,
+[nJulio] float DEFAULT 0,
+[nJunio] float DEFAULT 0,
+[nMarzo] float DEFAULT 0,
+[nMayo] float DEFAULT 0,
+[nNoviembre] float DEFAULT 0,
+[nOctubre] float DEFAULT 0,
+[nSeptiembre] float DEFAULT 0,
+[nTotal] float DEFAULT 0,
+[numAño] int DEFAULT 0,
+[numCdProvedor] int DEFAULT 0,
+[strNombre] nvarchar(255),
+[strPoblacion] nvarchar(255),
+[strProvincia] nvarchar(255)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[ConAlbClientes](
 [bolAnotacion] bit DEFAULT 0,
@@ -1370,11 +1408,12 @@ CREATE TABLE [dbo].[Conceptos](
 GO
 CREATE TABLE [dbo].[ConCliente](
 [numCdCliente] int DEFAULT 0,
-[numIdContacto] int DEFAULT 0,
+[numIdContacto] int NOT NULL,
 [strCargo] nvarchar(255),
 [strNombre] nvarchar(255),
 [strNumero] nvarchar(255),
-[strTipo] nvarchar(255)) ON [PRIMARY]
+[strTipo] nvarchar(255),
+ CONSTRAINT [PK_ConCliente] PRIMARY KEY CLUSTERED ([numIdContacto] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[ConFacClientes](
 [bolAnotacion] bit DEFAULT 0,
@@ -1545,12 +1584,13 @@ CREATE TABLE [dbo].[ConFacProveedores](
 [strSuDocumento] nvarchar(255)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[Configuracion_ColsGrid](
-[numID] int DEFAULT 0,
+[numID] int NOT NULL,
 [sNombreVentana] nvarchar(100),
 [sNombreGrid] nvarchar(100),
 [sNombreGridView] nvarchar(100),
 [nCdUsuario] int DEFAULT 0,
-[sLayoutGrid] ntext) ON [PRIMARY]
+[sLayoutGrid] ntext,
+ CONSTRAINT [PK_Configuracion_ColsGrid] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[ConfiguracionBarra](
 [numID] int NOT NULL,
@@ -2212,11 +2252,12 @@ CREATE TABLE [dbo].[ConPreProveedores](
 GO
 CREATE TABLE [dbo].[ConProve](
 [numCdProve] int DEFAULT 0,
-[numIdContacto] int DEFAULT 0,
+[numIdContacto] int NOT NULL,
 [strCargo] nvarchar(255),
 [strNombre] nvarchar(255),
 [strNumero] nvarchar(255),
-[strTipo] nvarchar(255)) ON [PRIMARY]
+[strTipo] nvarchar(255),
+ CONSTRAINT [PK_ConProve] PRIMARY KEY CLUSTERED ([numIdContacto] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[Contadores](
 [A] int DEFAULT 0,
@@ -2224,14 +2265,15 @@ CREATE TABLE [dbo].[Contadores](
 GO
 CREATE TABLE [dbo].[ConTranspo](
 [numCdCliente] int DEFAULT 0,
-[numIdContacto] int DEFAULT 0,
+[numIdContacto] int NOT NULL,
 [strCargo] nvarchar(255),
 [strNombre] nvarchar(255),
 [strNumero] nvarchar(255),
-[strTipo] nvarchar(255)) ON [PRIMARY]
+[strTipo] nvarchar(255),
+ CONSTRAINT [PK_ConTranspo] PRIMARY KEY CLUSTERED ([numIdContacto] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[Contratos](
-[numID] int IDENTITY(1,1) NOT NULL,
+[numID] int NOT NULL,
 [numCdCliente] int DEFAULT 0,
 [strNomCliente] nvarchar(150),
 [strContrato] nvarchar(150),
@@ -2244,7 +2286,7 @@ CREATE TABLE [dbo].[Contratos](
  CONSTRAINT [PK_Contratos] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[Contratos_Partidas](
-[numID] int IDENTITY(1,1) NOT NULL,
+[numID] int NOT NULL,
 [numIDContrato] int DEFAULT 0,
 [strPartida] nvarchar(150),
 [fecFechaInicio] smalldatetime,
@@ -2302,7 +2344,7 @@ CREATE TABLE [dbo].[ControlDisponibles](
  CONSTRAINT [PK_ControlDisponibles] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[ControlHorario](
-[numID] int DEFAULT 0,
+[numID] int NOT NULL,
 [numCdOperario] int DEFAULT 0,
 [strNombre] nvarchar(150),
 [fDia] smalldatetime,
@@ -2361,7 +2403,8 @@ CREATE TABLE [dbo].[ControlHorario](
 [sLongitudHoraEntradaAl] nvarchar(50),
 [sLongitudHoraEntradaDe] nvarchar(50),
 [sLongitudHoraSalidaAl] nvarchar(50),
-[sLongitudHoraSalidaDe] nvarchar(50)) ON [PRIMARY]
+[sLongitudHoraSalidaDe] nvarchar(50),
+ CONSTRAINT [PK_ControlHorario] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[ControlVehiculos](
 [numId] int NOT NULL,
@@ -2389,7 +2432,7 @@ CREATE TABLE [dbo].[ControlVehiculos](
  CONSTRAINT [PK_ControlVehiculos] PRIMARY KEY CLUSTERED ([numId] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[ControlVehiculosRevisiones](
-[numID] int IDENTITY(1,1) NOT NULL,
+[numID] int NOT NULL,
 [fecFecha] smalldatetime,
 [strCambio] nvarchar(255),
 [strMatricula] nvarchar(25),
@@ -2397,7 +2440,7 @@ CREATE TABLE [dbo].[ControlVehiculosRevisiones](
  CONSTRAINT [PK_ControlVehiculosRevisiones] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[CRM](
-[ID] int DEFAULT 0,
+[ID] int NOT NULL,
 [IdEtapa] int DEFAULT 0,
 [sNombreEtapa] nvarchar(50),
 [nCdUsuario] int DEFAULT 0,
@@ -2416,10 +2459,11 @@ CREATE TABLE [dbo].[CRM](
 [imgWhatsapp] image,
 [nPosicion] int DEFAULT 0,
 [nProgreso] int DEFAULT 0,
-[strCalendarioAsociado] nvarchar(100)) ON [PRIMARY]
+[strCalendarioAsociado] nvarchar(100),
+ CONSTRAINT [PK_CRM] PRIMARY KEY CLUSTERED ([ID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[CRM_CheckList](
-[numID] int IDENTITY(1,1) NOT NULL,
+[numID] int NOT NULL,
 [nIdEvento] int DEFAULT 0,
 [sDescripcionCL] nvarchar(100),
 [nIdChecList] int DEFAULT 0,
@@ -2427,7 +2471,7 @@ CREATE TABLE [dbo].[CRM_CheckList](
  CONSTRAINT [PK_CRM_CheckList] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[CRM_CheckList_Incid](
-[numID] int IDENTITY(1,1) NOT NULL,
+[numID] int NOT NULL,
 [numIdEvento] int DEFAULT 0,
 [nIdCheckList] int DEFAULT 0,
 [sDescripcionCL] nvarchar(100),
@@ -2569,7 +2613,7 @@ CREATE TABLE [dbo].[CRM_Eventos_Adjuntos](
  CONSTRAINT [PK_CRM_Eventos_Adjuntos] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[CRM_Eventos_Alojamiento](
-[numID] int IDENTITY(1,1) NOT NULL,
+[numID] int NOT NULL,
 [numIdEvento] int DEFAULT 0,
 [fDiaEvento] smalldatetime,
 [strHoraEntrada] smalldatetime,
@@ -2582,7 +2626,7 @@ CREATE TABLE [dbo].[CRM_Eventos_Alojamiento](
  CONSTRAINT [PK_CRM_Eventos_Alojamiento] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[CRM_Eventos_Aparcamientos](
-[numID] int IDENTITY(1,1) NOT NULL,
+[numID] int NOT NULL,
 [numIdEvento] int DEFAULT 0,
 [fDiaEvento] smalldatetime,
 [strArtista] nvarchar(150),
@@ -2592,7 +2636,7 @@ CREATE TABLE [dbo].[CRM_Eventos_Aparcamientos](
  CONSTRAINT [PK_CRM_Eventos_Aparcamientos] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[CRM_Eventos_Contactos](
-[numID] int IDENTITY(1,1) NOT NULL,
+[numID] int NOT NULL,
 [numIdEvento] int DEFAULT 0,
 [strTitulo] nvarchar(150),
 [strDescripcion] nvarchar(150),
@@ -2603,7 +2647,7 @@ CREATE TABLE [dbo].[CRM_Eventos_Contactos](
  CONSTRAINT [PK_CRM_Eventos_Contactos] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[CRM_Eventos_EmpresasExt](
-[numID] int IDENTITY(1,1) NOT NULL,
+[numID] int NOT NULL,
 [numIdEvento] int DEFAULT 0,
 [strEmpresa] nvarchar(150),
 [fDiaEvento] smalldatetime,
@@ -2632,7 +2676,7 @@ CREATE TABLE [dbo].[CRM_Eventos_Escenarios](
  CONSTRAINT [PK_CRM_Eventos_Escenarios] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[CRM_Eventos_Horarios](
-[numID] int IDENTITY(1,1) NOT NULL,
+[numID] int NOT NULL,
 [numIdEvento] int DEFAULT 0,
 [strTitulo] nvarchar(150),
 [fDiaEvento] smalldatetime,
@@ -2645,7 +2689,7 @@ CREATE TABLE [dbo].[CRM_Eventos_Horarios](
  CONSTRAINT [PK_CRM_Eventos_Horarios] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[CRM_Eventos_Hospitalidad](
-[numID] int IDENTITY(1,1) NOT NULL,
+[numID] int NOT NULL,
 [numIdEvento] int DEFAULT 0,
 [strTitulo] nvarchar(150),
 [strDescripcion] nvarchar(150),
@@ -2660,16 +2704,23 @@ CREATE TABLE [dbo].[CRM_Eventos_Info](
 [fFechaInicio] smalldatetime,
 [fFechaFin] smalldatetime,
 [memDireccion] ntext,
+[strRefProxima] nvarchar(150),
 [strGoogleMaps] ntext,
 [memLugarDescarga] ntext,
 [memCitacionEmpresas] ntext,
 [memObservacionesEvento] ntext,
 [strParkingCamion] nvarchar(150),
 [strAccesoVehiculos] nvarchar(150),
+[strDuchas] nvarchar(150),
+[bolCamerinos] bit DEFAULT 0,
+[bolCamerinoVigi] bit DEFAULT 0,
+[bolCamerinoCerrado] bit DEFAULT 0,
+[strDistanciaCamerino] nvarchar(150),
 [memObservacionesHorarios] ntext,
 [memObservacionesTransporte] ntext,
 [memObservacionesContactos] ntext,
 [memObservacionesHosp] ntext,
+[memObservacionesEscen] ntext,
 [memAlojaObser] ntext,
 [memObservacionesApto] ntext,
 [fProyecto] smalldatetime,
@@ -2682,14 +2733,14 @@ CREATE TABLE [dbo].[CRM_Eventos_Info](
  CONSTRAINT [PK_CRM_Eventos_Info] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[CRM_Eventos_Pedidos](
-[numID] int IDENTITY(1,1) NOT NULL,
+[numID] int NOT NULL,
 [numIdEvento] int DEFAULT 0,
 [numIdProyecto] int DEFAULT 0,
 [strNumPedido] nvarchar(150),
  CONSTRAINT [PK_CRM_Eventos_Pedidos] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[CRM_Eventos_Vehiculos](
-[numID] int IDENTITY(1,1) NOT NULL,
+[numID] int NOT NULL,
 [numIdEvento] int DEFAULT 0,
 [fDia] smalldatetime,
 [strHorario] nvarchar(10),
@@ -2838,10 +2889,11 @@ CREATE TABLE [dbo].[CRM_GastosEvento](
 [strNotas] nvarchar(max),
 [strNumHojaRuta] nvarchar(12),
 [strNumNomina] nvarchar(10),
+[numIdProyecto] int DEFAULT 0,
  CONSTRAINT [PK_CRM_GastosEvento] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[CRM_GrupoPagos_Operarios](
-[numID] int DEFAULT 0,
+[numID] int NOT NULL,
 [strNumHojaRuta] nvarchar(12),
 [numIdHojaRuta] int DEFAULT 0,
 [numIdEvento] int DEFAULT 0,
@@ -2854,7 +2906,8 @@ CREATE TABLE [dbo].[CRM_GrupoPagos_Operarios](
 [numImporte] money DEFAULT 0,
 [bolPagado] bit DEFAULT 0,
 [fFecFechaPago] smalldatetime,
-[strNotas] nvarchar(250)) ON [PRIMARY]
+[strNotas] nvarchar(250),
+ CONSTRAINT [PK_CRM_GrupoPagos_Operarios] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[CRM_HojasRuta](
 [strNumHojaRuta] nvarchar(15) NOT NULL,
@@ -2944,7 +2997,7 @@ CREATE TABLE [dbo].[CRM_HojasRuta_Vehiculos](
  CONSTRAINT [PK_CRM_HojasRuta_Vehiculos] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[CRM_Material](
-[numID] int IDENTITY(1,1) NOT NULL,
+[numID] int NOT NULL,
 [numCdAlmacen] int DEFAULT 0,
 [strReferencia] nvarchar(50),
 [strDescripcion] nvarchar(255),
@@ -3009,7 +3062,7 @@ CREATE TABLE [dbo].[CRM_PagosEvento](
  CONSTRAINT [PK_CRM_PagosEvento] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[CRM_ResumenGastosEventos](
-[numID] int IDENTITY(1,1) NOT NULL,
+[numID] int NOT NULL,
 [numIDEvento] int DEFAULT 0,
 [nIdUsuario] int DEFAULT 0,
 [strEvento] nvarchar(150),
@@ -3033,7 +3086,7 @@ CREATE TABLE [dbo].[CRM_ResumenGastosEventos](
  CONSTRAINT [PK_CRM_ResumenGastosEventos] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[DispoMultiAlmacenes_tmp](
-[nId] int IDENTITY(1,1) NOT NULL,
+[nId] int NOT NULL,
 [nIdUsuario] int DEFAULT 0,
 [fecFechaDia] smalldatetime,
 [strRef] nvarchar(50),
@@ -3264,9 +3317,10 @@ GO
 CREATE TABLE [dbo].[Divisas](
 [fecFecha] datetime,
 [fecUltFecha] datetime,
-[numCdDivisa] int DEFAULT 0,
+[numCdDivisa] int NOT NULL,
 [numValor] float DEFAULT 0,
-[strNombre] nvarchar(255)) ON [PRIMARY]
+[strNombre] nvarchar(255),
+ CONSTRAINT [PK_Divisas] PRIMARY KEY CLUSTERED ([numCdDivisa] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[Docu_Fotos](
 [bolAdjunto] bit DEFAULT 0,
@@ -3326,6 +3380,7 @@ CREATE TABLE [dbo].[DomRecoProv](
 [numIdProve] int DEFAULT 0,
 [strCodPos] nvarchar(255),
 [strDomici] nvarchar(max),
+[strFax] nvarchar(255),
 [strNif] nvarchar(255),
 [strNombre] nvarchar(255),
 [strPais] nvarchar(255),
@@ -3346,7 +3401,7 @@ CREATE TABLE [dbo].[DtosEspeciales](
 [strUdesMedida] nvarchar(255)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[Estrategia_Activos](
-[numID] int IDENTITY(1,1) NOT NULL,
+[numID] int NOT NULL,
 [numAño] int DEFAULT 0,
 [numCdGrupo] int DEFAULT 0,
 [strDescripcion] nvarchar(250),
@@ -3356,7 +3411,7 @@ CREATE TABLE [dbo].[Estrategia_Activos](
  CONSTRAINT [PK_Estrategia_Activos] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[Estrategia_Garantias](
-[numID] int IDENTITY(1,1) NOT NULL,
+[numID] int NOT NULL,
 [numAño] int DEFAULT 0,
 [strGarantia] nvarchar(150),
 [numImpGarantia] money DEFAULT 0,
@@ -3364,7 +3419,7 @@ CREATE TABLE [dbo].[Estrategia_Garantias](
  CONSTRAINT [PK_Estrategia_Garantias] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[Estrategia_Principal](
-[numID] int IDENTITY(1,1) NOT NULL,
+[numID] int NOT NULL,
 [numAño] int DEFAULT 0,
 [sDescripcion] nvarchar(150),
 [Mes1] money DEFAULT 0,
@@ -3383,7 +3438,7 @@ CREATE TABLE [dbo].[Estrategia_Principal](
  CONSTRAINT [PK_Estrategia_Principal] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[Estrategia_Tasas](
-[numID] int IDENTITY(1,1) NOT NULL,
+[numID] int NOT NULL,
 [numAño] int DEFAULT 0,
 [strProveedor] nvarchar(150),
 [numImpTasas] money DEFAULT 0,
@@ -3391,7 +3446,7 @@ CREATE TABLE [dbo].[Estrategia_Tasas](
  CONSTRAINT [PK_Estrategia_Tasas] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[EstrategiaComercial](
-[numID] int IDENTITY(1,1) NOT NULL,
+[numID] int NOT NULL,
 [numAño] int DEFAULT 0,
 [numCdGrupo] int DEFAULT 0,
 [strConcepto] nvarchar(150),
@@ -3404,7 +3459,7 @@ CREATE TABLE [dbo].[EstrategiaComercial](
  CONSTRAINT [PK_EstrategiaComercial] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[EstrategiaComercial_Anual](
-[numID] int IDENTITY(1,1) NOT NULL,
+[numID] int NOT NULL,
 [numAño] int DEFAULT 0,
 [strTipo] nvarchar(50),
 [numEne] money DEFAULT 0,
@@ -3428,7 +3483,7 @@ CREATE TABLE [dbo].[EstrategiaComercial_Grupos](
  CONSTRAINT [PK_EstrategiaComercial_Grupos] PRIMARY KEY CLUSTERED ([numCdGrupo] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[EstrategiaComercial_Repres](
-[numID] int IDENTITY(1,1) NOT NULL,
+[numID] int NOT NULL,
 [numAño] int DEFAULT 0,
 [numCdRepre] int DEFAULT 0,
 [numFact1] money DEFAULT 0,
@@ -3459,7 +3514,7 @@ CREATE TABLE [dbo].[EstrategiaComercial_Repres](
  CONSTRAINT [PK_EstrategiaComercial_Repres] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[EstrategiaComercial_Resumen](
-[numID] int IDENTITY(1,1) NOT NULL,
+[numID] int NOT NULL,
 [numAño] money DEFAULT 0,
 [numGastosDirectosR] money DEFAULT 0,
 [numBaiR] money DEFAULT 0,
@@ -3468,12 +3523,14 @@ CREATE TABLE [dbo].[EstrategiaComercial_Resumen](
  CONSTRAINT [PK_EstrategiaComercial_Resumen] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[Etiquetas](
-[numID] int IDENTITY(1,1) NOT NULL,
+[numID] int NOT NULL,
 [numCantidad] float DEFAULT 0,
 [numCdCliente] int DEFAULT 0,
 [numPrecio] float DEFAULT 0,
 [strDescripcion] nvarchar(max),
 [strReferencia] nvarchar(255),
+[strEan] nvarchar(255),
+[strUbicacion] nvarchar(255),
  CONSTRAINT [PK_Etiquetas] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[EtiTranspo](
@@ -3739,16 +3796,17 @@ CREATE TABLE [dbo].[Familias](
 [numDtoCompras] float DEFAULT 0,
 [numDtoVentas] float DEFAULT 0,
 [sTamaño] nvarchar(12),
-[strCdFamilia] nvarchar(255),
+[strCdFamilia] nvarchar(255) NOT NULL,
 [strClausula] nvarchar(max),
 [strClausulaProve] nvarchar(150),
 [strDescripcion] nvarchar(max),
-[strRutaImagen] nvarchar(255)) ON [PRIMARY]
+[strRutaImagen] nvarchar(255),
+ CONSTRAINT [PK_Familias] PRIMARY KEY CLUSTERED ([strCdFamilia] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[FE_CentrosAdmin](
 [numCdCliente] int DEFAULT 0,
 [numCdReceptor] int DEFAULT 0,
-[numId] int DEFAULT 0,
+[numId] int NOT NULL,
 [strCodPos] nvarchar(255),
 [strContacto] nvarchar(255),
 [strDomici] nvarchar(max),
@@ -3760,13 +3818,14 @@ CREATE TABLE [dbo].[FE_CentrosAdmin](
 [strPoblaci] nvarchar(255),
 [strProvinc] nvarchar(255),
 [strTel] nvarchar(255),
-[strTipoRol] nvarchar(255)) ON [PRIMARY]
+[strTipoRol] nvarchar(255),
+ CONSTRAINT [PK_FE_CentrosAdmin] PRIMARY KEY CLUSTERED ([numId] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[FormasPago](
 [bolNoGenVto] bit DEFAULT 0,
 [imgImpresionRec] image,
 [num1erVto] nvarchar(255),
-[numCdFormaPago] int DEFAULT 0,
+[numCdFormaPago] int NOT NULL,
 [numIdVencimiento] int DEFAULT 0,
 [numInterVtos] float DEFAULT 0,
 [numMaxGC] float DEFAULT 0,
@@ -3775,16 +3834,18 @@ CREATE TABLE [dbo].[FormasPago](
 [numVtos] float DEFAULT 0,
 [strControl] nvarchar(255),
 [strNombre] nvarchar(255),
-[strNotas] nvarchar(max)) ON [PRIMARY]
+[strNotas] nvarchar(max),
+ CONSTRAINT [PK_FormasPago] PRIMARY KEY CLUSTERED ([numCdFormaPago] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[FP_NoAceptadas](
 [numAImporte] float DEFAULT 0,
 [numCdFormaPago] int DEFAULT 0,
 [numCodigo] int DEFAULT 0,
 [numDeImporte] float DEFAULT 0,
-[numId] int DEFAULT 0,
+[numId] int NOT NULL,
 [strNombre] nvarchar(255),
-[strTipo] nvarchar(255)) ON [PRIMARY]
+[strTipo] nvarchar(255),
+ CONSTRAINT [PK_FP_NoAceptadas] PRIMARY KEY CLUSTERED ([numId] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[Giro](
 [bolCobrado] bit DEFAULT 0,
@@ -3797,20 +3858,23 @@ CREATE TABLE [dbo].[GrupoRef](
 [bNoImprimirGrupoFac] bit DEFAULT 0,
 [bNoImprimirGrupoPed] bit DEFAULT 0,
 [bNoImprimirGrupoPre] bit DEFAULT 0,
-[strCdGrupoRef] nvarchar(255),
-[strDescripcion] nvarchar(max)) ON [PRIMARY]
+[strCdGrupoRef] nvarchar(255) NOT NULL,
+[strDescripcion] nvarchar(max),
+ CONSTRAINT [PK_GrupoRef] PRIMARY KEY CLUSTERED ([strCdGrupoRef] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[Grupos](
-[numCdGrupo] int DEFAULT 0,
-[strNombre] nvarchar(255)) ON [PRIMARY]
+[numCdGrupo] int NOT NULL,
+[strNombre] nvarchar(255),
+ CONSTRAINT [PK_Grupos] PRIMARY KEY CLUSTERED ([numCdGrupo] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[GruposCuentas](
 [numCdGrupo] int DEFAULT 0,
 [strNombre] nvarchar(255)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[GruposPagosHR](
-[numCdGrupo] int DEFAULT 0,
-[strDescripcion] nvarchar(50)) ON [PRIMARY]
+[numCdGrupo] int NOT NULL,
+[strDescripcion] nvarchar(50),
+ CONSTRAINT [PK_GruposPagosHR] PRIMARY KEY CLUSTERED ([numCdGrupo] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[HistoRef_temp](
 [Exis] nvarchar(255),
@@ -3828,7 +3892,7 @@ CREATE TABLE [dbo].[HistoRef_temp](
 [strTipoMov] nvarchar(255)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[HojaRutaActuacion](
-[numID] int DEFAULT 0,
+[numID] int NOT NULL,
 [nIdConPreCliente] int DEFAULT 0,
 [strEvento] nvarchar(255),
 [fecFechaActuacion] smalldatetime,
@@ -3862,7 +3926,8 @@ CREATE TABLE [dbo].[HojaRutaActuacion](
 [strEnCasoDuda] nvarchar(50),
 [strObservaciones] nvarchar(500),
 [strOtrasObservaciones] nvarchar(500),
-[strUbicacion] ntext) ON [PRIMARY]
+[strUbicacion] ntext,
+ CONSTRAINT [PK_HojaRutaActuacion] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[HorarioLaboral](
 [numID] int NOT NULL,
@@ -3955,7 +4020,7 @@ CREATE TABLE [dbo].[Inventario](
  CONSTRAINT [PK_Inventario] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[InventarioCodBar](
-[numID] int IDENTITY(1,1) NOT NULL,
+[numID] int NOT NULL,
 [strEan] nvarchar(50),
 [fFechaInventario] smalldatetime,
 [strNotas] nvarchar(255),
@@ -4069,7 +4134,7 @@ CREATE TABLE [dbo].[Lotes](
 [strSubGrupoRef] nvarchar(150)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[Lotes_Eans_Relacion](
-[numID] int IDENTITY(1,1) NOT NULL,
+[numID] int NOT NULL,
 [strLote] nvarchar(50),
 [strDescriLote] nvarchar(255),
 [strReferencia] nvarchar(50),
@@ -4090,7 +4155,7 @@ CREATE TABLE [dbo].[Marcas](
  CONSTRAINT [PK_Marcas] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[MaterialPedido_tmp](
-[numID] int IDENTITY(1,1) NOT NULL,
+[numID] int NOT NULL,
 [nIdUsuario] int DEFAULT 0,
 [strReferencia] nvarchar(50),
 [strDescripcion] nvarchar(255),
@@ -4164,7 +4229,7 @@ CREATE TABLE [dbo].[MaterialPedido_tmp](
  CONSTRAINT [PK_MaterialPedido_tmp] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[MaterialPedidoDocs_tmp](
-[numID] int IDENTITY(1,1) NOT NULL,
+[numID] int NOT NULL,
 [nIdUsuario] int DEFAULT 0,
 [strReferencia] nvarchar(50),
 [strIdDia] nvarchar(10),
@@ -4454,11 +4519,12 @@ CREATE TABLE [dbo].[OrdenReparacion](
  CONSTRAINT [PK_OrdenReparacion] PRIMARY KEY CLUSTERED ([strNumOrden] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[Paquetes_Cab](
-[numCdPaquete] int DEFAULT 0,
-[strDescripcion] nvarchar(150)) ON [PRIMARY]
+[numCdPaquete] int NOT NULL,
+[strDescripcion] nvarchar(150),
+ CONSTRAINT [PK_Paquetes_Cab] PRIMARY KEY CLUSTERED ([numCdPaquete] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[Paquetes_Contenido](
-[numId] int IDENTITY(1,1) NOT NULL,
+[numId] int NOT NULL,
 [numCdPaquete] int DEFAULT 0,
 [numCdGrupoPaquete] int DEFAULT 0,
 [strRefCod] nvarchar(50),
@@ -4471,13 +4537,15 @@ CREATE TABLE [dbo].[Paquetes_Contenido](
  CONSTRAINT [PK_Paquetes_Contenido] PRIMARY KEY CLUSTERED ([numId] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[Paquetes_Grupos](
-[numCdGrupoPaquete] int DEFAULT 0,
+[numCdGrupoPaquete] int NOT NULL,
 [strDescripcion] nvarchar(150),
-[sTipo] nvarchar(50)) ON [PRIMARY]
+[sTipo] nvarchar(50),
+ CONSTRAINT [PK_Paquetes_Grupos] PRIMARY KEY CLUSTERED ([numCdGrupoPaquete] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[PartEstad](
-[strCdPartEstad] nvarchar(255),
-[strDescripcion] nvarchar(max)) ON [PRIMARY]
+[strCdPartEstad] nvarchar(255) NOT NULL,
+[strDescripcion] nvarchar(max),
+ CONSTRAINT [PK_PartEstad] PRIMARY KEY CLUSTERED ([strCdPartEstad] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[PartEstad_Docu](
 [Importe] nvarchar(255),
@@ -4491,8 +4559,12 @@ CREATE TABLE [dbo].[PartEstad_Docu](
 [Volumen] nvarchar(255)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[PartEstad_Total](
+[Pallets] float DEFAULT 0,
+[Peso] float DEFAULT 0,
 [sTipoDoc] nvarchar(255),
-[strNumDocumento] nvarchar(255)) ON [PRIMARY]
+[strNumDocumento] nvarchar(255),
+[Vatios] float DEFAULT 0,
+[Volumen] float DEFAULT 0) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[PedClientes](
 [bDtoPorImp] bit DEFAULT 0,
@@ -4896,7 +4968,7 @@ CREATE TABLE [dbo].[Proveedores](
 [strWeb] nvarchar(255)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[Proveedores_Ref](
-[numID] int IDENTITY(1,1) NOT NULL,
+[numID] int NOT NULL,
 [strReferenciaVin] nvarchar(50),
 [strRefProve] nvarchar(50),
 [strDescripcion] nvarchar(255),
@@ -5050,11 +5122,12 @@ CREATE TABLE [dbo].[Revisiones](
  CONSTRAINT [PK_Revisiones] PRIMARY KEY CLUSTERED ([numId] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[Rutas](
-[numCdRuta] int DEFAULT 0,
-[strNombre] nvarchar(255)) ON [PRIMARY]
+[numCdRuta] int NOT NULL,
+[strNombre] nvarchar(255),
+ CONSTRAINT [PK_Rutas] PRIMARY KEY CLUSTERED ([numCdRuta] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[SaldoClientes](
-[numId] int IDENTITY(1,1) NOT NULL,
+[numId] int NOT NULL,
 [fecFecha] smalldatetime,
 [numImporte] real DEFAULT 0,
 [strFactura] nvarchar(50),
@@ -5063,7 +5136,7 @@ CREATE TABLE [dbo].[SaldoClientes](
  CONSTRAINT [PK_SaldoClientes] PRIMARY KEY CLUSTERED ([numId] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[SaldoProveedores](
-[numId] int IDENTITY(1,1) NOT NULL,
+[numId] int NOT NULL,
 [fecFecha] smalldatetime,
 [numImporte] real DEFAULT 0,
 [strFactura] nvarchar(50),
@@ -5102,7 +5175,7 @@ CREATE TABLE [dbo].[SAT_Clientes](
  CONSTRAINT [PK_SAT_Clientes] PRIMARY KEY CLUSTERED ([strNumOrdenCli] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[SAT_Clientes_MatUtil](
-[numId] real DEFAULT 0,
+[numId] real NOT NULL,
 [strNumOrdenCli] nvarchar(12),
 [numCdAlmacen] int DEFAULT 0,
 [strReferencia] nvarchar(50),
@@ -5111,7 +5184,8 @@ CREATE TABLE [dbo].[SAT_Clientes_MatUtil](
 [numCantidad] real DEFAULT 0,
 [fecFechaEnt] smalldatetime,
 [memNotasEnt] ntext,
-[strNumSeries] nvarchar(500)) ON [PRIMARY]
+[strNumSeries] nvarchar(500),
+ CONSTRAINT [PK_SAT_Clientes_MatUtil] PRIMARY KEY CLUSTERED ([numId] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[SeriesCli](
 [sIdSerie] nvarchar(1) NOT NULL,
@@ -5226,17 +5300,20 @@ CREATE TABLE [dbo].[SituacionEmp](
 [numOctubre] float DEFAULT 0,
 [numSeptiembre] float DEFAULT 0,
 [numYear] int DEFAULT 0,
+[strCuenta] nvarchar(255),
 [strSerieExcluida] nvarchar(255),
-[strTipo] nvarchar(255)) ON [PRIMARY]
+[strTipo] nvarchar(255),
+[strTitulo] nvarchar(255)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[SubCuentas](
 [bolControlGastos] bit DEFAULT 0,
 [bolNoEditar] bit DEFAULT 0,
 [numCdGrupo] int DEFAULT 0,
-[strCodigo] nvarchar(255),
+[strCodigo] nvarchar(255) NOT NULL,
 [strDescriGrupo] nvarchar(255),
 [strEpigrafe] nvarchar(255),
-[strTitulo] nvarchar(255)) ON [PRIMARY]
+[strTitulo] nvarchar(255),
+ CONSTRAINT [PK_SubCuentas] PRIMARY KEY CLUSTERED ([strCodigo] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[SubFamilias](
 [bolNoDtoPP] bit DEFAULT 0,
@@ -5248,9 +5325,10 @@ CREATE TABLE [dbo].[SubFamilias](
 [numDtoCompras] float DEFAULT 0,
 [numDtoVentas] float DEFAULT 0,
 [sTamaño] nvarchar(12),
-[strCdSubFamilia] nvarchar(255),
+[strCdSubFamilia] nvarchar(255) NOT NULL,
 [strDescripcion] nvarchar(max),
-[strIdCarpetaDrive] nvarchar(50)) ON [PRIMARY]
+[strIdCarpetaDrive] nvarchar(50),
+ CONSTRAINT [PK_SubFamilias] PRIMARY KEY CLUSTERED ([strCdSubFamilia] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[SubGrupoRef](
 [bNoImprimirSubGrupoAlb] bit DEFAULT 0,
@@ -5259,8 +5337,9 @@ CREATE TABLE [dbo].[SubGrupoRef](
 [bNoImprimirSubGrupoPre] bit DEFAULT 0,
 [bolSelected] bit DEFAULT 0,
 [imgNoDisponibles] image,
-[strCdSubGrupoRef] nvarchar(255),
-[strDescripcion] nvarchar(max)) ON [PRIMARY]
+[strCdSubGrupoRef] nvarchar(255) NOT NULL,
+[strDescripcion] nvarchar(max),
+ CONSTRAINT [PK_SubGrupoRef] PRIMARY KEY CLUSTERED ([strCdSubGrupoRef] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[TareasUsuarios](
 [numID] int NOT NULL,
@@ -5276,16 +5355,18 @@ CREATE TABLE [dbo].[TareasUsuarios](
  CONSTRAINT [PK_TareasUsuarios] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[Tecnicos](
-[numCdTecnico] int DEFAULT 0,
+[numCdTecnico] int NOT NULL,
 [numPrecio] money DEFAULT 0,
-[strDescripcion] nvarchar(max)) ON [PRIMARY]
+[strDescripcion] nvarchar(max),
+ CONSTRAINT [PK_Tecnicos] PRIMARY KEY CLUSTERED ([numCdTecnico] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[TiposCliPro](
-[numCdTipoCliPro] int DEFAULT 0,
-[strNombre] nvarchar(255)) ON [PRIMARY]
+[numCdTipoCliPro] int NOT NULL,
+[strNombre] nvarchar(255),
+ CONSTRAINT [PK_TiposCliPro] PRIMARY KEY CLUSTERED ([numCdTipoCliPro] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[TiposIva](
-[numCodigo] int DEFAULT 0,
+[numCodigo] int NOT NULL,
 [numTpcIva] float DEFAULT 0,
 [numTpcRe] float DEFAULT 0,
 [strCtaCompras] nvarchar(255),
@@ -5296,7 +5377,8 @@ CREATE TABLE [dbo].[TiposIva](
 [strCtaReCompras] nvarchar(255),
 [strCtaReVentas] nvarchar(255),
 [strCtaVentas] nvarchar(255),
-[strDescripcion] nvarchar(max)) ON [PRIMARY]
+[strDescripcion] nvarchar(max),
+ CONSTRAINT [PK_TiposIva] PRIMARY KEY CLUSTERED ([numCodigo] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[TiposServicios](
 [numCodigo] int DEFAULT 0,
@@ -5342,8 +5424,9 @@ CREATE TABLE [dbo].[Traspasos_Lineas](
  CONSTRAINT [PK_Traspasos_Lineas] PRIMARY KEY CLUSTERED ([nIdConTraspaso] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[UndMedida](
-[numCodigo] int DEFAULT 0,
-[strNombre] nvarchar(255)) ON [PRIMARY]
+[numCodigo] int NOT NULL,
+[strNombre] nvarchar(255),
+ CONSTRAINT [PK_UndMedida] PRIMARY KEY CLUSTERED ([numCodigo] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[ValoresPorDefecto](
 [Id] int IDENTITY(1,1) NOT NULL,
@@ -5420,7 +5503,25 @@ CREATE TABLE [dbo].[VehiculosDocu](
  CONSTRAINT [PK_VehiculosDocu] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[Ventas_Clientes](
-[numCdCliente] int DEFAULT 0) ON [PRIMARY]
+[bolAlbaran] bit DEFAULT 0,
+[nAbril] float DEFAULT 0,
+[nAgosto] float DEFAULT 0,
+[nDiciembre] float DEFAULT 0,
+[nEnero] float DEFAULT 0,
+[nFebrero] float DEFAULT 0,
+[nJulio] float DEFAULT 0,
+[nJunio] float DEFAULT 0,
+[nMarzo] float DEFAULT 0,
+[nMayo] float DEFAULT 0,
+[nNoviembre] float DEFAULT 0,
+[nOctubre] float DEFAULT 0,
+[nSeptiembre] float DEFAULT 0,
+[nTotal] float DEFAULT 0,
+[numAño] int DEFAULT 0,
+[numCdCliente] int DEFAULT 0,
+[strNombre] nvarchar(255),
+[strPoblacion] nvarchar(255),
+[strProvincia] nvarchar(255)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[Ventas_Clientes_Nuevos](
 [numCdCliente] int DEFAULT 0,
@@ -5555,12 +5656,21 @@ CREATE TABLE [dbo].[XSubCta](
 [TITULO] nvarchar(255)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[Zonas](
-[numCdZona] int DEFAULT 0,
-[strNombre] nvarchar(255)) ON [PRIMARY]
+[numCdZona] int NOT NULL,
+[strNombre] nvarchar(255),
+ CONSTRAINT [PK_Zonas] PRIMARY KEY CLUSTERED ([numCdZona] ASC)) ON [PRIMARY]
 GO
 INSERT INTO ConfiguracionGeneral (Id, strVersionBD, sNombreEmpresa, nDecimalPre, nDecimalImp, nDecimalCant, nDecimalPorcent, numDigitosConta) VALUES (1, '0.2.2.5', 'RendaLin', 2, 2, 2, 2, 8)
 GO
 INSERT INTO Almacenes (numCdAlmacen, strNomAlmacen) VALUES (1, 'Almacén 1')
 GO
 INSERT INTO ConfiguracionUsuarios (numIdUsuario, strUsuario, strDepartamento, strCategoria, strClave, numAlmaPredetV, bMostrarSTGrid, bOCIgualarAlPedido, sOrdenDocuRejilla, numCdCaja, sRutaPDF, sOrdenDetailDoc, strFuenteRejilla, numFuenteSizeRejilla, sSkinGPM, strOrdenador, bolConectado, bolTabFicheros, bolTabAlmacen, bolTabFacturacion, bolTabContabilidad, bolTabEstadisticas, bolTabUtilidades, bolTabHerramientas, bolTabCalendarios, bolTabGPS, bolTabCRM, bolTabInformes, sCuentaEmailUsuario, sSMTP, nPuerto, bSSL, sCuentaEmailUsuarioGM, sSMTPGM, nPuertoGM, bSSLGM) VALUES (1, 'Administrador', '', 'ADMINISTRADOR', '1', 1, 1, 1, 'Número Documento', 1, 'C:\Temp', 'Renumeración', 'Segoe UI', 9, 'Calmness', '', 0, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 'administrador@rendalin.local', '127.0.0.1', 2525, 0, 'administrador@rendalin.local', '127.0.0.1', 2525, 0)
+GO
+INSERT INTO Busquedas (numID, sTabla, sCaption, sCampo, sContiene, bActivo) VALUES (1,'Articulos','Referencia','strReferencia',0,1)
+GO
+INSERT INTO Busquedas (numID, sTabla, sCaption, sCampo, sContiene, bActivo) VALUES (2,'Articulos','Referencia Proveedor','strRefProve',0,1)
+GO
+INSERT INTO Busquedas (numID, sTabla, sCaption, sCampo, sContiene, bActivo) VALUES (3,'Articulos','Código Barras','strEan',0,1)
+GO
+INSERT INTO Busquedas (numID, sTabla, sCaption, sCampo, sContiene, bActivo) VALUES (4,'Articulos','Descripción','strDescripcion',1,1)
 GO
