@@ -140,7 +140,7 @@ Public Class TrabajosAlmacenTests
         p.Sql("INSERT INTO Almacen1 (IdArticulo, numIdAlmacen, numStock) VALUES ('R9705', 1, 2)")
         p.Sql("INSERT INTO Almacen1 (IdArticulo, numIdAlmacen, numStock) VALUES ('R9706', 1, 3)")
         p.Sql("INSERT INTO ConPedClientes (nIdConPedCliente, strNumPedido, strReferencia, numCantidad) VALUES (9705, 'P9705', 'R9705', 1)")
-        p.Sql("INSERT INTO Articulos_Ean (strReferencia, strEan) VALUES ('R9705', '9705000000001')")
+        p.Sql("INSERT INTO Articulos_Ean (numID, strReferencia, strEan) VALUES (9705, 'R9705', '9705000000001')")
         p.Mensajes.Clear()
         p.Cuando(Function(f)
                      If f.Name <> "frmFusionarRef" Then Return False
@@ -169,7 +169,7 @@ Public Class TrabajosAlmacenTests
     <Fact>
     Public Sub EliminaReferenciaYProveedorSinMovimientos()
         p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES ('R9707', 'Sin uso 9707')")
-        p.Sql("INSERT INTO Articulos_Ean (strReferencia, strEan) VALUES ('R9707', '9707000000001')")
+        p.Sql("INSERT INTO Articulos_Ean (numID, strReferencia, strEan) VALUES (9707, 'R9707', '9707000000001')")
         p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES ('R9708', 'En uso 9708')")
         p.Sql("INSERT INTO ConAlbClientes (nIdConAlbCliente, strNumAlbaran, strReferencia, numCantidad) VALUES (9708, 'A9708', 'R9708', 1)")
         p.Sql("INSERT INTO Proveedores (numCdProveedor, strNombre) VALUES (9707, 'Sin uso 9707')")
@@ -272,7 +272,7 @@ Public Class TrabajosAlmacenTests
     ' Check list of a CRM event: its incidences (as the check list writes them) are listed.
     <Fact>
     Public Sub LasIncidenciasDelCheckListSeListan()
-        p.Sql("INSERT INTO CRM_CheckList_Incid (numIdEvento, nIdCheckList, sDescripcionCL, bEstado, fFecha, Hora, Usuario) VALUES (9711, 1, 'Montaje 9711', 1, @p0, @p1, 'Administrador')",
+        p.Sql("INSERT INTO CRM_CheckList_Incid (numID, numIdEvento, nIdCheckList, sDescripcionCL, bEstado, fFecha, Hora, Usuario) VALUES (9711, 9711, 1, 'Montaje 9711', 1, @p0, @p1, 'Administrador')",
             Format(Now, "dd/MM/yyyy"), Format(Now, "HH:mm:ss"))
         Dim lista As List(Of String) = Nothing
         p.Cuando(Function(f)
@@ -303,8 +303,8 @@ Public Class TrabajosAlmacenTests
         For Each r In {({"R9712", "0"}), ({"R9713", "1"}), ({"R9714", "0"})}
             p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion, bolConfirCantLaser) VALUES (@p0, 'Artículo ' + @p0, @p1)", r(0), r(1))
         Next
-        p.Sql("INSERT INTO Articulos_Ean (strReferencia, strEan, numCdAlmacen) VALUES ('R9712', '9712000000001', 1)")
-        p.Sql("INSERT INTO Articulos_Ean (strReferencia, strEan, numCdAlmacen) VALUES ('R9714', '9714000000001', 1)")
+        p.Sql("INSERT INTO Articulos_Ean (numID, strReferencia, strEan, numCdAlmacen) VALUES (9712, 'R9712', '9712000000001', 1)")
+        p.Sql("INSERT INTO Articulos_Ean (numID, strReferencia, strEan, numCdAlmacen) VALUES (9714, 'R9714', '9714000000001', 1)")
         p.Sql("INSERT INTO PedClientes (strNumPedido, fecFecha, numCdCliente, strNomCliente, strOrdenCarga) VALUES ('A2026009712', @p0, 1, 'Cliente 9712', 'Independiente')", Today)
         p.Sql("INSERT INTO ConPedClientes (nIdConPedCliente, strNumPedido, strReferencia, strDescripcion, numCdAlmacen, numCantidad) VALUES (9712, 'A2026009712', 'R9712', 'Artículo R9712', 1, 2)")
         p.Sql("INSERT INTO ConPedClientes (nIdConPedCliente, strNumPedido, strReferencia, strDescripcion, numCdAlmacen, numCantidad) VALUES (9713, 'A2026009712', 'R9713', 'Artículo R9713', 1, 3)")

@@ -78,7 +78,7 @@ Public Class TrabajosDocumentosTests
         p.Sql("INSERT INTO Clientes (numCdCliente, strNombre, numCdFormaPago) VALUES (9630, 'Cliente 9630', 9630)")
         p.Sql("INSERT INTO FormasPago (numCdFormaPago, strNombre, numVtos, num1erVto) VALUES (9630, 'CONTADO 9630', 1, '0')")
         p.Sql("INSERT INTO TiposIva (numCodigo, numTpcIva) VALUES (9630, 21); INSERT INTO Articulos (strReferencia, strDescripcion, numCdTipoIva) VALUES ('REF9630', 'Mantenimiento', 9630)")
-        p.Sql("INSERT INTO ClientesArticulos (numCdCliente, numCdAlmacen, strReferencia, strDescripcion, numPrecio) VALUES (9630, 1, 'REF9630', 'Mantenimiento', 50)")
+        p.Sql("INSERT INTO ClientesArticulos (numID, numCdCliente, numCdAlmacen, strReferencia, strDescripcion, numPrecio) VALUES (9630, 9630, 1, 'REF9630', 'Mantenimiento', 50)")
         p.EnVentana(Of frmFacturasAuto)("btnFactuArtiClientes",
             Sub(f)
                 Programa.Clic(f, "btnCargar", False)
