@@ -1,7 +1,7 @@
 Imports DevExpress.XtraGrid.Views.Grid
 
-' Selección de filas con casillas en una rejilla. Si los datos tienen el campo bolSelected, la casilla
-' de cada fila y su valor van a la par (los formularios leen bolSelected y SelectedRowsCount).
+' Selección de filas con casillas en una rejilla. La casilla de cada fila y su campo bolSelected van a la
+' par (los formularios leen bolSelected y SelectedRowsCount); si los datos no lo tienen, se les añade.
 Public Class GridCheckMarksSelection
 
     Private Const sCampo As String = "bolSelected"
@@ -12,11 +12,38 @@ Public Class GridCheckMarksSelection
         vista = view
         view.OptionsSelection.MultiSelect = True
         view.OptionsSelection.MultiSelectMode = GridMultiSelectMode.CheckBoxRowSelect
+        AñadirCampo()
         bSincronizando = True
         For h As Integer = 0 To view.RowCount - 1
             If Marcada(h) Then view.SelectRow(h)
         Next
         bSincronizando = False
+    End Sub
+
+    ' Da a la tabla de datos un bolSelected Boolean (sin marcar) y a la vista su columna de casillas.
+    Private Sub AñadirCampo()
+        Dim dt As DataTable = TryCast(vista.DataSource, DataTable)
+        If dt Is Nothing AndAlso TypeOf vista.DataSource Is DataView Then dt = CType(vista.DataSource, DataView).Table
+        If dt Is Nothing AndAlso vista.RowCount > 0 AndAlso vista.GetDataRow(0) IsNot Nothing Then dt = vista.GetDataRow(0).Table
+        If dt Is Nothing Then Exit Sub
+        If Not dt.Columns.Contains(sCampo) Then
+            dt.Columns.Add(sCampo, GetType(Boolean)).DefaultValue = False
+            For Each r As DataRow In dt.Rows
+                Dim bSinCambios As Boolean = r.RowState = DataRowState.Unchanged
+                r(sCampo) = False
+                If bSinCambios Then r.AcceptChanges()
+            Next
+        End If
+        If Not TieneCampo() Then
+            Dim col = vista.Columns.AddField(sCampo)
+            col.Caption = " "
+            col.Width = 30
+            col.VisibleIndex = 0
+        End If
+    End Sub
+
+    Private Sub vista_DataSourceChanged(ByVal sender As Object, ByVal e As EventArgs) Handles vista.DataSourceChanged
+        AñadirCampo()
     End Sub
 
     Private Function TieneCampo() As Boolean

@@ -559,9 +559,15 @@ Namespace DevExpress.XtraEditors
             Dim c As New ComboBox With {.FlatStyle = FlatStyle.Flat, .AutoCompleteMode = AutoCompleteMode.SuggestAppend, .AutoCompleteSource = AutoCompleteSource.ListItems}
             AddHandler c.SelectionChangeCommitted, Sub() If Not Cargando Then FijarValor(ValorDeFila(Combo.SelectedIndex), False)
             AddHandler c.DropDown, Sub() If Not bAbierto Then ShowPopup()
-            AddHandler c.DropDownClosed, Sub() AlCerrarse(If(Combo.SelectedIndex >= 0, ValorDeFila(Combo.SelectedIndex), oValor), Combo.SelectedIndex >= 0)
+            AddHandler c.DropDownClosed, Sub() AlCerrarLista()
             Return c
         End Function
+        ' La fila elegida pasa a ser la enfocada de la lista (la vista del desplegable la lee al cerrarse)
+        Private Sub AlCerrarLista()
+            If Not bAbierto Then Return
+            If Combo.SelectedIndex >= 0 AndAlso Combo.SelectedIndex < Properties.Lista.Count Then Properties.Lista.Position = Combo.SelectedIndex
+            AlCerrarse(If(Combo.SelectedIndex >= 0, ValorDeFila(Combo.SelectedIndex), oValor), Combo.SelectedIndex >= 0)
+        End Sub
         Protected ReadOnly Property Combo As ComboBox
             Get
                 Return CType(Editor, ComboBox)
@@ -589,7 +595,8 @@ Namespace DevExpress.XtraEditors
         Protected Overrides Sub MostrarValor()
             Dim i = Properties.IndiceDeValor(oValor)
             If Combo.DataSource IsNot Nothing AndAlso i < Combo.Items.Count Then Combo.SelectedIndex = i
-            If i < 0 Then Combo.Text = If(oValor Is Nothing OrElse IsDBNull(oValor), Properties.NullText, Convert.ToString(oValor))
+            ' Un valor que no está en la lista (los diseños ponen " " por "nada elegido") muestra NullText
+            If i < 0 Then Combo.Text = Properties.NullText
         End Sub
         Protected Overrides Sub OnTextoEditor()
             OnTextChanged(EventArgs.Empty)
@@ -609,6 +616,7 @@ Namespace DevExpress.XtraEditors
         End Sub
         Protected Overrides Sub CerrarLista()
             Combo.DroppedDown = False
+            AlCerrarLista()
         End Sub
     End Class
 
@@ -732,6 +740,7 @@ Namespace DevExpress.XtraEditors
                 Dim n = i
                 Dim rb As New RadioButton With {.Text = Properties.Items(i).Description, .AutoSize = True, .Enabled = Properties.Items(i).Enabled AndAlso Not Properties.ReadOnly}
                 AddHandler rb.CheckedChanged, Sub() If rb.Checked AndAlso Not Cargando Then SelectedIndex = n
+                AddHandler rb.Click, Sub() OnClick(EventArgs.Empty)
                 Editor.Controls.Add(rb)
             Next
             Cargando = False
@@ -749,12 +758,25 @@ Namespace DevExpress.XtraEditors
             MyBase.OnEditValueChanged()
             RaiseEvent SelectedIndexChanged(Me, EventArgs.Empty)
         End Sub
+        ' El índice elegido se guarda aparte del valor (los elementos pueden tener todos Value = Nothing);
+        ' vale mientras EditValue siga siendo el valor de ese elemento.
+        Private nElegido As Integer = -1, oValorElegido As Object, bElegido As Boolean
         Public Property SelectedIndex As Integer
             Get
+                If bElegido AndAlso Object.Equals(oValor, oValorElegido) AndAlso nElegido < Properties.Items.Count Then Return nElegido
                 Return Properties.Items.GetItemIndexByValue(oValor)
             End Get
             Set(value As Integer)
-                EditValue = If(value >= 0 AndAlso value < Properties.Items.Count, Properties.Items(value).Value, Nothing)
+                Dim n = If(value >= 0 AndAlso value < Properties.Items.Count, value, -1)
+                Dim bCambia = (n <> SelectedIndex)
+                nElegido = n : bElegido = True
+                oValorElegido = If(n >= 0, Properties.Items(n).Value, Nothing)
+                If Not Object.Equals(oValorElegido, oValor) Then
+                    EditValue = oValorElegido
+                ElseIf bCambia Then
+                    MostrarValorCargando()
+                    RaiseEvent SelectedIndexChanged(Me, EventArgs.Empty)
+                End If
             End Set
         End Property
         Public Overrides Property Text As String

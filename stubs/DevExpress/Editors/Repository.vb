@@ -303,7 +303,7 @@ Namespace DevExpress.XtraEditors.Repository
         End Function
         Public Overrides Function GetDisplayText(ByVal valor As Object) As String
             Dim fila = GetRowByKeyValue(valor)
-            Return If(fila Is Nothing, MyBase.GetDisplayText(valor), Convert.ToString(LeerCampo(fila, DisplayMember)))
+            Return If(fila Is Nothing, NullText, Convert.ToString(LeerCampo(fila, DisplayMember)))
         End Function
     End Class
 

@@ -200,6 +200,7 @@ Namespace DevExpress.XtraGrid.Columns
         Public Function AddField(ByVal campo As String) As GridColumn
             Dim c = Add()
             c.FieldName = campo
+            c.Name = "col" & campo
             Return c
         End Function
         Public Function AddVisible(ByVal campo As String, Optional ByVal caption As String = Nothing) As GridColumn

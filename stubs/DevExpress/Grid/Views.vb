@@ -470,8 +470,17 @@ Namespace DevExpress.XtraGrid.Views.Base
             If GridControl IsNot Nothing Then GridControl.Tabla.CancelEdit()
         End Sub
 
-        ' Selección
+        ' Selección. Con casillas (CheckBoxRowSelect) son las filas marcadas, aparte de la enfocada.
+        Private ReadOnly lstMarcadas As New HashSet(Of Object)
+        Private Function ConCasillas() As Boolean
+            Return OptionsSelection.MultiSelect AndAlso OptionsSelection.MultiSelectMode = Grid.GridMultiSelectMode.CheckBoxRowSelect
+        End Function
+        Private Sub Marcar(ByVal h As Integer, ByVal bMarcar As Boolean)
+            If Not IsValidRowHandle(h) Then Return
+            If bMarcar Then lstMarcadas.Add(ClaveFila(GetRow(h))) Else lstMarcadas.Remove(ClaveFila(GetRow(h)))
+        End Sub
         Public Function GetSelectedRows() As Integer()
+            If ConCasillas() Then Return Enumerable.Range(0, bs.Count).Where(Function(h) lstMarcadas.Contains(ClaveFila(bs(h)))).ToArray()
             Dim l As New List(Of Integer)
             If GridControl IsNot Nothing AndAlso GridControl.MainView Is Me Then
                 For Each c As DataGridViewCell In GridControl.Tabla.SelectedCells
@@ -491,18 +500,26 @@ Namespace DevExpress.XtraGrid.Views.Base
             End Get
         End Property
         Public Sub SelectRow(ByVal h As Integer)
+            If ConCasillas() Then Marcar(h, True) : RaiseEvent SelectionChanged(Me, EventArgs.Empty) : Return
             If GridControl IsNot Nothing AndAlso IsValidRowHandle(h) AndAlso h < GridControl.Tabla.Rows.Count Then GridControl.Tabla.Rows(h).Selected = True
             RaiseEvent SelectionChanged(Me, EventArgs.Empty)
         End Sub
         Public Sub UnselectRow(ByVal h As Integer)
+            If ConCasillas() Then Marcar(h, False) : RaiseEvent SelectionChanged(Me, EventArgs.Empty) : Return
             If GridControl IsNot Nothing AndAlso IsValidRowHandle(h) AndAlso h < GridControl.Tabla.Rows.Count Then GridControl.Tabla.Rows(h).Selected = False
             RaiseEvent SelectionChanged(Me, EventArgs.Empty)
         End Sub
         Public Sub ClearSelection()
+            lstMarcadas.Clear()
             If GridControl IsNot Nothing Then GridControl.Tabla.ClearSelection()
             RaiseEvent SelectionChanged(Me, EventArgs.Empty)
         End Sub
         Public Sub SelectAll()
+            If ConCasillas() Then
+                For h = 0 To bs.Count - 1
+                    Marcar(h, True)
+                Next
+            End If
             If GridControl IsNot Nothing Then GridControl.Tabla.SelectAll()
             RaiseEvent SelectionChanged(Me, EventArgs.Empty)
         End Sub
