@@ -897,6 +897,26 @@ Namespace DevExpress.XtraEditors
     Partial Public Class CheckedListBoxControl
         Inherits CheckedListBox
         Implements ISupportInitialize
+        Private eBorde As BorderStyles
+        ' Los elementos llevan su Value y su CheckState
+        Public Shadows ReadOnly Property Items As CheckedListBoxItemCollection
+        Public Sub New()
+            Items = New CheckedListBoxItemCollection(Me)
+        End Sub
+        Friend ReadOnly Property ItemsBase As ObjectCollection
+            Get
+                Return MyBase.Items
+            End Get
+        End Property
+        Public Shadows Property BorderStyle As BorderStyles
+            Get
+                Return eBorde
+            End Get
+            Set(value As BorderStyles)
+                eBorde = value
+                MyBase.BorderStyle = If(value = BorderStyles.NoBorder, Windows.Forms.BorderStyle.None, Windows.Forms.BorderStyle.FixedSingle)
+            End Set
+        End Property
         Public ReadOnly Property Appearance As New AppearanceObject
         Public Property HotTrackItems As Boolean
         Public Property HotTrackSelectMode As HotTrackSelectMode
@@ -910,6 +930,49 @@ Namespace DevExpress.XtraEditors
         Public Sub EndInit() Implements ISupportInitialize.EndInit
             Appearance.AplicarA(Me)
         End Sub
+    End Class
+
+    Public Class CheckedListBoxItemCollection
+        Private ReadOnly lista As CheckedListBoxControl
+        Public Sub New(ByVal l As CheckedListBoxControl)
+            lista = l
+        End Sub
+        Default Public ReadOnly Property Item(ByVal i As Integer) As CheckedListBoxItem
+            Get
+                Return CType(lista.ItemsBase(i), CheckedListBoxItem)
+            End Get
+        End Property
+        Public ReadOnly Property Count As Integer
+            Get
+                Return lista.ItemsBase.Count
+            End Get
+        End Property
+        Public Function Add(ByVal valor As Object) As Integer
+            Return lista.ItemsBase.Add(New CheckedListBoxItem(valor) With {.Lista = lista})
+        End Function
+        Public Sub Clear()
+            lista.ItemsBase.Clear()
+        End Sub
+    End Class
+
+    Public Class CheckedListBoxItem
+        Public Property Value As Object
+        Public Property Description As String
+        Friend Property Lista As CheckedListBoxControl
+        Public Sub New(ByVal valor As Object)
+            Value = valor
+        End Sub
+        Public Property CheckState As CheckState
+            Get
+                Return lista.GetItemCheckState(Lista.ItemsBase.IndexOf(Me))
+            End Get
+            Set(value As CheckState)
+                Lista.SetItemCheckState(Lista.ItemsBase.IndexOf(Me), value)
+            End Set
+        End Property
+        Public Overrides Function ToString() As String
+            Return If(String.IsNullOrEmpty(Description), Convert.ToString(Value), Description)
+        End Function
     End Class
 
     Public Class SimpleButtonImageOptions
@@ -963,6 +1026,17 @@ Namespace DevExpress.XtraEditors
     Partial Public Class LabelControl
         Inherits Label
         Implements ISupportInitialize
+        ' Sin borde salvo que se pida uno (Default y NoBorder no lo dibujan)
+        Private eBorde As BorderStyles
+        Public Shadows Property BorderStyle As BorderStyles
+            Get
+                Return eBorde
+            End Get
+            Set(value As BorderStyles)
+                eBorde = value
+                MyBase.BorderStyle = If(value = BorderStyles.Default OrElse value = BorderStyles.NoBorder, Windows.Forms.BorderStyle.None, Windows.Forms.BorderStyle.FixedSingle)
+            End Set
+        End Property
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit

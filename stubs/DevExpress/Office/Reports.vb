@@ -1,5 +1,6 @@
 ' Stand-in for DevExpress (area Office): DevExpress.XtraReports.UI and XtraPrinting.Preview. A report keeps its layout as XML
-' (<XtraReport Name Title><Columna Campo Titulo/>...</XtraReport>) and its DataSource, and prints them as a plain table.
+' (<XtraReport Name Title><Columna Campo Titulo/>...</XtraReport>) and its DataSource, and shows them as a plain table;
+' as no printer is here, Print writes that table to a PDF file.
 Imports System.ComponentModel
 Imports System.Drawing.Printing
 Imports System.IO
@@ -91,9 +92,10 @@ Namespace DevExpress.XtraReports.UI
         Public Sub ShowPreview()
             ShowPreviewDialog()
         End Sub
+        ' Aquí no hay impresora: la impresión se escribe en un PDF de la carpeta Impresiones de los temporales
         Public Sub Print()
             rpt.CreateDocument()
-            rpt.CrearPrintDocument().Print()
+            rpt.ExportToPdf(Path.Combine(Path.GetTempPath(), "Impresiones", If(rpt.Name = "", "Informe", rpt.Name) & "_" & Now.ToString("yyyyMMddHHmmssfff") & ".pdf"))
         End Sub
     End Class
 
