@@ -124,7 +124,8 @@ Public Class clsSlueGrid
     End Sub
 
     Public Sub CargarSubCuentas(ByVal view As GridView, ByVal slue As SearchLookUpEdit)
-        Codigos(view, slue, "SubCuentas", "strCodigo", "strTitulo", "Título")
+        ' Its callers read the account's code as the editor's text
+        Llenar(view, slue, "SELECT strCodigo, strTitulo FROM SubCuentas ORDER BY strCodigo", "strCodigo", "strCodigo", "strCodigo:Código:70;strTitulo:Título:250")
     End Sub
 
     Public Sub CargarRevisiones(ByVal view As GridView, ByVal slue As SearchLookUpEdit)

@@ -46,6 +46,11 @@ Public Class Programa
                               Dim t As New System.Windows.Forms.Timer With {.Interval = 100}
                               AddHandler t.Tick, AddressOf Revisar
                               t.Start()
+                              ' Message boxes have a timer of their own: Mono fires no timer again while its Tick runs, so a
+                              ' box that a step opens is answered by this one.
+                              Dim tm As New System.Windows.Forms.Timer With {.Interval = 100}
+                              AddHandler tm.Tick, AddressOf Responder
+                              tm.Start()
                               listo.Set()
                               Application.Run()
                           End Sub) With {.IsBackground = True}
@@ -105,15 +110,21 @@ Public Class Programa
         End SyncLock
     End Function
 
-    Private Sub Revisar(sender As Object, e As EventArgs)
+    Private Sub Responder(sender As Object, e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If Not f.Visible Then Continue For
-            If f.GetType().Name.Contains("MessageBox") Then
+            If f.Visible AndAlso f.GetType().Name.Contains("MessageBox") AndAlso f.DialogResult = DialogResult.None Then
                 Dim campo As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                 Mensajes.Add(If(campo IsNot Nothing, CStr(campo.GetValue(f)), f.Text))
                 f.DialogResult = Respuesta
                 Exit Sub
             End If
+        Next
+    End Sub
+
+    Private Sub Revisar(sender As Object, e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If Not f.Visible Then Continue For
+            If f.GetType().Name.Contains("MessageBox") Then Exit Sub
             SyncLock pasos
                 Try
                     If pasos.Count > 0 AndAlso pasos.Peek()(f) Then pasos.Dequeue() : Exit Sub

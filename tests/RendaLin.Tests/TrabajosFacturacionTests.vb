@@ -37,6 +37,8 @@ Public Class TrabajosFacturacionTests
     ' Two balanced lines typed in the manual entry window and validated land in the journal (XDiario).
     <Fact>
     Public Sub UnAsientoManualCuadradoPasaAlDiario()
+        p.Sql("INSERT INTO SubCuentas (strCodigo, strTitulo) SELECT '57000000', 'Caja' WHERE NOT EXISTS (SELECT 1 FROM SubCuentas WHERE strCodigo='57000000')")
+        p.Sql("INSERT INTO SubCuentas (strCodigo, strTitulo) SELECT '70000000', 'Ventas' WHERE NOT EXISTS (SELECT 1 FROM SubCuentas WHERE strCodigo='70000000')")
         p.Cuando(Function(f)
                      If f.GetType().Name <> "frmAsientosManual" Then Return False
                      Dim c = Function(s As String) Programa.Buscar(Of Control)(f, s)

@@ -5674,3 +5674,23 @@ INSERT INTO Busquedas (numID, sTabla, sCaption, sCampo, sContiene, bActivo) VALU
 GO
 INSERT INTO Busquedas (numID, sTabla, sCaption, sCampo, sContiene, bActivo) VALUES (4,'Articulos','Descripción','strDescripcion',1,1)
 GO
+INSERT INTO SeriesCli (sIdSerie,strDescripcion) VALUES ('A','Serie de Ventas')
+GO
+INSERT INTO SeriesCli (sIdSerie,strDescripcion) VALUES ('B','Serie de Ventas')
+GO
+INSERT INTO SeriesCli (sIdSerie,strDescripcion) VALUES ('C','Serie de Ventas')
+GO
+INSERT INTO SeriesCli (sIdSerie,strDescripcion) VALUES ('D','Serie de Ventas')
+GO
+INSERT INTO SeriesCli (sIdSerie,strDescripcion) VALUES ('E','Serie de Ventas')
+GO
+INSERT INTO SeriesPro (sIdSerie,strDescripcion) VALUES ('A','Serie de Compras')
+GO
+INSERT INTO SeriesPro (sIdSerie,strDescripcion) VALUES ('B','Serie de Compras')
+GO
+INSERT INTO SeriesPro (sIdSerie,strDescripcion) VALUES ('C','Serie de Compras')
+GO
+INSERT INTO SeriesPro (sIdSerie,strDescripcion) VALUES ('D','Serie de Compras')
+GO
+INSERT INTO SeriesPro (sIdSerie,strDescripcion) VALUES ('E','Serie de Compras')
+GO
