@@ -82,7 +82,13 @@ Partial Public Class frmAlbaranesProve
             ' Lets the wait form paint before the document creation starts.
             Application.DoEvents()
 
-            strNumFactura = CrearDocumento("Albaran Compra", Me.txtNumeroDoc.Text, Nothing, "", False, False)
+            ' The lines copied under the user's number go if the invoice is not made.
+            Try
+                strNumFactura = CrearDocumento("Albaran Compra", Me.txtNumeroDoc.Text, Nothing, "", False, False)
+            Catch
+                objFunciones.ExecuteSql("DELETE FROM ConFacProveedores WHERE strNumFactura='" & objFunciones.UsuarioNum & "'")
+                Throw
+            End Try
 
             ' An empty number means no invoice was created, so no comments are copied and no
             ' invoice is opened.
