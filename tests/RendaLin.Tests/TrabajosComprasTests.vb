@@ -100,4 +100,28 @@ Public Class TrabajosComprasTests
             p.Recoger()
         End Try
     End Sub
+    ' Factura de proveedor: without lines it is refused; with two lines it is saved with its total, its due and the
+    ' stock they bring.
+    <Fact>
+    Public Sub UnaFacturaDeProveedorSeGuardaConSuVencimiento()
+        Datos(12010)
+        Dim f = Nuevo(Of frmFacturasProve)("btnFacturasC")
+        Try
+            p.Ejecutar(Sub()
+                           Elegir(f, 12010)
+                           Barra(f, "aceValidar")
+                           Assert.Contains(p.Mensajes, Function(m) m.StartsWith("No se puede Validar una Factura sin líneas"))
+                           Linea(f, "R12011", 2, 10)
+                           Linea(f, "R12012", 3, 5)
+                           Barra(f, "aceValidar")
+                       End Sub)
+        Finally
+            p.Recoger()
+        End Try
+        Dim sFac = CStr(p.Sql("SELECT strNumFactura FROM FacProveedores WHERE numCdProvedor=12010"))
+        Assert.Equal(42.35, CDbl(p.Sql("SELECT numTotalFactura FROM FacProveedores WHERE strNumFactura=@p0", sFac)), 2)
+        Assert.Equal(2, CInt(p.Sql("SELECT COUNT(*) FROM ConFacProveedores WHERE strNumFactura=@p0 AND strReferencia LIKE 'R1201%'", sFac)))
+        Assert.Equal(5.0, CDbl(p.Sql("SELECT SUM(numStock) FROM Almacen1 WHERE IdArticulo IN ('R12011', 'R12012')")))
+        Assert.Equal(42.35, CDbl(p.Sql("SELECT SUM(numPendienteVto) FROM VtosProveedores WHERE strNumFactura=@p0 AND bolPendiente=1", sFac)), 2)
+    End Sub
 End Class
