@@ -41,6 +41,23 @@ Public Class TrabajosComprasTests
         Return frm
     End Function
 
+    ' A saved document from the ribbon, double-clicked in the search window.
+    Private Function Abrir(Of T As Form)(sBoton As String, sCampo As String, sNum As String) As T
+        p.Cuando(Function(f)
+                     If f.GetType().Name <> "frmBusquedasDocs" Then Return False
+                     Dim g = Programa.Buscar(Of DevExpress.XtraGrid.GridControl)(f, "GridControl")
+                     Dim v = CType(g.MainView, DevExpress.XtraGrid.Views.Grid.GridView)
+                     v.FocusedRowHandle = v.LocateByValue(sCampo, sNum)
+                     Programa.DobleClic(g)
+                     Return True
+                 End Function)
+        p.Ejecutar(Sub() p.Principal.RibbonControl1.Items(sBoton).PerformClick())
+        Assert.True(p.EsperarPasos())
+        Dim frm As T = Nothing
+        p.Ejecutar(Sub() frm = Application.OpenForms.OfType(Of T).First())
+        Return frm
+    End Function
+
     ' The supplier picked in the window's lookup (its popup row set too: the stand-in does not move it yet).
     Private Shared Sub Elegir(f As Form, nProveedor As Integer)
         Dim slue = Programa.Buscar(Of SearchLookUpEdit)(f, "slueNombre")
@@ -65,6 +82,11 @@ Public Class TrabajosComprasTests
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
     End Sub
 
+    ' The window's SQL ran with no error message.
+    Private Sub SinErrores()
+        Assert.DoesNotContain(p.Mensajes, Function(m) m.Contains("INSERT") OrElse m.Contains("UPDATE") OrElse m.Contains("SELECT"))
+    End Sub
+
     Private Shared Sub Barra(f As Form, sBoton As String)
         CallByName(CallByName(f, "CtlBarraMtoGestion1", CallType.Get), sBoton, CallType.Get).PerformClick()
     End Sub
@@ -84,6 +106,7 @@ Public Class TrabajosComprasTests
                            Linea(f, "R12002", 3, 5)
                            Barra(f, "aceValidar")
                        End Sub)
+            SinErrores()
             Dim sAlb = CStr(p.Sql("SELECT strNumAlbaran FROM AlbProveedores WHERE numCdProvedor=12000"))
             Assert.Equal(42.35, CDbl(p.Sql("SELECT numTotalAlbaran FROM AlbProveedores WHERE strNumAlbaran=@p0", sAlb)), 2)
             Assert.Equal(5.0, CDbl(p.Sql("SELECT SUM(numStock) FROM Almacen1 WHERE IdArticulo IN ('R12001', 'R12002')")))
@@ -115,6 +138,7 @@ Public Class TrabajosComprasTests
                            Linea(f, "R12012", 3, 5)
                            Barra(f, "aceValidar")
                        End Sub)
+            SinErrores()
         Finally
             p.Recoger()
         End Try
@@ -123,5 +147,64 @@ Public Class TrabajosComprasTests
         Assert.Equal(2, CInt(p.Sql("SELECT COUNT(*) FROM ConFacProveedores WHERE strNumFactura=@p0 AND strReferencia LIKE 'R1201%'", sFac)))
         Assert.Equal(5.0, CDbl(p.Sql("SELECT SUM(numStock) FROM Almacen1 WHERE IdArticulo IN ('R12011', 'R12012')")))
         Assert.Equal(42.35, CDbl(p.Sql("SELECT SUM(numPendienteVto) FROM VtosProveedores WHERE strNumFactura=@p0 AND bolPendiente=1", sFac)), 2)
+    End Sub
+    ' Presupuesto de proveedor: two lines saved; found again from the search, a line changed and saved again; an
+    ' order made of it in the order window ("Crear Documento" without a supplier asks for one first); then deleted.
+    <Fact>
+    Public Sub UnPresupuestoDeProveedorSeCambiaPasaAPedidoYSeElimina()
+        Datos(12020)
+        Try
+            Dim f = Nuevo(Of frmPresupuestosProve)("btnPresupuestosC")
+            p.Ejecutar(Sub()
+                           Programa.Buscar(Of BaseEdit)(f, "slueNombre").EditValue = 12020
+                           Dim dt = Programa.Tabla(f, "GridDetalles")
+                           For Each l In {({"R12021", 2, 10}), ({"R12022", 3, 5})}
+                               Dim r = dt.NewRow()
+                               dt.Rows.Add(r)
+                               r("strReferencia") = l(0) : r("numCantidad") = l(1) : r("numCoste") = l(2)
+                           Next
+                           Barra(f, "aceValidar")
+                       End Sub)
+            p.Recoger()
+            Dim sPre = CStr(p.Sql("SELECT strNumPresupuesto FROM PreProveedores WHERE numCdProvedor=12020"))
+            Assert.Equal(42.35, CDbl(p.Sql("SELECT numTotalPresupuesto FROM PreProveedores WHERE strNumPresupuesto=@p0", sPre)), 2)
+            f = Abrir(Of frmPresupuestosProve)("btnPresupuestosC", "strNumPresupuesto", sPre)
+            p.Ejecutar(Sub()
+                           Barra(f, "aceEditar")
+                           Programa.Tabla(f, "GridDetalles").Select("strReferencia='R12021'")(0)("numCantidad") = 4
+                           Barra(f, "aceValidar")
+                       End Sub)
+            p.Recoger()
+            Assert.Equal(66.55, CDbl(p.Sql("SELECT numTotalPresupuesto FROM PreProveedores WHERE strNumPresupuesto=@p0", sPre)), 2)
+            Dim fp = Nuevo(Of frmPedidosProve)("btnPedidosC")
+            p.Cuando(Function(d)
+                         If d.GetType() IsNot GetType(frmCrearDocDeDocNew) Then Return False
+                         Dim ctl = CType(d, frmCrearDocDeDocNew).CtlDocumentosII1
+                         Dim dt = CType(ctl.GridControl.DataSource, DataTable)
+                         ' The tick, as the stand-in does not give bolSelected yet.
+                         If Not dt.Columns.Contains("bolSelected") Then dt.Columns.Add("bolSelected", GetType(Boolean))
+                         dt.Select("strNumPresupuesto='" & sPre & "'")(0)("bolSelected") = True
+                         Programa.Clic(d, "btnCrearDoc")
+                         Return True
+                     End Function)
+            p.Ejecutar(Sub()
+                           Barra(fp, "aceDocDeDoc")
+                           Assert.Contains("Seleccione un Proveedor", p.Mensajes)
+                           Elegir(fp, 12020)
+                           Barra(fp, "aceDocDeDoc")
+                           Barra(fp, "aceValidar")
+                       End Sub)
+            SinErrores()
+            Assert.True(p.EsperarPasos())
+            Dim sPed = CStr(p.Sql("SELECT strNumPedido FROM PedProveedores WHERE numCdProvedor=12020"))
+            Assert.Equal(55.0, CDbl(p.Sql("SELECT SUM(numImporte) FROM ConPedProveedores WHERE strNumPedido=@p0 AND sNumPresupuesto=@p1", sPed, sPre)))
+            Assert.Equal(66.55, CDbl(p.Sql("SELECT numTotalPedido FROM PedProveedores WHERE strNumPedido=@p0", sPed)), 2)
+            p.Recoger()
+            f = Abrir(Of frmPresupuestosProve)("btnPresupuestosC", "strNumPresupuesto", sPre)
+            p.Ejecutar(Sub() Barra(f, "aceEliminar"))
+            Assert.Equal(0, CInt(p.Sql("SELECT COUNT(*) FROM ConPreProveedores WHERE strNumPresupuesto=@p0", sPre)) + CInt(p.Sql("SELECT COUNT(*) FROM PreProveedores WHERE strNumPresupuesto=@p0", sPre)))
+        Finally
+            p.Recoger()
+        End Try
     End Sub
 End Class
