@@ -11,8 +11,8 @@ Public Class TrabajosComprasTests
     Public Sub New(programa As Programa)
         p = programa
         If p.Principal Is Nothing Then p.Entrar("1")
-        ' Typing a reference + Enter finds the article through this first-run row of Busquedas.
-        p.Sql("INSERT INTO Busquedas (numID, sTabla, sCaption, sCampo, sContiene, bActivo) SELECT 1, 'Articulos', 'Referencia', 'strReferencia', 0, 1 WHERE NOT EXISTS (SELECT 1 FROM Busquedas WHERE numID=1)")
+        ' The series the documents are made in, as the user sets it up first (a new database has none).
+        p.Sql("INSERT INTO SeriesPro (sIdSerie, strDescripcion) SELECT 'A', 'General' WHERE NOT EXISTS (SELECT 1 FROM SeriesPro WHERE sIdSerie='A')")
     End Sub
 
     ' A supplier (its payment method in one due) and two articles of 21% VAT that move stock.
@@ -58,11 +58,10 @@ Public Class TrabajosComprasTests
         Return frm
     End Function
 
-    ' The supplier picked in the window's lookup (its popup row set too: the stand-in does not move it yet).
+    ' The supplier picked in the window's lookup.
     Private Shared Sub Elegir(f As Form, nProveedor As Integer)
         Dim slue = Programa.Buscar(Of SearchLookUpEdit)(f, "slueNombre")
         slue.ShowPopup()
-        slue.Properties.View.FocusedRowHandle = slue.Properties.View.LocateByValue("numCdProveedor", nProveedor)
         slue.EditValue = nProveedor
         slue.ClosePopup()
     End Sub
@@ -84,7 +83,7 @@ Public Class TrabajosComprasTests
 
     ' The window's SQL ran with no error message.
     Private Sub SinErrores()
-        Assert.DoesNotContain(p.Mensajes, Function(m) m.Contains("INSERT") OrElse m.Contains("UPDATE") OrElse m.Contains("SELECT"))
+        Assert.False(p.Mensajes.Any(Function(m) m.Contains("INSERT") OrElse m.Contains("UPDATE") OrElse m.Contains("SELECT")), String.Join(" | ", p.Mensajes))
     End Sub
 
     Private Shared Sub Barra(f As Form, sBoton As String)
@@ -181,8 +180,6 @@ Public Class TrabajosComprasTests
                          If d.GetType() IsNot GetType(frmCrearDocDeDocNew) Then Return False
                          Dim ctl = CType(d, frmCrearDocDeDocNew).CtlDocumentosII1
                          Dim dt = CType(ctl.GridControl.DataSource, DataTable)
-                         ' The tick, as the stand-in does not give bolSelected yet.
-                         If Not dt.Columns.Contains("bolSelected") Then dt.Columns.Add("bolSelected", GetType(Boolean))
                          dt.Select("strNumPresupuesto='" & sPre & "'")(0)("bolSelected") = True
                          Programa.Clic(d, "btnCrearDoc")
                          Return True
@@ -204,6 +201,51 @@ Public Class TrabajosComprasTests
             p.Ejecutar(Sub() Barra(f, "aceEliminar"))
             Assert.Equal(0, CInt(p.Sql("SELECT COUNT(*) FROM ConPreProveedores WHERE strNumPresupuesto=@p0", sPre)) + CInt(p.Sql("SELECT COUNT(*) FROM PreProveedores WHERE strNumPresupuesto=@p0", sPre)))
         Finally
+            p.Recoger()
+        End Try
+    End Sub
+    ' Pedido a proveedor: two lines saved; a delivery note made of it ("Albarán") with its lines, total and the stock
+    ' they bring; found again from the search, "Albarán" while editing is refused, its remarks changed and saved;
+    ' then deleted (declining first keeps it).
+    <Fact>
+    Public Sub UnPedidoDeProveedorPasaAAlbaranSeCambiaYSeElimina()
+        Datos(12030)
+        Try
+            Dim f = Nuevo(Of frmPedidosProve)("btnPedidosC")
+            p.Ejecutar(Sub()
+                           Elegir(f, 12030)
+                           Linea(f, "R12031", 2, 10)
+                           Linea(f, "R12032", 3, 5)
+                           Barra(f, "aceValidar")
+                       End Sub)
+            Dim sPed = CStr(p.Sql("SELECT strNumPedido FROM PedProveedores WHERE numCdProvedor=12030"))
+            Assert.Equal(42.35, CDbl(p.Sql("SELECT numTotalPedido FROM PedProveedores WHERE strNumPedido=@p0", sPed)), 2)
+            p.Ejecutar(Sub() f.cmdFacturarDoc.PerformClick())
+            SinErrores()
+            Dim sAlb = CStr(p.Sql("SELECT strNumAlbaran FROM AlbProveedores WHERE numCdProvedor=12030"))
+            Assert.Equal(42.35, CDbl(p.Sql("SELECT numTotalAlbaran FROM AlbProveedores WHERE strNumAlbaran=@p0", sAlb)), 2)
+            Assert.Equal(35.0, CDbl(p.Sql("SELECT SUM(numImporte) FROM ConAlbProveedores WHERE strNumAlbaran=@p0 AND sNumPedido=@p1", sAlb, sPed)))
+            Assert.Equal(5.0, CDbl(p.Sql("SELECT SUM(numStock) FROM Almacen1 WHERE IdArticulo IN ('R12031', 'R12032')")))
+            p.Recoger()
+            f = Abrir(Of frmPedidosProve)("btnPedidosC", "strNumPedido", sPed)
+            p.Mensajes.Clear()
+            p.Ejecutar(Sub()
+                           Barra(f, "aceEditar")
+                           f.cmdFacturarDoc.PerformClick()
+                           Assert.Contains("Debe estar en MODO CONSULTAS", p.Mensajes)
+                           f.memObservaciones.Text = "Cambiado 12030"
+                           Barra(f, "aceValidar")
+                       End Sub)
+            Assert.Equal("Cambiado 12030", CStr(p.Sql("SELECT strObserva FROM PedProveedores WHERE strNumPedido=@p0", sPed)))
+            For Each r In {DialogResult.No, DialogResult.Yes}
+                p.Respuesta = r
+                p.Ejecutar(Sub() Barra(f, "aceEliminar"))
+                Assert.Equal(If(r = DialogResult.No, 1, 0), CInt(p.Sql("SELECT COUNT(*) FROM PedProveedores WHERE strNumPedido=@p0", sPed)))
+            Next
+            Assert.Equal(0, CInt(p.Sql("SELECT COUNT(*) FROM ConPedProveedores WHERE strNumPedido=@p0", sPed)))
+            SinErrores()
+        Finally
+            p.Respuesta = DialogResult.Yes
             p.Recoger()
         End Try
     End Sub
