@@ -7,7 +7,7 @@ Public Class frmPresupuestosProve
     Private Const sSelLineas As String = "SELECT nIdConPreProve, strReferencia, strDescripcion, numCantidad, numCoste, numDto, numImporte, numTipoIVA FROM ConPreProveedores WHERE strNumPresupuesto=@p0"
 
     Private Sub frmPresupuestosProve_Load(sender As Object, e As EventArgs) Handles Me.Load
-        objSlueGrid.CargarCliPro(slueViewNombre, slueNombre, "Proveedores", "numCdProveedor", False)
+        objSlueGrid.CargarCliPro(slueViewNombre, slueNombre, "Proveedores", "numCdProveedor", True)
         objSlueGrid.CargarEventos(slueEventoView, slueEvento)
         If CtlBarraMtoGestion1.ModoBarra = "" Then
             Limpiar()

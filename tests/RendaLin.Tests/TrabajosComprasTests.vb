@@ -58,11 +58,11 @@ Public Class TrabajosComprasTests
         Return frm
     End Function
 
-    ' The supplier picked in the window's lookup.
-    Private Shared Sub Elegir(f As Form, nProveedor As Integer)
+    ' The supplier picked in the window's lookup (its value is the name, or the code where the window lists it so).
+    Private Shared Sub Elegir(f As Form, vProveedor As Object)
         Dim slue = Programa.Buscar(Of SearchLookUpEdit)(f, "slueNombre")
         slue.ShowPopup()
-        slue.EditValue = nProveedor
+        slue.EditValue = vProveedor
         slue.ClosePopup()
     End Sub
 
@@ -98,7 +98,7 @@ Public Class TrabajosComprasTests
         Dim f = Nuevo(Of frmAlbaranesProve)("btnAlbaranesC")
         Try
             p.Ejecutar(Sub()
-                           Elegir(f, 12000)
+                           Elegir(f, "Proveedor 12000")
                            Linea(f, "NOEXISTE12000", 1, 1)
                            Assert.Contains(p.Mensajes, Function(m) m.StartsWith("La Referencia no Existe"))
                            Linea(f, "R12001", 2, 10)
@@ -130,7 +130,7 @@ Public Class TrabajosComprasTests
         Dim f = Nuevo(Of frmFacturasProve)("btnFacturasC")
         Try
             p.Ejecutar(Sub()
-                           Elegir(f, 12010)
+                           Elegir(f, "Proveedor 12010")
                            Barra(f, "aceValidar")
                            Assert.Contains(p.Mensajes, Function(m) m.StartsWith("No se puede Validar una Factura sin líneas"))
                            Linea(f, "R12011", 2, 10)
@@ -155,7 +155,7 @@ Public Class TrabajosComprasTests
         Try
             Dim f = Nuevo(Of frmPresupuestosProve)("btnPresupuestosC")
             p.Ejecutar(Sub()
-                           Programa.Buscar(Of BaseEdit)(f, "slueNombre").EditValue = 12020
+                           Elegir(f, 12020)
                            Dim dt = Programa.Tabla(f, "GridDetalles")
                            For Each l In {({"R12021", 2, 10}), ({"R12022", 3, 5})}
                                Dim r = dt.NewRow()
@@ -187,7 +187,7 @@ Public Class TrabajosComprasTests
             p.Ejecutar(Sub()
                            Barra(fp, "aceDocDeDoc")
                            Assert.Contains("Seleccione un Proveedor", p.Mensajes)
-                           Elegir(fp, 12020)
+                           Elegir(fp, "Proveedor 12020")
                            Barra(fp, "aceDocDeDoc")
                            Barra(fp, "aceValidar")
                        End Sub)
@@ -213,7 +213,7 @@ Public Class TrabajosComprasTests
         Try
             Dim f = Nuevo(Of frmPedidosProve)("btnPedidosC")
             p.Ejecutar(Sub()
-                           Elegir(f, 12030)
+                           Elegir(f, "Proveedor 12030")
                            Linea(f, "R12031", 2, 10)
                            Linea(f, "R12032", 3, 5)
                            Barra(f, "aceValidar")
