@@ -11,8 +11,6 @@ Public Class TrabajosComprasTests
     Public Sub New(programa As Programa)
         p = programa
         If p.Principal Is Nothing Then p.Entrar("1")
-        ' The series the documents are made in, as the user sets it up first (a new database has none).
-        p.Sql("INSERT INTO SeriesPro (sIdSerie, strDescripcion) SELECT 'A', 'General' WHERE NOT EXISTS (SELECT 1 FROM SeriesPro WHERE sIdSerie='A')")
     End Sub
 
     ' A supplier (its payment method in one due) and two articles of 21% VAT that move stock.
