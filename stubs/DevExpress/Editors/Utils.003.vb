@@ -1,6 +1,7 @@
 ' Stand-in for DevExpress (area Editors): what part 003 adds from DevExpress.Utils (Html, VisualEffects, DragDrop, Behaviors,
 ' tool tips, svg collections, auto scroll), Data.Filtering, XtraTab, XtraWaitForm, XtraSplashScreen, DirectXForm and the demo bases.
 Imports System.ComponentModel
+Imports System.Reflection
 Imports System.Text.RegularExpressions
 Imports DevExpress.Utils
 Imports DevExpress.Utils.Html
@@ -28,23 +29,44 @@ Namespace DevExpress.Utils.Html
         End Sub
     End Class
 
-    ' Elemento de una plantilla; los hijos se crean al pedirlos por Id y guardan lo que se les fija
+    ' Elemento de una plantilla: su id, el método que nombra su onclick, su texto (con sus ${campo}) y los elementos que contiene
     Public Class DxHtmlElement
-        Private ReadOnly dicHijos As New Dictionary(Of String, DxHtmlElement)
+        Friend ReadOnly Hijos As New List(Of DxHtmlElement)
+        Friend Property IdPlantilla As String = ""
+        Friend Property OnClick As String = ""
+        Friend Property Texto As String = ""
         Public ReadOnly Property Id As String
         Public Property Hidden As Boolean
         Public ReadOnly Property Style As New CssStyle
         Public Sub New(ByVal sId As String)
             Id = sId
         End Sub
+        ' El elemento de ese id dentro de este; Nothing si la plantilla no lo tiene
         Public Function FindElementById(ByVal sId As String) As DxHtmlElement
-            If Not dicHijos.ContainsKey(sId) Then dicHijos(sId) = New DxHtmlElement(sId)
-            Return dicHijos(sId)
+            Return Todos().FirstOrDefault(Function(h) h.Id = sId)
+        End Function
+        Friend Iterator Function Todos() As IEnumerable(Of DxHtmlElement)
+            For Each h In Hijos
+                Yield h
+                For Each n In h.Todos()
+                    Yield n
+                Next
+            Next
         End Function
     End Class
 
     Public Class HtmlTemplate
-        Public Property Template As String = ""
+        Private sTemplate As String = ""
+        Friend Event Cambiado As EventHandler
+        Public Property Template As String
+            Get
+                Return sTemplate
+            End Get
+            Set(ByVal value As String)
+                sTemplate = If(value, "")
+                RaiseEvent Cambiado(Me, EventArgs.Empty)
+            End Set
+        End Property
         Public Property Styles As String = ""
         Public Property Name As String = ""
         Public Property Tag As Object
@@ -55,9 +77,87 @@ Namespace DevExpress.Utils.Html
             Template = sTemplate : Styles = sStyles
         End Sub
         Public Sub Assign(ByVal origen As HtmlTemplate)
-            Template = origen.Template : Styles = origen.Styles : Name = origen.Name : Tag = origen.Tag
+            Styles = origen.Styles : Name = origen.Name : Tag = origen.Tag : Template = origen.Template
         End Sub
     End Class
+
+    ' Lectura y muestra sencilla de una plantilla: sus etiquetas forman el árbol de elementos; cada elemento con id u onclick
+    ' se muestra como una etiqueta que se puede pulsar; el onclick llama a ese método del control que guarda la plantilla.
+    Friend Module PlantillaHtml
+        Private ReadOnly rxEtiqueta As New Regex("<!--.*?-->|<(/?)([\w-]+)((?:[^>""']|""[^""]*""|'[^']*')*?)(/?)>", RegexOptions.Singleline)
+        Private ReadOnly rxAtributo As New Regex("([\w-]+)\s*=\s*(?:""([^""]*)""|'([^']*)')")
+        Private ReadOnly rxCampo As New Regex("\$\{(\w+)\}")
+        Private ReadOnly sVacias As String() = {"img", "br", "input", "hr", "meta", "link"}
+
+        ' Árbol de los elementos de la plantilla; los ${campo} de los id se toman de oDatos
+        Function Analizar(ByVal sPlantilla As String, Optional ByVal oDatos As Object = Nothing) As DxHtmlElement
+            Dim raiz As New DxHtmlElement("")
+            Dim pila As New Stack(Of DxHtmlElement)
+            pila.Push(raiz)
+            Dim nPos As Integer = 0
+            For Each m As Match In rxEtiqueta.Matches(sPlantilla)
+                pila.Peek().Texto &= sPlantilla.Substring(nPos, m.Index - nPos).Trim()
+                nPos = m.Index + m.Length
+                If m.Value.StartsWith("<!--") Then Continue For
+                If m.Groups(1).Value = "/" Then
+                    If pila.Count > 1 Then pila.Pop()
+                    Continue For
+                End If
+                Dim sId As String = "", sOnClick As String = ""
+                For Each a As Match In rxAtributo.Matches(m.Groups(3).Value)
+                    Dim sValor = a.Groups(2).Value & a.Groups(3).Value
+                    If a.Groups(1).Value.ToLower() = "id" Then sId = sValor
+                    If a.Groups(1).Value.ToLower() = "onclick" Then sOnClick = sValor.Replace("()", "").Trim()
+                Next
+                Dim el As New DxHtmlElement(Campos(sId, oDatos)) With {.IdPlantilla = sId, .OnClick = sOnClick}
+                pila.Peek().Hijos.Add(el)
+                If m.Groups(4).Value = "" AndAlso Not sVacias.Contains(m.Groups(2).Value.ToLower()) Then pila.Push(el)
+            Next
+            Return raiz
+        End Function
+
+        ' El texto con sus ${campo} tomados de oDatos (de su primer elemento si es una lista)
+        Function Campos(ByVal s As String, ByVal oDatos As Object) As String
+            Return rxCampo.Replace(s, Function(m) Valor(oDatos, m.Groups(1).Value))
+        End Function
+        Function Valor(ByVal oDatos As Object, ByVal sCampo As String) As String
+            Dim lista = TryCast(oDatos, IList)
+            If lista IsNot Nothing Then oDatos = If(lista.Count > 0, lista(0), Nothing)
+            Dim pd = If(oDatos Is Nothing, Nothing, TypeDescriptor.GetProperties(oDatos).Find(sCampo, True))
+            Return If(pd Is Nothing, "", Convert.ToString(pd.GetValue(oDatos)))
+        End Function
+
+        ' Una etiqueta por elemento con id u onclick, en el panel; pulsarla llama a alPulsar con su elemento
+        Sub Mostrar(ByVal panel As Control, ByVal raiz As DxHtmlElement, ByVal oDatos As Object, ByVal alPulsar As Action(Of DxHtmlElement, MouseEventArgs))
+            panel.Controls.Clear()
+            For Each el In raiz.Todos().Where(Function(x) x.Id <> "" OrElse x.OnClick <> "")
+                Dim elemento = el
+                Dim sTexto = Campos(el.Texto, oDatos)
+                Dim c As New Label With {.Name = If(el.Id <> "", el.Id, el.OnClick), .Text = If(sTexto <> "", sTexto, .Name), .AutoSize = True,
+                    .BorderStyle = BorderStyle.FixedSingle, .Margin = New Padding(2), .Tag = el}
+                AddHandler c.MouseClick, Sub(s, e) alPulsar(elemento, e)
+                panel.Controls.Add(c)
+            Next
+        End Sub
+
+        ' Llama al método que nombra el onclick en el primer control, de 'desde' hacia fuera, que lo tiene
+        Sub LlamarOnClick(ByVal desde As Control, ByVal sMetodo As String, ByVal sender As Object, ByVal e As EventArgs)
+            If sMetodo = "" Then Return
+            Dim c As Control = desde
+            Do While c IsNot Nothing
+                Dim mi = c.GetType().GetMethod(sMetodo, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
+                If mi IsNot Nothing Then
+                    Try
+                        mi.Invoke(c, {sender, e})
+                    Catch ex As TargetInvocationException
+                        Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(ex.InnerException).Throw()
+                    End Try
+                    Return
+                End If
+                c = c.Parent
+            Loop
+        End Sub
+    End Module
     Public Class HtmlTemplateCollection
         Inherits DXCollection(Of HtmlTemplate)
     End Class
@@ -628,7 +728,8 @@ Namespace DevExpress.Data.Filtering
 End Namespace
 
 Namespace DevExpress.XtraEditors
-    ' Control que guarda una plantilla html; sus elementos se piden por Id
+    ' Control que guarda una plantilla html y muestra sus elementos (una etiqueta por elemento con id u onclick); pulsar uno
+    ' avisa ElementMouseClick con su id y llama al método de su onclick en el control que guarda la plantilla.
     Partial Public Class HtmlContentControl
         Inherits XtraScrollableControl
         Implements ISupportInitialize
@@ -636,24 +737,47 @@ Namespace DevExpress.XtraEditors
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
-        Private ReadOnly oRaiz As New DxHtmlElement("")
+        Private oRaiz As New DxHtmlElement("")
+        Private oDatos As Object
+        Private ReadOnly pnlElementos As New FlowLayoutPanel With {.Dock = DockStyle.Fill, .Name = "pnlElementos"}
         Public ReadOnly Property HtmlTemplate As New HtmlTemplate
         Public Property HtmlImages As Object
         Public Property DataContext As Object
+            Get
+                Return oDatos
+            End Get
+            Set(ByVal value As Object)
+                oDatos = value
+                Pintar()
+            End Set
+        End Property
         Public Event ElementMouseClick As DxHtmlElementMouseEventHandler
         Public Event ElementLoad As DxHtmlElementEventHandler
+        Public Sub New()
+            Controls.Add(pnlElementos)
+            AddHandler HtmlTemplate.Cambiado, Sub()
+                                                  oRaiz = Analizar(HtmlTemplate.Template)
+                                                  Pintar()
+                                              End Sub
+        End Sub
+        Private Sub Pintar()
+            Mostrar(pnlElementos, oRaiz, oDatos, AddressOf Pulsar)
+            pnlElementos.SendToBack()
+        End Sub
+        Private Sub Pulsar(ByVal el As DxHtmlElement, ByVal e As MouseEventArgs)
+            Dim args As New DxHtmlElementMouseEventArgs(el, DXMouseEventArgs.GetMouseArgs(e))
+            RaiseEvent ElementMouseClick(Me, args)
+            LlamarOnClick(Parent, el.OnClick, Me, args)
+        End Sub
         Public Function FindElementById(ByVal sId As String) As DxHtmlElement
             Return oRaiz.FindElementById(sId)
         End Function
-        Protected Overrides Sub OnMouseClick(ByVal e As MouseEventArgs)
-            MyBase.OnMouseClick(e)
-            RaiseEvent ElementMouseClick(Me, New DxHtmlElementMouseEventArgs(oRaiz, DXMouseEventArgs.GetMouseArgs(e)))
-        End Sub
         Public Sub Refresh(ByVal bTodo As Boolean)
             Invalidate()
         End Sub
     End Class
 
+    ' Ventana emergente con los elementos de su plantilla, mostrada junto al control que la abre
     Partial Public Class HtmlContentPopup
         Inherits Component
         Implements ISupportInitialize
@@ -661,8 +785,9 @@ Namespace DevExpress.XtraEditors
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
-        Private ReadOnly oRaiz As New DxHtmlElement("")
-        Private bVisible As Boolean
+        Private oRaiz As New DxHtmlElement("")
+        Private frmVentana As Form
+        Private ctlDueño As Control
         Public ReadOnly Property HtmlTemplate As New HtmlTemplate
         Public Property HtmlImages As Object
         Public Property DataContext As Object
@@ -672,20 +797,38 @@ Namespace DevExpress.XtraEditors
         Public Event ElementLoad As DxHtmlElementEventHandler
         Public Event Hidden As EventHandler
         Public Sub New()
+            AddHandler HtmlTemplate.Cambiado, Sub() oRaiz = Analizar(HtmlTemplate.Template)
         End Sub
         Public Sub New(ByVal contenedor As IContainer)
+            Me.New()
             If contenedor IsNot Nothing Then contenedor.Add(Me)
         End Sub
         Public Sub Show(ByVal owner As Control, ByVal r As Rectangle)
-            Bounds = r : bVisible = True
+            Hide()
+            Bounds = r : ctlDueño = owner
+            Dim pnl As New FlowLayoutPanel With {.Dock = DockStyle.Fill}
+            frmVentana = New Form With {.Name = "HtmlContentPopup", .FormBorderStyle = FormBorderStyle.FixedToolWindow, .ShowInTaskbar = False,
+                .StartPosition = FormStartPosition.Manual, .Bounds = New Rectangle(r.Location, New Size(Math.Max(r.Width, 200), Math.Max(r.Height, 100)))}
+            frmVentana.Controls.Add(pnl)
+            Mostrar(pnl, oRaiz, DataContext, AddressOf Pulsar)
+            AddHandler frmVentana.FormClosed, Sub() Hide()
             RaiseEvent ElementLoad(Me, New DxHtmlElementEventArgs(oRaiz))
+            frmVentana.Show(owner?.FindForm())
         End Sub
         Public Sub Show(ByVal owner As Control, ByVal p As Point)
             Show(owner, New Rectangle(p, Size.Empty))
         End Sub
+        Private Sub Pulsar(ByVal el As DxHtmlElement, ByVal e As MouseEventArgs)
+            Dim args As New DxHtmlElementMouseEventArgs(el, DXMouseEventArgs.GetMouseArgs(e))
+            RaiseEvent ElementMouseClick(Me, args)
+            LlamarOnClick(ctlDueño, el.OnClick, Me, args)
+            If HideOnElementClick = DefaultBoolean.True Then Hide()
+        End Sub
         Public Sub Hide()
-            If Not bVisible Then Return
-            bVisible = False
+            If frmVentana Is Nothing Then Return
+            Dim f = frmVentana
+            frmVentana = Nothing
+            If Not f.IsDisposed Then f.Close()
             RaiseEvent Hidden(Me, EventArgs.Empty)
         End Sub
         Public Function FindElementById(ByVal sId As String) As DxHtmlElement
@@ -693,12 +836,29 @@ Namespace DevExpress.XtraEditors
         End Function
     End Class
 
-    ' Ventana que muestra los controles que se le añaden, con una plantilla html guardada
+    ' Ventana que muestra los controles que se le añaden y, arriba, los elementos de su plantilla html
     Partial Public Class DirectXForm
         Inherits XtraForm
+        Private oRaiz As New DxHtmlElement("")
+        Private ReadOnly pnlElementos As New FlowLayoutPanel With {.Dock = DockStyle.Top, .AutoSize = True, .Name = "pnlElementos"}
         Public ReadOnly Property HtmlTemplate As New HtmlTemplate
         Public Property HtmlImages As Object
         Public Event HtmlElementMouseClick As DxHtmlElementMouseEventHandler
+        Public Sub New()
+            Controls.Add(pnlElementos)
+            AddHandler HtmlTemplate.Cambiado, Sub()
+                                                  oRaiz = Analizar(HtmlTemplate.Template)
+                                                  Mostrar(pnlElementos, oRaiz, Nothing, AddressOf Pulsar)
+                                              End Sub
+        End Sub
+        Private Sub Pulsar(ByVal el As DxHtmlElement, ByVal e As MouseEventArgs)
+            Dim args As New DxHtmlElementMouseEventArgs(el, DXMouseEventArgs.GetMouseArgs(e))
+            RaiseEvent HtmlElementMouseClick(Me, args)
+            LlamarOnClick(Me, el.OnClick, Me, args)
+        End Sub
+        Public Function FindElementById(ByVal sId As String) As DxHtmlElement
+            Return oRaiz.FindElementById(sId)
+        End Function
     End Class
 
     Public Class DemoDirectXForm
@@ -725,7 +885,8 @@ Namespace DevExpress.XtraEditors
         End Sub
     End Class
 
-    ' La lista muestra los campos ${...} de su plantilla y avisa del clic; el elemento pulsado es el de id="${campo}"
+    ' La lista muestra los campos ${...} de su plantilla y avisa del clic; el elemento pulsado es el de id="${campo}", con el id
+    ' de su elemento, y guarda los elementos que la plantilla pone dentro de él
     Partial Public Class ListBoxControl
         Private ReadOnly dicElementos As New Dictionary(Of Integer, DxHtmlElement)
         Public ReadOnly Property HtmlTemplates As New HtmlTemplateCollection
@@ -741,21 +902,17 @@ Namespace DevExpress.XtraEditors
                 Return If(ItemTemplate.Template <> "", ItemTemplate.Template, If(HtmlTemplates.Count > 0, HtmlTemplates(0).Template, ""))
             End Get
         End Property
-        Private Function Campo(ByVal it As Object, ByVal sCampo As String) As String
-            Dim pd = If(it Is Nothing, Nothing, TypeDescriptor.GetProperties(it).Find(sCampo, True))
-            Return If(pd Is Nothing, "", Convert.ToString(pd.GetValue(it)))
-        End Function
         Private Function Elemento(ByVal i As Integer) As DxHtmlElement
             If Not dicElementos.ContainsKey(i) Then
-                Dim m = Regex.Match(Plantilla, "id=""\$\{(\w+)\}""")
-                dicElementos(i) = New DxHtmlElement(If(m.Success, Campo(Items(i), m.Groups(1).Value), ""))
+                Dim el = Analizar(Plantilla, Items(i)).Todos().FirstOrDefault(Function(x) x.IdPlantilla.Contains("${"))
+                dicElementos(i) = If(el, New DxHtmlElement(""))
             End If
             Return dicElementos(i)
         End Function
         Protected Overrides Sub OnFormat(ByVal e As ListControlConvertEventArgs)
             MyBase.OnFormat(e)
             Dim campos = Regex.Matches(Plantilla, "\$\{(\w+)\}").Cast(Of Match).Select(Function(x) x.Groups(1).Value).Distinct()
-            If DisplayMember = "" AndAlso campos.Any() Then e.Value = String.Join("  ", campos.Select(Function(c) Campo(e.ListItem, c)).Where(Function(x) x <> ""))
+            If DisplayMember = "" AndAlso campos.Any() Then e.Value = String.Join("  ", campos.Select(Function(c) Valor(e.ListItem, c)).Where(Function(x) x <> ""))
         End Sub
         Protected Overrides Sub OnDataSourceChanged(ByVal e As EventArgs)
             dicElementos.Clear()

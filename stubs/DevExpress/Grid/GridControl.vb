@@ -218,6 +218,7 @@ Namespace DevExpress.XtraGrid
                 dc.SortMode = If(c.UnboundType = UnboundColumnType.Bound, DataGridViewColumnSortMode.Automatic, DataGridViewColumnSortMode.NotSortable)
                 Tabla.Columns.Add(dc)
             Next
+            TryCast(v, Views.Tile.TileView)?.AñadirElementos(Tabla)
             Tabla.MultiSelect = v.OptionsSelection.MultiSelect
             Tabla.SelectionMode = If(Not editable OrElse (gv IsNot Nothing AndAlso gv.FocusRectStyle = DrawFocusRectStyle.RowFocus), DataGridViewSelectionMode.FullRowSelect, DataGridViewSelectionMode.CellSelect)
             Tabla.RowHeadersVisible = gv Is Nothing OrElse gv.OptionsView.ShowIndicator

@@ -1,5 +1,7 @@
 ' Stand-in for DevExpress (area Grid): DevExpress.XtraGrid.Views.Tile (TileView), with TileViewColumn.
 ' A tile view is a column view: GridControl lists its rows as it does a grid's; a click on a row raises the tile events.
+' Each element of the tile's html template with an onclick is a button column; its click raises HtmlElementMouseClick and
+' calls that method on the control that holds the grid.
 Imports DevExpress.Utils
 Imports DevExpress.Utils.Html
 Imports DevExpress.XtraGrid.Columns
@@ -133,6 +135,8 @@ Namespace DevExpress.XtraGrid.Views.Tile
         Public Event ItemRightClick As TileViewItemClickEventHandler
         Public Event ItemPress As TileViewItemClickEventHandler
         Public Event ItemCustomize As TileViewItemCustomizeEventHandler
+        Public Event HtmlElementMouseClick(ByVal sender As Object, ByVal e As TileViewHtmlElementMouseEventArgs)
+        Private tablaEnlazada As DataGridView
         Public Shadows Function CalcHitInfo(ByVal p As Point) As ViewInfo.TileViewHitInfo
             Return New ViewInfo.TileViewHitInfo With {.HitPoint = p, .RowHandle = MyBase.CalcHitInfo(p).RowHandle}
         End Function
@@ -141,7 +145,24 @@ Namespace DevExpress.XtraGrid.Views.Tile
         End Function
         ' Cada fila que se muestra es un mosaico: se avisa para que el formulario lo personalice
         Friend Sub AvisarMosaico(ByVal h As Integer)
-            RaiseEvent ItemCustomize(Me, New TileViewItemCustomizeEventArgs(New TileViewItem(h), New DxHtmlElement("")))
+            RaiseEvent ItemCustomize(Me, New TileViewItemCustomizeEventArgs(New TileViewItem(h), Analizar(TileHtmlTemplate.Template, GetRow(h))))
+        End Sub
+        ' Una columna de botón por elemento de la plantilla con onclick, tras las columnas de la vista
+        Friend Sub AñadirElementos(ByVal t As DataGridView)
+            For Each el In Analizar(TileHtmlTemplate.Template).Todos().Where(Function(x) x.OnClick <> "")
+                t.Columns.Add(New DataGridViewButtonColumn With {.Name = If(el.Id <> "", el.Id, el.OnClick), .HeaderText = "", .Text = If(el.Id <> "", el.Id, el.OnClick),
+                    .UseColumnTextForButtonValue = True, .Tag = el, .Width = 80})
+            Next
+            If tablaEnlazada Is t Then Return
+            tablaEnlazada = t
+            AddHandler t.CellContentClick, Sub(s, e)
+                                               Dim el = TryCast(t.Columns(e.ColumnIndex).Tag, DxHtmlElement)
+                                               If el Is Nothing OrElse Not IsValidRowHandle(e.RowIndex) Then Return
+                                               Dim args As New TileViewHtmlElementMouseEventArgs(e.RowIndex, GetRow(e.RowIndex), Analizar(TileHtmlTemplate.Template, GetRow(e.RowIndex)).Todos().First(Function(x) x.OnClick = el.OnClick AndAlso x.IdPlantilla = el.IdPlantilla),
+                                                                                                DXMouseEventArgs.GetMouseArgs(New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
+                                               RaiseEvent HtmlElementMouseClick(Me, args)
+                                               LlamarOnClick(GridControl.Parent, el.OnClick, Me, args)
+                                           End Sub
         End Sub
         Friend Overrides Function CrearColumna() As GridColumn
             Return New TileViewColumn
