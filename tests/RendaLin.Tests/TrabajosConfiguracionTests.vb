@@ -39,6 +39,34 @@ Public Class TrabajosConfiguracionTests
                                                      b.BeginInvoke(Sub() b.PerformClick())
                                                  End Sub)
         Assert.Equal("ADMINISTRACIÓN", p.Sql("SELECT strDepartamento FROM ConfiguracionUsuarios WHERE strUsuario='Usuario Nuevo' AND strClave='clave' AND numAlmaPredetV=1"))
+        ' The new user, picked in the login list, enters with its password after a wrong one; then the first user again.
+        Try
+            Dim sTitulo As String = Nothing
+            CambiarDeUsuario("Usuario Nuevo", "mala", "clave")
+            p.Ejecutar(Sub() sTitulo = p.Principal.bbiCambioConexion.Caption)
+            Assert.Contains("!!!Contraseña Incorrecta!!!", p.Mensajes)
+            Assert.Contains("Usuario: Usuario Nuevo", sTitulo)
+        Finally
+            CambiarDeUsuario("Administrador", "1")
+        End Try
+    End Sub
+
+    ' bbiCambioConexion: the user's item in the login list is clicked, then each password typed.
+    Private Sub CambiarDeUsuario(sUsuario As String, ParamArray claves() As String)
+        For Each sClave In claves
+            p.Cuando(Function(f)
+                         Dim lista = Programa.Buscar(Of DevExpress.XtraEditors.ListBoxControl)(f, "listBoxControl")
+                         If f.Text <> "Control de Acceso a usuarios" OrElse lista.ItemCount = 0 Then Return False
+                         Dim i = Enumerable.Range(0, lista.ItemCount).First(Function(n) CType(lista.Items(n), RendaLin.Suite.II.cUser).Usuario = sUsuario)
+                         lista.SelectedIndex = i
+                         Dim r = lista.GetItemRectangle(i)
+                         GetType(Control).GetMethod("OnMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(lista, {New MouseEventArgs(MouseButtons.Left, 1, r.X + 2, r.Y + 2, 0)})
+                         Programa.Teclear(Programa.Buscar(Of Control)(f, "txtClave"), sClave)
+                         Return True
+                     End Function)
+        Next
+        p.Mensajes.Clear()
+        p.Pulsar("bbiCambioConexion")
     End Sub
 
     <Fact>
