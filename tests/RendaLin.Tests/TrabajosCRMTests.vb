@@ -48,6 +48,36 @@ Public Class TrabajosCRMTests
         End Try
     End Sub
 
+    ' The stage bar: a stage's tile lists that stage's events, and its "new" element opens a new event in that stage.
+    <Fact>
+    Public Sub UnaEtapaDeLaBarraListaSusEventosYAbreUnoNuevo()
+        p.Sql("INSERT INTO CRM (ID, IdEtapa, sNombreEtapa, nPosicion, nColor1, nColorTexto, bNoMostrarTexto) VALUES (15001, 15001, 'Etapa 15001', 99, -16776961, -1, 0)")
+        p.Sql("INSERT INTO CRM_Eventos (numID, IdEtapa, numIdUsuario, strNombreCliente, bolArchivado) VALUES (15001, 15001, 1, 'Evento 15001', 0)")
+        p.Sql("INSERT INTO CRM_Eventos (numID, IdEtapa, numIdUsuario, strNombreCliente, bolArchivado) VALUES (15002, 15002, 1, 'Evento 15002', 0)")
+        Dim f As RendaLin.Suite.II.frmCRM_II = Nothing
+        Dim tile As Control = Nothing
+        Try
+            p.Ejecutar(Sub()
+                           p.Principal.RibbonControl1.Items("btnCRM").PerformClick()
+                           f = Application.OpenForms.OfType(Of RendaLin.Suite.II.frmCRM_II).First()
+                           tile = Programa.Buscar(Of Control)(f, "htmlControl15001")
+                           TrabajosPlantillasTests.PulsarElemento(tile, "OnClickAbajo")
+                       End Sub)
+            p.Ejecutar(Sub() Assert.Equal({15001}, Programa.Tabla(f, "grdGrupos").Rows.Cast(Of DataRow).Select(Function(r) CInt(r("numID")))))
+            p.Cuando(Function(w)
+                         If w.GetType().Name <> "CustomAppointmentForm" Then Return False
+                         Programa.Buscar(Of Control)(w, "txtNombre").Text = "Evento 15003"
+                         Programa.Clic(w, "cmdGuardar")
+                         Return True
+                     End Function)
+            p.Ejecutar(Sub() TrabajosPlantillasTests.PulsarElemento(tile, "OnClickArriba"))
+            Assert.True(p.EsperarPasos(), String.Join(" | ", p.Mensajes))
+        Finally
+            p.Recoger()
+        End Try
+        Assert.Equal(15001, CInt(p.Sql("SELECT IdEtapa FROM CRM_Eventos WHERE strNombreCliente='Evento 15003'")))
+    End Sub
+
     <Fact>
     Public Sub UnaTareaEnviadaQuedaEnTareasUsuarios()
         p.Cuando(Function(f)
