@@ -10,10 +10,19 @@ Public Class TrabajosPlantillasTests
         If p.Principal Is Nothing Then p.Entrar("1")
     End Sub
 
-    ' Clicks the template element (a control named after its id or onclick) once the current step returns.
-    Friend Shared Sub PulsarElemento(raiz As Control, sElemento As String)
+    ' Clicks the template element (a control named after its id or onclick); bDespues: once the current step returns.
+    Friend Shared Sub PulsarElemento(raiz As Control, sElemento As String, Optional bDespues As Boolean = True)
         Dim c = Programa.Buscar(Of Control)(raiz, sElemento)
-        c.BeginInvoke(Sub() GetType(Control).GetMethod("OnMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)}))
+        Dim a As Action = Sub() GetType(Control).GetMethod("OnMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)})
+        If bDespues Then c.BeginInvoke(a) Else a()
+    End Sub
+
+    ' Clicks the element sElemento of the tile whose sCampo is valor, once the current step returns.
+    Private Shared Sub PulsarMosaico(f As Form, sGrid As String, sCampo As String, valor As Object, sElemento As String)
+        Dim g = Programa.Buscar(Of DevExpress.XtraGrid.GridControl)(f, sGrid)
+        Dim h = CType(g.MainView, DevExpress.XtraGrid.Views.Tile.TileView).LocateByValue(sCampo, valor)
+        Dim t = g.Controls.OfType(Of DataGridView)().First()
+        t.BeginInvoke(Sub() GetType(DataGridView).GetMethod("OnCellContentClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(t, {New DataGridViewCellEventArgs(t.Columns(sElemento).Index, h)}))
     End Sub
 
     ' The login's step: the first user's password.
@@ -45,5 +54,79 @@ Public Class TrabajosPlantillasTests
         Finally
             p.Sql("UPDATE ConfiguracionGeneral SET bolAvisarCopiaSegFTP=0 WHERE Id=1")
         End Try
+    End Sub
+
+    ' The rental notices' boxes each list their own notices; the event control's boxes open their pages.
+    <Fact>
+    Public Sub LosRecuadrosMuestranLoQueDicen()
+        p.Sql("INSERT INTO AvisosAlquiler (numID, strNombre, bDevolPend) VALUES (15021, 'Aviso 15021', 1)")
+        p.Sql("INSERT INTO AvisosAlquiler (numID, strNombre, bFaltaStock) VALUES (15022, 'Aviso 15022', 1)")
+        Dim Avisos As Func(Of Form, String) = Function(f) String.Join(",", Programa.Tabla(f, "grdEventos").Rows.Cast(Of DataRow).Select(Function(r) r("numID")).Where(Function(n) n >= 15021 AndAlso n <= 15022))
+        p.EnVentana(Of RendaLin.Suite.II.frmAvisosAlquilerNEW)("btnAvisosAlquileres", Sub(f)
+                                                                                           PulsarElemento(f, "OnClickDevol", False)
+                                                                                           Assert.Equal("15021", Avisos(f))
+                                                                                           PulsarElemento(f, "OnClickFaltaStock", False)
+                                                                                           Assert.Equal("15022", Avisos(f))
+                                                                                       End Sub)
+        p.EnVentana(Of RendaLin.Suite.II.frmControlEventos)("btnEventosActivos", Sub(f)
+                                                                                      PulsarElemento(f, "OnClick8", False)
+                                                                                      Assert.Equal("ANULAR MATERIAL PENDIENTE DE SALIR", Programa.Buscar(Of Control)(f, "lblInfo").Text)
+                                                                                      PulsarElemento(f, "OnClick6", False)
+                                                                                      Assert.Equal("NUEVO EVENTO", Programa.Buscar(Of Control)(f, "lblInfo").Text)
+                                                                                  End Sub)
+    End Sub
+
+    ' The login's options: its options window opens the connections window, whose "new" element clears it for a new
+    ' connection; each close element closes its window.
+    <Fact>
+    Public Sub LasOpcionesDelAccesoAbrenLasConexiones()
+        Dim sId As String = Nothing
+        p.Cuando(Function(f)
+                     If f.Text <> "Control de Acceso a usuarios" OrElse Programa.Buscar(Of DevExpress.XtraEditors.ListBoxControl)(f, "listBoxControl") Is Nothing Then Return False
+                     PulsarElemento(f, "infobutton")
+                     Return True
+                 End Function)
+        p.Cuando(Function(f)
+                     If Programa.Buscar(Of Control)(f, "cmdConexiones") Is Nothing Then Return False
+                     Programa.Clic(f, "cmdConexiones")
+                     Return True
+                 End Function)
+        p.Cuando(Function(f)
+                     If Programa.Buscar(Of Control)(f, "cboEmpresas") Is Nothing Then Return False
+                     PulsarElemento(f, "newbutton", False)
+                     sId = Programa.Buscar(Of Control)(f, "txtIDcon").Text
+                     PulsarElemento(f, "closebutton")
+                     Return True
+                 End Function)
+        p.Cuando(Function(f)
+                     If Programa.Buscar(Of Control)(f, "cmdConexiones") Is Nothing Then Return False
+                     PulsarElemento(f, "closebutton")
+                     Return True
+                 End Function)
+        Entrar()
+        p.Pulsar("bbiCambioConexion")
+        Assert.Equal("(Auto)", sId)
+    End Sub
+
+    ' A tile's element calls its window's handler with the tile's row: the events view's conversations of an event.
+    <Fact>
+    Public Sub ElElementoDeUnMosaicoLlamaASuManejador()
+        p.Sql("INSERT INTO CRM (ID, IdEtapa, sNombreEtapa, nPosicion, nColor1, nColorTexto, bNoMostrarTexto) VALUES (15011, 15011, 'Etapa 15011', 98, -16776961, -1, 0)")
+        p.Sql("INSERT INTO Eventos (nCdEvento, sNombreEvento) VALUES (15011, 'Boda 15011')")
+        p.Sql("INSERT INTO CRM_Eventos (numID, IdEtapa, nCdEvento, numIdUsuario, strNombreCliente, sLugar, fFechaEvento, bolArchivado) VALUES (15011, 15011, 15011, 1, 'Evento 15011', 'Sala 15011', @p0, 0)", #1/1/2099#)
+        p.Cuando(Function(f)
+                     If f.Name <> "frmVistaEventos" Then Return False
+                     PulsarMosaico(f, "grdEventos", "numID", 15011L, "OnConversaciones")
+                     Return True
+                 End Function)
+        p.Cuando(Function(f)
+                     If f.Name <> "frmSeguimiento" Then Return False
+                     Programa.Buscar(Of Control)(f, "txtConversacion").Text = "Nota 15011"
+                     Programa.Clic(f, "sbAñadir")
+                     f.BeginInvoke(Sub() f.Close())
+                     Return True
+                 End Function)
+        p.Pulsar("btnCrmVistaEventos")
+        Assert.Equal("CRM", p.Sql("SELECT strTipoDoc FROM Documentos_Seg WHERE strNumDocumento='15011' AND strComentariosSeg='Nota 15011'"))
     End Sub
 End Class
