@@ -129,4 +129,36 @@ Public Class TrabajosPlantillasTests
         p.Pulsar("btnCrmVistaEventos")
         Assert.Equal("CRM", p.Sql("SELECT strTipoDoc FROM Documentos_Seg WHERE strNumDocumento='15011' AND strComentariosSeg='Nota 15011'"))
     End Sub
+
+    ' The CRM window: a checklist step's tile marks the step done for the clicked event; the event's popup opens its quote.
+    <Fact>
+    Public Sub ElCheckListYLaFichaDeUnEventoDelCRM()
+        p.Sql("UPDATE ConfiguracionGeneral SET bUsaCkeckListCrm=1 WHERE Id=1")
+        p.Sql("INSERT INTO CRM (ID, IdEtapa, sNombreEtapa, nPosicion, nColor1, nColorTexto, bNoMostrarTexto) VALUES (15031, 15031, 'Etapa 15031', 97, -16776961, -1, 0)")
+        p.Sql("INSERT INTO CRM_Eventos (numID, IdEtapa, nCdEvento, numIdUsuario, strNombreCliente, bolArchivado) VALUES (15031, 15031, 15031, 1, 'Evento 15031', 0)")
+        p.Sql("INSERT INTO Eventos (nCdEvento, sNombreEvento) VALUES (15031, 'Boda 15031')")
+        p.Sql("INSERT INTO Eventos_CheckList (nIdCheckList, nIdTipoEvento, sDescriCheckList) VALUES (15031, 15031, 'Paso 15031')")
+        Try
+            p.EnVentana(Of RendaLin.Suite.II.frmCRM_II)("btnCRM", Sub(f)
+                                                                       PulsarElemento(Programa.Buscar(Of Control)(f, "htmlControl15031"), "OnClickAbajo", False)
+                                                                       Dim t = Programa.Buscar(Of DevExpress.XtraGrid.GridControl)(f, "grdGrupos").Controls.OfType(Of DataGridView)().First()
+                                                                       For Each b In {MouseButtons.Left, MouseButtons.Right}
+                                                                           Dim m As New MouseEventArgs(b, 1, 1, 1, 0)
+                                                                           GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(t, {m})
+                                                                           GetType(DataGridView).GetMethod("OnCellMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(t, {New DataGridViewCellMouseEventArgs(0, 0, 1, 1, m)})
+                                                                           If b = MouseButtons.Left Then
+                                                                               Dim ctl = Programa.Buscar(Of Control)(f, "CtlCheckList1")
+                                                                               CType(Programa.Buscar(Of Control)(ctl, "chkEditar"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                                                                               PulsarElemento(Programa.Buscar(Of Control)(ctl, "Paso 15031"), "card", False)
+                                                                           End If
+                                                                       Next
+                                                                       PulsarElemento(Application.OpenForms("HtmlContentPopup"), "Pre", False)
+                                                                   End Sub)
+        Finally
+            p.Sql("UPDATE ConfiguracionGeneral SET bUsaCkeckListCrm=0 WHERE Id=1")
+        End Try
+        Assert.True(CBool(p.Sql("SELECT bIdChecList FROM CRM_CheckList WHERE nIdEvento=15031 AND nIdChecList=15031")))
+        Assert.Equal(100, CInt(p.Sql("SELECT nProgresoCL FROM CRM_Eventos WHERE numID=15031")))
+        Assert.Contains("Este Evento no tiene ningún Presupuesto Vinculado", p.Mensajes)
+    End Sub
 End Class

@@ -145,7 +145,7 @@ Namespace DevExpress.Utils.Html
             If sMetodo = "" Then Return
             Dim c As Control = desde
             Do While c IsNot Nothing
-                Dim mi = c.GetType().GetMethod(sMetodo, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
+                Dim mi = c.GetType().GetMethods(BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).FirstOrDefault(Function(m) m.Name = sMetodo AndAlso m.GetParameters().Length = 2)
                 If mi IsNot Nothing Then
                     Try
                         mi.Invoke(c, {sender, e})
