@@ -108,7 +108,8 @@ Public Class TrabajosPlantillasTests
         Assert.Equal("(Auto)", sId)
     End Sub
 
-    ' A tile's element calls its window's handler with the tile's row: the events view's conversations of an event.
+    ' A tile's element calls its window's handler with the tile's row: the events view's conversations of an event, and
+    ' the route sheets' day tile.
     <Fact>
     Public Sub ElElementoDeUnMosaicoLlamaASuManejador()
         p.Sql("INSERT INTO CRM (ID, IdEtapa, sNombreEtapa, nPosicion, nColor1, nColorTexto, bNoMostrarTexto) VALUES (15011, 15011, 'Etapa 15011', 98, -16776961, -1, 0)")
@@ -128,6 +129,15 @@ Public Class TrabajosPlantillasTests
                  End Function)
         p.Pulsar("btnCrmVistaEventos")
         Assert.Equal("CRM", p.Sql("SELECT strTipoDoc FROM Documentos_Seg WHERE strNumDocumento='15011' AND strComentariosSeg='Nota 15011'"))
+        ' The route sheets' day tile: its delete element removes that day's sheet (the question answered yes).
+        p.Sql("INSERT INTO CRM_HojasRuta (strNumHojaRuta, nIdEvento, fecDiaEvento) VALUES ('HR15011', 15011, @p0)", Today)
+        p.Cuando(Function(f)
+                     If f.Name <> "frmAsignarOperariosEvento" Then Return False
+                     PulsarMosaico(f, "TileEventos", "strNumHojaRuta", "HR15011", "OnEliminarHR")
+                     Return True
+                 End Function)
+        p.Cuando(Function(f) CInt(p.Sql("SELECT COUNT(*) FROM CRM_HojasRuta WHERE strNumHojaRuta='HR15011'")) = 0)
+        p.Pulsar("btnHojasRuta")
     End Sub
 
     ' The CRM window: a checklist step's tile marks the step done for the clicked event; the event's popup opens its quote.
