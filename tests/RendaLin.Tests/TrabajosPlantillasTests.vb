@@ -171,4 +171,24 @@ Public Class TrabajosPlantillasTests
         Assert.Equal(100, CInt(p.Sql("SELECT nProgresoCL FROM CRM_Eventos WHERE numID=15031")))
         Assert.Contains("Este Evento no tiene ningún Presupuesto Vinculado", p.Mensajes)
     End Sub
+
+    ' The customer's and the supplier's balance windows close with their close element.
+    <Fact>
+    Public Sub LosSaldosSeCierranConSuElemento()
+        For Each sFicha In {"Clientes", "Proveedores"}
+            p.Cuando(Function(f)
+                         If f.Name <> "frm" & sFicha Then Return False
+                         Dim nb = CType(f.GetType().GetProperty("nbSaldoPend", BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(f), DevExpress.XtraBars.Navigation.NavElement)
+                         f.BeginInvoke(Sub() nb.PerformClick())
+                         Return True
+                     End Function)
+            p.Cuando(Function(f)
+                         If Not TypeOf f Is DevExpress.XtraEditors.DirectXForm OrElse Programa.Buscar(Of Control)(f, "grdApuntes") Is Nothing Then Return False
+                         PulsarElemento(f, "closebutton")
+                         Return True
+                     End Function)
+            p.Cuando(Function(f) f.Name = "frm" & sFicha AndAlso Not Application.OpenForms.OfType(Of DevExpress.XtraEditors.DirectXForm).Any())
+            p.Pulsar("btn" & sFicha)
+        Next
+    End Sub
 End Class
