@@ -51,8 +51,10 @@ Public Class TrabajosConfiguracionTests
         End Try
     End Sub
 
-    ' bbiCambioConexion: the user's item in the login list is clicked, then each password typed.
+    ' bbiCambioConexion: the user's item in the login list is clicked, then each password typed (with no pending tasks,
+    ' whose window the login would open).
     Private Sub CambiarDeUsuario(sUsuario As String, ParamArray claves() As String)
+        p.Sql("UPDATE TareasUsuarios SET bolRealizada=1")
         For Each sClave In claves
             p.Cuando(Function(f)
                          Dim lista = Programa.Buscar(Of DevExpress.XtraEditors.ListBoxControl)(f, "listBoxControl")

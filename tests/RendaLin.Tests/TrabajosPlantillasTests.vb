@@ -25,8 +25,9 @@ Public Class TrabajosPlantillasTests
         t.BeginInvoke(Sub() GetType(DataGridView).GetMethod("OnCellContentClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(t, {New DataGridViewCellEventArgs(t.Columns(sElemento).Index, h)}))
     End Sub
 
-    ' The login's step: the first user's password.
+    ' The login's step: the first user's password (with no pending tasks, whose window the login would open).
     Private Sub Entrar()
+        p.Sql("UPDATE TareasUsuarios SET bolRealizada=1 WHERE nIdUsuarioRecibe=1")
         p.Cuando(Function(f)
                      If f.Text <> "Control de Acceso a usuarios" OrElse Programa.Buscar(Of DevExpress.XtraEditors.ListBoxControl)(f, "listBoxControl").ItemCount = 0 Then Return False
                      Programa.Teclear(Programa.Buscar(Of Control)(f, "txtClave"), "1")
