@@ -1,0 +1,195 @@
+Imports System.Reflection
+
+' The windows' HTML templates: their elements' clicks do what the windows' handlers say.
+<Collection("Programa")>
+Public Class TrabajosPlantillasTests
+    Private ReadOnly p As Programa
+
+    Public Sub New(programa As Programa)
+        p = programa
+        If p.Principal Is Nothing Then p.Entrar("1")
+    End Sub
+
+    ' Clicks the template element (a control named after its id or onclick); bDespues: once the current step returns.
+    Friend Shared Sub PulsarElemento(raiz As Control, sElemento As String, Optional bDespues As Boolean = True)
+        Dim c = Programa.Buscar(Of Control)(raiz, sElemento)
+        Dim a As Action = Sub() GetType(Control).GetMethod("OnMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)})
+        If bDespues Then c.BeginInvoke(a) Else a()
+    End Sub
+
+    ' Clicks the element sElemento of the tile whose sCampo is valor, once the current step returns.
+    Private Shared Sub PulsarMosaico(f As Form, sGrid As String, sCampo As String, valor As Object, sElemento As String)
+        Dim g = Programa.Buscar(Of DevExpress.XtraGrid.GridControl)(f, sGrid)
+        Dim h = CType(g.MainView, DevExpress.XtraGrid.Views.Tile.TileView).LocateByValue(sCampo, valor)
+        Dim t = g.Controls.OfType(Of DataGridView)().First()
+        t.BeginInvoke(Sub() GetType(DataGridView).GetMethod("OnCellContentClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(t, {New DataGridViewCellEventArgs(t.Columns(sElemento).Index, h)}))
+    End Sub
+
+    ' The login's step: the first user's password (with no pending tasks, whose window the login would open).
+    Private Sub Entrar()
+        p.Sql("UPDATE TareasUsuarios SET bolRealizada=1 WHERE nIdUsuarioRecibe=1")
+        p.Cuando(Function(f)
+                     If f.Text <> "Control de Acceso a usuarios" OrElse Programa.Buscar(Of DevExpress.XtraEditors.ListBoxControl)(f, "listBoxControl").ItemCount = 0 Then Return False
+                     Programa.Teclear(Programa.Buscar(Of Control)(f, "txtClave"), "1")
+                     Return True
+                 End Function)
+    End Sub
+
+    ' The backup notice at login: its close element marks the backups seen, so the next login shows it no more.
+    <Fact>
+    Public Sub ElAvisoDeCopiaCerradoNoVuelve()
+        p.Sql("UPDATE ConfiguracionGeneral SET bolAvisarCopiaSegFTP=1 WHERE Id=1")
+        p.Sql("INSERT INTO InfoCopiaFTP (numID, fecFecha, Hora, bolVisto) VALUES (15001, '2027-01-15', '03:00', 0)")
+        Try
+            Entrar()
+            p.Cuando(Function(f)
+                         If Programa.Buscar(Of Control)(f, "memInfoCopia") Is Nothing Then Return False
+                         PulsarElemento(f, "closebutton")
+                         Return True
+                     End Function)
+            p.Pulsar("bbiCambioConexion")
+            Assert.True(CBool(p.Sql("SELECT bolVisto FROM InfoCopiaFTP WHERE numID=15001")))
+            ' A notice shown again would keep the login waiting.
+            Entrar()
+            p.Pulsar("bbiCambioConexion")
+        Finally
+            p.Sql("UPDATE ConfiguracionGeneral SET bolAvisarCopiaSegFTP=0 WHERE Id=1")
+        End Try
+    End Sub
+
+    ' The rental notices' boxes each list their own notices; the event control's boxes open their pages.
+    <Fact>
+    Public Sub LosRecuadrosMuestranLoQueDicen()
+        p.Sql("INSERT INTO AvisosAlquiler (numID, strNombre, bDevolPend) VALUES (15021, 'Aviso 15021', 1)")
+        p.Sql("INSERT INTO AvisosAlquiler (numID, strNombre, bFaltaStock) VALUES (15022, 'Aviso 15022', 1)")
+        Dim Avisos As Func(Of Form, String) = Function(f) String.Join(",", Programa.Tabla(f, "grdEventos").Rows.Cast(Of DataRow).Select(Function(r) r("numID")).Where(Function(n) n >= 15021 AndAlso n <= 15022))
+        p.EnVentana(Of RendaLin.Suite.II.frmAvisosAlquilerNEW)("btnAvisosAlquileres", Sub(f)
+                                                                                           PulsarElemento(f, "OnClickDevol", False)
+                                                                                           Assert.Equal("15021", Avisos(f))
+                                                                                           PulsarElemento(f, "OnClickFaltaStock", False)
+                                                                                           Assert.Equal("15022", Avisos(f))
+                                                                                       End Sub)
+        p.EnVentana(Of RendaLin.Suite.II.frmControlEventos)("btnEventosActivos", Sub(f)
+                                                                                      PulsarElemento(f, "OnClick8", False)
+                                                                                      Assert.Equal("ANULAR MATERIAL PENDIENTE DE SALIR", Programa.Buscar(Of Control)(f, "lblInfo").Text)
+                                                                                      PulsarElemento(f, "OnClick6", False)
+                                                                                      Assert.Equal("NUEVO EVENTO", Programa.Buscar(Of Control)(f, "lblInfo").Text)
+                                                                                  End Sub)
+    End Sub
+
+    ' The login's options: its options window opens the connections window, whose "new" element clears it for a new
+    ' connection; each close element closes its window.
+    <Fact>
+    Public Sub LasOpcionesDelAccesoAbrenLasConexiones()
+        Dim sId As String = Nothing
+        p.Cuando(Function(f)
+                     If f.Text <> "Control de Acceso a usuarios" OrElse Programa.Buscar(Of DevExpress.XtraEditors.ListBoxControl)(f, "listBoxControl") Is Nothing Then Return False
+                     PulsarElemento(f, "infobutton")
+                     Return True
+                 End Function)
+        p.Cuando(Function(f)
+                     If Programa.Buscar(Of Control)(f, "cmdConexiones") Is Nothing Then Return False
+                     Programa.Clic(f, "cmdConexiones")
+                     Return True
+                 End Function)
+        p.Cuando(Function(f)
+                     If Programa.Buscar(Of Control)(f, "cboEmpresas") Is Nothing Then Return False
+                     PulsarElemento(f, "newbutton", False)
+                     sId = Programa.Buscar(Of Control)(f, "txtIDcon").Text
+                     PulsarElemento(f, "closebutton")
+                     Return True
+                 End Function)
+        p.Cuando(Function(f)
+                     If Programa.Buscar(Of Control)(f, "cmdConexiones") Is Nothing Then Return False
+                     PulsarElemento(f, "closebutton")
+                     Return True
+                 End Function)
+        Entrar()
+        p.Pulsar("bbiCambioConexion")
+        Assert.Equal("(Auto)", sId)
+    End Sub
+
+    ' A tile's element calls its window's handler with the tile's row: the events view's conversations of an event, and
+    ' the route sheets' day tile.
+    <Fact>
+    Public Sub ElElementoDeUnMosaicoLlamaASuManejador()
+        p.Sql("INSERT INTO CRM (ID, IdEtapa, sNombreEtapa, nPosicion, nColor1, nColorTexto, bNoMostrarTexto) VALUES (15011, 15011, 'Etapa 15011', 98, -16776961, -1, 0)")
+        p.Sql("INSERT INTO Eventos (nCdEvento, sNombreEvento) VALUES (15011, 'Boda 15011')")
+        p.Sql("INSERT INTO CRM_Eventos (numID, IdEtapa, nCdEvento, numIdUsuario, strNombreCliente, sLugar, fFechaEvento, bolArchivado) VALUES (15011, 15011, 15011, 1, 'Evento 15011', 'Sala 15011', @p0, 0)", #1/1/2099#)
+        p.Cuando(Function(f)
+                     If f.Name <> "frmVistaEventos" Then Return False
+                     PulsarMosaico(f, "grdEventos", "numID", 15011L, "OnConversaciones")
+                     Return True
+                 End Function)
+        p.Cuando(Function(f)
+                     If f.Name <> "frmSeguimiento" Then Return False
+                     Programa.Buscar(Of Control)(f, "txtConversacion").Text = "Nota 15011"
+                     Programa.Clic(f, "sbAñadir")
+                     f.BeginInvoke(Sub() f.Close())
+                     Return True
+                 End Function)
+        p.Pulsar("btnCrmVistaEventos")
+        Assert.Equal("CRM", p.Sql("SELECT strTipoDoc FROM Documentos_Seg WHERE strNumDocumento='15011' AND strComentariosSeg='Nota 15011'"))
+        ' The route sheets' day tile: its delete element removes that day's sheet (the question answered yes).
+        p.Sql("INSERT INTO CRM_HojasRuta (strNumHojaRuta, nIdEvento, fecDiaEvento) VALUES ('HR15011', 15011, @p0)", Today)
+        p.Cuando(Function(f)
+                     If f.Name <> "frmAsignarOperariosEvento" Then Return False
+                     PulsarMosaico(f, "TileEventos", "strNumHojaRuta", "HR15011", "OnEliminarHR")
+                     Return True
+                 End Function)
+        p.Cuando(Function(f) CInt(p.Sql("SELECT COUNT(*) FROM CRM_HojasRuta WHERE strNumHojaRuta='HR15011'")) = 0)
+        p.Pulsar("btnHojasRuta")
+    End Sub
+
+    ' The CRM window: a checklist step's tile marks the step done for the clicked event; the event's popup opens its quote.
+    <Fact>
+    Public Sub ElCheckListYLaFichaDeUnEventoDelCRM()
+        p.Sql("UPDATE ConfiguracionGeneral SET bUsaCkeckListCrm=1 WHERE Id=1")
+        p.Sql("INSERT INTO CRM (ID, IdEtapa, sNombreEtapa, nPosicion, nColor1, nColorTexto, bNoMostrarTexto) VALUES (15031, 15031, 'Etapa 15031', 97, -16776961, -1, 0)")
+        p.Sql("INSERT INTO CRM_Eventos (numID, IdEtapa, nCdEvento, numIdUsuario, strNombreCliente, bolArchivado) VALUES (15031, 15031, 15031, 1, 'Evento 15031', 0)")
+        p.Sql("INSERT INTO Eventos (nCdEvento, sNombreEvento) VALUES (15031, 'Boda 15031')")
+        p.Sql("INSERT INTO Eventos_CheckList (nIdCheckList, nIdTipoEvento, sDescriCheckList) VALUES (15031, 15031, 'Paso 15031')")
+        Try
+            p.EnVentana(Of RendaLin.Suite.II.frmCRM_II)("btnCRM", Sub(f)
+                                                                       PulsarElemento(Programa.Buscar(Of Control)(f, "htmlControl15031"), "OnClickAbajo", False)
+                                                                       Dim t = Programa.Buscar(Of DevExpress.XtraGrid.GridControl)(f, "grdGrupos").Controls.OfType(Of DataGridView)().First()
+                                                                       For Each b In {MouseButtons.Left, MouseButtons.Right}
+                                                                           Dim m As New MouseEventArgs(b, 1, 1, 1, 0)
+                                                                           GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(t, {m})
+                                                                           GetType(DataGridView).GetMethod("OnCellMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(t, {New DataGridViewCellMouseEventArgs(0, 0, 1, 1, m)})
+                                                                           If b = MouseButtons.Left Then
+                                                                               Dim ctl = Programa.Buscar(Of Control)(f, "CtlCheckList1")
+                                                                               CType(Programa.Buscar(Of Control)(ctl, "chkEditar"), DevExpress.XtraEditors.CheckEdit).Checked = True
+                                                                               PulsarElemento(Programa.Buscar(Of Control)(ctl, "Paso 15031"), "card", False)
+                                                                           End If
+                                                                       Next
+                                                                       PulsarElemento(Application.OpenForms("HtmlContentPopup"), "Pre", False)
+                                                                   End Sub)
+        Finally
+            p.Sql("UPDATE ConfiguracionGeneral SET bUsaCkeckListCrm=0 WHERE Id=1")
+        End Try
+        Assert.True(CBool(p.Sql("SELECT bIdChecList FROM CRM_CheckList WHERE nIdEvento=15031 AND nIdChecList=15031")))
+        Assert.Equal(100, CInt(p.Sql("SELECT nProgresoCL FROM CRM_Eventos WHERE numID=15031")))
+        Assert.Contains("Este Evento no tiene ningún Presupuesto Vinculado", p.Mensajes)
+    End Sub
+
+    ' The customer's and the supplier's balance windows close with their close element.
+    <Fact>
+    Public Sub LosSaldosSeCierranConSuElemento()
+        For Each sFicha In {"Clientes", "Proveedores"}
+            p.Cuando(Function(f)
+                         If f.Name <> "frm" & sFicha Then Return False
+                         Dim nb = CType(f.GetType().GetProperty("nbSaldoPend", BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(f), DevExpress.XtraBars.Navigation.NavElement)
+                         f.BeginInvoke(Sub() nb.PerformClick())
+                         Return True
+                     End Function)
+            p.Cuando(Function(f)
+                         If Not TypeOf f Is DevExpress.XtraEditors.DirectXForm OrElse Programa.Buscar(Of Control)(f, "grdApuntes") Is Nothing Then Return False
+                         PulsarElemento(f, "closebutton")
+                         Return True
+                     End Function)
+            p.Cuando(Function(f) f.Name = "frm" & sFicha AndAlso Not Application.OpenForms.OfType(Of DevExpress.XtraEditors.DirectXForm).Any())
+            p.Pulsar("btn" & sFicha)
+        Next
+    End Sub
+End Class
