@@ -88,7 +88,7 @@ Public Class TrabajosControlesTests
         Return If(Directory.Exists(sDir), Directory.GetFiles(sDir, "*.eml").Select(Function(s) File.ReadAllText(s)).ToArray(), {})
     End Function
 
-    ' Traspaso entre almacenes (manual): with the tick taken off it asks for a reference; the ticked EAN of the reference
+    ' Traspaso entre almacenes (manual, the "Salidas" tile): with the tick taken off it asks for a reference; the ticked EAN of the reference
     ' picked moves from the origin to the destination warehouse, with its stock; the other one stays.
     <Fact>
     Public Sub ElTraspasoManualMueveElEanMarcado()
@@ -98,6 +98,7 @@ Public Class TrabajosControlesTests
         Almacen14()
         Try
             EnDialogo("btnTraspasoEntreAlm", "frmTraspasoAlmacenes", Sub(f)
+                                                                         C(f, "TileSalidas").PerformItemClick()
                                                                          Elegir(C(f, "slueAlmacenOrigen"), 1)
                                                                          Elegir(C(f, "slueReferencia"), "R14000")
                                                                          Dim v = C(f, "grdReferenciasView"), h = v.LocateByValue("strEan", "E14001")
@@ -165,7 +166,7 @@ Public Class TrabajosControlesTests
                                                                f.cmdGuardar.PerformClick()
                                                            End Sub)
         Assert.True(Mensaje("Seleccione una Ruta"), String.Join(" | ", p.Mensajes))
-        Assert.Equal({"R14010-Artículo 14010-MINI.jpg", "R14010-Artículo 14010.jpg"}, Directory.GetFiles(sDir).Select(Function(s) Path.GetFileName(s)).OrderBy(Function(s) s).ToArray())
+        Assert.Equal({"R14010-Artículo 14010-MINI.jpg", "R14010-Artículo 14010.jpg"}, Directory.GetFiles(sDir).Select(Function(s) Path.GetFileName(s)).OrderBy(Function(s) s, StringComparer.Ordinal).ToArray())
         Assert.Equal({4, 5}, File.ReadAllBytes(Path.Combine(sDir, "R14010-Artículo 14010-MINI.jpg")).Select(Function(b) CInt(b)))
     End Sub
 
