@@ -276,6 +276,7 @@ Namespace DevExpress.XtraGrid
         Private Sub Tabla_CellMouseClick(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs)
             Dim gv = TryCast(oVista, GridView), col = ColDe(e.ColumnIndex)
             If gv Is Nothing OrElse e.RowIndex < 0 Then Return
+            If e.ColumnIndex < 0 Then gv.AlternarCasilla(e.RowIndex)
             Dim r = If(e.ColumnIndex >= 0, Tabla.GetCellDisplayRectangle(e.ColumnIndex, e.RowIndex, False), Tabla.GetRowDisplayRectangle(e.RowIndex, False))
             Dim p As New Point(r.X + e.X, r.Y + e.Y)
             gv.AvisarRowClick(New RowClickEventArgs(New MouseEventArgs(e.Button, e.Clicks, p.X, p.Y, e.Delta), Localizar(p)))

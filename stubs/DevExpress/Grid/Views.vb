@@ -472,6 +472,11 @@ Namespace DevExpress.XtraGrid.Views.Base
 
         ' Selección. Con casillas (CheckBoxRowSelect) son las filas marcadas, aparte de la enfocada.
         Private ReadOnly lstMarcadas As New HashSet(Of Object)
+        ' En pantalla la casilla de una fila se marca o desmarca con un clic en su cabecera de fila
+        Friend Sub AlternarCasilla(ByVal h As Integer)
+            If Not ConCasillas() OrElse Not IsValidRowHandle(h) Then Return
+            If IsRowSelected(h) Then UnselectRow(h) Else SelectRow(h)
+        End Sub
         Private Function ConCasillas() As Boolean
             Return OptionsSelection.MultiSelect AndAlso OptionsSelection.MultiSelectMode = Grid.GridMultiSelectMode.CheckBoxRowSelect
         End Function
