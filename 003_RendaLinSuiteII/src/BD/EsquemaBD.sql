@@ -3639,6 +3639,7 @@ CREATE TABLE [dbo].[FacClientes](
 [bolMonoIva] bit DEFAULT 0,
 [bolPortesPagados] bit DEFAULT 0,
 [bolRecibos] bit DEFAULT 0,
+[bolSelFacSinVtosTemp] bit DEFAULT 0,
 [bolUtilPREesp] bit DEFAULT 0,
 [bSubidoDrive] bit DEFAULT 0,
 [fecFecAux] datetime,
