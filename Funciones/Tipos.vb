@@ -16,7 +16,7 @@ Public Enum NumTipoDato
         [Char] = 1 : Criterio = 1 : distinto = 1 : dString = 1 : Empresa = 1 : EsCadena = 1 : EsString = 1
         eString = 1 : fgTexto = 1 : inTexto = 1 : IsString = 1 : iTexto = 1 : Literal = 1 : No = 1
         No_Texto = 1 : Normal = 1 : numAlfanumerico = 1 : numCadena = 1 : NumString = 1 : numTexto = 1
-        NumToStr_a_Str = 1 : Objeto = 1 : PorTexto = 1 : Si = 1 : Sin_Comillas = 1 : sTexto = 1 : str1 = 1
+        NumToStr_a_Str = 1 : PorTexto = 1 : Si = 1 : Sin_Comillas = 1 : sTexto = 1 : str1 = 1
         [String] = 1 : StrSQL = 1 : tdString = 1 : [Text] = 1 : TextoCad = 1 : TextoCadena = 1 : TextoCorto = 1
         TextoEntrecomillas = 1 : TextoGrande = 1 : TextoNo = 1 : TextoSi = 1 : TextoSinTildes = 1 : TextoST = 1
         TextoT = 1 : TextoTipoDato = 1 : tIgual = 1 : tipoCadena = 1 : TipoTexto = 1 : toCadena = 1
@@ -28,7 +28,7 @@ Public Enum NumTipoDato
         p_bln = 3 : Si_No = 3 : tbool = 3 : tBooleano = 3 : tipoBoleano = 3 : TipoBooleano = 3
         ValorLogico = 3
         Imagen = 4 : adLongVarBinary = 4 : Binario = 4 : BLOB = 4 : [Image] = 4 : ImagenBinario = 4
-        ImagenByte = 4 : numImagen = 4 : sImagen = 4 : tipoImagen = 4
+        ImagenByte = 4 : numImagen = 4 : Objeto = 4 : sImagen = 4 : tipoImagen = 4
 End Enum
 
 ' Tipo de dato imagen (mismo valor que NumTipoDato.Imagen).

@@ -8,7 +8,7 @@ Imports DevExpress.XtraGrid.Views.Grid
 Public Class clsBuscarGrid
 
     ' Ventana a la que pertenece cada vista, para guardar y cargar su diseño.
-    Private Shared dicVentanas As New Dictionary(Of GridView, String)
+    Private Shared dicVentanas As New Dictionary(Of DevExpress.XtraGrid.Views.Base.ColumnView, String)
 
     ' Enlaza el buscador con la rejilla. Con bGuardarDiseño, el diseño de columnas de la vista se
     ' guarda para el usuario al cerrar la ventana.

@@ -82,7 +82,7 @@ Partial Public Class clsFunciones
     End Sub
 
     Public Sub MovimientosRefAlbCompra(ByVal sRef As String, ByVal nAlmacen As Object)
-        MovimientosRef(sRef, nAlmacen, "ALBARÁN COMPRA", "AlbProveedores", "ConAlbProveedores", "strNumAlbaran", "numCoste", "strNombre", 1, "")
+        MovimientosRef(sRef, nAlmacen, "ALBARÁN COMPRA", "AlbProveedores", "ConAlbProveedores", "strNumAlbaran", "numCoste", "strNomProve", 1, "")
     End Sub
 
     Public Sub MovimientosRefAlbVenta(ByVal sRef As String, ByVal nAlmacen As Object)
@@ -90,7 +90,7 @@ Partial Public Class clsFunciones
     End Sub
 
     Public Sub MovimientosRefFacCompra(ByVal sRef As String, ByVal nAlmacen As Object)
-        MovimientosRef(sRef, nAlmacen, "FACTURA COMPRA", "FacProveedores", "ConFacProveedores", "strNumFactura", "numCoste", "strNombre", 1,
+        MovimientosRef(sRef, nAlmacen, "FACTURA COMPRA", "FacProveedores", "ConFacProveedores", "strNumFactura", "numCoste", "strNomProve", 1,
                        " AND (L.sNumAlbaran IS NULL OR L.sNumAlbaran='')")
     End Sub
 
@@ -135,7 +135,7 @@ Partial Public Class clsFunciones
 
     Public Function ControlDeMovimientosProve(ByVal nCodigo As Object, ByVal sNombre As String) As Boolean
         Return HayMovimientos("Movimientos del Proveedor " & QuitarNulo(nCodigo) & " " & sNombre, ValorClave(nCodigo, 0), "InfoProveedor.txt",
-                              Documentos("numCdProveedor", "Proveedores", ""))
+                              Documentos("numCdProvedor", "Proveedores", ""))
     End Function
 
     Public Function ControlDeMovimientosRepre(ByVal nCodigo As Object, ByVal sNombre As String) As Boolean

@@ -9,8 +9,9 @@ Partial Public Class clsFunciones
         Return v Is Nothing OrElse IsDBNull(v)
     End Function
 
-    Public Function QuitarNulo(Optional ByVal v As Object = Nothing) As String
-        Return If(EsNulo(v), "", CStr(v))
+    ' Los llamadores lo usan como texto y, en los campos sí/no, como lógico (If, Not): estos quedan Boolean.
+    Public Function QuitarNulo(Optional ByVal v As Object = Nothing) As Object
+        Return If(EsNulo(v), "", If(TypeOf v Is Boolean, v, CStr(v)))
     End Function
 
     Public Function QuitarNuloN(Optional ByVal v As Object = Nothing) As Double

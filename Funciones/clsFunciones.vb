@@ -120,7 +120,8 @@ Partial Public Class clsFunciones
     End Function
 
     ' Lee sCampo de la fila de sTabla cuyo sCampoClave vale vClave (con sCondicion añadida al WHERE).
-    ' Sin fila o con NULL devuelve el vacío del tipo pedido: 0, "", Nothing o False.
+    ' Sin fila o con NULL devuelve el vacío del tipo pedido: 0, Nothing o False. En texto es Nothing, que vale ""
+    ' para quien lo guarda en un String y 0 para quien lo guarda en un número.
     Public Function Vinculo(ByVal sTabla As String, ByVal sCampo As String, ByVal sCampoClave As String, ByVal vClave As Object,
                             Optional ByVal tipoClave As NumTipoDato = NumTipoDato.Texto, Optional ByVal tipoDato As Object = Nothing,
                             Optional ByVal sCondicion As String = "") As Object
@@ -128,7 +129,7 @@ Partial Public Class clsFunciones
         Dim v As Object = Escalar(sSql, ValorClave(vClave, tipoClave))
         Select Case Familia(tipoDato)
             Case 0 : Return If(v Is Nothing, 0, v)
-            Case 1 : Return If(v Is Nothing, "", If(TypeOf v Is String, v, CStr(v)))
+            Case 1 : Return If(v Is Nothing, Nothing, If(TypeOf v Is String, v, CStr(v)))
             Case 3 : Return v IsNot Nothing AndAlso CBool(v)
             Case 4 : Return If(TypeOf v Is Byte(), BytesAImagen(v), Nothing)
         End Select

@@ -86,7 +86,8 @@ Public Class CustomAppointmentForm
                 For Each c In Campos()
                     Dim v As Object = c.Value.EditValue
                     If c.Key.StartsWith("f") AndAlso IsDate(v) Then v = CDate(v).Date
-                    cmd.Parameters.AddWithValue("@" & c.Key, If(v Is Nothing OrElse v.ToString = "", DBNull.Value, v))
+                    ' Los textos vacíos se guardan como "" (las listas de eventos los leen como String).
+                    cmd.Parameters.AddWithValue("@" & c.Key, If(v Is Nothing OrElse v.ToString = "", If(c.Key.StartsWith("s"), CObj(""), DBNull.Value), v))
                 Next
                 cmd.ExecuteNonQuery()
             End If
@@ -117,6 +118,7 @@ Public Class CustomAppointmentForm
         Else
             Ejecutar("UPDATE CRM_Eventos SET " & String.Join(", ", aCampos.Select(Function(s) s & "=@" & s)) & " WHERE numID=@numID", nIdEvento)
         End If
+        If objConfiguracion.struConfiUsuarios.GoogleCalendario = True Then CrearEventoGoogle(nIdEvento)
         bCargar = True
         Return True
     End Function

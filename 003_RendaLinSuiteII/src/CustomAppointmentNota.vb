@@ -11,6 +11,9 @@ Public Class CustomAppointmentNota
             c.Visible = False
             Controls("lbl_" & c.Name).Visible = False
         Next
+        ' Una nota nueva lleva la etapa y el tipo de evento de las notas de la empresa.
+        If nIdEvento = 0 Then slueGrupos.EditValue = objFunciones.Vinculo("ConfiguracionGeneral", "nEtapaCalenNotas", "Id", 1, NumTipoDato.Numero, NumTipoDato.Numero, "")
+        If nIdEvento = 0 Then slueEvento.EditValue = objFunciones.Vinculo("ConfiguracionGeneral", "nEventoCalenNotas", "Id", 1, NumTipoDato.Numero, NumTipoDato.Numero, "")
         Text = If(nIdEvento = 0, "*** Nueva Nota ***", "Nota  " & txtNombre.Text)
     End Sub
 

@@ -63,6 +63,8 @@ Public Class frmOrdenCargaEANSalida
         Else
             EjecutarPar("UPDATE OrdenesCargaEAN SET strEan=@p1, numLeidos=1, numSalidas=1, fecFechaCarga=@p2, Hora=@p3, strIdOperario=@p4 WHERE numID=@p0", nId, sEan, Now.Date, Now, objFunciones.Usuario)
         End If
+        ' Lo que sale pasa a alquilado y deja de estar disponible en el almacén de la orden (la devolución lo deshace).
+        objFunciones.MoverAlmacenALQUILER_EANS_SALIDA("SALIDA", sRef, ValorPar("SELECT numCdAlmacen FROM OrdenesCargaEAN WHERE numID=@p0", nId), nCant)
         txtCantidad.EditValue = 1
         Cargar()
     End Sub

@@ -38,8 +38,9 @@ Module modAbrirForms
         AbrirForm(frm, frm.CtlBarraMto.ModoBarra)
     End Sub
 
+    ' El artículo se carga aquí: quien llama (el doble clic de una rejilla) vacía el código al volver.
     Public Sub AbrirArticulos(ByVal frm As frmArticulos, ByVal bCargar As Boolean)
-        AbrirForm(frm, frm.CtlBarraMtoArticulos1.ModoBarra)
+        If AbrirForm(frm, frm.CtlBarraMtoArticulos1.ModoBarra) AndAlso bCargar Then frm.CargarDocumento()
     End Sub
 
     Public Sub AbrirPresupuestoVenta(ByVal frm As frmPresupuestosClientes, ByVal bCargar As Boolean)
