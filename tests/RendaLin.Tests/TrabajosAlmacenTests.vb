@@ -337,6 +337,97 @@ Public Class TrabajosAlmacenTests
         Assert.Equal(2, CInt(p.Sql("SELECT numLeidos FROM OrdenesCargaEAN WHERE strNumPedido='A2026009712' AND strReferencia='R9713'")))
         Assert.Equal(1, CInt(p.Sql("SELECT COUNT(*) FROM OrdenesCargaEAN WHERE strNumPedido='A2026009712' AND strEan='9714000000001' AND numLeidos=1")))
         Assert.Equal(1.0, CDbl(p.Sql("SELECT numCantidad FROM ConPedClientes WHERE strNumPedido='A2026009712' AND strReferencia='R9714'")))
+        ' The unit read goes out on hire; its return (from the delivery note's laser button) brings the stock back.
+        Dim Stock = Function() CDbl(p.Sql("SELECT numAlquiladasVen FROM Almacen1 WHERE IdArticulo='R9712'")) & "/" & CDbl(p.Sql("SELECT nDisponibleEans FROM Almacen1 WHERE IdArticulo='R9712'"))
+        Dim sSalida As String = Stock()
+        p.Sql("INSERT INTO AlbClientes (strNumAlbaran, fecFecha, numCdCliente, strNomCliente) VALUES ('A2026016000', @p0, 1, 'Cliente 9712')", Today)
+        p.Sql("INSERT INTO ConAlbClientes (nIdConAlbCliente, strNumAlbaran, strReferencia, numCantidad, sNumPedido) VALUES (16000, 'A2026016000', 'R9712', 1, 'A2026009712')")
+        p.Cuando(Function(f)
+                     If f.GetType().Name <> "frmOrdenCargaEANEntrada" Then Return False
+                     Programa.Teclear(CType(f, frmOrdenCargaEANEntrada).txtCodBarras, "9712000000001")
+                     f.BeginInvoke(Sub() f.Close())
+                     Return True
+                 End Function)
+        Try
+            p.Ejecutar(Sub() AbrirDocumento("Albarán Cliente", "A2026016000"))
+            p.Ejecutar(Sub() Application.OpenForms.OfType(Of frmAlbaranesClientes)().First().nbLaser.PerformClick())
+            Assert.True(p.EsperarPasos())
+        Finally
+            p.Recoger()
+        End Try
+        Assert.Equal("1/-1", sSalida)
+        Assert.Equal("0/0", Stock())
+    End Sub
+
+    ' The alerts window's "all alerts" counter, clicked.
+    Private Shared Sub Todos(f As frmAvisosAlquilerNEW)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.lblInfoCargarTodo, {EventArgs.Empty})
+    End Sub
+
+    ' Avisos de alquiler: with the window open, a new alert appears by itself when its timer rereads the list.
+    <Fact>
+    Public Sub UnAvisoNuevoApareceSolo()
+        Dim antes As List(Of String) = Nothing, despues As List(Of String) = Nothing
+        Dim Ventana = Function() Application.OpenForms.OfType(Of frmAvisosAlquilerNEW)().First()
+        Try
+            p.Ejecutar(Sub()
+                           p.Principal.RibbonControl1.Items("btnAvisosAlquileres").PerformClick()
+                           Todos(Ventana())
+                           antes = Filas(Ventana(), "grdEventos", "strNombre")
+                           Ventana().Timer1.Interval = 10
+                       End Sub)
+            p.Sql("INSERT INTO AvisosAlquiler (numID, strNumDocumento, fFecha, strNombre) VALUES (16000, 'P16000', @p0, 'Aviso 16000')", Today)
+            Threading.Thread.Sleep(4000)
+            p.Ejecutar(Sub() despues = Filas(Ventana(), "grdEventos", "strNombre"))
+        Finally
+            p.Recoger()
+        End Try
+        Assert.DoesNotContain("Aviso 16000", antes)
+        Assert.Contains("Aviso 16000", despues)
+    End Sub
+
+    ' Avisos de alquiler → Ver orden de carga: an alert with no document opens nothing; the order of another shows
+    ' its units, those out and those back.
+    <Fact>
+    Public Sub ElVisorDeLaOrdenDeCargaMuestraLasUnidades()
+        p.Sql("INSERT INTO AvisosAlquiler (numID, strNumDocumento, fFecha, strNombre) VALUES (16001, 'P16001', @p0, 'Aviso 16001')", Today)
+        p.Sql("INSERT INTO AvisosAlquiler (numID, strNumDocumento, fFecha, strNombre) VALUES (16002, '', @p0, 'Aviso 16002')", Today)
+        p.Sql("INSERT INTO OrdenesCargaEAN (numID, strNumPedido, numCdAlmacen, strReferencia, strDescripcion, numCantidad, numLeidos, numSalidas, numDevueltas) VALUES (16001, 'P16001', 1, 'R16001', 'Artículo 16001', 3, 3, 2, 1)")
+        p.Sql("INSERT INTO OrdenesCargaEAN (numID, strNumPedido, numCdAlmacen, strReferencia, strDescripcion, numCantidad, numLeidos, numSalidas, numDevueltas) VALUES (16002, 'P16001', 1, 'R16002', 'Artículo 16002', 1, 1, 0, 1)")
+        Dim filas As List(Of String) = Nothing, nVentanas As Integer
+        p.Cuando(Function(f)
+                     If f.GetType().Name <> "frmVerOrdenCarga" Then Return False
+                     filas = Programa.Tabla(f, "GridMaterial").AsEnumerable().Select(Function(r) CStr(r("strReferencia") & ":" & r("numCantidad") & "/" & r("numSalidas") & "/" & r("bDevueltas"))).ToList()
+                     f.Close()
+                     Return True
+                 End Function)
+        p.EnVentana(Of frmAvisosAlquilerNEW)("btnAvisosAlquileres", Sub(f)
+                                                                        Todos(f)
+                                                                        Dim v = CType(Programa.Buscar(Of DevExpress.XtraGrid.GridControl)(f, "grdEventos").MainView, DevExpress.XtraGrid.Views.Base.ColumnView)
+                                                                        v.FocusedRowHandle = v.LocateByValue("numID", 16002)
+                                                                        f.BarButtonItem7.PerformClick()
+                                                                        nVentanas = Application.OpenForms.Count
+                                                                        v.FocusedRowHandle = v.LocateByValue("numID", 16001)
+                                                                        f.BarButtonItem7.PerformClick()
+                                                                    End Sub)
+        Assert.Equal(2, nVentanas)
+        Assert.Equal({"R16001:3/2/False", "R16002:1/0/False"}, filas)
+    End Sub
+
+    ' Avisos de alquiler → calendar: it opens on the first alert's date, with the alert in its month.
+    <Fact>
+    Public Sub ElCalendarioDeAvisosSeAbreEnSusFechas()
+        p.Sql("INSERT INTO AvisosAlquiler (numID, strNumDocumento, fFecha, strNombre) VALUES (16003, 'P16003', '2001-03-12', 'Aviso 16003')")
+        Dim fInicio As Date, citas As List(Of String) = Nothing
+        p.EnVentana(Of frmAvisosAlquilerNEW)("btnAvisosAlquileres", Sub(f)
+                                                                        f.cmdCalendario.PerformClick()
+                                                                        f.cmd31.PerformClick()
+                                                                        fInicio = f.SchedulerControl1.Start
+                                                                        Dim r = f.SchedulerControl1.Intervalo()
+                                                                        citas = f.SchedulerStorage1.Appointments.Items.Where(Function(a) a.Start >= r.Item1 AndAlso a.Start < r.Item2).Select(Function(a) a.Subject).ToList()
+                                                                    End Sub)
+        Assert.Equal(#3/12/2001#, fInicio)
+        Assert.Contains("Aviso 16003", citas)
     End Sub
 
     ' Listados (from a file window's "Informes"): with no filter, after the warning, the viewer shows the report
