@@ -24,7 +24,7 @@ Public Class GridCheckMarksSelection
     End Function
 
     Private Function Marcada(ByVal h As Integer) As Boolean
-        Return TieneCampo() AndAlso objFun.QuitarNulo(vista.GetRowCellValue(h, sCampo)).ToLower = "true"
+        Return TieneCampo() AndAlso CStr(objFun.QuitarNulo(vista.GetRowCellValue(h, sCampo))).ToLower = "true"
     End Function
 
     Public Sub ClearSelection()

@@ -23,7 +23,7 @@ Public Class clsBusquedasForm
             Dim sCampo As String = TryCast(c.Tag, String)
             If sCampo <> "" AndAlso dtCampos.Columns.Contains(sCampo) Then
                 If TypeOf c Is CheckEdit OrElse TypeOf c Is PictureEdit Then Continue For
-                Dim sValor As String = objFun.QuitarNulo(If(TypeOf c Is BaseEdit, CType(c, BaseEdit).EditValue, c.Text)).Trim
+                Dim sValor As String = CStr(objFun.QuitarNulo(If(TypeOf c Is BaseEdit, CType(c, BaseEdit).EditValue, c.Text))).Trim
                 If sValor = "" Then Continue For
                 Dim tipo As Type = dtCampos.Columns(sCampo).DataType
                 If tipo Is GetType(String) Then

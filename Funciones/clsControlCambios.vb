@@ -39,7 +39,7 @@ Public Class clsControlCambios
     End Function
 
     Private Function Normal(ByVal v As Object) As String
-        Dim s As String = objFun.QuitarNulo(v).Trim
+        Dim s As String = CStr(objFun.QuitarNulo(v)).Trim
         If TypeOf v Is Boolean OrElse s.ToLower = "true" OrElse s.ToLower = "false" Then Return If(CBool(s), "1", "0")
         Return s
     End Function

@@ -38,7 +38,7 @@ Partial Public Class clsFunciones
 
     ' Texto sin comillas simples para ponerlo entre comillas en SQL (o como nombre de carpeta).
     Public Function CaracterNoValido(Optional ByVal v As Object = Nothing) As String
-        Return QuitarNulo(v).Replace("'", "")
+        Return CStr(QuitarNulo(v)).Replace("'", "")
     End Function
 
     ' Campo de ancho fijo: se corta o se rellena con espacios a la derecha hasta nLongitud.

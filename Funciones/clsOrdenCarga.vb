@@ -67,7 +67,7 @@ Public Class clsOrdenCarga
     Public Function AddRefOrdenCargaDesdeControlEventos(ByVal sRef As Object, ByVal nSalidas As Object, ByVal sDescripcion As Object, ByVal sNumPedido As Object,
                                                         ByVal nAlmacen As Object, ByVal fInicio As Object, ByVal fFin As Object, ByVal sLote As Object,
                                                         ByVal sEan As Object, ByVal sFechaCarga As Object, ByVal sHora As Object, ByVal bConfirCantLaser As Object) As Long
-        Insertar(sRef, nSalidas, sDescripcion, sNumPedido, nAlmacen, fInicio, fFin, sLote, sEan, CDate(sFechaCarga & " " & sHora), objFun.QuitarNulo(bConfirCantLaser).ToLower = "true")
+        Insertar(sRef, nSalidas, sDescripcion, sNumPedido, nAlmacen, fInicio, fFin, sLote, sEan, CDate(sFechaCarga & " " & sHora), CStr(objFun.QuitarNulo(bConfirCantLaser)).ToLower = "true")
         Return CLng(objFun.QuitarNuloN(objFun.Escalar("SELECT numCdProveedor FROM Articulos WHERE strReferencia=@p0", objFun.QuitarNulo(sRef))))
     End Function
 

@@ -466,4 +466,44 @@ Public Class TrabajosAlmacenTests
         Assert.Equal("Transportistas: Listado 9715", sTitulo)
         Assert.Contains("Transportes 9715", lista)
     End Sub
+
+    ' Artículos (with a family among the search's tiles): each article double-clicked in the search opens in the
+    ' window, the second one too, and a change is saved to it (not while its description is empty).
+    <Fact>
+    Public Sub ElArticuloBuscadoSeAbreYGuardaUnCambio()
+        p.Sql("INSERT INTO Familias (strCdFamilia, strDescripcion) VALUES ('F16010', 'Familia 16010')")
+        p.Sql("INSERT INTO SubFamilias (strCdSubFamilia, strDescripcion) VALUES ('S16010', 'Subfamilia 16010')")
+        p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion, strCodFamilia, strCodSubFamilia) VALUES ('R16010', 'Artículo 16010', 'F16010', 'S16010')")
+        p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES ('R16011', 'Artículo 16011')")
+        Dim abiertos As New List(Of String)
+        Dim Ficha = Function() Application.OpenForms.OfType(Of frmArticulos)().First()
+        Try
+            For Each sRef In {"R16011", "R16010"}
+                p.Cuando(Function(f)
+                             If f.GetType().Name <> "frmBusquedaArti" Then Return False
+                             Dim grid = Programa.Buscar(Of DevExpress.XtraGrid.GridControl)(f, "grdBuscar")
+                             Dim v = CType(grid.MainView, DevExpress.XtraGrid.Views.Grid.GridView)
+                             v.FocusedRowHandle = v.LocateByValue("strReferencia", sRef)
+                             v.FocusedColumn = v.Columns("strReferencia")
+                             Programa.DobleClic(grid)
+                             Return True
+                         End Function)
+                p.Ejecutar(Sub() p.Principal.RibbonControl1.Items("btnArticulos").PerformClick())
+                Assert.True(p.EsperarPasos(), String.Join(" | ", p.Mensajes) & String.Join(vbLf, p.Errores))
+                p.Ejecutar(Sub() abiertos.Add(Programa.Buscar(Of Control)(Ficha(), "txtReferencia").Text))
+            Next
+            p.Ejecutar(Sub()
+                           Ficha().CtlBarraMtoArticulos1.aceEditar.PerformClick()
+                           Ficha().txtDescripcion.Text = ""
+                           Ficha().CtlBarraMtoArticulos1.aceValidar.PerformClick()
+                           Ficha().txtDescripcion.Text = "Cambiado 16010"
+                           Ficha().CtlBarraMtoArticulos1.aceValidar.PerformClick()
+                       End Sub)
+        Finally
+            p.Recoger()
+        End Try
+        Assert.Equal({"R16011", "R16010"}, abiertos)
+        Assert.Contains("Introduzca una Descripción.", p.Mensajes)
+        Assert.Equal("Cambiado 16010", p.Sql("SELECT strDescripcion FROM Articulos WHERE strReferencia='R16010'"))
+    End Sub
 End Class
