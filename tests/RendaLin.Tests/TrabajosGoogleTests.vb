@@ -116,4 +116,90 @@ Public Class TrabajosGoogleTests
             p.Recoger()
         End Try
     End Sub
+
+    ' CRM events (new from the events view, the user's Google calendar on): a nameless one is refused; two saved,
+    ' one with no place, are listed in the view and written to their event type's calendar.
+    <Fact>
+    Public Sub DosEventosNuevosSeListanYVanAlCalendario()
+        For Each s In {"INSERT INTO Clientes (numCdCliente, strNombre) VALUES (16050, 'Cliente 16050')",
+                       "INSERT INTO Eventos (nCdEvento, sNombreEvento, strCalendarioGoogle) VALUES (16050, 'Boda 16050', 'Calendario 16050')",
+                       "INSERT INTO CRM (ID, IdEtapa, sNombreEtapa) VALUES (16050, 16050, 'Etapa 16050')"}
+            p.Sql(s)
+        Next
+        ' Each step acts on the open event form: the first saves it nameless, the next ones fill it in and save it.
+        For Each sLugar In {Nothing, "Finca 16050", ""}
+            p.Cuando(Function(f)
+                         If f.GetType() IsNot GetType(CustomAppointmentForm) Then Return False
+                         Dim fc = CType(f, CustomAppointmentForm)
+                         If sLugar IsNot Nothing Then
+                             fc.txtNombre.Text = "Evento 16050 " & sLugar
+                             fc.slueCliente.EditValue = 16050 : fc.slueEvento.EditValue = 16050 : fc.slueGrupos.EditValue = 16050
+                             fc.dtFecha.EditValue = #6/10/2031# : fc.dtFechaFin.EditValue = #6/10/2031#
+                             fc.txtLugar.Text = sLugar
+                         End If
+                         Programa.Clic(f, "cmdGuardar")
+                         Return True
+                     End Function)
+        Next
+        Dim lista As List(Of String) = Nothing, citas As IList(Of [Event]) = Nothing
+        p.Ejecutar(Sub()
+                       objConfiguracion.struConfiUsuarios.GoogleCalendario = True
+                       objConfiguracion.struConfiGeneral.CalGoogleTipoEvento = True
+                   End Sub)
+        Try
+            p.Ejecutar(Sub()
+                           p.Principal.RibbonControl1.Items("btnCrmVistaEventos").PerformClick()
+                           Dim f = Application.OpenForms.OfType(Of frmVistaEventos)().First()
+                           Programa.Clic(f, "cmdNuevo", False)
+                           Programa.Clic(f, "cmdNuevo", False)
+                           lista = CType(Programa.Buscar(Of DevExpress.XtraGrid.GridControl)(f, "grdEventos").DataSource, IEnumerable).Cast(Of Object)().Select(Function(o) CStr(CallByName(o, "strNombreCliente", CallType.Get))).ToList()
+                           citas = CalendarService1.Events.List(CalendarService1.CalendarList.List().Execute().Items.First(Function(c) c.Summary = "Calendario 16050").Id).Execute().Items
+                       End Sub, 60)
+        Finally
+            p.Recoger()
+            p.Ejecutar(Sub()
+                           objConfiguracion.struConfiUsuarios.GoogleCalendario = False
+                           objConfiguracion.struConfiGeneral.CalGoogleTipoEvento = False
+                       End Sub)
+        End Try
+        Assert.Contains("Introduzca un Nombre", p.Mensajes)
+        Assert.Contains("Evento 16050 Finca 16050", lista)
+        Assert.Contains("Evento 16050 ", lista)
+        Assert.Equal({"Evento 16050 ", "Evento 16050 Finca 16050"}, citas.Select(Function(c) c.Summary).OrderBy(Function(x) x))
+        Assert.Equal("", p.Sql("SELECT sLugar FROM CRM_Eventos WHERE strNombreCliente='Evento 16050 '"))
+    End Sub
+
+    ' CRM calendar in notes mode: a new note (its end before its start is refused) takes the company's stage and event
+    ' type for notes, and is shown on its date.
+    <Fact>
+    Public Sub UnaNotaNuevaSeMuestraEnSuFecha()
+        p.Sql("INSERT INTO Eventos (nCdEvento, sNombreEvento, bMostrar) VALUES (16060, 'Nota 16060', 1)")
+        p.Sql("INSERT INTO CRM (ID, IdEtapa, sNombreEtapa, bMostrar, bMostrarCalendario) VALUES (16060, 16060, 'Notas 16060', 1, 1)")
+        p.Sql("UPDATE ConfiguracionGeneral SET bCalendarioNotas=1, nEtapaCalenNotas=16060, nEventoCalenNotas=16060 WHERE Id=1")
+        p.Cuando(Function(f)
+                     If f.GetType() IsNot GetType(CustomAppointmentNota) Then Return False
+                     Dim fn = CType(f, CustomAppointmentNota)
+                     f.BeginInvoke(Sub()
+                                       fn.txtNombre.Text = "Nota 16060"
+                                       fn.dtFechaFin.EditValue = #7/14/2031#
+                                       fn.cmdGuardar.PerformClick()
+                                       fn.dtFechaFin.EditValue = #7/15/2031#
+                                       fn.cmdGuardar.PerformClick()
+                                   End Sub)
+                     Return True
+                 End Function)
+        Dim citas As List(Of Date) = Nothing
+        p.Mensajes.Clear()
+        Try
+            p.EnVentana(Of frmCalendarioCRM)("btnCalendarioCRM", Sub(f)
+                                                                   f.SchedulerControl1.ShowEditAppointmentForm(New DevExpress.XtraScheduler.Appointment With {.Start = #7/15/2031#, .End = #7/16/2031#, .AllDay = True})
+                                                                   citas = f.SchedulerControl1.Storage.Appointments.Items.Where(Function(a) a.Subject = "Nota 16060").Select(Function(a) a.Start.Date).ToList()
+                                                               End Sub)
+        Finally
+            p.Sql("UPDATE ConfiguracionGeneral SET bCalendarioNotas=0, nEtapaCalenNotas=0, nEventoCalenNotas=0 WHERE Id=1")
+        End Try
+        Assert.Contains("La Fecha de Inicio no puede ser Mayor", p.Mensajes)
+        Assert.Equal({#7/15/2031#}, citas)
+        Assert.Equal(16060, CInt(p.Sql("SELECT nCdEvento FROM CRM_Eventos WHERE strNombreCliente='Nota 16060'")))
+    End Sub
 End Class
