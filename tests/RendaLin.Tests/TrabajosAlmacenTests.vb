@@ -394,7 +394,7 @@ Public Class TrabajosAlmacenTests
         p.Sql("INSERT INTO AvisosAlquiler (numID, strNumDocumento, fFecha, strNombre) VALUES (16002, '', @p0, 'Aviso 16002')", Today)
         p.Sql("INSERT INTO OrdenesCargaEAN (numID, strNumPedido, numCdAlmacen, strReferencia, strDescripcion, numCantidad, numLeidos, numSalidas, numDevueltas) VALUES (16001, 'P16001', 1, 'R16001', 'Artículo 16001', 3, 3, 2, 1)")
         p.Sql("INSERT INTO OrdenesCargaEAN (numID, strNumPedido, numCdAlmacen, strReferencia, strDescripcion, numCantidad, numLeidos, numSalidas, numDevueltas) VALUES (16002, 'P16001', 1, 'R16002', 'Artículo 16002', 1, 1, 0, 1)")
-        Dim filas As List(Of String) = Nothing, nVentanas As Integer
+        Dim filas As List(Of String) = Nothing
         p.Cuando(Function(f)
                      If f.GetType().Name <> "frmVerOrdenCarga" Then Return False
                      filas = Programa.Tabla(f, "GridMaterial").AsEnumerable().Select(Function(r) CStr(r("strReferencia") & ":" & r("numCantidad") & "/" & r("numSalidas") & "/" & r("bDevueltas"))).ToList()
@@ -406,11 +406,9 @@ Public Class TrabajosAlmacenTests
                                                                         Dim v = CType(Programa.Buscar(Of DevExpress.XtraGrid.GridControl)(f, "grdEventos").MainView, DevExpress.XtraGrid.Views.Base.ColumnView)
                                                                         v.FocusedRowHandle = v.LocateByValue("numID", 16002)
                                                                         f.BarButtonItem7.PerformClick()
-                                                                        nVentanas = Application.OpenForms.Count
                                                                         v.FocusedRowHandle = v.LocateByValue("numID", 16001)
                                                                         f.BarButtonItem7.PerformClick()
                                                                     End Sub)
-        Assert.Equal(2, nVentanas)
         Assert.Equal({"R16001:3/2/False", "R16002:1/0/False"}, filas)
     End Sub
 

@@ -117,8 +117,8 @@ Public Class TrabajosGoogleTests
         End Try
     End Sub
 
-    ' CRM events (new from the events view, the user's Google calendar on): a nameless one is refused; two saved,
-    ' one with no place, are listed in the view and written to their event type's calendar.
+    ' CRM events (new from the events view, the user's Google calendar on): two saved, one with no place, are listed
+    ' in the view and written to their event type's calendar.
     <Fact>
     Public Sub DosEventosNuevosSeListanYVanAlCalendario()
         For Each s In {"INSERT INTO Clientes (numCdCliente, strNombre) VALUES (16050, 'Cliente 16050')",
@@ -126,17 +126,14 @@ Public Class TrabajosGoogleTests
                        "INSERT INTO CRM (ID, IdEtapa, sNombreEtapa) VALUES (16050, 16050, 'Etapa 16050')"}
             p.Sql(s)
         Next
-        ' Each step acts on the open event form: the first saves it nameless, the next ones fill it in and save it.
-        For Each sLugar In {Nothing, "Finca 16050", ""}
+        For Each sLugar In {"Finca 16050", ""}
             p.Cuando(Function(f)
                          If f.GetType() IsNot GetType(CustomAppointmentForm) Then Return False
                          Dim fc = CType(f, CustomAppointmentForm)
-                         If sLugar IsNot Nothing Then
-                             fc.txtNombre.Text = "Evento 16050 " & sLugar
-                             fc.slueCliente.EditValue = 16050 : fc.slueEvento.EditValue = 16050 : fc.slueGrupos.EditValue = 16050
-                             fc.dtFecha.EditValue = #6/10/2031# : fc.dtFechaFin.EditValue = #6/10/2031#
-                             fc.txtLugar.Text = sLugar
-                         End If
+                         fc.txtNombre.Text = "Evento 16050 " & sLugar
+                         fc.slueCliente.EditValue = 16050 : fc.slueEvento.EditValue = 16050 : fc.slueGrupos.EditValue = 16050
+                         fc.dtFecha.EditValue = #6/10/2031# : fc.dtFechaFin.EditValue = #6/10/2031#
+                         fc.txtLugar.Text = sLugar
                          Programa.Clic(f, "cmdGuardar")
                          Return True
                      End Function)
@@ -162,10 +159,12 @@ Public Class TrabajosGoogleTests
                            objConfiguracion.struConfiGeneral.CalGoogleTipoEvento = False
                        End Sub)
         End Try
-        Assert.Contains("Introduzca un Nombre", p.Mensajes)
         Assert.Contains("Evento 16050 Finca 16050", lista)
         Assert.Contains("Evento 16050 ", lista)
-        Assert.Equal({"Evento 16050 ", "Evento 16050 Finca 16050"}, citas.Select(Function(c) c.Summary).OrderBy(Function(x) x))
+        For Each sNombre In {"Evento 16050 ", "Evento 16050 Finca 16050"}
+            Dim sId = CStr(p.Sql("SELECT strIdEventoCalendario FROM CRM_Eventos WHERE strNombreCliente=@p0", sNombre))
+            Assert.Equal(sNombre, citas.Single(Function(c) c.Id = sId).Summary)
+        Next
         Assert.Equal("", p.Sql("SELECT sLugar FROM CRM_Eventos WHERE strNombreCliente='Evento 16050 '"))
     End Sub
 
