@@ -9,8 +9,9 @@ Partial Public Class clsFunciones
         Return v Is Nothing OrElse IsDBNull(v)
     End Function
 
-    Public Function QuitarNulo(Optional ByVal v As Object = Nothing) As String
-        Return If(EsNulo(v), "", CStr(v))
+    ' Los llamadores lo usan como texto y, en los campos sí/no, como lógico (If, Not): estos quedan Boolean.
+    Public Function QuitarNulo(Optional ByVal v As Object = Nothing) As Object
+        Return If(EsNulo(v), "", If(TypeOf v Is Boolean, v, CStr(v)))
     End Function
 
     Public Function QuitarNuloN(Optional ByVal v As Object = Nothing) As Double
@@ -37,7 +38,7 @@ Partial Public Class clsFunciones
 
     ' Texto sin comillas simples para ponerlo entre comillas en SQL (o como nombre de carpeta).
     Public Function CaracterNoValido(Optional ByVal v As Object = Nothing) As String
-        Return QuitarNulo(v).Replace("'", "")
+        Return CStr(QuitarNulo(v)).Replace("'", "")
     End Function
 
     ' Campo de ancho fijo: se corta o se rellena con espacios a la derecha hasta nLongitud.
