@@ -152,7 +152,7 @@ Partial Public Class frmPedidosClientes
             ' representative. A result of 0 means the user has no linked representative.
             intNumeroUsuario = objFunciones.Vinculo("Representantes", "numCdRepresentante", "numCdUsuario", objFunciones.UsuarioNum,
                                                     NumTipoDato.EsString,
-                                                    NumTipoDato.EsString, "")
+                                                    NumTipoDato.Numerico, "")
             If intNumeroUsuario <> 0 Then
                 slueRepresentante.EditValue = intNumeroUsuario
             Else

@@ -1185,7 +1185,11 @@ CREATE TABLE [dbo].[Compras_Proveedores](
 GO
 CREATE TABLE [dbo].[ConAlbClientes](
 [bolAnotacion] bit DEFAULT 0,
+[nTpcSobreCoste] real DEFAULT 0,
+[nTpcSobreVenta] real DEFAULT 0,
+[numCdDto] tinyint DEFAULT 0,
 [numIva] float DEFAULT 0,
+[numPrecioNeto] money DEFAULT 0,
 [numRE] float DEFAULT 0,
 [bNoImprimirLinea] bit DEFAULT 0,
 [bolItalica] bit DEFAULT 0,
@@ -1236,14 +1240,18 @@ CREATE TABLE [dbo].[ConAlbClientes](
 [numTotalFactura] float DEFAULT 0,
 [numTotalImporte] float DEFAULT 0,
 [numTotalIva] float DEFAULT 0,
+[numValorDivisa] real DEFAULT 0,
 [sDispo] nvarchar(5),
 [sNumPedido] nvarchar(255),
+[strColor] nvarchar(255),
 [strCtaConta] nvarchar(255),
 [strDescripcion] nvarchar(max),
 [strFormulaDto] nvarchar(255),
 [strFuenteDescri] nvarchar(255),
 [strGrupoRef] nvarchar(255),
 [strLote] nvarchar(255),
+[strMarca] nvarchar(255),
+[strModelo] nvarchar(255),
 [strNumAlbaran] nvarchar(255),
 [strNumSeries] nvarchar(255),
 [strObserva] nvarchar(max),
@@ -1251,7 +1259,8 @@ CREATE TABLE [dbo].[ConAlbClientes](
 [strRefFabricante] nvarchar(255),
 [strSerie] nvarchar(255),
 [strSubGrupoRef] nvarchar(255),
-[strSuDocumento] nvarchar(255)) ON [PRIMARY]
+[strSuDocumento] nvarchar(255),
+[strSuministrado] nvarchar(255)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[ConAlbClientes_Dev](
 [numCdAlmacen] int DEFAULT 0,
@@ -1378,7 +1387,12 @@ CREATE TABLE [dbo].[ConCliente](
 GO
 CREATE TABLE [dbo].[ConFacClientes](
 [bolAnotacion] bit DEFAULT 0,
+[nTpcSobreCoste] real DEFAULT 0,
+[nTpcSobreVenta] real DEFAULT 0,
+[numCdDto] tinyint DEFAULT 0,
+[numDevAlq] float DEFAULT 0,
 [numIva] float DEFAULT 0,
+[numPrecioNeto] money DEFAULT 0,
 [numRE] float DEFAULT 0,
 [Base5] nvarchar(255),
 [bNoImprimirLinea] bit DEFAULT 0,
@@ -1441,18 +1455,23 @@ CREATE TABLE [dbo].[ConFacClientes](
 [numTotalFactura] float DEFAULT 0,
 [numTotalImporte] float DEFAULT 0,
 [numTotalIva] float DEFAULT 0,
+[numValorDivisa] real DEFAULT 0,
 [Re1] nvarchar(255),
 [Re2] nvarchar(255),
 [Re3] nvarchar(255),
 [Re4] nvarchar(255),
 [sNumAlbaran] nvarchar(255),
 [sNumPedido] nvarchar(255),
+[sNumPresupuesto] nvarchar(255),
+[strColor] nvarchar(255),
 [strCtaConta] nvarchar(255),
 [strDescripcion] nvarchar(max),
 [strFormulaDto] nvarchar(255),
 [strFuenteDescri] nvarchar(255),
 [strGrupoRef] nvarchar(255),
 [strLote] nvarchar(255),
+[strMarca] nvarchar(255),
+[strModelo] nvarchar(255),
 [strNumFactura] nvarchar(255),
 [strNumSeries] nvarchar(255),
 [strObserva] nvarchar(max),
@@ -1460,7 +1479,8 @@ CREATE TABLE [dbo].[ConFacClientes](
 [strRefFabricante] nvarchar(255),
 [strSerie] nvarchar(255),
 [strSubGrupoRef] nvarchar(255),
-[strSuDocumento] nvarchar(255)) ON [PRIMARY]
+[strSuDocumento] nvarchar(255),
+[strSuministrado] nvarchar(255)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[ConFacProveedores](
 [bolAnotacion] bit DEFAULT 0,
@@ -1865,6 +1885,7 @@ CREATE TABLE [dbo].[ConPedClientes](
 [nTpcSobreVenta] float DEFAULT 0,
 [numCantidad] float DEFAULT 0,
 [numCdAlmacen] int DEFAULT 0,
+[numCdDto] tinyint DEFAULT 0,
 [numCdFormaPago] int DEFAULT 0,
 [numCdRepresentante] int DEFAULT 0,
 [numCoeficiente] float DEFAULT 0,
@@ -1872,6 +1893,7 @@ CREATE TABLE [dbo].[ConPedClientes](
 [numColorFuente] int DEFAULT 0,
 [numDescuento] float DEFAULT 0,
 [numDescuentoPP] float DEFAULT 0,
+[numDevAlq] float DEFAULT 0,
 [numDiasAlq] int DEFAULT 0,
 [numDto] float DEFAULT 0,
 [numDtoTotal] float DEFAULT 0,
@@ -1910,12 +1932,14 @@ CREATE TABLE [dbo].[ConPedClientes](
 [strMarca] nvarchar(255),
 [strModelo] nvarchar(255),
 [strNumPedido] nvarchar(255),
+[strNumSeries] nvarchar(255),
 [strObserva] nvarchar(max),
 [strReferencia] nvarchar(255),
 [strRefFabricante] nvarchar(255),
 [strSerie] nvarchar(255),
 [strSubGrupoRef] nvarchar(255),
-[strSuDocumento] nvarchar(255)) ON [PRIMARY]
+[strSuDocumento] nvarchar(255),
+[strSuministrado] nvarchar(255)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[ConPedClientes_Devol_Temp](
 [numID] int NOT NULL,
@@ -2007,7 +2031,12 @@ CREATE TABLE [dbo].[ConPedProveedores](
 GO
 CREATE TABLE [dbo].[ConPreClientes](
 [bolAnotacion] bit DEFAULT 0,
+[nTpcSobreCoste] real DEFAULT 0,
+[nTpcSobreVenta] real DEFAULT 0,
+[numCdDto] tinyint DEFAULT 0,
+[numImpBrutoAlq] money DEFAULT 0,
 [numIva] float DEFAULT 0,
+[numPrecioNeto] money DEFAULT 0,
 [numRE] float DEFAULT 0,
 [bNoImprimirLinea] bit DEFAULT 0,
 [bolItalica] bit DEFAULT 0,
@@ -2063,14 +2092,19 @@ CREATE TABLE [dbo].[ConPreClientes](
 [numTotalFactura] float DEFAULT 0,
 [numTotalImporte] float DEFAULT 0,
 [numTotalIva] float DEFAULT 0,
+[numValorDivisa] real DEFAULT 0,
 [sDispo] nvarchar(5),
+[strColor] nvarchar(255),
 [strCtaConta] nvarchar(255),
 [strDescripcion] nvarchar(max),
 [strFormulaDto] nvarchar(255),
 [strFuenteDescri] nvarchar(255),
 [strGrupoRef] nvarchar(255),
 [strLote] nvarchar(255),
+[strMarca] nvarchar(255),
+[strModelo] nvarchar(255),
 [strNumPresupuesto] nvarchar(255),
+[strNumSeries] nvarchar(255),
 [strObserva] nvarchar(max),
 [strReferencia] nvarchar(255),
 [strRefFabricante] nvarchar(255),
@@ -3540,6 +3574,7 @@ CREATE TABLE [dbo].[FacClientes](
 [bolMonoIva] bit DEFAULT 0,
 [bolPortesPagados] bit DEFAULT 0,
 [bolRecibos] bit DEFAULT 0,
+[bolSelFacSinVtosTemp] bit DEFAULT 0,
 [bolUtilPREesp] bit DEFAULT 0,
 [bSubidoDrive] bit DEFAULT 0,
 [fecFecAux] datetime,
@@ -3574,6 +3609,7 @@ CREATE TABLE [dbo].[FacClientes](
 [numImpoMATesp] float DEFAULT 0,
 [numImpoPEResp] float DEFAULT 0,
 [numImpoTRANSesp] float DEFAULT 0,
+[numImpRecFin] money DEFAULT 0,
 [numImpRectencion] float DEFAULT 0,
 [numIMPTOTALesp] float DEFAULT 0,
 [numIVAesp] float DEFAULT 0,
@@ -4731,6 +4767,7 @@ CREATE TABLE [dbo].[PreClientes](
 [numREesp] float DEFAULT 0,
 [numTarifa] float DEFAULT 0,
 [numTipoIva] float DEFAULT 0,
+[numTotalBeneCA] money DEFAULT 0,
 [numTotalCosteCA] float DEFAULT 0,
 [numTotalImporte] float DEFAULT 0,
 [numTotalIva] float DEFAULT 0,
@@ -5563,4 +5600,28 @@ GO
 INSERT INTO Almacenes (numCdAlmacen, strNomAlmacen) VALUES (1, 'Almacén 1')
 GO
 INSERT INTO ConfiguracionUsuarios (numIdUsuario, strUsuario, strDepartamento, strCategoria, strClave, numAlmaPredetV, bMostrarSTGrid, bOCIgualarAlPedido, sOrdenDocuRejilla, numCdCaja, sRutaPDF, sOrdenDetailDoc, strFuenteRejilla, numFuenteSizeRejilla, sSkinGPM, strOrdenador, bolConectado, bolTabFicheros, bolTabAlmacen, bolTabFacturacion, bolTabContabilidad, bolTabEstadisticas, bolTabUtilidades, bolTabHerramientas, bolTabCalendarios, bolTabGPS, bolTabCRM, bolTabInformes, sCuentaEmailUsuario, sSMTP, nPuerto, bSSL, sCuentaEmailUsuarioGM, sSMTPGM, nPuertoGM, bSSLGM) VALUES (1, 'Administrador', '', 'ADMINISTRADOR', '1', 1, 1, 1, 'Número Documento', 1, 'C:\Temp', 'Renumeración', 'Segoe UI', 9, 'Calmness', '', 0, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 'administrador@rendalin.local', '127.0.0.1', 2525, 0, 'administrador@rendalin.local', '127.0.0.1', 2525, 0)
+GO
+INSERT INTO Busquedas (numID, sTabla, sCaption, sCampo, sContiene, bActivo) VALUES (1,'Articulos','Referencia','strReferencia',0,1)
+GO
+INSERT INTO Busquedas (numID, sTabla, sCaption, sCampo, sContiene, bActivo) VALUES (2,'Articulos','Referencia Proveedor','strRefProve',0,1)
+GO
+INSERT INTO Busquedas (numID, sTabla, sCaption, sCampo, sContiene, bActivo) VALUES (3,'Articulos','Código Barras','strEan',0,1)
+GO
+INSERT INTO Busquedas (numID, sTabla, sCaption, sCampo, sContiene, bActivo) VALUES (4,'Articulos','Descripción','strDescripcion',1,1)
+GO
+INSERT INTO InformesNew (sNombreReport, sDescripcion, sGrupo, bFormato, sSql, sTodoEnteroXml) VALUES ('Presupuesto', 'Presupuesto con sus líneas', 'Presupuesto de Ventas', 1, 'SELECT PreClientes.strNumPresupuesto, PreClientes.fecFecha, PreClientes.numCdCliente, PreClientes.strNomCliente, ConPreClientes.strReferencia, ConPreClientes.strDescripcion, ConPreClientes.numCantidad, ConPreClientes.numPrecio, ConPreClientes.numDto, ConPreClientes.numImporte, PreClientes.numTotalImporte, PreClientes.numTotalIva, PreClientes.numTotalPresupuesto FROM PreClientes INNER JOIN ConPreClientes ON ConPreClientes.strNumPresupuesto=PreClientes.strNumPresupuesto', '<XtraReport Name="Presupuesto" Title="Presupuesto"><Columna Campo="strNumPresupuesto" Titulo="Presupuesto"/><Columna Campo="fecFecha" Titulo="Fecha"/><Columna Campo="strNomCliente" Titulo="Cliente"/><Columna Campo="strReferencia" Titulo="Referencia"/><Columna Campo="strDescripcion" Titulo="Descripción"/><Columna Campo="numCantidad" Titulo="Cantidad"/><Columna Campo="numPrecio" Titulo="Precio"/><Columna Campo="numDto" Titulo="% Dto."/><Columna Campo="numImporte" Titulo="Importe"/><Columna Campo="numTotalImporte" Titulo="Base"/><Columna Campo="numTotalIva" Titulo="IVA"/><Columna Campo="numTotalPresupuesto" Titulo="Total"/></XtraReport>')
+GO
+INSERT INTO InformesNew (sNombreReport, sDescripcion, sGrupo, bFormato, sSql, sTodoEnteroXml) VALUES ('Listado de Presupuestos', 'Listado de Presupuestos', 'Presupuesto de Ventas', 0, 'SELECT strNumPresupuesto, fecFecha, numCdCliente, strNomCliente, numTotalImporte, numTotalIva, numTotalPresupuesto FROM PreClientes', '<XtraReport Name="Listado de Presupuestos" Title="Listado de Presupuestos"><Columna Campo="strNumPresupuesto" Titulo="Presupuesto"/><Columna Campo="fecFecha" Titulo="Fecha"/><Columna Campo="numCdCliente" Titulo="Código"/><Columna Campo="strNomCliente" Titulo="Cliente"/><Columna Campo="numTotalImporte" Titulo="Base"/><Columna Campo="numTotalIva" Titulo="IVA"/><Columna Campo="numTotalPresupuesto" Titulo="Total"/></XtraReport>')
+GO
+INSERT INTO InformesNew (sNombreReport, sDescripcion, sGrupo, bFormato, sSql, sTodoEnteroXml) VALUES ('Pedido', 'Pedido con sus líneas', 'Pedido de Ventas', 1, 'SELECT PedClientes.strNumPedido, PedClientes.fecFecha, PedClientes.numCdCliente, PedClientes.strNomCliente, ConPedClientes.strReferencia, ConPedClientes.strDescripcion, ConPedClientes.numCantidad, ConPedClientes.numPrecio, ConPedClientes.numDto, ConPedClientes.numImporte, PedClientes.numTotalImporte, PedClientes.numTotalIva, PedClientes.numTotalPedido FROM PedClientes INNER JOIN ConPedClientes ON ConPedClientes.strNumPedido=PedClientes.strNumPedido', '<XtraReport Name="Pedido" Title="Pedido"><Columna Campo="strNumPedido" Titulo="Pedido"/><Columna Campo="fecFecha" Titulo="Fecha"/><Columna Campo="strNomCliente" Titulo="Cliente"/><Columna Campo="strReferencia" Titulo="Referencia"/><Columna Campo="strDescripcion" Titulo="Descripción"/><Columna Campo="numCantidad" Titulo="Cantidad"/><Columna Campo="numPrecio" Titulo="Precio"/><Columna Campo="numDto" Titulo="% Dto."/><Columna Campo="numImporte" Titulo="Importe"/><Columna Campo="numTotalImporte" Titulo="Base"/><Columna Campo="numTotalIva" Titulo="IVA"/><Columna Campo="numTotalPedido" Titulo="Total"/></XtraReport>')
+GO
+INSERT INTO InformesNew (sNombreReport, sDescripcion, sGrupo, bFormato, sSql, sTodoEnteroXml) VALUES ('Listado de Pedidos', 'Listado de Pedidos', 'Pedido de Ventas', 0, 'SELECT strNumPedido, fecFecha, numCdCliente, strNomCliente, numTotalImporte, numTotalIva, numTotalPedido FROM PedClientes', '<XtraReport Name="Listado de Pedidos" Title="Listado de Pedidos"><Columna Campo="strNumPedido" Titulo="Pedido"/><Columna Campo="fecFecha" Titulo="Fecha"/><Columna Campo="numCdCliente" Titulo="Código"/><Columna Campo="strNomCliente" Titulo="Cliente"/><Columna Campo="numTotalImporte" Titulo="Base"/><Columna Campo="numTotalIva" Titulo="IVA"/><Columna Campo="numTotalPedido" Titulo="Total"/></XtraReport>')
+GO
+INSERT INTO InformesNew (sNombreReport, sDescripcion, sGrupo, bFormato, sSql, sTodoEnteroXml) VALUES ('Albarán', 'Albarán con sus líneas', 'Albarán de Ventas', 1, 'SELECT AlbClientes.strNumAlbaran, AlbClientes.fecFecha, AlbClientes.numCdCliente, AlbClientes.strNomCliente, ConAlbClientes.strReferencia, ConAlbClientes.strDescripcion, ConAlbClientes.numCantidad, ConAlbClientes.numPrecio, ConAlbClientes.numDto, ConAlbClientes.numImporte, AlbClientes.numTotalImporte, AlbClientes.numTotalIva, AlbClientes.numTotalAlbaran FROM AlbClientes INNER JOIN ConAlbClientes ON ConAlbClientes.strNumAlbaran=AlbClientes.strNumAlbaran', '<XtraReport Name="Albarán" Title="Albarán"><Columna Campo="strNumAlbaran" Titulo="Albarán"/><Columna Campo="fecFecha" Titulo="Fecha"/><Columna Campo="strNomCliente" Titulo="Cliente"/><Columna Campo="strReferencia" Titulo="Referencia"/><Columna Campo="strDescripcion" Titulo="Descripción"/><Columna Campo="numCantidad" Titulo="Cantidad"/><Columna Campo="numPrecio" Titulo="Precio"/><Columna Campo="numDto" Titulo="% Dto."/><Columna Campo="numImporte" Titulo="Importe"/><Columna Campo="numTotalImporte" Titulo="Base"/><Columna Campo="numTotalIva" Titulo="IVA"/><Columna Campo="numTotalAlbaran" Titulo="Total"/></XtraReport>')
+GO
+INSERT INTO InformesNew (sNombreReport, sDescripcion, sGrupo, bFormato, sSql, sTodoEnteroXml) VALUES ('Listado de Albaranes', 'Listado de Albaranes', 'Albarán de Ventas', 0, 'SELECT strNumAlbaran, fecFecha, numCdCliente, strNomCliente, numTotalImporte, numTotalIva, numTotalAlbaran FROM AlbClientes', '<XtraReport Name="Listado de Albaranes" Title="Listado de Albaranes"><Columna Campo="strNumAlbaran" Titulo="Albarán"/><Columna Campo="fecFecha" Titulo="Fecha"/><Columna Campo="numCdCliente" Titulo="Código"/><Columna Campo="strNomCliente" Titulo="Cliente"/><Columna Campo="numTotalImporte" Titulo="Base"/><Columna Campo="numTotalIva" Titulo="IVA"/><Columna Campo="numTotalAlbaran" Titulo="Total"/></XtraReport>')
+GO
+INSERT INTO InformesNew (sNombreReport, sDescripcion, sGrupo, bFormato, sSql, sTodoEnteroXml) VALUES ('Factura', 'Factura con sus líneas', 'Factura de Ventas', 1, 'SELECT FacClientes.strNumFactura, FacClientes.fecFecha, FacClientes.numCdCliente, FacClientes.strNomCliente, ConFacClientes.strReferencia, ConFacClientes.strDescripcion, ConFacClientes.numCantidad, ConFacClientes.numPrecio, ConFacClientes.numDto, ConFacClientes.numImporte, FacClientes.numTotalImporte, FacClientes.numTotalIva, FacClientes.numTotalFactura FROM FacClientes INNER JOIN ConFacClientes ON ConFacClientes.strNumFactura=FacClientes.strNumFactura', '<XtraReport Name="Factura" Title="Factura"><Columna Campo="strNumFactura" Titulo="Factura"/><Columna Campo="fecFecha" Titulo="Fecha"/><Columna Campo="strNomCliente" Titulo="Cliente"/><Columna Campo="strReferencia" Titulo="Referencia"/><Columna Campo="strDescripcion" Titulo="Descripción"/><Columna Campo="numCantidad" Titulo="Cantidad"/><Columna Campo="numPrecio" Titulo="Precio"/><Columna Campo="numDto" Titulo="% Dto."/><Columna Campo="numImporte" Titulo="Importe"/><Columna Campo="numTotalImporte" Titulo="Base"/><Columna Campo="numTotalIva" Titulo="IVA"/><Columna Campo="numTotalFactura" Titulo="Total"/></XtraReport>')
+GO
+INSERT INTO InformesNew (sNombreReport, sDescripcion, sGrupo, bFormato, sSql, sTodoEnteroXml) VALUES ('Listado de Facturas', 'Listado de Facturas', 'Factura de Ventas', 0, 'SELECT strNumFactura, fecFecha, numCdCliente, strNomCliente, numTotalImporte, numTotalIva, numTotalFactura FROM FacClientes', '<XtraReport Name="Listado de Facturas" Title="Listado de Facturas"><Columna Campo="strNumFactura" Titulo="Factura"/><Columna Campo="fecFecha" Titulo="Fecha"/><Columna Campo="numCdCliente" Titulo="Código"/><Columna Campo="strNomCliente" Titulo="Cliente"/><Columna Campo="numTotalImporte" Titulo="Base"/><Columna Campo="numTotalIva" Titulo="IVA"/><Columna Campo="numTotalFactura" Titulo="Total"/></XtraReport>')
 GO
