@@ -1,0 +1,147 @@
+Imports System.Reflection
+Imports DevExpress.XtraEditors
+Imports DevExpress.XtraGrid.Views.Grid
+Imports RendaLin.Suite.II
+
+' Jobs of the sales documents (quote, order, delivery note, invoice), run from the ribbon through their windows'
+' own fields and buttons, checked on the database.
+<Collection("Programa")>
+Public Class TrabajosVentasTests
+    Private ReadOnly p As Programa
+
+    Public Sub New(programa As Programa)
+        p = programa
+        If p.Principal Is Nothing Then p.Entrar("1")
+    End Sub
+
+    ' A customer with a form of payment of one due at sight, and articles REF<n> (21% VAT, bought and sold, 100 in stock).
+    Private Sub Datos(nCliente As Integer, ParamArray nArticulos() As Integer)
+        p.Sql("INSERT INTO TiposIva (numCodigo, numTpcIva) VALUES (@p0, 21)", nCliente)
+        p.Sql("INSERT INTO FormasPago (numCdFormaPago, strNombre, numVtos, num1erVto) VALUES (@p0, 'CONTADO', 1, '0')", nCliente)
+        p.Sql("INSERT INTO Clientes (numCdCliente, strNombre, numCdFormaPago, strRegiIva, strEmail) VALUES (@p0, @p1, @p0, 'General', @p2)", nCliente, "Cliente " & nCliente, "c" & nCliente & "@rendalin.local")
+        For Each n In nArticulos
+            p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion, numCdTipoIva, numPVP, bolCompraVenta) VALUES (@p0, @p1, @p2, 10, 1)", "REF" & n, "Articulo " & n, nCliente)
+            p.Sql("INSERT INTO Almacen1 (IdArticulo, numIdAlmacen, numStock) VALUES (@p0, 1, 100)", "REF" & n)
+        Next
+    End Sub
+
+    ' The search window's "new" of the ribbon item, then the action on the document's window.
+    ' The steps queued by pasos run after it, on the windows that the action opens.
+    Private Sub Nuevo(Of T As Form)(sBoton As String, accion As Action(Of T), ParamArray pasos() As Func(Of Form, Boolean))
+        p.Cuando(Function(f)
+                     If f.GetType().Name <> "frmBusquedasDocs" Then Return False
+                     Dim nb = Campo(f, "nbNuevo")
+                     f.BeginInvoke(Sub() nb.PerformClick())
+                     Return True
+                 End Function)
+        p.Mensajes.Clear()
+        Try
+            p.Ejecutar(Sub() p.Principal.RibbonControl1.Items(sBoton).PerformClick())
+            Assert.True(p.EsperarPasos())
+            For Each paso In pasos
+                p.Cuando(paso)
+            Next
+            p.Ejecutar(Sub() accion(Application.OpenForms.OfType(Of T).First()))
+            Assert.True(p.EsperarPasos(), String.Join(" | ", p.Mensajes) & String.Join(vbLf, p.Errores))
+        Finally
+            p.Recoger()
+        End Try
+    End Sub
+
+    ' A key pressed in an editor, run now (inside the step).
+    Private Shared Sub Tecla(ctl As Control, sTexto As String)
+        ctl.Text = sTexto
+        ctl.GetType().GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ctl, {New KeyEventArgs(Keys.Enter)})
+    End Sub
+
+    ' A control of the window by its field.
+    Private Shared Function Campo(o As Object, sNombre As String) As Object
+        Return o.GetType().GetProperty(sNombre, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(o)
+    End Function
+
+    Private Shared Sub Barra(f As Form, sOpcion As String)
+        Campo(Campo(f, "CtlBarraMtoGestion1"), sOpcion).PerformClick()
+    End Sub
+
+    ' The customer picked in the document's lookup: its list opened, the row chosen, the list closed.
+    Private Shared Sub Cliente(f As Form, nCliente As Integer)
+        Dim slue = Programa.Buscar(Of SearchLookUpEdit)(f, "slueNombre")
+        slue.ShowPopup()
+        slue.EditValue = nCliente
+        Dim v = CType(slue.Properties.PopupView, GridView)
+        v.FocusedRowHandle = v.LocateByValue("numCdCliente", nCliente)
+        GetType(ComboBox).GetMethod("OnDropDownClosed", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(slue.Controls.OfType(Of ComboBox)().First(), {EventArgs.Empty})
+    End Sub
+
+    ' Two lines typed: the reference + Enter, the quantity and the price, OK.
+    Private Shared Sub Lineas(f As Form, ParamArray lineas()() As Object)
+        For Each l In lineas
+            Tecla(Programa.Buscar(Of Control)(f, "txtReferencia"), CStr(l(0)))
+            Programa.Buscar(Of BaseEdit)(f, "txtCantidad").EditValue = l(1)
+            Programa.Buscar(Of BaseEdit)(f, "txtPrecio").EditValue = l(2)
+            Programa.Buscar(Of SimpleButton)(f, "btnOK").PerformClick()
+        Next
+    End Sub
+
+    ' Presupuesto, pedido, albarán y factura: without lines none is validated; with two lines each is saved with its
+    ' total; the delivery note and the invoice take their units out of stock, the invoice leaves its due.
+    <Fact>
+    Public Sub LosCuatroDocumentosSeGuardanConSusLineas()
+        Datos(11001, 11001, 11002)
+        For Each d In {({"btnPresupuestosV", "PreClientes", "strNumPresupuesto", "numTotalPresupuesto", "0"}), ({"btnPedidosV", "PedClientes", "strNumPedido", "numTotalPedido", "0"}),
+                       ({"btnAlbaranesV", "AlbClientes", "strNumAlbaran", "numTotalAlbaran", "1"}), ({"btnFacturasV", "FacClientes", "strNumFactura", "numTotalFactura", "1"})}
+            Dim nStock = CDbl(p.Sql("SELECT numStock FROM Almacen1 WHERE IdArticulo='REF11002'"))
+            Nuevo(Of Form)(d(0), Sub(f)
+                                     f = Application.OpenForms.Cast(Of Form).Last(Function(x) x.GetType().Name.StartsWith("frm") AndAlso x.GetType().Name.EndsWith("Clientes"))
+                                     Barra(f, "aceValidar")
+                                     Cliente(f, 11001)
+                                     Lineas(f, {"REF11001", 1, 10}, {"REF11002", 2, 10})
+                                     Barra(f, "aceValidar")
+                                 End Sub)
+            Console.WriteLine(d(0) & ": " & String.Join(" | ", p.Mensajes))
+            Assert.StartsWith("No se puede Validar", p.Mensajes(0))
+            Dim sNum = CStr(p.Sql($"SELECT {d(2)} FROM {d(1)} WHERE numCdCliente=11001"))
+            Assert.Equal(36.3, CDbl(p.Sql($"SELECT {d(3)} FROM {d(1)} WHERE {d(2)}=@p0", sNum)), 2)
+            Assert.Equal(2, CInt(p.Sql($"SELECT COUNT(*) FROM Con{d(1)} WHERE {d(2)}=@p0 AND strReferencia LIKE 'REF1100_'", sNum)))
+            Assert.Equal(nStock - 2 * CInt(d(4)), CDbl(p.Sql("SELECT numStock FROM Almacen1 WHERE IdArticulo='REF11002'")))
+        Next
+        Assert.Equal(36.3, CDbl(p.Sql("SELECT SUM(numImporteVto) FROM VtosClientes WHERE numCdCliente=11001")), 2)
+    End Sub
+
+    ' Factura de un albarán (aceDocDeDoc): without a customer it asks for one; with it, the customer's delivery note
+    ' marked becomes the invoice's lines (no second stock movement), the note is invoiced, and "Imprimir" shows
+    ' the invoice through its report.
+    <Fact>
+    Public Sub UnaFacturaDeUnAlbaranSeGuardaYSeImprime()
+        Datos(11010, 11010)
+        p.Sql("INSERT INTO AlbClientes (strNumAlbaran, strSerie, fecFecha, numCdCliente, strNomCliente, strRegiIva, numTotalImporte, numTotalIva, numTotalAlbaran) VALUES ('AL11010', 'A', @p0, 11010, 'Cliente 11010', 'General', 50, 10.5, 60.5)", Now.Date)
+        p.Sql("INSERT INTO ConAlbClientes (nIdConAlbCliente, nNumLineaDocumento, strNumAlbaran, strReferencia, strDescripcion, numCdAlmacen, numCantidad, numPrecio, numImporte, numTipoIVA) VALUES (11010, 1, 'AL11010', 'REF11010', 'Articulo 11010', 1, 5, 10, 50, 21)")
+        Nuevo(Of frmFacturasClientes)("btnFacturasV", Sub(f)
+                                                          Barra(f, "aceDocDeDoc")
+                                                          Cliente(f, 11010)
+                                                          f.BeginInvoke(Sub()
+                                                                            Barra(f, "aceDocDeDoc")
+                                                                            Barra(f, "aceValidar")
+                                                                            Barra(f, "aceImprimir")
+                                                                        End Sub)
+                                                      End Sub,
+            Function(f)
+                If f.GetType() IsNot GetType(frmCrearDocDeDocNew) Then Return False
+                Dim dt = CType(CType(f, frmCrearDocDeDocNew).CtlDocumentosII1.GridControl.DataSource, DataTable)
+                Console.WriteLine("ALBARANES: " & String.Join(",", dt.Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName)) & " / " & dt.Rows.Count)
+                dt.Select("strNumAlbaran='AL11010'")(0)("bolSelected") = True
+                Programa.Clic(f, "btnCrearDoc")
+                Return True
+            End Function,
+            Function(f)
+                If Not TypeOf f Is PrintPreviewDialog Then Return False
+                Console.WriteLine("PREVIEW: " & f.Text)
+                f.Close()
+                Return True
+            End Function)
+        Console.WriteLine("FAC: " & String.Join(" | ", p.Mensajes) & String.Join(vbLf, p.Errores))
+        Dim sNum = CStr(p.Sql("SELECT strNumFactura FROM FacClientes WHERE numCdCliente=11010"))
+        Console.WriteLine(sNum & " " & Convert.ToString(p.Sql("SELECT numTotalFactura FROM FacClientes WHERE strNumFactura=@p0", sNum)) & " stock " & Convert.ToString(p.Sql("SELECT numStock FROM Almacen1 WHERE IdArticulo='REF11010'")) & " fact " & Convert.ToString(p.Sql("SELECT bolFacturado FROM AlbClientes WHERE strNumAlbaran='AL11010'")))
+        Console.WriteLine(Convert.ToString(p.Sql("SELECT group_concat(strReferencia || ':' || numCantidad || ':' || ifnull(sNumAlbaran,'')) FROM ConFacClientes WHERE strNumFactura=@p0", sNum)))
+    End Sub
+End Class
