@@ -98,7 +98,6 @@ Public Class TrabajosVentasTests
                                      Lineas(f, {"REF11001", 1, 10}, {"REF11002", 2, 10})
                                      Barra(f, "aceValidar")
                                  End Sub)
-            Console.WriteLine(d(0) & ": " & String.Join(" | ", p.Mensajes))
             Assert.StartsWith("No se puede Validar", p.Mensajes(0))
             Dim sNum = CStr(p.Sql($"SELECT {d(2)} FROM {d(1)} WHERE numCdCliente=11001"))
             Assert.Equal(36.3, CDbl(p.Sql($"SELECT {d(3)} FROM {d(1)} WHERE {d(2)}=@p0", sNum)), 2)
@@ -114,6 +113,7 @@ Public Class TrabajosVentasTests
     <Fact>
     Public Sub UnaFacturaDeUnAlbaranSeGuardaYSeImprime()
         Datos(11010, 11010)
+        Dim sVista As String = Nothing
         p.Sql("INSERT INTO AlbClientes (strNumAlbaran, strSerie, fecFecha, numCdCliente, strNomCliente, strRegiIva, numTotalImporte, numTotalIva, numTotalAlbaran) VALUES ('AL11010', 'A', @p0, 11010, 'Cliente 11010', 'General', 50, 10.5, 60.5)", Now.Date)
         p.Sql("INSERT INTO ConAlbClientes (nIdConAlbCliente, nNumLineaDocumento, strNumAlbaran, strReferencia, strDescripcion, numCdAlmacen, numCantidad, numPrecio, numImporte, numTipoIVA) VALUES (11010, 1, 'AL11010', 'REF11010', 'Articulo 11010', 1, 5, 10, 50, 21)")
         Nuevo(Of frmFacturasClientes)("btnFacturasV", Sub(f)
@@ -128,20 +128,87 @@ Public Class TrabajosVentasTests
             Function(f)
                 If f.GetType() IsNot GetType(frmCrearDocDeDocNew) Then Return False
                 Dim dt = CType(CType(f, frmCrearDocDeDocNew).CtlDocumentosII1.GridControl.DataSource, DataTable)
-                Console.WriteLine("ALBARANES: " & String.Join(",", dt.Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName)) & " / " & dt.Rows.Count)
+                ' The tick's column, while the grid's tick selection does not give it (being mended in the stand-in).
+                If Not dt.Columns.Contains("bolSelected") Then dt.Columns.Add("bolSelected", GetType(Boolean))
                 dt.Select("strNumAlbaran='AL11010'")(0)("bolSelected") = True
                 Programa.Clic(f, "btnCrearDoc")
                 Return True
             End Function,
             Function(f)
                 If Not TypeOf f Is PrintPreviewDialog Then Return False
-                Console.WriteLine("PREVIEW: " & f.Text)
+                sVista = f.Text
                 f.Close()
                 Return True
             End Function)
-        Console.WriteLine("FAC: " & String.Join(" | ", p.Mensajes) & String.Join(vbLf, p.Errores))
+        Assert.Equal({"Seleccione un Cliente antes.", "¿Desea Crear el Documento?"}, p.Mensajes.Take(2))
+        Assert.Equal("Factura", sVista)
         Dim sNum = CStr(p.Sql("SELECT strNumFactura FROM FacClientes WHERE numCdCliente=11010"))
-        Console.WriteLine(sNum & " " & Convert.ToString(p.Sql("SELECT numTotalFactura FROM FacClientes WHERE strNumFactura=@p0", sNum)) & " stock " & Convert.ToString(p.Sql("SELECT numStock FROM Almacen1 WHERE IdArticulo='REF11010'")) & " fact " & Convert.ToString(p.Sql("SELECT bolFacturado FROM AlbClientes WHERE strNumAlbaran='AL11010'")))
-        Console.WriteLine(Convert.ToString(p.Sql("SELECT group_concat(strReferencia || ':' || numCantidad || ':' || ifnull(sNumAlbaran,'')) FROM ConFacClientes WHERE strNumFactura=@p0", sNum)))
+        Assert.Equal(60.5, CDbl(p.Sql("SELECT numTotalFactura FROM FacClientes WHERE strNumFactura=@p0", sNum)), 2)
+        Assert.Equal(5.0, CDbl(p.Sql("SELECT numCantidad FROM ConFacClientes WHERE strNumFactura=@p0 AND sNumAlbaran='AL11010' AND strReferencia='REF11010'", sNum)))
+        Assert.Equal(5.0, CDbl(p.Sql("SELECT numServidas FROM ConAlbClientes WHERE nIdConAlbCliente=11010")))
+        Assert.Equal(100.0, CDbl(p.Sql("SELECT numStock FROM Almacen1 WHERE IdArticulo='REF11010'")))
+        Assert.Equal(60.5, CDbl(p.Sql("SELECT SUM(numImporteVto) FROM VtosClientes WHERE numCdCliente=11010")), 2)
+    End Sub
+    ' Impresión automática (btnImprimirAuto): without a format it asks for one; the day's two invoices ticked are shown
+    ' through the invoice format, then mailed as PDF to their customers through the SMTP stand-in and marked as sent.
+    <Fact>
+    Public Sub LasFacturasMarcadasSeImprimenYSeEnvian()
+        Dim sDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "smtp-" & Guid.NewGuid().ToString("N"))
+        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        l.Start() : Dim nPuerto As Integer = CType(l.LocalEndpoint, Net.IPEndPoint).Port : l.Stop()
+        Dim sDll = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../SmtpServer/debug/SmtpServer.dll")
+        If Not IO.File.Exists(sDll) Then sDll = IO.Path.Combine(p.Servidor.Raiz, "stubs/SmtpServer/bin/Debug/net10.0/SmtpServer.dll")
+        Dim smtp = Process.Start(New ProcessStartInfo("dotnet", $"""{sDll}"" ""{sDir}"" {nPuerto}") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Do Until smtp.StandardOutput.ReadLine().Contains("listening")
+        Loop
+        For Each n In {11020, 11021}
+            Datos(n)
+            p.Sql("INSERT INTO FacClientes (strNumFactura, strSerie, fecFecha, numCdCliente, strNomCliente, numTotalImporte, numTotalIva, numTotalFactura) VALUES (@p0, 'A', @p1, @p2, @p3, 100, 21, 121)", "F" & n, Now.Date, n, "Cliente " & n)
+            p.Sql("INSERT INTO ConFacClientes (nIdConFacCliente, strNumFactura, strReferencia, strDescripcion, numCantidad, numPrecio, numImporte) VALUES (@p0, @p1, 'REF', 'Linea', 1, 100, 100)", n, "F" & n)
+        Next
+        Dim lVistas As New List(Of String)
+        Dim vista = Function(f As Form)
+                        If Not TypeOf f Is PrintPreviewDialog Then Return False
+                        lVistas.Add(f.Text)
+                        f.Close()
+                        Return True
+                    End Function
+        p.Cuando(Function(f)
+                     If f.GetType() IsNot GetType(frmImprimirFacturas) Then Return False
+                     For Each s In {"dtDeFecha", "dtAFecha"}
+                         Programa.Buscar(Of BaseEdit)(f, s).EditValue = Now.Date
+                     Next
+                     Programa.Clic(f, "btnFiltrar", False)
+                     Dim dt = Programa.Tabla(f, "grdFacturas")
+                     If Not dt.Columns.Contains("bolSelected") Then dt.Columns.Add("bolSelected", GetType(Boolean))
+                     For Each r In dt.Select("strNumFactura IN ('F11020', 'F11021')")
+                         r("bolSelected") = True
+                     Next
+                     Dim nbImprimir = Campo(f, "nbImprimir"), nbPDFemail = Campo(f, "nbPDFemail")
+                     nbImprimir.PerformClick()
+                     Programa.Buscar(Of BaseEdit)(f, "slueFormatoFac").EditValue = "Factura"
+                     f.BeginInvoke(Sub()
+                                       nbImprimir.PerformClick()
+                                       nbPDFemail.PerformClick()
+                                   End Sub)
+                     Return True
+                 End Function)
+        p.Cuando(vista)
+        p.Cuando(vista)
+        p.Cuando(Function(f) p.Mensajes.Contains("Proceso realizado con éxito"))
+        p.Mensajes.Clear()
+        Try
+            p.Ejecutar(Sub() modInicio.objConfiguracion.struConfiUsuarios.nPuerto = nPuerto)
+            p.Pulsar("btnImprimirAuto")
+        Finally
+            p.Ejecutar(Sub() modInicio.objConfiguracion.struConfiUsuarios.nPuerto = 2525)
+            If Not smtp.HasExited Then smtp.Kill()
+        End Try
+        Assert.Equal("Seleccione un Formato de Impresión", p.Mensajes(0))
+        Assert.Equal({"Factura", "Factura"}, lVistas)
+        Assert.Equal(2, CInt(p.Sql("SELECT COUNT(*) FROM FacClientes WHERE strNumFactura IN ('F11020', 'F11021') AND bolEnviado=1")))
+        Dim sCorreos = String.Join("", IO.Directory.GetFiles(sDir, "*.eml").Select(Function(f) IO.File.ReadAllText(f)))
+        Assert.Contains("c11020@rendalin.local", sCorreos)
+        Assert.Contains("c11021@rendalin.local", sCorreos)
     End Sub
 End Class
