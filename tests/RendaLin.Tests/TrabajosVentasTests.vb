@@ -63,14 +63,19 @@ Public Class TrabajosVentasTests
         Campo(Campo(f, "CtlBarraMtoGestion1"), sOpcion).PerformClick()
     End Sub
 
-    ' The customer picked in the document's lookup: its list opened, the row chosen, the list closed.
-    Private Shared Sub Cliente(f As Form, nCliente As Integer)
-        Dim slue = Programa.Buscar(Of SearchLookUpEdit)(f, "slueNombre")
+    ' A row picked in a lookup of the window: its list opened, the row chosen, the list closed.
+    Private Shared Sub Elegir(f As Form, sLookup As String, sCampo As String, valor As Object)
+        Dim slue = Programa.Buscar(Of SearchLookUpEdit)(f, sLookup)
         slue.ShowPopup()
-        slue.EditValue = nCliente
+        slue.EditValue = valor
+        ' The popup view's focused row, while a pick does not move it (being mended in the stand-in).
         Dim v = CType(slue.Properties.PopupView, GridView)
-        v.FocusedRowHandle = v.LocateByValue("numCdCliente", nCliente)
+        v.FocusedRowHandle = v.LocateByValue(sCampo, valor)
         GetType(ComboBox).GetMethod("OnDropDownClosed", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(slue.Controls.OfType(Of ComboBox)().First(), {EventArgs.Empty})
+    End Sub
+
+    Private Shared Sub Cliente(f As Form, nCliente As Integer)
+        Elegir(f, "slueNombre", "numCdCliente", nCliente)
     End Sub
 
     ' Two lines typed: the reference + Enter, the quantity and the price, OK.
@@ -148,5 +153,71 @@ Public Class TrabajosVentasTests
         Assert.Equal(5.0, CDbl(p.Sql("SELECT numServidas FROM ConAlbClientes WHERE nIdConAlbCliente=11010")))
         Assert.Equal(100.0, CDbl(p.Sql("SELECT numStock FROM Almacen1 WHERE IdArticulo='REF11010'")))
         Assert.Equal(60.5, CDbl(p.Sql("SELECT SUM(numImporteVto) FROM VtosClientes WHERE numCdCliente=11010")), 2)
+    End Sub
+    ' Impresión automática (btnImprimirAuto): a start date after the end lists nothing; the two invoices of the dates and customers ticked are shown
+    ' through the invoice format, then mailed as PDF to their customers through the SMTP stand-in and marked as sent.
+    <Fact>
+    Public Sub LasFacturasMarcadasSeImprimenYSeEnvian()
+        Dim sDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "smtp-" & Guid.NewGuid().ToString("N"))
+        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        l.Start() : Dim nPuerto As Integer = CType(l.LocalEndpoint, Net.IPEndPoint).Port : l.Stop()
+        Dim sDll = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../SmtpServer/debug/SmtpServer.dll")
+        If Not IO.File.Exists(sDll) Then sDll = IO.Path.Combine(p.Servidor.Raiz, "stubs/SmtpServer/bin/Debug/net10.0/SmtpServer.dll")
+        Dim smtp = Process.Start(New ProcessStartInfo("dotnet", $"""{sDll}"" ""{sDir}"" {nPuerto}") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Do Until smtp.StandardOutput.ReadLine().Contains("listening")
+        Loop
+        For Each n In {11020, 11021}
+            Datos(n)
+            p.Sql("INSERT INTO FacClientes (strNumFactura, strSerie, fecFecha, numCdCliente, strNomCliente, numTotalImporte, numTotalIva, numTotalFactura) VALUES (@p0, 'A', @p1, @p2, @p3, 100, 21, 121)", "F" & n, Now.Date.AddDays(-1), n, "Cliente " & n)
+            p.Sql("INSERT INTO ConFacClientes (nIdConFacCliente, strNumFactura, strReferencia, strDescripcion, numCantidad, numPrecio, numImporte) VALUES (@p0, @p1, 'REF', 'Linea', 1, 100, 100)", n, "F" & n)
+        Next
+        Dim lVistas As New List(Of String)
+        Dim vista = Function(f As Form)
+                        If Not TypeOf f Is PrintPreviewDialog Then Return False
+                        lVistas.Add(f.Text)
+                        f.Close()
+                        Return True
+                    End Function
+        p.Cuando(Function(f)
+                     If f.GetType() IsNot GetType(frmImprimirFacturas) Then Return False
+                     f.BeginInvoke(Sub()
+                                       Programa.Buscar(Of BaseEdit)(f, "dtDeFecha").EditValue = Now.Date.AddDays(1)
+                                       Programa.Buscar(Of BaseEdit)(f, "dtAFecha").EditValue = Now.Date
+                                       Programa.Clic(f, "btnFiltrar", False)
+                                       Programa.Buscar(Of BaseEdit)(f, "dtDeFecha").EditValue = Now.Date.AddDays(-1)
+                                       Elegir(f, "slueDeCliente", "numCdCliente", 11020)
+                                       Elegir(f, "slueACliente", "numCdCliente", 11021)
+                                       Programa.Clic(f, "btnFiltrar", False)
+                                       Dim dt = Programa.Tabla(f, "grdFacturas")
+                                       ' The tick's column, while the grid's tick selection does not give it (being mended in the stand-in).
+                                       If Not dt.Columns.Contains("bolSelected") Then dt.Columns.Add("bolSelected", GetType(Boolean))
+                                       For Each r In dt.Select("strNumFactura IN ('F11020', 'F11021')")
+                                           r("bolSelected") = True
+                                       Next
+                                       Programa.Buscar(Of BaseEdit)(f, "slueFormatoFac").EditValue = "Factura"
+                                       Campo(f, "nbImprimir").PerformClick()
+                                       Campo(f, "nbPDFemail").PerformClick()
+                                   End Sub)
+                     Return True
+                 End Function)
+        p.Cuando(vista)
+        p.Cuando(vista)
+        p.Cuando(Function(f) p.Mensajes.Contains("Proceso realizado con éxito"))
+        p.Mensajes.Clear()
+        Try
+            p.Ejecutar(Sub() modInicio.objConfiguracion.struConfiUsuarios.nPuerto = nPuerto)
+            p.Ejecutar(Sub() p.Principal.RibbonControl1.Items("btnImprimirAuto").PerformClick())
+            Assert.True(p.EsperarPasos(60), String.Join(" | ", p.Mensajes) & String.Join(vbLf, p.Errores))
+        Finally
+            p.Recoger()
+            p.Ejecutar(Sub() modInicio.objConfiguracion.struConfiUsuarios.nPuerto = 2525)
+            If Not smtp.HasExited Then smtp.Kill()
+        End Try
+        Assert.Equal("La Fecha Inicial no puede ser Mayor a la fecha Final", p.Mensajes(0))
+        Assert.Equal({"Factura", "Factura"}, lVistas)
+        Assert.Equal(2, CInt(p.Sql("SELECT COUNT(*) FROM FacClientes WHERE strNumFactura IN ('F11020', 'F11021') AND bolEnviado=1")))
+        Dim sCorreos = String.Join("", IO.Directory.GetFiles(sDir, "*.eml").Select(Function(f) IO.File.ReadAllText(f)))
+        Assert.Contains("c11020@rendalin.local", sCorreos)
+        Assert.Contains("c11021@rendalin.local", sCorreos)
     End Sub
 End Class
