@@ -26,6 +26,12 @@ Partial Class frmAuxiliar
         CampoAlta(Me.LabelControl9, "% Gastos Cobro", Me.txtPorGC, "txtPorGC", 283, 54, 84, 7)
         CampoAlta(Me.LabelControl8, "Mínimo G.C.", Me.txtMinGC, "txtMinGC", 372, 54, 84, 8)
         CampoAlta(Me.LabelControl7, "Máximo G.C.", Me.txtMaxGC, "txtMaxGC", 461, 54, 84, 9)
+        Me.txtPorGC.EditValue = 0
+        Me.txtPorGC.Properties.AccessibleName = "Porcentaje"
+        Me.txtMinGC.EditValue = 0
+        Me.txtMinGC.Properties.AccessibleName = "Importe"
+        Me.txtMaxGC.EditValue = 0
+        Me.txtMaxGC.Properties.AccessibleName = "Importe"
         CampoAlta(Me.LabelControl93, "Notas", Me.txtNotasFP, "txtNotasFP", 16, 97, 529, 10)
 
         PanelAlta(Me.GroupControlCP, "GroupControlCP", 1744, Me.lblId, Me.txtID, Me.lblNombre, Me.txtCodigoP, Me.lbl1, Me.txtPoblacion, Me.lbl2, Me.txtProvincia, Me.lbl3, Me.txtPais)

@@ -244,13 +244,13 @@ Partial Public Class frmAuxiliar
             Case "TiposIva"
                 sValores = txtCodigoTI.EditValue
                 sValores = sValores & ",'" & TextoSql(strDescripcionTI.Text) & "'"
-                sValores = sValores & "," & txtTpcIva.EditValue
-                sValores = sValores & "," & txtTpcRe.EditValue
+                sValores = sValores & "," & objFunciones.PuntosXComas(txtTpcIva.EditValue, False)
+                sValores = sValores & "," & objFunciones.PuntosXComas(txtTpcRe.EditValue, False)
                 sValores = sValores & ",'" & TextoSql(txtCtaCompras.Text) & "'"
-                sValores = sValores & ",'" & TextoSql(txtCtaVentas.Text) & "'"
                 sValores = sValores & ",'" & TextoSql(txtCtaIvaCompras.Text) & "'"
-                sValores = sValores & ",'" & TextoSql(txtCtaIvaVentas.Text) & "'"
                 sValores = sValores & ",'" & TextoSql(txtCtaReCompras.Text) & "'"
+                sValores = sValores & ",'" & TextoSql(txtCtaVentas.Text) & "'"
+                sValores = sValores & ",'" & TextoSql(txtCtaIvaVentas.Text) & "'"
                 sValores = sValores & ",'" & TextoSql(txtCtaReVentas.Text) & "'"
                 sValores = sValores & ",'" & TextoSql(txtCtaIvaReVentas.Text) & "'"
                 sValores = sValores & ",'" & TextoSql(txtCtaIvaReCompras.Text) & "'"

@@ -28,12 +28,12 @@ Public Class frmImportaInfo
                     If sCadena <> "" Then
                         Dim n As Integer
                         n = Len(sCadena)
-                        ' Scans backwards for the last "\" so sDir keeps the trailing backslash,
+                        ' Scans backwards for the last "\" or "/" so sDir keeps the trailing separator,
                         ' e.g. "C:\Rep\a.axs" gives "C:\Rep\", ready for "*.axs" to be appended.
                         For i = n To 0 Step -1
                             If i > 0 Then
                                 sDir = Mid(sCadena, i, 1)
-                                If sDir = "\" Then
+                                If sDir = "\" Or sDir = "/" Then
                                     sDir = Mid(sCadena, 1, i)
                                     Exit For
                                 End If

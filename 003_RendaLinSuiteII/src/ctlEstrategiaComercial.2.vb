@@ -14,11 +14,7 @@ Partial Public Class ctlEstrategiaComercial
     Public WithEvents txtMensualTE As DevExpress.XtraEditors.TextEdit
 
 
-    ''' <summary>
-    ''' There is no Handles clause, so this runs only if it is attached to Load with AddHandler or
-    ''' called directly.
-    ''' </summary>
-    Private Sub ctlEstrategiaComercial_Load(sender As Object, e As EventArgs)
+    Private Sub ctlEstrategiaComercial_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
 
         ' The group lookup is filled before the grids are set up, so it is ready when the panel

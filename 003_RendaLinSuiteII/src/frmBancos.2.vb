@@ -401,8 +401,8 @@ Partial Public Class frmBancos
 
     End Sub
     ''' <summary>
-    ''' False adds not-blank rules with automatic validation. True switches to manual mode and
-    ''' clears the shown errors, but the rules stay set.
+    ''' False adds not-blank rules with automatic validation. True switches to manual mode,
+    ''' clears the shown errors and drops the rules, so the emptied screen can be closed.
     ''' </summary>
     Private Sub ComprobarControlesObligados(bCancelar As Boolean)
         '--------------------------------------------------------------
@@ -434,6 +434,7 @@ Partial Public Class frmBancos
             Me.DxValidationProvider1.RemoveControlError(Me.txtSucursal)
             Me.DxValidationProvider1.RemoveControlError(Me.txtDc)
             Me.DxValidationProvider1.RemoveControlError(Me.txtCuenta)
+            For Each c As Control In {Me.txtNombre, Me.dtFechaAlta, Me.txtEntidad, Me.txtSucursal, Me.txtDc, Me.txtCuenta} : Me.DxValidationProvider1.SetValidationRule(c, Nothing) : Next
         End If
 
     End Sub

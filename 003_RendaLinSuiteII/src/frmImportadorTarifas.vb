@@ -663,7 +663,7 @@ Public Class frmImportadorTarifas
             SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).ClearComments()
             SpreadsheetControl1.Document.Worksheets.ActiveWorksheet.Comments.Add(SpreadsheetControl1.Document.Worksheets.ActiveWorksheet.Cells(nRow, 0), "Referencia Propia", sReferencia)
         Else
-            objFunciones.AltaAlmacen(slueAlmacen.EditValue, objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText))
+            objFunciones.AltaAlmacen(slueAlmacen.EditValue, sReferencia)
             SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).FillColor = Color.Yellow
             SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).ClearComments()
             SpreadsheetControl1.Document.Worksheets.ActiveWorksheet.Comments.Add(SpreadsheetControl1.Document.Worksheets.ActiveWorksheet.Cells(nRow, 1), "Referencia Propia", sReferencia)

@@ -29,7 +29,7 @@ Partial Public Class frmLotes
     ''' Search, grid colouring and lookups are set up first. Then the bundles and their components
     ''' are loaded.
     ''' </summary>
-    Private Sub frmLotes_Load(sender As Object, e As EventArgs)
+    Private Sub frmLotes_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         objFunciones.InicializaForm(Me, "")
 
         Call objBuscarGrid.InicializaControlBuscar(GridLotes, GridLotesView, Name, ctlBuscar, True)

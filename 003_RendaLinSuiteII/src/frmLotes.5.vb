@@ -96,7 +96,7 @@ Partial Public Class frmLotes
 
 #End Region
 
-    Private Sub frmLotes_Activated(sender As Object, e As EventArgs)
+    Private Sub frmLotes_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         If Not bNoActivatedForm Then
             If ctlBuscar.Text <> "" Then
                 ' Pending window messages are processed before the first master row is expanded.

@@ -31,7 +31,7 @@ Partial Class frmRepresentantes
     ''' </summary>
     Friend WithEvents chkAutónomo As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents chkEmpleado As DevExpress.XtraEditors.CheckEdit
-    Friend WithEvents slueIdBanco As DevExpress.XtraEditors.SearchLookUpEdit
+    Public WithEvents slueIdBanco As DevExpress.XtraEditors.SearchLookUpEdit
     Friend WithEvents PanelControl6 As DevExpress.XtraEditors.PanelControl
     Friend WithEvents LabelControl30 As DevExpress.XtraEditors.LabelControl
     Friend WithEvents LabelControl54 As DevExpress.XtraEditors.LabelControl

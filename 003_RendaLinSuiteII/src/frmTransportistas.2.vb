@@ -441,7 +441,7 @@ Partial Public Class frmTransportistas
 
     End Sub
 
-    Private Sub cmdBanco_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmdBanco_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdBanco.Click
 
         If txtCodigo.EditValue = 0 Then Exit Sub
         ' Banks are tied to a saved carrier, so they can only be changed in edit mode.
