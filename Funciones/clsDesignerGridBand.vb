@@ -53,7 +53,8 @@ Public Class clsDesignerGridBand
             End Select
             dt.Columns.Add(sCampo, tipo)
         Next
-        If Not bPrimeraVez Then
+        ' A view with no columns yet gets them even when the caller marks it as not the first time.
+        If Not bPrimeraVez OrElse view.Columns.Count = 0 Then
             CrearColumnas(grid, view, "", sDatos, sTitulo, bEditable)
             view.OptionsView.ShowFooter = bPie
         End If

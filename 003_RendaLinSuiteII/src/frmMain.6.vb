@@ -443,9 +443,11 @@ Partial Public Class frmMain
     End Sub
     Private Sub bbiInfoVersion_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiInfoVersion.ItemClick
         ' The file is looked for in the configured PDF folder. If it is not there, a message is
-        ' shown instead of opening it.
-        If My.Computer.FileSystem.FileExists(objConfiguracion.struConfiUsuarios.RutaPDF & "\" & "NovedadesGPSII.xls") Then
-            objSuite.ArchivoHojaCalculoGPS(objConfiguracion.struConfiUsuarios.RutaPDF & "\" & "NovedadesGPSII.xls")
+        ' shown instead of opening it. Its "\" become the system's separator, so that the check
+        ' sees the folder (C:\Temp) where the update download and the other calls leave files.
+        Dim sNovedades As String = Replace(objConfiguracion.struConfiUsuarios.RutaPDF & "\" & "NovedadesGPSII.xls", "\", IO.Path.DirectorySeparatorChar)
+        If My.Computer.FileSystem.FileExists(sNovedades) Then
+            objSuite.ArchivoHojaCalculoGPS(sNovedades)
         Else
             objMsgBoxVoz.Show("No se ha encontrado el Archivo.", False, False, False, "", "")
         End If

@@ -10,6 +10,10 @@ Public Class InicioTests
 
     Public Sub New(programa As Programa)
         p = programa
+        ' The news sheet that the update download leaves beside VersionGPSII.ini (shown by bbiInfoVersion).
+        Dim libro As New DevExpress.Spreadsheet.Workbook
+        libro.Worksheets(0).Cells(0, 0).Value = "Novedades"
+        libro.SaveDocument("C:/Temp/NovedadesGPSII.xls")
     End Sub
 
     <Fact>
@@ -41,7 +45,7 @@ Public Class InicioTests
     <InlineData("btnZonas", "frmAuxiliar")>
     <InlineData("btnPartEstad", "frmAuxiliar")>
     <InlineData("btnCoef", "frmAuxiliar")>
-    <InlineData("btnEan", "frmAlmacenEAN2", Skip:="Blocked: frmAlmacenEAN2.Load calls SetDefaultPrinter in winspool.drv, a Windows DLL that cannot be had here")>
+    <InlineData("btnEan", "frmAlmacenEAN2")>
     <InlineData("btnArticulos", "frmArticulos,frmBusquedaArti")>
     <InlineData("btnTraspasoEntreAlm", "frmTraspasoAlmacenes")>
     <InlineData("btnSubFamilias", "frmAuxiliar")>
@@ -146,7 +150,7 @@ Public Class InicioTests
     <InlineData("btiTareas", "frmTareas")>
     <InlineData("bbiCambioConexion", "DemoDirectXForm")>
     <InlineData("bbiAvisos", "frmAvisos")>
-    <InlineData("bbiInfoVersion", "*", Skip:="Blocked: it shows C:\Temp\NovedadesGPSII.xls, which only the maker's update download leaves; here the program says the file is missing")>
+    <InlineData("bbiInfoVersion", "*")>
     <InlineData("btnNominaServAlqCRM", "frmNominaServAlqCRM")>
     <InlineData("btnIvaRepercutido", "frmListadoDocumentos")>
     <InlineData("btnIvaSoportado", "frmListadoDocumentos")>
