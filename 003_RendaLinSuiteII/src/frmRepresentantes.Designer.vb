@@ -756,7 +756,6 @@ Partial Class frmRepresentantes
         Me.cmdBanco.Name = "cmdBanco"
         Me.cmdBanco.Size = New System.Drawing.Size(25, 23)
         Me.cmdBanco.TabIndex = 1886
-        Me.cmdBanco.Visible = False
         '
         'LabelControl1
         '

@@ -309,7 +309,6 @@ Partial Class frmTransportistas
         Me.cmdBanco.Name = "cmdBanco"
         Me.cmdBanco.Size = New System.Drawing.Size(25, 23)
         Me.cmdBanco.TabIndex = 1886
-        Me.cmdBanco.Visible = False
         '
         'LabelControl6
         '

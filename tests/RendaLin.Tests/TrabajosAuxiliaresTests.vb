@@ -57,6 +57,87 @@ Public Class TrabajosAuxiliaresTests
         Assert.Equal(2L, CLng(p.Sql("SELECT COUNT(*) FROM Lotes WHERE strLote='L17010' AND numImporte=20")))
     End Sub
 
+    ' Estrategia comercial: the window lists the groups; a concept with no group chosen is refused.
+    <Fact>
+    Public Sub LaEstrategiaComercialMuestraSusGrupos()
+        p.Sql("INSERT INTO EstrategiaComercial_Grupos (numCdGrupo, strDescripcion) VALUES (17020, 'Grupo 17020')")
+        Dim grupos As List(Of String) = Nothing
+        p.EnVentana(Of frmEstrategiaComercial)("btnEstrategiaComercial", Sub(f)
+                                                                             Dim c = f.CtlEstrategiaComercial1
+                                                                             grupos = CType(c.slueGrupos.Properties.DataSource, DataTable).AsEnumerable().Select(Function(r) CStr(r("strDescripcion"))).ToList()
+                                                                             c.cmdOKConcepto.PerformClick()
+                                                                         End Sub)
+        Assert.Contains("Grupo 17020", grupos)
+        Assert.Contains("Seleccione un Grupo", p.Mensajes)
+    End Sub
+
+    ' Bancos: in a carrier's and a representative's window the bank button asks for edit mode; there it opens frmBancos,
+    ' where an account of 9 digits is refused and one of 10 is saved for that code and chosen back in the window.
+    <Theory>
+    <InlineData("btnTransportistas", "Transportistas", "numCdTransportista", 17030)>
+    <InlineData("btnRepresentantes", "Representantes", "numCdRepresentante", 17031)>
+    Public Sub LaCuentaDelBancoSeGuarda(sBoton As String, sTabla As String, sClave As String, nCodigo As Integer)
+        p.Sql("INSERT INTO " & sTabla & " (" & sClave & ", strNombre) VALUES (@p0, 'Nombre " & nCodigo & "')", nCodigo)
+        For Each paso As Action(Of Form) In {
+            Sub(f) M(f, "CtlBarraMto").aceAltas.PerformClick(),
+            Sub(f)
+                For Each c In {"txtNombre", "txtEntidad", "txtSucursal", "txtDc", "txtCuenta"}.Zip({"Banco " & nCodigo, "2100", "0418", "45", "020005133"}, Function(a, b) {a, b})
+                    M(f, c(0)).EditValue = c(1)
+                Next
+                M(f, "CtlBarraMto").aceValidar.PerformClick()
+            End Sub,
+            Sub(f)
+                M(f, "txtCuenta").EditValue = "0200051332"
+                M(f, "CtlBarraMto").aceValidar.PerformClick()
+            End Sub,
+            Sub(f) f.DialogResult = DialogResult.Cancel}  ' closed as the user does (after a message box, Mono loses this modal window's Close)
+            p.Cuando(Function(f)
+                         If f.GetType().Name <> "frmBancos" Then Return False
+                         f.BeginInvoke(Sub() paso(f))
+                         Return True
+                     End Function)
+        Next
+        Dim nBanco As Object = Nothing
+        p.Mensajes.Clear()
+        Try
+            p.Ejecutar(Sub()
+                           p.Principal.RibbonControl1.Items(sBoton).PerformClick()
+                           Dim f = Application.OpenForms.Cast(Of Form).First(Function(x) x.GetType().Name = "frm" & sTabla)
+                           M(f, "NavigationMAIN").SelectedPageIndex = 1
+                           M(f, "txtCodigo").EditValue = nCodigo
+                           M(f, "cmdBanco").PerformClick()
+                           M(f, "CtlBarraMto").aceEditar.PerformClick()
+                           M(f, "cmdBanco").PerformClick()
+                           nBanco = M(f, "slueIdBanco").EditValue
+                       End Sub)
+        Finally
+            p.Recoger()
+        End Try
+        Assert.Equal({"Para Crear/Modificar/Asignar un Banco Nuevo debe estar en MODO EDICIÓN", "Introduzca 10 Dígitos para la Cuenta"}, p.Mensajes.ToArray())
+        Assert.Equal("ES9121000418450200051332", Replace(CStr(p.Sql("SELECT strIban FROM Bancos" & sTabla & " WHERE numCPRTA=@p0", nCodigo)), " ", ""))
+        Assert.Equal(CInt(p.Sql("SELECT numID FROM Bancos" & sTabla & " WHERE numCPRTA=@p0", nCodigo)), CInt(nBanco))
+    End Sub
+
+    ' Nuestros bancos: after Nuevo and Cancelar the emptied window closes.
+    <Fact>
+    Public Sub ElBancoSeCierraTrasCancelar()
+        Dim bCerrado As Boolean
+        For Each paso As Action(Of Form) In {Sub(f) M(f, "CtlBarraMto").aceAltas.PerformClick(),
+                                             Sub(f) M(f, "CtlBarraMto").aceCancelar.PerformClick(),
+                                             Sub(f)
+                                                 f.Close()
+                                                 bCerrado = f.IsDisposed OrElse Not f.Visible
+                                             End Sub}
+            p.Cuando(Function(f)
+                         If f.GetType().Name <> "frmBancos" Then Return False
+                         f.BeginInvoke(Sub() paso(f))
+                         Return True
+                     End Function)
+        Next
+        p.Pulsar("btnNuestrosBancos")
+        Assert.True(bCerrado)
+    End Sub
+
     ' Tipos de I.V.A.: two types with decimal rates keep their rates and each account in its own column.
     <Fact>
     Public Sub DosTiposDeIvaConDecimalesSeGuardan()
