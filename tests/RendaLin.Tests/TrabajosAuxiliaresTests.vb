@@ -138,6 +138,25 @@ Public Class TrabajosAuxiliaresTests
         Assert.True(bCerrado)
     End Sub
 
+    ' Códigos de barras: with no reference chosen none is made; two EAN units of the chosen article are made and
+    ' counted in its warehouse's stock.
+    <Fact>
+    Public Sub SeCreanDosUnidadesEan()
+        p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion, strCodFamilia, strCodSubFamilia) VALUES ('R17040', 'Artículo 17040', 'F17040', 'S17040')")
+        p.Sql("INSERT INTO Almacen1 (IdArticulo, numIdAlmacen, numStock, nDisponibleEans) VALUES ('R17040', 1, 0, 0)")
+        p.EnVentana(Of frmAlmacenEAN2)("btnEan", Sub(f)
+                                                   f.aceCrear.Expanded = True
+                                                   f.cmdCrearEan.PerformClick()
+                                                   f.grdArtiView.FocusedRowHandle = f.grdArtiView.LocateByValue("strReferencia", "R17040")
+                                                   GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.grdEan.Controls.OfType(Of DataGridView)().First(), {EventArgs.Empty})
+                                                   f.txtCantidad.EditValue = 2
+                                                   f.cmdCrearEan.PerformClick()
+                                               End Sub)
+        Assert.StartsWith("Seleccione una Referencia", p.Mensajes.First())
+        Assert.Equal(2L, CLng(p.Sql("SELECT COUNT(*) FROM Articulos_Ean WHERE strReferencia='R17040' AND numCdAlmacen=1")))
+        Assert.Equal(2.0, CDbl(p.Sql("SELECT numStock FROM Almacen1 WHERE IdArticulo='R17040'")))
+    End Sub
+
     ' Tipos de I.V.A.: two types with decimal rates keep their rates and each account in its own column.
     <Fact>
     Public Sub DosTiposDeIvaConDecimalesSeGuardan()
