@@ -157,6 +157,30 @@ Public Class TrabajosAuxiliaresTests
         Assert.Equal(2.0, CDbl(p.Sql("SELECT numStock FROM Almacen1 WHERE IdArticulo='R17040'")))
     End Sub
 
+    ' Importador de tarifas: a new reference made from the supplier's one needs its start; then the new article is
+    ' made with its stock row under the new reference.
+    <Fact>
+    Public Sub LaTarifaImportadaCreaElArticuloConSuAlmacen()
+        p.Sql("INSERT INTO Proveedores (numCdProveedor, strNombre) VALUES (17050, 'Proveedor 17050')")
+        p.Sql("INSERT INTO TiposIva (numCodigo, strDescripcion, numTpcIva) VALUES (17051, 'IVA 17051', 21)")
+        p.EnVentana(Of frmImportadorTarifas)("btnImportarTarifas", Sub(f)
+                                                                     Dim hoja = f.SpreadsheetControl1.ActiveWorksheet
+                                                                     hoja.Cells(1, 1).Value = "P17050"
+                                                                     hoja.Cells(1, 2).Value = "Tarifa 17050"
+                                                                     M(f, "slueAlmacen").EditValue = 1
+                                                                     M(f, "slueProveedor").EditValue = 17050
+                                                                     M(f, "slueTipoIva").EditValue = 17051
+                                                                     M(f, "chkUsarFam").Checked = False
+                                                                     M(f, "chkNoUsarComposicion").Checked = True
+                                                                     M(f, "cmdImportar").PerformClick()
+                                                                     M(f, "txtInicio").EditValue = "T17"
+                                                                     M(f, "cmdImportar").PerformClick()
+                                                                 End Sub)
+        Assert.Contains("Introduzca un Inicio en la Composición de la Nueva Referencia", p.Mensajes)
+        Assert.Equal("T17-P17050", p.Sql("SELECT strReferencia FROM Articulos WHERE strRefProve='P17050'"))
+        Assert.Equal(1L, CLng(p.Sql("SELECT COUNT(*) FROM Almacen1 WHERE IdArticulo='T17-P17050'")))
+    End Sub
+
     ' Tipos de I.V.A.: two types with decimal rates keep their rates and each account in its own column.
     <Fact>
     Public Sub DosTiposDeIvaConDecimalesSeGuardan()
