@@ -1,0 +1,221 @@
+Imports System.Reflection
+Imports RendaLin.Suite.II
+
+' Jobs of the lots, strategy, bank, VAT type, payment method, tariff, report and EAN windows, checked on the
+' database (codes 17000-17999).
+<Collection("Programa")>
+Public Class TrabajosAuxiliaresTests
+    Private ReadOnly p As Programa
+
+    Public Sub New(programa As Programa)
+        p = programa
+        If p.Principal Is Nothing Then p.Entrar("1")
+    End Sub
+
+    ' A member of a window of another part (Friend there), as the user reaches it on screen.
+    Private Shared Function M(f As Object, sNombre As String) As Object
+        Return f.GetType().GetProperty(sNombre, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(f)
+    End Function
+
+    ' Runs the action on frmAuxiliar, opened modal by the ribbon item, and closes it.
+    Private Sub EnAuxiliar(sBoton As String, accion As Action(Of Form))
+        p.Cuando(Function(f)
+                     If f.GetType().Name <> "frmAuxiliar" Then Return False
+                     f.BeginInvoke(Sub()
+                                       accion(f)
+                                       f.Close()
+                                   End Sub)
+                     Return True
+                 End Function)
+        p.Pulsar(sBoton)
+    End Sub
+
+    ' Lotes: a line with no reference chosen is not added; a lot gets two lines and lists them.
+    <Fact>
+    Public Sub UnLoteConDosLineasSeCreaYSeLista()
+        p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion, bolLote) VALUES ('L17010', 'Lote 17010', 1)")
+        p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES ('R17011', 'Pieza 17011')")
+        p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES ('R17012', 'Pieza 17012')")
+        Dim lotes As List(Of String) = Nothing, nLineas As Integer
+        p.EnVentana(Of frmLotes)("btnLotes", Sub(f)
+                                               lotes = Programa.Tabla(f, "GridLotes").AsEnumerable().Select(Function(r) CStr(r("strReferencia"))).ToList()
+                                               f.GridLotesView.FocusedRowHandle = f.GridLotesView.LocateByValue("strReferencia", "L17010")
+                                               f.aceModificar.PerformClick()
+                                               For Each sRef In {"", "R17011", "R17012"}
+                                                   f.slueRef.ShowPopup()
+                                                   f.slueRef.EditValue = sRef
+                                                   f.slueRef.ClosePopup()
+                                                   f.txtCantidad.EditValue = 2
+                                                   f.txtPrecio.EditValue = 10
+                                                   f.txtImporte.EditValue = 20
+                                                   f.cmdAceptar.PerformClick()
+                                               Next
+                                               nLineas = CType(f.grdDetalles.DataSource, DataTable).Rows.Count
+                                           End Sub)
+        Assert.Contains("L17010", lotes)
+        Assert.Equal(2, nLineas)
+        Assert.Equal(2L, CLng(p.Sql("SELECT COUNT(*) FROM Lotes WHERE strLote='L17010' AND numImporte=20")))
+    End Sub
+
+    ' Estrategia comercial: the window lists the groups; a concept with no group chosen is refused.
+    <Fact>
+    Public Sub LaEstrategiaComercialMuestraSusGrupos()
+        p.Sql("INSERT INTO EstrategiaComercial_Grupos (numCdGrupo, strDescripcion) VALUES (17020, 'Grupo 17020')")
+        Dim grupos As List(Of String) = Nothing
+        p.EnVentana(Of frmEstrategiaComercial)("btnEstrategiaComercial", Sub(f)
+                                                                             Dim c = f.CtlEstrategiaComercial1
+                                                                             grupos = CType(c.slueGrupos.Properties.DataSource, DataTable).AsEnumerable().Select(Function(r) CStr(r("strDescripcion"))).ToList()
+                                                                             c.cmdOKConcepto.PerformClick()
+                                                                         End Sub)
+        Assert.Contains("Grupo 17020", grupos)
+        Assert.Contains("Seleccione un Grupo", p.Mensajes)
+    End Sub
+
+    ' Bancos: in a carrier's and a representative's window the bank button asks for edit mode; there it opens frmBancos,
+    ' where an account of 9 digits is refused and one of 10 is saved for that code and chosen back in the window.
+    <Theory>
+    <InlineData("btnTransportistas", "Transportistas", "numCdTransportista", 17030)>
+    <InlineData("btnRepresentantes", "Representantes", "numCdRepresentante", 17031)>
+    Public Sub LaCuentaDelBancoSeGuarda(sBoton As String, sTabla As String, sClave As String, nCodigo As Integer)
+        p.Sql("INSERT INTO " & sTabla & " (" & sClave & ", strNombre) VALUES (@p0, 'Nombre " & nCodigo & "')", nCodigo)
+        For Each paso As Action(Of Form) In {
+            Sub(f) M(f, "CtlBarraMto").aceAltas.PerformClick(),
+            Sub(f)
+                For Each c In {"txtNombre", "txtEntidad", "txtSucursal", "txtDc", "txtCuenta"}.Zip({"Banco " & nCodigo, "2100", "0418", "45", "020005133"}, Function(a, b) {a, b})
+                    M(f, c(0)).EditValue = c(1)
+                Next
+                M(f, "CtlBarraMto").aceValidar.PerformClick()
+            End Sub,
+            Sub(f)
+                M(f, "txtCuenta").EditValue = "0200051332"
+                M(f, "CtlBarraMto").aceValidar.PerformClick()
+            End Sub,
+            Sub(f) f.DialogResult = DialogResult.Cancel}  ' closed as the user does (after a message box, Mono loses this modal window's Close)
+            p.Cuando(Function(f)
+                         If f.GetType().Name <> "frmBancos" Then Return False
+                         f.BeginInvoke(Sub() paso(f))
+                         Return True
+                     End Function)
+        Next
+        Dim nBanco As Object = Nothing
+        p.Mensajes.Clear()
+        Try
+            p.Ejecutar(Sub()
+                           p.Principal.RibbonControl1.Items(sBoton).PerformClick()
+                           Dim f = Application.OpenForms.Cast(Of Form).First(Function(x) x.GetType().Name = "frm" & sTabla)
+                           M(f, "NavigationMAIN").SelectedPageIndex = 1
+                           M(f, "txtCodigo").EditValue = nCodigo
+                           M(f, "cmdBanco").PerformClick()
+                           M(f, "CtlBarraMto").aceEditar.PerformClick()
+                           M(f, "cmdBanco").PerformClick()
+                           nBanco = M(f, "slueIdBanco").EditValue
+                       End Sub)
+        Finally
+            p.Recoger()
+        End Try
+        Assert.Equal({"Para Crear/Modificar/Asignar un Banco Nuevo debe estar en MODO EDICIÓN", "Introduzca 10 Dígitos para la Cuenta"}, p.Mensajes.ToArray())
+        Assert.Equal("ES9121000418450200051332", Replace(CStr(p.Sql("SELECT strIban FROM Bancos" & sTabla & " WHERE numCPRTA=@p0", nCodigo)), " ", ""))
+        Assert.Equal(CInt(p.Sql("SELECT numID FROM Bancos" & sTabla & " WHERE numCPRTA=@p0", nCodigo)), CInt(nBanco))
+    End Sub
+
+    ' Nuestros bancos: after Nuevo and Cancelar the emptied window closes.
+    <Fact>
+    Public Sub ElBancoSeCierraTrasCancelar()
+        Dim bCerrado As Boolean
+        For Each paso As Action(Of Form) In {Sub(f) M(f, "CtlBarraMto").aceAltas.PerformClick(),
+                                             Sub(f) M(f, "CtlBarraMto").aceCancelar.PerformClick(),
+                                             Sub(f)
+                                                 f.Close()
+                                                 bCerrado = f.IsDisposed OrElse Not f.Visible
+                                             End Sub}
+            p.Cuando(Function(f)
+                         If f.GetType().Name <> "frmBancos" Then Return False
+                         f.BeginInvoke(Sub() paso(f))
+                         Return True
+                     End Function)
+        Next
+        p.Pulsar("btnNuestrosBancos")
+        Assert.True(bCerrado)
+    End Sub
+
+    ' Códigos de barras: with no reference chosen none is made; two EAN units of the chosen article are made and
+    ' counted in its warehouse's stock.
+    <Fact>
+    Public Sub SeCreanDosUnidadesEan()
+        p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion, strCodFamilia, strCodSubFamilia) VALUES ('R17040', 'Artículo 17040', 'F17040', 'S17040')")
+        p.Sql("INSERT INTO Almacen1 (IdArticulo, numIdAlmacen, numStock, nDisponibleEans) VALUES ('R17040', 1, 0, 0)")
+        p.EnVentana(Of frmAlmacenEAN2)("btnEan", Sub(f)
+                                                   f.aceCrear.Expanded = True
+                                                   f.cmdCrearEan.PerformClick()
+                                                   f.grdArtiView.FocusedRowHandle = f.grdArtiView.LocateByValue("strReferencia", "R17040")
+                                                   GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.grdEan.Controls.OfType(Of DataGridView)().First(), {EventArgs.Empty})
+                                                   f.txtCantidad.EditValue = 2
+                                                   f.cmdCrearEan.PerformClick()
+                                               End Sub)
+        Assert.StartsWith("Seleccione una Referencia", p.Mensajes.First())
+        Assert.Equal(2L, CLng(p.Sql("SELECT COUNT(*) FROM Articulos_Ean WHERE strReferencia='R17040' AND numCdAlmacen=1")))
+        Assert.Equal(2.0, CDbl(p.Sql("SELECT numStock FROM Almacen1 WHERE IdArticulo='R17040'")))
+    End Sub
+
+    ' Importador de tarifas: a new reference made from the supplier's one needs its start; then the new article is
+    ' made with its stock row under the new reference.
+    <Fact>
+    Public Sub LaTarifaImportadaCreaElArticuloConSuAlmacen()
+        p.Sql("INSERT INTO Proveedores (numCdProveedor, strNombre) VALUES (17050, 'Proveedor 17050')")
+        p.Sql("INSERT INTO TiposIva (numCodigo, strDescripcion, numTpcIva) VALUES (17051, 'IVA 17051', 21)")
+        p.EnVentana(Of frmImportadorTarifas)("btnImportarTarifas", Sub(f)
+                                                                     Dim hoja = f.SpreadsheetControl1.ActiveWorksheet
+                                                                     hoja.Cells(1, 1).Value = "P17050"
+                                                                     hoja.Cells(1, 2).Value = "Tarifa 17050"
+                                                                     M(f, "slueAlmacen").EditValue = 1
+                                                                     M(f, "slueProveedor").EditValue = 17050
+                                                                     M(f, "slueTipoIva").EditValue = 17051
+                                                                     M(f, "chkUsarFam").Checked = False
+                                                                     M(f, "chkNoUsarComposicion").Checked = True
+                                                                     M(f, "cmdImportar").PerformClick()
+                                                                     M(f, "txtInicio").EditValue = "T17"
+                                                                     M(f, "cmdImportar").PerformClick()
+                                                                 End Sub)
+        Assert.Contains("Introduzca un Inicio en la Composición de la Nueva Referencia", p.Mensajes)
+        Assert.Equal("T17-P17050", p.Sql("SELECT strReferencia FROM Articulos WHERE strRefProve='P17050'"))
+        Assert.Equal(1L, CLng(p.Sql("SELECT COUNT(*) FROM Almacen1 WHERE IdArticulo='T17-P17050'")))
+    End Sub
+
+    ' Tipos de I.V.A.: two types with decimal rates keep their rates and each account in its own column.
+    <Fact>
+    Public Sub DosTiposDeIvaConDecimalesSeGuardan()
+        EnAuxiliar("btnTiposIva", Sub(f)
+                                      For Each n In {17001, 17002}
+                                          CType(M(f, "aceNuevo"), Object).PerformClick()
+                                          M(f, "txtCodigoTI").EditValue = n
+                                          M(f, "strDescripcionTI").Text = "IVA " & n
+                                          M(f, "txtTpcIva").EditValue = If(n = 17001, "5,2", "10,5")
+                                          M(f, "txtTpcRe").EditValue = "0,6"
+                                          For Each s In {"CtaCompras", "CtaIvaCompras", "CtaReCompras", "CtaVentas", "CtaIvaVentas", "CtaReVentas", "CtaIvaReVentas", "CtaIvaReCompras"}
+                                              M(f, "txt" & s).Text = s
+                                          Next
+                                          CType(M(f, "aceValidar"), Object).PerformClick()
+                                      Next
+                                  End Sub)
+        Assert.Equal(10.5, CDbl(p.Sql("SELECT numTpcIva FROM TiposIva WHERE numCodigo=17002")))
+        Assert.Equal(5.2, CDbl(p.Sql("SELECT numTpcIva FROM TiposIva WHERE numCodigo=17001")), 3)
+        Assert.Equal("CtaIvaCompras", p.Sql("SELECT strCtaIvaCompras FROM TiposIva WHERE numCodigo=17001"))
+        Assert.Equal("CtaVentas", p.Sql("SELECT strCtaVentas FROM TiposIva WHERE numCodigo=17002"))
+        Assert.Equal("CtaIvaReCompras", p.Sql("SELECT strCtaIvaReCompras FROM TiposIva WHERE numCodigo=17002"))
+    End Sub
+
+    ' Formas de pago: the first new one after the window opens is saved with no collection costs typed.
+    <Fact>
+    Public Sub UnaFormaDePagoSeGuarda()
+        EnAuxiliar("btnFormasPago", Sub(f)
+                                        CType(M(f, "aceNuevo"), Object).PerformClick()
+                                        M(f, "txtCodigoFP").EditValue = 17003
+                                        M(f, "txtNomFp").Text = "Pago 17003"
+                                        M(f, "txtNVto").EditValue = 2
+                                        M(f, "txt1Vto").EditValue = 30
+                                        M(f, "txtInterVto").EditValue = 30
+                                        CType(M(f, "aceValidar"), Object).PerformClick()
+                                    End Sub)
+        Assert.Equal("Pago 17003", p.Sql("SELECT strNombre FROM FormasPago WHERE numCdFormaPago=17003 AND numVtos=2 AND numPorGC=0 AND numMaxGC=0"))
+    End Sub
+End Class
