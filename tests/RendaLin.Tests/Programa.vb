@@ -26,7 +26,7 @@ Public Class Programa
         Dim sDir As String = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c)
         File.WriteAllText(Path.Combine(sDir, "Conexiones.xml"),
             $"<?xml version=""1.0"" encoding=""ISO-8859-1""?><Conexiones><Conexion><ConexionID>1</ConexionID><Empresa>RendaLin</Empresa><Server>127.0.0.1,{Servidor.Puerto}</Server><UseWinAuth>False</UseWinAuth><Login>sa</Login><Password>{ServidorPruebas.Clave}</Password><DbName>RendaLin</DbName></Conexion></Conexiones>")
-        File.WriteAllText(Path.Combine(sDir, "UltimoInicio.xml"), File.ReadAllText(Path.Combine(sDir, "UltimoInicio.xml")).Replace("127.0.0.1,1433", "127.0.0.1," & Servidor.Puerto))
+        File.WriteAllText(Path.Combine(sDir, "UltimoInicio.xml"), Text.RegularExpressions.Regex.Replace(File.ReadAllText(Path.Combine(sDir, "UltimoInicio.xml")), "127\.0\.0\.1,\d+", "127.0.0.1," & Servidor.Puerto))
         Dim sExe As String = Path.Combine(sDir, "RendaLin.Suite.II.exe")
         ' The program looks for its exe beside the host that runs it.
         Dim sJunto As String = Path.Combine(Application.StartupPath, "RendaLin.Suite.II.exe")
