@@ -90,4 +90,63 @@ Public Class TrabajosFicherosTests
              End Sub)
         Assert.True(1 = CInt(p.Sql("SELECT COUNT(*) FROM Clientes WHERE strNombre=@p0", "Cliente de pruebas")), sInfo & " n=" & CStr(p.Sql("SELECT COUNT(*) FROM Clientes")) & " " & Convert.ToString(p.Sql("SELECT MAX(strNombre) FROM Clientes")))
     End Sub
+
+    <Fact>
+    Public Sub UnProveedorNuevoSeGrabaConSuDomicilioSinErrorSql()
+        Dim n0 = p.Mensajes.Count
+        Dim sInfo = Alta("btnProveedores", "frmProveedores", "CtlBarraMto",
+             Sub(f)
+                 For Each c In {"txtCodigo", "txtNombre", "txtCif", "txtDomicilio", "txtCodPos", "txtPoblacion", "txtProvincia", "txtFax"}.Zip(
+                               {"10010", "Proveedor 10010", "B10010000", "Calle 10010", "28010", "Madrid", "Madrid", "910010010"}, Function(a, b) {a, b})
+                     Poner(f, c(0), c(1))
+                 Next
+                 For Each sCampo In {"slueTipoIva", "slueFormaPago", "slueTransportista", "slueRepresentante"}
+                     Poner(f, sCampo, 1)
+                 Next
+             End Sub)
+        Assert.True("910010010" = Convert.ToString(p.Sql("SELECT strFax FROM DomRecoProv WHERE numIdProve=10010")), sInfo)
+        Assert.DoesNotContain(p.Mensajes.Skip(n0), Function(m) m.Contains("SQL") OrElse m.Contains("column"))
+    End Sub
+
+    ' Each table of Auxiliares.frmAuxiliar opened from the ribbon: a cell changed in the grid and the Delete key
+    ' reach that row alone (the key that ColClavePrincipal finds). FormasPago and TiposIva are left out: their
+    ' branches of frmAuxiliar belong to another job.
+    <Fact>
+    Public Sub CadaTablaAuxiliarCambiaYBorraSoloSuFila()
+        Dim tablas = {({"btnAlmacenes", "Almacenes", "numCdAlmacen", "strNomAlmacen"}), ({"btnCodPostal", "CodPos", "numId", "strPoblaci"}),
+            ({"btnClasificacion", "ClasificaCli", "numCdClasifica", "strNombre"}), ({"btnGrupos", "Grupos", "numCdGrupo", "strNombre"}),
+            ({"btnSeriesFac", "SeriesCli", "sIdSerie", "strDescripcion"}), ({"btnTiposClientes", "TiposCliPro", "numCdTipoCliPro", "strNombre"}),
+            ({"btnTecnicos", "Tecnicos", "numCdTecnico", "strDescripcion"}), ({"btnUndMedida", "UndMedida", "numCodigo", "strNombre"}),
+            ({"btnRutas", "Rutas", "numCdRuta", "strNombre"}), ({"btnZonas", "Zonas", "numCdZona", "strNombre"}),
+            ({"btnPartEstad", "PartEstad", "strCdPartEstad", "strDescripcion"}), ({"btnCoef", "Coeficientes", "numDia", "numCoef"}),
+            ({"btnSubFamilias", "SubFamilias", "strCdSubFamilia", "strDescripcion"}), ({"btnFamilias", "Familias", "strCdFamilia", "strDescripcion"}),
+            ({"btnGruposRef", "GrupoRef", "strCdGrupoRef", "strDescripcion"}), ({"btnSubGruposRef", "SubGrupoRef", "strCdSubGrupoRef", "strDescripcion"}),
+            ({"btnCtasContables", "SubCuentas", "strCodigo", "strTitulo"}), ({"btnCajas", "Cajas", "numCodigo", "strNombre"}),
+            ({"btnCentroAdmin", "FE_CentrosAdmin", "numId", "strNombre"}), ({"btnEventos", "Eventos", "nCdEvento", "sNombreEvento"}),
+            ({"btnCategorias", "Categorias", "numCodigo", "strNombre"}), ({"btnConcepVaca", "Asistencias", "nCd", "sNombre"})}
+        For Each t In tablas
+            ' Three rows: the first is changed, the second deleted, the third stays as it was.
+            Dim claves As Object() = If(t(1) = "SeriesCli", {"U", "V", "W"}, If(t(2).StartsWith("str"), {"E10001", "E10002", "E10003"}, New Object() {10001, 10002, 10003}))
+            Dim bNumero = t(3) = "numCoef"
+            For i = 0 To 2
+                p.Sql("INSERT INTO " & t(1) & " (" & t(2) & ", " & t(3) & ") VALUES (@p0, @p1)", claves(i), If(bNumero, CObj(i + 1), "Fila " & i))
+            Next
+            If t(1) = "Almacenes" Then p.Sql("CREATE TABLE Almacen10002 (IdArticulo int)")
+            Dim vista = Function(f As Form) CType(Programa.Buscar(Of DevExpress.XtraGrid.GridControl)(f, "GridControl").MainView, DevExpress.XtraGrid.Views.Grid.GridView)
+            Dim fila = Function(v As DevExpress.XtraGrid.Views.Grid.GridView, k As Object) Array.IndexOf(Enumerable.Range(0, v.RowCount).Select(Function(h) CStr(v.GetRowCellValue(h, t(2)))).ToArray(), CStr(k))
+            p.Cuando(Function(f)
+                         If f.GetType().Name <> "frmAuxiliar" Then Return False
+                         Dim v = vista(f)
+                         v.SetRowCellValue(fila(v, claves(0)), t(3), If(bNumero, CObj(7.5), "Cambiada"))
+                         v.FocusedRowHandle = fila(v, claves(1))
+                         Programa.Teclear(Programa.Buscar(Of DevExpress.XtraGrid.GridControl)(f, "GridControl").Controls.OfType(Of DataGridView)().First(), "", Keys.Delete)
+                         Return True
+                     End Function)
+            p.Cuando(Function(f) f.GetType().Name = "frmAuxiliar" AndAlso fila(vista(f), claves(1)) < 0 AndAlso Cerrar(f))
+            p.Pulsar(t(0))
+            Dim valores = claves.Select(Function(k) Convert.ToString(p.Sql("SELECT " & t(3) & " FROM " & t(1) & " WHERE " & t(2) & "=@p0", k))).ToArray()
+            Assert.True({If(bNumero, "7.5", "Cambiada"), "", If(bNumero, "3", "Fila 2")}.SequenceEqual(valores), t(1) & ": " & String.Join(", ", valores) & " " & String.Join(" | ", p.Mensajes))
+            p.Sql("DELETE FROM " & t(1) & " WHERE " & t(2) & " IN (@p0, @p1)", claves(0), claves(2))
+        Next
+    End Sub
 End Class
