@@ -135,6 +135,8 @@ Namespace DevExpress.XtraGrid.Columns
         Public ReadOnly Property SummaryItem As GridColumnSummaryItem
             Get
                 If Summary.Count = 0 Then Summary.Add(New GridColumnSummaryItem With {.SummaryType = SummaryItemType.None})
+                ' The total follows the view's rows as they are now, painted or not
+                If View IsNot Nothing Then Summary(0).Calcular(View)
                 Return Summary(0)
             End Get
         End Property
