@@ -2449,7 +2449,7 @@ CREATE TABLE [dbo].[ControlVehiculosRevisiones](
  CONSTRAINT [PK_ControlVehiculosRevisiones] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[CRM](
-[ID] int NOT NULL,
+[ID] int DEFAULT 0,
 [IdEtapa] int DEFAULT 0,
 [sNombreEtapa] nvarchar(50),
 [nCdUsuario] int DEFAULT 0,
@@ -2468,8 +2468,7 @@ CREATE TABLE [dbo].[CRM](
 [imgWhatsapp] image,
 [nPosicion] int DEFAULT 0,
 [nProgreso] int DEFAULT 0,
-[strCalendarioAsociado] nvarchar(100),
- CONSTRAINT [PK_CRM] PRIMARY KEY CLUSTERED ([ID] ASC)) ON [PRIMARY]
+[strCalendarioAsociado] nvarchar(100)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[CRM_CheckList](
 [numID] int NOT NULL,
@@ -2540,7 +2539,7 @@ CREATE TABLE [dbo].[CRM_Espacios](
  CONSTRAINT [PK_CRM_Espacios] PRIMARY KEY CLUSTERED ([numIdEspacio] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[CRM_Eventos](
-[numID] int IDENTITY(1,1) NOT NULL,
+[numID] int NOT NULL,
 [IdEtapa] int DEFAULT 0,
 [nCdUsuario] int DEFAULT 0,
 [nCdCliente] int DEFAULT 0,
@@ -3895,6 +3894,7 @@ CREATE TABLE [dbo].[HistoRef_temp](
 [numNeto] float DEFAULT 0,
 [numPorDto] float DEFAULT 0,
 [numPrecio] float DEFAULT 0,
+[strDescripcion] nvarchar(255),
 [strNombre] nvarchar(255),
 [strNumDocumento] nvarchar(255),
 [strReferencia] nvarchar(255),
