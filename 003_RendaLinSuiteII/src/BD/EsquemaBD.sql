@@ -1254,6 +1254,8 @@ CREATE TABLE [dbo].[ConAlbClientes](
 [nIdConPedCliente] int DEFAULT 0,
 [nIdLoteCon] int DEFAULT 0,
 [nNumLineaDocumento] int DEFAULT 0,
+[nTpcSobreCoste] float DEFAULT 0,
+[nTpcSobreVenta] float DEFAULT 0,
 [numCantidad] float DEFAULT 0,
 [numCdAlmacen] int DEFAULT 0,
 [numCdFormaPago] int DEFAULT 0,
@@ -1278,6 +1280,7 @@ CREATE TABLE [dbo].[ConAlbClientes](
 [numPrecio] float DEFAULT 0,
 [numPrecioCoste] float DEFAULT 0,
 [numPrecioIvaIncl] float DEFAULT 0,
+[numPrecioNeto] float DEFAULT 0,
 [numServidas] float DEFAULT 0,
 [numTipoIVA] float DEFAULT 0,
 [numTipoRE] float DEFAULT 0,
@@ -1477,6 +1480,8 @@ CREATE TABLE [dbo].[ConFacClientes](
 [nIdConTicCliente] int DEFAULT 0,
 [nIdLoteCon] int DEFAULT 0,
 [nNumLineaDocumento] int DEFAULT 0,
+[nTpcSobreCoste] float DEFAULT 0,
+[nTpcSobreVenta] float DEFAULT 0,
 [numCantidad] float DEFAULT 0,
 [numCdAlmacen] int DEFAULT 0,
 [numCdFormaPago] int DEFAULT 0,
@@ -1500,6 +1505,7 @@ CREATE TABLE [dbo].[ConFacClientes](
 [numPrecio] float DEFAULT 0,
 [numPrecioCoste] float DEFAULT 0,
 [numPrecioIvaIncl] float DEFAULT 0,
+[numPrecioNeto] float DEFAULT 0,
 [numServidas] float DEFAULT 0,
 [numTipoIVA] float DEFAULT 0,
 [numTipoRE] float DEFAULT 0,
@@ -2127,6 +2133,8 @@ CREATE TABLE [dbo].[ConPreClientes](
 [nIdConPreCliente] int DEFAULT 0,
 [nIdLoteCon] int DEFAULT 0,
 [nNumLineaDocumento] int DEFAULT 0,
+[nTpcSobreCoste] float DEFAULT 0,
+[nTpcSobreVenta] float DEFAULT 0,
 [numBene] float DEFAULT 0,
 [numCantidad] float DEFAULT 0,
 [numCdAlmacen] int DEFAULT 0,
@@ -2151,6 +2159,7 @@ CREATE TABLE [dbo].[ConPreClientes](
 [numPortes] float DEFAULT 0,
 [numPrecio] float DEFAULT 0,
 [numPrecioCoste] float DEFAULT 0,
+[numPrecioNeto] float DEFAULT 0,
 [numPrecioTarifa] money DEFAULT 0,
 [numServidas] float DEFAULT 0,
 [numSubTotal] float DEFAULT 0,
@@ -2516,7 +2525,7 @@ CREATE TABLE [dbo].[ControlVehiculosRevisiones](
  CONSTRAINT [PK_ControlVehiculosRevisiones] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[CRM](
-[ID] int NOT NULL,
+[ID] int DEFAULT 0,
 [IdEtapa] int DEFAULT 0,
 [sNombreEtapa] nvarchar(50),
 [nCdUsuario] int DEFAULT 0,
@@ -2535,8 +2544,7 @@ CREATE TABLE [dbo].[CRM](
 [imgWhatsapp] image,
 [nPosicion] int DEFAULT 0,
 [nProgreso] int DEFAULT 0,
-[strCalendarioAsociado] nvarchar(100),
- CONSTRAINT [PK_CRM] PRIMARY KEY CLUSTERED ([ID] ASC)) ON [PRIMARY]
+[strCalendarioAsociado] nvarchar(100)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[CRM_CheckList](
 [numID] int NOT NULL,
@@ -2607,7 +2615,7 @@ CREATE TABLE [dbo].[CRM_Espacios](
  CONSTRAINT [PK_CRM_Espacios] PRIMARY KEY CLUSTERED ([numIdEspacio] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[CRM_Eventos](
-[numID] int IDENTITY(1,1) NOT NULL,
+[numID] int NOT NULL,
 [IdEtapa] int DEFAULT 0,
 [nCdUsuario] int DEFAULT 0,
 [nCdCliente] int DEFAULT 0,
@@ -3972,6 +3980,7 @@ CREATE TABLE [dbo].[HistoRef_temp](
 [numNeto] float DEFAULT 0,
 [numPorDto] float DEFAULT 0,
 [numPrecio] float DEFAULT 0,
+[strDescripcion] nvarchar(255),
 [strNombre] nvarchar(255),
 [strNumDocumento] nvarchar(255),
 [strReferencia] nvarchar(255),
