@@ -1,0 +1,123 @@
+Imports DevExpress.XtraEditors
+Imports RendaLin.Suite.II
+
+' Accounting, tax and treasury jobs run from the ribbon through their windows' fields and buttons, checked on
+' the database or on screen.
+<Collection("Programa")>
+Public Class TrabajosTesoreriaTests
+    Private ReadOnly p As Programa
+
+    Public Sub New(programa As Programa)
+        p = programa
+        If p.Principal Is Nothing Then p.Entrar("1")
+    End Sub
+
+    Private Shared Function Valor(f As Control, sCampo As String) As Double
+        Return CDbl(Programa.Buscar(Of BaseEdit)(f, sCampo).EditValue)
+    End Function
+
+    ' Two invoices of a year (2013), with its customer or supplier; sTabla FacClientes or FacProveedores.
+    Private Sub Facturas(sTabla As String, nCodigo As Integer, ParamArray aFacturas() As Object)
+        Dim bCli = sTabla = "FacClientes"
+        p.Sql(If(bCli, "INSERT INTO Clientes (numCdCliente, strNombre, strNif, strEmail, strCtaContable, numCdFormaPago) VALUES (@p0, @p1, 'B' + @p1, @p2, @p3, @p0)",
+                 "INSERT INTO Proveedores (numCdProveedor, strNombre, strNif, strEmail, strCtaContable, numCdFormaPago) VALUES (@p0, @p1, 'B' + @p1, @p2, @p3, @p0)"),
+              nCodigo, "Nombre " & nCodigo, "c" & nCodigo & "@ejemplo.local", If(bCli, "430", "400") & nCodigo.ToString("00000"))
+        For i = 0 To aFacturas.Length - 1 Step 3
+            p.Sql("INSERT INTO " & sTabla & " (strNumFactura, strSerie, fecFecha, " & If(bCli, "numCdCliente, strNomCliente", "numCdProvedor, strNomProve") &
+                  ", numCdFormaPago, numTotalImporte, numTotalIva, " & If(bCli, "numImpRectencion", "numImporteIrpf") & ", numTotalFactura) VALUES (@p0, 'A', @p1, @p2, @p3, @p2, @p4, @p4 * 0.21, @p5, @p4 * 1.21)",
+                  aFacturas(i), aFacturas(i + 1), nCodigo, "Nombre " & nCodigo, aFacturas(i + 2), If(bCli, 0, aFacturas(i + 2) * 0.15))
+            p.Sql("INSERT INTO ResumenIva (strNumDocumento, strTipoDocumento, Base1, Iva1, ImpoIva1, TotalBase1) VALUES (@p0, @p1, @p2, 21, @p2 * 0.21, @p2 * 1.21)",
+                  aFacturas(i), If(bCli, "Fac Ven", "Fac Com"), aFacturas(i + 2))
+        Next
+    End Sub
+
+    ' Facturas sin vencimientos: a start date after the end is refused; the marked invoices of the period get
+    ' their dues and their journal entry, and leave the list.
+    <Fact>
+    Public Sub LasFacturasSinVencimientosRecibenSusVencimientos()
+        p.Sql("INSERT INTO FormasPago (numCdFormaPago, strNombre, numVtos, num1erVto) VALUES (13010, 'CONTADO 13010', 1, '0')")
+        Facturas("FacClientes", 13010, "A013010", New Date(2013, 5, 2), 100, "A013011", New Date(2013, 5, 3), 200)
+        p.EnVentana(Of frmFacturasSinVtos)("btnFacturasSinVtos",
+            Sub(f)
+                f.dtDeFecha.EditValue = New Date(2013, 6, 1) : f.dtAFecha.EditValue = New Date(2013, 5, 1)
+                Programa.Clic(f, "cmdSeleccionar", False)
+                Assert.Contains("La Fecha Inicial no puede ser Mayor a la fecha Final", p.Mensajes)
+                f.dtDeFecha.EditValue = New Date(2013, 5, 1) : f.dtAFecha.EditValue = New Date(2013, 5, 31)
+                Programa.Clic(f, "cmdSeleccionar", False)
+                Dim dt = CType(f.CtlDocumentosII1.GridControl.DataSource, DataTable)
+                For Each r As DataRow In dt.Select("numCdCliente=13010")
+                    r("bolSelected") = True
+                Next
+                Programa.Clic(f, "cmdGenerar", False)
+                Assert.Empty(CType(f.CtlDocumentosII1.GridControl.DataSource, DataTable).Select("numCdCliente=13010"))
+            End Sub)
+        Assert.Equal(363.0, CDbl(p.Sql("SELECT SUM(numImporteVto) FROM VtosClientes WHERE numCdCliente=13010")), 2)
+        Assert.Equal(2, CInt(p.Sql("SELECT COUNT(*) FROM FacClientes WHERE numCdCliente=13010 AND bolRecibos=1")))
+        Assert.Equal(363.0, CDbl(p.Sql("SELECT SUM(EURODEBE) FROM XDiario WHERE SUBCTA='43013010' AND TABLA='FacClientes'")), 2)
+    End Sub
+
+    ' Diario: all entries (an invoice's and a manual one) are listed; the invoices' option lists the invoice's
+    ' alone; a title changed in the grid is saved.
+    <Fact>
+    Public Sub ElDiarioMuestraLosAsientosDeFacturasYManuales()
+        For Each a In {({13020, "FacClientes", "43013020", "121", "0"}), ({13020, "FacClientes", "70000000", "0", "121"}), ({13021, "Manual", "57000000", "50", "0"}), ({13021, "Manual", "70000000", "0", "50"})}
+            p.Sql("INSERT INTO XDiario (ASIEN, FECHA, sDOCUMENTO, SUBCTA, TITULO, CONCEPTO, EURODEBE, EUROHABER, BOLTRAS, sCLAVE, TABLA) VALUES (@p0, @p1, 'D13020', @p2, 'Titulo', 'Diario 13020', @p3, @p4, 0, 'A', @p5)",
+                  a(0), New Date(2013, 7, 1), a(2), CDbl(a(3)), CDbl(a(4)), a(1))
+        Next
+        p.EnVentana(Of frmDiario)("btnDiario",
+            Sub(f)
+                Programa.Buscar(Of RadioGroup)(f, "rgOpciones").SelectedIndex = 0
+                f.aceTodos.PerformClick()
+                Dim dt = Programa.Tabla(f, "grdAsientos")
+                Assert.Equal(4, dt.Select("CONCEPTO='Diario 13020'").Length)
+                Assert.Equal(171.0, CDbl(dt.Compute("SUM(EURODEBE)", "CONCEPTO='Diario 13020'")))
+                f.aceFacturasV.PerformClick()
+                dt = Programa.Tabla(f, "grdAsientos")
+                Assert.Equal(2, dt.Select("CONCEPTO='Diario 13020'").Length)
+                Dim v = f.grdAsientosView
+                v.SetRowCellValue(v.LocateByValue("SUBCTA", "43013020"), "TITULO", "Cliente 13020")
+            End Sub)
+        Assert.Equal("Cliente 13020", CStr(p.Sql("SELECT TITULO FROM XDiario WHERE ASIEN=13020 AND SUBCTA='43013020'")))
+    End Sub
+
+    ' Modelo 111: the withholdings of the year's supplier invoices by quarter; a year before 2000 goes back to this year.
+    <Fact>
+    Public Sub ElModelo111SumaLasRetencionesPorTrimestre()
+        Facturas("FacProveedores", 13030, "P013030", New Date(2013, 2, 10), 100, "P013031", New Date(2013, 5, 10), 200)
+        p.EnVentana(Of frmMod111)("btn111",
+            Sub(f)
+                Dim txtAño = Programa.Buscar(Of BaseEdit)(f, "txtAño")
+                txtAño.EditValue = 1999
+                GetType(Control).GetMethod("OnLostFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(txtAño, {EventArgs.Empty})
+                Assert.Equal(Now.Year, CInt(txtAño.EditValue))
+                txtAño.EditValue = 2013
+                f.nbFiltro.PerformClick()
+                Assert.Equal(15.0, Valor(f, "txtIrpf0"), 2)
+                Assert.Equal(30.0, Valor(f, "txtIrpf1"), 2)
+                Assert.Equal(363.0, Valor(f, "txtTotCom0") + Valor(f, "txtTotCom1"), 2)
+            End Sub)
+    End Sub
+
+    ' Listado de documentos (IVA repercutido y soportado): a start date after the end is refused; the period's
+    ' invoices of the chosen customers or suppliers are listed with their VAT.
+    <Fact>
+    Public Sub ElListadoDeIvaMuestraLasFacturasDelPeriodo()
+        Facturas("FacClientes", 13040, "A013040", New Date(2013, 8, 1), 100, "A013041", New Date(2013, 8, 2), 300)
+        Facturas("FacProveedores", 13040, "P013040", New Date(2013, 8, 1), 50, "P013041", New Date(2013, 8, 2), 150)
+        For Each sBoton In {"btnIvaRepercutido", "btnIvaSoportado"}
+            p.EnVentana(Of frmListadoDocumentos)(sBoton,
+                Sub(f)
+                    f.dtDeFecha.EditValue = New Date(2013, 9, 1) : f.dtAFecha.EditValue = New Date(2013, 8, 31)
+                    f.slueDeCliente.EditValue = 13040 : f.slueACliente.EditValue = 13040
+                    f.RadioGroup1.SelectedIndex = 0
+                    Programa.Clic(f, "btnFiltrar", False)
+                    Assert.Contains("La Fecha Inicial no puede ser Mayor a la Fecha Final", p.Mensajes)
+                    f.dtDeFecha.EditValue = New Date(2013, 8, 1)
+                    Programa.Clic(f, "btnFiltrar", False)
+                    Dim dt = Programa.Tabla(f, "gridDatos")
+                    Assert.Equal(2, dt.Rows.Count)
+                    Assert.Equal(If(sBoton = "btnIvaRepercutido", 84.0, 42.0), CDbl(dt.Compute("SUM(Iva)", "")), 2)
+                End Sub)
+        Next
+    End Sub
+End Class
