@@ -95,6 +95,7 @@ Public Class frmFacturasSinVtos
 
         'Filtro Normal
         sFiltro = sFiltroTotal
+        If sFiltroTotal <> "" Then sFiltroTotal = " WHERE " & sFiltroTotal
 
         CtlDocumentosII1.BandedGridView1.OptionsBehavior.Editable = True
 

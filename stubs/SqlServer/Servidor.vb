@@ -363,7 +363,7 @@ Public Class Sesion
             c.CommandText = "SELECT p.name, p.type FROM sqlite_schema m JOIN pragma_table_info(m.name) p WHERE m.type='table'"
             Using rd = c.ExecuteReader()
                 While rd.Read()
-                    Dim strNom = rd.GetString(0), strTipo = If(Traductor.EsTipoTexto(rd.GetString(1)), "texto", If(rd.GetString(1) = "bit", "bit", "otro")), strAnt As String = Nothing
+                    Dim strNom = rd.GetString(0), strTipo = If(Traductor.EsTipoTexto(rd.GetString(1)), "texto", If(rd.GetString(1) = "bit", "bit", If(rd.GetString(1).ToLowerInvariant().Contains("date"), "fecha", "otro"))), strAnt As String = Nothing
                     dicTipos(strNom) = If(dicTipos.TryGetValue(strNom, strAnt) AndAlso strAnt <> strTipo, "", strTipo)
                 End While
             End Using

@@ -151,7 +151,7 @@ Public Class Traductor
         Return r
     End Function
 
-    ' General translation of one statement. dicTipos: column name -> "texto", "bit", "otro" or "" (differs between tables).
+    ' General translation of one statement. dicTipos: column name -> "texto", "bit", "fecha", "otro" or "" (differs between tables).
     Public Shared Function Traducir(l As List(Of Tok), dicTipos As Dictionary(Of String, String), numTrans As Integer) As List(Of Tok)
         Dim r As New List(Of Tok)
         For j = 0 To l.Count - 1
@@ -161,6 +161,8 @@ Public Class Traductor
                 Dim f = LeerFecha(t.strTexto)
                 If f.HasValue Then t = New Tok("s"c, FormatoFecha(f.Value))
             End If
+            ' yyyyMMdd, T-SQL's unseparated date, where a datetime column is compared with it.
+            If t.chTipo = "s"c AndAlso Regex.IsMatch(t.strTexto, "^\d{8}$") AndAlso r.Count > 1 AndAlso r.Last().Es("=", "<>", "<", ">", "<=", ">=") AndAlso dicTipos.GetValueOrDefault(r(r.Count - 2).strTexto) = "fecha" AndAlso LeerFecha(t.strTexto).HasValue Then t = New Tok("s"c, FormatoFecha(LeerFecha(t.strTexto).Value))
             If t.chTipo = "s"c AndAlso r.Count > 1 AndAlso r.Last().Es("=", "<>", "<", ">", "<=", ">=") AndAlso r(r.Count - 2).Es(")") AndAlso Regex.IsMatch(t.strTexto, "^-?\d+$") Then
                 Dim d = 0, m = r.Count - 2
                 Do
@@ -350,7 +352,7 @@ Public Class Traductor
     ' T-SQL adds when one operand is a number: a number literal or a numeric column.
     Private Shared Function EsNumero(l As List(Of Tok), ini As Integer, fin As Integer, dicTipos As Dictionary(Of String, String)) As Boolean
         If ini = fin AndAlso l(ini).chTipo = "n"c Then Return True
-        Return l(fin).EsNombre AndAlso (ini = fin OrElse l(fin - 1).Es(".")) AndAlso {"otro", "bit"}.Contains(dicTipos.GetValueOrDefault(l(fin).strTexto))
+        Return l(fin).EsNombre AndAlso (ini = fin OrElse l(fin - 1).Es(".")) AndAlso {"otro", "bit", "fecha"}.Contains(dicTipos.GetValueOrDefault(l(fin).strTexto))
     End Function
 
     ' A bit column keeps 0 or 1: "SET bolX=-1" and "VALUES (-1)" or 'True' given to a bit column become 1.

@@ -24,7 +24,7 @@ Public Class TrabajosTesoreriaTests
               nCodigo, "Nombre " & nCodigo, "c" & nCodigo & "@ejemplo.local", If(bCli, "430", "400") & nCodigo.ToString("00000"))
         For i = 0 To aFacturas.Length - 1 Step 3
             p.Sql("INSERT INTO " & sTabla & " (strNumFactura, strSerie, fecFecha, " & If(bCli, "numCdCliente, strNomCliente", "numCdProvedor, strNomProve") &
-                  ", numCdFormaPago, numTotalImporte, numTotalIva, " & If(bCli, "numImpRectencion", "numImporteIrpf") & ", numTotalFactura) VALUES (@p0, 'A', @p1, @p2, @p3, @p2, @p4, @p4 * 0.21, @p5, @p4 * 1.21)",
+                  ", numCdFormaPago, strRegiIva, numTotalImporte, numTotalIva, " & If(bCli, "numImpRectencion", "numImporteIrpf") & ", numTotalFactura) VALUES (@p0, 'A', @p1, @p2, @p3, @p2, 'General', @p4, @p4 * 0.21, @p5, @p4 * 1.21)",
                   aFacturas(i), aFacturas(i + 1), nCodigo, "Nombre " & nCodigo, aFacturas(i + 2), If(bCli, 0, aFacturas(i + 2) * 0.15))
             p.Sql("INSERT INTO ResumenIva (strNumDocumento, strTipoDocumento, Base1, Iva1, ImpoIva1, TotalBase1) VALUES (@p0, @p1, @p2, 21, @p2 * 0.21, @p2 * 1.21)",
                   aFacturas(i), If(bCli, "Fac Ven", "Fac Com"), aFacturas(i + 2))
@@ -44,9 +44,9 @@ Public Class TrabajosTesoreriaTests
                 Assert.Contains("La Fecha Inicial no puede ser Mayor a la fecha Final", p.Mensajes)
                 f.dtDeFecha.EditValue = New Date(2013, 5, 1) : f.dtAFecha.EditValue = New Date(2013, 5, 31)
                 Programa.Clic(f, "cmdSeleccionar", False)
-                Dim dt = CType(f.CtlDocumentosII1.GridControl.DataSource, DataTable)
-                For Each r As DataRow In dt.Select("numCdCliente=13010")
-                    r("bolSelected") = True
+                Dim v = f.CtlDocumentosII1.BandedGridView1
+                For h = 0 To v.RowCount - 1
+                    If CInt(v.GetRowCellValue(h, "numCdCliente")) = 13010 Then v.SelectRow(h)
                 Next
                 Programa.Clic(f, "cmdGenerar", False)
                 Assert.Empty(CType(f.CtlDocumentosII1.GridControl.DataSource, DataTable).Select("numCdCliente=13010"))
@@ -119,5 +119,73 @@ Public Class TrabajosTesoreriaTests
                     Assert.Equal(If(sBoton = "btnIvaRepercutido", 84.0, 42.0), CDbl(dt.Compute("SUM(Iva)", "")), 2)
                 End Sub)
         Next
+    End Sub
+    ' The mail stand-in on a free port, the user's settings pointed at it while the action runs; the messages it kept.
+    Private Function Correos(accion As Action) As String()
+        Dim sDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "smtp-" & Guid.NewGuid().ToString("N"))
+        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        l.Start() : Dim nPuerto As Integer = CType(l.LocalEndpoint, Net.IPEndPoint).Port : l.Stop()
+        Dim sDll = IO.Path.Combine(p.Servidor.Raiz, "stubs/SmtpServer/bin/Debug/net10.0/SmtpServer.dll")
+        If Not IO.File.Exists(sDll) Then Process.Start("dotnet", $"build ""{p.Servidor.Raiz}/stubs/SmtpServer""").WaitForExit()
+        Dim smtp = Process.Start(New ProcessStartInfo("dotnet", $"""{sDll}"" ""{sDir}"" {nPuerto}") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Try
+            Do Until smtp.StandardOutput.ReadLine().Contains("listening")
+            Loop
+            p.Ejecutar(Sub() modInicio.objConfiguracion.struConfiUsuarios.nPuerto = nPuerto)
+            accion()
+            Threading.Thread.Sleep(1000)
+            Return If(IO.Directory.Exists(sDir), IO.Directory.GetFiles(sDir, "*.eml").Select(Function(s) IO.File.ReadAllText(s)).ToArray(), {})
+        Finally
+            smtp.Kill()
+            p.Ejecutar(Sub() modInicio.objConfiguracion.struConfiUsuarios.nPuerto = 2525)
+        End Try
+    End Function
+
+    ' Modelo 347: the year's customers over 3.005,06 with their quarters (the one under it is not listed); the
+    ' marked customer is mailed the model.
+    <Fact>
+    Public Sub ElModelo347ListaLosClientesYLesEnviaElModelo()
+        Facturas("FacClientes", 13050, "A013050", New Date(2013, 2, 1), 2000, "A013051", New Date(2013, 8, 1), 1000)
+        Facturas("FacClientes", 13051, "A013052", New Date(2013, 2, 1), 1000, "A013053", New Date(2013, 8, 1), 1000)
+        p.Sql("INSERT INTO InformesNew (sNombreReport, sDescripcion, sGrupo, bFormato, sSql) VALUES ('Modelo 347 Ventas', 'Modelo 347 Ventas', 'Modelo 347 Ventas', 1, 'SELECT strNombre, strNif, numTotal FROM Modelo347')")
+        Dim aCorreos = Correos(Sub() p.EnVentana(Of frmMod347)("btn347",
+            Sub(f)
+                Programa.Buscar(Of BaseEdit)(f, "txtAño").EditValue = 2013
+                f.nbVentas.PerformClick()
+                Dim dt = Programa.Tabla(f, "GridControl347")
+                Assert.Empty(dt.Select("numCodigo=13051"))
+                Dim r = dt.Select("numCodigo=13050")(0)
+                Assert.Equal(2420.0, CDbl(r("num1Tr")), 2)
+                Assert.Equal(1210.0, CDbl(r("num3Tr")), 2)
+                Assert.Equal(3630.0, CDbl(r("numTotal")), 2)
+                f.BandedGridView347.SelectRow(dt.Rows.IndexOf(r))
+                f.nbEmail.PerformClick()
+            End Sub))
+        Assert.Contains(aCorreos, Function(c) c.Contains("c13050@ejemplo.local") AndAlso c.Contains("Modelo 347"))
+    End Sub
+
+    ' IVA de caja: a start date after the end is refused; the invoices' receipts collected through the cash boxes
+    ' are listed with the VAT they hold.
+    <Fact>
+    Public Sub ElIvaDeCajaListaLosCobrosDeFacturas()
+        Facturas("FacClientes", 13060, "A013060", New Date(2013, 9, 1), 100, "A013061", New Date(2013, 9, 2), 200)
+        For Each n In {13060, 13061}
+            p.Sql("INSERT INTO Cajas (numCodigo, strNombre) VALUES (@p0, 'Caja')", n)
+            p.Sql("INSERT INTO VtosClientes (strNumRecibo, strNumFactura, numCdCliente, numImporteVto) VALUES (@p0, @p1, 13060, @p2)", "R" & n, "A0" & n, (n - 13059) * 121)
+            p.Sql("INSERT INTO CajaMovi (numID, numIdCaja, strCdCaja, fecFechaCaja, fecFechaDoc, strNumRecibo, numImporte, bolCobro, strFormaPago) VALUES (@p0, 1, '13060', @p1, @p1, @p2, @p3, 1, 'Efectivo')",
+                  n, New Date(2013, 9, 3), "R" & n, (n - 13059) * 121)
+        Next
+        p.EnVentana(Of frmIvaCaja)("btnIvaCaja",
+            Sub(f)
+                f.slueCajas.EditValue = 13060
+                f.dtDeFecha.EditValue = New Date(2013, 10, 1) : f.dtAFecha.EditValue = New Date(2013, 9, 30)
+                f.nbVentas.PerformClick()
+                Assert.Contains("Revise el Rango de Fechas", p.Mensajes)
+                f.dtDeFecha.EditValue = New Date(2013, 9, 1)
+                f.nbVentas.PerformClick()
+                Dim dt = Programa.Tabla(f, "grdMovimientos")
+                Assert.Equal(2, dt.Rows.Count)
+                Assert.Equal(63.0, CDbl(dt.Compute("SUM(nIVA)", "")), 2)
+            End Sub)
     End Sub
 End Class
