@@ -44,9 +44,8 @@ Public Class TrabajosTesoreriaTests
                 Assert.Contains("La Fecha Inicial no puede ser Mayor a la fecha Final", p.Mensajes)
                 f.dtDeFecha.EditValue = New Date(2013, 5, 1) : f.dtAFecha.EditValue = New Date(2013, 5, 31)
                 Programa.Clic(f, "cmdSeleccionar", False)
-                Dim v = f.CtlDocumentosII1.BandedGridView1
-                For h = 0 To v.RowCount - 1
-                    If CInt(v.GetRowCellValue(h, "numCdCliente")) = 13010 Then v.SelectRow(h)
+                For Each r As DataRow In CType(f.CtlDocumentosII1.GridControl.DataSource, DataTable).Select("numCdCliente=13010")
+                    r("bolSelected") = True
                 Next
                 Programa.Clic(f, "cmdGenerar", False)
                 Assert.Empty(CType(f.CtlDocumentosII1.GridControl.DataSource, DataTable).Select("numCdCliente=13010"))
@@ -158,7 +157,7 @@ Public Class TrabajosTesoreriaTests
                 Assert.Equal(2420.0, CDbl(r("num1Tr")), 2)
                 Assert.Equal(1210.0, CDbl(r("num3Tr")), 2)
                 Assert.Equal(3630.0, CDbl(r("numTotal")), 2)
-                f.BandedGridView347.SelectRow(dt.Rows.IndexOf(r))
+                r("bolSelected") = True
                 f.nbEmail.PerformClick()
             End Sub))
         Assert.Contains(aCorreos, Function(c) c.Contains("c13050@ejemplo.local") AndAlso c.Contains("Modelo 347"))
