@@ -107,7 +107,9 @@ Public Class TrabajosTesoreriaTests
             p.EnVentana(Of frmListadoDocumentos)(sBoton,
                 Sub(f)
                     f.dtDeFecha.EditValue = New Date(2013, 9, 1) : f.dtAFecha.EditValue = New Date(2013, 8, 31)
-                    f.slueDeCliente.EditValue = 13040 : f.slueACliente.EditValue = 13040
+                    For Each slue In {f.slueDeCliente, f.slueACliente}
+                        slue.ShowPopup() : slue.EditValue = "Nombre 13040" : slue.ClosePopup()
+                    Next
                     f.RadioGroup1.SelectedIndex = 0
                     Programa.Clic(f, "btnFiltrar", False)
                     Assert.Contains("La Fecha Inicial no puede ser Mayor a la Fecha Final", p.Mensajes)
