@@ -364,7 +364,7 @@ Public Class Sesion
             Using rd = c.ExecuteReader()
                 While rd.Read()
                     Dim strNom = rd.GetString(0), strTipo = If(Traductor.EsTipoTexto(rd.GetString(1)), "texto", If(rd.GetString(1) = "bit", "bit", If(rd.GetString(1).ToLowerInvariant().Contains("date"), "fecha", "otro"))), strAnt As String = Nothing
-                    dicTipos(strNom) = If(dicTipos.TryGetValue(strNom, strAnt) AndAlso strAnt <> strTipo, "", strTipo)
+                    dicTipos(strNom) = If(dicTipos.TryGetValue(strNom, strAnt) AndAlso strAnt <> strTipo, If({strAnt, strTipo}.All(Function(x) x = "otro" OrElse x = "fecha"), "otro", ""), strTipo)
                 End While
             End Using
         End Using

@@ -189,4 +189,75 @@ Public Class TrabajosTesoreriaTests
                 Assert.Equal(63.0, CDbl(dt.Compute("SUM(nIVA)", "")), 2)
             End Sub)
     End Sub
+
+    ' Traspaso de asientos (A3): the accounting path and company code set in the settings window; without an entry
+    ' number nothing is selected; the selected invoice entry is written to SUENLACE.DAT with its date and amount,
+    ' and marked as transferred.
+    <Fact>
+    Public Sub ElTraspasoEscribeElAsientoEnElFicheroDeEnlace()
+        Dim sRuta = IO.Path.Combine(IO.Path.GetTempPath(), "conta-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(sRuta)
+        p.Sql("INSERT INTO Clientes (numCdCliente, strNombre, strNif, strCtaContable) VALUES (13070, 'Cliente 13070', 'B13070', '43013070')")
+        For Each a In {({"43013070", "121", "0", "0", "0"}), ({"70000000", "0", "100", "0", "0"}), ({"47700000", "0", "21", "21", "100"})}
+            p.Sql("INSERT INTO XDiario (ASIEN, FECHA, sDOCUMENTO, SUBCTA, TITULO, CONCEPTO, EURODEBE, EUROHABER, IVA, BASEEURO, BOLTRAS, sCLAVE, TABLA) VALUES (13070, @p0, 'A013070', @p1, 'Titulo', 'Fra. 13070', @p2, @p3, @p4, @p5, 0, 'A', 'FacClientes')",
+                  New Date(2013, 7, 5), a(0), CDbl(a(1)), CDbl(a(2)), CDbl(a(3)), CDbl(a(4)))
+        Next
+        p.Cuando(Function(f)
+                     If f.Name <> "frmConfiGeneral" Then Return False
+                     Programa.Teclear(Programa.Buscar(Of Control)(f, "txtClaveAdmin"), "1")
+                     f.BeginInvoke(Sub()
+                                       Programa.Buscar(Of Control)(f, "txtRutaContabilidad").Text = sRuta
+                                       Programa.Buscar(Of Control)(f, "txtCodEmpA3").Text = "1307"
+                                       CType(f.GetType().GetProperty("nbGuardar", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), DevExpress.XtraBars.Navigation.NavElement).PerformClick()
+                                   End Sub)
+                     Return True
+                 End Function)
+        p.Pulsar("btnConfigGral")
+        p.EnVentana(Of frmTraspasoAsientos)("btnTraspasoAsi",
+            Sub(f)
+                Dim c = Function(s As String) Programa.Buscar(Of BaseEdit)(f, s)
+                c("txtAsienDesde").EditValue = 0 : c("txtAsienHasta").EditValue = 0
+                Programa.Clic(f, "btnSeleccionar", False)
+                Assert.Contains("Seleccione un Nº de Asiento Inicial", p.Mensajes)
+                c("txtAsienDesde").EditValue = 13070 : c("txtAsienHasta").EditValue = 13070
+                c("dtFechaDesde").EditValue = New Date(2013, 7, 1) : c("dtFechaHasta").EditValue = New Date(2013, 7, 31)
+                CType(c("chkTodasSeries"), CheckEdit).Checked = True
+                Programa.Clic(f, "btnSeleccionar", False)
+                f.nbAceptarA3Software.PerformClick()
+            End Sub)
+        Dim sFichero = IO.File.ReadAllText(IO.Path.Combine(sRuta, "SUENLACE.DAT"))
+        Assert.Contains("20130705", sFichero)
+        Assert.Contains("+0000000121.00", sFichero)
+        Assert.DoesNotContain("yyyyMMdd", sFichero)
+        Assert.Equal(3, CInt(p.Sql("SELECT COUNT(*) FROM XDiario WHERE ASIEN=13070 AND BOLTRAS=1")))
+    End Sub
+
+    ' Gestión de cajas: the box opened; an entry without its account is refused; an entry and an exit of cash are
+    ' kept with their journal lines and leave the balance.
+    <Fact>
+    Public Sub LaCajaGuardaEntradasYSalidasConSuSaldo()
+        p.Sql("INSERT INTO Cajas (numCodigo, strNombre, strCtaContable) VALUES (13080, 'Caja 13080', '57013080')")
+        p.Sql("INSERT INTO SubCuentas (strCodigo, strTitulo) VALUES ('62913080', 'Gastos 13080')")
+        Dim nSaldo As Double
+        p.EnVentana(Of frmGestionCajas)("btnGestionCajas",
+            Sub(f)
+                Dim c = Function(s As String) Programa.Buscar(Of BaseEdit)(f, s)
+                Dim Elegir = Sub(slue As SearchLookUpEdit, v As Object)
+                                 slue.ShowPopup() : slue.EditValue = v : slue.ClosePopup()
+                             End Sub
+                Elegir(CType(c("slueCajas"), SearchLookUpEdit), 13080)
+                For Each m In {({"aceEntradas", "50"}), ({"aceSalidas", "30"})}
+                    CType(f.GetType().GetProperty(m(0), Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), DevExpress.XtraBars.Navigation.NavElement).PerformClick()
+                    Programa.Clic(f, "cmdAcepGasto", False)
+                    Elegir(CType(c("slueCtaGastos"), SearchLookUpEdit), "62913080")
+                    c("txtImpGasto").EditValue = CDbl(m(1)) : c("txtNumDocGasto").Text = "G13080" & m(1)
+                    Programa.Clic(f, "cmdAcepGasto", False)
+                Next
+                nSaldo = CDbl(c("txtSaldo").EditValue)
+            End Sub)
+        Assert.Equal(2, p.Mensajes.Where(Function(m) m = "Introduzca una Cuenta Contable").Count())
+        Assert.Equal(20.0, nSaldo, 2)
+        Assert.Equal(1, CInt(p.Sql("SELECT COUNT(*) FROM CajaMovi WHERE strCdCaja='13080' AND bolPago=1 AND numImporte=30")))
+        Assert.Equal(80.0, CDbl(p.Sql("SELECT SUM(EURODEBE) FROM XDiario WHERE sDOCUMENTO LIKE 'G13080%'")), 2)
+    End Sub
 End Class
