@@ -1,0 +1,263 @@
+Imports DevExpress.XtraEditors
+Imports RendaLin.Suite.II
+
+' Accounting, tax and treasury jobs run from the ribbon through their windows' fields and buttons, checked on
+' the database or on screen.
+<Collection("Programa")>
+Public Class TrabajosTesoreriaTests
+    Private ReadOnly p As Programa
+
+    Public Sub New(programa As Programa)
+        p = programa
+        If p.Principal Is Nothing Then p.Entrar("1")
+    End Sub
+
+    Private Shared Function Valor(f As Control, sCampo As String) As Double
+        Return CDbl(Programa.Buscar(Of BaseEdit)(f, sCampo).EditValue)
+    End Function
+
+    ' Two invoices of a year (2013), with its customer or supplier; sTabla FacClientes or FacProveedores.
+    Private Sub Facturas(sTabla As String, nCodigo As Integer, ParamArray aFacturas() As Object)
+        Dim bCli = sTabla = "FacClientes"
+        p.Sql(If(bCli, "INSERT INTO Clientes (numCdCliente, strNombre, strNif, strEmail, strCtaContable, numCdFormaPago) VALUES (@p0, @p1, 'B' + @p1, @p2, @p3, @p0)",
+                 "INSERT INTO Proveedores (numCdProveedor, strNombre, strNif, strEmail, strCtaContable, numCdFormaPago) VALUES (@p0, @p1, 'B' + @p1, @p2, @p3, @p0)"),
+              nCodigo, "Nombre " & nCodigo, "c" & nCodigo & "@ejemplo.local", If(bCli, "430", "400") & nCodigo.ToString("00000"))
+        For i = 0 To aFacturas.Length - 1 Step 3
+            p.Sql("INSERT INTO " & sTabla & " (strNumFactura, strSerie, fecFecha, " & If(bCli, "numCdCliente, strNomCliente", "numCdProvedor, strNomProve") &
+                  ", numCdFormaPago, strRegiIva, numTotalImporte, numTotalIva, " & If(bCli, "numImpRectencion", "numImporteIrpf") & ", numTotalFactura) VALUES (@p0, 'A', @p1, @p2, @p3, @p2, 'General', @p4, @p4 * 0.21, @p5, @p4 * 1.21)",
+                  aFacturas(i), aFacturas(i + 1), nCodigo, "Nombre " & nCodigo, aFacturas(i + 2), If(bCli, 0, aFacturas(i + 2) * 0.15))
+            p.Sql("INSERT INTO ResumenIva (strNumDocumento, strTipoDocumento, Base1, Iva1, ImpoIva1, TotalBase1) VALUES (@p0, @p1, @p2, 21, @p2 * 0.21, @p2 * 1.21)",
+                  aFacturas(i), If(bCli, "Fac Ven", "Fac Com"), aFacturas(i + 2))
+        Next
+    End Sub
+
+    ' Facturas sin vencimientos: a start date after the end is refused; the marked invoices of the period get
+    ' their dues and their journal entry, and leave the list.
+    <Fact>
+    Public Sub LasFacturasSinVencimientosRecibenSusVencimientos()
+        p.Sql("INSERT INTO FormasPago (numCdFormaPago, strNombre, numVtos, num1erVto) VALUES (13010, 'CONTADO 13010', 1, '0')")
+        Facturas("FacClientes", 13010, "A013010", New Date(2013, 5, 2), 100, "A013011", New Date(2013, 5, 3), 200)
+        p.EnVentana(Of frmFacturasSinVtos)("btnFacturasSinVtos",
+            Sub(f)
+                f.dtDeFecha.EditValue = New Date(2013, 6, 1) : f.dtAFecha.EditValue = New Date(2013, 5, 1)
+                Programa.Clic(f, "cmdSeleccionar", False)
+                Assert.Contains("La Fecha Inicial no puede ser Mayor a la fecha Final", p.Mensajes)
+                f.dtDeFecha.EditValue = New Date(2013, 5, 1) : f.dtAFecha.EditValue = New Date(2013, 5, 31)
+                Programa.Clic(f, "cmdSeleccionar", False)
+                For Each r As DataRow In CType(f.CtlDocumentosII1.GridControl.DataSource, DataTable).Select("numCdCliente=13010")
+                    r("bolSelected") = True
+                Next
+                Programa.Clic(f, "cmdGenerar", False)
+                Assert.Empty(CType(f.CtlDocumentosII1.GridControl.DataSource, DataTable).Select("numCdCliente=13010"))
+            End Sub)
+        Assert.Equal(363.0, CDbl(p.Sql("SELECT SUM(numImporteVto) FROM VtosClientes WHERE numCdCliente=13010")), 2)
+        Assert.Equal(2, CInt(p.Sql("SELECT COUNT(*) FROM FacClientes WHERE numCdCliente=13010 AND bolRecibos=1")))
+        Assert.Equal(363.0, CDbl(p.Sql("SELECT SUM(EURODEBE) FROM XDiario WHERE SUBCTA='43013010' AND TABLA='FacClientes'")), 2)
+    End Sub
+
+    ' Diario: all entries (an invoice's and a manual one) are listed; the invoices' option lists the invoice's
+    ' alone; a title changed in the grid is saved.
+    <Fact>
+    Public Sub ElDiarioMuestraLosAsientosDeFacturasYManuales()
+        For Each a In {({13020, "FacClientes", "43013020", "121", "0"}), ({13020, "FacClientes", "70000000", "0", "121"}), ({13021, "Manual", "57000000", "50", "0"}), ({13021, "Manual", "70000000", "0", "50"})}
+            p.Sql("INSERT INTO XDiario (ASIEN, FECHA, sDOCUMENTO, SUBCTA, TITULO, CONCEPTO, EURODEBE, EUROHABER, BOLTRAS, sCLAVE, TABLA) VALUES (@p0, @p1, 'D13020', @p2, 'Titulo', 'Diario 13020', @p3, @p4, 0, 'A', @p5)",
+                  a(0), New Date(2013, 7, 1), a(2), CDbl(a(3)), CDbl(a(4)), a(1))
+        Next
+        p.EnVentana(Of frmDiario)("btnDiario",
+            Sub(f)
+                Programa.Buscar(Of RadioGroup)(f, "rgOpciones").SelectedIndex = 0
+                f.aceTodos.PerformClick()
+                Dim dt = Programa.Tabla(f, "grdAsientos")
+                Assert.Equal(4, dt.Select("CONCEPTO='Diario 13020'").Length)
+                Assert.Equal(171.0, CDbl(dt.Compute("SUM(EURODEBE)", "CONCEPTO='Diario 13020'")))
+                f.aceFacturasV.PerformClick()
+                dt = Programa.Tabla(f, "grdAsientos")
+                Assert.Equal(2, dt.Select("CONCEPTO='Diario 13020'").Length)
+                Dim v = f.grdAsientosView
+                v.SetRowCellValue(v.LocateByValue("SUBCTA", "43013020"), "TITULO", "Cliente 13020")
+            End Sub)
+        Assert.Equal("Cliente 13020", CStr(p.Sql("SELECT TITULO FROM XDiario WHERE ASIEN=13020 AND SUBCTA='43013020'")))
+    End Sub
+
+    ' Modelo 111: the withholdings of the year's supplier invoices by quarter; a year before 2000 goes back to this year.
+    <Fact>
+    Public Sub ElModelo111SumaLasRetencionesPorTrimestre()
+        Facturas("FacProveedores", 13030, "P013030", New Date(2013, 2, 10), 100, "P013031", New Date(2013, 5, 10), 200)
+        p.EnVentana(Of frmMod111)("btn111",
+            Sub(f)
+                Dim txtAño = Programa.Buscar(Of BaseEdit)(f, "txtAño")
+                txtAño.EditValue = 1999
+                GetType(Control).GetMethod("OnLostFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(txtAño, {EventArgs.Empty})
+                Assert.Equal(Now.Year, CInt(txtAño.EditValue))
+                txtAño.EditValue = 2013
+                f.nbFiltro.PerformClick()
+                Assert.Equal(15.0, Valor(f, "txtIrpf0"), 2)
+                Assert.Equal(30.0, Valor(f, "txtIrpf1"), 2)
+                Assert.Equal(363.0, Valor(f, "txtTotCom0") + Valor(f, "txtTotCom1"), 2)
+            End Sub)
+    End Sub
+
+    ' Listado de documentos (IVA repercutido y soportado): a start date after the end is refused; the period's
+    ' invoices of the chosen customers or suppliers are listed with their VAT.
+    <Fact>
+    Public Sub ElListadoDeIvaMuestraLasFacturasDelPeriodo()
+        Facturas("FacClientes", 13040, "A013040", New Date(2013, 8, 1), 100, "A013041", New Date(2013, 8, 2), 300)
+        Facturas("FacProveedores", 13040, "P013040", New Date(2013, 8, 1), 50, "P013041", New Date(2013, 8, 2), 150)
+        For Each sBoton In {"btnIvaRepercutido", "btnIvaSoportado"}
+            p.EnVentana(Of frmListadoDocumentos)(sBoton,
+                Sub(f)
+                    f.dtDeFecha.EditValue = New Date(2013, 9, 1) : f.dtAFecha.EditValue = New Date(2013, 8, 31)
+                    For Each slue In {f.slueDeCliente, f.slueACliente}
+                        slue.ShowPopup() : slue.EditValue = "Nombre 13040" : slue.ClosePopup()
+                    Next
+                    f.RadioGroup1.SelectedIndex = 0
+                    Programa.Clic(f, "btnFiltrar", False)
+                    Assert.Contains("La Fecha Inicial no puede ser Mayor a la Fecha Final", p.Mensajes)
+                    f.dtDeFecha.EditValue = New Date(2013, 8, 1)
+                    Programa.Clic(f, "btnFiltrar", False)
+                    Dim dt = Programa.Tabla(f, "gridDatos")
+                    Assert.Equal(2, dt.Rows.Count)
+                    Assert.Equal(If(sBoton = "btnIvaRepercutido", 84.0, 42.0), CDbl(dt.Compute("SUM(Iva)", "")), 2)
+                End Sub)
+        Next
+    End Sub
+    ' The mail stand-in on a free port, the user's settings pointed at it while the action runs; the messages it kept.
+    Private Function Correos(accion As Action) As String()
+        Dim sDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "smtp-" & Guid.NewGuid().ToString("N"))
+        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        l.Start() : Dim nPuerto As Integer = CType(l.LocalEndpoint, Net.IPEndPoint).Port : l.Stop()
+        Dim sDll = IO.Path.Combine(p.Servidor.Raiz, "stubs/SmtpServer/bin/Debug/net10.0/SmtpServer.dll")
+        If Not IO.File.Exists(sDll) Then Process.Start("dotnet", $"build ""{p.Servidor.Raiz}/stubs/SmtpServer""").WaitForExit()
+        Dim smtp = Process.Start(New ProcessStartInfo("dotnet", $"""{sDll}"" ""{sDir}"" {nPuerto}") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Try
+            Do Until smtp.StandardOutput.ReadLine().Contains("listening")
+            Loop
+            p.Ejecutar(Sub() modInicio.objConfiguracion.struConfiUsuarios.nPuerto = nPuerto)
+            accion()
+            Threading.Thread.Sleep(1000)
+            Return If(IO.Directory.Exists(sDir), IO.Directory.GetFiles(sDir, "*.eml").Select(Function(s) IO.File.ReadAllText(s)).ToArray(), {})
+        Finally
+            smtp.Kill()
+            p.Ejecutar(Sub() modInicio.objConfiguracion.struConfiUsuarios.nPuerto = 2525)
+        End Try
+    End Function
+
+    ' Modelo 347: the year's customers over 3.005,06 with their quarters (the one under it is not listed); the
+    ' marked customer is mailed the model.
+    <Fact>
+    Public Sub ElModelo347ListaLosClientesYLesEnviaElModelo()
+        Facturas("FacClientes", 13050, "A013050", New Date(2013, 2, 1), 2000, "A013051", New Date(2013, 8, 1), 1000)
+        Facturas("FacClientes", 13051, "A013052", New Date(2013, 2, 1), 1000, "A013053", New Date(2013, 8, 1), 1000)
+        p.Sql("INSERT INTO InformesNew (sNombreReport, sDescripcion, sGrupo, bFormato, sSql) VALUES ('Modelo 347 Ventas', 'Modelo 347 Ventas', 'Modelo 347 Ventas', 1, 'SELECT strNombre, strNif, numTotal FROM Modelo347')")
+        Dim aCorreos = Correos(Sub() p.EnVentana(Of frmMod347)("btn347",
+            Sub(f)
+                Programa.Buscar(Of BaseEdit)(f, "txtAño").EditValue = 2013
+                f.nbVentas.PerformClick()
+                Dim dt = Programa.Tabla(f, "GridControl347")
+                Assert.Empty(dt.Select("numCodigo=13051"))
+                Dim r = dt.Select("numCodigo=13050")(0)
+                Assert.Equal(2420.0, CDbl(r("num1Tr")), 2)
+                Assert.Equal(1210.0, CDbl(r("num3Tr")), 2)
+                Assert.Equal(3630.0, CDbl(r("numTotal")), 2)
+                r("bolSelected") = True
+                f.nbEmail.PerformClick()
+            End Sub))
+        Assert.Contains(aCorreos, Function(c) c.Contains("c13050@ejemplo.local") AndAlso c.Contains("Modelo 347"))
+    End Sub
+
+    ' IVA de caja: a start date after the end is refused; the invoices' receipts collected through the cash boxes
+    ' are listed with the VAT they hold.
+    <Fact>
+    Public Sub ElIvaDeCajaListaLosCobrosDeFacturas()
+        Facturas("FacClientes", 13060, "A013060", New Date(2013, 9, 1), 100, "A013061", New Date(2013, 9, 2), 200)
+        For Each n In {13060, 13061}
+            p.Sql("INSERT INTO Cajas (numCodigo, strNombre) VALUES (@p0, 'Caja')", n)
+            p.Sql("INSERT INTO VtosClientes (strNumRecibo, strNumFactura, numCdCliente, numImporteVto) VALUES (@p0, @p1, 13060, @p2)", "R" & n, "A0" & n, (n - 13059) * 121)
+            p.Sql("INSERT INTO CajaMovi (numID, numIdCaja, strCdCaja, fecFechaCaja, fecFechaDoc, strNumRecibo, numImporte, bolCobro, strFormaPago) VALUES (@p0, 1, '13060', @p1, @p1, @p2, @p3, 1, 'Efectivo')",
+                  n, New Date(2013, 9, 3), "R" & n, (n - 13059) * 121)
+        Next
+        p.EnVentana(Of frmIvaCaja)("btnIvaCaja",
+            Sub(f)
+                f.slueCajas.EditValue = 13060
+                f.dtDeFecha.EditValue = New Date(2013, 10, 1) : f.dtAFecha.EditValue = New Date(2013, 9, 30)
+                f.nbVentas.PerformClick()
+                Assert.Contains("Revise el Rango de Fechas", p.Mensajes)
+                f.dtDeFecha.EditValue = New Date(2013, 9, 1)
+                f.nbVentas.PerformClick()
+                Dim dt = Programa.Tabla(f, "grdMovimientos")
+                Assert.Equal(2, dt.Rows.Count)
+                Assert.Equal(63.0, CDbl(dt.Compute("SUM(nIVA)", "")), 2)
+            End Sub)
+    End Sub
+
+    ' Traspaso de asientos (A3): the accounting path and company code set in the settings window; without an entry
+    ' number nothing is selected; the selected invoice entry is written to SUENLACE.DAT with its date and amount,
+    ' and marked as transferred.
+    <Fact>
+    Public Sub ElTraspasoEscribeElAsientoEnElFicheroDeEnlace()
+        Dim sRuta = IO.Path.Combine(IO.Path.GetTempPath(), "conta-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(sRuta)
+        p.Sql("INSERT INTO Clientes (numCdCliente, strNombre, strNif, strCtaContable) VALUES (13070, 'Cliente 13070', 'B13070', '43013070')")
+        For Each a In {({"43013070", "121", "0", "0", "0"}), ({"70000000", "0", "100", "0", "0"}), ({"47700000", "0", "21", "21", "100"})}
+            p.Sql("INSERT INTO XDiario (ASIEN, FECHA, sDOCUMENTO, SUBCTA, TITULO, CONCEPTO, EURODEBE, EUROHABER, IVA, BASEEURO, BOLTRAS, sCLAVE, TABLA) VALUES (13070, @p0, 'A013070', @p1, 'Titulo', 'Fra. 13070', @p2, @p3, @p4, @p5, 0, 'A', 'FacClientes')",
+                  New Date(2013, 7, 5), a(0), CDbl(a(1)), CDbl(a(2)), CDbl(a(3)), CDbl(a(4)))
+        Next
+        p.Cuando(Function(f)
+                     If f.Name <> "frmConfiGeneral" Then Return False
+                     Programa.Teclear(Programa.Buscar(Of Control)(f, "txtClaveAdmin"), "1")
+                     f.BeginInvoke(Sub()
+                                       Programa.Buscar(Of Control)(f, "txtRutaContabilidad").Text = sRuta
+                                       Programa.Buscar(Of Control)(f, "txtCodEmpA3").Text = "1307"
+                                       CType(f.GetType().GetProperty("nbGuardar", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), DevExpress.XtraBars.Navigation.NavElement).PerformClick()
+                                   End Sub)
+                     Return True
+                 End Function)
+        p.Pulsar("btnConfigGral")
+        p.EnVentana(Of frmTraspasoAsientos)("btnTraspasoAsi",
+            Sub(f)
+                Dim c = Function(s As String) Programa.Buscar(Of BaseEdit)(f, s)
+                c("txtAsienDesde").EditValue = 0 : c("txtAsienHasta").EditValue = 0
+                Programa.Clic(f, "btnSeleccionar", False)
+                Assert.Contains("Seleccione un Nº de Asiento Inicial", p.Mensajes)
+                c("txtAsienDesde").EditValue = 13070 : c("txtAsienHasta").EditValue = 13070
+                c("dtFechaDesde").EditValue = New Date(2013, 7, 1) : c("dtFechaHasta").EditValue = New Date(2013, 7, 31)
+                CType(c("chkTodasSeries"), CheckEdit).Checked = True
+                Programa.Clic(f, "btnSeleccionar", False)
+                f.nbAceptarA3Software.PerformClick()
+            End Sub)
+        Dim sFichero = IO.File.ReadAllText(IO.Path.Combine(sRuta, "SUENLACE.DAT"))
+        Assert.Contains("20130705", sFichero)
+        Assert.Contains("+0000000121.00", sFichero)
+        Assert.DoesNotContain("yyyyMMdd", sFichero)
+        Assert.Equal(3, CInt(p.Sql("SELECT COUNT(*) FROM XDiario WHERE ASIEN=13070 AND BOLTRAS=1")))
+    End Sub
+
+    ' Gestión de cajas: the box opened; an entry without its account is refused; an entry and an exit of cash are
+    ' kept with their journal lines and leave the balance.
+    <Fact>
+    Public Sub LaCajaGuardaEntradasYSalidasConSuSaldo()
+        p.Sql("INSERT INTO Cajas (numCodigo, strNombre, strCtaContable) VALUES (13080, 'Caja 13080', '57013080')")
+        p.Sql("INSERT INTO SubCuentas (strCodigo, strTitulo) VALUES ('62913080', 'Gastos 13080')")
+        Dim nSaldo As Double
+        p.EnVentana(Of frmGestionCajas)("btnGestionCajas",
+            Sub(f)
+                Dim c = Function(s As String) Programa.Buscar(Of BaseEdit)(f, s)
+                Dim Elegir = Sub(slue As SearchLookUpEdit, v As Object)
+                                 slue.ShowPopup() : slue.EditValue = v : slue.ClosePopup()
+                             End Sub
+                Elegir(CType(c("slueCajas"), SearchLookUpEdit), 13080)
+                For Each m In {({"aceEntradas", "50"}), ({"aceSalidas", "30"})}
+                    CType(f.GetType().GetProperty(m(0), Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), DevExpress.XtraBars.Navigation.NavElement).PerformClick()
+                    Programa.Clic(f, "cmdAcepGasto", False)
+                    Elegir(CType(c("slueCtaGastos"), SearchLookUpEdit), "62913080")
+                    c("txtImpGasto").EditValue = CDbl(m(1)) : c("txtNumDocGasto").Text = "G13080" & m(1)
+                    Programa.Clic(f, "cmdAcepGasto", False)
+                Next
+                nSaldo = CDbl(c("txtSaldo").EditValue)
+            End Sub)
+        Assert.Equal(2, p.Mensajes.Where(Function(m) m = "Introduzca una Cuenta Contable").Count())
+        Assert.Equal(20.0, nSaldo, 2)
+        Assert.Equal(1, CInt(p.Sql("SELECT COUNT(*) FROM CajaMovi WHERE strCdCaja='13080' AND bolPago=1 AND numImporte=30")))
+        Assert.Equal(80.0, CDbl(p.Sql("SELECT SUM(EURODEBE) FROM XDiario WHERE sDOCUMENTO LIKE 'G13080%'")), 2)
+    End Sub
+End Class
