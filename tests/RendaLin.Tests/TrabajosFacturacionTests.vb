@@ -69,7 +69,7 @@ Public Class TrabajosFacturacionTests
             For Each s In {"INSERT INTO FacClientes (strNumFactura, strSerie, fecFecha, numCdCliente, strNomCliente, numTotalImporte, numTotalIva, numTotalRE, numTotalFactura) VALUES ('T303C', 'A', @f, 1, 'Cliente 303', 1000, 210, 0, 1210)",
                            "INSERT INTO FacProveedores (strNumFactura, strSerie, fecFecha, numCdProvedor, strNomProve, numTotalImporte, numTotalIva, numTotalRE, numTotalFactura) VALUES ('T303P', 'A', @f, 1, 'Proveedor 303', 400, 84, 0, 484)"}
                 Using cmd As New SqlCommand(s, cn)
-                    cmd.Parameters.AddWithValue("@f", New Date(Now.Year, 2, 15))
+                    cmd.Parameters.AddWithValue("@f", New Date(2019, 2, 15))
                     cmd.ExecuteNonQuery()
                 End Using
             Next
@@ -79,6 +79,8 @@ Public Class TrabajosFacturacionTests
             p.Ejecutar(Sub()
                            p.Principal.RibbonControl1.Items("btn303").PerformClick()
                            Dim f = Application.OpenForms.OfType(Of RendaLin.Suite.II.frmMod303).First()
+                           ' A year of its own: the document windows date the other tests' invoices today.
+                           Programa.Buscar(Of BaseEdit)(f, "txtAño").EditValue = 2019
                            f.Ventas()
                            For Each s In {"txtIvaVen0", "txtIvaCom0", "txtPagarIva0", "txtTotalIva"}
                                v(s) = CDbl(Programa.Buscar(Of BaseEdit)(f, s).EditValue)
