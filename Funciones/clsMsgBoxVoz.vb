@@ -1,6 +1,6 @@
 Imports System.Media
 
-' Mensajes al usuario con aviso sonoro.
+' Mensajes al usuario (el cuadro suena por su icono) y avisos sonoros.
 Public Class clsMsgBoxVoz
 
     ' VkOpcion pide Sí/No; Aceptar pide Aceptar/Cancelar; si no, solo Aceptar.
@@ -18,7 +18,6 @@ Public Class clsMsgBoxVoz
         ElseIf Aceptar AndAlso Not MonoAceptar Then
             botones = MessageBoxButtons.OKCancel
         End If
-        If botones = MessageBoxButtons.OK Then SystemSounds.Asterisk.Play() Else SystemSounds.Question.Play()
         Return CType(MessageBox.Show(sTexto, clsFunciones.NombreEmpresa, botones,
                                      If(botones = MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxIcon.Question)), MsgBoxResult)
     End Function
