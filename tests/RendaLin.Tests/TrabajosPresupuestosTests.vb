@@ -1,0 +1,102 @@
+Imports System.Reflection
+Imports DevExpress.XtraEditors
+Imports DevExpress.XtraGrid.Views.Grid
+Imports RendaLin.Suite.II
+
+' Windows that the sales documents open from a quote: the two invoices of a quote (frm2FactuPresu), checked on the database.
+<Collection("Programa")>
+Public Class TrabajosPresupuestosTests
+    Private ReadOnly p As Programa
+
+    Public Sub New(programa As Programa)
+        p = programa
+        If p.Principal Is Nothing Then p.Entrar("1")
+    End Sub
+
+    ' A customer paying at sight and articles REF<n> (21% VAT).
+    Private Sub Datos(nCliente As Integer, ParamArray nArticulos() As Integer)
+        p.Sql("INSERT INTO TiposIva (numCodigo, numTpcIva) VALUES (@p0, 21)", nCliente)
+        p.Sql("INSERT INTO FormasPago (numCdFormaPago, strNombre, numVtos, num1erVto) VALUES (@p0, 'CONTADO', 1, '0')", nCliente)
+        p.Sql("INSERT INTO Clientes (numCdCliente, strNombre, numCdFormaPago, strRegiIva) VALUES (@p0, @p1, @p0, 'General')", nCliente, "Cliente " & nCliente)
+        For Each n In nArticulos
+            p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion, numCdTipoIva, numPVP, bolCompraVenta) VALUES (@p0, @p1, @p2, 10, 1)", "REF" & n, "Articulo " & n, nCliente)
+        Next
+    End Sub
+
+    Private Shared Function Campo(o As Object, sNombre As String) As Object
+        Return o.GetType().GetProperty(sNombre, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(o)
+    End Function
+
+    ' A row picked in a lookup: its list opened, the row chosen (the editor takes valor), the list closed.
+    Private Shared Sub Elegir(f As Form, sLookup As String, sCampo As String, nCodigo As Integer, valor As Object)
+        Dim slue = Programa.Buscar(Of SearchLookUpEdit)(f, sLookup)
+        slue.ShowPopup()
+        slue.EditValue = valor
+        Dim v = CType(slue.Properties.PopupView, GridView)
+        v.FocusedRowHandle = v.LocateByValue(sCampo, nCodigo)
+        GetType(ComboBox).GetMethod("OnDropDownClosed", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(slue.Controls.OfType(Of ComboBox)().First(), {EventArgs.Empty})
+    End Sub
+
+    ' The quote window made new from its search window, its customer picked and its lines typed, then validated.
+    Private Sub Presupuesto(nCliente As Integer, accion As Action(Of Form), ParamArray pasos() As Func(Of Form, Boolean))
+        p.Cuando(Function(f)
+                     If f.GetType().Name <> "frmBusquedasDocs" Then Return False
+                     Dim nb = Campo(f, "nbNuevo")
+                     f.BeginInvoke(Sub() nb.PerformClick())
+                     Return True
+                 End Function)
+        p.Mensajes.Clear()
+        Try
+            p.Ejecutar(Sub() p.Principal.RibbonControl1.Items("btnPresupuestosV").PerformClick())
+            Assert.True(p.EsperarPasos())
+            For Each paso In pasos
+                p.Cuando(paso)
+            Next
+            p.Ejecutar(Sub()
+                           Dim f As Form = Application.OpenForms.OfType(Of frmPresupuestosClientes)().First()
+                           Elegir(f, "slueNombre", "numCdCliente", nCliente, nCliente)
+                           For n = 1 To 2
+                               Dim r = Programa.Buscar(Of Control)(f, "txtReferencia")
+                               r.Text = "REF" & (nCliente + n)
+                               r.GetType().GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(r, {New KeyEventArgs(Keys.Enter)})
+                               Programa.Buscar(Of BaseEdit)(f, "txtCantidad").EditValue = n
+                               Programa.Buscar(Of BaseEdit)(f, "txtPrecio").EditValue = 10
+                               Programa.Buscar(Of SimpleButton)(f, "btnOK").PerformClick()
+                           Next
+                           Campo(Campo(f, "CtlBarraMtoGestion1"), "aceValidar").PerformClick()
+                           accion(f)
+                       End Sub)
+            Assert.True(p.EsperarPasos(), String.Join(" | ", p.Mensajes) & String.Join(vbLf, p.Errores))
+        Finally
+            p.Recoger()
+        End Try
+    End Sub
+
+    ' Dos facturas de un presupuesto (cmdCrear2FacDePresu): without the first line's description it asks for it; with it,
+    ' the quote's base (30) is split in two invoices of 15 + VAT, each with the quote's lines at price 0 and the line of its amount.
+    <Fact>
+    Public Sub UnPresupuestoSeFacturaEnDos()
+        Datos(20000, 20001, 20002)
+        Presupuesto(20000, Sub(f)
+                               ' The window offers the rental series only: series A made one once the quote is saved.
+                               p.Sql("UPDATE SeriesCli SET bolAlquiler=1 WHERE sIdSerie='A'")
+                               Programa.Clic(f, "cmdCrear2FacDePresu")
+                           End Sub,
+            Function(f)
+                If f.GetType() IsNot GetType(frm2FactuPresu) Then Return False
+                Dim fp = CType(f, frm2FactuPresu)
+                Elegir(f, "slueNombre1", "numCdCliente", 20000, "Cliente 20000")
+                Elegir(f, "slueNombre2", "numCdCliente", 20000, "Cliente 20000")
+                fp.txtLineaDetalle2.Text = "Segundo pago"
+                Programa.Clic(f, "cmdCrear", False)
+                fp.txtLineaDetalle1.Text = "Primer pago"
+                Programa.Clic(f, "cmdCrear", False)
+                Return True
+            End Function)
+        Assert.Contains("Introduzca la Descripcion de la Línea de Detalle que incluirá el Importe de la Factura", p.Mensajes)
+        Dim sPresu = CStr(p.Sql("SELECT strNumPresupuesto FROM PreClientes WHERE numCdCliente=20000"))
+        Assert.Equal(2, CInt(p.Sql("SELECT COUNT(*) FROM FacClientes WHERE strNumPresupuesto=@p0 AND numTotalFactura=18.15 AND numCdCliente=20000", sPresu)))
+        Assert.Equal(6, CInt(p.Sql("SELECT COUNT(*) FROM ConFacClientes c JOIN FacClientes f ON f.strNumFactura=c.strNumFactura WHERE f.strNumPresupuesto=@p0", sPresu)))
+        Assert.Equal(30.0, CDbl(p.Sql("SELECT SUM(numImporte) FROM ConFacClientes c JOIN FacClientes f ON f.strNumFactura=c.strNumFactura WHERE f.strNumPresupuesto=@p0", sPresu)), 2)
+    End Sub
+End Class
