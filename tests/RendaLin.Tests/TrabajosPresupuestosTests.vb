@@ -3,7 +3,7 @@ Imports DevExpress.XtraEditors
 Imports DevExpress.XtraGrid.Views.Grid
 Imports RendaLin.Suite.II
 
-' Windows that the sales documents open from a quote: the two invoices of a quote (frm2FactuPresu), checked on the database.
+' Windows that the sales documents open for their quotes (frm2FactuPresu, frmSelecPresuPedido), checked on the database.
 <Collection("Programa")>
 Public Class TrabajosPresupuestosTests
     Private ReadOnly p As Programa
@@ -98,5 +98,58 @@ Public Class TrabajosPresupuestosTests
         Assert.Equal(2, CInt(p.Sql("SELECT COUNT(*) FROM FacClientes WHERE strNumPresupuesto=@p0 AND numTotalFactura=18.15 AND numCdCliente=20000", sPresu)))
         Assert.Equal(6, CInt(p.Sql("SELECT COUNT(*) FROM ConFacClientes c JOIN FacClientes f ON f.strNumFactura=c.strNumFactura WHERE f.strNumPresupuesto=@p0", sPresu)))
         Assert.Equal(30.0, CDbl(p.Sql("SELECT SUM(numImporte) FROM ConFacClientes c JOIN FacClientes f ON f.strNumFactura=c.strNumFactura WHERE f.strNumPresupuesto=@p0", sPresu)), 2)
+    End Sub
+    ' The order window the ribbon opens (the program's default instance).
+    Private Shared ReadOnly Property Pedido As frmPedidosClientes
+        Get
+            Return RendaLin.Suite.II.My.MyProject.Forms.frmPedidosClientes
+        End Get
+    End Property
+
+    ' Igualar presupuesto (the user's IgualarPresu on): a line added while editing an order whose lines come from two quotes
+    ' opens frmSelecPresuPedido with both; the quote double-clicked there gets the line too, the other does not.
+    <Fact>
+    Public Sub LaLineaDelPedidoPasaAlPresupuestoElegido()
+        Datos(20100, 20101, 20102)
+        p.Sql("INSERT INTO PedClientes (strNumPedido, strSerie, fecFecha, numCdCliente, strNomCliente, strRegiIva) VALUES ('A2099020100', 'A', @p0, 20100, 'Cliente 20100', 'General')", Now.Date)
+        For Each n In {20101, 20102}
+            p.Sql("INSERT INTO PreClientes (strNumPresupuesto, strSerie, fecFecha, numCdCliente, strNomCliente) VALUES (@p0, 'A', @p1, 20100, 'Cliente 20100')", "A20990" & n, Now.Date)
+            p.Sql("INSERT INTO ConPedClientes (nIdConPedCliente, nNumLineaDocumento, strNumPedido, strReferencia, strDescripcion, numCdAlmacen, numCantidad, numPrecio, numImporte, numTipoIVA, sNumPresupuesto) VALUES (@p0, 1, 'A2099020100', 'REF20101', 'Articulo 20101', 1, 1, 10, 10, 21, @p1)", n, "A20990" & n)
+        Next
+        Dim lPresus As New List(Of String)
+        p.Cuando(Function(f)
+                     If f.GetType() IsNot GetType(frmSelecPresuPedido) Then Return False
+                     Dim dt = Programa.Tabla(f, "grdAuxiliar")
+                     lPresus.AddRange(dt.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("sNumPresupuesto"))).OrderBy(Function(x) x))
+                     Dim v = CType(Programa.Buscar(Of DevExpress.XtraGrid.GridControl)(f, "grdAuxiliar").MainView, GridView)
+                     v.FocusedRowHandle = v.LocateByValue("sNumPresupuesto", "A2099020102")
+                     Programa.DobleClic(Programa.Buscar(Of DevExpress.XtraGrid.GridControl)(f, "grdAuxiliar"))
+                     Return True
+                 End Function)
+        p.Mensajes.Clear()
+        Try
+            p.Ejecutar(Sub()
+                           modInicio.objConfiguracion.struConfiUsuarios.IgualarPresu = True
+                           Funciones.clsFunciones.sItemBuscarKeyDown = "A2099020100"
+                           AbrirPedidoVenta(Pedido, True)
+                           Dim f As Form = Pedido
+                           Campo(Campo(f, "CtlBarraMtoGestion1"), "aceEditar").PerformClick()
+                           Campo(f, "cmdAddReferencias").PerformClick()
+                           Dim r = Programa.Buscar(Of Control)(f, "txtReferencia")
+                           r.Text = "REF20102"
+                           r.GetType().GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(r, {New KeyEventArgs(Keys.Enter)})
+                           Programa.Buscar(Of BaseEdit)(f, "txtCantidad").EditValue = 3
+                           Programa.Buscar(Of BaseEdit)(f, "txtPrecio").EditValue = 10
+                           Programa.Clic(f, "btnOK")
+                       End Sub)
+            Assert.True(p.EsperarPasos(), String.Join(" | ", p.Mensajes) & String.Join(vbLf, p.Errores))
+            p.Ejecutar(Sub() Campo(Campo(Pedido, "CtlBarraMtoGestion1"), "aceValidar").PerformClick())
+        Finally
+            p.Ejecutar(Sub() modInicio.objConfiguracion.struConfiUsuarios.IgualarPresu = False)
+            p.Recoger()
+        End Try
+        Assert.Equal({"A2099020101", "A2099020102"}, lPresus)
+        Assert.Equal(3.0, CDbl(p.Sql("SELECT numCantidad FROM ConPreClientes WHERE strNumPresupuesto='A2099020102' AND strReferencia='REF20102'")))
+        Assert.Equal(0, CInt(p.Sql("SELECT COUNT(*) FROM ConPreClientes WHERE strNumPresupuesto='A2099020101'")))
     End Sub
 End Class
