@@ -152,4 +152,53 @@ Public Class TrabajosPresupuestosTests
         Assert.Equal(3.0, CDbl(p.Sql("SELECT numCantidad FROM ConPreClientes WHERE strNumPresupuesto='A2099020102' AND strReferencia='REF20102'")))
         Assert.Equal(0, CInt(p.Sql("SELECT COUNT(*) FROM ConPreClientes WHERE strNumPresupuesto='A2099020101'")))
     End Sub
+    ' Importar informes (btnImportarInf): the folder of the file answered in the file dialog is listed, and the report ticked is imported.
+    <Fact>
+    Public Sub ElInformeSeImportaDesdeElDialogo()
+        Dim sDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "informes-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(sDir)
+        For Each sNombre In {"Informe 20200", "Informe 20201"}
+            Dim dt As New DataTable("InformesNew")
+            For Each sCol In {"sNombreReport", "sDescripcion", "sGrupo", "sSql", "sTodoEnteroXml"}
+                dt.Columns.Add(sCol)
+            Next
+            dt.Columns.Add("bFormato", GetType(Boolean))
+            dt.Rows.Add(sNombre, "Importado", "Pruebas", "SELECT strNombre FROM Clientes", "", False)
+            dt.WriteXml(IO.Path.Combine(sDir, sNombre & ".axs"), XmlWriteMode.WriteSchema)
+        Next
+        Dim lFicheros As New List(Of String)
+        p.Cuando(Function(f)
+                     If f.GetType().Name <> "frmImportaInfo" Then Return False
+                     f.BeginInvoke(Sub() Campo(f, "nbRuta").PerformClick())
+                     Return True
+                 End Function)
+        p.Cuando(Function(f)
+                     ' Mono's file dialog: the file's name typed and "Open" clicked.
+                     If f.GetType().Name <> "DialogForm" Then Return False
+                     Dim d = f.GetType().GetFields(BindingFlags.NonPublic Or BindingFlags.Instance).Select(Function(c) c.GetValue(f)).OfType(Of FileDialog)().First()
+                     Dim c2 = Function(s As String) GetType(FileDialog).GetField(s, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d)
+                     CType(c2("fileNameComboBox"), ComboBox).Text = IO.Path.Combine(sDir, "Informe 20200.axs")
+                     CType(c2("openSaveButton"), Button).PerformClick()
+                     Return True
+                 End Function)
+        p.Cuando(Function(f)
+                     If f.GetType().Name <> "frmImportaInfo" OrElse Campo(f, "lstFiles").ItemCount = 0 Then Return False
+                     Dim l = Campo(f, "lstFiles")
+                     For i = 0 To l.ItemCount - 1
+                         lFicheros.Add(CStr(l.Items.Item(i).Value))
+                     Next
+                     l.SetItemChecked(lFicheros.IndexOf("Informe 20201.axs"), True)
+                     f.BeginInvoke(Sub() Campo(f, "nbImportar").PerformClick())
+                     Return True
+                 End Function)
+        p.Cuando(Function(f)
+                     If f.GetType().Name <> "frmImportaInfo" OrElse Not p.Mensajes.Contains("1 Informes importados") Then Return False
+                     f.BeginInvoke(Sub() f.Close())
+                     Return True
+                 End Function)
+        p.Mensajes.Clear()
+        p.Pulsar("btnImportarInf")
+        Assert.Equal({"Informe 20200.axs", "Informe 20201.axs"}, lFicheros.OrderBy(Function(x) x))
+        Assert.Equal("Informe 20201", CStr(p.Sql("SELECT sNombreReport FROM InformesNew WHERE sNombreReport LIKE 'Informe 2020%'")))
+    End Sub
 End Class
