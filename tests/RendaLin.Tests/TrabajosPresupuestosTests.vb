@@ -93,6 +93,7 @@ Public Class TrabajosPresupuestosTests
                 Programa.Clic(f, "cmdCrear", False)
                 Return True
             End Function)
+        p.Sql("UPDATE SeriesCli SET bolAlquiler=0 WHERE sIdSerie='A'")
         Assert.Contains("Introduzca la Descripcion de la Línea de Detalle que incluirá el Importe de la Factura", p.Mensajes)
         Dim sPresu = CStr(p.Sql("SELECT strNumPresupuesto FROM PreClientes WHERE numCdCliente=20000"))
         Assert.Equal(2, CInt(p.Sql("SELECT COUNT(*) FROM FacClientes WHERE strNumPresupuesto=@p0 AND numTotalFactura=18.15 AND numCdCliente=20000", sPresu)))
