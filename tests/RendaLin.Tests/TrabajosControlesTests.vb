@@ -93,7 +93,7 @@ Public Class TrabajosControlesTests
     <Fact>
     Public Sub ElTraspasoManualMueveElEanMarcado()
         p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES ('R14000', 'Artículo 14000')")
-        p.Sql("INSERT INTO Articulos_Ean (strReferencia, strDescripcion, strEan, numCdAlmacen) VALUES ('R14000', 'Artículo 14000', 'E14000', 1), ('R14000', 'Artículo 14000', 'E14001', 1)")
+        p.Sql("INSERT INTO Articulos_Ean (numID, strReferencia, strDescripcion, strEan, numCdAlmacen) VALUES (14000, 'R14000', 'Artículo 14000', 'E14000', 1), (14001, 'R14000', 'Artículo 14000', 'E14001', 1)")
         p.Sql("INSERT INTO Almacen1 (IdArticulo, numIdAlmacen, numStock, nDisponibleEans) VALUES ('R14000', 1, 2, 2)")
         Almacen14()
         Try
@@ -315,7 +315,7 @@ Public Class TrabajosControlesTests
     <Fact>
     Public Sub LaDisponibilidadMuestraElStock()
         p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES ('R14085', 'Artículo 14085')")
-        p.Sql("INSERT INTO Articulos_Ean (strReferencia, strEan, numCdAlmacen) VALUES ('R14085', 'E14085', 1)")
+        p.Sql("INSERT INTO Articulos_Ean (numID, strReferencia, strEan, numCdAlmacen) VALUES (14085, 'R14085', 'E14085', 1)")
         p.Sql("INSERT INTO Almacen1 (IdArticulo, numIdAlmacen, numStock, nDisponibleEans) VALUES ('R14085', 1, 3, 3)")
         Dim bMarcados As Boolean, dt As DataTable = Nothing
         EnDialogo("btnDisponibilidad", "frmDisponibilidadMultiAlmacen", Sub(g)
@@ -374,7 +374,7 @@ Public Class TrabajosControlesTests
     <Fact>
     Public Sub LasEtiquetasSeImprimen()
         p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES ('R14100', 'Artículo 14100')")
-        p.Sql("INSERT INTO Etiquetas (strReferencia, strDescripcion, numCantidad) VALUES ('R14100', 'Etiqueta 14100', 1)")
+        p.Sql("INSERT INTO Etiquetas (numID, strReferencia, strDescripcion, numCantidad) VALUES (14100, 'R14100', 'Etiqueta 14100', 1)")
         p.Sql("INSERT INTO InformesNew (sNombreReport, sGrupo, bFormato, sSql, sDescripcion) VALUES ('Etiquetas 14100', 'Etiquetas', 1, 'SELECT strReferencia, strDescripcion FROM Etiquetas', 'Prueba')")
         Dim sDir As String = Path.Combine(Path.GetTempPath(), "Impresiones")
         Dim antes = If(Directory.Exists(sDir), Directory.GetFiles(sDir, "Etiquetas 14100_*"), {})
