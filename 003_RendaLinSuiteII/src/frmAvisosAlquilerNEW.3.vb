@@ -531,8 +531,8 @@ Partial Public Class frmAvisosAlquilerNEW
             .Mappings.Subject = "strNombre"
             .Mappings.Description = "sTexto"
             .DataSource = objFunciones.LlenarDataTable("SELECT numID, fFecha, DATEADD(day, 1, fFecha) AS fFechaFin, strNombre, sTexto, nBackColor, nForeColor FROM AvisosAlquiler " & sFiltroAvisos)
-            ' El calendario se abre en la fecha del primer aviso.
-            If .Items.Count > 0 Then SchedulerControl1.Start = .Items.Min(Function(a) a.Start)
+            ' El calendario se abre en la fecha del primer aviso que la tiene.
+            If .Items.Any(Function(a) a.Start > Date.MinValue) Then SchedulerControl1.Start = .Items.Where(Function(a) a.Start > Date.MinValue).Min(Function(a) a.Start)
         End With
         NavigationFrame1.SelectedPage = NavigationPage2
     End Sub
