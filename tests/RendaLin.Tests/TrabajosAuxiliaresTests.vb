@@ -109,6 +109,7 @@ Public Class TrabajosAuxiliaresTests
                            M(f, "CtlBarraMto").aceEditar.PerformClick()
                            M(f, "cmdBanco").PerformClick()
                            nBanco = M(f, "slueIdBanco").EditValue
+                           M(f, "CtlBarraMto").aceCancelar.PerformClick()
                        End Sub)
         Finally
             p.Recoger()
