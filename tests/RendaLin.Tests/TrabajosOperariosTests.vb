@@ -351,4 +351,83 @@ Public Class TrabajosOperariosTests
         Assert.Equal(1, CInt(p.Sql("SELECT COUNT(*) FROM CRM_GrupoPagos_Operarios WHERE numIdHojaRuta=9860 AND numIdEvento=9860 AND numCdOperario=9860 AND strNumHojaRuta='HR9860' AND strGrupoGasto='Parking 9860' AND numImporte=30 AND fecDia=@p0", New Date(2027, 3, 10))))
         Assert.Equal(30, CInt(p.Sql("SELECT numOtrosPagos FROM CRM_HojasRuta_Operarios WHERE numID=9860")))
     End Sub
+    ' Documentos del evento: sin cliente en el evento avisa; con él, el presupuesto, el pedido, el albarán y la
+    ' factura que se crean desde el evento quedan, con su línea, a nombre del cliente y enlazados al evento.
+    <Fact>
+    Public Sub LosDocumentosDelEventoQuedanEnlazadosAEl()
+        EventoCRM(9860, "Boda 9860")
+        Dim sDocs = {"frmPresupuestosClientes", "frmPedidosClientes", "frmAlbaranesClientes", "frmFacturasClientes"}
+        AbrirEventoCRM(9860)
+        For i = 0 To 3
+            Dim n = i
+            p.Cuando(Function(f)
+                       If f.Name <> "frmCRM_II" OrElse Pagina(f) <> 1 Then Return False
+                       If n = 0 Then Programa.Clic(f, "bbPreCli") Else CType(f, frmCRM_II).BarManager1.Items({"bbPedCli", "bbAlbCli", "bbFacCli"}(n - 1)).PerformClick()
+                       Return True
+                   End Function)
+            p.Cuando(Function(f)
+                       If f.Name <> sDocs(n) Then Return False
+                       Dim dt = Programa.Tabla(f, "GridDetalles"), r = dt.NewRow()
+                       r("strReferencia") = "REF9860" : r("numCantidad") = 2 : r("numPrecio") = 10 : r("numTipoIVA") = 21
+                       dt.Rows.Add(r)
+                       CallByName(CallByName(f, "CtlBarraMtoGestion1", CallType.Get), "aceValidar", CallType.Get).PerformClick()
+                       f.Close()
+                       Return True
+                   End Function)
+        Next
+        p.Pulsar("btnCRM")
+        Assert.Equal("", String.Join(" | ", p.Mensajes))
+        For Each s In {"PreClientes", "PedClientes", "AlbClientes", "FacClientes"}
+            Assert.Equal(9800, CInt(p.Sql("SELECT numCdCliente FROM " & s & " WHERE numIdEvento=9860")))
+        Next
+    End Sub
+
+    ' Selector de eventos (desde el CRM): lista las hojas de ruta de la semana, no las de la siguiente hasta pasar
+    ' a ella, y el doble clic en una abre su evento en el CRM. La vista Gantt muestra el evento con su lugar.
+    <Fact>
+    Public Sub ElSelectorYLaVistaGanttMuestranElEvento()
+        EventoCRM(9865, "Gala 9865")
+        p.Sql("UPDATE CRM_Eventos SET fFechaEvento=@p0, fFechaEventoFin=@p0 WHERE numID=9865", Now.Date)
+        p.Sql("INSERT INTO CRM_HojasRuta (strNumHojaRuta, nIdEvento, fecDiaEvento) VALUES ('HR9865', 9865, @p0)", Now.Date)
+        p.Sql("INSERT INTO CRM_HojasRuta (strNumHojaRuta, nIdEvento, fecDiaEvento) VALUES ('HR9866', 9865, @p0)", Now.Date.AddDays(7))
+        Dim sVisto As String = "", sGantt As String = ""
+        p.Cuando(Function(f)
+                   If f.Name <> "frmCRM_II" Then Return False
+                   Dim b = CType(f, frmCRM_II).BarManager1.Items
+                   f.BeginInvoke(Sub()
+                                     b("bbVistaGantt").PerformClick()
+                                     b("bbSelectorEventos").PerformClick()
+                                 End Sub)
+                   Return True
+               End Function)
+        p.Cuando(Function(f)
+                   If f.Name <> "frmVistaGantt" Then Return False
+                   Dim dt = CType(CType(f, frmVistaGantt).GanttControl1.DataSource, DataTable)
+                   sGantt = String.Join(",", dt.Select("IdEtapa=9800").Select(Function(r) r("Evento")))
+                   f.Close()
+                   Return True
+               End Function)
+        p.Cuando(Function(f)
+                   If f.Name <> "frmSelectorEventos" Then Return False
+                   Dim g = Programa.Buscar(Of GridControl)(f, "TileEventos")
+                   Dim Hojas = Function() String.Join(",", CType(g.DataSource, IEnumerable).Cast(Of Object).Select(Function(e) CallByName(e, "strNumHojaRuta", CallType.Get)).Where(Function(h) h.StartsWith("HR986")))
+                   sVisto = Hojas()
+                   Programa.Clic(f, "cmdSemanaSiguiente", False)
+                   sVisto &= " " & Hojas()
+                   ClicFila(g, "strNumHojaRuta", "HR9866", True)
+                   Programa.DobleClic(g)
+                   Return True
+               End Function)
+        p.Cuando(Function(f) f.Name = "frmCRM_II" AndAlso CType(f, frmCRM_II).nIdEvento = 9865)
+        Dim nEtapa = 0
+        p.Ejecutar(Sub() nEtapa = objConfiguracion.struConfiUsuarios.nEtpaInicioCRM)
+        Try
+            p.Ejecutar(Sub() objConfiguracion.struConfiUsuarios.nEtpaInicioCRM = 9800)
+            p.Pulsar("btnCRM")
+        Finally
+            p.Ejecutar(Sub() objConfiguracion.struConfiUsuarios.nEtpaInicioCRM = nEtapa)
+        End Try
+        Assert.Equal("HR9865 HR9866", sVisto)
+        Assert.Equal("Gala 9865 (Finca 9800)", sGantt)
+    End Sub
 End Class
