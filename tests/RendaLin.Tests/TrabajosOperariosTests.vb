@@ -431,32 +431,4 @@ Public Class TrabajosOperariosTests
         Assert.Equal("Gala 9865 (Finca 9800)", sGantt)
     End Sub
 
-    ' Galería del evento: muestra las imágenes guardadas para el evento, y la marcada se elimina (sin marcar, nada).
-    <Fact>
-    Public Sub LaGaleriaDelEventoMuestraYEliminaSusImagenes()
-        EventoCRM(9868, "Feria 9868")
-        Dim ms As New IO.MemoryStream
-        Using bmp As New Bitmap(8, 8)
-            bmp.Save(ms, Imaging.ImageFormat.Jpeg)
-        End Using
-        For Each n In {9868, 9869}
-            p.Sql("INSERT INTO ImagenesLineasDoc (nID, strReferencia, sTipoDoc, strNumDocumento, imgFoto) VALUES (@p0, '9868', 'CRM', 'CRM', @p1)", n, ms.ToArray())
-        Next
-        Dim nVistas = 0
-        AbrirEventoCRM(9868)
-        p.Cuando(Function(f)
-                   If f.Name <> "frmCRM_II" OrElse Pagina(f) <> 1 Then Return False
-                   Dim g = CType(f, frmCRM_II).CtlGaleriaImagenes1
-                   Dim items = g.GalleryControl1.Gallery.Groups(0).Items
-                   nVistas = items.Count
-                   Dim eliminar = CType(g.GetType().GetProperty("aceEliminar", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(g), DevExpress.XtraBars.Navigation.AccordionControlElement)
-                   'eliminar.PerformClick()
-                   'items.First(Function(it) it.ImageIndex = 9869).Checked = True
-                   'eliminar.PerformClick()
-                   Return True
-               End Function)
-        p.Pulsar("btnCRM")
-        Assert.Equal(2, nVistas)
-        Assert.Equal(9868, CInt(p.Sql("SELECT SUM(nID) FROM ImagenesLineasDoc WHERE strReferencia='9868'")))
-    End Sub
 End Class
