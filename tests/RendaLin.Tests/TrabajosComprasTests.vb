@@ -1,0 +1,250 @@
+Imports System.Reflection
+Imports DevExpress.XtraEditors
+Imports RendaLin.Suite.II
+
+' Jobs of the purchase documents (quotes, orders, delivery notes and invoices of suppliers), run from the
+' ribbon through their windows' own fields and buttons, checked on the database.
+<Collection("Programa")>
+Public Class TrabajosComprasTests
+    Private ReadOnly p As Programa
+
+    Public Sub New(programa As Programa)
+        p = programa
+        If p.Principal Is Nothing Then p.Entrar("1")
+    End Sub
+
+    ' A supplier (its payment method in one due) and two articles of 21% VAT that move stock.
+    Private Sub Datos(n As Integer)
+        p.Sql("INSERT INTO FormasPago (numCdFormaPago, strNombre, numVtos, num1erVto) VALUES (@p0, 'CONTADO', 1, '0')", n)
+        p.Sql("INSERT INTO Proveedores (numCdProveedor, strNombre, numCdFormaPago, strRegiIva) VALUES (@p0, @p1, @p0, 'General')", n, "Proveedor " & n)
+        p.Sql("INSERT INTO TiposIva (numCodigo, numTpcIva) VALUES (@p0, 21)", n)
+        For Each i In {1, 2}
+            p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion, numCdTipoIva, bolCompraVenta) VALUES (@p0, @p0, @p1, 1)", "R" & (n + i), n)
+        Next
+    End Sub
+
+    ' The document window from the ribbon, through the search window's "new".
+    Private Function Nuevo(Of T As Form)(sBoton As String) As T
+        p.Cuando(Function(f)
+                     If f.GetType().Name <> "frmBusquedasDocs" Then Return False
+                     Dim nb = f.GetType().GetProperty("nbNuevo", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
+                     f.BeginInvoke(Sub() nb.PerformClick())
+                     Return True
+                 End Function)
+        p.Mensajes.Clear()
+        p.Ejecutar(Sub() p.Principal.RibbonControl1.Items(sBoton).PerformClick())
+        Assert.True(p.EsperarPasos())
+        Dim frm As T = Nothing
+        p.Ejecutar(Sub() frm = Application.OpenForms.OfType(Of T).First())
+        Return frm
+    End Function
+
+    ' A saved document from the ribbon, double-clicked in the search window.
+    Private Function Abrir(Of T As Form)(sBoton As String, sCampo As String, sNum As String) As T
+        p.Cuando(Function(f)
+                     If f.GetType().Name <> "frmBusquedasDocs" Then Return False
+                     Dim g = Programa.Buscar(Of DevExpress.XtraGrid.GridControl)(f, "GridControl")
+                     Dim v = CType(g.MainView, DevExpress.XtraGrid.Views.Grid.GridView)
+                     v.FocusedRowHandle = v.LocateByValue(sCampo, sNum)
+                     Programa.DobleClic(g)
+                     Return True
+                 End Function)
+        p.Ejecutar(Sub() p.Principal.RibbonControl1.Items(sBoton).PerformClick())
+        Assert.True(p.EsperarPasos())
+        Dim frm As T = Nothing
+        p.Ejecutar(Sub() frm = Application.OpenForms.OfType(Of T).First())
+        Return frm
+    End Function
+
+    ' The supplier picked in the window's lookup (its value is the name, or the code where the window lists it so).
+    Private Shared Sub Elegir(f As Form, vProveedor As Object)
+        Dim slue = Programa.Buscar(Of SearchLookUpEdit)(f, "slueNombre")
+        slue.ShowPopup()
+        slue.EditValue = vProveedor
+        slue.ClosePopup()
+    End Sub
+
+    ' A line typed: the reference and Enter, the quantity and the price, then OK.
+    Private Shared Sub Linea(f As Form, sRef As String, nCantidad As Double, nPrecio As Double)
+        Dim r = Programa.Buscar(Of BaseEdit)(f, "txtReferencia")
+        r.Text = sRef
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(r, {New KeyEventArgs(Keys.Enter)})
+        Programa.Buscar(Of BaseEdit)(f, "txtCantidad").EditValue = nCantidad
+        Programa.Buscar(Of BaseEdit)(f, "txtPrecio").EditValue = nPrecio
+        Clic(Programa.Buscar(Of SimpleButton)(f, "btnOK"))
+    End Sub
+
+    ' A button on a panel of the window that is not shown: its click, as when the user shows the panel and clicks it.
+    Private Shared Sub Clic(b As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
+    End Sub
+
+    ' The window's SQL ran with no error message.
+    Private Sub SinErrores()
+        Assert.False(p.Mensajes.Any(Function(m) m.Contains("INSERT") OrElse m.Contains("UPDATE") OrElse m.Contains("SELECT")), String.Join(" | ", p.Mensajes))
+    End Sub
+
+    Private Shared Sub Barra(f As Form, sBoton As String)
+        CallByName(CallByName(f, "CtlBarraMtoGestion1", CallType.Get), sBoton, CallType.Get).PerformClick()
+    End Sub
+
+    ' Albarán de proveedor: an unknown reference is refused; two lines are saved with their total and enter the
+    ' stock; "Factura" makes the supplier invoice with the same lines and total, without moving the stock again.
+    <Fact>
+    Public Sub UnAlbaranDeProveedorSeGuardaYSeFactura()
+        Datos(12000)
+        Dim f = Nuevo(Of frmAlbaranesProve)("btnAlbaranesC")
+        Try
+            p.Ejecutar(Sub()
+                           Elegir(f, "Proveedor 12000")
+                           Linea(f, "NOEXISTE12000", 1, 1)
+                           Assert.Contains(p.Mensajes, Function(m) m.StartsWith("La Referencia no Existe"))
+                           Linea(f, "R12001", 2, 10)
+                           Linea(f, "R12002", 3, 5)
+                           Barra(f, "aceValidar")
+                       End Sub)
+            SinErrores()
+            Dim sAlb = CStr(p.Sql("SELECT strNumAlbaran FROM AlbProveedores WHERE numCdProvedor=12000"))
+            Assert.Equal(42.35, CDbl(p.Sql("SELECT numTotalAlbaran FROM AlbProveedores WHERE strNumAlbaran=@p0", sAlb)), 2)
+            Assert.Equal(5.0, CDbl(p.Sql("SELECT SUM(numStock) FROM Almacen1 WHERE IdArticulo IN ('R12001', 'R12002')")))
+            p.Ejecutar(Sub() f.cmdFacturarDoc.PerformClick())
+            Dim sFac = CStr(p.Sql("SELECT strNumFactura FROM FacProveedores WHERE numCdProvedor=12000"))
+            Assert.Equal(42.35, CDbl(p.Sql("SELECT numTotalFactura FROM FacProveedores WHERE strNumFactura=@p0", sFac)), 2)
+            Assert.Equal(35.0, CDbl(p.Sql("SELECT SUM(numImporte) FROM ConFacProveedores WHERE strNumFactura=@p0 AND sNumAlbaran=@p1", sFac, sAlb)))
+            Assert.Equal(5.0, CDbl(p.Sql("SELECT SUM(numStock) FROM Almacen1 WHERE IdArticulo IN ('R12001', 'R12002')")))
+            ' Making the invoice fails (a copied line that cannot be read): the lines it copied do not stay under the user's number.
+            p.Sql("UPDATE ConAlbProveedores SET numServidas=0, bolLote=NULL WHERE strNumAlbaran=@p0", sAlb)
+            Assert.ThrowsAny(Of Exception)(Sub() p.Ejecutar(Sub() f.cmdFacturarDoc.PerformClick()))
+            Assert.Equal(0, CInt(p.Sql("SELECT COUNT(*) FROM ConFacProveedores WHERE strNumFactura=@p0", CStr(Funciones.clsFunciones.UsuarioNum))))
+        Finally
+            p.Recoger()
+        End Try
+    End Sub
+    ' Factura de proveedor: without lines it is refused; with two lines it is saved with its total, its due and the
+    ' stock they bring.
+    <Fact>
+    Public Sub UnaFacturaDeProveedorSeGuardaConSuVencimiento()
+        Datos(12010)
+        Dim f = Nuevo(Of frmFacturasProve)("btnFacturasC")
+        Try
+            p.Ejecutar(Sub()
+                           Elegir(f, "Proveedor 12010")
+                           Barra(f, "aceValidar")
+                           Assert.Contains(p.Mensajes, Function(m) m.StartsWith("No se puede Validar una Factura sin líneas"))
+                           Linea(f, "R12011", 2, 10)
+                           Linea(f, "R12012", 3, 5)
+                           Barra(f, "aceValidar")
+                       End Sub)
+            SinErrores()
+        Finally
+            p.Recoger()
+        End Try
+        Dim sFac = CStr(p.Sql("SELECT strNumFactura FROM FacProveedores WHERE numCdProvedor=12010"))
+        Assert.Equal(42.35, CDbl(p.Sql("SELECT numTotalFactura FROM FacProveedores WHERE strNumFactura=@p0", sFac)), 2)
+        Assert.Equal(2, CInt(p.Sql("SELECT COUNT(*) FROM ConFacProveedores WHERE strNumFactura=@p0 AND strReferencia LIKE 'R1201%'", sFac)))
+        Assert.Equal(5.0, CDbl(p.Sql("SELECT SUM(numStock) FROM Almacen1 WHERE IdArticulo IN ('R12011', 'R12012')")))
+        Assert.Equal(42.35, CDbl(p.Sql("SELECT SUM(numPendienteVto) FROM VtosProveedores WHERE strNumFactura=@p0 AND bolPendiente=1", sFac)), 2)
+    End Sub
+    ' Presupuesto de proveedor: two lines saved; found again from the search, a line changed and saved again; an
+    ' order made of it in the order window ("Crear Documento" without a supplier asks for one first); then deleted.
+    <Fact>
+    Public Sub UnPresupuestoDeProveedorSeCambiaPasaAPedidoYSeElimina()
+        Datos(12020)
+        Try
+            Dim f = Nuevo(Of frmPresupuestosProve)("btnPresupuestosC")
+            p.Ejecutar(Sub()
+                           Elegir(f, 12020)
+                           Dim dt = Programa.Tabla(f, "GridDetalles")
+                           For Each l In {({"R12021", 2, 10}), ({"R12022", 3, 5})}
+                               Dim r = dt.NewRow()
+                               dt.Rows.Add(r)
+                               r("strReferencia") = l(0) : r("numCantidad") = l(1) : r("numCoste") = l(2)
+                           Next
+                           Barra(f, "aceValidar")
+                       End Sub)
+            p.Recoger()
+            Dim sPre = CStr(p.Sql("SELECT strNumPresupuesto FROM PreProveedores WHERE numCdProvedor=12020"))
+            Assert.Equal(42.35, CDbl(p.Sql("SELECT numTotalPresupuesto FROM PreProveedores WHERE strNumPresupuesto=@p0", sPre)), 2)
+            f = Abrir(Of frmPresupuestosProve)("btnPresupuestosC", "strNumPresupuesto", sPre)
+            p.Ejecutar(Sub()
+                           Barra(f, "aceEditar")
+                           Programa.Tabla(f, "GridDetalles").Select("strReferencia='R12021'")(0)("numCantidad") = 4
+                           Barra(f, "aceValidar")
+                       End Sub)
+            p.Recoger()
+            Assert.Equal(66.55, CDbl(p.Sql("SELECT numTotalPresupuesto FROM PreProveedores WHERE strNumPresupuesto=@p0", sPre)), 2)
+            Dim fp = Nuevo(Of frmPedidosProve)("btnPedidosC")
+            p.Cuando(Function(d)
+                         If d.GetType() IsNot GetType(frmCrearDocDeDocNew) Then Return False
+                         Dim ctl = CType(d, frmCrearDocDeDocNew).CtlDocumentosII1
+                         Dim dt = CType(ctl.GridControl.DataSource, DataTable)
+                         dt.Select("strNumPresupuesto='" & sPre & "'")(0)("bolSelected") = True
+                         Programa.Clic(d, "btnCrearDoc")
+                         Return True
+                     End Function)
+            p.Ejecutar(Sub()
+                           Barra(fp, "aceDocDeDoc")
+                           Assert.Contains("Seleccione un Proveedor", p.Mensajes)
+                           Elegir(fp, "Proveedor 12020")
+                           Barra(fp, "aceDocDeDoc")
+                           Barra(fp, "aceValidar")
+                       End Sub)
+            SinErrores()
+            Assert.True(p.EsperarPasos())
+            Dim sPed = CStr(p.Sql("SELECT strNumPedido FROM PedProveedores WHERE numCdProvedor=12020"))
+            Assert.Equal(55.0, CDbl(p.Sql("SELECT SUM(numImporte) FROM ConPedProveedores WHERE strNumPedido=@p0 AND sNumPresupuesto=@p1", sPed, sPre)))
+            Assert.Equal(66.55, CDbl(p.Sql("SELECT numTotalPedido FROM PedProveedores WHERE strNumPedido=@p0", sPed)), 2)
+            p.Recoger()
+            f = Abrir(Of frmPresupuestosProve)("btnPresupuestosC", "strNumPresupuesto", sPre)
+            p.Ejecutar(Sub() Barra(f, "aceEliminar"))
+            Assert.Equal(0, CInt(p.Sql("SELECT COUNT(*) FROM ConPreProveedores WHERE strNumPresupuesto=@p0", sPre)) + CInt(p.Sql("SELECT COUNT(*) FROM PreProveedores WHERE strNumPresupuesto=@p0", sPre)))
+        Finally
+            p.Recoger()
+        End Try
+    End Sub
+    ' Pedido a proveedor: two lines saved; a delivery note made of it ("Albarán") with its lines, total and the stock
+    ' they bring; found again from the search, "Albarán" while editing is refused, its remarks changed and saved;
+    ' then deleted (declining first keeps it).
+    <Fact>
+    Public Sub UnPedidoDeProveedorPasaAAlbaranSeCambiaYSeElimina()
+        Datos(12030)
+        Try
+            Dim f = Nuevo(Of frmPedidosProve)("btnPedidosC")
+            p.Ejecutar(Sub()
+                           Elegir(f, "Proveedor 12030")
+                           Linea(f, "R12031", 2, 10)
+                           Linea(f, "R12032", 3, 5)
+                           Barra(f, "aceValidar")
+                       End Sub)
+            Dim sPed = CStr(p.Sql("SELECT strNumPedido FROM PedProveedores WHERE numCdProvedor=12030"))
+            Assert.Equal(42.35, CDbl(p.Sql("SELECT numTotalPedido FROM PedProveedores WHERE strNumPedido=@p0", sPed)), 2)
+            p.Ejecutar(Sub() f.cmdFacturarDoc.PerformClick())
+            SinErrores()
+            Dim sAlb = CStr(p.Sql("SELECT strNumAlbaran FROM AlbProveedores WHERE numCdProvedor=12030"))
+            Assert.Equal(42.35, CDbl(p.Sql("SELECT numTotalAlbaran FROM AlbProveedores WHERE strNumAlbaran=@p0", sAlb)), 2)
+            Assert.Equal(35.0, CDbl(p.Sql("SELECT SUM(numImporte) FROM ConAlbProveedores WHERE strNumAlbaran=@p0 AND sNumPedido=@p1", sAlb, sPed)))
+            Assert.Equal(5.0, CDbl(p.Sql("SELECT SUM(numStock) FROM Almacen1 WHERE IdArticulo IN ('R12031', 'R12032')")))
+            p.Recoger()
+            f = Abrir(Of frmPedidosProve)("btnPedidosC", "strNumPedido", sPed)
+            p.Mensajes.Clear()
+            p.Ejecutar(Sub()
+                           Barra(f, "aceEditar")
+                           f.cmdFacturarDoc.PerformClick()
+                           Assert.Contains("Debe estar en MODO CONSULTAS", p.Mensajes)
+                           f.memObservaciones.Text = "Cambiado 12030"
+                           Barra(f, "aceValidar")
+                       End Sub)
+            Assert.Equal("Cambiado 12030", CStr(p.Sql("SELECT strObserva FROM PedProveedores WHERE strNumPedido=@p0", sPed)))
+            For Each r In {DialogResult.No, DialogResult.Yes}
+                p.Respuesta = r
+                p.Ejecutar(Sub() Barra(f, "aceEliminar"))
+                Assert.Equal(If(r = DialogResult.No, 1, 0), CInt(p.Sql("SELECT COUNT(*) FROM PedProveedores WHERE strNumPedido=@p0", sPed)))
+            Next
+            Assert.Equal(0, CInt(p.Sql("SELECT COUNT(*) FROM ConPedProveedores WHERE strNumPedido=@p0", sPed)))
+            SinErrores()
+        Finally
+            p.Respuesta = DialogResult.Yes
+            p.Recoger()
+        End Try
+    End Sub
+End Class
