@@ -356,6 +356,7 @@ Public Class TrabajosOperariosTests
     <Fact>
     Public Sub LosDocumentosDelEventoQuedanEnlazadosAEl()
         EventoCRM(9860, "Boda 9860")
+        p.Mensajes.Clear()
         Dim sDocs = {"frmPresupuestosClientes", "frmPedidosClientes", "frmAlbaranesClientes", "frmFacturasClientes"}
         AbrirEventoCRM(9860)
         For i = 0 To 3
@@ -368,7 +369,8 @@ Public Class TrabajosOperariosTests
             p.Cuando(Function(f)
                        If f.Name <> sDocs(n) Then Return False
                        Dim dt = Programa.Tabla(f, "GridDetalles"), r = dt.NewRow()
-                       r("strReferencia") = "REF9860" : r("numCantidad") = 2 : r("numPrecio") = 10 : r("numTipoIVA") = 21
+                       r("strReferencia") = "REF9860" : r("numCantidad") = 2 : r("numPrecio") = 10
+                       If dt.Columns.Contains("numTipoIVA") Then r("numTipoIVA") = 21
                        dt.Rows.Add(r)
                        CallByName(CallByName(f, "CtlBarraMtoGestion1", CallType.Get), "aceValidar", CallType.Get).PerformClick()
                        f.Close()
@@ -380,6 +382,47 @@ Public Class TrabajosOperariosTests
         For Each s In {"PreClientes", "PedClientes", "AlbClientes", "FacClientes"}
             Assert.Equal(9800, CInt(p.Sql("SELECT numCdCliente FROM " & s & " WHERE numIdEvento=9860")))
         Next
+        ' Un evento sin cliente no crea el documento.
+        EventoCRM(9861, "Boda 9861")
+        p.Mensajes.Clear()
+        p.Sql("UPDATE CRM_Eventos SET nCdCliente=0, strNombreCliente='' WHERE numID=9861")
+        AbrirEventoCRM(9861)
+        p.Cuando(Function(f)
+                   If f.Name <> "frmCRM_II" OrElse Pagina(f) <> 1 Then Return False
+                   Programa.Clic(f, "bbPreCli")
+                   Return True
+               End Function)
+        p.Cuando(Function(f) p.Mensajes.Count > 0)
+        p.Pulsar("btnCRM")
+        Assert.Equal("Antes debe Seleccionar un Cliente", String.Join(" | ", p.Mensajes))
+        Assert.Null(p.Sql("SELECT numCdCliente FROM PreClientes WHERE numIdEvento=9861"))
+    End Sub
+
+    ' Galería del evento: lista sus imágenes; aceEliminar sin ninguna marcada no borra nada, con una marcada la borra.
+    <Fact>
+    Public Sub LaGaleriaDelEventoBorraLaImagenMarcada()
+        EventoCRM(9870, "Congreso 9870")
+        Dim ms As New IO.MemoryStream
+        Using b As New Bitmap(4, 4)
+            b.Save(ms, Drawing.Imaging.ImageFormat.Jpeg)
+        End Using
+        For n = 9870 To 9871
+            p.Sql("INSERT INTO ImagenesLineasDoc (nID, strReferencia, sTipoDoc, strNumDocumento, imgFoto) VALUES (@p0, '9870', 'CRM', 'CRM', @p1)", n, ms.ToArray())
+        Next
+        Dim sVisto = ""
+        AbrirEventoCRM(9870)
+        p.Cuando(Function(f)
+                   If f.Name <> "frmCRM_II" OrElse Pagina(f) <> 1 Then Return False
+                   Dim g = CType(f, frmCRM_II).CtlGaleriaImagenes1, items = g.GalleryControl1.Gallery.Groups(0).Items
+                   sVisto = String.Join(",", items.Select(Function(i) i.ImageIndex))
+                   g.aceEliminar.PerformClick()
+                   items(1).Checked = True
+                   g.aceEliminar.PerformClick()
+                   Return True
+               End Function)
+        p.Pulsar("btnCRM")
+        Assert.Equal("9870,9871", sVisto)
+        Assert.Equal(9870, CInt(p.Sql("SELECT SUM(nID) FROM ImagenesLineasDoc WHERE strReferencia='9870'")))
     End Sub
 
     ' Selector de eventos (desde el CRM): lista las hojas de ruta de la semana, no las de la siguiente hasta pasar
