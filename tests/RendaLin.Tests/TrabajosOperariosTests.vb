@@ -39,7 +39,8 @@ Public Class TrabajosOperariosTests
     ' En el CRM abierto desde la cinta, el evento nId se elige en los últimos eventos y se abre con doble clic.
     Private Sub AbrirEventoCRM(nId As Integer)
         p.Cuando(Function(f)
-                   If f.Name <> "frmCRM_II" Then Return False
+                   ' Una vez cargados los últimos eventos.
+                   If f.Name <> "frmCRM_II" OrElse CType(Programa.Buscar(Of GridControl)(f, "grdEventos").MainView, DevExpress.XtraGrid.Views.Base.ColumnView).LocateByValue("numID", nId) < 0 Then Return False
                    ClicFila(Programa.Buscar(Of GridControl)(f, "grdEventos"), "numID", nId)
                    Return True
                End Function)
@@ -355,10 +356,10 @@ Public Class TrabajosOperariosTests
     ' factura que se crean desde el evento quedan, con su línea, a nombre del cliente y enlazados al evento.
     <Fact>
     Public Sub LosDocumentosDelEventoQuedanEnlazadosAEl()
-        EventoCRM(9860, "Boda 9860")
+        EventoCRM(9862, "Boda 9862")
         p.Mensajes.Clear()
         Dim sDocs = {"frmPresupuestosClientes", "frmPedidosClientes", "frmAlbaranesClientes", "frmFacturasClientes"}
-        AbrirEventoCRM(9860)
+        AbrirEventoCRM(9862)
         For i = 0 To 3
             Dim n = i
             p.Cuando(Function(f)
@@ -369,7 +370,7 @@ Public Class TrabajosOperariosTests
             p.Cuando(Function(f)
                        If f.Name <> sDocs(n) Then Return False
                        Dim dt = Programa.Tabla(f, "GridDetalles"), r = dt.NewRow()
-                       r("strReferencia") = "REF9860" : r("numCantidad") = 2 : r("numPrecio") = 10
+                       r("strReferencia") = "REF9862" : r("numCantidad") = 2 : r("numPrecio") = 10
                        If dt.Columns.Contains("numTipoIVA") Then r("numTipoIVA") = 21
                        dt.Rows.Add(r)
                        CallByName(CallByName(f, "CtlBarraMtoGestion1", CallType.Get), "aceValidar", CallType.Get).PerformClick()
@@ -380,13 +381,13 @@ Public Class TrabajosOperariosTests
         p.Pulsar("btnCRM")
         Assert.Equal("", String.Join(" | ", p.Mensajes))
         For Each s In {"PreClientes", "PedClientes", "AlbClientes", "FacClientes"}
-            Assert.Equal(9800, CInt(p.Sql("SELECT numCdCliente FROM " & s & " WHERE numIdEvento=9860")))
+            Assert.Equal(9800, CInt(p.Sql("SELECT numCdCliente FROM " & s & " WHERE numIdEvento=9862")))
         Next
         ' Un evento sin cliente no crea el documento.
-        EventoCRM(9861, "Boda 9861")
+        EventoCRM(9863, "Boda 9863")
         p.Mensajes.Clear()
-        p.Sql("UPDATE CRM_Eventos SET nCdCliente=0, strNombreCliente='' WHERE numID=9861")
-        AbrirEventoCRM(9861)
+        p.Sql("UPDATE CRM_Eventos SET nCdCliente=0, strNombreCliente='' WHERE numID=9863")
+        AbrirEventoCRM(9863)
         p.Cuando(Function(f)
                    If f.Name <> "frmCRM_II" OrElse Pagina(f) <> 1 Then Return False
                    Programa.Clic(f, "bbPreCli")
@@ -395,7 +396,7 @@ Public Class TrabajosOperariosTests
         p.Cuando(Function(f) p.Mensajes.Count > 0)
         p.Pulsar("btnCRM")
         Assert.Equal("Antes debe Seleccionar un Cliente", String.Join(" | ", p.Mensajes))
-        Assert.Null(p.Sql("SELECT numCdCliente FROM PreClientes WHERE numIdEvento=9861"))
+        Assert.Null(p.Sql("SELECT numCdCliente FROM PreClientes WHERE numIdEvento=9863"))
     End Sub
 
     ' Galería del evento: lista sus imágenes; aceEliminar sin ninguna marcada no borra nada, con una marcada la borra.
@@ -423,6 +424,52 @@ Public Class TrabajosOperariosTests
         p.Pulsar("btnCRM")
         Assert.Equal("9870,9871", sVisto)
         Assert.Equal(9870, CInt(p.Sql("SELECT SUM(nID) FROM ImagenesLineasDoc WHERE strReferencia='9870'")))
+    End Sub
+
+    ' Contactos del evento (información del evento): sin nombre avisa y no guarda; con él queda en el proyecto del evento.
+    <Fact>
+    Public Sub UnContactoQuedaEnElEvento()
+        EventoCRM(9875, "Cena 9875")
+        p.Sql("INSERT INTO CRM_Eventos_Info (numID, numIdEvento, numIdProyecto, sDescriProyecto) VALUES (9875, 9875, 1, 'PROYECTO Nº 1')")
+        p.Mensajes.Clear()
+        AbrirEventoCRM(9875)
+        p.Cuando(Function(f)
+                   If f.Name <> "frmCRM_II" OrElse Pagina(f) <> 1 Then Return False
+                   Programa.Clic(f, "cmdInfoEvento")
+                   Return True
+               End Function)
+        p.Cuando(Function(f)
+                   If f.Name <> "frmCRM_II" OrElse Pagina(f) <> 2 Then Return False
+                   Dim c = CType(f, frmCRM_II).CtlInfoEvento1
+                   c.aceContactos.PerformClick()
+                   c.cmdAceptarContacto.PerformClick()
+                   c.txtTituloContacto.Text = "Ana 9875" : c.txtTelContacto.Text = "600009875"
+                   c.cmdAceptarContacto.PerformClick()
+                   Return True
+               End Function)
+        p.Pulsar("btnCRM")
+        Assert.Equal("Introduzca el Nombre", String.Join(" | ", p.Mensajes))
+        Assert.Equal("Ana 9875|600009875", CStr(p.Sql("SELECT strTitulo + '|' + strTel FROM CRM_Eventos_Contactos WHERE numIdEvento=9875 AND numIdProyecto=1")))
+    End Sub
+
+    ' Movimientos del cliente (ficha de clientes): las líneas de sus facturas, no las de otro cliente.
+    <Fact>
+    Public Sub LosMovimientosDelClienteListanSusFacturas()
+        p.Sql("INSERT INTO Clientes (numCdCliente, strNombre) VALUES (9880, 'Cliente 9880')")
+        For n = 9880 To 9881
+            p.Sql("INSERT INTO FacClientes (strNumFactura, numCdCliente, strNomCliente, fecFecha) VALUES (@p0, @p1, 'Cliente', @p2)", "F" & n, n, Now.Date)
+            p.Sql("INSERT INTO ConFacClientes (nIdConFacCliente, strNumFactura, strReferencia, numCantidad, numPrecio) VALUES (@p0, @p1, @p2, 1, 5)", n, "F" & n, "REF" & n)
+        Next
+        Dim sVisto = ""
+        p.EnVentana(Of frmClientes)("btnClientes",
+            Sub(f)
+                Funciones.clsFunciones.sItemBuscarKeyDown = "9880"
+                f.GetType().GetMethod("CargarDocumento", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, Nothing)
+                f.nbMovimientos.PerformClick()
+                f.CtlMovimientos1.nbFacV.PerformClick()
+                sVisto = String.Join(",", CType(f.CtlMovimientos1.GridControl.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) r("strReferencia")))
+            End Sub)
+        Assert.Equal("REF9880", sVisto)
     End Sub
 
     ' Selector de eventos (desde el CRM): lista las hojas de ruta de la semana, no las de la siguiente hasta pasar
