@@ -1230,7 +1230,11 @@ CREATE TABLE [dbo].[Compras_Proveedores](
 GO
 CREATE TABLE [dbo].[ConAlbClientes](
 [bolAnotacion] bit DEFAULT 0,
+[nTpcSobreCoste] real DEFAULT 0,
+[nTpcSobreVenta] real DEFAULT 0,
+[numCdDto] tinyint DEFAULT 0,
 [numIva] float DEFAULT 0,
+[numPrecioNeto] money DEFAULT 0,
 [numRE] float DEFAULT 0,
 [bNoImprimirLinea] bit DEFAULT 0,
 [bolItalica] bit DEFAULT 0,
@@ -1250,6 +1254,8 @@ CREATE TABLE [dbo].[ConAlbClientes](
 [nIdConPedCliente] int DEFAULT 0,
 [nIdLoteCon] int DEFAULT 0,
 [nNumLineaDocumento] int DEFAULT 0,
+[nTpcSobreCoste] float DEFAULT 0,
+[nTpcSobreVenta] float DEFAULT 0,
 [numCantidad] float DEFAULT 0,
 [numCdAlmacen] int DEFAULT 0,
 [numCdFormaPago] int DEFAULT 0,
@@ -1274,6 +1280,7 @@ CREATE TABLE [dbo].[ConAlbClientes](
 [numPrecio] float DEFAULT 0,
 [numPrecioCoste] float DEFAULT 0,
 [numPrecioIvaIncl] float DEFAULT 0,
+[numPrecioNeto] float DEFAULT 0,
 [numServidas] float DEFAULT 0,
 [numTipoIVA] float DEFAULT 0,
 [numTipoRE] float DEFAULT 0,
@@ -1281,14 +1288,18 @@ CREATE TABLE [dbo].[ConAlbClientes](
 [numTotalFactura] float DEFAULT 0,
 [numTotalImporte] float DEFAULT 0,
 [numTotalIva] float DEFAULT 0,
+[numValorDivisa] real DEFAULT 0,
 [sDispo] nvarchar(5),
 [sNumPedido] nvarchar(255),
+[strColor] nvarchar(255),
 [strCtaConta] nvarchar(255),
 [strDescripcion] nvarchar(max),
 [strFormulaDto] nvarchar(255),
 [strFuenteDescri] nvarchar(255),
 [strGrupoRef] nvarchar(255),
 [strLote] nvarchar(255),
+[strMarca] nvarchar(255),
+[strModelo] nvarchar(255),
 [strNumAlbaran] nvarchar(255),
 [strNumSeries] nvarchar(255),
 [strObserva] nvarchar(max),
@@ -1296,7 +1307,8 @@ CREATE TABLE [dbo].[ConAlbClientes](
 [strRefFabricante] nvarchar(255),
 [strSerie] nvarchar(255),
 [strSubGrupoRef] nvarchar(255),
-[strSuDocumento] nvarchar(255)) ON [PRIMARY]
+[strSuDocumento] nvarchar(255),
+[strSuministrado] nvarchar(255)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[ConAlbClientes_Dev](
 [numCdAlmacen] int DEFAULT 0,
@@ -1430,7 +1442,12 @@ CREATE TABLE [dbo].[ConCliente](
 GO
 CREATE TABLE [dbo].[ConFacClientes](
 [bolAnotacion] bit DEFAULT 0,
+[nTpcSobreCoste] real DEFAULT 0,
+[nTpcSobreVenta] real DEFAULT 0,
+[numCdDto] tinyint DEFAULT 0,
+[numDevAlq] float DEFAULT 0,
 [numIva] float DEFAULT 0,
+[numPrecioNeto] money DEFAULT 0,
 [numRE] float DEFAULT 0,
 [Base5] nvarchar(255),
 [bNoImprimirLinea] bit DEFAULT 0,
@@ -1463,6 +1480,8 @@ CREATE TABLE [dbo].[ConFacClientes](
 [nIdConTicCliente] int DEFAULT 0,
 [nIdLoteCon] int DEFAULT 0,
 [nNumLineaDocumento] int DEFAULT 0,
+[nTpcSobreCoste] float DEFAULT 0,
+[nTpcSobreVenta] float DEFAULT 0,
 [numCantidad] float DEFAULT 0,
 [numCdAlmacen] int DEFAULT 0,
 [numCdFormaPago] int DEFAULT 0,
@@ -1486,6 +1505,7 @@ CREATE TABLE [dbo].[ConFacClientes](
 [numPrecio] float DEFAULT 0,
 [numPrecioCoste] float DEFAULT 0,
 [numPrecioIvaIncl] float DEFAULT 0,
+[numPrecioNeto] float DEFAULT 0,
 [numServidas] float DEFAULT 0,
 [numTipoIVA] float DEFAULT 0,
 [numTipoRE] float DEFAULT 0,
@@ -1493,18 +1513,23 @@ CREATE TABLE [dbo].[ConFacClientes](
 [numTotalFactura] float DEFAULT 0,
 [numTotalImporte] float DEFAULT 0,
 [numTotalIva] float DEFAULT 0,
+[numValorDivisa] real DEFAULT 0,
 [Re1] nvarchar(255),
 [Re2] nvarchar(255),
 [Re3] nvarchar(255),
 [Re4] nvarchar(255),
 [sNumAlbaran] nvarchar(255),
 [sNumPedido] nvarchar(255),
+[sNumPresupuesto] nvarchar(255),
+[strColor] nvarchar(255),
 [strCtaConta] nvarchar(255),
 [strDescripcion] nvarchar(max),
 [strFormulaDto] nvarchar(255),
 [strFuenteDescri] nvarchar(255),
 [strGrupoRef] nvarchar(255),
 [strLote] nvarchar(255),
+[strMarca] nvarchar(255),
+[strModelo] nvarchar(255),
 [strNumFactura] nvarchar(255),
 [strNumSeries] nvarchar(255),
 [strObserva] nvarchar(max),
@@ -1512,7 +1537,8 @@ CREATE TABLE [dbo].[ConFacClientes](
 [strRefFabricante] nvarchar(255),
 [strSerie] nvarchar(255),
 [strSubGrupoRef] nvarchar(255),
-[strSuDocumento] nvarchar(255)) ON [PRIMARY]
+[strSuDocumento] nvarchar(255),
+[strSuministrado] nvarchar(255)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[ConFacProveedores](
 [bolAnotacion] bit DEFAULT 0,
@@ -1926,6 +1952,7 @@ CREATE TABLE [dbo].[ConPedClientes](
 [nTpcSobreVenta] float DEFAULT 0,
 [numCantidad] float DEFAULT 0,
 [numCdAlmacen] int DEFAULT 0,
+[numCdDto] tinyint DEFAULT 0,
 [numCdFormaPago] int DEFAULT 0,
 [numCdRepresentante] int DEFAULT 0,
 [numCoeficiente] float DEFAULT 0,
@@ -1933,6 +1960,7 @@ CREATE TABLE [dbo].[ConPedClientes](
 [numColorFuente] int DEFAULT 0,
 [numDescuento] float DEFAULT 0,
 [numDescuentoPP] float DEFAULT 0,
+[numDevAlq] float DEFAULT 0,
 [numDiasAlq] int DEFAULT 0,
 [numDto] float DEFAULT 0,
 [numDtoTotal] float DEFAULT 0,
@@ -1971,12 +1999,14 @@ CREATE TABLE [dbo].[ConPedClientes](
 [strMarca] nvarchar(255),
 [strModelo] nvarchar(255),
 [strNumPedido] nvarchar(255),
+[strNumSeries] nvarchar(255),
 [strObserva] nvarchar(max),
 [strReferencia] nvarchar(255),
 [strRefFabricante] nvarchar(255),
 [strSerie] nvarchar(255),
 [strSubGrupoRef] nvarchar(255),
-[strSuDocumento] nvarchar(255)) ON [PRIMARY]
+[strSuDocumento] nvarchar(255),
+[strSuministrado] nvarchar(255)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[ConPedClientes_Devol_Temp](
 [numID] int NOT NULL,
@@ -2075,7 +2105,12 @@ CREATE TABLE [dbo].[ConPedProveedores](
 GO
 CREATE TABLE [dbo].[ConPreClientes](
 [bolAnotacion] bit DEFAULT 0,
+[nTpcSobreCoste] real DEFAULT 0,
+[nTpcSobreVenta] real DEFAULT 0,
+[numCdDto] tinyint DEFAULT 0,
+[numImpBrutoAlq] money DEFAULT 0,
 [numIva] float DEFAULT 0,
+[numPrecioNeto] money DEFAULT 0,
 [numRE] float DEFAULT 0,
 [bNoImprimirLinea] bit DEFAULT 0,
 [bolItalica] bit DEFAULT 0,
@@ -2098,6 +2133,8 @@ CREATE TABLE [dbo].[ConPreClientes](
 [nIdConPreCliente] int DEFAULT 0,
 [nIdLoteCon] int DEFAULT 0,
 [nNumLineaDocumento] int DEFAULT 0,
+[nTpcSobreCoste] float DEFAULT 0,
+[nTpcSobreVenta] float DEFAULT 0,
 [numBene] float DEFAULT 0,
 [numCantidad] float DEFAULT 0,
 [numCdAlmacen] int DEFAULT 0,
@@ -2122,6 +2159,7 @@ CREATE TABLE [dbo].[ConPreClientes](
 [numPortes] float DEFAULT 0,
 [numPrecio] float DEFAULT 0,
 [numPrecioCoste] float DEFAULT 0,
+[numPrecioNeto] float DEFAULT 0,
 [numPrecioTarifa] money DEFAULT 0,
 [numServidas] float DEFAULT 0,
 [numSubTotal] float DEFAULT 0,
@@ -2131,14 +2169,19 @@ CREATE TABLE [dbo].[ConPreClientes](
 [numTotalFactura] float DEFAULT 0,
 [numTotalImporte] float DEFAULT 0,
 [numTotalIva] float DEFAULT 0,
+[numValorDivisa] real DEFAULT 0,
 [sDispo] nvarchar(5),
+[strColor] nvarchar(255),
 [strCtaConta] nvarchar(255),
 [strDescripcion] nvarchar(max),
 [strFormulaDto] nvarchar(255),
 [strFuenteDescri] nvarchar(255),
 [strGrupoRef] nvarchar(255),
 [strLote] nvarchar(255),
+[strMarca] nvarchar(255),
+[strModelo] nvarchar(255),
 [strNumPresupuesto] nvarchar(255),
+[strNumSeries] nvarchar(255),
 [strObserva] nvarchar(max),
 [strReferencia] nvarchar(255),
 [strRefFabricante] nvarchar(255),
@@ -2482,7 +2525,7 @@ CREATE TABLE [dbo].[ControlVehiculosRevisiones](
  CONSTRAINT [PK_ControlVehiculosRevisiones] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[CRM](
-[ID] int NOT NULL,
+[ID] int DEFAULT 0,
 [IdEtapa] int DEFAULT 0,
 [sNombreEtapa] nvarchar(50),
 [nCdUsuario] int DEFAULT 0,
@@ -2501,8 +2544,7 @@ CREATE TABLE [dbo].[CRM](
 [imgWhatsapp] image,
 [nPosicion] int DEFAULT 0,
 [nProgreso] int DEFAULT 0,
-[strCalendarioAsociado] nvarchar(100),
- CONSTRAINT [PK_CRM] PRIMARY KEY CLUSTERED ([ID] ASC)) ON [PRIMARY]
+[strCalendarioAsociado] nvarchar(100)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[CRM_CheckList](
 [numID] int NOT NULL,
@@ -2573,7 +2615,7 @@ CREATE TABLE [dbo].[CRM_Espacios](
  CONSTRAINT [PK_CRM_Espacios] PRIMARY KEY CLUSTERED ([numIdEspacio] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[CRM_Eventos](
-[numID] int IDENTITY(1,1) NOT NULL,
+[numID] int NOT NULL,
 [IdEtapa] int DEFAULT 0,
 [nCdUsuario] int DEFAULT 0,
 [nCdCliente] int DEFAULT 0,
@@ -3639,6 +3681,7 @@ CREATE TABLE [dbo].[FacClientes](
 [bolMonoIva] bit DEFAULT 0,
 [bolPortesPagados] bit DEFAULT 0,
 [bolRecibos] bit DEFAULT 0,
+[bolSelFacSinVtosTemp] bit DEFAULT 0,
 [bolUtilPREesp] bit DEFAULT 0,
 [bSubidoDrive] bit DEFAULT 0,
 [fecFecAux] datetime,
@@ -3673,6 +3716,7 @@ CREATE TABLE [dbo].[FacClientes](
 [numImpoMATesp] float DEFAULT 0,
 [numImpoPEResp] float DEFAULT 0,
 [numImpoTRANSesp] float DEFAULT 0,
+[numImpRecFin] money DEFAULT 0,
 [numImpRectencion] float DEFAULT 0,
 [numIMPTOTALesp] float DEFAULT 0,
 [numIVAesp] float DEFAULT 0,
@@ -3936,6 +3980,7 @@ CREATE TABLE [dbo].[HistoRef_temp](
 [numNeto] float DEFAULT 0,
 [numPorDto] float DEFAULT 0,
 [numPrecio] float DEFAULT 0,
+[strDescripcion] nvarchar(255),
 [strNombre] nvarchar(255),
 [strNumDocumento] nvarchar(255),
 [strReferencia] nvarchar(255),
@@ -4860,6 +4905,7 @@ CREATE TABLE [dbo].[PreClientes](
 [numREesp] float DEFAULT 0,
 [numTarifa] float DEFAULT 0,
 [numTipoIva] float DEFAULT 0,
+[numTotalBeneCA] money DEFAULT 0,
 [numTotalCosteCA] float DEFAULT 0,
 [numTotalImporte] float DEFAULT 0,
 [numTotalIva] float DEFAULT 0,
@@ -5690,7 +5736,7 @@ GO
 CREATE TABLE [dbo].[XDiario](
 [numID] int IDENTITY(1,1) NOT NULL,
 [ASIEN] float DEFAULT 0,
-[BASEEURO] nvarchar(255),
+[BASEEURO] float DEFAULT 0,
 [bolCobro] bit DEFAULT 0,
 [bolDirecto] bit DEFAULT 0,
 [bolSeleccionTMP] bit DEFAULT 0,
@@ -5699,11 +5745,11 @@ CREATE TABLE [dbo].[XDiario](
 [CONCEPTO] nvarchar(255),
 [contra] nvarchar(255),
 [DOCUMENTO] nvarchar(255),
-[EURODEBE] nvarchar(255),
-[EUROHABER] nvarchar(255),
+[EURODEBE] float DEFAULT 0,
+[EUROHABER] float DEFAULT 0,
 [FACTURA] nvarchar(255),
 [fecFechaDoc] datetime,
-[FECHA] nvarchar(255),
+[FECHA] datetime,
 [IVA] float DEFAULT 0,
 [MONEDAUSO] float DEFAULT 0,
 [numAsiento] float DEFAULT 0,
@@ -5711,7 +5757,7 @@ CREATE TABLE [dbo].[XDiario](
 [numImporte] float DEFAULT 0,
 [PTADEBE] nvarchar(255),
 [PTAHABER] nvarchar(255),
-[RECEQUIV] nvarchar(255),
+[RECEQUIV] float DEFAULT 0,
 [sCLAVE] nvarchar(255),
 [sDOCUMENTO] nvarchar(255),
 [SERIE] nvarchar(255),
@@ -5775,4 +5821,20 @@ GO
 INSERT INTO SeriesPro (sIdSerie,strDescripcion) VALUES ('D','Serie de Compras')
 GO
 INSERT INTO SeriesPro (sIdSerie,strDescripcion) VALUES ('E','Serie de Compras')
+GO
+INSERT INTO InformesNew (sNombreReport, sDescripcion, sGrupo, bFormato, sSql, sTodoEnteroXml) VALUES ('Presupuesto', 'Presupuesto con sus líneas', 'Presupuesto de Ventas', 1, 'SELECT PreClientes.strNumPresupuesto, PreClientes.fecFecha, PreClientes.numCdCliente, PreClientes.strNomCliente, ConPreClientes.strReferencia, ConPreClientes.strDescripcion, ConPreClientes.numCantidad, ConPreClientes.numPrecio, ConPreClientes.numDto, ConPreClientes.numImporte, PreClientes.numTotalImporte, PreClientes.numTotalIva, PreClientes.numTotalPresupuesto FROM PreClientes INNER JOIN ConPreClientes ON ConPreClientes.strNumPresupuesto=PreClientes.strNumPresupuesto', '<XtraReport Name="Presupuesto" Title="Presupuesto"><Columna Campo="strNumPresupuesto" Titulo="Presupuesto"/><Columna Campo="fecFecha" Titulo="Fecha"/><Columna Campo="strNomCliente" Titulo="Cliente"/><Columna Campo="strReferencia" Titulo="Referencia"/><Columna Campo="strDescripcion" Titulo="Descripción"/><Columna Campo="numCantidad" Titulo="Cantidad"/><Columna Campo="numPrecio" Titulo="Precio"/><Columna Campo="numDto" Titulo="% Dto."/><Columna Campo="numImporte" Titulo="Importe"/><Columna Campo="numTotalImporte" Titulo="Base"/><Columna Campo="numTotalIva" Titulo="IVA"/><Columna Campo="numTotalPresupuesto" Titulo="Total"/></XtraReport>')
+GO
+INSERT INTO InformesNew (sNombreReport, sDescripcion, sGrupo, bFormato, sSql, sTodoEnteroXml) VALUES ('Listado de Presupuestos', 'Listado de Presupuestos', 'Presupuesto de Ventas', 0, 'SELECT strNumPresupuesto, fecFecha, numCdCliente, strNomCliente, numTotalImporte, numTotalIva, numTotalPresupuesto FROM PreClientes', '<XtraReport Name="Listado de Presupuestos" Title="Listado de Presupuestos"><Columna Campo="strNumPresupuesto" Titulo="Presupuesto"/><Columna Campo="fecFecha" Titulo="Fecha"/><Columna Campo="numCdCliente" Titulo="Código"/><Columna Campo="strNomCliente" Titulo="Cliente"/><Columna Campo="numTotalImporte" Titulo="Base"/><Columna Campo="numTotalIva" Titulo="IVA"/><Columna Campo="numTotalPresupuesto" Titulo="Total"/></XtraReport>')
+GO
+INSERT INTO InformesNew (sNombreReport, sDescripcion, sGrupo, bFormato, sSql, sTodoEnteroXml) VALUES ('Pedido', 'Pedido con sus líneas', 'Pedido de Ventas', 1, 'SELECT PedClientes.strNumPedido, PedClientes.fecFecha, PedClientes.numCdCliente, PedClientes.strNomCliente, ConPedClientes.strReferencia, ConPedClientes.strDescripcion, ConPedClientes.numCantidad, ConPedClientes.numPrecio, ConPedClientes.numDto, ConPedClientes.numImporte, PedClientes.numTotalImporte, PedClientes.numTotalIva, PedClientes.numTotalPedido FROM PedClientes INNER JOIN ConPedClientes ON ConPedClientes.strNumPedido=PedClientes.strNumPedido', '<XtraReport Name="Pedido" Title="Pedido"><Columna Campo="strNumPedido" Titulo="Pedido"/><Columna Campo="fecFecha" Titulo="Fecha"/><Columna Campo="strNomCliente" Titulo="Cliente"/><Columna Campo="strReferencia" Titulo="Referencia"/><Columna Campo="strDescripcion" Titulo="Descripción"/><Columna Campo="numCantidad" Titulo="Cantidad"/><Columna Campo="numPrecio" Titulo="Precio"/><Columna Campo="numDto" Titulo="% Dto."/><Columna Campo="numImporte" Titulo="Importe"/><Columna Campo="numTotalImporte" Titulo="Base"/><Columna Campo="numTotalIva" Titulo="IVA"/><Columna Campo="numTotalPedido" Titulo="Total"/></XtraReport>')
+GO
+INSERT INTO InformesNew (sNombreReport, sDescripcion, sGrupo, bFormato, sSql, sTodoEnteroXml) VALUES ('Listado de Pedidos', 'Listado de Pedidos', 'Pedido de Ventas', 0, 'SELECT strNumPedido, fecFecha, numCdCliente, strNomCliente, numTotalImporte, numTotalIva, numTotalPedido FROM PedClientes', '<XtraReport Name="Listado de Pedidos" Title="Listado de Pedidos"><Columna Campo="strNumPedido" Titulo="Pedido"/><Columna Campo="fecFecha" Titulo="Fecha"/><Columna Campo="numCdCliente" Titulo="Código"/><Columna Campo="strNomCliente" Titulo="Cliente"/><Columna Campo="numTotalImporte" Titulo="Base"/><Columna Campo="numTotalIva" Titulo="IVA"/><Columna Campo="numTotalPedido" Titulo="Total"/></XtraReport>')
+GO
+INSERT INTO InformesNew (sNombreReport, sDescripcion, sGrupo, bFormato, sSql, sTodoEnteroXml) VALUES ('Albarán', 'Albarán con sus líneas', 'Albarán de Ventas', 1, 'SELECT AlbClientes.strNumAlbaran, AlbClientes.fecFecha, AlbClientes.numCdCliente, AlbClientes.strNomCliente, ConAlbClientes.strReferencia, ConAlbClientes.strDescripcion, ConAlbClientes.numCantidad, ConAlbClientes.numPrecio, ConAlbClientes.numDto, ConAlbClientes.numImporte, AlbClientes.numTotalImporte, AlbClientes.numTotalIva, AlbClientes.numTotalAlbaran FROM AlbClientes INNER JOIN ConAlbClientes ON ConAlbClientes.strNumAlbaran=AlbClientes.strNumAlbaran', '<XtraReport Name="Albarán" Title="Albarán"><Columna Campo="strNumAlbaran" Titulo="Albarán"/><Columna Campo="fecFecha" Titulo="Fecha"/><Columna Campo="strNomCliente" Titulo="Cliente"/><Columna Campo="strReferencia" Titulo="Referencia"/><Columna Campo="strDescripcion" Titulo="Descripción"/><Columna Campo="numCantidad" Titulo="Cantidad"/><Columna Campo="numPrecio" Titulo="Precio"/><Columna Campo="numDto" Titulo="% Dto."/><Columna Campo="numImporte" Titulo="Importe"/><Columna Campo="numTotalImporte" Titulo="Base"/><Columna Campo="numTotalIva" Titulo="IVA"/><Columna Campo="numTotalAlbaran" Titulo="Total"/></XtraReport>')
+GO
+INSERT INTO InformesNew (sNombreReport, sDescripcion, sGrupo, bFormato, sSql, sTodoEnteroXml) VALUES ('Listado de Albaranes', 'Listado de Albaranes', 'Albarán de Ventas', 0, 'SELECT strNumAlbaran, fecFecha, numCdCliente, strNomCliente, numTotalImporte, numTotalIva, numTotalAlbaran FROM AlbClientes', '<XtraReport Name="Listado de Albaranes" Title="Listado de Albaranes"><Columna Campo="strNumAlbaran" Titulo="Albarán"/><Columna Campo="fecFecha" Titulo="Fecha"/><Columna Campo="numCdCliente" Titulo="Código"/><Columna Campo="strNomCliente" Titulo="Cliente"/><Columna Campo="numTotalImporte" Titulo="Base"/><Columna Campo="numTotalIva" Titulo="IVA"/><Columna Campo="numTotalAlbaran" Titulo="Total"/></XtraReport>')
+GO
+INSERT INTO InformesNew (sNombreReport, sDescripcion, sGrupo, bFormato, sSql, sTodoEnteroXml) VALUES ('Factura', 'Factura con sus líneas', 'Factura de Ventas', 1, 'SELECT FacClientes.strNumFactura, FacClientes.fecFecha, FacClientes.numCdCliente, FacClientes.strNomCliente, ConFacClientes.strReferencia, ConFacClientes.strDescripcion, ConFacClientes.numCantidad, ConFacClientes.numPrecio, ConFacClientes.numDto, ConFacClientes.numImporte, FacClientes.numTotalImporte, FacClientes.numTotalIva, FacClientes.numTotalFactura FROM FacClientes INNER JOIN ConFacClientes ON ConFacClientes.strNumFactura=FacClientes.strNumFactura', '<XtraReport Name="Factura" Title="Factura"><Columna Campo="strNumFactura" Titulo="Factura"/><Columna Campo="fecFecha" Titulo="Fecha"/><Columna Campo="strNomCliente" Titulo="Cliente"/><Columna Campo="strReferencia" Titulo="Referencia"/><Columna Campo="strDescripcion" Titulo="Descripción"/><Columna Campo="numCantidad" Titulo="Cantidad"/><Columna Campo="numPrecio" Titulo="Precio"/><Columna Campo="numDto" Titulo="% Dto."/><Columna Campo="numImporte" Titulo="Importe"/><Columna Campo="numTotalImporte" Titulo="Base"/><Columna Campo="numTotalIva" Titulo="IVA"/><Columna Campo="numTotalFactura" Titulo="Total"/></XtraReport>')
+GO
+INSERT INTO InformesNew (sNombreReport, sDescripcion, sGrupo, bFormato, sSql, sTodoEnteroXml) VALUES ('Listado de Facturas', 'Listado de Facturas', 'Factura de Ventas', 0, 'SELECT strNumFactura, fecFecha, numCdCliente, strNomCliente, numTotalImporte, numTotalIva, numTotalFactura FROM FacClientes', '<XtraReport Name="Listado de Facturas" Title="Listado de Facturas"><Columna Campo="strNumFactura" Titulo="Factura"/><Columna Campo="fecFecha" Titulo="Fecha"/><Columna Campo="numCdCliente" Titulo="Código"/><Columna Campo="strNomCliente" Titulo="Cliente"/><Columna Campo="numTotalImporte" Titulo="Base"/><Columna Campo="numTotalIva" Titulo="IVA"/><Columna Campo="numTotalFactura" Titulo="Total"/></XtraReport>')
 GO
