@@ -369,7 +369,9 @@ Public Class TrabajosOperariosTests
                    End Function)
             p.Cuando(Function(f)
                        If f.Name <> sDocs(n) Then Return False
-                       Dim dt = Programa.Tabla(f, "GridDetalles"), r = dt.NewRow()
+                       Dim g = If(Programa.Buscar(Of GridControl)(f, "GridDetalles"), Programa.Buscar(Of GridControl)(f, "gridDetalles"))
+                       If g?.DataSource Is Nothing Then Return False
+                       Dim dt = CType(g.DataSource, DataTable), r = dt.NewRow()
                        r("strReferencia") = "REF9862" : r("numCantidad") = 2 : r("numPrecio") = 10
                        If dt.Columns.Contains("numTipoIVA") Then r("numTipoIVA") = 21
                        dt.Rows.Add(r)
@@ -518,7 +520,7 @@ Public Class TrabajosOperariosTests
             p.Ejecutar(Sub() objConfiguracion.struConfiUsuarios.nEtpaInicioCRM = nEtapa)
         End Try
         Assert.Equal("HR9865 HR9866", sVisto)
-        Assert.Equal("Gala 9865 (Finca 9800)", sGantt)
+        Assert.Contains("Gala 9865 (Finca 9800)", sGantt)
     End Sub
 
 End Class

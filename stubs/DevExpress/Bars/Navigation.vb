@@ -1,4 +1,4 @@
-' Stand-in for DevExpress (area Bars): DevExpress.XtraBars.Navigation (TileNavPane, NavButton, AccordionControl,
+﻿' Stand-in for DevExpress (area Bars): DevExpress.XtraBars.Navigation (TileNavPane, NavButton, AccordionControl,
 ' NavigationFrame, TabPane and their pages), drawn with Windows Forms buttons and panels.
 Imports System.ComponentModel
 Imports DevExpress.Utils
@@ -350,6 +350,13 @@ Namespace DevExpress.XtraBars.Navigation
         Inherits DXCollection(Of NavigationPageBase)
         Protected Overrides Sub InsertItem(ByVal index As Integer, ByVal item As NavigationPageBase)
             If Not Contains(item) Then MyBase.InsertItem(Math.Min(index, Count), item)
+        End Sub
+        ' The designer's list gives the pages' order (SelectedPageIndex); pages added only as controls come after them.
+        Public Shadows Sub AddRange(ByVal paginas As IEnumerable(Of NavigationPageBase))
+            Dim i As Integer = 0
+            For Each p In paginas
+                Remove(p) : Insert(i, p) : i += 1
+            Next
         End Sub
     End Class
 
