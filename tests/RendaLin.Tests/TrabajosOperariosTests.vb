@@ -459,7 +459,7 @@ Public Class TrabajosOperariosTests
     Public Sub LosMovimientosDelClienteListanSusFacturas()
         p.Sql("INSERT INTO Clientes (numCdCliente, strNombre) VALUES (9880, 'Cliente 9880')")
         For n = 9880 To 9881
-            p.Sql("INSERT INTO FacClientes (strNumFactura, numCdCliente, strNomCliente, fecFecha) VALUES (@p0, @p1, 'Cliente', @p2)", "F" & n, n, Now.Date)
+            p.Sql("INSERT INTO FacClientes (strNumFactura, numCdCliente, strNomCliente, fecFecha) VALUES (@p0, @p1, 'Cliente', @p2)", "F" & n, n, New Date(2020, 1, 10))
             p.Sql("INSERT INTO ConFacClientes (nIdConFacCliente, strNumFactura, strReferencia, numCantidad, numPrecio) VALUES (@p0, @p1, @p2, 1, 5)", n, "F" & n, "REF" & n)
         Next
         Dim sVisto = ""
