@@ -1,4 +1,4 @@
-Imports DevExpress.XtraEditors
+﻿Imports DevExpress.XtraEditors
 Imports DevExpress.XtraGrid
 Imports RendaLin.Suite.II
 
@@ -39,7 +39,8 @@ Public Class TrabajosOperariosTests
     ' En el CRM abierto desde la cinta, el evento nId se elige en los últimos eventos y se abre con doble clic.
     Private Sub AbrirEventoCRM(nId As Integer)
         p.Cuando(Function(f)
-                   If f.Name <> "frmCRM_II" Then Return False
+                   ' Una vez cargados los últimos eventos.
+                   If f.Name <> "frmCRM_II" OrElse CType(Programa.Buscar(Of GridControl)(f, "grdEventos").MainView, DevExpress.XtraGrid.Views.Base.ColumnView).LocateByValue("numID", nId) < 0 Then Return False
                    ClicFila(Programa.Buscar(Of GridControl)(f, "grdEventos"), "numID", nId)
                    Return True
                End Function)
@@ -351,4 +352,175 @@ Public Class TrabajosOperariosTests
         Assert.Equal(1, CInt(p.Sql("SELECT COUNT(*) FROM CRM_GrupoPagos_Operarios WHERE numIdHojaRuta=9860 AND numIdEvento=9860 AND numCdOperario=9860 AND strNumHojaRuta='HR9860' AND strGrupoGasto='Parking 9860' AND numImporte=30 AND fecDia=@p0", New Date(2027, 3, 10))))
         Assert.Equal(30, CInt(p.Sql("SELECT numOtrosPagos FROM CRM_HojasRuta_Operarios WHERE numID=9860")))
     End Sub
+    ' Documentos del evento: sin cliente en el evento avisa; con él, el presupuesto, el pedido, el albarán y la
+    ' factura que se crean desde el evento quedan, con su línea, a nombre del cliente y enlazados al evento.
+    <Fact>
+    Public Sub LosDocumentosDelEventoQuedanEnlazadosAEl()
+        EventoCRM(9862, "Boda 9862")
+        p.Mensajes.Clear()
+        Dim sDocs = {"frmPresupuestosClientes", "frmPedidosClientes", "frmAlbaranesClientes", "frmFacturasClientes"}
+        AbrirEventoCRM(9862)
+        For i = 0 To 3
+            Dim n = i
+            p.Cuando(Function(f)
+                       If f.Name <> "frmCRM_II" OrElse Pagina(f) <> 1 Then Return False
+                       If n = 0 Then Programa.Clic(f, "bbPreCli") Else CType(f, frmCRM_II).BarManager1.Items({"bbPedCli", "bbAlbCli", "bbFacCli"}(n - 1)).PerformClick()
+                       Return True
+                   End Function)
+            p.Cuando(Function(f)
+                       If f.Name <> sDocs(n) Then Return False
+                       Dim g = If(Programa.Buscar(Of GridControl)(f, "GridDetalles"), Programa.Buscar(Of GridControl)(f, "gridDetalles"))
+                       If g?.DataSource Is Nothing Then Return False
+                       Dim dt = CType(g.DataSource, DataTable), r = dt.NewRow()
+                       r("strReferencia") = "REF9862" : r("numCantidad") = 2 : r("numPrecio") = 10
+                       If dt.Columns.Contains("numTipoIVA") Then r("numTipoIVA") = 21
+                       dt.Rows.Add(r)
+                       CallByName(CallByName(f, "CtlBarraMtoGestion1", CallType.Get), "aceValidar", CallType.Get).PerformClick()
+                       f.Close()
+                       Return True
+                   End Function)
+        Next
+        p.Pulsar("btnCRM")
+        Assert.Equal("", String.Join(" | ", p.Mensajes))
+        For Each s In {"PreClientes", "PedClientes", "AlbClientes", "FacClientes"}
+            Assert.Equal(9800, CInt(p.Sql("SELECT numCdCliente FROM " & s & " WHERE numIdEvento=9862")))
+        Next
+        ' Un evento sin cliente no crea el documento.
+        EventoCRM(9863, "Boda 9863")
+        p.Mensajes.Clear()
+        p.Sql("UPDATE CRM_Eventos SET nCdCliente=0, strNombreCliente='' WHERE numID=9863")
+        AbrirEventoCRM(9863)
+        p.Cuando(Function(f)
+                   If f.Name <> "frmCRM_II" OrElse Pagina(f) <> 1 Then Return False
+                   Programa.Clic(f, "bbPreCli")
+                   Return True
+               End Function)
+        p.Cuando(Function(f) p.Mensajes.Count > 0)
+        p.Pulsar("btnCRM")
+        Assert.Equal("Antes debe Seleccionar un Cliente", String.Join(" | ", p.Mensajes))
+        Assert.Null(p.Sql("SELECT numCdCliente FROM PreClientes WHERE numIdEvento=9863"))
+    End Sub
+
+    ' Galería del evento: lista sus imágenes; aceEliminar sin ninguna marcada no borra nada, con una marcada la borra.
+    <Fact>
+    Public Sub LaGaleriaDelEventoBorraLaImagenMarcada()
+        EventoCRM(9870, "Congreso 9870")
+        Dim ms As New IO.MemoryStream
+        Using b As New Bitmap(4, 4)
+            b.Save(ms, Drawing.Imaging.ImageFormat.Jpeg)
+        End Using
+        For n = 9870 To 9871
+            p.Sql("INSERT INTO ImagenesLineasDoc (nID, strReferencia, sTipoDoc, strNumDocumento, imgFoto) VALUES (@p0, '9870', 'CRM', 'CRM', @p1)", n, ms.ToArray())
+        Next
+        Dim sVisto = ""
+        AbrirEventoCRM(9870)
+        p.Cuando(Function(f)
+                   If f.Name <> "frmCRM_II" OrElse Pagina(f) <> 1 Then Return False
+                   Dim g = CType(f, frmCRM_II).CtlGaleriaImagenes1, items = g.GalleryControl1.Gallery.Groups(0).Items
+                   sVisto = String.Join(",", items.Select(Function(i) i.ImageIndex))
+                   g.aceEliminar.PerformClick()
+                   items(1).Checked = True
+                   g.aceEliminar.PerformClick()
+                   Return True
+               End Function)
+        p.Pulsar("btnCRM")
+        Assert.Equal("9870,9871", sVisto)
+        Assert.Equal(9870, CInt(p.Sql("SELECT SUM(nID) FROM ImagenesLineasDoc WHERE strReferencia='9870'")))
+    End Sub
+
+    ' Contactos del evento (información del evento): sin nombre avisa y no guarda; con él queda en el proyecto del evento.
+    <Fact>
+    Public Sub UnContactoQuedaEnElEvento()
+        EventoCRM(9875, "Cena 9875")
+        p.Sql("INSERT INTO CRM_Eventos_Info (numID, numIdEvento, numIdProyecto, sDescriProyecto) VALUES (9875, 9875, 1, 'PROYECTO Nº 1')")
+        p.Mensajes.Clear()
+        AbrirEventoCRM(9875)
+        p.Cuando(Function(f)
+                   If f.Name <> "frmCRM_II" OrElse Pagina(f) <> 1 Then Return False
+                   Programa.Clic(f, "cmdInfoEvento")
+                   Return True
+               End Function)
+        p.Cuando(Function(f)
+                   If f.Name <> "frmCRM_II" OrElse Pagina(f) <> 2 Then Return False
+                   Dim c = CType(f, frmCRM_II).CtlInfoEvento1
+                   c.aceContactos.PerformClick()
+                   c.cmdAceptarContacto.PerformClick()
+                   c.txtTituloContacto.Text = "Ana 9875" : c.txtTelContacto.Text = "600009875"
+                   c.cmdAceptarContacto.PerformClick()
+                   Return True
+               End Function)
+        p.Pulsar("btnCRM")
+        Assert.Equal("Introduzca el Nombre", String.Join(" | ", p.Mensajes))
+        Assert.Equal("Ana 9875|600009875", CStr(p.Sql("SELECT strTitulo + '|' + strTel FROM CRM_Eventos_Contactos WHERE numIdEvento=9875 AND numIdProyecto=1")))
+    End Sub
+
+    ' Movimientos del cliente (ficha de clientes): las líneas de sus facturas, no las de otro cliente.
+    <Fact>
+    Public Sub LosMovimientosDelClienteListanSusFacturas()
+        p.Sql("INSERT INTO Clientes (numCdCliente, strNombre) VALUES (9880, 'Cliente 9880')")
+        For n = 9880 To 9881
+            p.Sql("INSERT INTO FacClientes (strNumFactura, numCdCliente, strNomCliente, fecFecha) VALUES (@p0, @p1, 'Cliente', @p2)", "F" & n, n, New Date(2020, 1, 10))
+            p.Sql("INSERT INTO ConFacClientes (nIdConFacCliente, strNumFactura, strReferencia, numCantidad, numPrecio) VALUES (@p0, @p1, @p2, 1, 5)", n, "F" & n, "REF" & n)
+        Next
+        Dim sVisto = ""
+        p.EnVentana(Of frmClientes)("btnClientes",
+            Sub(f)
+                Funciones.clsFunciones.sItemBuscarKeyDown = "9880"
+                f.GetType().GetMethod("CargarDocumento", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, Nothing)
+                f.nbMovimientos.PerformClick()
+                f.CtlMovimientos1.nbFacV.PerformClick()
+                sVisto = String.Join(",", CType(f.CtlMovimientos1.GridControl.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) r("strReferencia")))
+            End Sub)
+        Assert.Equal("REF9880", sVisto)
+    End Sub
+
+    ' Selector de eventos (desde el CRM): lista las hojas de ruta de la semana, no las de la siguiente hasta pasar
+    ' a ella, y el doble clic en una abre su evento en el CRM. La vista Gantt muestra el evento con su lugar.
+    <Fact>
+    Public Sub ElSelectorYLaVistaGanttMuestranElEvento()
+        EventoCRM(9865, "Gala 9865")
+        p.Sql("UPDATE CRM_Eventos SET fFechaEvento=@p0, fFechaEventoFin=@p0 WHERE numID=9865", Now.Date)
+        p.Sql("INSERT INTO CRM_HojasRuta (strNumHojaRuta, nIdEvento, fecDiaEvento) VALUES ('HR9865', 9865, @p0)", Now.Date)
+        p.Sql("INSERT INTO CRM_HojasRuta (strNumHojaRuta, nIdEvento, fecDiaEvento) VALUES ('HR9866', 9865, @p0)", Now.Date.AddDays(7))
+        Dim sVisto As String = "", sGantt As String = ""
+        p.Cuando(Function(f)
+                   If f.Name <> "frmCRM_II" Then Return False
+                   Dim b = CType(f, frmCRM_II).BarManager1.Items
+                   f.BeginInvoke(Sub()
+                                     b("bbVistaGantt").PerformClick()
+                                     b("bbSelectorEventos").PerformClick()
+                                 End Sub)
+                   Return True
+               End Function)
+        p.Cuando(Function(f)
+                   If f.Name <> "frmVistaGantt" Then Return False
+                   Dim dt = CType(CType(f, frmVistaGantt).GanttControl1.DataSource, DataTable)
+                   sGantt = String.Join(",", dt.Select("IdEtapa=9800").Select(Function(r) r("Evento")))
+                   f.Close()
+                   Return True
+               End Function)
+        p.Cuando(Function(f)
+                   If f.Name <> "frmSelectorEventos" Then Return False
+                   Dim g = Programa.Buscar(Of GridControl)(f, "TileEventos")
+                   Dim Hojas = Function() String.Join(",", CType(g.DataSource, IEnumerable).Cast(Of Object).Select(Function(e) CallByName(e, "strNumHojaRuta", CallType.Get)).Where(Function(h) h.StartsWith("HR986")))
+                   sVisto = Hojas()
+                   Programa.Clic(f, "cmdSemanaSiguiente", False)
+                   sVisto &= " " & Hojas()
+                   ClicFila(g, "strNumHojaRuta", "HR9866", True)
+                   Programa.DobleClic(g)
+                   Return True
+               End Function)
+        p.Cuando(Function(f) f.Name = "frmCRM_II" AndAlso CType(f, frmCRM_II).nIdEvento = 9865)
+        Dim nEtapa = 0
+        p.Ejecutar(Sub() nEtapa = objConfiguracion.struConfiUsuarios.nEtpaInicioCRM)
+        Try
+            p.Ejecutar(Sub() objConfiguracion.struConfiUsuarios.nEtpaInicioCRM = 9800)
+            p.Pulsar("btnCRM")
+        Finally
+            p.Ejecutar(Sub() objConfiguracion.struConfiUsuarios.nEtpaInicioCRM = nEtapa)
+        End Try
+        Assert.Equal("HR9865 HR9866", sVisto)
+        Assert.Contains("Gala 9865 (Finca 9800)", sGantt)
+    End Sub
+
 End Class
