@@ -1,0 +1,44 @@
+Imports System.Reflection
+Imports RendaLin.Suite.II
+
+' Jobs of the groupings, customer repairs and sub-rental windows, checked on the database (codes 19000-19999).
+<Collection("Programa")>
+Public Class TrabajosAlquileresTests
+    Private ReadOnly p As Programa
+
+    Public Sub New(programa As Programa)
+        p = programa
+        If p.Principal Is Nothing Then p.Entrar("1")
+    End Sub
+
+    ' Clicks the grid's row holding the value, as the user does.
+    Private Shared Sub ClicFila(g As DevExpress.XtraGrid.GridControl, v As DevExpress.XtraGrid.Views.Grid.GridView, sCampo As String, valor As Object)
+        Dim h As Integer = v.LocateByValue(sCampo, valor)
+        v.FocusedRowHandle = h
+        Dim t = g.Controls.OfType(Of DataGridView)().First()
+        GetType(DataGridView).GetMethod("OnCellMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(t, {New DataGridViewCellMouseEventArgs(0, h, 1, 1, New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))})
+    End Sub
+
+    ' Agrupaciones: two free EANs go into a grouping; a quantity EAN with quantity 0 is refused.
+    <Fact>
+    Public Sub DosEansSeAgrupan()
+        p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES ('R19010', 'Pieza 19010')")
+        p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion, bolConfirCantLaser) VALUES ('R19011', 'Tornillo 19011', 1)")
+        For Each v In {"19010001,R19010,0", "19010002,R19010,0", "19011001,R19011,1"}.Select(Function(s) s.Split(","c))
+            p.Sql("INSERT INTO Articulos_Ean (numID, strEan, strReferencia, strDescripcion, bolConfirCantLaser) VALUES (@p0, @p1, @p2, 'Ean ' + @p1, @p3)", CInt(v(0)) Mod 100000, v(0), v(1), CInt(v(2)))
+        Next
+        p.Sql("INSERT INTO ArticulosAgrupacionEan (strCodBarrasAgrupacion, strDescripcion) VALUES ('19000', 'Agrupación 19000')")
+        p.EnVentana(Of frmAgrupaciones)("btnAgrupaciones", Sub(f)
+                                                               f.GridAgrupacionesView.FocusedRowHandle = f.GridAgrupacionesView.LocateByValue("strCodBarrasAgrupacion", "19000")
+                                                               f.aceAgrupar.PerformClick()
+                                                               For Each r In {"R19010 19010002", "R19010 19010001", "R19011 19011001"}.Select(Function(s) s.Split(" "c))
+                                                                   ClicFila(f.GridListado, f.GridListadoView, "strReferencia", r(0))
+                                                                   ClicFila(f.grdEanLibres, f.grdEanLibresView, "strEan", r(1))
+                                                                   f.txtCantidad.EditValue = 0
+                                                                   f.cmdAgrupar.PerformClick()
+                                                               Next
+                                                           End Sub)
+        Assert.Equal({"Introduzca la Cantidad"}, p.Mensajes.ToArray())
+        Assert.Equal(2L, CLng(p.Sql("SELECT COUNT(*) FROM ArticulosAgrupacionEanDetail WHERE strCodBarrasAgrupacion='19000' AND strReferencia='R19010'")))
+    End Sub
+End Class
