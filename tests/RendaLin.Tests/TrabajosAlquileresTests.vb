@@ -41,4 +41,26 @@ Public Class TrabajosAlquileresTests
         Assert.Equal({"Introduzca la Cantidad"}, p.Mensajes.ToArray())
         Assert.Equal(2L, CLng(p.Sql("SELECT COUNT(*) FROM ArticulosAgrupacionEanDetail WHERE strCodBarrasAgrupacion='19000' AND strReferencia='R19010'")))
     End Sub
+
+    ' SAT clientes: an order with no serial number is refused; two orders of a customer are saved.
+    <Fact>
+    Public Sub DosOrdenesDeReparacionSeGuardan()
+        p.Sql("INSERT INTO Clientes (numCdCliente, strNombre) VALUES (19020, 'Cliente 19020')")
+        For Each sSerie In {"NS19021", "NS19022"}
+            p.EnVentana(Of frmSATclientes)("btnSatClientes", Sub(f)
+                                                                 f.CtlBarraMto.aceAltas.PerformClick()
+                                                                 f.slueViewNombre.FocusedRowHandle = f.slueViewNombre.LocateByValue("numCdCliente", 19020)
+                                                                 f.slueNombre.EditValue = 19020
+                                                                 f.slueNombre.ClosePopup()
+                                                                 f.txtArticulo.Text = "Proyector " & sSerie
+                                                                 f.memDiagnostico.Text = "No enciende"
+                                                                 For Each s In {"", sSerie}
+                                                                     f.txtNumSerie.Text = s
+                                                                     f.CtlBarraMto.aceValidar.PerformClick()
+                                                                 Next
+                                                             End Sub)
+            Assert.Equal({"Introduzca el Número de Serie"}, p.Mensajes.ToArray())
+        Next
+        Assert.Equal(2L, CLng(p.Sql("SELECT COUNT(*) FROM SAT_Clientes WHERE numCdCliente=19020 AND strEstado='Pendiente' AND strDiagnostico='No enciende'")))
+    End Sub
 End Class
