@@ -63,4 +63,49 @@ Public Class TrabajosAlquileresTests
         Next
         Assert.Equal(2L, CLng(p.Sql("SELECT COUNT(*) FROM SAT_Clientes WHERE numCdCliente=19020 AND strEstado='Pendiente' AND strDiagnostico='No enciende'")))
     End Sub
+
+    ' Subalquilar, from a customer's order: with no line chosen it is refused; two lines of two suppliers give two rental orders.
+    <Fact>
+    Public Sub DosLineasSeSubalquilan()
+        p.Sql("INSERT INTO PedClientes (strNumPedido, fecFecha, numCdCliente, strNomCliente, fecFechaSolicitud, fecFechaEntrega) VALUES ('A2026019030', @p0, 1, 'Cliente 19030', @p0, @p0)", Today)
+        For Each n In {19031, 19032}
+            p.Sql("INSERT INTO Proveedores (numCdProveedor, strNombre, strSeriePed, numTipoIva) VALUES (@p0, 'Proveedor ' + CAST(@p0 AS nvarchar(10)), 'A', 21)", n)
+            p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES ('R' + CAST(@p0 AS nvarchar(10)), 'Altavoz')", n)
+            p.Sql("INSERT INTO Almacen1 (IdArticulo, numIdAlmacen) VALUES ('R' + CAST(@p0 AS nvarchar(10)), 1)", n)
+            p.Sql("INSERT INTO ConPedClientes (nIdConPedCliente, strNumPedido, strReferencia, strDescripcion, numCantidad, numCdAlmacen, fecFechaInicio, fecFechaFin, nCdProveTmp, sDispo) VALUES (@p0, 'A2026019030', 'R' + CAST(@p0 AS nvarchar(10)), 'Altavoz', 2, 1, @p1, @p1, @p0, 'NO')", n, Today)
+            p.Sql("INSERT INTO ControlDisponibles (numID, fecFecha, strReferencia, strDescripcion, nIdAlmacen, strNumPedido, numPedidas, nIdLinPedido, sDispo) VALUES (@p0, @p1, 'R' + CAST(@p0 AS nvarchar(10)), 'Altavoz', 1, 'A2026019030', 2, @p0, 'NO')", n, Today)
+        Next
+        p.Cuando(Function(f)
+                     If f.GetType().Name <> "frmBusquedasDocs" Then Return False
+                     Dim v = CType(f, frmBusquedasDocs).BandedGridView1
+                     v.FocusedRowHandle = v.LocateByValue("strNumPedido", "A2026019030")
+                     Programa.DobleClic(CType(f, frmBusquedasDocs).GridControl)
+                     Return True
+                 End Function)
+        p.Mensajes.Clear()
+        Try
+            p.Ejecutar(Sub() p.Principal.RibbonControl1.Items("btnPedidosV").PerformClick())
+            Assert.True(p.EsperarPasos())
+            For Each bMarcar In {False, True}
+                p.Cuando(Function(f)
+                             If f.GetType().Name <> "frmSubAlquilar" OrElse bMarcar <> p.Mensajes.Contains("Debe Seleccionar al menos una Referencia") Then Return False
+                             Dim v = CType(f, frmSubAlquilar).grdArticulosView
+                             For i = 0 To v.RowCount - 1
+                                 v.SetRowCellValue(i, "bolSelected", bMarcar)
+                             Next
+                             Programa.Clic(f, "cmdCrearPedidos")
+                             Return True
+                         End Function)
+            Next
+            p.Ejecutar(Sub()
+                           Dim f = Application.OpenForms.OfType(Of frmPedidosClientes).First()
+                           CallByName(f.CtlBarraMtoGestion1, "cmdSubAlquilar", CallType.Get).PerformClick()
+                       End Sub)
+            Assert.True(p.EsperarPasos())
+        Finally
+            p.Recoger()
+        End Try
+        Assert.Contains("Debe Seleccionar al menos una Referencia", p.Mensajes)
+        Assert.Equal(2L, CLng(p.Sql("SELECT COUNT(*) FROM ConPedProveedores WHERE strReferencia IN ('R19031', 'R19032')")))
+    End Sub
 End Class
