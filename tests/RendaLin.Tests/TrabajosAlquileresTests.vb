@@ -1,0 +1,111 @@
+Imports System.Reflection
+Imports RendaLin.Suite.II
+
+' Jobs of the groupings, customer repairs and sub-rental windows, checked on the database (codes 19000-19999).
+<Collection("Programa")>
+Public Class TrabajosAlquileresTests
+    Private ReadOnly p As Programa
+
+    Public Sub New(programa As Programa)
+        p = programa
+        If p.Principal Is Nothing Then p.Entrar("1")
+    End Sub
+
+    ' Clicks the grid's row holding the value, as the user does.
+    Private Shared Sub ClicFila(g As DevExpress.XtraGrid.GridControl, v As DevExpress.XtraGrid.Views.Grid.GridView, sCampo As String, valor As Object)
+        Dim h As Integer = v.LocateByValue(sCampo, valor)
+        v.FocusedRowHandle = h
+        Dim t = g.Controls.OfType(Of DataGridView)().First()
+        GetType(DataGridView).GetMethod("OnCellMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(t, {New DataGridViewCellMouseEventArgs(0, h, 1, 1, New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))})
+    End Sub
+
+    ' Agrupaciones: two free EANs go into a grouping; a quantity EAN with quantity 0 is refused.
+    <Fact>
+    Public Sub DosEansSeAgrupan()
+        p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES ('R19010', 'Pieza 19010')")
+        p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion, bolConfirCantLaser) VALUES ('R19011', 'Tornillo 19011', 1)")
+        For Each v In {"19010001,R19010,0", "19010002,R19010,0", "19011001,R19011,1"}.Select(Function(s) s.Split(","c))
+            p.Sql("INSERT INTO Articulos_Ean (numID, strEan, strReferencia, strDescripcion, bolConfirCantLaser) VALUES (@p0, @p1, @p2, 'Ean ' + @p1, @p3)", CInt(v(0)) Mod 100000, v(0), v(1), CInt(v(2)))
+        Next
+        p.Sql("INSERT INTO ArticulosAgrupacionEan (strCodBarrasAgrupacion, strDescripcion) VALUES ('19000', 'Agrupación 19000')")
+        p.EnVentana(Of frmAgrupaciones)("btnAgrupaciones", Sub(f)
+                                                               f.GridAgrupacionesView.FocusedRowHandle = f.GridAgrupacionesView.LocateByValue("strCodBarrasAgrupacion", "19000")
+                                                               f.aceAgrupar.PerformClick()
+                                                               For Each r In {"R19010 19010002", "R19010 19010001", "R19011 19011001"}.Select(Function(s) s.Split(" "c))
+                                                                   ClicFila(f.GridListado, f.GridListadoView, "strReferencia", r(0))
+                                                                   ClicFila(f.grdEanLibres, f.grdEanLibresView, "strEan", r(1))
+                                                                   f.txtCantidad.EditValue = 0
+                                                                   f.cmdAgrupar.PerformClick()
+                                                               Next
+                                                           End Sub)
+        Assert.Equal({"Introduzca la Cantidad"}, p.Mensajes.ToArray())
+        Assert.Equal(2L, CLng(p.Sql("SELECT COUNT(*) FROM ArticulosAgrupacionEanDetail WHERE strCodBarrasAgrupacion='19000' AND strReferencia='R19010'")))
+    End Sub
+
+    ' SAT clientes: an order with no serial number is refused; two orders of a customer are saved.
+    <Fact>
+    Public Sub DosOrdenesDeReparacionSeGuardan()
+        p.Sql("INSERT INTO Clientes (numCdCliente, strNombre) VALUES (19020, 'Cliente 19020')")
+        For Each sSerie In {"NS19021", "NS19022"}
+            p.EnVentana(Of frmSATclientes)("btnSatClientes", Sub(f)
+                                                                 f.CtlBarraMto.aceAltas.PerformClick()
+                                                                 f.slueViewNombre.FocusedRowHandle = f.slueViewNombre.LocateByValue("numCdCliente", 19020)
+                                                                 f.slueNombre.EditValue = 19020
+                                                                 f.slueNombre.ClosePopup()
+                                                                 f.txtArticulo.Text = "Proyector " & sSerie
+                                                                 f.memDiagnostico.Text = "No enciende"
+                                                                 For Each s In {"", sSerie}
+                                                                     f.txtNumSerie.Text = s
+                                                                     f.CtlBarraMto.aceValidar.PerformClick()
+                                                                 Next
+                                                             End Sub)
+            Assert.Equal({"Introduzca el Número de Serie"}, p.Mensajes.ToArray())
+        Next
+        Assert.Equal(2L, CLng(p.Sql("SELECT COUNT(*) FROM SAT_Clientes WHERE numCdCliente=19020 AND strEstado='Pendiente' AND strDiagnostico='No enciende'")))
+    End Sub
+
+    ' Subalquilar, from a customer's order: with no line chosen it is refused; two lines of two suppliers give two rental orders.
+    <Fact>
+    Public Sub DosLineasSeSubalquilan()
+        p.Sql("INSERT INTO PedClientes (strNumPedido, fecFecha, numCdCliente, strNomCliente, fecFechaSolicitud, fecFechaEntrega) VALUES ('A2026019030', @p0, 1, 'Cliente 19030', @p0, @p0)", Today)
+        For Each n In {19031, 19032}
+            p.Sql("INSERT INTO Proveedores (numCdProveedor, strNombre, strSeriePed, numTipoIva) VALUES (@p0, 'Proveedor ' + CAST(@p0 AS nvarchar(10)), 'A', 21)", n)
+            p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES ('R' + CAST(@p0 AS nvarchar(10)), 'Altavoz')", n)
+            p.Sql("INSERT INTO Almacen1 (IdArticulo, numIdAlmacen) VALUES ('R' + CAST(@p0 AS nvarchar(10)), 1)", n)
+            p.Sql("INSERT INTO ConPedClientes (nIdConPedCliente, strNumPedido, strReferencia, strDescripcion, numCantidad, numCdAlmacen, fecFechaInicio, fecFechaFin, nCdProveTmp, sDispo) VALUES (@p0, 'A2026019030', 'R' + CAST(@p0 AS nvarchar(10)), 'Altavoz', 2, 1, @p1, @p1, @p0, 'NO')", n, Today)
+            p.Sql("INSERT INTO ControlDisponibles (numID, fecFecha, strReferencia, strDescripcion, nIdAlmacen, strNumPedido, numPedidas, nIdLinPedido, sDispo) VALUES (@p0, @p1, 'R' + CAST(@p0 AS nvarchar(10)), 'Altavoz', 1, 'A2026019030', 2, @p0, 'NO')", n, Today)
+        Next
+        p.Cuando(Function(f)
+                     If f.GetType().Name <> "frmBusquedasDocs" Then Return False
+                     Dim v = CType(f, frmBusquedasDocs).BandedGridView1
+                     v.FocusedRowHandle = v.LocateByValue("strNumPedido", "A2026019030")
+                     Programa.DobleClic(CType(f, frmBusquedasDocs).GridControl)
+                     Return True
+                 End Function)
+        p.Mensajes.Clear()
+        Try
+            p.Ejecutar(Sub() p.Principal.RibbonControl1.Items("btnPedidosV").PerformClick())
+            Assert.True(p.EsperarPasos())
+            For Each bMarcar In {False, True}
+                p.Cuando(Function(f)
+                             If f.GetType().Name <> "frmSubAlquilar" OrElse bMarcar <> p.Mensajes.Contains("Debe Seleccionar al menos una Referencia") Then Return False
+                             Dim v = CType(f, frmSubAlquilar).grdArticulosView
+                             For i = 0 To v.RowCount - 1
+                                 v.SetRowCellValue(i, "bolSelected", bMarcar)
+                             Next
+                             Programa.Clic(f, "cmdCrearPedidos")
+                             Return True
+                         End Function)
+            Next
+            p.Ejecutar(Sub()
+                           Dim f = Application.OpenForms.OfType(Of frmPedidosClientes).First()
+                           CallByName(f.CtlBarraMtoGestion1, "cmdSubAlquilar", CallType.Get).PerformClick()
+                       End Sub)
+            Assert.True(p.EsperarPasos())
+        Finally
+            p.Recoger()
+        End Try
+        Assert.Contains("Debe Seleccionar al menos una Referencia", p.Mensajes)
+        Assert.Equal(2L, CLng(p.Sql("SELECT COUNT(*) FROM ConPedProveedores WHERE strReferencia IN ('R19031', 'R19032')")))
+    End Sub
+End Class
