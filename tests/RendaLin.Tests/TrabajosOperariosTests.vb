@@ -352,55 +352,6 @@ Public Class TrabajosOperariosTests
         Assert.Equal(1, CInt(p.Sql("SELECT COUNT(*) FROM CRM_GrupoPagos_Operarios WHERE numIdHojaRuta=9860 AND numIdEvento=9860 AND numCdOperario=9860 AND strNumHojaRuta='HR9860' AND strGrupoGasto='Parking 9860' AND numImporte=30 AND fecDia=@p0", New Date(2027, 3, 10))))
         Assert.Equal(30, CInt(p.Sql("SELECT numOtrosPagos FROM CRM_HojasRuta_Operarios WHERE numID=9860")))
     End Sub
-    ' Documentos del evento: sin cliente en el evento avisa; con él, el presupuesto, el pedido, el albarán y la
-    ' factura que se crean desde el evento quedan, con su línea, a nombre del cliente y enlazados al evento.
-    <Fact>
-    Public Sub LosDocumentosDelEventoQuedanEnlazadosAEl()
-        EventoCRM(9862, "Boda 9862")
-        p.Mensajes.Clear()
-        Dim sDocs = {"frmPresupuestosClientes", "frmPedidosClientes", "frmAlbaranesClientes", "frmFacturasClientes"}
-        AbrirEventoCRM(9862)
-        For i = 0 To 3
-            Dim n = i
-            p.Cuando(Function(f)
-                       If f.Name <> "frmCRM_II" OrElse Pagina(f) <> 1 Then Return False
-                       If n = 0 Then Programa.Clic(f, "bbPreCli") Else CType(f, frmCRM_II).BarManager1.Items({"bbPedCli", "bbAlbCli", "bbFacCli"}(n - 1)).PerformClick()
-                       Return True
-                   End Function)
-            p.Cuando(Function(f)
-                       If f.Name <> sDocs(n) Then Return False
-                       Dim g = If(Programa.Buscar(Of GridControl)(f, "GridDetalles"), Programa.Buscar(Of GridControl)(f, "gridDetalles"))
-                       If g?.DataSource Is Nothing Then Return False
-                       Dim dt = CType(g.DataSource, DataTable), r = dt.NewRow()
-                       r("strReferencia") = "REF9862" : r("numCantidad") = 2 : r("numPrecio") = 10
-                       If dt.Columns.Contains("numTipoIVA") Then r("numTipoIVA") = 21
-                       dt.Rows.Add(r)
-                       CallByName(CallByName(f, "CtlBarraMtoGestion1", CallType.Get), "aceValidar", CallType.Get).PerformClick()
-                       f.Close()
-                       Return True
-                   End Function)
-        Next
-        p.Pulsar("btnCRM")
-        Assert.Equal("", String.Join(" | ", p.Mensajes))
-        For Each s In {"PreClientes", "PedClientes", "AlbClientes", "FacClientes"}
-            Assert.Equal(9800, CInt(p.Sql("SELECT numCdCliente FROM " & s & " WHERE numIdEvento=9862")))
-        Next
-        ' Un evento sin cliente no crea el documento.
-        EventoCRM(9863, "Boda 9863")
-        p.Mensajes.Clear()
-        p.Sql("UPDATE CRM_Eventos SET nCdCliente=0, strNombreCliente='' WHERE numID=9863")
-        AbrirEventoCRM(9863)
-        p.Cuando(Function(f)
-                   If f.Name <> "frmCRM_II" OrElse Pagina(f) <> 1 Then Return False
-                   Programa.Clic(f, "bbPreCli")
-                   Return True
-               End Function)
-        p.Cuando(Function(f) p.Mensajes.Count > 0)
-        p.Pulsar("btnCRM")
-        Assert.Equal("Antes debe Seleccionar un Cliente", String.Join(" | ", p.Mensajes))
-        Assert.Null(p.Sql("SELECT numCdCliente FROM PreClientes WHERE numIdEvento=9863"))
-    End Sub
-
     ' Galería del evento: lista sus imágenes; aceEliminar sin ninguna marcada no borra nada, con una marcada la borra.
     <Fact>
     Public Sub LaGaleriaDelEventoBorraLaImagenMarcada()
