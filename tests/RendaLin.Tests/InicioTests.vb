@@ -191,8 +191,11 @@ Public Class InicioTests
     Public Sub ElBotonDeLaCintaAbreSuVentana(sBoton As String, sVentanas As String)
         Dim abierta As String = Nothing
         Dim esperadas As String() = sVentanas.Split(","c)
+        ' Only a window that the click opens (a window another test left open does not count).
+        Dim previas As List(Of Form) = Nothing
+        p.Ejecutar(Sub() previas = Application.OpenForms.Cast(Of Form).ToList())
         p.Cuando(Function(f)
-                     If f Is p.Principal OrElse f.IsMdiContainer Then Return False
+                     If f Is p.Principal OrElse f.IsMdiContainer OrElse previas.Contains(f) Then Return False
                      If sVentanas <> "*" AndAlso Not esperadas.Contains(f.GetType().Name) Then Return False
                      abierta = f.GetType().Name
                      f.Close()
