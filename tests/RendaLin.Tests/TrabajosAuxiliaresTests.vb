@@ -109,7 +109,7 @@ Public Class TrabajosAuxiliaresTests
                            M(f, "CtlBarraMto").aceEditar.PerformClick()
                            M(f, "cmdBanco").PerformClick()
                            nBanco = M(f, "slueIdBanco").EditValue
-                           M(f, "CtlBarraMto").aceCancelar.PerformClick()
+                           M(f, "CtlBarraMto").aceValidar.PerformClick()
                        End Sub)
         Finally
             p.Recoger()
