@@ -180,7 +180,7 @@ Public Class InicioTests
     <InlineData("btnCrmVistaEventos", "frmVistaEventos")>
     <InlineData("btnCambiarTarifas", "frmCambiarTarifas")>
     <InlineData("btnPaquetes", "frmPaquetes")>
-    <InlineData("BarButtonItem9", "frmDescargarActu", Skip:="In the full run its click does not return within a minute since this session; passes in earlier runs, cause not found yet")>
+    <InlineData("BarButtonItem9", "frmDescargarActu")>
     <InlineData("btnNuestrosBancos", "*")>
     <InlineData("btnComparativaPresuCli", "frmComparativaPresu")>
     <InlineData("btnCrearUsu", "frmNuevoUsuario")>

@@ -43,14 +43,13 @@ Public Class TrabajosAlquileresTests
     End Sub
 
     ' SAT clientes: an order with no serial number is refused; two orders of a customer are saved.
-    <Fact(Skip:="Passes alone; after the other classes it creates nothing, cause not found yet")>
+    <Fact>
     Public Sub DosOrdenesDeReparacionSeGuardan()
         p.Sql("INSERT INTO Clientes (numCdCliente, strNombre) VALUES (19020, 'Cliente 19020')")
         For Each sSerie In {"NS19021", "NS19022"}
             p.EnVentana(Of frmSATclientes)("btnSatClientes", Sub(f)
                                                                  f.CtlBarraMto.aceAltas.PerformClick()
-                                                                 f.slueViewNombre.FocusedRowHandle = f.slueViewNombre.LocateByValue("numCdCliente", 19020)
-                                                                 f.slueNombre.EditValue = 19020
+                                                                 f.slueNombre.EditValue = "Cliente 19020"  ' this window's customer list is keyed by name
                                                                  f.slueNombre.ClosePopup()
                                                                  f.txtArticulo.Text = "Proyector " & sSerie
                                                                  f.memDiagnostico.Text = "No enciende"

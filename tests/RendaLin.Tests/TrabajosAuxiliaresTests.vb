@@ -77,7 +77,8 @@ Public Class TrabajosAuxiliaresTests
     <InlineData("btnTransportistas", "Transportistas", "numCdTransportista", 17030)>
     <InlineData("btnRepresentantes", "Representantes", "numCdRepresentante", 17031)>
     Public Sub LaCuentaDelBancoSeGuarda(sBoton As String, sTabla As String, sClave As String, nCodigo As Integer)
-        p.Sql("INSERT INTO " & sTabla & " (" & sClave & ", strNombre) VALUES (@p0, 'Nombre " & nCodigo & "')", nCodigo)
+        ' With the fields that edit mode requires filled, so that Validar saves and the window closes.
+        p.Sql("INSERT INTO " & sTabla & " (" & sClave & ", strNombre, strNif, fecFechaAlta, strDomici, strCodPos, strPoblaci, strProvinc) VALUES (@p0, 'Nombre " & nCodigo & "', 'B" & nCodigo & "', '2026-01-01', 'Calle 1', '46001', 'Valencia', 'Valencia')", nCodigo)
         For Each paso As Action(Of Form) In {
             Sub(f) M(f, "CtlBarraMto").aceAltas.PerformClick(),
             Sub(f)
@@ -97,7 +98,7 @@ Public Class TrabajosAuxiliaresTests
                          Return True
                      End Function)
         Next
-        Dim nBanco As Object = Nothing
+        Dim nBanco As Object = Nothing, bCerrada As Boolean
         p.Mensajes.Clear()
         Try
             p.Ejecutar(Sub()
@@ -110,6 +111,8 @@ Public Class TrabajosAuxiliaresTests
                            M(f, "cmdBanco").PerformClick()
                            nBanco = M(f, "slueIdBanco").EditValue
                            M(f, "CtlBarraMto").aceValidar.PerformClick()
+                           f.Close()
+                           bCerrada = f.IsDisposed
                        End Sub)
         Finally
             p.Recoger()
@@ -117,6 +120,7 @@ Public Class TrabajosAuxiliaresTests
         Assert.Equal({"Para Crear/Modificar/Asignar un Banco Nuevo debe estar en MODO EDICIÓN", "Introduzca 10 Dígitos para la Cuenta"}, p.Mensajes.ToArray())
         Assert.Equal("ES9121000418450200051332", Replace(CStr(p.Sql("SELECT strIban FROM Bancos" & sTabla & " WHERE numCPRTA=@p0", nCodigo)), " ", ""))
         Assert.Equal(CInt(p.Sql("SELECT numID FROM Bancos" & sTabla & " WHERE numCPRTA=@p0", nCodigo)), CInt(nBanco))
+        Assert.True(bCerrada)
     End Sub
 
     ' Nuestros bancos: after Nuevo and Cancelar the emptied window closes.
@@ -141,7 +145,7 @@ Public Class TrabajosAuxiliaresTests
 
     ' Códigos de barras: with no reference chosen none is made; two EAN units of the chosen article are made and
     ' counted in its warehouse's stock.
-    <Fact(Skip:="Passes alone; after the other classes it creates nothing, cause not found yet")>
+    <Fact>
     Public Sub SeCreanDosUnidadesEan()
         p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion, strCodFamilia, strCodSubFamilia) VALUES ('R17040', 'Artículo 17040', 'F17040', 'S17040')")
         p.Sql("INSERT INTO Almacen1 (IdArticulo, numIdAlmacen, numStock, nDisponibleEans) VALUES ('R17040', 1, 0, 0)")

@@ -31,7 +31,7 @@ Public Class TrabajosEstadisticasTests
 
     ' Estado de la Empresa: a year before 2011 calculates nothing; the current year lists the customer's
     ' invoices by month, with its account and name.
-    <Fact(Skip:="Passes alone; after the other classes the window lists no row for the customer within 2 minutes, cause not found yet")>
+    <Fact>
     Public Sub ElEstadoDeLaEmpresaSumaLasFacturasDelCliente()
         Dim nAño = Now.Year
         p.Sql("INSERT INTO Clientes (numCdCliente, strNombre, strCtaContable) VALUES (10020, 'Cliente 10020', '4300010020')")
