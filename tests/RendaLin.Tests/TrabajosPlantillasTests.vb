@@ -192,4 +192,69 @@ Public Class TrabajosPlantillasTests
             p.Pulsar("btn" & sFicha)
         Next
     End Sub
+
+    ' An event's form, opened by a tile's event element: the place typed there is saved to the event.
+    Private Sub GuardarEvento(sLugar As String)
+        p.Cuando(Function(f)
+                     If f.Name <> "CustomAppointmentForm" Then Return False
+                     Programa.Buscar(Of Control)(f, "txtLugar").Text = sLugar
+                     Programa.Clic(f, "cmdGuardar")
+                     Return True
+                 End Function)
+    End Sub
+
+    ' An event of the user with a route sheet for today.
+    Private Sub EventoConHoja(n As Integer)
+        p.Sql("INSERT INTO Eventos (nCdEvento, sNombreEvento) VALUES (@p0, 'Boda')", n)
+        p.Sql("INSERT INTO CRM_Eventos (numID, IdEtapa, nCdEvento, numIdUsuario, strNombreCliente, fFechaEvento, fFechaEventoFin, bolArchivado) VALUES (@p0, 0, @p0, 1, 'Evento', @p1, @p1, 0)", n, Today)
+        p.Sql("INSERT INTO CRM_HojasRuta (strNumHojaRuta, nIdEvento, fecDiaEvento) VALUES (@p0, @p1, @p2)", "HR" & n, n, Today)
+    End Sub
+
+    ' The route sheets: an operator's day element opens that day's appointment, saved for that day; a sheet's event
+    ' element opens its event.
+    <Fact>
+    Public Sub LasHojasDeRutaAbrenLaCitaDelDiaYElEvento()
+        EventoConHoja(21001)
+        p.Sql("INSERT INTO Operarios (numCodigo, strNombre, strApellidos, numCdTecnico, bolActivo, bAdminAppMovil) VALUES (21001, 'Operario', '21001', 21001, 1, 0)")
+        p.Cuando(Function(f)
+                     If f.Name <> "frmAsignarOperariosEvento" Then Return False
+                     PulsarMosaico(f, "TileOperarios", "numCdOperario", 21001L, "idL")
+                     Return True
+                 End Function)
+        p.Cuando(Function(f)
+                     If f.Name <> "AppointmentGeneral" Then Return False
+                     Programa.Buscar(Of Control)(f, "txtTitulo").Text = "Cita 21001"
+                     Programa.Clic(f, "cmdAceptar")
+                     Return True
+                 End Function)
+        p.Cuando(Function(f)
+                     If f.Name <> "frmAsignarOperariosEvento" Then Return False
+                     PulsarMosaico(f, "TileEventos", "strNumHojaRuta", "HR21001", "OnEvento")
+                     Return True
+                 End Function)
+        GuardarEvento("Sala 21001")
+        p.Pulsar("btnHojasRuta")
+        Assert.Equal(Today.AddDays(-((Today.DayOfWeek + 6) Mod 7)), CDate(p.Sql("SELECT fFechaIni FROM CalendarioGeneral WHERE numCdOperario=21001 AND strTitulo='Cita 21001'")).Date)
+        Assert.Equal("Sala 21001", p.Sql("SELECT sLugar FROM CRM_Eventos WHERE numID=21001"))
+    End Sub
+
+    ' The CRM's event selector: a route sheet's event element opens its event.
+    <Fact>
+    Public Sub ElSelectorDeEventosAbreElEvento()
+        EventoConHoja(21002)
+        p.Cuando(Function(f)
+                     If f.Name <> "frmCRM_II" Then Return False
+                     Dim b = CType(f.GetType().GetProperty("bbSelectorEventos", BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(f), DevExpress.XtraBars.BarButtonItem)
+                     f.BeginInvoke(Sub() b.PerformClick())
+                     Return True
+                 End Function)
+        p.Cuando(Function(f)
+                     If f.Name <> "frmSelectorEventos" Then Return False
+                     PulsarMosaico(f, "TileEventos", "strNumHojaRuta", "HR21002", "OnEvento")
+                     Return True
+                 End Function)
+        GuardarEvento("Sala 21002")
+        p.Pulsar("btnCRM")
+        Assert.Equal("Sala 21002", p.Sql("SELECT sLugar FROM CRM_Eventos WHERE numID=21002"))
+    End Sub
 End Class
