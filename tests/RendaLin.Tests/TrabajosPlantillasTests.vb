@@ -257,4 +257,33 @@ Public Class TrabajosPlantillasTests
         p.Pulsar("btnCRM")
         Assert.Equal("Sala 21002", p.Sql("SELECT sLugar FROM CRM_Eventos WHERE numID=21002"))
     End Sub
+
+    ' The events view's tile: its quote, order and invoice elements open the event's documents, its event element the
+    ' event's form and its route-sheet element the CRM window on that event.
+    <Fact>
+    Public Sub LosElementosDeLaVistaDeEventosAbrenLoSuyo()
+        p.Sql("INSERT INTO CRM (ID, IdEtapa, sNombreEtapa, nPosicion, nColor1, nColorTexto, bNoMostrarTexto) VALUES (21003, 21003, 'Etapa 21003', 96, -16776961, -1, 0)")
+        p.Sql("INSERT INTO Eventos (nCdEvento, sNombreEvento) VALUES (21003, 'Boda 21003')")
+        p.Sql("INSERT INTO CRM_Eventos (numID, IdEtapa, nCdEvento, numIdUsuario, strNombreCliente, sLugar, fFechaEvento, fFechaEventoFin, bolArchivado) VALUES (21003, 21003, 21003, 1, 'Evento 21003', 'Sala', @p0, @p0, 0)", #1/1/2099#)
+        p.Sql("INSERT INTO PreClientes (strNumPresupuesto, fecFecha, numCdCliente, strNomCliente, numIdEvento) VALUES ('P21003', @p0, 1, 'Cliente', 21003)", Today)
+        p.Sql("INSERT INTO PedClientes (strNumPedido, fecFecha, numCdCliente, strNomCliente, numIdEvento) VALUES ('A21003', @p0, 1, 'Cliente', 21003)", Today)
+        p.Sql("INSERT INTO FacClientes (strNumFactura, strSerie, fecFecha, numCdCliente, strNomCliente, numIdEvento) VALUES ('F21003', 'A', @p0, 1, 'Cliente', 21003)", Today)
+        Dim abiertos As New List(Of String)
+        For Each par In {"Pre:frmPresupuestosClientes:txtNumeroDoc", "Ped:frmPedidosClientes:txtNumeroDoc", "Fac:frmFacturasClientes:txtNumeroDoc", "OnEvento:CustomAppointmentForm:txtNombre", "OnHojaRuta:frmCRM_II:txtNombre"}
+            Dim a = par.Split(":"c)
+            p.Cuando(Function(f)
+                         If f.Name <> "frmVistaEventos" Then Return False
+                         PulsarMosaico(f, "grdEventos", "numID", 21003L, a(0))
+                         Return True
+                     End Function)
+            p.Cuando(Function(f)
+                         If f.Name <> a(1) OrElse Programa.Buscar(Of Control)(f, a(2)).Text = "" Then Return False
+                         abiertos.Add(Programa.Buscar(Of Control)(f, a(2)).Text)
+                         If a(0) = "OnEvento" Then f.BeginInvoke(Sub() f.Close())
+                         Return True
+                     End Function)
+        Next
+        p.Pulsar("btnCrmVistaEventos")
+        Assert.Equal("P21003,A21003,F21003,Evento 21003,Evento 21003", String.Join(",", abiertos))
+    End Sub
 End Class

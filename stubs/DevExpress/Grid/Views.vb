@@ -314,7 +314,8 @@ Namespace DevExpress.XtraGrid.Views.Base
         End Property
         Public Property FocusedColumn As GridColumn
             Get
-                Return oColFoco
+                ' Sin columna enfocada aún, la primera visible (como la vista real)
+                Return If(oColFoco, Columns.Where(Function(c) c.Visible).OrderBy(Function(c) c.VisibleIndex).FirstOrDefault())
             End Get
             Set(value As GridColumn)
                 If value Is oColFoco Then Return
