@@ -303,4 +303,55 @@ Public Class TrabajosPlantillasTests
         Assert.Equal("SALIDA DE MATERIAL:1;DEVOLUCIÓN DE MATERIAL:1;AÑADIR MATERIAL A EVENTO ACTIVO:1;ENVIAR MATERIAL DE UN EVENTO A OTRO:1;EVENTOS SIN ORDEN DE CARGA:1;", s)
         Assert.Empty(p.Mensajes)
     End Sub
+
+    ' The connections window (from the login's info element and its options window): its ok element adds the connection
+    ' typed, once it connects, and its delete element removes the chosen one (the question answered yes).
+    <Fact>
+    Public Sub LaConexionNuevaSeAñadeYSeElimina()
+        Dim sXml = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Conexiones.xml"), bAñadida As Boolean, fNueva As Form = Nothing
+        Dim Empresas As Func(Of Form, DevExpress.XtraEditors.ComboBoxEdit) = Function(f) Programa.Buscar(Of DevExpress.XtraEditors.ComboBoxEdit)(f, "cboEmpresas")
+        Dim Opciones As Func(Of String, Func(Of Form, Boolean)) = Function(sBoton) Function(f)
+                                                                                        If Programa.Buscar(Of Control)(f, "cmdConexiones") Is Nothing Then Return False
+                                                                                        If sBoton = "closebutton" Then PulsarElemento(f, sBoton) Else Programa.Clic(f, sBoton)
+                                                                                        Return True
+                                                                                    End Function
+        p.Cuando(Function(f)
+                     If Programa.Buscar(Of Control)(f, "infobutton") Is Nothing Then Return False
+                     PulsarElemento(f, "infobutton")
+                     Return True
+                 End Function)
+        p.Cuando(Opciones("cmdConexiones"))
+        p.Cuando(Function(f)
+                     If Empresas(f) Is Nothing Then Return False
+                     fNueva = f
+                     PulsarElemento(f, "newbutton", False)
+                     Empresas(f).Text = "Empresa 21005"
+                     Programa.Buscar(Of Control)(f, "cboServer").Text = "127.0.0.1," & p.Servidor.Puerto
+                     CType(Programa.Buscar(Of Control)(f, "rgSqlConnect"), DevExpress.XtraEditors.RadioGroup).EditValue = False
+                     Programa.Buscar(Of Control)(f, "teLogin").Text = "sa"
+                     Programa.Buscar(Of Control)(f, "tePassword").Text = ServidorPruebas.Clave
+                     Programa.Buscar(Of Control)(f, "cboBDName").Text = "RendaLin"
+                     PulsarElemento(f, "ok")
+                     Return True
+                 End Function)
+        p.Cuando(Opciones("cmdConexiones"))
+        p.Cuando(Function(f)
+                     If f Is fNueva OrElse Empresas(f) Is Nothing Then Return False
+                     bAñadida = IO.File.ReadAllText(sXml).Contains("Empresa 21005")
+                     Empresas(f).SelectedIndex = Empresas(f).Properties.Items.IndexOf("Empresa 21005")
+                     PulsarElemento(f, "delbutton")
+                     Return True
+                 End Function)
+        p.Cuando(Function(f)
+                     If Empresas(f) Is Nothing OrElse Empresas(f).Properties.Items.Contains("Empresa 21005") Then Return False
+                     PulsarElemento(f, "closebutton")
+                     Return True
+                 End Function)
+        p.Cuando(Opciones("closebutton"))
+        Entrar()
+        p.Pulsar("bbiCambioConexion")
+        Assert.True(bAñadida)
+        Assert.DoesNotContain("Empresa 21005", IO.File.ReadAllText(sXml))
+        Assert.Contains("Conexión de empresa eliminada.", p.Mensajes)
+    End Sub
 End Class
