@@ -223,6 +223,7 @@ Public Class TrabajosPlantillasTests
                  End Function)
         p.Cuando(Function(f)
                      If f.Name <> "AppointmentGeneral" Then Return False
+                     Programa.Clic(f, "cmdAceptar", False)
                      Programa.Buscar(Of Control)(f, "txtTitulo").Text = "Cita 21001"
                      Programa.Clic(f, "cmdAceptar")
                      Return True
@@ -234,6 +235,8 @@ Public Class TrabajosPlantillasTests
                  End Function)
         GuardarEvento("Sala 21001")
         p.Pulsar("btnHojasRuta")
+        ' Accepted first with no title, the appointment was not saved.
+        Assert.Equal(1, CInt(p.Sql("SELECT COUNT(*) FROM CalendarioGeneral WHERE numCdOperario=21001")))
         Assert.Equal(Today.AddDays(-((Today.DayOfWeek + 6) Mod 7)), CDate(p.Sql("SELECT fFechaIni FROM CalendarioGeneral WHERE numCdOperario=21001 AND strTitulo='Cita 21001'")).Date)
         Assert.Equal("Sala 21001", p.Sql("SELECT sLugar FROM CRM_Eventos WHERE numID=21001"))
     End Sub
@@ -325,6 +328,7 @@ Public Class TrabajosPlantillasTests
                      If Empresas(f) Is Nothing Then Return False
                      fNueva = f
                      PulsarElemento(f, "newbutton", False)
+                     PulsarElemento(f, "ok", False)
                      Empresas(f).Text = "Empresa 21005"
                      Programa.Buscar(Of Control)(f, "cboServer").Text = "127.0.0.1," & p.Servidor.Puerto
                      CType(Programa.Buscar(Of Control)(f, "rgSqlConnect"), DevExpress.XtraEditors.RadioGroup).EditValue = False
@@ -352,6 +356,7 @@ Public Class TrabajosPlantillasTests
         p.Pulsar("bbiCambioConexion")
         Assert.True(bAñadida)
         Assert.DoesNotContain("Empresa 21005", IO.File.ReadAllText(sXml))
+        Assert.Contains("Introduzca el nombre de la Empresa", p.Mensajes)
         Assert.Contains("Conexión de empresa eliminada.", p.Mensajes)
     End Sub
 End Class
