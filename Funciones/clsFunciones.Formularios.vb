@@ -121,10 +121,11 @@ Partial Public Class clsFunciones
         Next
     End Sub
 
-    ' Bloquea (solo lectura) o desbloquea todos los editores del formulario.
+    ' Bloquea (solo lectura) o desbloquea los detalles del formulario: sus rejillas, no los editores de la cabecera
+    ' (las ventanas lo llaman al guardar y luego editan o dan de alta en la misma pantalla).
     Public Sub BloquearDesbloquearTodo(ByVal frm As Control, ByVal bBloquear As Boolean)
-        For Each e As BaseEdit In Controles(frm).OfType(Of BaseEdit)()
-            e.Properties.ReadOnly = bBloquear
+        For Each g As GridControl In Controles(frm).OfType(Of GridControl)().Where(Function(c) TypeOf c.MainView Is ColumnView)
+            CType(g.MainView, ColumnView).OptionsBehavior.ReadOnly = bBloquear
         Next
     End Sub
 

@@ -193,6 +193,7 @@ Partial Public Class frmSATclientes
     Friend Sub Altas()
         objFunciones.BorrarPantalla(Me)
         slueSerie.Text = "A"
+        txtNumero.EditValue = 0
         AsignarValoresDefecto()
         CtlBarraMto.ControlModo("ALTAS")
         nbModoBarra.Caption = "ALTAS"

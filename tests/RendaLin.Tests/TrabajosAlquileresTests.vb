@@ -42,13 +42,15 @@ Public Class TrabajosAlquileresTests
         Assert.Equal(2L, CLng(p.Sql("SELECT COUNT(*) FROM ArticulosAgrupacionEanDetail WHERE strCodBarrasAgrupacion='19000' AND strReferencia='R19010'")))
     End Sub
 
-    ' SAT clientes: an order with no serial number is refused; two orders of a customer are saved.
+    ' SAT clientes: an order with no serial number is refused; two orders of a customer are saved one after the other
+    ' in the same window, each with its own number.
     <Fact>
     Public Sub DosOrdenesDeReparacionSeGuardan()
         p.Sql("INSERT INTO Clientes (numCdCliente, strNombre) VALUES (19020, 'Cliente 19020')")
-        For Each sSerie In {"NS19021", "NS19022"}
-            p.EnVentana(Of frmSATclientes)("btnSatClientes", Sub(f)
+        p.EnVentana(Of frmSATclientes)("btnSatClientes", Sub(f)
+                                                             For Each sSerie In {"NS19021", "NS19022"}
                                                                  f.CtlBarraMto.aceAltas.PerformClick()
+                                                                 Assert.False(f.txtArticulo.Properties.ReadOnly)
                                                                  f.slueNombre.EditValue = "Cliente 19020"  ' this window's customer list is keyed by name
                                                                  f.slueNombre.ClosePopup()
                                                                  f.txtArticulo.Text = "Proyector " & sSerie
@@ -57,10 +59,10 @@ Public Class TrabajosAlquileresTests
                                                                      f.txtNumSerie.Text = s
                                                                      f.CtlBarraMto.aceValidar.PerformClick()
                                                                  Next
-                                                             End Sub)
-            Assert.Equal({"Introduzca el Número de Serie"}, p.Mensajes.ToArray())
-        Next
-        Assert.Equal(2L, CLng(p.Sql("SELECT COUNT(*) FROM SAT_Clientes WHERE numCdCliente=19020 AND strEstado='Pendiente' AND strDiagnostico='No enciende'")))
+                                                             Next
+                                                         End Sub)
+        Assert.Equal({"Introduzca el Número de Serie", "Introduzca el Número de Serie"}, p.Mensajes.ToArray())
+        Assert.Equal(2L, CLng(p.Sql("SELECT COUNT(DISTINCT strNumOrdenCli) FROM SAT_Clientes WHERE numCdCliente=19020 AND strEstado='Pendiente' AND strDiagnostico='No enciende'")))
     End Sub
 
     ' Subalquilar, from a customer's order: with no line chosen it is refused; two lines of two suppliers give two rental orders.
