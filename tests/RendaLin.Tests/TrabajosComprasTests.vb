@@ -247,4 +247,48 @@ Public Class TrabajosComprasTests
             p.Recoger()
         End Try
     End Sub
+    ' Factura de proveedor pagada por sus vencimientos: the invoice of two lines makes two dues (a payment method of two);
+    ' in the cash window's payments each due is picked and paid (by "Pagaré" without its dates first: refused), and
+    ' ends paid, with its cash movement and its journal entry (the supplier's account charged, the cash's paid), as the
+    ' invoice's entry had credited it.
+    <Fact>
+    Public Sub UnaFacturaDeProveedorSePagaPorSusVencimientos()
+        Datos(23000)
+        p.Sql("UPDATE FormasPago SET numVtos=2, numInterVtos=30 WHERE numCdFormaPago=23000")
+        p.Sql("UPDATE Proveedores SET strCtaContable='40023000' WHERE numCdProveedor=23000")
+        p.Sql("INSERT INTO Cajas (numCodigo, strNombre, strCtaContable) VALUES (23000, 'Caja 23000', '57023000')")
+        Dim f = Nuevo(Of frmFacturasProve)("btnFacturasC")
+        p.Ejecutar(Sub()
+                       Elegir(f, "Proveedor 23000")
+                       Linea(f, "R23001", 2, 10)
+                       Linea(f, "R23002", 3, 5)
+                       Barra(f, "aceValidar")
+                   End Sub)
+        p.Recoger()
+        Dim sFac = CStr(p.Sql("SELECT strNumFactura FROM FacProveedores WHERE numCdProvedor=23000"))
+        Assert.Equal(42.35, CDbl(p.Sql("SELECT SUM(numPendienteVto) FROM VtosProveedores WHERE strNumFactura=@p0 AND bolPendiente=1 HAVING COUNT(*)=2", sFac)), 2)
+        Assert.Equal(42.35, CDbl(p.Sql("SELECT SUM(EUROHABER) FROM XDiario WHERE SUBCTA='40023000' AND TABLA='FacProveedores'")), 2)
+        p.EnVentana(Of frmGestionCajas)("btnGestionCajas",
+            Sub(c)
+                Dim slue = Programa.Buscar(Of SearchLookUpEdit)(c, "slueCajas")
+                slue.ShowPopup() : slue.EditValue = 23000 : slue.ClosePopup()
+                c.acePagos.PerformClick()
+                Dim v = c.CtlVencimientosII1.GridVtosViewT
+                Dim t = c.CtlVencimientosII1.GridTesoreria.Controls.OfType(Of DataGridView)().First()
+                Dim nCol = t.Columns.Cast(Of DataGridViewColumn)().First(Function(k) k.Tag Is v.Columns("imgVto")).Index
+                For Each sForma In {"Pagaré", "Efectivo", "Efectivo"}
+                    Dim h = v.LocateByValue("strNumFactura", sFac)
+                    v.FocusedRowHandle = h
+                    GetType(DataGridView).GetMethod("OnCellMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(t, {New DataGridViewCellMouseEventArgs(nCol, h, 1, 1, New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))})
+                    GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(t, {EventArgs.Empty})
+                    c.cboFormaPago.Text = sForma
+                    Clic(c.cmdCobroPago)
+                Next
+            End Sub)
+        Assert.Equal({"Introduzca la Fecha de emisión del Documento"}, p.Mensajes.ToArray())
+        Assert.Equal(0.0, CDbl(p.Sql("SELECT SUM(numPendienteVto) + SUM(bolPendiente) FROM VtosProveedores WHERE strNumFactura=@p0", sFac)))
+        Assert.Equal(42.35, CDbl(p.Sql("SELECT SUM(numImportePagos) FROM CajaMovi WHERE strCdCaja='23000' AND bolPago=1")), 2)
+        Assert.Equal(42.35, CDbl(p.Sql("SELECT SUM(EURODEBE) FROM XDiario WHERE SUBCTA='40023000' AND TABLA='CajaMovi'")), 2)
+        Assert.Equal(42.35, CDbl(p.Sql("SELECT SUM(EUROHABER) FROM XDiario WHERE SUBCTA='57023000' AND TABLA='CajaMovi'")), 2)
+    End Sub
 End Class
