@@ -258,13 +258,16 @@ Public Class TrabajosComprasTests
         p.Sql("UPDATE Proveedores SET strCtaContable='40023000' WHERE numCdProveedor=23000")
         p.Sql("INSERT INTO Cajas (numCodigo, strNombre, strCtaContable) VALUES (23000, 'Caja 23000', '57023000')")
         Dim f = Nuevo(Of frmFacturasProve)("btnFacturasC")
-        p.Ejecutar(Sub()
-                       Elegir(f, "Proveedor 23000")
-                       Linea(f, "R23001", 2, 10)
-                       Linea(f, "R23002", 3, 5)
-                       Barra(f, "aceValidar")
-                   End Sub)
-        p.Recoger()
+        Try
+            p.Ejecutar(Sub()
+                           Elegir(f, "Proveedor 23000")
+                           Linea(f, "R23001", 2, 10)
+                           Linea(f, "R23002", 3, 5)
+                           Barra(f, "aceValidar")
+                       End Sub)
+        Finally
+            p.Recoger()
+        End Try
         Dim sFac = CStr(p.Sql("SELECT strNumFactura FROM FacProveedores WHERE numCdProvedor=23000"))
         Assert.Equal(42.35, CDbl(p.Sql("SELECT SUM(numPendienteVto) FROM VtosProveedores WHERE strNumFactura=@p0 AND bolPendiente=1 HAVING COUNT(*)=2", sFac)), 2)
         Assert.Equal(42.35, CDbl(p.Sql("SELECT SUM(EUROHABER) FROM XDiario WHERE SUBCTA='40023000' AND TABLA='FacProveedores'")), 2)
