@@ -474,4 +474,57 @@ Public Class TrabajosOperariosTests
         Assert.Contains("Gala 9865 (Finca 9800)", sGantt)
     End Sub
 
+    ' Documentos del evento: sin cliente en el evento avisa; con él, el presupuesto, el pedido, el albarán y la factura que
+    ' se crean desde el evento se guardan a nombre de su cliente, enlazados al evento y con su línea.
+    <Fact>
+    Public Sub LosDocumentosDelEventoQuedanEnlazadosAEl()
+        p.Sql("INSERT INTO TiposIva (numCodigo, numTpcIva) VALUES (24000, 21)")
+        p.Sql("INSERT INTO FormasPago (numCdFormaPago, strNombre, numVtos, num1erVto) VALUES (24000, 'CONTADO', 1, '0')")
+        p.Sql("INSERT INTO Clientes (numCdCliente, strNombre, numCdFormaPago, strRegiIva) VALUES (24000, 'Cliente 24000', 24000, 'General')")
+        p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion, numCdTipoIva, numPVP, bolCompraVenta) VALUES ('REF24000', 'Articulo 24000', 24000, 10, 1)")
+        p.Sql("INSERT INTO Almacen1 (IdArticulo, numIdAlmacen, numStock) VALUES ('REF24000', 1, 100)")
+        For Each n In {24000, 24001}
+            EventoCRM(n, "Boda " & n)
+            p.Sql("UPDATE CRM_Eventos SET nCdCliente=@p1 WHERE numID=@p0", n, If(n = 24000, 24000, 0))
+        Next
+        p.Mensajes.Clear()
+        AbrirEventoCRM(24001)
+        p.Cuando(Function(f)
+                   If f.Name <> "frmCRM_II" OrElse Pagina(f) <> 1 Then Return False
+                   Programa.Clic(f, "bbPreCli", False)
+                   Return True
+               End Function)
+        p.Pulsar("btnCRM")
+        Assert.Equal("Antes debe Seleccionar un Cliente", String.Join(" | ", p.Mensajes))
+        p.Mensajes.Clear()
+        AbrirEventoCRM(24000)
+        For Each sBoton In {"bbPreCli", "bbPedCli", "bbAlbCli", "bbFacCli"}
+            p.Cuando(Function(f)
+                       If f.Name <> "frmCRM_II" OrElse Pagina(f) <> 1 Then Return False
+                       If sBoton = "bbPreCli" Then Programa.Clic(f, sBoton, False) Else CType(f, frmCRM_II).BarManager1.Items(sBoton).PerformClick()
+                       Return True
+                   End Function)
+            ' Una vez que el botón ha pasado el evento a la ventana del documento.
+            p.Cuando(Function(f)
+                       Dim e = Programa.Buscar(Of BaseEdit)(f, "txtIdEvento")
+                       If Not f.Name.EndsWith("Clientes") OrElse e Is Nothing OrElse CStr(e.EditValue) <> "24000" Then Return False
+                       Dim r = Programa.Buscar(Of Control)(f, "txtReferencia")
+                       r.Text = "REF24000"
+                       r.GetType().GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(r, {New KeyEventArgs(Keys.Enter)})
+                       Programa.Buscar(Of BaseEdit)(f, "txtCantidad").EditValue = 2
+                       Programa.Buscar(Of BaseEdit)(f, "txtPrecio").EditValue = 10
+                       Programa.Buscar(Of SimpleButton)(f, "btnOK").PerformClick()
+                       CallByName(CallByName(f, "CtlBarraMtoGestion1", CallType.Get), "aceValidar", CallType.Get).PerformClick()
+                       f.Close()
+                       Return True
+                   End Function)
+        Next
+        p.Pulsar("btnCRM")
+        Assert.Equal("", String.Join(" | ", p.Mensajes))
+        Assert.Null(p.Sql("SELECT numCdCliente FROM PreClientes WHERE numIdEvento=24001"))
+        For Each d In {"Pre|Presupuesto", "Ped|Pedido", "Alb|Albaran", "Fac|Factura"}.Select(Function(x) x.Split("|"c))
+            Assert.Equal(1, CInt(p.Sql($"SELECT COUNT(*) FROM {d(0)}Clientes d JOIN Con{d(0)}Clientes c ON c.strNum{d(1)}=d.strNum{d(1)} WHERE d.numIdEvento=24000 AND d.numCdCliente=24000 AND c.strReferencia='REF24000' AND c.numCantidad=2")))
+        Next
+    End Sub
+
 End Class
