@@ -305,7 +305,7 @@ Partial Public Class ctlVencimientosII
                 Cabeceras += "numImporteVto,"
                 Valores += objFunciones.PuntosXComas(GridVtosViewT.GetRowCellValue(nFila, "numImporteVto"), False) & ","
                 Cabeceras += "numCodigo"
-                Valores += objFunciones.QuitarNuloN(nPrimerCodigo)
+                Valores &= objFunciones.QuitarNuloN(nPrimerCodigo)
                 ' Only the last ticked row's control value reaches the grouped instalment.
                 sbControl = objFunciones.QuitarNulo(GridVtosViewT.GetRowCellValue(nFila, "strControl"))
                 nImpRecibos += GridVtosViewT.GetRowCellValue(nFila, "numImporteVto")

@@ -260,4 +260,55 @@ Public Class TrabajosTesoreriaTests
         Assert.Equal(1, CInt(p.Sql("SELECT COUNT(*) FROM CajaMovi WHERE strCdCaja='13080' AND bolPago=1 AND numImporte=30")))
         Assert.Equal(80.0, CDbl(p.Sql("SELECT SUM(EURODEBE) FROM XDiario WHERE sDOCUMENTO LIKE 'G13080%'")), 2)
     End Sub
+
+    ' Tesorería de clientes: a tick on another customer's receipt is undone; two receipts are grouped into one;
+    ' a pending receipt is collected in the cash box it opens; a collected one is returned.
+    <Fact>
+    Public Sub LaTesoreriaAgrupaCobraYDevuelveRecibos()
+        p.Sql("INSERT INTO Cajas (numCodigo, strNombre, strCtaContable) VALUES (22001, 'Caja 22001', '57022001')")
+        For Each a In {({"A022001", 22001, 100, 100}), ({"A022002", 22001, 50, 50}), ({"A022003", 22001, 30, 30}), ({"A022004", 22001, 40, 0}), ({"A022005", 22002, 20, 20})}
+            p.Sql("INSERT INTO VtosClientes (strNumRecibo, strNumFactura, numCdCliente, strNombre, fecFechaFactura, fecFechaVto, numImporteVto, numPendienteVto, bolPendiente, bolCobrado, numCdFormaPago, numCdCtaBancaria, strConcepto) VALUES (@p0 + '/1', @p0, @p1, @p2, @p3, @p3, @p4, @p5, @p6, @p7, 1, 0, 'Fra.Nº ' + @p0)",
+                  a(0), a(1), "Cliente " & a(1), Now.Date, a(2), a(3), a(3) <> 0, a(3) = 0)
+        Next
+        p.Cuando(Function(f)
+                     If f.Name <> "frmDevolRecibo" Then Return False
+                     f.BeginInvoke(Sub() Programa.Clic(f, "btnAceptar", False))
+                     Return True
+                 End Function)
+        p.EnVentana(Of frmTesoreria)("btnTesoreriaCli",
+            Sub(f)
+                Dim c = f.CtlVencimientosII1, v = c.GridVtosViewT
+                Dim Fila = Sub(s As String)
+                               v.FocusedRowHandle = v.LocateByValue("strNumRecibo", s & "/1")
+                               v.FocusedColumn = v.Columns("imgVto")
+                           End Sub
+                c.nbPendientes.PerformClick()
+                For Each s In {"A022001", "A022005", "A022002"}
+                    v.FocusedRowHandle = v.LocateByValue("strNumRecibo", s & "/1")
+                    v.SetFocusedRowCellValue("bolSeleccionTMP", True)
+                Next
+                Assert.Equal(False, v.GetRowCellValue(v.LocateByValue("strNumRecibo", "A022005/1"), "bolSeleccionTMP"))
+                c.btnAgruVtosCliPro.PerformClick()
+                Fila("A022003")
+                Programa.DobleClic(c.GridTesoreria, False)
+                Dim g = Application.OpenForms.OfType(Of frmGestionCajas).First()
+                Dim slue = Programa.Buscar(Of SearchLookUpEdit)(g, "slueCajas")
+                slue.ShowPopup() : slue.EditValue = 22001 : slue.ClosePopup()
+                g.aceCobros.PerformClick()
+                Dim w = g.CtlVencimientosII1.GridVtosViewT, t = g.CtlVencimientosII1.GridTesoreria.Controls.OfType(Of DataGridView)().First()
+                w.FocusedRowHandle = w.LocateByValue("strNumRecibo", "A022003/1")
+                w.FocusedColumn = w.Columns("imgVto")
+                GetType(DataGridView).GetMethod("OnCellMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(t, {New DataGridViewCellMouseEventArgs(t.Columns.Cast(Of DataGridViewColumn).First(Function(k) k.Tag Is w.Columns("imgVto")).Index, w.FocusedRowHandle, 1, 1, New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))})
+                Programa.DobleClic(g.CtlVencimientosII1.GridTesoreria, False)
+                Programa.Clic(g, "cmdCobroPago", False)
+                c.nbTodos.PerformClick()
+                Fila("A022004")
+                Programa.DobleClic(c.GridTesoreria, False)
+            End Sub)
+        Assert.Equal(150.0, CDbl(p.Sql("SELECT numImporteVto FROM VtosClientes WHERE numCdCliente=22001 AND strNumRecibo LIKE 'AG/%'")), 2)
+        Assert.Equal(2, CInt(p.Sql("SELECT COUNT(*) FROM VtosClientes WHERE numCdCliente=22001 AND bolAgrupado=1 AND strNumAgrupacion LIKE 'AG/%'")))
+        Assert.Equal(1, CInt(p.Sql("SELECT COUNT(*) FROM VtosClientes WHERE strNumRecibo='A022003/1' AND bolCobrado=1 AND numPendienteVto=0")))
+        Assert.Equal(30.0, CDbl(p.Sql("SELECT SUM(numImporte) FROM CajaMovi WHERE strNumRecibo='A022003/1'")), 2)
+        Assert.Equal(40.0, CDbl(p.Sql("SELECT numPendienteVto FROM VtosClientes WHERE strNumRecibo='A022004/1' AND bolDevolucion=1")), 2)
+    End Sub
 End Class
