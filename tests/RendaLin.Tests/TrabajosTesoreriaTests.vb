@@ -311,4 +311,39 @@ Public Class TrabajosTesoreriaTests
         Assert.Equal(30.0, CDbl(p.Sql("SELECT SUM(numImporte) FROM CajaMovi WHERE strNumRecibo='A022003/1'")), 2)
         Assert.Equal(40.0, CDbl(p.Sql("SELECT numPendienteVto FROM VtosClientes WHERE strNumRecibo='A022004/1' AND bolDevolucion=1")), 2)
     End Sub
+
+    ' Nuestros bancos: an account whose check digits do not fit is refused; with the right ones it is kept with its
+    ' IBAN, and the window closes.
+    <Fact>
+    Public Sub NuestroBancoSeGuardaConSusDigitosDeControl()
+        Dim bCerrado As Boolean
+        Dim c = Function(f As Form, s As String) Programa.Buscar(Of Control)(f, s)
+        For Each paso As Action(Of Form) In {
+            Sub(f) CType(c(f, "CtlBarraMto"), Object).aceAltas.PerformClick(),
+            Sub(f)
+                For Each a In {({"txtNombre", "Banco 22050"}), ({"txtEntidad", "2100"}), ({"txtSucursal", "0418"}), ({"txtDc", "46"}), ({"txtCuenta", "0200051332"})}
+                    CType(c(f, a(0)), BaseEdit).EditValue = a(1)
+                Next
+                CType(c(f, "CtlBarraMto"), Object).aceValidar.PerformClick()
+            End Sub,
+            Sub(f)
+                CType(c(f, "txtDc"), BaseEdit).EditValue = "45"
+                CType(c(f, "CtlBarraMto"), Object).aceValidar.PerformClick()
+            End Sub,
+            Sub(f)
+                f.Close()
+                bCerrado = f.IsDisposed OrElse Not f.Visible
+            End Sub}
+            p.Cuando(Function(f)
+                         If f.GetType().Name <> "frmBancos" Then Return False
+                         f.BeginInvoke(Sub() paso(f))
+                         Return True
+                     End Function)
+        Next
+        p.Mensajes.Clear()
+        p.Pulsar("btnNuestrosBancos")
+        Assert.Equal({"La cuenta es incorrecta, revísela"}, p.Mensajes.ToArray())
+        Assert.Equal("ES9121000418450200051332", Replace(CStr(p.Sql("SELECT strIBAN FROM BancosRemesas WHERE strNomBan='Banco 22050' AND numCPRTA=0")), " ", ""))
+        Assert.True(bCerrado)
+    End Sub
 End Class
