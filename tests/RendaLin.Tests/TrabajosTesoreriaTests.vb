@@ -346,4 +346,32 @@ Public Class TrabajosTesoreriaTests
         Assert.Equal("ES9121000418450200051332", Replace(CStr(p.Sql("SELECT strIBAN FROM BancosRemesas WHERE strNomBan='Banco 22050' AND numCPRTA=0")), " ", ""))
         Assert.True(bCerrado)
     End Sub
+
+    ' Reclamaciones de impagados: without a bank account nothing is sent; the marked overdue receipts are claimed by
+    ' mail, one message per customer with each of its receipts.
+    <Fact>
+    Public Sub LosImpagadosSeReclamanPorCorreo()
+        p.Sql("INSERT INTO BancosRemesas (strNomBan, strIBAN, numCPRTA) VALUES ('Banco 22100', 'ES00 2210 0000', 0)")
+        For Each a In {({"A022101", 22101, 100}), ({"A022102", 22101, 50}), ({"A022103", 22102, 30})}
+            If a(0) <> "A022102" Then p.Sql("INSERT INTO Clientes (numCdCliente, strNombre, strEmail) VALUES (@p0, @p1, @p2)", a(1), "Cliente " & a(1), "c" & a(1) & "@ejemplo.local")
+            p.Sql("INSERT INTO VtosClientes (strNumRecibo, strNumFactura, numCdCliente, strNombre, fecFechaVto, numImporteVto, numPendienteVto, bolPendiente) VALUES (@p0 + '/1', @p0, @p1, @p2, @p3, @p4, @p4, 1)",
+                  a(0), a(1), "Cliente " & a(1), New Date(2025, 3, 1), a(2))
+        Next
+        Dim aCorreos = Correos(Sub() p.EnVentana(Of frmReclamacionesImpagados)("btnImpagados",
+            Sub(f)
+                For Each r As DataRow In Programa.Tabla(f, "GridTesoreria").Select("numCdCliente IN (22101, 22102)")
+                    r("bolSelected") = True
+                Next
+                f.nbEnviaEmailAgru.PerformClick()
+                Assert.Contains("Seleccione una cuenta de Banco", p.Mensajes)
+                f.slueBancoCobro.ShowPopup() : f.slueBancoCobro.EditValue = "Banco 22100" : f.slueBancoCobro.ClosePopup()
+                f.nbEnviaEmailAgru.PerformClick()
+            End Sub))
+        ' The bodies come base64-encoded.
+        Dim Cuerpo = Function(sDe As String) aCorreos.Where(Function(c) c.Contains(sDe)).Select(Function(c) Text.Encoding.UTF8.GetString(Convert.FromBase64String(Text.RegularExpressions.Regex.Replace(c.Substring(c.IndexOf("base64") + 6), "\s", "")))).ToArray()
+        Dim a1 = Cuerpo("c22101@ejemplo.local"), a2 = Cuerpo("c22102@ejemplo.local")
+        Assert.Single(a1) : Assert.Single(a2)
+        Assert.True(a1(0).Contains("A022101") AndAlso a1(0).Contains("A022102") AndAlso Not a1(0).Contains("A022103") AndAlso a1(0).Contains("Banco 22100"))
+        Assert.Contains("A022103", a2(0))
+    End Sub
 End Class
