@@ -374,4 +374,33 @@ Public Class TrabajosTesoreriaTests
         Assert.True(a1(0).Contains("A022101") AndAlso a1(0).Contains("A022102") AndAlso Not a1(0).Contains("A022103") AndAlso a1(0).Contains("Banco 22100"))
         Assert.Contains("A022103", a2(0))
     End Sub
+
+    ' Remesas de clientes y de pagarés: without a bank nothing is remitted; each window remits the marked receipts of
+    ' its kind (pagarés only in the second, kept also by customer), which leave the pending ones.
+    <Fact>
+    Public Sub LasRemesasRecogenLosRecibosMarcados()
+        Dim nBanco = 22200
+        p.Sql("INSERT INTO BancosRemesas (numID, strNomBan, strIBAN, numCPRTA) VALUES (@p0, 'Banco 22200', 'ES00 2220 0000', 0)", nBanco)
+        p.Sql("INSERT INTO FormasPago (numCdFormaPago, strNombre) VALUES (22200, 'RECIBO 22200'), (22201, 'PAGARE 22201')")
+        For Each a In {({"A022201", 22200, 100}), ({"A022202", 22200, 60}), ({"A022203", 22201, 40})}
+            p.Sql("INSERT INTO VtosClientes (strNumRecibo, strNumFactura, numCdCliente, strNombre, fecFechaVto, numImporteVto, numPendienteVto, bolPendiente, numCdFormaPago) VALUES (@p0 + '/1', @p0, 22200, 'Cliente 22200', @p1, @p2, @p2, 1, @p3)",
+                  a(0), New Date(2025, 4, 1), a(2), a(1))
+        Next
+        Dim Remesar = Sub(f As frmRemesasCli, aRecibos As String())
+                          f.btnPendientes.PerformClick()
+                          For Each r As DataRow In CType(f.GridRecibos.DataSource, DataTable).Rows
+                              r("bolSelected") = aRecibos.Contains(CStr(r("strNumRecibo")))
+                          Next
+                          f.btnCrearRemesa.PerformClick()
+                          f.slueBanco.ShowPopup() : f.slueBanco.EditValue = nBanco : f.slueBanco.ClosePopup()
+                          f.btnCrearRemesa.PerformClick()
+                      End Sub
+        p.EnVentana(Of frmRemesasCli)("btnRemesasClientes", Sub(f) Remesar(f, {"A022201/1", "A022202/1", "A022203/1"}))
+        Assert.Contains("Seleccione el Banco de la Remesa", p.Mensajes)
+        p.EnVentana(Of frmRemPagare)("btnRemesaPagare", Sub(f) Remesar(f, {"A022203/1"}))
+        Assert.Equal(160.0, CDbl(p.Sql("SELECT SUM(numImporteVto) FROM RemesasCli WHERE numCdCliente=22200 AND strNumRemesa LIKE 'R%' AND numCdCtaBancaria=@p0", nBanco)), 2)
+        Assert.Equal(40.0, CDbl(p.Sql("SELECT SUM(numImporteVto) FROM RemesasCli WHERE numCdCliente=22200 AND strNumRemesa LIKE 'P%'")), 2)
+        Assert.Equal(1, CInt(p.Sql("SELECT COUNT(*) FROM RemCliPagare WHERE numCdCliente=22200")))
+        Assert.Equal(3, CInt(p.Sql("SELECT COUNT(*) FROM VtosClientes WHERE numCdCliente=22200 AND bolRemesado=1 AND numPendienteVto=0")))
+    End Sub
 End Class
