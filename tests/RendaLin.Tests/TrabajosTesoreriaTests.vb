@@ -278,31 +278,29 @@ Public Class TrabajosTesoreriaTests
         p.EnVentana(Of frmTesoreria)("btnTesoreriaCli",
             Sub(f)
                 Dim c = f.CtlVencimientosII1, v = c.GridVtosViewT
-                Dim Fila = Sub(s As String)
-                               v.FocusedRowHandle = v.LocateByValue("strNumRecibo", s & "/1")
-                               v.FocusedColumn = v.Columns("imgVto")
+                Dim Fila = Sub(w As DevExpress.XtraGrid.Views.Grid.GridView, s As String)
+                               w.FocusedRowHandle = w.LocateByValue("strNumRecibo", s & "/1")
+                               w.FocusedColumn = w.Columns("imgVto")
                            End Sub
                 c.nbPendientes.PerformClick()
                 For Each s In {"A022001", "A022005", "A022002"}
-                    v.FocusedRowHandle = v.LocateByValue("strNumRecibo", s & "/1")
-                    v.SetFocusedRowCellValue("bolSeleccionTMP", True)
+                    Fila(v, s) : v.SetFocusedRowCellValue("bolSeleccionTMP", True)
                 Next
                 Assert.Equal(False, v.GetRowCellValue(v.LocateByValue("strNumRecibo", "A022005/1"), "bolSeleccionTMP"))
                 c.btnAgruVtosCliPro.PerformClick()
-                Fila("A022003")
+                ' The receipt's icon opens the cash box, where it is chosen (clicked, then double-clicked) and collected.
+                Fila(v, "A022003")
                 Programa.DobleClic(c.GridTesoreria, False)
-                Dim g = Application.OpenForms.OfType(Of frmGestionCajas).First()
-                Dim slue = Programa.Buscar(Of SearchLookUpEdit)(g, "slueCajas")
-                slue.ShowPopup() : slue.EditValue = 22001 : slue.ClosePopup()
+                Dim g = Application.OpenForms.OfType(Of frmGestionCajas).First(), gv = g.CtlVencimientosII1.GridVtosViewT
+                g.slueCajas.ShowPopup() : g.slueCajas.EditValue = 22001 : g.slueCajas.ClosePopup()
                 g.aceCobros.PerformClick()
-                Dim w = g.CtlVencimientosII1.GridVtosViewT, t = g.CtlVencimientosII1.GridTesoreria.Controls.OfType(Of DataGridView)().First()
-                w.FocusedRowHandle = w.LocateByValue("strNumRecibo", "A022003/1")
-                w.FocusedColumn = w.Columns("imgVto")
-                GetType(DataGridView).GetMethod("OnCellMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(t, {New DataGridViewCellMouseEventArgs(t.Columns.Cast(Of DataGridViewColumn).First(Function(k) k.Tag Is w.Columns("imgVto")).Index, w.FocusedRowHandle, 1, 1, New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))})
+                Fila(gv, "A022003")
+                Dim t = g.CtlVencimientosII1.GridTesoreria.Controls.OfType(Of DataGridView)().First(), k = t.Columns.Cast(Of DataGridViewColumn).First(Function(x) x.Tag Is gv.FocusedColumn)
+                GetType(DataGridView).GetMethod("OnCellMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(t, {New DataGridViewCellMouseEventArgs(k.Index, gv.FocusedRowHandle, 1, 1, New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))})
                 Programa.DobleClic(g.CtlVencimientosII1.GridTesoreria, False)
                 Programa.Clic(g, "cmdCobroPago", False)
                 c.nbTodos.PerformClick()
-                Fila("A022004")
+                Fila(v, "A022004")
                 Programa.DobleClic(c.GridTesoreria, False)
             End Sub)
         Assert.Equal(150.0, CDbl(p.Sql("SELECT numImporteVto FROM VtosClientes WHERE numCdCliente=22001 AND strNumRecibo LIKE 'AG/%'")), 2)
