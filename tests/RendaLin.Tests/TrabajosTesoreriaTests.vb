@@ -260,4 +260,145 @@ Public Class TrabajosTesoreriaTests
         Assert.Equal(1, CInt(p.Sql("SELECT COUNT(*) FROM CajaMovi WHERE strCdCaja='13080' AND bolPago=1 AND numImporte=30")))
         Assert.Equal(80.0, CDbl(p.Sql("SELECT SUM(EURODEBE) FROM XDiario WHERE sDOCUMENTO LIKE 'G13080%'")), 2)
     End Sub
+
+    ' Tesorería de clientes: a tick on another customer's receipt is undone; two receipts are grouped into one;
+    ' a pending receipt is collected in the cash box it opens; a collected one is returned.
+    <Fact>
+    Public Sub LaTesoreriaAgrupaCobraYDevuelveRecibos()
+        p.Sql("INSERT INTO Cajas (numCodigo, strNombre, strCtaContable) VALUES (22001, 'Caja 22001', '57022001')")
+        For Each a In {({"A022001", 22001, 100, 100}), ({"A022002", 22001, 50, 50}), ({"A022003", 22001, 30, 30}), ({"A022004", 22001, 40, 0}), ({"A022005", 22002, 20, 20})}
+            p.Sql("INSERT INTO VtosClientes (strNumRecibo, strNumFactura, numCdCliente, strNombre, fecFechaFactura, fecFechaVto, numImporteVto, numPendienteVto, bolPendiente, bolCobrado, numCdFormaPago, numCdCtaBancaria, strConcepto) VALUES (@p0 + '/1', @p0, @p1, @p2, @p3, @p3, @p4, @p5, @p6, @p7, 1, 0, 'Fra.Nº ' + @p0)",
+                  a(0), a(1), "Cliente " & a(1), Now.Date, a(2), a(3), a(3) <> 0, a(3) = 0)
+        Next
+        p.Cuando(Function(f)
+                     If f.Name <> "frmDevolRecibo" Then Return False
+                     f.BeginInvoke(Sub() Programa.Clic(f, "btnAceptar", False))
+                     Return True
+                 End Function)
+        p.EnVentana(Of frmTesoreria)("btnTesoreriaCli",
+            Sub(f)
+                Dim c = f.CtlVencimientosII1, v = c.GridVtosViewT
+                Dim Fila = Sub(w As DevExpress.XtraGrid.Views.Grid.GridView, s As String)
+                               w.FocusedRowHandle = w.LocateByValue("strNumRecibo", s & "/1")
+                               w.FocusedColumn = w.Columns("imgVto")
+                           End Sub
+                c.nbPendientes.PerformClick()
+                For Each s In {"A022001", "A022005", "A022002"}
+                    Fila(v, s) : v.SetFocusedRowCellValue("bolSeleccionTMP", True)
+                Next
+                Assert.Equal(False, v.GetRowCellValue(v.LocateByValue("strNumRecibo", "A022005/1"), "bolSeleccionTMP"))
+                c.btnAgruVtosCliPro.PerformClick()
+                ' The receipt's icon opens the cash box, where it is chosen (clicked, then double-clicked) and collected.
+                Fila(v, "A022003")
+                Programa.DobleClic(c.GridTesoreria, False)
+                Dim g = Application.OpenForms.OfType(Of frmGestionCajas).First(), gv = g.CtlVencimientosII1.GridVtosViewT
+                g.slueCajas.ShowPopup() : g.slueCajas.EditValue = 22001 : g.slueCajas.ClosePopup()
+                g.aceCobros.PerformClick()
+                Fila(gv, "A022003")
+                Dim t = g.CtlVencimientosII1.GridTesoreria.Controls.OfType(Of DataGridView)().First(), k = t.Columns.Cast(Of DataGridViewColumn).First(Function(x) x.Tag Is gv.FocusedColumn)
+                GetType(DataGridView).GetMethod("OnCellMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(t, {New DataGridViewCellMouseEventArgs(k.Index, gv.FocusedRowHandle, 1, 1, New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))})
+                Programa.DobleClic(g.CtlVencimientosII1.GridTesoreria, False)
+                Programa.Clic(g, "cmdCobroPago", False)
+                c.nbTodos.PerformClick()
+                Fila(v, "A022004")
+                Programa.DobleClic(c.GridTesoreria, False)
+            End Sub)
+        Assert.Equal(150.0, CDbl(p.Sql("SELECT numImporteVto FROM VtosClientes WHERE numCdCliente=22001 AND strNumRecibo LIKE 'AG/%'")), 2)
+        Assert.Equal(2, CInt(p.Sql("SELECT COUNT(*) FROM VtosClientes WHERE numCdCliente=22001 AND bolAgrupado=1 AND strNumAgrupacion LIKE 'AG/%'")))
+        Assert.Equal(1, CInt(p.Sql("SELECT COUNT(*) FROM VtosClientes WHERE strNumRecibo='A022003/1' AND bolCobrado=1 AND numPendienteVto=0")))
+        Assert.Equal(30.0, CDbl(p.Sql("SELECT SUM(numImporte) FROM CajaMovi WHERE strNumRecibo='A022003/1'")), 2)
+        Assert.Equal(40.0, CDbl(p.Sql("SELECT numPendienteVto FROM VtosClientes WHERE strNumRecibo='A022004/1' AND bolDevolucion=1")), 2)
+    End Sub
+
+    ' Nuestros bancos: an account whose check digits do not fit is refused; with the right ones it is kept with its
+    ' IBAN, and the window closes.
+    <Fact>
+    Public Sub NuestroBancoSeGuardaConSusDigitosDeControl()
+        Dim bCerrado As Boolean
+        Dim c = Function(f As Form, s As String) Programa.Buscar(Of Control)(f, s)
+        For Each paso As Action(Of Form) In {
+            Sub(f) CType(c(f, "CtlBarraMto"), Object).aceAltas.PerformClick(),
+            Sub(f)
+                For Each a In {({"txtNombre", "Banco 22050"}), ({"txtEntidad", "2100"}), ({"txtSucursal", "0418"}), ({"txtDc", "46"}), ({"txtCuenta", "0200051332"})}
+                    CType(c(f, a(0)), BaseEdit).EditValue = a(1)
+                Next
+                CType(c(f, "CtlBarraMto"), Object).aceValidar.PerformClick()
+            End Sub,
+            Sub(f)
+                CType(c(f, "txtDc"), BaseEdit).EditValue = "45"
+                CType(c(f, "CtlBarraMto"), Object).aceValidar.PerformClick()
+            End Sub,
+            Sub(f)
+                f.Close()
+                bCerrado = f.IsDisposed OrElse Not f.Visible
+            End Sub}
+            p.Cuando(Function(f)
+                         If f.GetType().Name <> "frmBancos" Then Return False
+                         f.BeginInvoke(Sub() paso(f))
+                         Return True
+                     End Function)
+        Next
+        p.Mensajes.Clear()
+        p.Pulsar("btnNuestrosBancos")
+        Assert.Equal({"La cuenta es incorrecta, revísela"}, p.Mensajes.ToArray())
+        Assert.Equal("ES9121000418450200051332", Replace(CStr(p.Sql("SELECT strIBAN FROM BancosRemesas WHERE strNomBan='Banco 22050' AND numCPRTA=0")), " ", ""))
+        Assert.True(bCerrado)
+    End Sub
+
+    ' Reclamaciones de impagados: without a bank account nothing is sent; the marked overdue receipts are claimed by
+    ' mail, one message per customer with each of its receipts.
+    <Fact>
+    Public Sub LosImpagadosSeReclamanPorCorreo()
+        p.Sql("INSERT INTO BancosRemesas (strNomBan, strIBAN, numCPRTA) VALUES ('Banco 22100', 'ES00 2210 0000', 0)")
+        For Each a In {({"A022101", 22101, 100}), ({"A022102", 22101, 50}), ({"A022103", 22102, 30})}
+            If a(0) <> "A022102" Then p.Sql("INSERT INTO Clientes (numCdCliente, strNombre, strEmail) VALUES (@p0, @p1, @p2)", a(1), "Cliente " & a(1), "c" & a(1) & "@ejemplo.local")
+            p.Sql("INSERT INTO VtosClientes (strNumRecibo, strNumFactura, numCdCliente, strNombre, fecFechaVto, numImporteVto, numPendienteVto, bolPendiente) VALUES (@p0 + '/1', @p0, @p1, @p2, @p3, @p4, @p4, 1)",
+                  a(0), a(1), "Cliente " & a(1), New Date(2025, 3, 1), a(2))
+        Next
+        Dim aCorreos = Correos(Sub() p.EnVentana(Of frmReclamacionesImpagados)("btnImpagados",
+            Sub(f)
+                For Each r As DataRow In Programa.Tabla(f, "GridTesoreria").Select("numCdCliente IN (22101, 22102)")
+                    r("bolSelected") = True
+                Next
+                f.nbEnviaEmailAgru.PerformClick()
+                Assert.Contains("Seleccione una cuenta de Banco", p.Mensajes)
+                f.slueBancoCobro.ShowPopup() : f.slueBancoCobro.EditValue = "Banco 22100" : f.slueBancoCobro.ClosePopup()
+                f.nbEnviaEmailAgru.PerformClick()
+            End Sub))
+        ' The bodies come base64-encoded.
+        Dim Cuerpo = Function(sDe As String) aCorreos.Where(Function(c) c.Contains(sDe)).Select(Function(c) Text.Encoding.UTF8.GetString(Convert.FromBase64String(Text.RegularExpressions.Regex.Replace(c.Substring(c.IndexOf("base64") + 6), "\s", "")))).ToArray()
+        Dim a1 = Cuerpo("c22101@ejemplo.local"), a2 = Cuerpo("c22102@ejemplo.local")
+        Assert.Single(a1) : Assert.Single(a2)
+        Assert.True(a1(0).Contains("A022101") AndAlso a1(0).Contains("A022102") AndAlso Not a1(0).Contains("A022103") AndAlso a1(0).Contains("Banco 22100"))
+        Assert.Contains("A022103", a2(0))
+    End Sub
+
+    ' Remesas de clientes y de pagarés: without a bank nothing is remitted; each window remits the marked receipts of
+    ' its kind (pagarés only in the second, kept also by customer), which leave the pending ones.
+    <Fact>
+    Public Sub LasRemesasRecogenLosRecibosMarcados()
+        Dim nBanco = 22200
+        p.Sql("INSERT INTO BancosRemesas (numID, strNomBan, strIBAN, numCPRTA) VALUES (@p0, 'Banco 22200', 'ES00 2220 0000', 0)", nBanco)
+        p.Sql("INSERT INTO FormasPago (numCdFormaPago, strNombre) VALUES (22200, 'RECIBO 22200'), (22201, 'PAGARE 22201')")
+        For Each a In {({"A022201", 22200, 100}), ({"A022202", 22200, 60}), ({"A022203", 22201, 40})}
+            p.Sql("INSERT INTO VtosClientes (strNumRecibo, strNumFactura, numCdCliente, strNombre, fecFechaVto, numImporteVto, numPendienteVto, bolPendiente, numCdFormaPago) VALUES (@p0 + '/1', @p0, 22200, 'Cliente 22200', @p1, @p2, @p2, 1, @p3)",
+                  a(0), New Date(2025, 4, 1), a(2), a(1))
+        Next
+        Dim Remesar = Sub(f As frmRemesasCli, aRecibos As String())
+                          f.btnPendientes.PerformClick()
+                          For Each r As DataRow In CType(f.GridRecibos.DataSource, DataTable).Rows
+                              r("bolSelected") = aRecibos.Contains(CStr(r("strNumRecibo")))
+                          Next
+                          f.btnCrearRemesa.PerformClick()
+                          f.slueBanco.ShowPopup() : f.slueBanco.EditValue = nBanco : f.slueBanco.ClosePopup()
+                          f.btnCrearRemesa.PerformClick()
+                      End Sub
+        p.EnVentana(Of frmRemesasCli)("btnRemesasClientes", Sub(f) Remesar(f, {"A022201/1", "A022202/1", "A022203/1"}))
+        Assert.Contains("Seleccione el Banco de la Remesa", p.Mensajes)
+        p.EnVentana(Of frmRemPagare)("btnRemesaPagare", Sub(f) Remesar(f, {"A022203/1"}))
+        Assert.Equal(160.0, CDbl(p.Sql("SELECT SUM(numImporteVto) FROM RemesasCli WHERE numCdCliente=22200 AND strNumRemesa LIKE 'R%' AND numCdCtaBancaria=@p0", nBanco)), 2)
+        Assert.Equal(40.0, CDbl(p.Sql("SELECT SUM(numImporteVto) FROM RemesasCli WHERE numCdCliente=22200 AND strNumRemesa LIKE 'P%'")), 2)
+        Assert.Equal(1, CInt(p.Sql("SELECT COUNT(*) FROM RemCliPagare WHERE numCdCliente=22200")))
+        Assert.Equal(3, CInt(p.Sql("SELECT COUNT(*) FROM VtosClientes WHERE numCdCliente=22200 AND bolRemesado=1 AND numPendienteVto=0")))
+    End Sub
 End Class
