@@ -124,7 +124,8 @@ Public Class Programa
     Private Sub Revisar(sender As Object, e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Not f.Visible Then Continue For
-            If f.GetType().Name.Contains("MessageBox") Then Exit Sub
+            ' A box already answered may stay shown a while (one opened inside a paint, as Mono's print preview does).
+            If f.GetType().Name.Contains("MessageBox") AndAlso f.DialogResult = DialogResult.None Then Exit Sub
             SyncLock pasos
                 Try
                     If pasos.Count > 0 AndAlso pasos.Peek()(f) Then pasos.Dequeue() : Exit Sub
