@@ -33,6 +33,8 @@ Public Class Programa
         If Not File.Exists(sJunto) Then File.Copy(sExe, sJunto)
         ' The file that the update check's download leaves, with the exe's own version.
         Directory.CreateDirectory("C:/Temp")
+        ' The user's desktop, where Mono's file dialog may start (a box that it is missing would stop the dialog).
+        Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory))
         File.WriteAllText("C:/Temp/VersionGPSII.ini", New Scripting.FileSystemObject().GetFileVersion(sJunto) & vbCrLf)
         Dim listo As New ManualResetEventSlim
         hilo = New Thread(Sub()

@@ -173,7 +173,7 @@ Public Class TrabajosTesoreriaTests
         For Each n In {13060, 13061}
             p.Sql("INSERT INTO Cajas (numCodigo, strNombre) VALUES (@p0, 'Caja')", n)
             p.Sql("INSERT INTO VtosClientes (strNumRecibo, strNumFactura, numCdCliente, numImporteVto) VALUES (@p0, @p1, 13060, @p2)", "R" & n, "A0" & n, (n - 13059) * 121)
-            p.Sql("INSERT INTO CajaMovi (numID, numIdCaja, strCdCaja, fecFechaCaja, fecFechaDoc, strNumRecibo, numImporte, bolCobro, strFormaPago) VALUES (@p0, 1, '13060', @p1, @p1, @p2, @p3, 1, 'Efectivo')",
+            p.Sql("INSERT INTO CajaMovi (numID, numIdCaja, strCdCaja, numCodigo, strCuentaConta, fecFechaCaja, fecFechaDoc, strNumRecibo, numImporte, bolCobro, strFormaPago) VALUES (@p0, 1, '13060', 13060, '4300013060', @p1, @p1, @p2, @p3, 1, 'Efectivo')",
                   n, New Date(2013, 9, 3), "R" & n, (n - 13059) * 121)
         Next
         p.EnVentana(Of frmIvaCaja)("btnIvaCaja",

@@ -565,7 +565,7 @@ Namespace DevExpress.XtraEditors
         ' La fila elegida pasa a ser la enfocada de la lista (la vista del desplegable la lee al cerrarse)
         Private Sub AlCerrarLista()
             If Not bAbierto Then Return
-            If Combo.SelectedIndex >= 0 AndAlso Combo.SelectedIndex < Properties.Lista.Count Then Properties.Lista.Position = Combo.SelectedIndex
+            If Combo.SelectedIndex >= 0 AndAlso Combo.SelectedIndex < Properties.Lista.Count Then Properties.Lista.Position = Combo.SelectedIndex : Foco(False)
             AlCerrarse(If(Combo.SelectedIndex >= 0, ValorDeFila(Combo.SelectedIndex), oValor), Combo.SelectedIndex >= 0)
         End Sub
         Protected ReadOnly Property Combo As ComboBox
@@ -597,6 +597,11 @@ Namespace DevExpress.XtraEditors
             If Combo.DataSource IsNot Nothing AndAlso i < Combo.Items.Count Then Combo.SelectedIndex = i
             ' Un valor que no está en la lista (los diseños ponen " " por "nada elegido") muestra NullText
             If i < 0 Then Combo.Text = Properties.NullText
+            Foco(i < 0)
+        End Sub
+        ' La vista del desplegable enfoca la fila del valor, y ninguna si el valor no está en la lista
+        Private Sub Foco(ByVal bSinFoco As Boolean)
+            If TypeOf Properties Is RepositoryItemGridLookUpEditBase Then CType(Properties, RepositoryItemGridLookUpEditBase).PopupView.SinFoco = bSinFoco
         End Sub
         Protected Overrides Sub OnTextoEditor()
             OnTextChanged(EventArgs.Empty)

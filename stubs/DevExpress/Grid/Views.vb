@@ -304,12 +304,14 @@ Namespace DevExpress.XtraGrid.Views.Base
             Next
             Return XtraGrid.GridControl.InvalidRowHandle
         End Function
+        ' The list of a lookup whose value is not in it has no focused row (until one is focused).
+        Friend Property SinFoco As Boolean
         Public Property FocusedRowHandle As Integer
             Get
-                Return If(bs.Count = 0, XtraGrid.GridControl.InvalidRowHandle, bs.Position)
+                Return If(bs.Count = 0 OrElse SinFoco, XtraGrid.GridControl.InvalidRowHandle, bs.Position)
             End Get
             Set(value As Integer)
-                If IsValidRowHandle(value) Then bs.Position = value
+                If IsValidRowHandle(value) Then SinFoco = False : bs.Position = value
             End Set
         End Property
         Public Property FocusedColumn As GridColumn

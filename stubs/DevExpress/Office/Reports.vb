@@ -85,7 +85,8 @@ Namespace DevExpress.XtraReports.UI
         End Sub
         Public Sub ShowPreviewDialog()
             rpt.CreateDocument()
-            Using dlg As New PrintPreviewDialog With {.Document = rpt.CrearPrintDocument(), .Text = rpt.Name}
+            ' Mono's preview draws only through an installed printer; with none, the window opens without its pages.
+            Using dlg As New PrintPreviewDialog With {.Document = If(PrinterSettings.InstalledPrinters.Count > 0, rpt.CrearPrintDocument(), Nothing), .Text = rpt.Name}
                 dlg.ShowDialog()
             End Using
         End Sub
