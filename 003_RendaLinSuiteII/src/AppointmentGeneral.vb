@@ -20,7 +20,7 @@ Public Class AppointmentGeneral
         Dim nOper As Long = CLng(objFunciones.QuitarNuloN(slueOperarios.EditValue))
         Dim nAsistencia As Long = CLng(objFunciones.QuitarNuloN(slueAsistencias.EditValue))
         Dim aValores() As Object = {dIni, dFin, If(nOper = 0, nCdOperario, nOper), txtTitulo.Text, txtDescripcion.Text, chkTodoElDia.Checked,
-                                    If(nAsistencia = 0, Nothing, CObj(nAsistencia)), CLng(objFunciones.QuitarNuloN(txtId.EditValue))}
+                                    nAsistencia, CLng(objFunciones.QuitarNuloN(txtId.EditValue))}
         If CLng(aValores(7)) > 0 Then
             EjecutarPar("UPDATE CalendarioGeneral SET fFechaIni=@p0, fFechaFin=@p1, numCdOperario=@p2, strTitulo=@p3, strDescripcion=@p4, bTodoDiaCalendario=@p5, numCdAsistencia=@p6 WHERE numId=@p7", aValores)
         Else
