@@ -68,7 +68,7 @@ Public Class TrabajosVentasTests
         Dim slue = Programa.Buscar(Of SearchLookUpEdit)(f, sLookup)
         slue.ShowPopup()
         slue.EditValue = valor
-        ' The popup view's focused row, while a pick does not move it (being mended in the stand-in).
+        ' The chosen row focused in the popup view, as the user's click in the list focuses it.
         Dim v = CType(slue.Properties.PopupView, GridView)
         v.FocusedRowHandle = v.LocateByValue(sCampo, valor)
         GetType(ComboBox).GetMethod("OnDropDownClosed", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(slue.Controls.OfType(Of ComboBox)().First(), {EventArgs.Empty})
@@ -133,8 +133,6 @@ Public Class TrabajosVentasTests
             Function(f)
                 If f.GetType() IsNot GetType(frmCrearDocDeDocNew) Then Return False
                 Dim dt = CType(CType(f, frmCrearDocDeDocNew).CtlDocumentosII1.GridControl.DataSource, DataTable)
-                ' The tick's column, while the grid's tick selection does not give it (being mended in the stand-in).
-                If Not dt.Columns.Contains("bolSelected") Then dt.Columns.Add("bolSelected", GetType(Boolean))
                 dt.Select("strNumAlbaran='AL11010'")(0)("bolSelected") = True
                 Programa.Clic(f, "btnCrearDoc")
                 Return True
@@ -189,8 +187,6 @@ Public Class TrabajosVentasTests
                                        Elegir(f, "slueACliente", "numCdCliente", 11021)
                                        Programa.Clic(f, "btnFiltrar", False)
                                        Dim dt = Programa.Tabla(f, "grdFacturas")
-                                       ' The tick's column, while the grid's tick selection does not give it (being mended in the stand-in).
-                                       If Not dt.Columns.Contains("bolSelected") Then dt.Columns.Add("bolSelected", GetType(Boolean))
                                        For Each r In dt.Select("strNumFactura IN ('F11020', 'F11021')")
                                            r("bolSelected") = True
                                        Next
