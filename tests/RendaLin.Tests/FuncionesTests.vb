@@ -166,8 +166,6 @@ Public Class TrabajosFuncionesTests
         Assert.Equal(0, nAbiertas)
         Assert.Contains("No tiene Permiso para Utilizar esta Opción", p.Mensajes)
         p.Sql("UPDATE ConfiguracionUsuarios SET bAccesoEstraFinan=1 WHERE numIdUsuario=1")
-        ' The empty workbook shipped beside the exe, beside the host that runs it here.
-        IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "nuevo.xlsx"), IO.Path.Combine(Application.StartupPath, "nuevo.xlsx"), True)
         Try
             p.EnVentana(Of frmEstratComerFinanciera)("btnCierreGastosMes", Sub(f)
                                                                                ' The window loads when it gets the focus.

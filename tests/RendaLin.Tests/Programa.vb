@@ -31,6 +31,8 @@ Public Class Programa
         ' The program looks for its exe beside the host that runs it.
         Dim sJunto As String = Path.Combine(Application.StartupPath, "RendaLin.Suite.II.exe")
         If Not File.Exists(sJunto) Then File.Copy(sExe, sJunto)
+        ' The empty workbook shipped beside the exe (the expense close starts each year's book from it).
+        File.Copy(Path.Combine(sDir, "nuevo.xlsx"), Path.Combine(Application.StartupPath, "nuevo.xlsx"), True)
         ' The file that the update check's download leaves, with the exe's own version.
         Directory.CreateDirectory("C:/Temp")
         ' The user's desktop, where Mono's file dialog may start (a box that it is missing would stop the dialog).
