@@ -37,6 +37,8 @@ Public Class CustomAppointmentForm
         objSlueGrid.CargarEventos(slueEventoView, slueEvento)
         objSlueGrid.CargarUsuarios(slueUsuarioView, slueUsuario, "", False)
         objSlueGrid.CargarEspaciosCustom(slueEspacioView, slueEspacio)
+        ' Un evento nuevo es del usuario que lo crea (el CRM abre la ficha con CargarSlues y sus campos).
+        If nIdEvento = 0 Then slueUsuario.EditValue = objFunciones.UsuarioNum
         bSlues = True
     End Sub
 

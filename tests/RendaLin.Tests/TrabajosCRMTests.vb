@@ -1,5 +1,6 @@
 ' CRM: an event made in the CRM calendar, another user's event reaching the open CRM window, a task sent
-' to a user, and the change of connection.
+' to a user, and the change of connection; new events from the stage bar, an event's invoices mailed and its
+' transport's vehicle (codes 26000-26049).
 <Collection("Programa")>
 Public Class TrabajosCRMTests
     Private ReadOnly p As Programa
@@ -107,4 +108,46 @@ Public Class TrabajosCRMTests
         p.Ejecutar(Sub() sTitulo = p.Principal.bbiCambioConexion.Caption)
         Assert.Contains("Usuario: Administrador", sTitulo)
     End Sub
+    ' Two new events, one from each of two stage tiles (the first saved once without a name): each is the user's,
+    ' listed in the CRM window's stage list (which shows the user's events), and Comisiones → Actualizar gives
+    ' each its commission row with that user.
+    <Fact>
+    Public Sub DosEventosNuevosDeLaBarraSonDelUsuarioYSeComisionan()
+        For Each n In {26001, 26002}
+            p.Sql("INSERT INTO CRM (ID, IdEtapa, sNombreEtapa, nPosicion, nColor1, nColorTexto, bNoMostrarTexto) VALUES (@p0, @p0, @p1, 98, -16776961, -1, 0)", n, "Etapa " & n)
+        Next
+        Dim f As RendaLin.Suite.II.frmCRM_II = Nothing
+        p.Mensajes.Clear()
+        Try
+            p.Ejecutar(Sub()
+                           p.Principal.RibbonControl1.Items("btnCRM").PerformClick()
+                           f = Application.OpenForms.OfType(Of RendaLin.Suite.II.frmCRM_II).First()
+                       End Sub)
+            For Each n In {26001, 26002}
+                Dim sNombre = "Evento " & n, bSinNombre = (n = 26001)
+                p.Cuando(Function(w)
+                             If w.GetType().Name <> "CustomAppointmentForm" Then Return False
+                             Dim fc = CType(w, RendaLin.Suite.II.CustomAppointmentForm)
+                             w.BeginInvoke(Sub()
+                                               If bSinNombre Then fc.cmdGuardar.PerformClick()
+                                               fc.txtNombre.Text = sNombre
+                                               fc.cmdGuardar.PerformClick()
+                                           End Sub)
+                             Return True
+                         End Function)
+                p.Cuando(Function(w) w Is f AndAlso Programa.Tabla(f, "grdGrupos") IsNot Nothing AndAlso Programa.Tabla(f, "grdGrupos").Select("strNombreCliente='" & sNombre & "'").Length = 1)
+                p.Ejecutar(Sub() TrabajosPlantillasTests.PulsarElemento(Programa.Buscar(Of Control)(f, "htmlControl" & n), "OnClickArriba"))
+                Assert.True(p.EsperarPasos(), sNombre & ": " & String.Join(" | ", p.Mensajes) & String.Join(vbLf, p.Errores))
+            Next
+        Finally
+            p.Recoger()
+        End Try
+        Assert.Equal({"Introduzca un Nombre"}, p.Mensajes)
+        p.EnVentana(Of RendaLin.Suite.II.frmComisionesEventos)("btnComisionesEventos", Sub(fc) Programa.Clic(fc, "btnActualizar", False))
+        For Each n In {26001, 26002}
+            Assert.Equal(n, CInt(p.Sql("SELECT IdEtapa FROM CRM_Eventos WHERE strNombreCliente=@p0 AND numIdUsuario=1", "Evento " & n)))
+            Assert.Equal(1, CInt(p.Sql("SELECT COUNT(*) FROM CRM_Comisiones WHERE strEvento=@p0 AND numIdUsuario=1 AND nIdEtapa=@p1", "Evento " & n, n)))
+        Next
+    End Sub
+
 End Class
