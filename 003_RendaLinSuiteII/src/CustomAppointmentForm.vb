@@ -118,6 +118,16 @@ Public Class CustomAppointmentForm
             Ejecutar("INSERT INTO CRM_Eventos (numID, bTodoDiaCalendario, " & String.Join(", ", aCampos) & ") VALUES (@numID, 1, @" & String.Join(", @", aCampos) & ")", nIdEvento)
             objControlcambios.IncidenciaDirecta(objFunciones.Usuario, "EVENTO CRM", nIdEvento, "ALTA EVENTO: " & UCase(txtNombre.Text))
         Else
+            ' Con Google Calendar se borra antes su cita (del calendario de su etapa o tipo de evento guardados),
+            ' como al cambiar de etapa en el CRM; CrearEventoGoogle la vuelve a crear con los datos nuevos.
+            If objConfiguracion.struConfiUsuarios.GoogleCalendario = True Then
+                Dim dr As DataRow = Ejecutar("SELECT IdEtapa, nCdEvento, strIdEventoCalendario FROM CRM_Eventos WHERE numID=@numID", nIdEvento, True).Rows(0)
+                If objConfiguracion.struConfiGeneral.CalGoogleTipoEvento = False Then
+                    EliminarEventoGoogle(objFunciones.Vinculo("CRM", "strCalendarioAsociado", "ID", dr("IdEtapa"), NumTipoDato.Numero, NumTipoDato.Texto, ""), objFunciones.QuitarNulo(dr("strIdEventoCalendario")))
+                Else
+                    EliminarEventoGoogle(objFunciones.Vinculo("Eventos", "strCalendarioGoogle", "nCdEvento", dr("nCdEvento"), NumTipoDato.Numero, NumTipoDato.Texto, ""), objFunciones.QuitarNulo(dr("strIdEventoCalendario")))
+                End If
+            End If
             Ejecutar("UPDATE CRM_Eventos SET " & String.Join(", ", aCampos.Select(Function(s) s & "=@" & s)) & " WHERE numID=@numID", nIdEvento)
         End If
         If objConfiguracion.struConfiUsuarios.GoogleCalendario = True Then CrearEventoGoogle(nIdEvento)

@@ -2,7 +2,7 @@ Imports Google.Apis.Calendar.v3.Data
 Imports RendaLin.Suite.II
 
 ' Google: a CRM event's appointment in its calendar, and a sales document kept in the event's Drive folder
-' (both in the local stand-in the program connects to).
+' (both in the local stand-in the program connects to). An event changed in the calendar: codes 26060-26069.
 <Collection("Programa")>
 Public Class TrabajosGoogleTests
     Private ReadOnly p As Programa
@@ -200,5 +200,64 @@ Public Class TrabajosGoogleTests
         Assert.Contains("La Fecha de Inicio no puede ser Mayor", p.Mensajes)
         Assert.Equal({#7/15/2031#}, citas)
         Assert.Equal(16060, CInt(p.Sql("SELECT nCdEvento FROM CRM_Eventos WHERE strNombreCliente='Nota 16060'")))
+    End Sub
+    ' An event made in the CRM calendar and then changed twice there (the user's Google calendar on, its stage's
+    ' calendar): that calendar keeps one appointment, with the last name and date; a change whose start is after its
+    ' end is refused first.
+    <Fact>
+    Public Sub UnEventoCambiadoDosVecesDejaUnaCitaEnGoogle()
+        p.Sql("INSERT INTO Clientes (numCdCliente, strNombre) VALUES (26060, 'Cliente 26060')")
+        p.Sql("INSERT INTO Eventos (nCdEvento, sNombreEvento, bMostrar) VALUES (26060, 'Boda 26060', 1)")
+        p.Sql("INSERT INTO CRM (ID, IdEtapa, sNombreEtapa, strCalendarioAsociado, bMostrar, bMostrarCalendario) VALUES (26060, 26060, 'Etapa 26060', 'Calendario 26060', 1, 1)")
+        Dim Ficha = Sub(sNombre As String, fecDia As Date, bFechaMal As Boolean)
+                        p.Cuando(Function(f)
+                                     If f.GetType() IsNot GetType(CustomAppointmentForm) Then Return False
+                                     Dim fc = CType(f, CustomAppointmentForm)
+                                     fc.slueCliente.EditValue = 26060 : fc.slueGrupos.EditValue = 26060 : fc.slueEvento.EditValue = 26060
+                                     fc.txtNombre.Text = sNombre
+                                     f.BeginInvoke(Sub()
+                                                       If bFechaMal Then
+                                                           fc.dtFecha.EditValue = fecDia.AddDays(2) : fc.dtFechaFin.EditValue = fecDia
+                                                           fc.cmdGuardar.PerformClick()
+                                                       End If
+                                                       fc.dtFecha.EditValue = fecDia : fc.dtFechaFin.EditValue = fecDia
+                                                       fc.cmdGuardar.PerformClick()
+                                                   End Sub)
+                                     Return True
+                                 End Function)
+                    End Sub
+        ' The calendar's appointments (the local stand-in keeps those of earlier runs).
+        Dim Citas = Function() As List(Of [Event])
+                        Dim l As New List(Of [Event])
+                        p.Ejecutar(Sub()
+                                       Dim cal = CalendarService1.CalendarList.List().Execute().Items.FirstOrDefault(Function(c) c.Summary = "Calendario 26060")
+                                       If cal IsNot Nothing Then l.AddRange(CalendarService1.Events.List(cal.Id).Execute().Items)
+                                   End Sub)
+                        Return l
+                    End Function
+        p.Ejecutar(Sub()
+                       objConfiguracion.struConfiUsuarios.GoogleCalendario = True
+                       objGoogleCalendario.ConectarGoogleCalendario()
+                   End Sub)
+        Dim aAntes = Citas().Select(Function(c) c.Id).ToList()
+        p.Mensajes.Clear()
+        Try
+            p.EnVentana(Of frmCalendarioCRM)("btnCalendarioCRM", Sub(f)
+                                                                   Ficha("Evento 26060", #5/10/2032#, False)
+                                                                   f.SchedulerControl1.ShowEditAppointmentForm(New DevExpress.XtraScheduler.Appointment With {.Start = #5/10/2032#, .End = #5/11/2032#, .AllDay = True})
+                                                                   For Each c In {("Evento 26060 B", #5/12/2032#, True), ("Evento 26060 C", #5/14/2032#, False)}
+                                                                       Dim nId = CLng(p.Sql("SELECT numID FROM CRM_Eventos WHERE nCdCliente=26060"))
+                                                                       Ficha(c.Item1, c.Item2, c.Item3)
+                                                                       f.SchedulerControl1.ShowEditAppointmentForm(f.SchedulerControl1.Storage.Appointments.Items.First(Function(a) CLng(a.Id) = nId))
+                                                                   Next
+                                                               End Sub)
+            Dim cita = Assert.Single(Citas().Where(Function(c) Not aAntes.Contains(c.Id)))
+            Assert.Equal({"La Fecha de Inicio no puede ser Mayor"}, p.Mensajes)
+            Assert.Equal("Evento 26060 C", cita.Summary)
+            Assert.Equal("2032-05-14", cita.Start.Date)
+            Assert.Equal(cita.Id, p.Sql("SELECT strIdEventoCalendario FROM CRM_Eventos WHERE nCdCliente=26060"))
+        Finally
+            p.Ejecutar(Sub() objConfiguracion.struConfiUsuarios.GoogleCalendario = False)
+        End Try
     End Sub
 End Class
