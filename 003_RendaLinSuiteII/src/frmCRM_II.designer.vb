@@ -431,6 +431,43 @@ Partial Class frmCRM_II
         Me.grdGrupos.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.grdGruposView})
         Me.grdGruposView.GridControl = Me.grdGrupos
         '
+        'grdDocumentos: el evento y, por niveles, los documentos de cada relación que llena CargarDocumentosEvento
+        '
+        Dim GridLevelNode1 As New DevExpress.XtraGrid.GridLevelNode With {.RelationName = "PresupuestoV", .LevelTemplate = Me.GridViewPreV}
+        Dim GridLevelNode2 As New DevExpress.XtraGrid.GridLevelNode With {.RelationName = "PedidoV", .LevelTemplate = Me.GridViewPedV}
+        Dim GridLevelNode3 As New DevExpress.XtraGrid.GridLevelNode With {.RelationName = "AlbaranV", .LevelTemplate = Me.GridViewAlbV}
+        Dim GridLevelNode4 As New DevExpress.XtraGrid.GridLevelNode With {.RelationName = "FacturaV", .LevelTemplate = Me.GridViewFacV}
+        Dim GridLevelNode5 As New DevExpress.XtraGrid.GridLevelNode With {.RelationName = "PresupuestoC", .LevelTemplate = Me.GridViewPreC}
+        Dim GridLevelNode6 As New DevExpress.XtraGrid.GridLevelNode With {.RelationName = "PedidoC", .LevelTemplate = Me.GridViewPedC}
+        Dim GridLevelNode7 As New DevExpress.XtraGrid.GridLevelNode With {.RelationName = "AlbaranC", .LevelTemplate = Me.GridViewAlbC}
+        Dim GridLevelNode8 As New DevExpress.XtraGrid.GridLevelNode With {.RelationName = "FacturaC", .LevelTemplate = Me.GridViewFacC}
+        Dim GridLevelNode9 As New DevExpress.XtraGrid.GridLevelNode With {.RelationName = "VtosPro", .LevelTemplate = Me.GridVtosProView}
+        Me.grdDocumentos.LevelTree.Nodes.AddRange(New DevExpress.XtraGrid.GridLevelNode() {GridLevelNode1, GridLevelNode2, GridLevelNode3, GridLevelNode4, GridLevelNode5, GridLevelNode6, GridLevelNode7, GridLevelNode8, GridLevelNode9})
+        Me.grdDocumentos.Location = New System.Drawing.Point(23, 21)
+        Me.grdDocumentos.MainView = Me.grdDocumentosView
+        Me.grdDocumentos.Name = "grdDocumentos"
+        Me.grdDocumentos.Size = New System.Drawing.Size(1066, 404)
+        Me.grdDocumentos.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GridViewPreV, Me.GridViewPedV, Me.GridViewAlbV, Me.GridViewFacV, Me.GridViewPreC, Me.GridViewPedC, Me.GridViewAlbC, Me.GridViewFacC, Me.GridVtosProView})
+        Me.grdDocumentosView.Name = "grdDocumentosView"
+        Me.GridViewPreV.Name = "GridViewPreV"
+        Me.GridViewPedV.Name = "GridViewPedV"
+        Me.GridViewAlbV.Name = "GridViewAlbV"
+        Me.GridViewFacV.Name = "GridViewFacV"
+        Me.GridViewPreC.Name = "GridViewPreC"
+        Me.GridViewPedC.Name = "GridViewPedC"
+        Me.GridViewAlbC.Name = "GridViewAlbC"
+        Me.GridViewFacC.Name = "GridViewFacC"
+        Me.GridVtosProView.Name = "GridVtosProView"
+        ' Los documentos de venta se marcan para enviarlos por e-mail.
+        Me.GridViewPreV.OptionsSelection.MultiSelect = True
+        Me.GridViewPreV.OptionsSelection.MultiSelectMode = DevExpress.XtraGrid.Views.Grid.GridMultiSelectMode.CheckBoxRowSelect
+        Me.GridViewPedV.OptionsSelection.MultiSelect = True
+        Me.GridViewPedV.OptionsSelection.MultiSelectMode = DevExpress.XtraGrid.Views.Grid.GridMultiSelectMode.CheckBoxRowSelect
+        Me.GridViewAlbV.OptionsSelection.MultiSelect = True
+        Me.GridViewAlbV.OptionsSelection.MultiSelectMode = DevExpress.XtraGrid.Views.Grid.GridMultiSelectMode.CheckBoxRowSelect
+        Me.GridViewFacV.OptionsSelection.MultiSelect = True
+        Me.GridViewFacV.OptionsSelection.MultiSelectMode = DevExpress.XtraGrid.Views.Grid.GridMultiSelectMode.CheckBoxRowSelect
+        '
         'PanelControl8
         '
         Me.PanelControl8.Controls.Add(Me.grdEventos)

@@ -150,4 +150,93 @@ Public Class TrabajosCRMTests
         Next
     End Sub
 
+    ' An event with a stage, a customer and dates (its route-sheet days are made when its information opens).
+    Private Sub EventoCRM(nId As Integer, sNombre As String)
+        p.Sql("INSERT INTO CRM (ID, IdEtapa, sNombreEtapa) VALUES (@p0, @p0, @p1)", nId, "Etapa " & nId)
+        p.Sql("INSERT INTO Clientes (numCdCliente, strNombre, strEmail, strFormatoFactu) VALUES (@p0, @p1, @p2, @p3)", nId, "Cliente " & nId, "cliente" & nId & "@ejemplo.local", "Factura " & nId)
+        p.Sql("INSERT INTO CRM_Eventos (numID, IdEtapa, numIdUsuario, nCdCliente, strNombreCliente, sLugar, fFechaEvento, fFechaEventoFin, bolArchivado) " &
+              "VALUES (@p0, @p0, 1, @p0, @p1, 'Finca', @p2, @p2, 0)", nId, sNombre, New Date(2031, 4, 12))
+    End Sub
+
+    ' In the CRM window, the event is picked in its last events and opened with a double click; then the action
+    ' runs on the opened event's page.
+    Private Sub AbrirEventoCRM(nId As Integer, accion As Action(Of RendaLin.Suite.II.frmCRM_II))
+        p.Cuando(Function(f)
+                     If f.Name <> "frmCRM_II" Then Return False
+                     Dim g = Programa.Buscar(Of DevExpress.XtraGrid.GridControl)(f, "grdEventos")
+                     Dim v = CType(g.MainView, DevExpress.XtraGrid.Views.Base.ColumnView)
+                     Dim h As Integer = v.LocateByValue("numID", nId)
+                     If h < 0 Then Return False
+                     v.FocusedRowHandle = h
+                     Dim t = g.Controls.OfType(Of DataGridView)().First()
+                     Dim e As New DataGridViewCellMouseEventArgs(0, h, 1, 1, New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
+                     g.BeginInvoke(Sub() GetType(DataGridView).GetMethod("OnCellMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(t, {e}))
+                     Return True
+                 End Function)
+        p.Cuando(Function(f)
+                     If f.Name <> "frmCRM_II" Then Return False
+                     Dim g = Programa.Buscar(Of DevExpress.XtraGrid.GridControl)(f, "grdGrupos")
+                     Dim v = CType(g.MainView, DevExpress.XtraGrid.Views.Grid.GridView)
+                     If v.FocusedRowHandle < 0 OrElse CInt(v.GetFocusedRowCellValue("numID")) <> nId Then Return False
+                     v.FocusedColumn = v.Columns("strNombreCliente")
+                     Programa.DobleClic(g)
+                     Return True
+                 End Function)
+        p.Cuando(Function(f)
+                     If f.Name <> "frmCRM_II" OrElse CType(Programa.Buscar(Of Control)(f, "NavigationMAIN"), DevExpress.XtraBars.Navigation.NavigationFrame).SelectedPageIndex <> 1 Then Return False
+                     accion(CType(f, RendaLin.Suite.II.frmCRM_II))
+                     Return True
+                 End Function)
+    End Sub
+
+    ' An event's two sales invoices, ticked on the invoices level of its documents, go by mail to the customer in
+    ' one message, each with its report (the customer's invoice format).
+    <Fact>
+    Public Sub LasFacturasMarcadasDelEventoSeEnvianPorCorreo()
+        EventoCRM(26010, "Evento 26010")
+        p.Sql("INSERT INTO InformesNew (sNombreReport, sGrupo, bFormato, sSql) VALUES ('Factura 26010', 'Factura de Ventas', 1, 'SELECT * FROM FacClientes')")
+        For Each s In {"F26010", "F26011"}
+            p.Sql("INSERT INTO FacClientes (strNumFactura, strSerie, fecFecha, numCdCliente, strNomCliente, numIdEvento, numTotalImporte) VALUES (@p0, 'F', @p1, 26010, 'Cliente 26010', 26010, 100)", s, New Date(2031, 4, 1))
+        Next
+        Dim aCorreos = Correos(Sub()
+                                   AbrirEventoCRM(26010, Sub(f)
+                                                             ' The invoices level of the event's documents (quotes are level 0).
+                                                             Dim v = CType(f.grdDocumentosView.GetDetailView(0, 1), DevExpress.XtraGrid.Views.Grid.GridView)
+                                                             For h = 0 To v.RowCount - 1
+                                                                 v.SelectRow(h)
+                                                             Next
+                                                             ' The user's click on that level gives it the focus.
+                                                             GetType(DevExpress.XtraGrid.Views.Base.BaseView).GetMethod("AvisarFoco", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(v, {True})
+                                                             Programa.Clic(f, "cmdEnviarEmail")
+                                                         End Sub)
+                                   p.Pulsar("btnCRM")
+                               End Sub)
+        Dim sCorreo = Assert.Single(aCorreos)
+        Assert.Contains("cliente26010@ejemplo.local", sCorreo)
+        For Each s In {"F26010", "F26011"}
+            Assert.Contains("Factura de Ventas " & s & ".pdf", sCorreo)
+        Next
+    End Sub
+
+    ' The mail stand-in on a free port, the user's settings pointed at it while the action runs; the messages it kept.
+    Private Function Correos(accion As Action) As String()
+        Dim sDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "smtp-" & Guid.NewGuid().ToString("N"))
+        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        l.Start() : Dim nPuerto As Integer = CType(l.LocalEndpoint, Net.IPEndPoint).Port : l.Stop()
+        Dim sDll = IO.Path.Combine(p.Servidor.Raiz, "stubs/SmtpServer/bin/Debug/net10.0/SmtpServer.dll")
+        If Not IO.File.Exists(sDll) Then Process.Start("dotnet", $"build ""{p.Servidor.Raiz}/stubs/SmtpServer""").WaitForExit()
+        Dim smtp = Process.Start(New ProcessStartInfo("dotnet", $"""{sDll}"" ""{sDir}"" {nPuerto}") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Try
+            Do Until smtp.StandardOutput.ReadLine().Contains("listening")
+            Loop
+            p.Ejecutar(Sub() RendaLin.Suite.II.modInicio.objConfiguracion.struConfiUsuarios.nPuerto = nPuerto)
+            accion()
+            Threading.Thread.Sleep(1000)
+            Return If(IO.Directory.Exists(sDir), IO.Directory.GetFiles(sDir, "*.eml").Select(Function(s) IO.File.ReadAllText(s)).ToArray(), {})
+        Finally
+            smtp.Kill()
+            p.Ejecutar(Sub() RendaLin.Suite.II.modInicio.objConfiguracion.struConfiUsuarios.nPuerto = 2525)
+        End Try
+    End Function
+
 End Class
