@@ -165,7 +165,9 @@ Public Class clsSlueGrid
     End Sub
 
     Public Sub CargarVehiculos(ByVal view As GridView, ByVal slue As SearchLookUpEdit)
-        Codigos(view, slue, "ControlVehiculos", "numId", "strMatricula", "Matrícula", ", strMarca, strModelo", ";strMarca:Marca:120;strModelo:Modelo:120")
+        ' El valor es la matrícula (lo que guarda el transporte del evento y por lo que busca el vehículo).
+        Llenar(view, slue, "SELECT numId, strMatricula, strMarca, strModelo FROM ControlVehiculos ORDER BY numId", "strMatricula", "strMatricula",
+               "numId:Código:70;strMatricula:Matrícula:250;strMarca:Marca:120;strModelo:Modelo:120")
     End Sub
 
     Public Sub CargarTipoIva(ByVal view As GridView, ByVal slue As SearchLookUpEdit)
