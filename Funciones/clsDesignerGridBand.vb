@@ -16,13 +16,18 @@ Public Class clsDesignerGridBand
 
     ' Ejecuta sSql y devuelve la tabla (con nombre sTabla). La primera vez (bPrimeraVez False) crea
     ' las columnas del diseño; las recargas conservan las columnas que el usuario tiene en pantalla.
+    ' bBloquearColumnas deja las columnas sin edición (el llamador abre con AllowEdit las que se editan,
+    ' como las líneas de los documentos); la vista conserva el Editable que le da su código.
     Public Function CrearColumnasGrid(ByVal grid As GridControl, ByVal view As GridView, ByVal sBanda As String, ByVal sDatos(,) As String, ByVal sTitulo As String,
-                                      ByVal sTabla As String, ByVal sSql As String, Optional ByVal bEditable As Boolean = False, Optional ByVal bPrimeraVez As Boolean = False,
+                                      ByVal sTabla As String, ByVal sSql As String, Optional ByVal bBloquearColumnas As Boolean = False, Optional ByVal bPrimeraVez As Boolean = False,
                                       Optional ByVal bPie As Boolean = False, Optional ByVal bImagenes As Boolean = False, Optional ByVal bOtraBD As Boolean = False,
                                       Optional ByVal cnOtraBD As SqlConnection = Nothing) As DataTable
         Dim dt As DataTable = If(bOtraBD AndAlso cnOtraBD IsNot Nothing, LlenarTablaGridOtraBD(sTabla, sSql, cnOtraBD), LlenarTablaGrid(sTabla, sSql))
         If Not bPrimeraVez Then
-            CrearColumnas(grid, view, sBanda, sDatos, sTitulo, bEditable)
+            CrearColumnas(grid, view, sBanda, sDatos, sTitulo, view.OptionsBehavior.Editable)
+            For Each col As GridColumn In view.Columns
+                col.OptionsColumn.AllowEdit = Not bBloquearColumnas
+            Next
             view.OptionsView.ShowFooter = bPie
             view.OptionsView.RowAutoHeight = bImagenes
         End If

@@ -2,7 +2,7 @@ Imports System.Data.SqlClient
 Imports DevExpress.XtraEditors
 Imports RendaLin.Suite.II
 
-' Jobs of the warehouse and reference windows, checked on the database (rows 9700-9799).
+' Jobs of the warehouse and reference windows, checked on the database (rows 9700-9799; the inventory list 26050-26059).
 <Collection("Programa")>
 Public Class TrabajosAlmacenTests
     Private ReadOnly p As Programa
@@ -503,5 +503,40 @@ Public Class TrabajosAlmacenTests
         Assert.Equal({"R16011", "R16010"}, abiertos)
         Assert.Contains("Introduzca una Descripción.", p.Mensajes)
         Assert.Equal("Cambiado 16010", p.Sql("SELECT strDescripcion FROM Articulos WHERE strReferencia='R16010'"))
+    End Sub
+    ' Types a value into a cell of the grid as the user does; False when the grid does not let the cell be edited.
+    Private Shared Function TeclearCelda(g As DevExpress.XtraGrid.GridControl, h As Integer, sCampo As String, sValor As String) As Boolean
+        Dim t = g.Controls.OfType(Of DataGridView)().First()
+        t.CurrentCell = t(t.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.DataPropertyName = sCampo).Index, h)
+        If Not t.BeginEdit(False) Then Return False
+        t.EditingControl.Text = sValor
+        t.NotifyCurrentCellDirty(True)
+        Return t.EndEdit()
+    End Function
+
+    ' Inventory by bar code (frmInvenCodBar): the stock of two EANs counted by quantity is typed in the list and saved
+    ' in the EAN and in the warehouse; a unit EAN's stock typed is refused and stays.
+    <Fact>
+    Public Sub ElStockDeDosEanSeTecleaEnElInventario()
+        For Each n In {26050, 26051, 26052}
+            p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES (@p0, @p1)", "R" & n, "Artículo " & n)
+            p.Sql("INSERT INTO Almacen1 (IdArticulo, numIdAlmacen, numStock) VALUES (@p0, 1, 1)", "R" & n)
+            p.Sql("INSERT INTO Articulos_Ean (numID, strReferencia, strDescripcion, strEan, numCdAlmacen, numStock, bolConfirCantLaser) VALUES (@p0, @p1, @p2, @p3, 1, 1, @p4)", n, "R" & n, "Artículo " & n, "E" & n, n <> 26052)
+        Next
+        Dim aTecleado As New List(Of Boolean)
+        p.Mensajes.Clear()
+        p.EnVentana(Of frmInvenCodBar)("btnInventario", Sub(f)
+                                                            Dim v = f.GridListadoView
+                                                            For Each n In {26050, 26051, 26052}
+                                                                aTecleado.Add(TeclearCelda(f.GridListado, v.LocateByValue("strEan", "E" & n), "numStock", CStr(n - 26040)))
+                                                            Next
+                                                        End Sub)
+        Assert.Equal({True, True, True}, aTecleado)
+        Assert.Equal({"No se puede Modificar el Stock de un Código de Barras Unitario"}, p.Mensajes)
+        For Each n In {26050, 26051, 26052}
+            Dim nStock As Integer = If(n = 26052, 1, n - 26040)
+            Assert.Equal(nStock, CInt(p.Sql("SELECT numStock FROM Articulos_Ean WHERE numID=@p0", n)))
+            Assert.Equal(nStock, CInt(p.Sql("SELECT numStock FROM Almacen1 WHERE IdArticulo=@p0", "R" & n)))
+        Next
     End Sub
 End Class
