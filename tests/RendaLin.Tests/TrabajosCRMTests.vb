@@ -1,5 +1,6 @@
 ' CRM: an event made in the CRM calendar, another user's event reaching the open CRM window, a task sent
-' to a user, and the change of connection.
+' to a user, and the change of connection; new events from the stage bar, an event's invoices mailed and its
+' transport's vehicle (codes 26000-26049).
 <Collection("Programa")>
 Public Class TrabajosCRMTests
     Private ReadOnly p As Programa
@@ -106,5 +107,161 @@ Public Class TrabajosCRMTests
         Dim sTitulo As String = Nothing
         p.Ejecutar(Sub() sTitulo = p.Principal.bbiCambioConexion.Caption)
         Assert.Contains("Usuario: Administrador", sTitulo)
+    End Sub
+    ' Two new events, one from each of two stage tiles (the first saved once without a name): each is the user's,
+    ' listed in the CRM window's stage list (which shows the user's events), and Comisiones → Actualizar gives
+    ' each its commission row with that user.
+    <Fact>
+    Public Sub DosEventosNuevosDeLaBarraSonDelUsuarioYSeComisionan()
+        For Each n In {26001, 26002}
+            p.Sql("INSERT INTO CRM (ID, IdEtapa, sNombreEtapa, nPosicion, nColor1, nColorTexto, bNoMostrarTexto) VALUES (@p0, @p0, @p1, 98, -16776961, -1, 0)", n, "Etapa " & n)
+        Next
+        Dim f As RendaLin.Suite.II.frmCRM_II = Nothing
+        p.Mensajes.Clear()
+        Try
+            p.Ejecutar(Sub()
+                           p.Principal.RibbonControl1.Items("btnCRM").PerformClick()
+                           f = Application.OpenForms.OfType(Of RendaLin.Suite.II.frmCRM_II).First()
+                       End Sub)
+            For Each n In {26001, 26002}
+                Dim sNombre = "Evento " & n, bSinNombre = (n = 26001)
+                p.Cuando(Function(w)
+                             If w.GetType().Name <> "CustomAppointmentForm" Then Return False
+                             Dim fc = CType(w, RendaLin.Suite.II.CustomAppointmentForm)
+                             w.BeginInvoke(Sub()
+                                               If bSinNombre Then fc.cmdGuardar.PerformClick()
+                                               fc.txtNombre.Text = sNombre
+                                               fc.cmdGuardar.PerformClick()
+                                           End Sub)
+                             Return True
+                         End Function)
+                p.Cuando(Function(w) w Is f AndAlso Programa.Tabla(f, "grdGrupos") IsNot Nothing AndAlso Programa.Tabla(f, "grdGrupos").Select("strNombreCliente='" & sNombre & "'").Length = 1)
+                p.Ejecutar(Sub() TrabajosPlantillasTests.PulsarElemento(Programa.Buscar(Of Control)(f, "htmlControl" & n), "OnClickArriba"))
+                Assert.True(p.EsperarPasos(), sNombre & ": " & String.Join(" | ", p.Mensajes) & String.Join(vbLf, p.Errores))
+            Next
+        Finally
+            p.Recoger()
+        End Try
+        Assert.Equal({"Introduzca un Nombre"}, p.Mensajes)
+        p.EnVentana(Of RendaLin.Suite.II.frmComisionesEventos)("btnComisionesEventos", Sub(fc) Programa.Clic(fc, "btnActualizar", False))
+        For Each n In {26001, 26002}
+            Assert.Equal(n, CInt(p.Sql("SELECT IdEtapa FROM CRM_Eventos WHERE strNombreCliente=@p0 AND numIdUsuario=1", "Evento " & n)))
+            Assert.Equal(1, CInt(p.Sql("SELECT COUNT(*) FROM CRM_Comisiones WHERE strEvento=@p0 AND numIdUsuario=1 AND nIdEtapa=@p1", "Evento " & n, n)))
+        Next
+    End Sub
+
+    ' An event with a stage, a customer and dates (its route-sheet days are made when its information opens).
+    Private Sub EventoCRM(nId As Integer, sNombre As String)
+        p.Sql("INSERT INTO CRM (ID, IdEtapa, sNombreEtapa) VALUES (@p0, @p0, @p1)", nId, "Etapa " & nId)
+        p.Sql("INSERT INTO Clientes (numCdCliente, strNombre, strEmail, strFormatoFactu) VALUES (@p0, @p1, @p2, @p3)", nId, "Cliente " & nId, "cliente" & nId & "@ejemplo.local", "Factura " & nId)
+        p.Sql("INSERT INTO CRM_Eventos (numID, IdEtapa, numIdUsuario, nCdCliente, strNombreCliente, sLugar, fFechaEvento, fFechaEventoFin, bolArchivado) " &
+              "VALUES (@p0, @p0, 1, @p0, @p1, 'Finca', @p2, @p2, 0)", nId, sNombre, New Date(2031, 4, 12))
+    End Sub
+
+    ' In the CRM window, the event is picked in its last events and opened with a double click; then the action
+    ' runs on the opened event's page.
+    Private Sub AbrirEventoCRM(nId As Integer, accion As Action(Of RendaLin.Suite.II.frmCRM_II))
+        p.Cuando(Function(f)
+                     If f.Name <> "frmCRM_II" Then Return False
+                     Dim g = Programa.Buscar(Of DevExpress.XtraGrid.GridControl)(f, "grdEventos")
+                     Dim v = CType(g.MainView, DevExpress.XtraGrid.Views.Base.ColumnView)
+                     Dim h As Integer = v.LocateByValue("numID", nId)
+                     If h < 0 Then Return False
+                     v.FocusedRowHandle = h
+                     Dim t = g.Controls.OfType(Of DataGridView)().First()
+                     Dim e As New DataGridViewCellMouseEventArgs(0, h, 1, 1, New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
+                     g.BeginInvoke(Sub() GetType(DataGridView).GetMethod("OnCellMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(t, {e}))
+                     Return True
+                 End Function)
+        p.Cuando(Function(f)
+                     If f.Name <> "frmCRM_II" Then Return False
+                     Dim g = Programa.Buscar(Of DevExpress.XtraGrid.GridControl)(f, "grdGrupos")
+                     Dim v = CType(g.MainView, DevExpress.XtraGrid.Views.Grid.GridView)
+                     If v.FocusedRowHandle < 0 OrElse CInt(v.GetFocusedRowCellValue("numID")) <> nId Then Return False
+                     v.FocusedColumn = v.Columns("strNombreCliente")
+                     Programa.DobleClic(g)
+                     Return True
+                 End Function)
+        p.Cuando(Function(f)
+                     If f.Name <> "frmCRM_II" OrElse CType(Programa.Buscar(Of Control)(f, "NavigationMAIN"), DevExpress.XtraBars.Navigation.NavigationFrame).SelectedPageIndex <> 1 Then Return False
+                     accion(CType(f, RendaLin.Suite.II.frmCRM_II))
+                     Return True
+                 End Function)
+    End Sub
+
+    ' An event's two sales invoices, ticked on the invoices level of its documents, go by mail to the customer in
+    ' one message, each with its report (the customer's invoice format).
+    <Fact>
+    Public Sub LasFacturasMarcadasDelEventoSeEnvianPorCorreo()
+        EventoCRM(26010, "Evento 26010")
+        p.Sql("INSERT INTO InformesNew (sNombreReport, sGrupo, bFormato, sSql) VALUES ('Factura 26010', 'Factura de Ventas', 1, 'SELECT * FROM FacClientes')")
+        For Each s In {"F26010", "F26011"}
+            p.Sql("INSERT INTO FacClientes (strNumFactura, strSerie, fecFecha, numCdCliente, strNomCliente, numIdEvento, numTotalImporte) VALUES (@p0, 'F', @p1, 26010, 'Cliente 26010', 26010, 100)", s, New Date(2031, 4, 1))
+        Next
+        Dim aCorreos = Correos(Sub()
+                                   AbrirEventoCRM(26010, Sub(f)
+                                                             ' The invoices level of the event's documents (quotes are level 0).
+                                                             Dim v = CType(f.grdDocumentosView.GetDetailView(0, 1), DevExpress.XtraGrid.Views.Grid.GridView)
+                                                             For h = 0 To v.RowCount - 1
+                                                                 v.SelectRow(h)
+                                                             Next
+                                                             ' The user's click on that level gives it the focus.
+                                                             GetType(DevExpress.XtraGrid.Views.Base.BaseView).GetMethod("AvisarFoco", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(v, {True})
+                                                             Programa.Clic(f, "cmdEnviarEmail")
+                                                         End Sub)
+                                   p.Pulsar("btnCRM")
+                               End Sub)
+        Dim sCorreo = Assert.Single(aCorreos)
+        Assert.Contains("cliente26010@ejemplo.local", sCorreo)
+        For Each s In {"F26010", "F26011"}
+            Assert.Contains("Factura de Ventas " & s & ".pdf", sCorreo)
+        Next
+    End Sub
+
+    ' The mail stand-in on a free port, the user's settings pointed at it while the action runs; the messages it kept.
+    Private Function Correos(accion As Action) As String()
+        Dim sDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "smtp-" & Guid.NewGuid().ToString("N"))
+        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        l.Start() : Dim nPuerto As Integer = CType(l.LocalEndpoint, Net.IPEndPoint).Port : l.Stop()
+        Dim sDll = IO.Path.Combine(p.Servidor.Raiz, "stubs/SmtpServer/bin/Debug/net10.0/SmtpServer.dll")
+        If Not IO.File.Exists(sDll) Then Process.Start("dotnet", $"build ""{p.Servidor.Raiz}/stubs/SmtpServer""").WaitForExit()
+        Dim smtp = Process.Start(New ProcessStartInfo("dotnet", $"""{sDll}"" ""{sDir}"" {nPuerto}") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Try
+            Do Until smtp.StandardOutput.ReadLine().Contains("listening")
+            Loop
+            p.Ejecutar(Sub() RendaLin.Suite.II.modInicio.objConfiguracion.struConfiUsuarios.nPuerto = nPuerto)
+            accion()
+            Threading.Thread.Sleep(1000)
+            Return If(IO.Directory.Exists(sDir), IO.Directory.GetFiles(sDir, "*.eml").Select(Function(s) IO.File.ReadAllText(s)).ToArray(), {})
+        Finally
+            smtp.Kill()
+            p.Ejecutar(Sub() RendaLin.Suite.II.modInicio.objConfiguracion.struConfiUsuarios.nPuerto = 2525)
+        End Try
+    End Function
+
+    ' The event's transport: a vehicle picked in its list is refused with no day ticked; with the event's day ticked,
+    ' the transport row keeps the vehicle's plate.
+    <Fact>
+    Public Sub ElTransporteDelEventoGuardaLaMatricula()
+        EventoCRM(26020, "Evento 26020")
+        p.Sql("INSERT INTO ControlVehiculos (numId, strMarca, strModelo, strTipoCV, strMatricula) VALUES (26020, 'Marca', 'Modelo', 'Furgoneta', '2602BCD')")
+        p.Mensajes.Clear()
+        AbrirEventoCRM(26020, Sub(f) Programa.Clic(f, "cmdInfoEvento"))
+        p.Cuando(Function(f)
+                     If f.Name <> "frmCRM_II" OrElse CType(Programa.Buscar(Of Control)(f, "NavigationMAIN"), DevExpress.XtraBars.Navigation.NavigationFrame).SelectedPageIndex <> 2 Then Return False
+                     Dim c = CType(f, RendaLin.Suite.II.frmCRM_II).CtlInfoEvento1
+                     c.aceTransporte.PerformClick()
+                     ' The vehicle's row picked in the lookup's list: the list opened, its row clicked, the list closed.
+                     c.slueVehiculo.ShowPopup()
+                     c.slueVehiculo.Controls.OfType(Of ComboBox)().First().SelectedIndex = CType(c.slueVehiculo.Properties.PopupView, DevExpress.XtraGrid.Views.Grid.GridView).LocateByValue("numId", 26020)
+                     c.slueVehiculo.ClosePopup()
+                     c.cmdAceptaVehiculo.PerformClick()
+                     c.grdDiasEventoView.SelectRow(0)
+                     c.cmdAceptaVehiculo.PerformClick()
+                     Return True
+                 End Function)
+        p.Pulsar("btnCRM")
+        Assert.Equal({"Seleccione un Día"}, p.Mensajes)
+        Assert.Equal("2602BCD", p.Sql("SELECT strMatricula FROM CRM_Eventos_Vehiculos WHERE numIdEvento=26020"))
     End Sub
 End Class
