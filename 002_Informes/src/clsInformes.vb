@@ -1,5 +1,6 @@
 Imports System.Data.SqlClient
 Imports System.IO
+Imports System.Text.RegularExpressions
 Imports DevExpress.XtraReports.UI
 Imports Funciones
 
@@ -50,12 +51,13 @@ Public Class clsInformes
         End Try
     End Sub
 
-    ' Fila del informe por su nombre; sin nombre, el primer formato del grupo
+    ' Fila del informe por su nombre (dentro del grupo, si lo hay); sin nombre o sin él en el grupo, el primer formato del grupo
     Private Function FilaInforme(ByVal sNombre As String, ByVal sGrupo As String) As DataRow
-        Dim dt As DataTable
+        Dim dt As DataTable = Nothing
         If sNombre <> "" Then
-            dt = Consulta("SELECT * FROM InformesNew WHERE sNombreReport=@sNombre", New SqlParameter("@sNombre", sNombre))
-        Else
+            dt = Consulta("SELECT * FROM InformesNew WHERE sNombreReport=@sNombre AND (sGrupo=@sGrupo OR @sGrupo='')", New SqlParameter("@sNombre", sNombre), New SqlParameter("@sGrupo", sGrupo))
+        End If
+        If dt Is Nothing OrElse (dt.Rows.Count = 0 AndAlso sGrupo <> "") Then
             dt = Consulta("SELECT * FROM InformesNew WHERE bFormato=1 AND sGrupo=@sGrupo ORDER BY sNombreReport", New SqlParameter("@sGrupo", sGrupo))
         End If
         If dt.Rows.Count = 0 Then Return Nothing
@@ -168,6 +170,28 @@ Public Class clsInformes
             dr("sTodoEnteroXml") = System.Text.Encoding.UTF8.GetString(ms.ToArray)
         End Using
         GuardarInforme(dr)
+        GuardarCamposFiltro(sNombre, dr("sSql"), CType(rpt.DataSource, DataTable))
+    End Sub
+
+    ' Campos de filtraje del informe, que lee frmInformesList: uno por columna de su consulta, con la tabla y
+    ' el campo real que la columna tiene en la consulta (Tabla.Campo [AS Alias]; sin tabla, la primera del FROM)
+    Private Sub GuardarCamposFiltro(ByVal sNombre As String, ByVal sSql As String, ByVal dtDatos As DataTable)
+        Ejecutar("DELETE FROM InformesClasi WHERE NombreInforme=@sNombre", New SqlParameter("@sNombre", sNombre))
+        Dim mSql As Match = Regex.Match(sSql, "^\s*SELECT\s+(?:DISTINCT\s+)?(?:TOP\s+\d+\s+)?(.*?)\s+FROM\s+\[?(\w+)", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+        For Each dc As DataColumn In dtDatos.Columns
+            Dim sTabla As String = mSql.Groups(2).Value, sCampoReal As String = dc.ColumnName
+            For Each sCampo As String In mSql.Groups(1).Value.Split(","c)
+                Dim m As Match = Regex.Match(sCampo.Trim, "^(?:\[?(\w+)\]?\.)?\[?(\w+)\]?(?:\s+(?:AS\s+)?\[?(\w+)\]?)?$", RegexOptions.IgnoreCase)
+                If m.Success AndAlso String.Equals(If(m.Groups(3).Success, m.Groups(3).Value, m.Groups(2).Value), dc.ColumnName, StringComparison.OrdinalIgnoreCase) Then
+                    sCampoReal = m.Groups(2).Value
+                    If m.Groups(1).Success Then sTabla = m.Groups(1).Value
+                    Exit For
+                End If
+            Next
+            Ejecutar("INSERT INTO InformesClasi (IdInforme, NombreInforme, TablaCampo, CampoAlias, CampoReal, TipoCampo) VALUES (@sId, @sNombre, @sTabla, @sAlias, @sReal, @sTipo)",
+                     New SqlParameter("@sId", sNombre & "." & sTabla & "." & dc.ColumnName), New SqlParameter("@sNombre", sNombre), New SqlParameter("@sTabla", sTabla),
+                     New SqlParameter("@sAlias", dc.ColumnName), New SqlParameter("@sReal", sCampoReal), New SqlParameter("@sTipo", dc.DataType.Name))
+        Next
     End Sub
 
     Public Sub ImportarReport()

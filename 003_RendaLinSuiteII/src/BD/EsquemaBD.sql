@@ -1308,8 +1308,10 @@ CREATE TABLE [dbo].[ConAlbClientes](
 [strSuministrado] nvarchar(255)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[ConAlbClientes_Dev](
+[fecFecha] datetime,
 [numCdAlmacen] int DEFAULT 0,
 [strDescripcion] nvarchar(max),
+[strNumAlbaran] nvarchar(50),
 [strReferencia] nvarchar(255)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[ConAlbClientes_Material](
@@ -1418,6 +1420,8 @@ CREATE TABLE [dbo].[ConAlbProveedores](
 [strSuministrado] nvarchar(255)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[ConAlbProveedores_Dev](
+[fecFecha] datetime,
+[strNumAlbaran] nvarchar(50),
 [strReferencia] nvarchar(255)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[ConAlbProveedores_Seg](
@@ -5828,4 +5832,38 @@ GO
 INSERT INTO InformesNew (sNombreReport, sDescripcion, sGrupo, bFormato, sSql, sTodoEnteroXml) VALUES ('Factura', 'Factura con sus líneas', 'Factura de Ventas', 1, 'SELECT FacClientes.strNumFactura, FacClientes.fecFecha, FacClientes.numCdCliente, FacClientes.strNomCliente, ConFacClientes.strReferencia, ConFacClientes.strDescripcion, ConFacClientes.numCantidad, ConFacClientes.numPrecio, ConFacClientes.numDto, ConFacClientes.numImporte, FacClientes.numTotalImporte, FacClientes.numTotalIva, FacClientes.numTotalFactura FROM FacClientes INNER JOIN ConFacClientes ON ConFacClientes.strNumFactura=FacClientes.strNumFactura', '<XtraReport Name="Factura" Title="Factura"><Columna Campo="strNumFactura" Titulo="Factura"/><Columna Campo="fecFecha" Titulo="Fecha"/><Columna Campo="strNomCliente" Titulo="Cliente"/><Columna Campo="strReferencia" Titulo="Referencia"/><Columna Campo="strDescripcion" Titulo="Descripción"/><Columna Campo="numCantidad" Titulo="Cantidad"/><Columna Campo="numPrecio" Titulo="Precio"/><Columna Campo="numDto" Titulo="% Dto."/><Columna Campo="numImporte" Titulo="Importe"/><Columna Campo="numTotalImporte" Titulo="Base"/><Columna Campo="numTotalIva" Titulo="IVA"/><Columna Campo="numTotalFactura" Titulo="Total"/></XtraReport>')
 GO
 INSERT INTO InformesNew (sNombreReport, sDescripcion, sGrupo, bFormato, sSql, sTodoEnteroXml) VALUES ('Listado de Facturas', 'Listado de Facturas', 'Factura de Ventas', 0, 'SELECT strNumFactura, fecFecha, numCdCliente, strNomCliente, numTotalImporte, numTotalIva, numTotalFactura FROM FacClientes', '<XtraReport Name="Listado de Facturas" Title="Listado de Facturas"><Columna Campo="strNumFactura" Titulo="Factura"/><Columna Campo="fecFecha" Titulo="Fecha"/><Columna Campo="numCdCliente" Titulo="Código"/><Columna Campo="strNomCliente" Titulo="Cliente"/><Columna Campo="numTotalImporte" Titulo="Base"/><Columna Campo="numTotalIva" Titulo="IVA"/><Columna Campo="numTotalFactura" Titulo="Total"/></XtraReport>')
+GO
+INSERT INTO InformesNew (sNombreReport, sGrupo, bFormato, sSql) SELECT v.n, v.g, 1, 'SELECT ' + v.t + '.' + v.k + ', ' + v.t + '.fecFecha, ' + v.t + '.numCdProvedor, ' + v.t + '.strNomProve, Con' + v.t + '.strReferencia, Con' + v.t + '.strDescripcion, Con' + v.t + '.numCantidad, Con' + v.t + '.numCoste, Con' + v.t + '.numDto, Con' + v.t + '.numImporte, ' + v.t + '.numTotalImporte, ' + v.t + '.numTotalIva, ' + v.t + '.' + v.tt + ' FROM ' + v.t + ' INNER JOIN Con' + v.t + ' ON Con' + v.t + '.' + v.k + '=' + v.t + '.' + v.k
+FROM (SELECT 'Presupuesto de Compra' AS n, 'Presupuesto de Compras' AS g, 'PreProveedores' AS t, 'strNumPresupuesto' AS k, 'numTotalPresupuesto' AS tt UNION ALL SELECT 'Pedido de Compra', 'Pedido de Compras', 'PedProveedores', 'strNumPedido', 'numTotalPedido'
+UNION ALL SELECT 'Albarán de Compra', 'Albarán de Compras', 'AlbProveedores', 'strNumAlbaran', 'numTotalAlbaran' UNION ALL SELECT 'Factura de Compra', 'Factura de Compras', 'FacProveedores', 'strNumFactura', 'numTotalFactura') v
+GO
+INSERT INTO InformesNew (sNombreReport, sGrupo, bFormato, sSql) SELECT v.n, v.g, v.f, i.sSql FROM InformesNew i INNER JOIN (SELECT 'Albarán de Cliente' AS n, 'Albarán Clientes' AS g, 1 AS f, 'Albarán' AS de
+UNION ALL SELECT 'Histórico de Ventas', 'Histórico de Ventas', 0, 'Factura' UNION ALL SELECT 'Histórico de Compras', 'Histórico de Compras', 0, 'Factura de Compra') v ON i.sNombreReport=v.de
+GO
+INSERT INTO InformesNew (sNombreReport, sGrupo, bFormato, sSql) VALUES ('Recibo', 'Recibo de Clientes', 1, 'SELECT * FROM VtosClientes'),
+('Devoluciones Alquiler Clientes', 'Devoluciones Clientes', 1, 'SELECT * FROM ConAlbClientes_Dev'), ('Devoluciones Alquiler Proveedores', 'Devoluciones Proveedores', 1, 'SELECT * FROM ConAlbProveedores_Dev'),
+('Etiqueta', 'Etiquetas', 1, 'SELECT * FROM Etiquetas'), ('Etiqueta EAN', 'Etiquetas', 1, 'SELECT * FROM Articulos_Ean'), ('Etiqueta Transporte', 'Etiquetas', 1, 'SELECT * FROM EtiTranspo'),
+('Etiqueta Agrupación', 'Etiquetas Agrupación', 1, 'SELECT * FROM ArticulosAgrupacionEan'), ('SAT Clientes', 'SAT Clientes', 1, 'SELECT * FROM SAT_Clientes'), ('Orden Reparación', 'S.A.T.', 1, 'SELECT * FROM OrdenReparacion'),
+('Clientes', 'Clientes', 1, 'SELECT * FROM Clientes'), ('Proveedores', 'Proveedores', 1, 'SELECT * FROM Proveedores'), ('Operarios', 'Operarios', 1, 'SELECT * FROM Operarios'),
+('Representantes', 'Representantes', 1, 'SELECT * FROM Representantes'), ('ControlVehiculos', 'ControlVehiculos', 1, 'SELECT * FROM ControlVehiculos'),
+('CRM_Espacios', 'CRM_Espacios', 1, 'SELECT * FROM (SELECT numIdEspacio AS numCodigo, * FROM CRM_Espacios) CRM_Espacios'), ('WeddingPlanners', 'WeddingPlanners', 1, 'SELECT * FROM (SELECT numIdWPlanner AS numCodigo, * FROM WeddingPlanners) WeddingPlanners'),
+('Hoja de Ruta', 'Hojas de Ruta', 1, 'SELECT * FROM CRM_Eventos_Info'), ('Hoja de Ruta CRM', 'Hojas de Ruta CRM', 1, 'SELECT * FROM CRM_Eventos_Info'),
+('Modelo 347 Ventas', 'Modelo 347 Ventas', 1, 'SELECT * FROM Modelo347'), ('Modelo 347 Compras', 'Modelo 347 Compras', 1, 'SELECT * FROM Modelo347'),
+('Listado de Pedidos de Compra', 'Pedido de Compras', 0, 'SELECT * FROM PedProveedores'), ('Listado de Albaranes de Compra', 'Albarán de Compras', 0, 'SELECT * FROM AlbProveedores'),
+('Listado de Facturas de Compra', 'Factura de Compras', 0, 'SELECT * FROM FacProveedores'), ('Listado de Clientes', 'Clientes', 0, 'SELECT * FROM Clientes'),
+('Listado de Proveedores', 'Proveedores', 0, 'SELECT * FROM Proveedores'), ('Listado de Artículos', 'Articulos', 0, 'SELECT * FROM Articulos'), ('Listado de Operarios', 'Operarios', 0, 'SELECT * FROM Operarios'),
+('Listado de Transportistas', 'Transportistas', 0, 'SELECT * FROM Transportistas'), ('Listado de Representantes', 'Representantes', 0, 'SELECT * FROM Representantes'),
+('Listado de Espacios', 'CRM_Espacios', 0, 'SELECT * FROM CRM_Espacios'), ('Listado de Wedding Planners', 'WeddingPlanners', 0, 'SELECT * FROM WeddingPlanners'), ('Listado de Marcas', 'Marcas', 0, 'SELECT * FROM Marcas'),
+('Listado de Vehículos', 'Control Vehiculos', 0, 'SELECT * FROM ControlVehiculos'), ('Listado de Órdenes de Reparación', 'Ordenes de Reparación SAT', 0, 'SELECT * FROM OrdenReparacion'),
+('Listado de Órdenes SAT de Clientes', 'Ordenes de Reparación SAT Clientes', 0, 'SELECT * FROM SAT_Clientes'), ('Resumen de Gastos de Eventos', 'Resumen Gastos Eventos', 0, 'SELECT * FROM CRM_ResumenGastosEventos'),
+('Movimientos de Caja', 'Informes Caja', 0, 'SELECT * FROM CajaMovi')
+GO
+UPDATE InformesNew SET sDescripcion=sNombreReport, sTodoEnteroXml='<XtraReport Name="' + sNombreReport + '" Title="' + sNombreReport + '"/>' WHERE sTodoEnteroXml IS NULL
+GO
+INSERT INTO InformesClasi (IdInforme, NombreInforme, TablaCampo, CampoAlias, CampoReal, TipoCampo)
+SELECT i.sNombreReport + '.' + c.TABLE_NAME + '.' + c.COLUMN_NAME, i.sNombreReport, c.TABLE_NAME, c.COLUMN_NAME, c.COLUMN_NAME,
+CASE WHEN c.DATA_TYPE LIKE '%char' OR c.DATA_TYPE LIKE '%text' THEN 'String' WHEN c.DATA_TYPE LIKE '%date%' THEN 'DateTime' WHEN c.DATA_TYPE='bit' THEN 'Boolean' ELSE c.DATA_TYPE END
+FROM InformesNew i INNER JOIN INFORMATION_SCHEMA.COLUMNS c ON i.sSql LIKE '% ' + c.TABLE_NAME + '.' + c.COLUMN_NAME + ',%' OR i.sSql LIKE '% ' + c.TABLE_NAME + '.' + c.COLUMN_NAME + ' FROM%'
+OR (i.sSql LIKE '% FROM ' + c.TABLE_NAME AND (i.sSql LIKE 'SELECT *%' OR i.sSql LIKE '% ' + c.COLUMN_NAME + ',%' OR i.sSql LIKE '% ' + c.COLUMN_NAME + ' FROM%'))
+WHERE i.bFormato=0
 GO
