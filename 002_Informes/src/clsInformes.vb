@@ -51,13 +51,12 @@ Public Class clsInformes
         End Try
     End Sub
 
-    ' Fila del informe por su nombre (dentro del grupo, si lo hay); sin nombre o sin él en el grupo, el primer formato del grupo
+    ' Fila del informe por su nombre (el del grupo antes que otro del mismo nombre); sin nombre, el primer formato del grupo
     Private Function FilaInforme(ByVal sNombre As String, ByVal sGrupo As String) As DataRow
-        Dim dt As DataTable = Nothing
+        Dim dt As DataTable
         If sNombre <> "" Then
-            dt = Consulta("SELECT * FROM InformesNew WHERE sNombreReport=@sNombre AND (sGrupo=@sGrupo OR @sGrupo='')", New SqlParameter("@sNombre", sNombre), New SqlParameter("@sGrupo", sGrupo))
-        End If
-        If dt Is Nothing OrElse (dt.Rows.Count = 0 AndAlso sGrupo <> "") Then
+            dt = Consulta("SELECT * FROM InformesNew WHERE sNombreReport=@sNombre ORDER BY CASE WHEN sGrupo=@sGrupo THEN 0 ELSE 1 END", New SqlParameter("@sNombre", sNombre), New SqlParameter("@sGrupo", sGrupo))
+        Else
             dt = Consulta("SELECT * FROM InformesNew WHERE bFormato=1 AND sGrupo=@sGrupo ORDER BY sNombreReport", New SqlParameter("@sGrupo", sGrupo))
         End If
         If dt.Rows.Count = 0 Then Return Nothing

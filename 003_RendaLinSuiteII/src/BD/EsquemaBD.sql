@@ -5841,8 +5841,8 @@ INSERT INTO InformesNew (sNombreReport, sGrupo, bFormato, sSql) SELECT v.n, v.g,
 UNION ALL SELECT 'Histórico de Ventas', 'Histórico de Ventas', 0, 'Factura' UNION ALL SELECT 'Histórico de Compras', 'Histórico de Compras', 0, 'Factura de Compra') v ON i.sNombreReport=v.de
 GO
 INSERT INTO InformesNew (sNombreReport, sGrupo, bFormato, sSql) VALUES ('Recibo', 'Recibo de Clientes', 1, 'SELECT * FROM VtosClientes'),
-('Devoluciones Alquiler Clientes', 'Devoluciones Clientes', 1, 'SELECT * FROM ConAlbClientes_Dev'), ('Devoluciones Alquiler Proveedores', 'Devoluciones Proveedores', 1, 'SELECT * FROM ConAlbProveedores_Dev'),
-('Etiqueta', 'Etiquetas', 1, 'SELECT * FROM Etiquetas'), ('Etiqueta EAN', 'Etiquetas', 1, 'SELECT * FROM Articulos_Ean'), ('Etiqueta Transporte', 'Etiquetas', 1, 'SELECT * FROM EtiTranspo'),
+('Devoluciones Alquiler Clientes', 'Devoluciones Clientes', 1, 'SELECT * FROM ConAlbClientes_Dev'), ('Devoluciones Alquiler Proveedores', 'Devoluciones Proveedores', 1, 'SELECT * FROM ConAlbProveedores_Dev'), ('Devoluciones Alquiler Clientes', 'Devoluciones Proveedores', 1, 'SELECT * FROM ConAlbProveedores_Dev'),
+('Etiqueta', 'Etiquetas', 1, 'SELECT * FROM Etiquetas'), ('Etiqueta EAN', 'Etiquetas', 1, 'SELECT * FROM Articulos_Ean'), ('Etiqueta Transporte', 'Etiquetas de Transporte', 1, 'SELECT * FROM EtiTranspo'),
 ('Etiqueta Agrupación', 'Etiquetas Agrupación', 1, 'SELECT * FROM ArticulosAgrupacionEan'), ('SAT Clientes', 'SAT Clientes', 1, 'SELECT * FROM SAT_Clientes'), ('Orden Reparación', 'S.A.T.', 1, 'SELECT * FROM OrdenReparacion'),
 ('Clientes', 'Clientes', 1, 'SELECT * FROM Clientes'), ('Proveedores', 'Proveedores', 1, 'SELECT * FROM Proveedores'), ('Operarios', 'Operarios', 1, 'SELECT * FROM Operarios'),
 ('Representantes', 'Representantes', 1, 'SELECT * FROM Representantes'), ('ControlVehiculos', 'ControlVehiculos', 1, 'SELECT * FROM ControlVehiculos'),
