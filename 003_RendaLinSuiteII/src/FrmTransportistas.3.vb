@@ -155,7 +155,7 @@ Partial Public Class frmTransportistas
 
         ' The epigraph is the first two characters of Codigo, or the whole of Codigo when it is
         ' shorter.
-        sSql = "INSERT INTO SubCuentas (strCodigo,strTitulo,bolNoEditar,strEpigrafe) VALUES ('" & Replace(Codigo, "'", "''") & "','" & objFunciones.CaracterNoValido(Titulo) & "',1,'" & Replace(Microsoft.VisualBasic.Left(Codigo, 2), "'", "''") & "')"
+        sSql = "INSERT INTO SubCuentas (strCodigo,strTitulo,bolNoEditar,strEpigrafe) VALUES ('" & Replace(txtCtaContable.Text, "'", "''") & "','" & objFunciones.CaracterNoValido(Titulo) & "',1,'" & Replace(Microsoft.VisualBasic.Left(Codigo, 2), "'", "''") & "')"
         objFunciones.ExecuteSql(sSql)
 
     End Sub

@@ -1,7 +1,8 @@
 Imports System.Data.SqlClient
+Imports RendaLin.Suite.II
 
 ' Jobs of the files items (customers, suppliers, articles, the Auxiliares tables), checked on the database:
-' a record made with the window's own bar lands in its table.
+' a record made with the window's own bar lands in its table (carriers 10080-10089).
 <Collection("Programa")>
 Public Class TrabajosFicherosTests
     Private ReadOnly p As Programa
@@ -148,5 +149,26 @@ Public Class TrabajosFicherosTests
             Assert.True({If(bNumero, "7.5", "Cambiada"), "", If(bNumero, "3", "Fila 2")}.SequenceEqual(valores), t(1) & ": " & String.Join(", ", valores) & " " & String.Join(" | ", p.Mensajes))
             p.Sql("DELETE FROM " & t(1) & " WHERE " & t(2) & " IN (@p0, @p1)", claves(0), claves(2))
         Next
+    End Sub
+
+    ' Transportistas: two carriers saved and then changed, each with its own account 624... in SubCuentas.
+    <Fact>
+    Public Sub DosTransportistasCambiadosTienenSuCuenta()
+        p.EnVentana(Of frmTransportistas)("btnTransportistas", Sub(f)
+                                                                 For Each n In {10080, 10081}
+                                                                     f.CtlBarraMto.aceAltas.PerformClick()
+                                                                     For Each c In {"txtNombre", "txtCif", "txtDomicilio", "txtCodPos", "txtPoblacion", "txtProvincia"}.Zip({"Transportes " & n, "B" & n, "Calle " & n, "46001", "Valencia", "Valencia"}, Function(a, b) {a, b})
+                                                                         Poner(f, c(0), c(1))
+                                                                     Next
+                                                                     Poner(f, "txtCodigo", n)
+                                                                     f.CtlBarraMto.aceValidar.PerformClick()
+                                                                     f.CtlBarraMto.aceEditar.PerformClick()
+                                                                     Poner(f, "txtNombre", "Cambiado " & n)
+                                                                     f.CtlBarraMto.aceValidar.PerformClick()
+                                                                 Next
+                                                             End Sub)
+        Assert.True(p.Mensajes.Count = 0, String.Join(" | ", p.Mensajes))
+        Assert.Equal("Cambiado 10080", p.Sql("SELECT strTitulo FROM SubCuentas WHERE strCodigo='62410080'"))
+        Assert.Equal("Cambiado 10081", p.Sql("SELECT strTitulo FROM SubCuentas WHERE strCodigo='62410081'"))
     End Sub
 End Class
