@@ -123,11 +123,30 @@ Public Class TrabajosAuxiliaresTests
         Assert.True(bCerrada)
     End Sub
 
-    ' Nuestros bancos: after Nuevo and Cancelar the emptied window closes.
+    ' Nuestros bancos: an account of 9 digits is refused; two accounts added in turn are each saved and listed; after
+    ' Nuevo and Cancelar the emptied window closes.
     <Fact>
-    Public Sub ElBancoSeCierraTrasCancelar()
-        Dim bCerrado As Boolean
+    Public Sub DosBancosSeListanYElBancoSeCierraTrasCancelar()
+        Dim bCerrado As Boolean, listas As New List(Of String())
+        Dim listar As Action(Of Form) = Sub(f) listas.Add(Programa.Tabla(f, "grdAuxiliar").AsEnumerable().Select(Function(r) CStr(r("strNomBan"))).ToArray())
+        Dim rellenar = Function(sNombre As String, sDc As String, sCuenta As String) CType(Sub(f As Form)
+                                                                                              For Each c In {"txtNombre", "txtEntidad", "txtSucursal", "txtDc", "txtCuenta"}.Zip({sNombre, "2100", "0418", sDc, sCuenta}, Function(a, b) {a, b})
+                                                                                                  M(f, c(0)).EditValue = c(1)
+                                                                                              Next
+                                                                                              M(f, "CtlBarraMto").aceValidar.PerformClick()
+                                                                                          End Sub, Action(Of Form))
         For Each paso As Action(Of Form) In {Sub(f) M(f, "CtlBarraMto").aceAltas.PerformClick(),
+                                             rellenar("Banco 17060", "45", "020005133"),
+                                             rellenar("Banco 17060", "45", "0200051332"),
+                                             Sub(f)
+                                                 listar(f)
+                                                 M(f, "CtlBarraMto").aceAltas.PerformClick()
+                                             End Sub,
+                                             rellenar("Banco 17061", "41", "0200051333"),
+                                             Sub(f)
+                                                 listar(f)
+                                                 M(f, "CtlBarraMto").aceAltas.PerformClick()
+                                             End Sub,
                                              Sub(f) M(f, "CtlBarraMto").aceCancelar.PerformClick(),
                                              Sub(f)
                                                  f.Close()
@@ -139,7 +158,11 @@ Public Class TrabajosAuxiliaresTests
                          Return True
                      End Function)
         Next
+        p.Mensajes.Clear()
         p.Pulsar("btnNuestrosBancos")
+        Assert.Equal({"Introduzca 10 Dígitos para la Cuenta"}, p.Mensajes.ToArray())
+        Assert.Contains("Banco 17060", listas(0))
+        Assert.Contains("Banco 17060", listas(1)) : Assert.Contains("Banco 17061", listas(1))
         Assert.True(bCerrado)
     End Sub
 
