@@ -234,9 +234,9 @@ Partial Public Class frmAuxiliar
                 sValores = sValores & "," & txtNVto.EditValue
                 sValores = sValores & "," & txt1Vto.EditValue
                 sValores = sValores & "," & txtInterVto.EditValue
-                sValores = sValores & "," & txtPorGC.EditValue
-                sValores = sValores & "," & txtMinGC.EditValue
-                sValores = sValores & "," & txtMaxGC.EditValue
+                sValores = sValores & "," & objFunciones.PuntosXComas(txtPorGC.EditValue, False)
+                sValores = sValores & "," & objFunciones.PuntosXComas(txtMinGC.EditValue, False)
+                sValores = sValores & "," & objFunciones.PuntosXComas(txtMaxGC.EditValue, False)
                 sValores = sValores & ",'" & objFunciones.CaracterNoValido(txtNotasFP.Text) & "'"
                 sValores = sValores & "," & CLng(chkNoVto.Checked)
                 lSql = "INSERT INTO " & sTabla & " (numCdFormaPago, strNombre, numVtos, num1erVto, numInterVtos, numPorGC, numMinGC, numMaxGC,strNotas, bolNoGenVto) VALUES (" & sValores & ")"

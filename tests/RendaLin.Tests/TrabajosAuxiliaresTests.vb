@@ -232,18 +232,31 @@ Public Class TrabajosAuxiliaresTests
         Assert.Equal("CtaIvaReCompras", p.Sql("SELECT strCtaIvaReCompras FROM TiposIva WHERE numCodigo=17002"))
     End Sub
 
-    ' Formas de pago: the first new one after the window opens is saved with no collection costs typed.
+    ' Formas de pago: the first new one after the window opens is saved with no collection costs typed; two more keep
+    ' their decimal costs, and a change in the grid reaches its row.
     <Fact>
-    Public Sub UnaFormaDePagoSeGuarda()
+    Public Sub TresFormasDePagoSeGuardanYUnaSeCambia()
         EnAuxiliar("btnFormasPago", Sub(f)
-                                        CType(M(f, "aceNuevo"), Object).PerformClick()
-                                        M(f, "txtCodigoFP").EditValue = 17003
-                                        M(f, "txtNomFp").Text = "Pago 17003"
-                                        M(f, "txtNVto").EditValue = 2
-                                        M(f, "txt1Vto").EditValue = 30
-                                        M(f, "txtInterVto").EditValue = 30
-                                        CType(M(f, "aceValidar"), Object).PerformClick()
+                                        For Each n In {17003, 17004, 17005}
+                                            CType(M(f, "aceNuevo"), Object).PerformClick()
+                                            M(f, "txtCodigoFP").EditValue = n
+                                            M(f, "txtNomFp").Text = "Pago " & n
+                                            M(f, "txtNVto").EditValue = 2
+                                            M(f, "txt1Vto").EditValue = 30
+                                            M(f, "txtInterVto").EditValue = 30
+                                            If n <> 17003 Then
+                                                M(f, "txtPorGC").EditValue = If(n = 17004, "1,5", "2,25")
+                                                M(f, "txtMinGC").EditValue = "0,75"
+                                                M(f, "txtMaxGC").EditValue = "12,5"
+                                            End If
+                                            CType(M(f, "aceValidar"), Object).PerformClick()
+                                        Next
+                                        Dim v = CType(Programa.Buscar(Of DevExpress.XtraGrid.GridControl)(f, "GridControl").MainView, DevExpress.XtraGrid.Views.Grid.GridView)
+                                        v.SetRowCellValue(v.LocateByValue("numCdFormaPago", 17005), "numInterVtos", 45)
                                     End Sub)
         Assert.Equal("Pago 17003", p.Sql("SELECT strNombre FROM FormasPago WHERE numCdFormaPago=17003 AND numVtos=2 AND numPorGC=0 AND numMaxGC=0"))
+        Assert.Equal(1.5, CDbl(p.Sql("SELECT numPorGC FROM FormasPago WHERE numCdFormaPago=17004 AND numMinGC=0.75 AND numMaxGC=12.5")))
+        Assert.Equal(2.25, CDbl(p.Sql("SELECT numPorGC FROM FormasPago WHERE numCdFormaPago=17005")))
+        Assert.Equal(45, CInt(p.Sql("SELECT numInterVtos FROM FormasPago WHERE numCdFormaPago=17005")))
     End Sub
 End Class
