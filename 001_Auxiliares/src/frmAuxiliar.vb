@@ -88,5 +88,5 @@ Partial Public Class frmAuxiliar
     ''' failed. Visual Basic Declare statements keep the Win32 error, so Marshal.GetLastWin32Error
     ''' read right after the call gives the reason.
     ''' </summary>
-    Public Declare Ansi Function SetDefaultPrinter Lib "winspool.drv" Alias "SetDefaultPrinterA" (ByRef pszPrinter As String) As Boolean
+    Public Declare Ansi Function SetDefaultPrinter Lib "winspool.drv" Alias "SetDefaultPrinterA" (ByVal pszPrinter As String) As Boolean
 End Class

@@ -259,4 +259,63 @@ Public Class TrabajosAuxiliaresTests
         Assert.Equal(2.25, CDbl(p.Sql("SELECT numPorGC FROM FormasPago WHERE numCdFormaPago=17005")))
         Assert.Equal(45, CInt(p.Sql("SELECT numInterVtos FROM FormasPago WHERE numCdFormaPago=17005")))
     End Sub
+
+    ' Impresora de etiquetas (Auxiliares): the label from the customer card asks for a format, then is printed (to a file,
+    ' as no printer is here) and closes; the groupings window saves a grouping, lists it and loads its label formats.
+    <Fact>
+    Public Sub LaEtiquetaDeTransporteSeImprimeYLaAgrupacionSeGuarda()
+        p.Sql("INSERT INTO Clientes (numCdCliente, strNombre) VALUES (17062, 'Cliente 17062')")
+        p.Sql("INSERT INTO InformesNew (sNombreReport, sGrupo, bFormato, sSql, sDescripcion) VALUES ('Etiqueta 17062', 'Etiquetas de Transporte', 1, 'SELECT nBulto, strNombre FROM EtiTranspo', 'Prueba')")
+        p.Sql("INSERT INTO InformesNew (sNombreReport, sGrupo, bFormato, sSql, sDescripcion) VALUES ('Agrupación 17063', 'Etiquetas Agrupación', 1, 'SELECT strDescripcion FROM ArticulosAgrupacionEan', 'Prueba')")
+        Dim sDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "Impresiones")
+        Dim antes = If(IO.Directory.Exists(sDir), IO.Directory.GetFiles(sDir, "Etiqueta 17062_*"), {})
+        Dim bCerrada As Boolean, agrupaciones As String() = Nothing, formatos As Integer, bListado As Boolean
+        For Each paso As Action(Of Form) In {Sub(f) M(f, "cmdImprimir").PerformClick(),
+                                             Sub(f)
+                                                 M(f, "slueFormatos").EditValue = "Etiqueta 17062"
+                                                 M(f, "cmdImprimir").PerformClick()
+                                             End Sub}
+            p.Cuando(Function(f)
+                         If f.GetType().Name <> "frmEtiquetaTrans" Then Return False
+                         f.BeginInvoke(Sub() paso(f))
+                         Return True
+                     End Function)
+        Next
+        p.Mensajes.Clear()
+        Try
+            p.Ejecutar(Sub()
+                           p.Principal.RibbonControl1.Items("btnClientes").PerformClick()
+                           Dim f = Application.OpenForms.OfType(Of frmClientes)().First()
+                           ' The customer found, as the search leaves it.
+                           Funciones.clsFunciones.sItemBuscarKeyDown = "17062"
+                           f.GetType().GetMethod("CargarDocumento", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, Nothing)
+                           M(f, "NavigationMAIN").SelectedPageIndex = 1
+                           M(f, "cmdEtiquetasTrasnporte").PerformClick()
+                           bCerrada = True  ' the label window was shown modal: it has closed
+                       End Sub, 60)
+            Assert.True(p.EsperarPasos(), String.Join(" | ", p.Errores))
+        Finally
+            p.Recoger()
+        End Try
+        ' Agrupaciones: its option opens frmAuxiliar on the groupings.
+        p.Cuando(Function(f)
+                     If f.GetType() IsNot GetType(frmAgrupaciones) Then Return False
+                     f.BeginInvoke(Sub() CType(f, frmAgrupaciones).aceAgrupaciones.PerformClick())
+                     Return True
+                 End Function)
+        EnAuxiliar("btnAgrupaciones", Sub(f)
+                                          CType(M(f, "aceNuevo"), Object).PerformClick()
+                                          M(f, "txtDescriAgrupaCodBarras").Text = "Agrupación 17063"
+                                          CType(M(f, "aceValidar"), Object).PerformClick()
+                                          bListado = CType(M(f, "aceNuevo"), Object).Visible
+                                          agrupaciones = Programa.Tabla(f, "GridControl").AsEnumerable().Select(Function(r) CStr(r("strDescripcion"))).ToArray()
+                                          formatos = CType(M(f, "slueFormatos").Properties.DataSource, DataTable).Rows.Count
+                                      End Sub)
+        Assert.Equal({"Seleccione un Informe antes de imprimir"}, p.Mensajes.ToArray())
+        Assert.True(bCerrada, "cerrada")
+        Assert.Single(IO.Directory.GetFiles(sDir, "Etiqueta 17062_*.pdf").Except(antes))
+        Assert.True(bListado, "listado")
+        Assert.Contains("Agrupación 17063", agrupaciones)
+        Assert.Equal(1, formatos)
+    End Sub
 End Class
