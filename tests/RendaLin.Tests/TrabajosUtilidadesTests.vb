@@ -91,4 +91,49 @@ Public Class TrabajosUtilidadesTests
             p.Ejecutar(Sub() modInicio.objConfiguracion.struConfiUsuarios.nPuerto = 2525)
         End Try
     End Sub
+
+    ' Procesador de textos y hoja de cálculo: what is typed is kept with Ctrl+S (the file asked for, as the new document
+    ' has none) and comes back with Ctrl+O in a new window.
+    <Theory>
+    <InlineData("btnProcesadorTexto", ".rtf")>
+    <InlineData("btnHojaCalculo", ".xlsx")>
+    Public Sub LoEscritoSeGuardaConCtrlSYSeAbreConCtrlO(sBoton As String, sExt As String)
+        Dim sFichero = IO.Path.Combine(IO.Path.GetTempPath(), "suite-" & Guid.NewGuid().ToString("N") & sExt)
+        Dim sLeido As String = Nothing
+        p.Mensajes.Clear()
+        ' The editor inside the window: the rich text box, or the spreadsheet's cells.
+        Dim editor As Func(Of Control, Control) = Function(c) If(TypeOf c Is RichTextBox OrElse TypeOf c Is DataGridView, c, c.Controls.Cast(Of Control).Select(Function(h) editor(h)).FirstOrDefault(Function(h) h IsNot Nothing))
+        Dim abrir = Function() editor(Application.OpenForms.Cast(Of Form).Last(Function(f) editor(f) IsNot Nothing))
+        ' Mono's file dialog: the file's name typed and its button clicked.
+        Dim dialogo = Function(f As Form)
+                          If f.GetType().Name <> "DialogForm" Then Return False
+                          Dim d = f.GetType().GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Select(Function(c) c.GetValue(f)).OfType(Of FileDialog)().First()
+                          Dim campo = Function(sCampo As String) GetType(FileDialog).GetField(sCampo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(d)
+                          CType(campo("fileNameComboBox"), ComboBox).Text = sFichero
+                          CType(campo("openSaveButton"), Button).PerformClick()
+                          Return True
+                      End Function
+        Try
+            For Each tecla In {Keys.S, Keys.O}
+                p.Cuando(dialogo)
+                p.Ejecutar(Sub()
+                               p.Principal.RibbonControl1.Items(sBoton).PerformClick()
+                               Dim c = abrir()
+                               If tecla = Keys.S AndAlso TypeOf c Is RichTextBox Then c.Text = "Texto 9320"
+                               If tecla = Keys.S AndAlso TypeOf c Is DataGridView Then CType(c, DataGridView).Rows(0).Cells(0).Value = "Texto 9320"
+                               Programa.Teclear(c, c.Text, Keys.Control Or tecla)
+                           End Sub)
+                Assert.True(p.EsperarPasos(), String.Join(" | ", p.Mensajes) & String.Join(vbLf, p.Errores))
+                If tecla = Keys.S Then p.Recoger()
+            Next
+            p.Ejecutar(Sub()
+                           Dim c = abrir()
+                           sLeido = If(TypeOf c Is RichTextBox, c.Text, CStr(CType(c, DataGridView).Rows(0).Cells(0).Value))
+                       End Sub)
+        Finally
+            p.Recoger()
+        End Try
+        Assert.True(IO.File.Exists(sFichero))
+        Assert.Equal("Texto 9320", sLeido.Trim())
+    End Sub
 End Class

@@ -1,5 +1,5 @@
 ' Stand-in for DevExpress (area Office): DevExpress.XtraRichEdit. RichEditControl is a RichTextBox that keeps its text
-' as Text, RtfText and HtmlText, loads and saves plain text, RTF and (as text) HTML; Document inserts text and RTF.
+' as Text, RtfText and HtmlText, loads and saves plain text, RTF and (as text) HTML (also with Ctrl+S and Ctrl+O); Document inserts text and RTF.
 Imports System.IO
 Imports System.Text.RegularExpressions
 
@@ -24,6 +24,7 @@ Namespace DevExpress.XtraRichEdit
             Controls.Add(caja)
             Document = New API.Native.Document(caja)
             AddHandler caja.TextChanged, Sub() Modified = True
+            AddHandler caja.KeyDown, AddressOf Caja_KeyDown
             Size = New Size(400, 300)
         End Sub
         Public Property Modified As Boolean
@@ -96,6 +97,17 @@ Namespace DevExpress.XtraRichEdit
                 SaveDocumentAs()
             Else
                 SaveDocument(sFichero, If(eFormato = DocumentFormat.Undefined, DocumentFormat.Rtf, eFormato))
+            End If
+        End Sub
+        ' Ctrl+S guarda (pide el archivo si el documento no tiene) y Ctrl+O abre uno, como el control real
+        Private Sub Caja_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+            If e.Control AndAlso e.KeyCode = Keys.S Then
+                e.SuppressKeyPress = True : SaveDocument()
+            ElseIf e.Control AndAlso e.KeyCode = Keys.O Then
+                e.SuppressKeyPress = True
+                Using dlg As New OpenFileDialog With {.Filter = "Documentos (*.rtf;*.html;*.htm;*.txt)|*.rtf;*.html;*.htm;*.txt|Todos (*.*)|*.*"}
+                    If dlg.ShowDialog() = DialogResult.OK Then LoadDocument(dlg.FileName)
+                End Using
             End If
         End Sub
         Public Sub SaveDocumentAs()

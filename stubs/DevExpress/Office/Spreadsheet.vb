@@ -1,5 +1,5 @@
 ' Stand-in for DevExpress (area Office): DevExpress.Spreadsheet (workbook, worksheets, cells, ranges, formats) and
-' XtraSpreadsheet.SpreadsheetControl, shown in a DataGridView. Documents are read and written as plain .xlsx (values only); cells keep fill colours and comments (shown as tool tips).
+' XtraSpreadsheet.SpreadsheetControl, shown in a DataGridView. Documents are read and written as plain .xlsx (values only; also with Ctrl+S and Ctrl+O); cells keep fill colours and comments (shown as tool tips).
 Imports System.IO
 Imports System.IO.Compression
 
@@ -528,6 +528,7 @@ Namespace DevExpress.XtraSpreadsheet
         Inherits Global.DevExpress.Utils.ControlTransparente
         Implements ComponentModel.ISupportInitialize
         Private ReadOnly tabla As New DataGridView With {.Dock = DockStyle.Fill, .VirtualMode = True, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False, .RowHeadersWidth = 50}
+        Private sFichero As String = ""
         Private WithEvents hoja As Spreadsheet.Worksheet
         Private WithEvents hojas As Spreadsheet.WorksheetCollection
         Public ReadOnly Property Document As New Spreadsheet.Workbook
@@ -553,6 +554,7 @@ Namespace DevExpress.XtraSpreadsheet
             AddHandler tabla.CellToolTipTextNeeded, Sub(s, e) e.ToolTipText = String.Join(vbNewLine, ActiveWorksheet.Comments.Where(Function(c) c.Range.TopRowIndex = e.RowIndex AndAlso c.Range.LeftColumnIndex = e.ColumnIndex).Select(Function(c) c.Author & ": " & c.Text))
             AddHandler tabla.CurrentCellChanged, Sub() RaiseEvent SelectionChanged(Me, EventArgs.Empty)
             AddHandler tabla.MouseWheel, Sub(s, e) OnMouseWheel(e)
+            AddHandler tabla.KeyDown, AddressOf Tabla_KeyDown
             Mostrar()
         End Sub
         Private Sub Tabla_CellFormatting(ByVal sender As Object, ByVal e As DataGridViewCellFormattingEventArgs)
@@ -611,6 +613,7 @@ Namespace DevExpress.XtraSpreadsheet
         End Sub
         Public Sub LoadDocument(ByVal fichero As String)
             Document.LoadDocument(fichero)
+            sFichero = fichero
             tabla.RowCount = 0
             Mostrar()
         End Sub
@@ -622,11 +625,21 @@ Namespace DevExpress.XtraSpreadsheet
         Public Sub SaveDocument(ByVal fichero As String)
             tabla.EndEdit()
             Document.SaveDocument(fichero)
+            sFichero = fichero
         End Sub
         Public Sub SaveDocumentAs()
             Using dlg As New SaveFileDialog With {.Filter = "Libros Excel (*.xlsx)|*.xlsx", .DefaultExt = "xlsx"}
                 If dlg.ShowDialog() = DialogResult.OK Then SaveDocument(dlg.FileName)
             End Using
+        End Sub
+        ' Ctrl+S guarda el libro (pide el archivo si no tiene) y Ctrl+O abre uno, como el control real
+        Private Sub Tabla_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+            If e.Control AndAlso e.KeyCode = Keys.S Then
+                e.SuppressKeyPress = True
+                If sFichero = "" Then SaveDocumentAs() Else SaveDocument(sFichero)
+            ElseIf e.Control AndAlso e.KeyCode = Keys.O Then
+                e.SuppressKeyPress = True : LoadDocument()
+            End If
         End Sub
         Public Sub BeginInit() Implements ComponentModel.ISupportInitialize.BeginInit
         End Sub
