@@ -123,11 +123,30 @@ Public Class TrabajosAuxiliaresTests
         Assert.True(bCerrada)
     End Sub
 
-    ' Nuestros bancos: after Nuevo and Cancelar the emptied window closes.
+    ' Nuestros bancos: an account of 9 digits is refused; two accounts added in turn are each saved and listed; after
+    ' Nuevo and Cancelar the emptied window closes.
     <Fact>
-    Public Sub ElBancoSeCierraTrasCancelar()
-        Dim bCerrado As Boolean
+    Public Sub DosBancosSeListanYElBancoSeCierraTrasCancelar()
+        Dim bCerrado As Boolean, listas As New List(Of String())
+        Dim listar As Action(Of Form) = Sub(f) listas.Add(Programa.Tabla(f, "grdAuxiliar").AsEnumerable().Select(Function(r) CStr(r("strNomBan"))).ToArray())
+        Dim rellenar = Function(sNombre As String, sDc As String, sCuenta As String) CType(Sub(f As Form)
+                                                                                              For Each c In {"txtNombre", "txtEntidad", "txtSucursal", "txtDc", "txtCuenta"}.Zip({sNombre, "2100", "0418", sDc, sCuenta}, Function(a, b) {a, b})
+                                                                                                  M(f, c(0)).EditValue = c(1)
+                                                                                              Next
+                                                                                              M(f, "CtlBarraMto").aceValidar.PerformClick()
+                                                                                          End Sub, Action(Of Form))
         For Each paso As Action(Of Form) In {Sub(f) M(f, "CtlBarraMto").aceAltas.PerformClick(),
+                                             rellenar("Banco 17060", "45", "020005133"),
+                                             rellenar("Banco 17060", "45", "0200051332"),
+                                             Sub(f)
+                                                 listar(f)
+                                                 M(f, "CtlBarraMto").aceAltas.PerformClick()
+                                             End Sub,
+                                             rellenar("Banco 17061", "41", "0200051333"),
+                                             Sub(f)
+                                                 listar(f)
+                                                 M(f, "CtlBarraMto").aceAltas.PerformClick()
+                                             End Sub,
                                              Sub(f) M(f, "CtlBarraMto").aceCancelar.PerformClick(),
                                              Sub(f)
                                                  f.Close()
@@ -139,7 +158,11 @@ Public Class TrabajosAuxiliaresTests
                          Return True
                      End Function)
         Next
+        p.Mensajes.Clear()
         p.Pulsar("btnNuestrosBancos")
+        Assert.Equal({"Introduzca 10 Dígitos para la Cuenta"}, p.Mensajes.ToArray())
+        Assert.Contains("Banco 17060", listas(0))
+        Assert.Contains("Banco 17060", listas(1)) : Assert.Contains("Banco 17061", listas(1))
         Assert.True(bCerrado)
     End Sub
 
@@ -209,18 +232,90 @@ Public Class TrabajosAuxiliaresTests
         Assert.Equal("CtaIvaReCompras", p.Sql("SELECT strCtaIvaReCompras FROM TiposIva WHERE numCodigo=17002"))
     End Sub
 
-    ' Formas de pago: the first new one after the window opens is saved with no collection costs typed.
+    ' Formas de pago: the first new one after the window opens is saved with no collection costs typed; two more keep
+    ' their decimal costs, and a change in the grid reaches its row.
     <Fact>
-    Public Sub UnaFormaDePagoSeGuarda()
+    Public Sub TresFormasDePagoSeGuardanYUnaSeCambia()
         EnAuxiliar("btnFormasPago", Sub(f)
-                                        CType(M(f, "aceNuevo"), Object).PerformClick()
-                                        M(f, "txtCodigoFP").EditValue = 17003
-                                        M(f, "txtNomFp").Text = "Pago 17003"
-                                        M(f, "txtNVto").EditValue = 2
-                                        M(f, "txt1Vto").EditValue = 30
-                                        M(f, "txtInterVto").EditValue = 30
-                                        CType(M(f, "aceValidar"), Object).PerformClick()
+                                        For Each n In {17003, 17004, 17005}
+                                            CType(M(f, "aceNuevo"), Object).PerformClick()
+                                            M(f, "txtCodigoFP").EditValue = n
+                                            M(f, "txtNomFp").Text = "Pago " & n
+                                            M(f, "txtNVto").EditValue = 2
+                                            M(f, "txt1Vto").EditValue = 30
+                                            M(f, "txtInterVto").EditValue = 30
+                                            If n <> 17003 Then
+                                                M(f, "txtPorGC").EditValue = If(n = 17004, "1,5", "2,25")
+                                                M(f, "txtMinGC").EditValue = "0,75"
+                                                M(f, "txtMaxGC").EditValue = "12,5"
+                                            End If
+                                            CType(M(f, "aceValidar"), Object).PerformClick()
+                                        Next
+                                        Dim v = CType(Programa.Buscar(Of DevExpress.XtraGrid.GridControl)(f, "GridControl").MainView, DevExpress.XtraGrid.Views.Grid.GridView)
+                                        v.SetRowCellValue(v.LocateByValue("numCdFormaPago", 17005), "numInterVtos", 45)
                                     End Sub)
         Assert.Equal("Pago 17003", p.Sql("SELECT strNombre FROM FormasPago WHERE numCdFormaPago=17003 AND numVtos=2 AND numPorGC=0 AND numMaxGC=0"))
+        Assert.Equal(1.5, CDbl(p.Sql("SELECT numPorGC FROM FormasPago WHERE numCdFormaPago=17004 AND numMinGC=0.75 AND numMaxGC=12.5")))
+        Assert.Equal(2.25, CDbl(p.Sql("SELECT numPorGC FROM FormasPago WHERE numCdFormaPago=17005")))
+        Assert.Equal(45, CInt(p.Sql("SELECT numInterVtos FROM FormasPago WHERE numCdFormaPago=17005")))
+    End Sub
+
+    ' Impresora de etiquetas (Auxiliares): the label from the customer card asks for a format, then is printed (to a file,
+    ' as no printer is here) and closes; the groupings window saves a grouping, lists it and loads its label formats.
+    <Fact>
+    Public Sub LaEtiquetaDeTransporteSeImprimeYLaAgrupacionSeGuarda()
+        p.Sql("INSERT INTO Clientes (numCdCliente, strNombre) VALUES (17062, 'Cliente 17062')")
+        p.Sql("INSERT INTO InformesNew (sNombreReport, sGrupo, bFormato, sSql, sDescripcion) VALUES ('Etiqueta 17062', 'Etiquetas de Transporte', 1, 'SELECT nBulto, strNombre FROM EtiTranspo', 'Prueba')")
+        p.Sql("INSERT INTO InformesNew (sNombreReport, sGrupo, bFormato, sSql, sDescripcion) VALUES ('Agrupación 17063', 'Etiquetas Agrupación', 1, 'SELECT strDescripcion FROM ArticulosAgrupacionEan', 'Prueba')")
+        Dim sDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "Impresiones")
+        Dim antes = If(IO.Directory.Exists(sDir), IO.Directory.GetFiles(sDir, "Etiqueta 17062_*"), {})
+        Dim bCerrada As Boolean, agrupaciones As String() = Nothing, formatos As Integer, bListado As Boolean
+        For Each paso As Action(Of Form) In {Sub(f) M(f, "cmdImprimir").PerformClick(),
+                                             Sub(f)
+                                                 M(f, "slueFormatos").EditValue = "Etiqueta 17062"
+                                                 M(f, "cmdImprimir").PerformClick()
+                                             End Sub}
+            p.Cuando(Function(f)
+                         If f.GetType().Name <> "frmEtiquetaTrans" Then Return False
+                         f.BeginInvoke(Sub() paso(f))
+                         Return True
+                     End Function)
+        Next
+        p.Mensajes.Clear()
+        Try
+            p.Ejecutar(Sub()
+                           p.Principal.RibbonControl1.Items("btnClientes").PerformClick()
+                           Dim f = Application.OpenForms.OfType(Of frmClientes)().First()
+                           ' The customer found, as the search leaves it.
+                           Funciones.clsFunciones.sItemBuscarKeyDown = "17062"
+                           f.GetType().GetMethod("CargarDocumento", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, Nothing)
+                           M(f, "NavigationMAIN").SelectedPageIndex = 1
+                           M(f, "cmdEtiquetasTrasnporte").PerformClick()
+                           bCerrada = True  ' the label window was shown modal: it has closed
+                       End Sub, 60)
+            Assert.True(p.EsperarPasos(), String.Join(" | ", p.Errores))
+        Finally
+            p.Recoger()
+        End Try
+        ' Agrupaciones: its option opens frmAuxiliar on the groupings.
+        p.Cuando(Function(f)
+                     If f.GetType() IsNot GetType(frmAgrupaciones) Then Return False
+                     f.BeginInvoke(Sub() CType(f, frmAgrupaciones).aceAgrupaciones.PerformClick())
+                     Return True
+                 End Function)
+        EnAuxiliar("btnAgrupaciones", Sub(f)
+                                          CType(M(f, "aceNuevo"), Object).PerformClick()
+                                          M(f, "txtDescriAgrupaCodBarras").Text = "Agrupación 17063"
+                                          CType(M(f, "aceValidar"), Object).PerformClick()
+                                          bListado = CType(M(f, "aceNuevo"), Object).Visible
+                                          agrupaciones = Programa.Tabla(f, "GridControl").AsEnumerable().Select(Function(r) CStr(r("strDescripcion"))).ToArray()
+                                          formatos = CType(M(f, "slueFormatos").Properties.DataSource, DataTable).Rows.Count
+                                      End Sub)
+        Assert.Equal({"Seleccione un Informe antes de imprimir"}, p.Mensajes.ToArray())
+        Assert.True(bCerrada, "cerrada")
+        Assert.Single(IO.Directory.GetFiles(sDir, "Etiqueta 17062_*.pdf").Except(antes))
+        Assert.True(bListado, "listado")
+        Assert.Contains("Agrupación 17063", agrupaciones)
+        Assert.Equal(1, formatos)
     End Sub
 End Class
