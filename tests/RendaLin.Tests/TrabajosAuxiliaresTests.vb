@@ -266,7 +266,6 @@ Public Class TrabajosAuxiliaresTests
     Public Sub LaEtiquetaDeTransporteSeImprimeYLaAgrupacionSeGuarda()
         p.Sql("INSERT INTO Clientes (numCdCliente, strNombre) VALUES (17062, 'Cliente 17062')")
         p.Sql("INSERT INTO InformesNew (sNombreReport, sGrupo, bFormato, sSql, sDescripcion) VALUES ('Etiqueta 17062', 'Etiquetas de Transporte', 1, 'SELECT nBulto, strNombre FROM EtiTranspo', 'Prueba')")
-        p.Sql("INSERT INTO InformesNew (sNombreReport, sGrupo, bFormato, sSql, sDescripcion) VALUES ('Agrupación 17063', 'Etiquetas Agrupación', 1, 'SELECT strDescripcion FROM ArticulosAgrupacionEan', 'Prueba')")
         Dim sDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "Impresiones")
         Dim antes = If(IO.Directory.Exists(sDir), IO.Directory.GetFiles(sDir, "Etiqueta 17062_*"), {})
         Dim bCerrada As Boolean, agrupaciones As String() = Nothing, formatos As Integer, bListado As Boolean
@@ -316,6 +315,6 @@ Public Class TrabajosAuxiliaresTests
         Assert.Single(IO.Directory.GetFiles(sDir, "Etiqueta 17062_*.pdf").Except(antes))
         Assert.True(bListado, "listado")
         Assert.Contains("Agrupación 17063", agrupaciones)
-        Assert.Equal(1, formatos)
+        Assert.Equal(1, formatos)  ' the schema's grouping label
     End Sub
 End Class
