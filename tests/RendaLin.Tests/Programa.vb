@@ -171,6 +171,32 @@ Public Class Programa
         End Try
     End Sub
 
+    ' The document window from the ribbon, through the search window's "new".
+    Public Function Nuevo(Of T As Form)(sBoton As String) As T
+        Cuando(Function(f)
+                   If f.GetType().Name <> "frmBusquedasDocs" Then Return False
+                   Dim nb = f.GetType().GetProperty("nbNuevo", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
+                   f.BeginInvoke(Sub() nb.PerformClick())
+                   Return True
+               End Function)
+        Mensajes.Clear()
+        Ejecutar(Sub() Principal.RibbonControl1.Items(sBoton).PerformClick())
+        Assert.True(EsperarPasos())
+        Dim frm As T = Nothing
+        Ejecutar(Sub() frm = Application.OpenForms.OfType(Of T).First())
+        Return frm
+    End Function
+
+    ' A document line typed: the reference and Enter, the quantity and the price, then OK (on a panel not shown: its click itself).
+    Public Shared Sub Linea(f As Form, sRef As String, nCantidad As Double, nPrecio As Double)
+        Dim r = Buscar(Of DevExpress.XtraEditors.BaseEdit)(f, "txtReferencia")
+        r.Text = sRef
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(r, {New KeyEventArgs(Keys.Enter)})
+        Buscar(Of DevExpress.XtraEditors.BaseEdit)(f, "txtCantidad").EditValue = nCantidad
+        Buscar(Of DevExpress.XtraEditors.BaseEdit)(f, "txtPrecio").EditValue = nPrecio
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Buscar(Of DevExpress.XtraEditors.SimpleButton)(f, "btnOK"), {EventArgs.Empty})
+    End Sub
+
     ' Clicks the ribbon item and hands its window (the open form of that type) to the action.
     Public Sub EnVentana(Of T As Form)(sBoton As String, accion As Action(Of T))
         Try

@@ -23,22 +23,6 @@ Public Class TrabajosComprasTests
         Next
     End Sub
 
-    ' The document window from the ribbon, through the search window's "new".
-    Private Function Nuevo(Of T As Form)(sBoton As String) As T
-        p.Cuando(Function(f)
-                     If f.GetType().Name <> "frmBusquedasDocs" Then Return False
-                     Dim nb = f.GetType().GetProperty("nbNuevo", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
-                     f.BeginInvoke(Sub() nb.PerformClick())
-                     Return True
-                 End Function)
-        p.Mensajes.Clear()
-        p.Ejecutar(Sub() p.Principal.RibbonControl1.Items(sBoton).PerformClick())
-        Assert.True(p.EsperarPasos())
-        Dim frm As T = Nothing
-        p.Ejecutar(Sub() frm = Application.OpenForms.OfType(Of T).First())
-        Return frm
-    End Function
-
     ' A saved document from the ribbon, double-clicked in the search window.
     Private Function Abrir(Of T As Form)(sBoton As String, sCampo As String, sNum As String) As T
         p.Cuando(Function(f)
@@ -64,16 +48,6 @@ Public Class TrabajosComprasTests
         slue.ClosePopup()
     End Sub
 
-    ' A line typed: the reference and Enter, the quantity and the price, then OK.
-    Private Shared Sub Linea(f As Form, sRef As String, nCantidad As Double, nPrecio As Double)
-        Dim r = Programa.Buscar(Of BaseEdit)(f, "txtReferencia")
-        r.Text = sRef
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(r, {New KeyEventArgs(Keys.Enter)})
-        Programa.Buscar(Of BaseEdit)(f, "txtCantidad").EditValue = nCantidad
-        Programa.Buscar(Of BaseEdit)(f, "txtPrecio").EditValue = nPrecio
-        Clic(Programa.Buscar(Of SimpleButton)(f, "btnOK"))
-    End Sub
-
     ' A button on a panel of the window that is not shown: its click, as when the user shows the panel and clicks it.
     Private Shared Sub Clic(b As Control)
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
@@ -93,14 +67,14 @@ Public Class TrabajosComprasTests
     <Fact>
     Public Sub UnAlbaranDeProveedorSeGuardaYSeFactura()
         Datos(12000)
-        Dim f = Nuevo(Of frmAlbaranesProve)("btnAlbaranesC")
+        Dim f = p.Nuevo(Of frmAlbaranesProve)("btnAlbaranesC")
         Try
             p.Ejecutar(Sub()
                            Elegir(f, "Proveedor 12000")
-                           Linea(f, "NOEXISTE12000", 1, 1)
+                           Programa.Linea(f, "NOEXISTE12000", 1, 1)
                            Assert.Contains(p.Mensajes, Function(m) m.StartsWith("La Referencia no Existe"))
-                           Linea(f, "R12001", 2, 10)
-                           Linea(f, "R12002", 3, 5)
+                           Programa.Linea(f, "R12001", 2, 10)
+                           Programa.Linea(f, "R12002", 3, 5)
                            Barra(f, "aceValidar")
                        End Sub)
             SinErrores()
@@ -125,14 +99,14 @@ Public Class TrabajosComprasTests
     <Fact>
     Public Sub UnaFacturaDeProveedorSeGuardaConSuVencimiento()
         Datos(12010)
-        Dim f = Nuevo(Of frmFacturasProve)("btnFacturasC")
+        Dim f = p.Nuevo(Of frmFacturasProve)("btnFacturasC")
         Try
             p.Ejecutar(Sub()
                            Elegir(f, "Proveedor 12010")
                            Barra(f, "aceValidar")
                            Assert.Contains(p.Mensajes, Function(m) m.StartsWith("No se puede Validar una Factura sin líneas"))
-                           Linea(f, "R12011", 2, 10)
-                           Linea(f, "R12012", 3, 5)
+                           Programa.Linea(f, "R12011", 2, 10)
+                           Programa.Linea(f, "R12012", 3, 5)
                            Barra(f, "aceValidar")
                        End Sub)
             SinErrores()
@@ -151,7 +125,7 @@ Public Class TrabajosComprasTests
     Public Sub UnPresupuestoDeProveedorSeCambiaPasaAPedidoYSeElimina()
         Datos(12020)
         Try
-            Dim f = Nuevo(Of frmPresupuestosProve)("btnPresupuestosC")
+            Dim f = p.Nuevo(Of frmPresupuestosProve)("btnPresupuestosC")
             p.Ejecutar(Sub()
                            Elegir(f, 12020)
                            Dim dt = Programa.Tabla(f, "GridDetalles")
@@ -173,7 +147,7 @@ Public Class TrabajosComprasTests
                        End Sub)
             p.Recoger()
             Assert.Equal(66.55, CDbl(p.Sql("SELECT numTotalPresupuesto FROM PreProveedores WHERE strNumPresupuesto=@p0", sPre)), 2)
-            Dim fp = Nuevo(Of frmPedidosProve)("btnPedidosC")
+            Dim fp = p.Nuevo(Of frmPedidosProve)("btnPedidosC")
             p.Cuando(Function(d)
                          If d.GetType() IsNot GetType(frmCrearDocDeDocNew) Then Return False
                          Dim ctl = CType(d, frmCrearDocDeDocNew).CtlDocumentosII1
@@ -209,11 +183,11 @@ Public Class TrabajosComprasTests
     Public Sub UnPedidoDeProveedorPasaAAlbaranSeCambiaYSeElimina()
         Datos(12030)
         Try
-            Dim f = Nuevo(Of frmPedidosProve)("btnPedidosC")
+            Dim f = p.Nuevo(Of frmPedidosProve)("btnPedidosC")
             p.Ejecutar(Sub()
                            Elegir(f, "Proveedor 12030")
-                           Linea(f, "R12031", 2, 10)
-                           Linea(f, "R12032", 3, 5)
+                           Programa.Linea(f, "R12031", 2, 10)
+                           Programa.Linea(f, "R12032", 3, 5)
                            Barra(f, "aceValidar")
                        End Sub)
             Dim sPed = CStr(p.Sql("SELECT strNumPedido FROM PedProveedores WHERE numCdProvedor=12030"))
@@ -257,12 +231,12 @@ Public Class TrabajosComprasTests
         p.Sql("UPDATE FormasPago SET numVtos=2, numInterVtos=30 WHERE numCdFormaPago=23000")
         p.Sql("UPDATE Proveedores SET strCtaContable='40023000' WHERE numCdProveedor=23000")
         p.Sql("INSERT INTO Cajas (numCodigo, strNombre, strCtaContable) VALUES (23000, 'Caja 23000', '57023000')")
-        Dim f = Nuevo(Of frmFacturasProve)("btnFacturasC")
+        Dim f = p.Nuevo(Of frmFacturasProve)("btnFacturasC")
         Try
             p.Ejecutar(Sub()
                            Elegir(f, "Proveedor 23000")
-                           Linea(f, "R23001", 2, 10)
-                           Linea(f, "R23002", 3, 5)
+                           Programa.Linea(f, "R23001", 2, 10)
+                           Programa.Linea(f, "R23002", 3, 5)
                            Barra(f, "aceValidar")
                        End Sub)
         Finally

@@ -24,22 +24,6 @@ Public Class TrabajosInformesTests
         Campo(Campo(f, "CtlBarraMtoGestion1"), sOpcion).PerformClick()
     End Sub
 
-    ' The document window from the ribbon, through the search window's "new".
-    Private Function Nuevo(Of T As Form)(sBoton As String) As T
-        p.Cuando(Function(f)
-                     If f.GetType().Name <> "frmBusquedasDocs" Then Return False
-                     Dim nb = Campo(f, "nbNuevo")
-                     f.BeginInvoke(Sub() nb.PerformClick())
-                     Return True
-                 End Function)
-        p.Mensajes.Clear()
-        p.Ejecutar(Sub() p.Principal.RibbonControl1.Items(sBoton).PerformClick())
-        Assert.True(p.EsperarPasos())
-        Dim frm As T = Nothing
-        p.Ejecutar(Sub() frm = Application.OpenForms.OfType(Of T).First())
-        Return frm
-    End Function
-
     ' The customer or supplier picked in the window's lookup, as the user's click in its list does.
     Private Shared Sub Elegir(f As Form, sCampo As String, valor As Object)
         Dim slue = Programa.Buscar(Of SearchLookUpEdit)(f, "slueNombre")
@@ -51,20 +35,10 @@ Public Class TrabajosInformesTests
         slue.ClosePopup()
     End Sub
 
-    ' A line typed: the reference and Enter, the quantity and the price, then OK.
-    Private Shared Sub Linea(f As Form, sRef As String, nCantidad As Double, nPrecio As Double)
-        Dim r = Programa.Buscar(Of BaseEdit)(f, "txtReferencia")
-        r.Text = sRef
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(r, {New KeyEventArgs(Keys.Enter)})
-        Programa.Buscar(Of BaseEdit)(f, "txtCantidad").EditValue = nCantidad
-        Programa.Buscar(Of BaseEdit)(f, "txtPrecio").EditValue = nPrecio
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Programa.Buscar(Of SimpleButton)(f, "btnOK"), {EventArgs.Empty})
-    End Sub
-
     ' A document of the window made (its customer or supplier and two lines, validated); with sVista, then "Imprimir",
     ' whose preview's title is returned.
     Private Function Documento(Of T As Form)(sBoton As String, sCampo As String, valor As Object, sRef As String, Optional bImprimir As Boolean = False) As String
-        Dim f = Nuevo(Of T)(sBoton)
+        Dim f = p.Nuevo(Of T)(sBoton)
         Dim sVista As String = Nothing
         If bImprimir Then p.Cuando(Function(x)
                                        If Not TypeOf x Is PrintPreviewDialog Then Return False
@@ -75,8 +49,8 @@ Public Class TrabajosInformesTests
         Try
             p.Ejecutar(Sub()
                            Elegir(f, sCampo, valor)
-                           Linea(f, sRef & "1", 1, 10)
-                           Linea(f, sRef & "2", 2, 10)
+                           Programa.Linea(f, sRef & "1", 1, 10)
+                           Programa.Linea(f, sRef & "2", 2, 10)
                            Barra(f, "aceValidar")
                            If bImprimir Then f.BeginInvoke(Sub() Barra(f, "aceImprimir"))
                        End Sub)
