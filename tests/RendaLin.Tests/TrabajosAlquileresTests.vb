@@ -1,4 +1,6 @@
 Imports System.Reflection
+Imports DevExpress.XtraEditors
+Imports DevExpress.XtraGrid.Views.Grid
 Imports RendaLin.Suite.II
 
 ' Jobs of the groupings, customer repairs and sub-rental windows, checked on the database (codes 19000-19999).
@@ -17,6 +19,95 @@ Public Class TrabajosAlquileresTests
         v.FocusedRowHandle = h
         Dim t = g.Controls.OfType(Of DataGridView)().First()
         GetType(DataGridView).GetMethod("OnCellMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(t, {New DataGridViewCellMouseEventArgs(0, h, 1, 1, New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))})
+    End Sub
+
+    ' Disponibilidad (codes 19100-19199): customer n, article R<n+1> with stock 1 and R<n+2> with stock 5 in warehouse 1,
+    ' supplier n.
+    Private Sub DatosDispo(n As Integer)
+        p.Sql("INSERT INTO Clientes (numCdCliente, strNombre) VALUES (@p0, @p1)", n, "Cliente " & n)
+        p.Sql("INSERT INTO Proveedores (numCdProveedor, strNombre, strSeriePed, numTipoIva) VALUES (@p0, @p1, 'A', 21)", n, "Proveedor " & n)
+        For Each a In {({n + 1, 1}), ({n + 2, 5})}
+            p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion, numCdAlmacen) VALUES (@p0, @p1, 1)", "R" & a(0), "Foco " & a(0))
+            p.Sql("INSERT INTO Almacen1 (IdArticulo, numIdAlmacen, numStock) VALUES (@p0, 1, @p1)", "R" & a(0), a(1))
+        Next
+    End Sub
+
+    ' A row picked in a lookup of the window: its list opened, the row chosen, the list closed.
+    Private Shared Sub Elegir(f As Form, sLookup As String, sCampo As String, valor As Object)
+        Dim slue = Programa.Buscar(Of SearchLookUpEdit)(f, sLookup)
+        slue.ShowPopup()
+        slue.EditValue = valor
+        Dim v = CType(slue.Properties.PopupView, GridView)
+        v.FocusedRowHandle = v.LocateByValue(sCampo, valor)
+        GetType(ComboBox).GetMethod("OnDropDownClosed", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(slue.Controls.OfType(Of ComboBox)().First(), {EventArgs.Empty})
+    End Sub
+
+    ' A rental order of customer n made new from the ribbon (ControlDisponibilidad on, series A a rental one), for
+    ' tomorrow and the day after: validated once before its customer (refused), then with 3 of R<n+1> and 1 of R<n+2>;
+    ' the action then runs on its window, and the steps on the windows that the action opens. Returns its number.
+    Private Function PedidoAlquiler(n As Integer, accion As Action(Of frmPedidosClientes), ParamArray pasos() As Func(Of Form, Boolean)) As String
+        DatosDispo(n)
+        Dim sNum As String = Nothing
+        p.Sql("UPDATE SeriesCli SET bolAlquiler=1 WHERE sIdSerie='A'")
+        p.Cuando(Function(f)
+                     If f.GetType().Name <> "frmBusquedasDocs" Then Return False
+                     Dim nb = f.GetType().GetProperty("nbNuevo", BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(f)
+                     f.BeginInvoke(Sub() nb.PerformClick())
+                     Return True
+                 End Function)
+        p.Mensajes.Clear()
+        Try
+            p.Ejecutar(Sub()
+                           modInicio.objConfiguracion.struConfiGeneral.ControlDisponibilidad = True
+                           p.Principal.RibbonControl1.Items("btnPedidosV").PerformClick()
+                       End Sub)
+            Assert.True(p.EsperarPasos())
+            For Each paso In pasos
+                p.Cuando(paso)
+            Next
+            p.Ejecutar(Sub()
+                           Dim f = Application.OpenForms.OfType(Of frmPedidosClientes).First()
+                           f.CtlBarraMtoGestion1.aceValidar.PerformClick()
+                           Elegir(f, "slueNombre", "numCdCliente", n)
+                           Elegir(f, "slueSerie", "sIdSerie", "A")
+                           f.dtFechaInicio.EditValue = Today.AddDays(1)
+                           f.dtFechaDevol.EditValue = Today.AddDays(2)
+                           For Each l In {({n + 1, 3}), ({n + 2, 1})}
+                               f.txtReferencia.Text = "R" & l(0)
+                               f.txtReferencia.GetType().GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.txtReferencia, {New KeyEventArgs(Keys.Enter)})
+                               f.txtCantidad.EditValue = l(1)
+                               f.txtPrecio.EditValue = 10
+                               f.btnOK.PerformClick()
+                           Next
+                           f.CtlBarraMtoGestion1.aceValidar.PerformClick()
+                           sNum = f.txtNumeroDoc.Text
+                           accion(f)
+                       End Sub)
+            Assert.True(p.EsperarPasos(), String.Join(" | ", p.Mensajes) & String.Join(vbLf, p.Errores))
+        Finally
+            p.Recoger()
+            p.Ejecutar(Sub() modInicio.objConfiguracion.struConfiGeneral.ControlDisponibilidad = False)
+            p.Sql("UPDATE SeriesCli SET bolAlquiler=0 WHERE sIdSerie='A'")
+        End Try
+        Return sNum
+    End Function
+
+    ' Pedido de alquiler con control de disponibilidad: without a customer it is not validated; saved, its line of 3
+    ' units of an article with stock 1 shows as not available and the line of 1 unit of one with stock 5 as available.
+    <Fact>
+    Public Sub ElPedidoMarcaLaLineaQueNoSePuedeServir()
+        Dim dispo As New Dictionary(Of String, String)
+        Dim sNum = PedidoAlquiler(19100, Sub(f)
+                                             For i = 0 To f.GridDetallesView.RowCount - 1
+                                                 dispo(CStr(f.GridDetallesView.GetRowCellValue(i, "strReferencia"))) = CStr(f.GridDetallesView.GetRowCellValue(i, "sDispo"))
+                                             Next
+                                         End Sub)
+        Assert.StartsWith("No se puede Validar", p.Mensajes(0))
+        Assert.StartsWith("A", sNum)
+        Assert.Equal("NO", dispo("R19101"))
+        Assert.Equal("SI", dispo("R19102"))
+        Assert.Equal(2L, CLng(p.Sql("SELECT COUNT(*) FROM ControlDisponibles WHERE strNumPedido=@p0 AND strReferencia='R19101' AND sDispo='NO'", sNum)))
+        Assert.Equal(2L, CLng(p.Sql("SELECT COUNT(*) FROM ControlDisponibles WHERE strNumPedido=@p0 AND strReferencia='R19102' AND sDispo='SI'", sNum)))
     End Sub
 
     ' Agrupaciones: two free EANs go into a grouping; a quantity EAN with quantity 0 is refused.
