@@ -110,6 +110,80 @@ Public Class TrabajosAlquileresTests
         Assert.Equal(2L, CLng(p.Sql("SELECT COUNT(*) FROM ControlDisponibles WHERE strNumPedido=@p0 AND strReferencia='R19102' AND sDispo='SI'", sNum)))
     End Sub
 
+    Private Shared Sub Barra(f As frmPedidosClientes, sOpcion As String)
+        f.CtlBarraMtoGestion1.GetType().GetProperty(sOpcion, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(f.CtlBarraMtoGestion1).PerformClick()
+    End Sub
+
+    ' Faltas de disponibilidad: the saved order's short line leaves a row for each of its two days, with the 2 units
+    ' missing, under the order's number; its line that can be served leaves none.
+    <Fact>
+    Public Sub LasFaltasListanLosDiasDeLaLineaCorta()
+        Dim sNum = PedidoAlquiler(19110, Sub(f)
+                                         End Sub)
+        Dim filas As DataRow() = Nothing
+        p.EnVentana(Of frmFaltasDisponibilidad)("btnFaltasDispo", Sub(f) filas = Programa.Tabla(f, "GridFaltas").Select("strNumDoc='" & sNum & "'"))
+        Assert.Equal({"R19111 2 Pedido Cliente", "R19111 2 Pedido Cliente"}, filas.Select(Function(r) r("strReferencia") & " " & r("nCanti") & " " & r("strTipoDoc")))
+    End Sub
+
+    ' Subalquilar, with quotes left out of the count (bNoCalcuPresuDispoActual: the window then counts every row of the
+    ' day; otherwise only those that can be served, and it offers the free unit): the order's short line is offered
+    ' with the 2 units missing and becomes a rental purchase order line of 2, after which the order's line can be
+    ' served; the line that could already is not offered.
+    <Fact>
+    Public Sub LaLineaCortaSeSubalquilaConLoQueFalta()
+        Dim ofrecidas As New Dictionary(Of String, Integer)
+        p.Sql("UPDATE ConfiguracionGeneral SET bNoCalcuPresuDispoActual=1 WHERE Id=1")
+        Try
+            PedidoAlquiler(19120, Sub(f) f.CtlBarraMtoGestion1.cmdSubAlquilar.PerformClick(),
+                           Function(f)
+                               If f.GetType() IsNot GetType(frmSubAlquilar) Then Return False
+                               Dim v = CType(f, frmSubAlquilar).grdArticulosView
+                               For i = 0 To v.RowCount - 1
+                                   ofrecidas(CStr(v.GetRowCellValue(i, "strReferencia"))) = CInt(v.GetRowCellValue(i, "PEDIR"))
+                                   v.SetRowCellValue(i, "nCdProveTmp", 19120)
+                                   v.SetRowCellValue(i, "bolSelected", True)
+                               Next
+                               Programa.Clic(f, "cmdCrearPedidos")
+                               Return True
+                           End Function)
+        Finally
+            p.Sql("UPDATE ConfiguracionGeneral SET bNoCalcuPresuDispoActual=0 WHERE Id=1")
+        End Try
+        Assert.Equal({"R19121"}, ofrecidas.Keys)
+        Assert.Equal(2, ofrecidas("R19121"))
+        Assert.Equal(2.0, CDbl(p.Sql("SELECT numCantidad FROM ConPedProveedores WHERE strReferencia='R19121'")))
+        Assert.Equal("SI", CStr(p.Sql("SELECT sDispo FROM ConPedClientes WHERE strReferencia='R19121'")))
+    End Sub
+
+    ' Pasar a albarán with BloquearAlbDispo on: the order with a short line is refused, no delivery note is made.
+    <Fact>
+    Public Sub ElPedidoConFaltasNoPasaAAlbaran()
+        PedidoAlquiler(19130, Sub(f)
+                                  modInicio.objConfiguracion.struConfiGeneral.BloquearAlbDispo = True
+                                  Try
+                                      f.cmdFacturarDoc.PerformClick()
+                                  Finally
+                                      modInicio.objConfiguracion.struConfiGeneral.BloquearAlbDispo = False
+                                  End Try
+                              End Sub)
+        Assert.Contains(p.Mensajes, Function(m) m.StartsWith("No se Puede Pasar este Pedido a Albarán"))
+        Assert.Equal(0L, CLng(p.Sql("SELECT COUNT(*) FROM ConAlbClientes WHERE strReferencia IN ('R19131', 'R19132')")))
+    End Sub
+
+    ' Eliminar el pedido: its rows in Faltas de disponibilidad go with it.
+    <Fact>
+    Public Sub AlEliminarElPedidoSeVanSusFaltas()
+        Dim nAntes As Long
+        Dim sNum = PedidoAlquiler(19140, Sub(f)
+                                             nAntes = CLng(p.Sql("SELECT COUNT(*) FROM Disponibilidad_Incid WHERE strReferencia='R19141'"))
+                                             Barra(f, "aceEliminar")
+                                         End Sub)
+        Assert.Equal(2L, nAntes)
+        Assert.Contains("Desea Eliminar el Pedido?", p.Mensajes)
+        Assert.Equal(0L, CLng(p.Sql("SELECT COUNT(*) FROM Disponibilidad_Incid WHERE strNumDoc=@p0", sNum)))
+        Assert.Equal(0L, CLng(p.Sql("SELECT COUNT(*) FROM PedClientes WHERE strNumPedido=@p0", sNum)))
+    End Sub
+
     ' Agrupaciones: two free EANs go into a grouping; a quantity EAN with quantity 0 is refused.
     <Fact>
     Public Sub DosEansSeAgrupan()
