@@ -45,8 +45,10 @@ Public Class TrabajosAlquileresTests
     ' A rental order of customer n made new from the ribbon (ControlDisponibilidad on, series A a rental one), for
     ' tomorrow and the day after: validated once before its customer (refused), then with 3 of R<n+1> and 1 of R<n+2>;
     ' the action then runs on its window, and the steps on the windows that the action opens. Returns its number.
-    Private Function PedidoAlquiler(n As Integer, accion As Action(Of frmPedidosClientes), ParamArray pasos() As Func(Of Form, Boolean)) As String
+    ' bNoControl: R<n+1> is marked as an article without availability control.
+    Private Function PedidoAlquiler(n As Integer, bNoControl As Boolean, accion As Action(Of frmPedidosClientes), ParamArray pasos() As Func(Of Form, Boolean)) As String
         DatosDispo(n)
+        p.Sql("UPDATE Articulos SET bNoControlDispo=@p0 WHERE strReferencia=@p1", bNoControl, "R" & (n + 1))
         Dim sNum As String = Nothing
         p.Sql("UPDATE SeriesCli SET bolAlquiler=1 WHERE sIdSerie='A'")
         p.Cuando(Function(f)
@@ -97,7 +99,7 @@ Public Class TrabajosAlquileresTests
     <Fact>
     Public Sub ElPedidoMarcaLaLineaQueNoSePuedeServir()
         Dim dispo As New Dictionary(Of String, String)
-        Dim sNum = PedidoAlquiler(19100, Sub(f)
+        Dim sNum = PedidoAlquiler(19100, False, Sub(f)
                                              For i = 0 To f.GridDetallesView.RowCount - 1
                                                  dispo(CStr(f.GridDetallesView.GetRowCellValue(i, "strReferencia"))) = CStr(f.GridDetallesView.GetRowCellValue(i, "sDispo"))
                                              Next
@@ -118,7 +120,7 @@ Public Class TrabajosAlquileresTests
     ' missing, under the order's number; its line that can be served leaves none.
     <Fact>
     Public Sub LasFaltasListanLosDiasDeLaLineaCorta()
-        Dim sNum = PedidoAlquiler(19110, Sub(f)
+        Dim sNum = PedidoAlquiler(19110, False, Sub(f)
                                          End Sub)
         Dim filas As DataRow() = Nothing
         p.EnVentana(Of frmFaltasDisponibilidad)("btnFaltasDispo", Sub(f) filas = Programa.Tabla(f, "GridFaltas").Select("strNumDoc='" & sNum & "'"))
@@ -134,7 +136,7 @@ Public Class TrabajosAlquileresTests
         Dim ofrecidas As New Dictionary(Of String, Integer)
         p.Sql("UPDATE ConfiguracionGeneral SET bNoCalcuPresuDispoActual=1 WHERE Id=1")
         Try
-            PedidoAlquiler(19120, Sub(f) f.CtlBarraMtoGestion1.cmdSubAlquilar.PerformClick(),
+            PedidoAlquiler(19120, False, Sub(f) f.CtlBarraMtoGestion1.cmdSubAlquilar.PerformClick(),
                            Function(f)
                                If f.GetType() IsNot GetType(frmSubAlquilar) Then Return False
                                Dim v = CType(f, frmSubAlquilar).grdArticulosView
@@ -158,7 +160,7 @@ Public Class TrabajosAlquileresTests
     ' Pasar a albarán with BloquearAlbDispo on: the order with a short line is refused, no delivery note is made.
     <Fact>
     Public Sub ElPedidoConFaltasNoPasaAAlbaran()
-        PedidoAlquiler(19130, Sub(f)
+        PedidoAlquiler(19130, False, Sub(f)
                                   modInicio.objConfiguracion.struConfiGeneral.BloquearAlbDispo = True
                                   Try
                                       f.cmdFacturarDoc.PerformClick()
@@ -174,7 +176,7 @@ Public Class TrabajosAlquileresTests
     <Fact>
     Public Sub AlEliminarElPedidoSeVanSusFaltas()
         Dim nAntes As Long
-        Dim sNum = PedidoAlquiler(19140, Sub(f)
+        Dim sNum = PedidoAlquiler(19140, False, Sub(f)
                                              nAntes = CLng(p.Sql("SELECT COUNT(*) FROM Disponibilidad_Incid WHERE strReferencia='R19141'"))
                                              Barra(f, "aceEliminar")
                                          End Sub)
@@ -182,6 +184,16 @@ Public Class TrabajosAlquileresTests
         Assert.Contains("Desea Eliminar el Pedido?", p.Mensajes)
         Assert.Equal(0L, CLng(p.Sql("SELECT COUNT(*) FROM Disponibilidad_Incid WHERE strNumDoc=@p0", sNum)))
         Assert.Equal(0L, CLng(p.Sql("SELECT COUNT(*) FROM PedClientes WHERE strNumPedido=@p0", sNum)))
+    End Sub
+
+    ' An article without availability control is never short: its line of 3 units with stock 1 shows as available
+    ' and leaves no rows in Faltas de disponibilidad.
+    <Fact>
+    Public Sub ElArticuloSinControlNuncaFalta()
+        Dim sNum = PedidoAlquiler(19150, True, Sub(f)
+                                               End Sub)
+        Assert.Equal("SI", CStr(p.Sql("SELECT sDispo FROM ConPedClientes WHERE strNumPedido=@p0 AND strReferencia='R19151'", sNum)))
+        Assert.Equal(0L, CLng(p.Sql("SELECT COUNT(*) FROM Disponibilidad_Incid WHERE strReferencia='R19151'")))
     End Sub
 
     ' Agrupaciones: two free EANs go into a grouping; a quantity EAN with quantity 0 is refused.
