@@ -81,7 +81,8 @@ Public Class clsDisponibilidad
         Dim bSoloSI As Boolean = Not bNoPresu AndAlso Not objConfig.struConfiGeneral.BloquearPedDispo
         Dim dtMov As DataTable = objFun.Tabla("SELECT SUM(numPresupuestadas) AS nPre, SUM(numPedidas) AS nPed, SUM(numAlquiladas) AS nAlq, SUM(numPedidasProve) AS nPediProve, SUM(numAlquiladasProve) AS nAlquiProve " &
                                               "FROM ControlDisponibles WHERE fecFecha>=@p0 AND fecFecha<@p1 AND strReferencia=@p2 AND nIdAlmacen=@p3" & If(bSoloSI, " AND sDispo='SI'", ""), dDia, dDia.AddDays(1), sRef, nAlma)
-        Dim dtAlm As DataTable = objFun.Tabla("SELECT numStock, nReparaciones, nAgendaPend FROM Almacen" & nAlma & " WHERE IdArticulo=@p0", sRef)
+        ' Una línea sin almacén (o de uno sin tabla) no tiene stock.
+        Dim dtAlm As DataTable = If(objFun.existeTabla("Almacen" & nAlma), objFun.Tabla("SELECT numStock, nReparaciones, nAgendaPend FROM Almacen" & nAlma & " WHERE IdArticulo=@p0", sRef), New DataTable)
         Dim nLibres As Double
         If dtAlm.Rows.Count > 0 Then nLibres = objFun.QuitarNuloN(dtAlm.Rows(0)("numStock")) - objFun.QuitarNuloN(dtAlm.Rows(0)("nReparaciones")) - objFun.QuitarNuloN(dtAlm.Rows(0)("nAgendaPend"))
         If dtMov.Rows.Count = 0 Then Return nLibres

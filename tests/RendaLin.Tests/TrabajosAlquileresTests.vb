@@ -130,7 +130,7 @@ Public Class TrabajosAlquileresTests
     ' Subalquilar, with quotes left out of the count (bNoCalcuPresuDispoActual: the window then counts every row of the
     ' day; otherwise only those that can be served, and it offers the free unit): the order's short line is offered
     ' with the 2 units missing and becomes a rental purchase order line of 2, after which the order's line can be
-    ' served; the line that could already is not offered.
+    ' served and leaves Faltas; the line that could already is not offered.
     <Fact>
     Public Sub LaLineaCortaSeSubalquilaConLoQueFalta()
         Dim ofrecidas As New Dictionary(Of String, Integer)
@@ -155,6 +155,7 @@ Public Class TrabajosAlquileresTests
         Assert.Equal(2, ofrecidas("R19121"))
         Assert.Equal(2.0, CDbl(p.Sql("SELECT numCantidad FROM ConPedProveedores WHERE strReferencia='R19121'")))
         Assert.Equal("SI", CStr(p.Sql("SELECT sDispo FROM ConPedClientes WHERE strReferencia='R19121'")))
+        Assert.Equal(0L, CLng(p.Sql("SELECT COUNT(*) FROM Disponibilidad_Incid WHERE strReferencia='R19121'")))
     End Sub
 
     ' Pasar a albarán with BloquearAlbDispo on: the order with a short line is refused, no delivery note is made.
