@@ -3,7 +3,8 @@ Imports DevExpress.XtraEditors
 Imports DevExpress.XtraGrid.Views.Grid
 Imports RendaLin.Suite.II
 
-' Jobs of the groupings, customer repairs and sub-rental windows, checked on the database (codes 19000-19999).
+' Jobs of the groupings, customer repairs, sub-rental windows and rental availability, checked on the database
+' (codes 19000-19999; availability 19100-19199).
 <Collection("Programa")>
 Public Class TrabajosAlquileresTests
     Private ReadOnly p As Programa
