@@ -1,7 +1,10 @@
 Imports System.Reflection
+Imports DevExpress.XtraEditors
+Imports DevExpress.XtraGrid.Views.Grid
 Imports RendaLin.Suite.II
 
-' Jobs of the groupings, customer repairs and sub-rental windows, checked on the database (codes 19000-19999).
+' Jobs of the groupings, customer repairs, sub-rental windows and rental availability, checked on the database
+' (codes 19000-19999; availability 19100-19199).
 <Collection("Programa")>
 Public Class TrabajosAlquileresTests
     Private ReadOnly p As Programa
@@ -17,6 +20,182 @@ Public Class TrabajosAlquileresTests
         v.FocusedRowHandle = h
         Dim t = g.Controls.OfType(Of DataGridView)().First()
         GetType(DataGridView).GetMethod("OnCellMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(t, {New DataGridViewCellMouseEventArgs(0, h, 1, 1, New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))})
+    End Sub
+
+    ' Disponibilidad (codes 19100-19199): customer n, article R<n+1> with stock 1 and R<n+2> with stock 5 in warehouse 1,
+    ' supplier n.
+    Private Sub DatosDispo(n As Integer)
+        p.Sql("INSERT INTO Clientes (numCdCliente, strNombre) VALUES (@p0, @p1)", n, "Cliente " & n)
+        p.Sql("INSERT INTO Proveedores (numCdProveedor, strNombre, strSeriePed, numTipoIva) VALUES (@p0, @p1, 'A', 21)", n, "Proveedor " & n)
+        For Each a In {({n + 1, 1}), ({n + 2, 5})}
+            p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion, numCdAlmacen) VALUES (@p0, @p1, 1)", "R" & a(0), "Foco " & a(0))
+            p.Sql("INSERT INTO Almacen1 (IdArticulo, numIdAlmacen, numStock) VALUES (@p0, 1, @p1)", "R" & a(0), a(1))
+        Next
+    End Sub
+
+    ' A row picked in a lookup of the window: its list opened, the row chosen, the list closed.
+    Private Shared Sub Elegir(f As Form, sLookup As String, sCampo As String, valor As Object)
+        Dim slue = Programa.Buscar(Of SearchLookUpEdit)(f, sLookup)
+        slue.ShowPopup()
+        slue.EditValue = valor
+        Dim v = CType(slue.Properties.PopupView, GridView)
+        v.FocusedRowHandle = v.LocateByValue(sCampo, valor)
+        GetType(ComboBox).GetMethod("OnDropDownClosed", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(slue.Controls.OfType(Of ComboBox)().First(), {EventArgs.Empty})
+    End Sub
+
+    ' A rental order of customer n made new from the ribbon (ControlDisponibilidad on, series A a rental one), for
+    ' tomorrow and the day after: validated once before its customer (refused), then with 3 of R<n+1> and 1 of R<n+2>;
+    ' the action then runs on its window, and the steps on the windows that the action opens. Returns its number.
+    ' bNoControl: R<n+1> is marked as an article without availability control.
+    Private Function PedidoAlquiler(n As Integer, bNoControl As Boolean, accion As Action(Of frmPedidosClientes), ParamArray pasos() As Func(Of Form, Boolean)) As String
+        DatosDispo(n)
+        p.Sql("UPDATE Articulos SET bNoControlDispo=@p0 WHERE strReferencia=@p1", bNoControl, "R" & (n + 1))
+        Dim sNum As String = Nothing
+        p.Sql("UPDATE SeriesCli SET bolAlquiler=1 WHERE sIdSerie='A'")
+        p.Cuando(Function(f)
+                     If f.GetType().Name <> "frmBusquedasDocs" Then Return False
+                     Dim nb = f.GetType().GetProperty("nbNuevo", BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(f)
+                     f.BeginInvoke(Sub() nb.PerformClick())
+                     Return True
+                 End Function)
+        p.Mensajes.Clear()
+        Try
+            p.Ejecutar(Sub()
+                           modInicio.objConfiguracion.struConfiGeneral.ControlDisponibilidad = True
+                           p.Principal.RibbonControl1.Items("btnPedidosV").PerformClick()
+                       End Sub)
+            Assert.True(p.EsperarPasos())
+            For Each paso In pasos
+                p.Cuando(paso)
+            Next
+            p.Ejecutar(Sub()
+                           Dim f = Application.OpenForms.OfType(Of frmPedidosClientes).First()
+                           f.CtlBarraMtoGestion1.aceValidar.PerformClick()
+                           Elegir(f, "slueNombre", "numCdCliente", n)
+                           Elegir(f, "slueSerie", "sIdSerie", "A")
+                           f.dtFechaInicio.EditValue = Today.AddDays(1)
+                           f.dtFechaDevol.EditValue = Today.AddDays(2)
+                           For Each l In {({n + 1, 3}), ({n + 2, 1})}
+                               f.txtReferencia.Text = "R" & l(0)
+                               f.txtReferencia.GetType().GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.txtReferencia, {New KeyEventArgs(Keys.Enter)})
+                               f.txtCantidad.EditValue = l(1)
+                               f.txtPrecio.EditValue = 10
+                               f.btnOK.PerformClick()
+                           Next
+                           f.CtlBarraMtoGestion1.aceValidar.PerformClick()
+                           sNum = f.txtNumeroDoc.Text
+                           accion(f)
+                       End Sub)
+            Assert.True(p.EsperarPasos(), String.Join(" | ", p.Mensajes) & String.Join(vbLf, p.Errores))
+        Finally
+            p.Recoger()
+            p.Ejecutar(Sub() modInicio.objConfiguracion.struConfiGeneral.ControlDisponibilidad = False)
+            p.Sql("UPDATE SeriesCli SET bolAlquiler=0 WHERE sIdSerie='A'")
+        End Try
+        Return sNum
+    End Function
+
+    ' Pedido de alquiler con control de disponibilidad: without a customer it is not validated; saved, its line of 3
+    ' units of an article with stock 1 shows as not available and the line of 1 unit of one with stock 5 as available.
+    <Fact>
+    Public Sub ElPedidoMarcaLaLineaQueNoSePuedeServir()
+        Dim dispo As New Dictionary(Of String, String)
+        Dim sNum = PedidoAlquiler(19100, False, Sub(f)
+                                             For i = 0 To f.GridDetallesView.RowCount - 1
+                                                 dispo(CStr(f.GridDetallesView.GetRowCellValue(i, "strReferencia"))) = CStr(f.GridDetallesView.GetRowCellValue(i, "sDispo"))
+                                             Next
+                                         End Sub)
+        Assert.StartsWith("No se puede Validar", p.Mensajes(0))
+        Assert.StartsWith("A", sNum)
+        Assert.Equal("NO", dispo("R19101"))
+        Assert.Equal("SI", dispo("R19102"))
+        Assert.Equal(2L, CLng(p.Sql("SELECT COUNT(*) FROM ControlDisponibles WHERE strNumPedido=@p0 AND strReferencia='R19101' AND sDispo='NO'", sNum)))
+        Assert.Equal(2L, CLng(p.Sql("SELECT COUNT(*) FROM ControlDisponibles WHERE strNumPedido=@p0 AND strReferencia='R19102' AND sDispo='SI'", sNum)))
+    End Sub
+
+    Private Shared Sub Barra(f As frmPedidosClientes, sOpcion As String)
+        f.CtlBarraMtoGestion1.GetType().GetProperty(sOpcion, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(f.CtlBarraMtoGestion1).PerformClick()
+    End Sub
+
+    ' Faltas de disponibilidad: the saved order's short line leaves a row for each of its two days, with the 2 units
+    ' missing, under the order's number; its line that can be served leaves none.
+    <Fact>
+    Public Sub LasFaltasListanLosDiasDeLaLineaCorta()
+        Dim sNum = PedidoAlquiler(19110, False, Sub(f)
+                                         End Sub)
+        Dim filas As DataRow() = Nothing
+        p.EnVentana(Of frmFaltasDisponibilidad)("btnFaltasDispo", Sub(f) filas = Programa.Tabla(f, "GridFaltas").Select("strNumDoc='" & sNum & "'"))
+        Assert.Equal({"R19111 2 Pedido Cliente", "R19111 2 Pedido Cliente"}, filas.Select(Function(r) r("strReferencia") & " " & r("nCanti") & " " & r("strTipoDoc")))
+    End Sub
+
+    ' Subalquilar, with quotes left out of the count (bNoCalcuPresuDispoActual: the window then counts every row of the
+    ' day; otherwise only those that can be served, and it offers the free unit): the order's short line is offered
+    ' with the 2 units missing and becomes a rental purchase order line of 2, after which the order's line can be
+    ' served and leaves Faltas; the line that could already is not offered.
+    <Fact>
+    Public Sub LaLineaCortaSeSubalquilaConLoQueFalta()
+        Dim ofrecidas As New Dictionary(Of String, Integer)
+        p.Sql("UPDATE ConfiguracionGeneral SET bNoCalcuPresuDispoActual=1 WHERE Id=1")
+        Try
+            PedidoAlquiler(19120, False, Sub(f) f.CtlBarraMtoGestion1.cmdSubAlquilar.PerformClick(),
+                           Function(f)
+                               If f.GetType() IsNot GetType(frmSubAlquilar) Then Return False
+                               Dim v = CType(f, frmSubAlquilar).grdArticulosView
+                               For i = 0 To v.RowCount - 1
+                                   ofrecidas(CStr(v.GetRowCellValue(i, "strReferencia"))) = CInt(v.GetRowCellValue(i, "PEDIR"))
+                                   v.SetRowCellValue(i, "nCdProveTmp", 19120)
+                                   v.SetRowCellValue(i, "bolSelected", True)
+                               Next
+                               Programa.Clic(f, "cmdCrearPedidos")
+                               Return True
+                           End Function)
+        Finally
+            p.Sql("UPDATE ConfiguracionGeneral SET bNoCalcuPresuDispoActual=0 WHERE Id=1")
+        End Try
+        Assert.Equal({"R19121"}, ofrecidas.Keys)
+        Assert.Equal(2, ofrecidas("R19121"))
+        Assert.Equal(2.0, CDbl(p.Sql("SELECT numCantidad FROM ConPedProveedores WHERE strReferencia='R19121'")))
+        Assert.Equal("SI", CStr(p.Sql("SELECT sDispo FROM ConPedClientes WHERE strReferencia='R19121'")))
+        Assert.Equal(0L, CLng(p.Sql("SELECT COUNT(*) FROM Disponibilidad_Incid WHERE strReferencia='R19121'")))
+    End Sub
+
+    ' Pasar a albarán with BloquearAlbDispo on: the order with a short line is refused, no delivery note is made.
+    <Fact>
+    Public Sub ElPedidoConFaltasNoPasaAAlbaran()
+        PedidoAlquiler(19130, False, Sub(f)
+                                  modInicio.objConfiguracion.struConfiGeneral.BloquearAlbDispo = True
+                                  Try
+                                      f.cmdFacturarDoc.PerformClick()
+                                  Finally
+                                      modInicio.objConfiguracion.struConfiGeneral.BloquearAlbDispo = False
+                                  End Try
+                              End Sub)
+        Assert.Contains(p.Mensajes, Function(m) m.StartsWith("No se Puede Pasar este Pedido a Albarán"))
+        Assert.Equal(0L, CLng(p.Sql("SELECT COUNT(*) FROM ConAlbClientes WHERE strReferencia IN ('R19131', 'R19132')")))
+    End Sub
+
+    ' Eliminar el pedido: its rows in Faltas de disponibilidad go with it.
+    <Fact>
+    Public Sub AlEliminarElPedidoSeVanSusFaltas()
+        Dim nAntes As Long
+        Dim sNum = PedidoAlquiler(19140, False, Sub(f)
+                                             nAntes = CLng(p.Sql("SELECT COUNT(*) FROM Disponibilidad_Incid WHERE strReferencia='R19141'"))
+                                             Barra(f, "aceEliminar")
+                                         End Sub)
+        Assert.Equal(2L, nAntes)
+        Assert.Contains("Desea Eliminar el Pedido?", p.Mensajes)
+        Assert.Equal(0L, CLng(p.Sql("SELECT COUNT(*) FROM Disponibilidad_Incid WHERE strNumDoc=@p0", sNum)))
+        Assert.Equal(0L, CLng(p.Sql("SELECT COUNT(*) FROM PedClientes WHERE strNumPedido=@p0", sNum)))
+    End Sub
+
+    ' An article without availability control is never short: its line of 3 units with stock 1 shows as available
+    ' and leaves no rows in Faltas de disponibilidad.
+    <Fact>
+    Public Sub ElArticuloSinControlNuncaFalta()
+        Dim sNum = PedidoAlquiler(19150, True, Sub(f)
+                                               End Sub)
+        Assert.Equal("SI", CStr(p.Sql("SELECT sDispo FROM ConPedClientes WHERE strNumPedido=@p0 AND strReferencia='R19151'", sNum)))
+        Assert.Equal(0L, CLng(p.Sql("SELECT COUNT(*) FROM Disponibilidad_Incid WHERE strReferencia='R19151'")))
     End Sub
 
     ' Agrupaciones: two free EANs go into a grouping; a quantity EAN with quantity 0 is refused.
