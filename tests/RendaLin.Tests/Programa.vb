@@ -197,6 +197,38 @@ Public Class Programa
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Buscar(Of DevExpress.XtraEditors.SimpleButton)(f, "btnOK"), {EventArgs.Empty})
     End Sub
 
+    ' The mail stand-in on a free port, the user's settings pointed at it while the action runs; the messages it kept.
+    Public Function Correos(accion As Action) As String()
+        Dim sDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "smtp-" & Guid.NewGuid().ToString("N"))
+        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        l.Start() : Dim nPuerto As Integer = CType(l.LocalEndpoint, Net.IPEndPoint).Port : l.Stop()
+        Dim sDll = IO.Path.Combine(Servidor.Raiz, "stubs/SmtpServer/bin/Debug/net10.0/SmtpServer.dll")
+        If Not IO.File.Exists(sDll) Then Process.Start("dotnet", $"build ""{Servidor.Raiz}/stubs/SmtpServer""").WaitForExit()
+        Dim smtp = Process.Start(New ProcessStartInfo("dotnet", $"""{sDll}"" ""{sDir}"" {nPuerto}") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Try
+            Do Until smtp.StandardOutput.ReadLine().Contains("listening")
+            Loop
+            Ejecutar(Sub() modInicio.objConfiguracion.struConfiUsuarios.nPuerto = nPuerto)
+            accion()
+            Threading.Thread.Sleep(1000)
+            Return If(IO.Directory.Exists(sDir), IO.Directory.GetFiles(sDir, "*.eml").Select(Function(s) IO.File.ReadAllText(s)).ToArray(), {})
+        Finally
+            smtp.Kill()
+            Ejecutar(Sub() modInicio.objConfiguracion.struConfiUsuarios.nPuerto = 2525)
+        End Try
+    End Function
+
+    ' A row picked in a lookup of the window: its list opened, the row chosen, the list closed.
+    Public Shared Sub Elegir(f As Form, sLookup As String, sCampo As String, valor As Object)
+        Dim slue = Buscar(Of DevExpress.XtraEditors.SearchLookUpEdit)(f, sLookup)
+        slue.ShowPopup()
+        slue.EditValue = valor
+        ' The chosen row focused in the popup view, as the user's click in the list focuses it.
+        Dim v = CType(slue.Properties.PopupView, DevExpress.XtraGrid.Views.Grid.GridView)
+        v.FocusedRowHandle = v.LocateByValue(sCampo, valor)
+        GetType(ComboBox).GetMethod("OnDropDownClosed", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(slue.Controls.OfType(Of ComboBox)().First(), {EventArgs.Empty})
+    End Sub
+
     ' Clicks the ribbon item and hands its window (the open form of that type) to the action.
     Public Sub EnVentana(Of T As Form)(sBoton As String, accion As Action(Of T))
         Try

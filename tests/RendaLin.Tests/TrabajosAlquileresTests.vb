@@ -1,6 +1,4 @@
 Imports System.Reflection
-Imports DevExpress.XtraEditors
-Imports DevExpress.XtraGrid.Views.Grid
 Imports RendaLin.Suite.II
 
 ' Jobs of the groupings, customer repairs, sub-rental windows and rental availability, checked on the database
@@ -33,16 +31,6 @@ Public Class TrabajosAlquileresTests
         Next
     End Sub
 
-    ' A row picked in a lookup of the window: its list opened, the row chosen, the list closed.
-    Private Shared Sub Elegir(f As Form, sLookup As String, sCampo As String, valor As Object)
-        Dim slue = Programa.Buscar(Of SearchLookUpEdit)(f, sLookup)
-        slue.ShowPopup()
-        slue.EditValue = valor
-        Dim v = CType(slue.Properties.PopupView, GridView)
-        v.FocusedRowHandle = v.LocateByValue(sCampo, valor)
-        GetType(ComboBox).GetMethod("OnDropDownClosed", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(slue.Controls.OfType(Of ComboBox)().First(), {EventArgs.Empty})
-    End Sub
-
     ' A rental order of customer n made new from the ribbon (ControlDisponibilidad on, series A a rental one), for
     ' tomorrow and the day after: validated once before its customer (refused), then with 3 of R<n+1> and 1 of R<n+2>;
     ' the action then runs on its window, and the steps on the windows that the action opens. Returns its number.
@@ -71,8 +59,8 @@ Public Class TrabajosAlquileresTests
             p.Ejecutar(Sub()
                            Dim f = Application.OpenForms.OfType(Of frmPedidosClientes).First()
                            f.CtlBarraMtoGestion1.aceValidar.PerformClick()
-                           Elegir(f, "slueNombre", "numCdCliente", n)
-                           Elegir(f, "slueSerie", "sIdSerie", "A")
+                           Programa.Elegir(f, "slueNombre", "numCdCliente", n)
+                           Programa.Elegir(f, "slueSerie", "sIdSerie", "A")
                            f.dtFechaInicio.EditValue = Today.AddDays(1)
                            f.dtFechaDevol.EditValue = Today.AddDays(2)
                            For Each l In {({n + 1, 3}), ({n + 2, 1})}

@@ -198,7 +198,7 @@ Public Class TrabajosCRMTests
         For Each s In {"F26010", "F26011"}
             p.Sql("INSERT INTO FacClientes (strNumFactura, strSerie, fecFecha, numCdCliente, strNomCliente, numIdEvento, numTotalImporte) VALUES (@p0, 'F', @p1, 26010, 'Cliente 26010', 26010, 100)", s, New Date(2031, 4, 1))
         Next
-        Dim aCorreos = Correos(Sub()
+        Dim aCorreos = p.Correos(Sub()
                                    AbrirEventoCRM(26010, Sub(f)
                                                              ' The invoices level of the event's documents (quotes are level 0).
                                                              Dim v = CType(f.grdDocumentosView.GetDetailView(0, 1), DevExpress.XtraGrid.Views.Grid.GridView)
@@ -217,27 +217,6 @@ Public Class TrabajosCRMTests
             Assert.Contains("Factura de Ventas " & s & ".pdf", sCorreo)
         Next
     End Sub
-
-    ' The mail stand-in on a free port, the user's settings pointed at it while the action runs; the messages it kept.
-    Private Function Correos(accion As Action) As String()
-        Dim sDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "smtp-" & Guid.NewGuid().ToString("N"))
-        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        l.Start() : Dim nPuerto As Integer = CType(l.LocalEndpoint, Net.IPEndPoint).Port : l.Stop()
-        Dim sDll = IO.Path.Combine(p.Servidor.Raiz, "stubs/SmtpServer/bin/Debug/net10.0/SmtpServer.dll")
-        If Not IO.File.Exists(sDll) Then Process.Start("dotnet", $"build ""{p.Servidor.Raiz}/stubs/SmtpServer""").WaitForExit()
-        Dim smtp = Process.Start(New ProcessStartInfo("dotnet", $"""{sDll}"" ""{sDir}"" {nPuerto}") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Try
-            Do Until smtp.StandardOutput.ReadLine().Contains("listening")
-            Loop
-            p.Ejecutar(Sub() RendaLin.Suite.II.modInicio.objConfiguracion.struConfiUsuarios.nPuerto = nPuerto)
-            accion()
-            Threading.Thread.Sleep(1000)
-            Return If(IO.Directory.Exists(sDir), IO.Directory.GetFiles(sDir, "*.eml").Select(Function(s) IO.File.ReadAllText(s)).ToArray(), {})
-        Finally
-            smtp.Kill()
-            p.Ejecutar(Sub() RendaLin.Suite.II.modInicio.objConfiguracion.struConfiUsuarios.nPuerto = 2525)
-        End Try
-    End Function
 
     ' The event's transport: a vehicle picked in its list is refused with no day ticked; with the event's day ticked,
     ' the transport row keeps the vehicle's plate.

@@ -121,27 +121,6 @@ Public Class TrabajosTesoreriaTests
                 End Sub)
         Next
     End Sub
-    ' The mail stand-in on a free port, the user's settings pointed at it while the action runs; the messages it kept.
-    Private Function Correos(accion As Action) As String()
-        Dim sDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "smtp-" & Guid.NewGuid().ToString("N"))
-        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        l.Start() : Dim nPuerto As Integer = CType(l.LocalEndpoint, Net.IPEndPoint).Port : l.Stop()
-        Dim sDll = IO.Path.Combine(p.Servidor.Raiz, "stubs/SmtpServer/bin/Debug/net10.0/SmtpServer.dll")
-        If Not IO.File.Exists(sDll) Then Process.Start("dotnet", $"build ""{p.Servidor.Raiz}/stubs/SmtpServer""").WaitForExit()
-        Dim smtp = Process.Start(New ProcessStartInfo("dotnet", $"""{sDll}"" ""{sDir}"" {nPuerto}") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Try
-            Do Until smtp.StandardOutput.ReadLine().Contains("listening")
-            Loop
-            p.Ejecutar(Sub() modInicio.objConfiguracion.struConfiUsuarios.nPuerto = nPuerto)
-            accion()
-            Threading.Thread.Sleep(1000)
-            Return If(IO.Directory.Exists(sDir), IO.Directory.GetFiles(sDir, "*.eml").Select(Function(s) IO.File.ReadAllText(s)).ToArray(), {})
-        Finally
-            smtp.Kill()
-            p.Ejecutar(Sub() modInicio.objConfiguracion.struConfiUsuarios.nPuerto = 2525)
-        End Try
-    End Function
-
     ' Modelo 347: the year's customers over 3.005,06 with their quarters (the one under it is not listed); the
     ' marked customer is mailed the model.
     <Fact>
@@ -149,7 +128,7 @@ Public Class TrabajosTesoreriaTests
         Facturas("FacClientes", 13050, "A013050", New Date(2013, 2, 1), 2000, "A013051", New Date(2013, 8, 1), 1000)
         Facturas("FacClientes", 13051, "A013052", New Date(2013, 2, 1), 1000, "A013053", New Date(2013, 8, 1), 1000)
         p.Sql("INSERT INTO InformesNew (sNombreReport, sDescripcion, sGrupo, bFormato, sSql) VALUES ('Modelo 347 Ventas', 'Modelo 347 Ventas', 'Modelo 347 Ventas', 1, 'SELECT strNombre, strNif, numTotal FROM Modelo347')")
-        Dim aCorreos = Correos(Sub() p.EnVentana(Of frmMod347)("btn347",
+        Dim aCorreos = p.Correos(Sub() p.EnVentana(Of frmMod347)("btn347",
             Sub(f)
                 Programa.Buscar(Of BaseEdit)(f, "txtAño").EditValue = 2013
                 f.nbVentas.PerformClick()
@@ -355,7 +334,7 @@ Public Class TrabajosTesoreriaTests
             p.Sql("INSERT INTO VtosClientes (strNumRecibo, strNumFactura, numCdCliente, strNombre, fecFechaVto, numImporteVto, numPendienteVto, bolPendiente) VALUES (@p0 + '/1', @p0, @p1, @p2, @p3, @p4, @p4, 1)",
                   a(0), a(1), "Cliente " & a(1), New Date(2025, 3, 1), a(2))
         Next
-        Dim aCorreos = Correos(Sub() p.EnVentana(Of frmReclamacionesImpagados)("btnImpagados",
+        Dim aCorreos = p.Correos(Sub() p.EnVentana(Of frmReclamacionesImpagados)("btnImpagados",
             Sub(f)
                 For Each r As DataRow In Programa.Tabla(f, "GridTesoreria").Select("numCdCliente IN (22101, 22102)")
                     r("bolSelected") = True

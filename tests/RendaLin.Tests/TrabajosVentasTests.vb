@@ -63,19 +63,8 @@ Public Class TrabajosVentasTests
         Campo(Campo(f, "CtlBarraMtoGestion1"), sOpcion).PerformClick()
     End Sub
 
-    ' A row picked in a lookup of the window: its list opened, the row chosen, the list closed.
-    Private Shared Sub Elegir(f As Form, sLookup As String, sCampo As String, valor As Object)
-        Dim slue = Programa.Buscar(Of SearchLookUpEdit)(f, sLookup)
-        slue.ShowPopup()
-        slue.EditValue = valor
-        ' The chosen row focused in the popup view, as the user's click in the list focuses it.
-        Dim v = CType(slue.Properties.PopupView, GridView)
-        v.FocusedRowHandle = v.LocateByValue(sCampo, valor)
-        GetType(ComboBox).GetMethod("OnDropDownClosed", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(slue.Controls.OfType(Of ComboBox)().First(), {EventArgs.Empty})
-    End Sub
-
     Private Shared Sub Cliente(f As Form, nCliente As Integer)
-        Elegir(f, "slueNombre", "numCdCliente", nCliente)
+        Programa.Elegir(f, "slueNombre", "numCdCliente", nCliente)
     End Sub
 
     ' Two lines typed: the reference + Enter, the quantity and the price, OK.
@@ -183,8 +172,8 @@ Public Class TrabajosVentasTests
                                        Programa.Buscar(Of BaseEdit)(f, "dtAFecha").EditValue = Now.Date
                                        Programa.Clic(f, "btnFiltrar", False)
                                        Programa.Buscar(Of BaseEdit)(f, "dtDeFecha").EditValue = Now.Date.AddDays(-1)
-                                       Elegir(f, "slueDeCliente", "numCdCliente", 11020)
-                                       Elegir(f, "slueACliente", "numCdCliente", 11021)
+                                       Programa.Elegir(f, "slueDeCliente", "numCdCliente", 11020)
+                                       Programa.Elegir(f, "slueACliente", "numCdCliente", 11021)
                                        Programa.Clic(f, "btnFiltrar", False)
                                        Dim dt = Programa.Tabla(f, "grdFacturas")
                                        For Each r In dt.Select("strNumFactura IN ('F11020', 'F11021')")
