@@ -39,9 +39,12 @@ Public Class clsDisponibilidad
             ' Los documentos de proveedor suman sus unidades a las libres; los de cliente las restan.
             Dim nCanti As Double = objFun.QuitarNuloN(nCantidad), nSigno As Integer = If(sTipoDoc.Contains("Compra") OrElse sTipoDoc.Contains("Prove"), 1, -1)
             Dim dInicio As Date = CDate(fInicio).Date, dDia As Date = dInicio, dFin As Date = If(IsDate(fFin), CDate(fFin).Date, dDia)
+            ' El stock del almacén y el ajuste de los presupuestos son los mismos todos los días de la línea.
+            Dim bNoPresu As Boolean = objFun.QuitarNuloN(objFun.Escalar("SELECT bNoCalcuPresuDispoActual FROM ConfiguracionGeneral WHERE Id=1")) <> 0
+            Dim nStock As Double = If(bNoControl, 0, Stock(sReferencia, nAlma))
             Do While dDia <= dFin
                 ' Un artículo sin control de disponibilidad nunca falta.
-                Dim nFaltan As Double = If(bNoControl, 0, -(Libres(sReferencia, nAlma, dDia) + nSigno * nCanti))
+                Dim nFaltan As Double = If(bNoControl, 0, -(nStock - Reservadas(sReferencia, nAlma, dDia, bNoPresu) + nSigno * nCanti))
                 Dim sDispo As String = If(nFaltan > 0, "NO", "SI")
                 objFun.Ejecutar("INSERT INTO ControlDisponibles (numID, fecFecha, strReferencia, strDescripcion, nIdAlmacen, sDispo, " & c(0) & ", " & c(1) & ", " & c(2) & ") " &
                                 "SELECT ISNULL(MAX(numID), 0) + 1, @p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7 FROM ControlDisponibles",
@@ -73,21 +76,23 @@ Public Class clsDisponibilidad
     End Function
 
     ' Unidades libres del artículo en el almacén ese día sin la línea, contadas como AnalizarDisponibilidadReferencia
-    ' (frmSubAlquilar): stock - reparaciones - agenda pendiente - presupuestadas - pedidas - alquiladas + pedidas y
-    ' alquiladas a proveedores. Sin bNoCalcuPresuDispoActual ni BloquearPedDispo solo cuentan las filas disponibles;
-    ' con bNoCalcuPresuDispoActual no cuentan las presupuestadas.
-    Private Function Libres(ByVal sRef As String, ByVal nAlma As Integer, ByVal dDia As Date) As Double
-        Dim bNoPresu As Boolean = objFun.QuitarNuloN(objFun.Escalar("SELECT bNoCalcuPresuDispoActual FROM ConfiguracionGeneral WHERE Id=1")) <> 0
+    ' (frmSubAlquilar): stock - reparaciones - agenda pendiente (Stock) - presupuestadas - pedidas - alquiladas + pedidas
+    ' y alquiladas a proveedores (Reservadas). Sin bNoCalcuPresuDispoActual ni BloquearPedDispo solo cuentan las filas
+    ' disponibles; con bNoCalcuPresuDispoActual no cuentan las presupuestadas.
+    Private Function Stock(ByVal sRef As String, ByVal nAlma As Integer) As Double
+        ' Una línea sin almacén (o de uno sin tabla) no tiene stock.
+        Dim dtAlm As DataTable = If(objFun.existeTabla("Almacen" & nAlma), objFun.Tabla("SELECT numStock, nReparaciones, nAgendaPend FROM Almacen" & nAlma & " WHERE IdArticulo=@p0", sRef), New DataTable)
+        If dtAlm.Rows.Count = 0 Then Return 0
+        Return objFun.QuitarNuloN(dtAlm.Rows(0)("numStock")) - objFun.QuitarNuloN(dtAlm.Rows(0)("nReparaciones")) - objFun.QuitarNuloN(dtAlm.Rows(0)("nAgendaPend"))
+    End Function
+
+    Private Function Reservadas(ByVal sRef As String, ByVal nAlma As Integer, ByVal dDia As Date, ByVal bNoPresu As Boolean) As Double
         Dim bSoloSI As Boolean = Not bNoPresu AndAlso Not objConfig.struConfiGeneral.BloquearPedDispo
         Dim dtMov As DataTable = objFun.Tabla("SELECT SUM(numPresupuestadas) AS nPre, SUM(numPedidas) AS nPed, SUM(numAlquiladas) AS nAlq, SUM(numPedidasProve) AS nPediProve, SUM(numAlquiladasProve) AS nAlquiProve " &
                                               "FROM ControlDisponibles WHERE fecFecha>=@p0 AND fecFecha<@p1 AND strReferencia=@p2 AND nIdAlmacen=@p3" & If(bSoloSI, " AND sDispo='SI'", ""), dDia, dDia.AddDays(1), sRef, nAlma)
-        ' Una línea sin almacén (o de uno sin tabla) no tiene stock.
-        Dim dtAlm As DataTable = If(objFun.existeTabla("Almacen" & nAlma), objFun.Tabla("SELECT numStock, nReparaciones, nAgendaPend FROM Almacen" & nAlma & " WHERE IdArticulo=@p0", sRef), New DataTable)
-        Dim nLibres As Double
-        If dtAlm.Rows.Count > 0 Then nLibres = objFun.QuitarNuloN(dtAlm.Rows(0)("numStock")) - objFun.QuitarNuloN(dtAlm.Rows(0)("nReparaciones")) - objFun.QuitarNuloN(dtAlm.Rows(0)("nAgendaPend"))
-        If dtMov.Rows.Count = 0 Then Return nLibres
+        If dtMov.Rows.Count = 0 Then Return 0
         Dim m As DataRow = dtMov.Rows(0)
-        Return nLibres - If(bNoPresu, 0, objFun.QuitarNuloN(m("nPre"))) - objFun.QuitarNuloN(m("nPed")) - objFun.QuitarNuloN(m("nAlq")) + objFun.QuitarNuloN(m("nPediProve")) + objFun.QuitarNuloN(m("nAlquiProve"))
+        Return If(bNoPresu, 0, objFun.QuitarNuloN(m("nPre"))) + objFun.QuitarNuloN(m("nPed")) + objFun.QuitarNuloN(m("nAlq")) - objFun.QuitarNuloN(m("nPediProve")) - objFun.QuitarNuloN(m("nAlquiProve"))
     End Function
 
 End Class
