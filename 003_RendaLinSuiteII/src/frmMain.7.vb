@@ -99,16 +99,17 @@ Partial Public Class frmMain
 
         Dim lngTop As Integer = Application.OpenForms.Count
         ' Closing a form removes it from OpenForms and shifts later items down one place, so i is
-        ' stepped back to visit the same index again. The bound stays at the starting count, so
-        ' once the list shrinks, later indices run past the end, and the empty Catch lets the loop
-        ' finish.
+        ' stepped back to visit the same index again; a form that refuses to close stays in its place,
+        ' and the next one is visited. The bound stays at the starting count, so once the list
+        ' shrinks, later indices run past the end, and the empty Catch lets the loop finish.
         For i = 1 To lngTop
             Try
                 If Application.OpenForms.Item(i).Name <> "" Then
                     'SI NO ES EL FORMULARIO PRINCIPAL
                     If Application.OpenForms.Item(i).Name <> "frmMain" Then
+                        Dim nAbiertas As Integer = Application.OpenForms.Count
                         Application.OpenForms.Item(i).Close()
-                        i = i - 1
+                        If Application.OpenForms.Count < nAbiertas Then i = i - 1
                     End If
                 End If
             Catch ex As Exception

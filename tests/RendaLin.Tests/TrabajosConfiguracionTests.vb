@@ -142,4 +142,23 @@ Public Class TrabajosConfiguracionTests
         Assert.True(n >= 3)
         Assert.Empty(abiertas)
     End Sub
+
+    ' A window that refuses to close (a carrier being made, its required fields empty) stays open; the others close.
+    <Fact>
+    Public Sub CierraLasVentanasSalvoLaQueNoSeDejaCerrar()
+        Dim abiertas As New List(Of String)
+        Try
+            p.Ejecutar(Sub()
+                           p.Principal.RibbonControl1.Items("btnTransportistas").PerformClick()
+                           Application.OpenForms.OfType(Of RendaLin.Suite.II.frmTransportistas)().First().CtlBarraMto.aceAltas.PerformClick()
+                           p.Principal.RibbonControl1.Items("btnFactuPorAños").PerformClick()
+                           p.Principal.RibbonControl1.Items("btnCerrarVentanas").PerformClick()
+                           abiertas = Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot p.Principal).Select(Function(f) f.Name).ToList()
+                       End Sub, 30)
+        Finally
+            p.Ejecutar(Sub() Application.OpenForms.OfType(Of RendaLin.Suite.II.frmTransportistas)().First().CtlBarraMto.aceCancelar.PerformClick())
+            p.Recoger()
+        End Try
+        Assert.Equal({"frmTransportistas"}, abiertas)
+    End Sub
 End Class
