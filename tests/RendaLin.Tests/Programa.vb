@@ -21,6 +21,7 @@ Public Class Programa
     Private Shared ReadOnly Cultura As CultureInfo = CultureInfo.CreateSpecificCulture("es-ES")
     Private pasoFallido As Exception
     Private marshal As Control
+    Private sCongelado As String
 
     Public Sub New()
         Dim sDir As String = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c)
@@ -70,6 +71,7 @@ Public Class Programa
     ' Runs the action on the window thread and waits for it (a modal window inside it is answered by the steps).
     Public Sub Ejecutar(accion As Action, Optional nSegundos As Integer = 120)
         Dim ex As Exception = Nothing
+        If sCongelado IsNot Nothing Then Throw New TimeoutException("El hilo de ventanas quedó congelado en una prueba anterior: " & sCongelado)
         Errores.Clear()
         Dim r As IAsyncResult = marshal.BeginInvoke(Sub()
                                                        Try
@@ -80,8 +82,12 @@ Public Class Programa
                                                            ex = e
                                                        End Try
                                                    End Sub)
-        If Not r.AsyncWaitHandle.WaitOne(nSegundos * 1000) Then Throw New TimeoutException("La ventana no terminó. Abiertas: " &
-            String.Join("; ", Application.OpenForms.Cast(Of Form).Select(Function(f) f.GetType().Name & " '" & f.Text & "'")) & ". Mensajes: " & String.Join(" | ", Mensajes) & ". Errores: " & String.Join(vbLf, Errores))
+        If Not r.AsyncWaitHandle.WaitOne(nSegundos * 1000) Then
+            Dim sAbiertas As String = "Abiertas: " & String.Join("; ", Application.OpenForms.Cast(Of Form).Select(Function(f) f.GetType().Name & " '" & f.Text & "'"))
+            ' A modal window still runs what is invoked; a thread that runs nothing more stops every later test, which then fail at once.
+            If Not marshal.BeginInvoke(Sub() Return).AsyncWaitHandle.WaitOne(15000) Then sCongelado = sAbiertas
+            Throw New TimeoutException("La ventana no terminó. " & sAbiertas & ". Mensajes: " & String.Join(" | ", Mensajes) & ". Errores: " & String.Join(vbLf, Errores))
+        End If
         If ex IsNot Nothing Then Throw New Exception(ex.Message & vbLf & String.Join(vbLf, Errores), ex)
     End Sub
 
