@@ -172,8 +172,9 @@ Partial Public Class frmMain
                 If Application.OpenForms.Item(i).Name <> "" Then
                     'SI NO ES EL FORMULARIO PRINCIPAL
                     If Application.OpenForms.Item(i).Name <> "frmMain" Then
+                        Dim nAbiertas As Integer = Application.OpenForms.Count
                         Application.OpenForms.Item(i).Close()
-                        i = i - 1
+                        If Application.OpenForms.Count < nAbiertas Then i = i - 1
                     End If
                 End If
             Catch ex As Exception

@@ -152,7 +152,11 @@ Public Class Programa
         EsperarPasos(0)
         Ejecutar(Sub()
                      For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                         If f IsNot Principal AndAlso f IsNot marshal Then f.Close()
+                         If f IsNot Principal AndAlso f IsNot marshal Then
+                             ' Closed as .NET closes it even while the program's wait lock keeps it disabled (Mono would not).
+                             f.Enabled = True
+                             f.Close()
+                         End If
                      Next
                  End Sub)
     End Sub

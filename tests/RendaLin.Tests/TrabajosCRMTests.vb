@@ -207,7 +207,7 @@ Public Class TrabajosCRMTests
                                                              Next
                                                              ' The user's click on that level gives it the focus.
                                                              GetType(DevExpress.XtraGrid.Views.Base.BaseView).GetMethod("AvisarFoco", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(v, {True})
-                                                             Programa.Clic(f, "cmdEnviarEmail")
+                                                             Programa.Clic(f, "cmdEnviarEmail", False)
                                                          End Sub)
                                    p.Pulsar("btnCRM")
                                End Sub)

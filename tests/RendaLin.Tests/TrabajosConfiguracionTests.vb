@@ -143,20 +143,24 @@ Public Class TrabajosConfiguracionTests
         Assert.Empty(abiertas)
     End Sub
 
-    ' A window that refuses to close (a carrier being made, its required fields empty) stays open; the others close.
-    <Fact>
-    Public Sub CierraLasVentanasSalvoLaQueNoSeDejaCerrar()
+    ' A window that refuses to close (a carrier being made, its required fields empty) stays open; the others close,
+    ' with Cerrar Ventanas as before the update download.
+    <Theory>
+    <InlineData("btnCerrarVentanas")>
+    <InlineData("BarButtonItem9")>
+    Public Sub CierraLasVentanasSalvoLaQueNoSeDejaCerrar(sBoton As String)
         Dim abiertas As New List(Of String)
         Try
             p.Ejecutar(Sub()
                            p.Principal.RibbonControl1.Items("btnTransportistas").PerformClick()
                            Application.OpenForms.OfType(Of RendaLin.Suite.II.frmTransportistas)().First().CtlBarraMto.aceAltas.PerformClick()
                            p.Principal.RibbonControl1.Items("btnFactuPorAños").PerformClick()
-                           p.Principal.RibbonControl1.Items("btnCerrarVentanas").PerformClick()
+                           p.Principal.RibbonControl1.Items(sBoton).PerformClick()
                            abiertas = Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot p.Principal).Select(Function(f) f.Name).ToList()
                        End Sub, 30)
         Finally
-            p.Ejecutar(Sub() Application.OpenForms.OfType(Of RendaLin.Suite.II.frmTransportistas)().First().CtlBarraMto.aceCancelar.PerformClick())
+            ' Cancelled, its fields stay empty and it still refuses to close: it is disposed, so that no later test finds it.
+            p.Ejecutar(Sub() Application.OpenForms.OfType(Of RendaLin.Suite.II.frmTransportistas)().First().Dispose())
             p.Recoger()
         End Try
         Assert.Equal({"frmTransportistas"}, abiertas)
