@@ -159,7 +159,7 @@ Public Class TrabajosConfiguracionTests
                            abiertas = Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot p.Principal).Select(Function(f) f.Name).ToList()
                        End Sub, 30)
         Finally
-            ' Cancelled, its fields stay empty and it still refuses to close: it is disposed, so that no later test finds it.
+            ' Its required fields still empty, it goes on refusing to close: it is disposed, so that no later test finds it.
             p.Ejecutar(Sub() Application.OpenForms.OfType(Of RendaLin.Suite.II.frmTransportistas)().First().Dispose())
             p.Recoger()
         End Try
