@@ -32,7 +32,7 @@ Public Class CustomAppointmentForm
 
     Public Sub CargarSlues()
         If bSlues Then Exit Sub
-        objSlueGrid.CargarCliPro(slueClienteView, slueCliente, "Clientes", "numCdCliente", False)
+        objSlueGrid.CargarCliPro(slueClienteView, slueCliente, "Clientes", "numCdCliente", True)
         objSlueGrid.CargarGruposCRM(slueGruposView, slueGrupos)
         objSlueGrid.CargarEventos(slueEventoView, slueEvento)
         objSlueGrid.CargarUsuarios(slueUsuarioView, slueUsuario, "", False)
@@ -165,7 +165,7 @@ Public Class CustomAppointmentForm
             cmd.Parameters.AddWithValue("@email", txtEmail.Text)
             cmd.ExecuteNonQuery()
         End Using
-        objSlueGrid.CargarCliPro(slueClienteView, slueCliente, "Clientes", "numCdCliente", False)
+        objSlueGrid.CargarCliPro(slueClienteView, slueCliente, "Clientes", "numCdCliente", True)
         slueCliente.EditValue = nCliente
     End Sub
 

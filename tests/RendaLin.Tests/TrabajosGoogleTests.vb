@@ -2,7 +2,8 @@ Imports Google.Apis.Calendar.v3.Data
 Imports RendaLin.Suite.II
 
 ' Google: a CRM event's appointment in its calendar, and a sales document kept in the event's Drive folder
-' (both in the local stand-in the program connects to). An event changed in the calendar: codes 26060-26069.
+' (both in the local stand-in the program connects to). An event changed in the calendar: codes 26060-26069;
+' events from the CRM calendar with a customer: 31200-31209.
 <Collection("Programa")>
 Public Class TrabajosGoogleTests
     Private ReadOnly p As Programa
@@ -166,6 +167,50 @@ Public Class TrabajosGoogleTests
             Assert.Equal(sNombre, citas.Single(Function(c) c.Id = sId).Summary)
         Next
         Assert.Equal("", p.Sql("SELECT sLugar FROM CRM_Eventos WHERE strNombreCliente='Evento 16050 '"))
+    End Sub
+
+    ' CRM calendar, the user's Google calendar on: two new events, each with its customer picked in the form's list (the
+    ' first saved with no name is refused), keep the customer's code and are written to their stage's calendar.
+    <Fact>
+    Public Sub DosEventosDelCalendarioGuardanElCodigoDelClienteYVanAGoogle()
+        p.Sql("INSERT INTO CRM (ID, IdEtapa, sNombreEtapa, strCalendarioAsociado) VALUES (31200, 31200, 'Etapa 31200', 'Calendario 31200')")
+        For Each n In {31200, 31201}
+            p.Sql("INSERT INTO Clientes (numCdCliente, strNombre) VALUES (@p0, @p1)", n, "Cliente " & n)
+            p.Cuando(Function(f)
+                         If f.GetType() IsNot GetType(frmCalendarioCRM) Then Return False
+                         Dim sch = Programa.Buscar(Of DevExpress.XtraScheduler.SchedulerControl)(f, "SchedulerControl1")
+                         sch.BeginInvoke(Sub() sch.ShowEditAppointmentForm(New DevExpress.XtraScheduler.Appointment With {.Start = #6/20/2031#, .End = #6/21/2031#, .AllDay = True}))
+                         Return True
+                     End Function)
+            p.Cuando(Function(f)
+                         If f.GetType() IsNot GetType(CustomAppointmentForm) Then Return False
+                         Dim fc = CType(f, CustomAppointmentForm)
+                         If n = 31200 Then Programa.Clic(f, "cmdGuardar", False)
+                         fc.txtNombre.Text = "Evento " & n
+                         fc.slueGrupos.EditValue = 31200
+                         ' The customer's row picked in the list: the list opened, its row clicked, the list closed.
+                         fc.slueCliente.ShowPopup()
+                         fc.slueCliente.Controls.OfType(Of ComboBox)().First().SelectedIndex = CType(fc.slueCliente.Properties.PopupView, DevExpress.XtraGrid.Views.Grid.GridView).LocateByValue("numCdCliente", n)
+                         fc.slueCliente.ClosePopup()
+                         Programa.Clic(f, "cmdGuardar")
+                         Return True
+                     End Function)
+        Next
+        p.Mensajes.Clear()
+        p.Ejecutar(Sub() objConfiguracion.struConfiUsuarios.GoogleCalendario = True)
+        Try
+            p.Pulsar("btnCalendarioCRM")
+        Finally
+            p.Ejecutar(Sub() objConfiguracion.struConfiUsuarios.GoogleCalendario = False)
+        End Try
+        Assert.Equal({"Introduzca un Nombre"}, p.Mensajes)
+        Dim citas As IList(Of [Event]) = Nothing
+        For Each n In {31200, 31201}
+            Assert.Equal(CStr(n), CStr(p.Sql("SELECT nCdCliente FROM CRM_Eventos WHERE strNombreCliente=@p0", "Evento " & n)))
+            Dim sId = CStr(p.Sql("SELECT strIdEventoCalendario FROM CRM_Eventos WHERE strNombreCliente=@p0", "Evento " & n))
+            p.Ejecutar(Sub() citas = CalendarService1.Events.List(CalendarService1.CalendarList.List().Execute().Items.First(Function(c) c.Summary = "Calendario 31200").Id).Execute().Items)
+            Assert.Equal("Evento " & n, citas.Single(Function(c) c.Id = sId).Summary)
+        Next
     End Sub
 
     ' CRM calendar in notes mode: a new note (its end before its start is refused) takes the company's stage and event
