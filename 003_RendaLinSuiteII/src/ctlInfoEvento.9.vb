@@ -60,7 +60,7 @@ Partial Public Class ctlInfoEvento
                 strCampos &= ",strHorario"
                 StrSql &= ",'" & objFunciones.CaracterNoValido(txtConceptoTransporte.Text) & "' "
                 Try
-                    If slueVehiculo.EditValue > 0 Then strLetraSerie = objFunciones.Vinculo("ControlVehiculos", "strTipoCV", "strMatricula", slueVehiculo.EditValue, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "")
+                    If slueVehiculo.Text <> "" Then strLetraSerie = objFunciones.Vinculo("ControlVehiculos", "strTipoCV", "strMatricula", slueVehiculo.EditValue, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "")
                 Catch ex As Exception
                 End Try
                 strCampos &= ",strTipo"
@@ -68,7 +68,7 @@ Partial Public Class ctlInfoEvento
 
                 Dim strMarca As String
                 Try
-                    If slueVehiculo.EditValue > 0 Then strMarca = objFunciones.Vinculo("ControlVehiculos", "strMarca", "strMatricula", slueVehiculo.EditValue, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "")
+                    If slueVehiculo.Text <> "" Then strMarca = objFunciones.Vinculo("ControlVehiculos", "strMarca", "strMatricula", slueVehiculo.EditValue, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "")
                 Catch ex As Exception
                 End Try
                 strCampos &= ",strMarca"

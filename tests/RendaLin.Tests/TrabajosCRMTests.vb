@@ -219,28 +219,32 @@ Public Class TrabajosCRMTests
     End Sub
 
     ' The event's transport: a vehicle picked in its list is refused with no day ticked; with the event's day ticked,
-    ' the transport row keeps the vehicle's plate.
+    ' each of two vehicles gives a transport row with its plate, type and brand.
     <Fact>
     Public Sub ElTransporteDelEventoGuardaLaMatricula()
         EventoCRM(26020, "Evento 26020")
         p.Sql("INSERT INTO ControlVehiculos (numId, strMarca, strModelo, strTipoCV, strMatricula) VALUES (26020, 'Marca', 'Modelo', 'Furgoneta', '2602BCD')")
+        p.Sql("INSERT INTO ControlVehiculos (numId, strMarca, strModelo, strTipoCV, strMatricula) VALUES (26021, 'Marca 2', 'Modelo', 'Camión', '2603BCD')")
         p.Mensajes.Clear()
         AbrirEventoCRM(26020, Sub(f) Programa.Clic(f, "cmdInfoEvento"))
         p.Cuando(Function(f)
                      If f.Name <> "frmCRM_II" OrElse CType(Programa.Buscar(Of Control)(f, "NavigationMAIN"), DevExpress.XtraBars.Navigation.NavigationFrame).SelectedPageIndex <> 2 Then Return False
                      Dim c = CType(f, RendaLin.Suite.II.frmCRM_II).CtlInfoEvento1
                      c.aceTransporte.PerformClick()
-                     ' The vehicle's row picked in the lookup's list: the list opened, its row clicked, the list closed.
-                     c.slueVehiculo.ShowPopup()
-                     c.slueVehiculo.Controls.OfType(Of ComboBox)().First().SelectedIndex = CType(c.slueVehiculo.Properties.PopupView, DevExpress.XtraGrid.Views.Grid.GridView).LocateByValue("numId", 26020)
-                     c.slueVehiculo.ClosePopup()
-                     c.cmdAceptaVehiculo.PerformClick()
-                     c.grdDiasEventoView.SelectRow(0)
-                     c.cmdAceptaVehiculo.PerformClick()
+                     For Each nVehiculo In {26020, 26021}
+                         ' The vehicle's row picked in the lookup's list: the list opened, its row clicked, the list closed.
+                         c.slueVehiculo.ShowPopup()
+                         c.slueVehiculo.Controls.OfType(Of ComboBox)().First().SelectedIndex = CType(c.slueVehiculo.Properties.PopupView, DevExpress.XtraGrid.Views.Grid.GridView).LocateByValue("numId", nVehiculo)
+                         c.slueVehiculo.ClosePopup()
+                         c.cmdAceptaVehiculo.PerformClick()
+                         If nVehiculo = 26020 Then c.grdDiasEventoView.SelectRow(0) : c.cmdAceptaVehiculo.PerformClick()
+                     Next
                      Return True
                  End Function)
         p.Pulsar("btnCRM")
         Assert.Equal({"Seleccione un Día"}, p.Mensajes)
-        Assert.Equal("2602BCD", p.Sql("SELECT strMatricula FROM CRM_Eventos_Vehiculos WHERE numIdEvento=26020"))
+        For Each s In {"2602BCD Furgoneta Marca", "2603BCD Camión Marca 2"}
+            Assert.Equal(1, CInt(p.Sql("SELECT COUNT(*) FROM CRM_Eventos_Vehiculos WHERE numIdEvento=26020 AND strMatricula + ' ' + strTipo + ' ' + strMarca=@p0", s)))
+        Next
     End Sub
 End Class
