@@ -370,7 +370,7 @@ Partial Public Class frmBancos
                 objFunciones.Crear_Registro(Me, Me.sNomTabla)
 
                 'SI VIENE de Cuentas Bancarias con Alta de Bancos, actualizase el combo
-                If Me.frmQueMeLlama.Controls.Find("slueIdBanco", True).Length > 0 AndAlso objFunciones.QuitarNuloN(Me.frmQueMeLlama.slueIdBanco.EditValue) = 0 Then
+                If Me.frmQueMeLlama.GetType().GetProperty("slueIdBanco") IsNot Nothing AndAlso objFunciones.QuitarNuloN(Me.frmQueMeLlama.slueIdBanco.EditValue) = 0 Then
                     Me.frmQueMeLlama.slueIdBanco.EditValue = Me.txtnId.EditValue
                 End If
 

@@ -123,10 +123,11 @@ Public Class TrabajosAuxiliaresTests
         Assert.True(bCerrada)
     End Sub
 
-    ' Nuestros bancos: an account of 9 digits is refused; two accounts added in turn are each saved and listed; after
-    ' Nuevo and Cancelar the emptied window closes.
+    ' Nuestros bancos, with a delivery note open (it has a bank lookup of its own): an account of 9 digits is refused;
+    ' two accounts added in turn are each saved and listed; after Nuevo and Cancelar the emptied window closes.
     <Fact>
     Public Sub DosBancosSeListanYElBancoSeCierraTrasCancelar()
+        p.Nuevo(Of frmAlbaranesClientes)("btnAlbaranesV")
         Dim bCerrado As Boolean, listas As New List(Of String())
         Dim listar As Action(Of Form) = Sub(f) listas.Add(Programa.Tabla(f, "grdAuxiliar").AsEnumerable().Select(Function(r) CStr(r("strNomBan"))).ToArray())
         Dim rellenar = Function(sNombre As String, sDc As String, sCuenta As String) CType(Sub(f As Form)
