@@ -227,6 +227,8 @@ Partial Public Class frmMod347
 
             dtDoc = objDesignerGridBand.CrearColumnasGrid(GridControl1, BandedGridView2, "Modelo 347 - " & sLit, defDoc.sDatosGridView, "Modelo 347 - " & sLit, sTabla, sSQL, False, False, False, False, False, Nothing)
             GridControl1.DataSource = dtDoc
+            ' The invoices' check-mark selection (bolSelected, read by nbImprimirFacturas) is attached once; it follows later fills.
+            If chkFacturas Is Nothing Then chkFacturas = New Funciones.GridCheckMarksSelection(BandedGridView2)
             BandedGridView2.OptionsView.ShowViewCaption = True
 
             'Pongo la el Totalizador de la columna

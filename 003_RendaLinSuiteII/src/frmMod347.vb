@@ -76,5 +76,6 @@ Partial Public Class frmMod347
     Friend WithEvents cmdFichero As DevExpress.XtraBars.Navigation.NavButton
 
     Private bPrimeraVez As Boolean
+    Private chkFacturas As Funciones.GridCheckMarksSelection
     Private sCliPro As String
 End Class

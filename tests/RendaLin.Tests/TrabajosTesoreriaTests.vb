@@ -144,6 +144,41 @@ Public Class TrabajosTesoreriaTests
         Assert.Contains(aCorreos, Function(c) c.Contains("c13050@ejemplo.local") AndAlso c.Contains("Modelo 347"))
     End Sub
 
+    ' Modelo 347: the invoices behind a customer's amount are listed; with no format chosen none is printed; with one,
+    ' the two ticked are printed and the one left unticked is not.
+    <Fact>
+    Public Sub LasFacturasMarcadasDelModelo347SeImprimen()
+        Facturas("FacClientes", 13090, "A013090", New Date(2013, 3, 1), 1000, "A013091", New Date(2013, 3, 2), 1000, "A013092", New Date(2013, 3, 3), 1000)
+        p.Sql("INSERT INTO InformesNew (sNombreReport, sDescripcion, sGrupo, bFormato, sSql) VALUES ('Factura 13090', 'Factura 13090', 'Factura de Ventas', 1, 'SELECT strNumFactura FROM FacClientes')")
+        Dim lVistas As New List(Of String)
+        For i = 1 To 3
+            p.Cuando(Function(f)
+                         If Not TypeOf f Is PrintPreviewDialog Then Return False
+                         lVistas.Add(f.Text)
+                         f.Close()
+                         Return True
+                     End Function)
+        Next
+        p.EnVentana(Of frmMod347)("btn347",
+            Sub(f)
+                Programa.Buscar(Of BaseEdit)(f, "txtAño").EditValue = 2013
+                f.nbVentas.PerformClick()
+                Dim v = f.BandedGridView347, t = f.GridControl347.Controls.OfType(Of DataGridView)().First()
+                ' The customer's yearly amount clicked.
+                GetType(DataGridView).GetMethod("OnCellMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(t, {New DataGridViewCellMouseEventArgs(
+                    t.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.Tag Is v.Columns("numTotal")).Index, v.LocateByValue("numCodigo", 13090), 1, 1, New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))})
+                Assert.Equal(3, f.BandedGridView2.RowCount)
+                For Each s In {"A013090", "A013092"}
+                    f.BandedGridView2.SetRowCellValue(f.BandedGridView2.LocateByValue("strNumFactura", s), "bolSelected", True)
+                Next
+                f.nbImprimirFacturas.PerformClick()
+                f.slueFormatoFac.EditValue = "Factura 13090"
+                f.nbImprimirFacturas.PerformClick()
+            End Sub)
+        Assert.Equal({"Seleccione un Formato de Impresión", "¿Desea imprimir los Documentos Seleccionados?"}, p.Mensajes.ToArray())
+        Assert.Equal({"Factura 13090", "Factura 13090"}, lVistas)
+    End Sub
+
     ' IVA de caja: a start date after the end is refused; the invoices' receipts collected through the cash boxes
     ' are listed with the VAT they hold.
     <Fact>
