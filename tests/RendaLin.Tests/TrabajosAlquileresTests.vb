@@ -276,4 +276,48 @@ Public Class TrabajosAlquileresTests
         Assert.Contains("Debe Seleccionar al menos una Referencia", p.Mensajes)
         Assert.Equal(2L, CLng(p.Sql("SELECT COUNT(*) FROM ConPedProveedores WHERE strReferencia IN ('R19031', 'R19032')")))
     End Sub
+    ' Devolución de alquiler (nbDevolucionAlq) of a rental delivery note of 3 + 2 units: returning 5 of the first line is
+    ' refused; 1 is returned, recorded with the 2 still pending, and the warehouse has 1 fewer rented out.
+    <Fact>
+    Public Sub ParteDelAlbaranDeAlquilerSeDevuelve()
+        p.Sql("INSERT INTO Clientes (numCdCliente, strNombre) VALUES (19200, 'Cliente 19200')")
+        p.Sql("INSERT INTO AlbClientes (strNumAlbaran, strSerie, fecFecha, numCdCliente, strNomCliente, bolAlquiler) VALUES ('A2026019200', 'A', @p0, 19200, 'Cliente 19200', 1)", Today)
+        For Each l In {({19201, 3}), ({19202, 2})}
+            p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES (@p0, 'Foco')", "R" & l(0))
+            p.Sql("INSERT INTO Almacen1 (IdArticulo, numIdAlmacen, numAlquiladasVen) VALUES (@p0, 1, @p1)", "R" & l(0), l(1))
+            p.Sql("INSERT INTO ConAlbClientes (nIdConAlbCliente, nNumLineaDocumento, strNumAlbaran, strReferencia, strDescripcion, numCdAlmacen, numCantidad, numDiasAlq, fecFechaInicio, fecFechaFin) VALUES (@p0, @p1, 'A2026019200', @p2, 'Foco', 1, @p3, 1, @p4, @p4)", l(0), l(0) - 19200, "R" & l(0), l(1), Today)
+        Next
+        p.Cuando(Function(f)
+                     If f.GetType().Name <> "frmBusquedasDocs" Then Return False
+                     Dim v = CType(f, frmBusquedasDocs).BandedGridView1
+                     v.FocusedRowHandle = v.LocateByValue("strNumAlbaran", "A2026019200")
+                     Programa.DobleClic(CType(f, frmBusquedasDocs).GridControl)
+                     Return True
+                 End Function)
+        p.Mensajes.Clear()
+        Try
+            p.Ejecutar(Sub() p.Principal.RibbonControl1.Items("btnAlbaranesV").PerformClick())
+            Assert.True(p.EsperarPasos())
+            p.Cuando(Function(f)
+                         If f.GetType() IsNot GetType(frmDevolArticulos) Then Return False
+                         Dim fd = CType(f, frmDevolArticulos)
+                         fd.grdLineasView.FocusedRowHandle = fd.grdLineasView.LocateByValue("strReferencia", "R19201")
+                         For Each n In {5, 1}
+                             fd.txtCantidadADevolver.EditValue = n
+                             fd.cmdDevolParcial.PerformClick()
+                         Next
+                         f.BeginInvoke(Sub() f.Close())
+                         Return True
+                     End Function)
+            p.Ejecutar(Sub() Application.OpenForms.OfType(Of frmAlbaranesClientes).First().nbDevolucionAlq.PerformClick())
+            Assert.True(p.EsperarPasos(), String.Join(" | ", p.Mensajes) & String.Join(vbLf, p.Errores))
+        Finally
+            p.Recoger()
+        End Try
+        Assert.Contains("No se pueden Devolver mas Unidades de las Alquiladas", p.Mensajes)
+        Assert.Equal(1.0, CDbl(p.Sql("SELECT numDevAlq FROM ConAlbClientes WHERE nIdConAlbCliente=19201")))
+        Assert.Equal(0.0, CDbl(p.Sql("SELECT numDevAlq FROM ConAlbClientes WHERE nIdConAlbCliente=19202")))
+        Assert.Equal(1L, CLng(p.Sql("SELECT COUNT(*) FROM ConAlbClientes_Dev WHERE strNumAlbaran='A2026019200' AND nIdConAlbCliente=19201 AND numCantidad=1 AND numPendientes=2")))
+        Assert.Equal(2.0, CDbl(p.Sql("SELECT numAlquiladasVen FROM Almacen1 WHERE IdArticulo='R19201'")))
+    End Sub
 End Class

@@ -202,4 +202,65 @@ Public Class TrabajosPresupuestosTests
         Assert.Equal({"Informe 20200.axs", "Informe 20201.axs"}, lFicheros.OrderBy(Function(x) x))
         Assert.Equal("Informe 20201", CStr(p.Sql("SELECT sNombreReport FROM InformesNew WHERE sNombreReport LIKE 'Informe 2020%'")))
     End Sub
+    ' A document of customer n made new from the ribbon item in series sSerie, with lines REF<n+1> and REF<n+2>, validated;
+    ' then the action on its window. Returns the number that the window shows at the end.
+    Private Function Documento(Of T As Form)(sBoton As String, n As Integer, sSerie As String, Optional accion As Action(Of Form) = Nothing) As String
+        Dim f As T = p.Nuevo(Of T)(sBoton)
+        Dim sNum As String = Nothing
+        Try
+            p.Ejecutar(Sub()
+                           Programa.Elegir(f, "slueNombre", "numCdCliente", n)
+                           Programa.Elegir(f, "slueSerie", "sIdSerie", sSerie)
+                           For i = 1 To 2
+                               Programa.Linea(f, "REF" & (n + i), i, 10)
+                           Next
+                           Campo(Campo(f, "CtlBarraMtoGestion1"), "aceValidar").PerformClick()
+                           accion?.Invoke(f)
+                           sNum = Programa.Buscar(Of Control)(f, "txtNumeroDoc").Text
+                       End Sub)
+        Finally
+            p.Recoger()
+        End Try
+        Return sNum
+    End Function
+
+    ' Duplicar (nbDuplicarDoc) a saved quote and a saved invoice, then Validar: the copy is saved under the next number
+    ' with both lines and the total; the source keeps its two lines.
+    <Fact>
+    Public Sub ElPresupuestoYLaFacturaSeDuplican()
+        Datos(20300, 20301, 20302)
+        For Each d In {({"PreClientes", "strNumPresupuesto", "numTotalPresupuesto"}), ({"FacClientes", "strNumFactura", "numTotalFactura"})}
+            Dim sOrigen As String = Nothing
+            Dim accion As Action(Of Form) = Sub(f)
+                             sOrigen = Programa.Buscar(Of Control)(f, "txtNumeroDoc").Text
+                             Campo(f, "nbDuplicarDoc").PerformClick()
+                             Campo(Campo(f, "CtlBarraMtoGestion1"), "aceValidar").PerformClick()
+                         End Sub
+            Dim sCopia = If(d(0) = "PreClientes", Documento(Of frmPresupuestosClientes)("btnPresupuestosV", 20300, "A", accion),
+                                                  Documento(Of frmFacturasClientes)("btnFacturasV", 20300, "A", accion))
+            Assert.NotEqual(sOrigen, sCopia)
+            For Each sNum In {sOrigen, sCopia}
+                Assert.Equal(36.3, CDbl(p.Sql($"SELECT {d(2)} FROM {d(0)} WHERE {d(1)}=@p0 AND numCdCliente=20300", sNum)), 2)
+                Assert.Equal(2, CInt(p.Sql($"SELECT COUNT(*) FROM Con{d(0)} WHERE {d(1)}=@p0 AND ((nNumLineaDocumento=1 AND strReferencia='REF20301' AND numCantidad=1) OR (nNumLineaDocumento=2 AND strReferencia='REF20302' AND numCantidad=2))", sNum)))
+            Next
+        Next
+    End Sub
+
+    ' Cambiar serie (btnCambiarSerie) of a saved quote to B, and an order made new in series C: each takes the next
+    ' number of its series' counter for the year.
+    <Fact>
+    Public Sub ElPresupuestoPasaALaSerieBYElPedidoSeHaceEnLaC()
+        Datos(20400, 20401, 20402)
+        Dim sPresu = Documento(Of frmPresupuestosClientes)("btnPresupuestosV", 20400, "A", Sub(f)
+                                                                                               Campo(f, "btnCambiarSerie").PerformClick()
+                                                                                               Programa.Elegir(f, "slueSerie", "sIdSerie", "B")
+                                                                                               Campo(Campo(f, "CtlBarraMtoGestion1"), "aceValidar").PerformClick()
+                                                                                           End Sub)
+        Dim sPedido = Documento(Of frmPedidosClientes)("btnPedidosV", 20400, "C")
+        For Each d In {({sPresu, "B", "PRESUPUESTOSVENTAS", "PreClientes", "strNumPresupuesto"}), ({sPedido, "C", "PEDIDOSVENTAS", "PedClientes", "strNumPedido"})}
+            Dim nUltimo = CInt(p.Sql($"SELECT {d(1)} FROM Contadores WHERE NomTabla=@p0", d(2) & Today.Year))
+            Assert.Equal(d(1) & Today.Year & nUltimo.ToString("000000"), d(0))
+            Assert.Equal(2, CInt(p.Sql($"SELECT COUNT(*) FROM Con{d(3)} WHERE {d(4)}=@p0", d(0))))
+        Next
+    End Sub
 End Class

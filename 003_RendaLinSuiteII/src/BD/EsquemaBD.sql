@@ -1240,6 +1240,7 @@ CREATE TABLE [dbo].[ConAlbClientes](
 [bolItalica] bit DEFAULT 0,
 [bolLote] bit DEFAULT 0,
 [bolNegrita] bit DEFAULT 0,
+[bolNoMostrar] bit DEFAULT 0,
 [bolSeleccionLinea] bit DEFAULT 0,
 [bolSubRayado] bit DEFAULT 0,
 [bolTachado] bit DEFAULT 0,
@@ -1308,11 +1309,25 @@ CREATE TABLE [dbo].[ConAlbClientes](
 [strSuministrado] nvarchar(255)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[ConAlbClientes_Dev](
+[numID] int NOT NULL,
 [fecFecha] datetime,
 [numCdAlmacen] int DEFAULT 0,
 [strDescripcion] nvarchar(max),
 [strNumAlbaran] nvarchar(50),
-[strReferencia] nvarchar(255)) ON [PRIMARY]
+[strReferencia] nvarchar(255),
+[strEan] nvarchar(50),
+[strLote] nvarchar(255),
+[numCantidad] float DEFAULT 0,
+[numPendientes] real DEFAULT 0,
+[strNombre] nvarchar(255),
+[strNombreRecoge] nvarchar(255),
+[memIncidencias] ntext,
+[strNumOrdenRep] nvarchar(12),
+[bolMtoPreventivo] bit DEFAULT 0,
+[bolReparacion] bit DEFAULT 0,
+[strAgendaDev] nvarchar(255),
+[nIdConAlbCliente] int DEFAULT 0,
+ CONSTRAINT [PK_ConAlbClientes_Dev] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[ConAlbClientes_Material](
 [numID] int NOT NULL,
@@ -1353,6 +1368,7 @@ CREATE TABLE [dbo].[ConAlbProveedores](
 [bolItalica] bit DEFAULT 0,
 [bolLote] bit DEFAULT 0,
 [bolNegrita] bit DEFAULT 0,
+[bolNoMostrar] bit DEFAULT 0,
 [bolSeleccionLinea] bit DEFAULT 0,
 [bolSubRayado] bit DEFAULT 0,
 [bolTachado] bit DEFAULT 0,
@@ -1420,9 +1436,24 @@ CREATE TABLE [dbo].[ConAlbProveedores](
 [strSuministrado] nvarchar(255)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[ConAlbProveedores_Dev](
+[numID] int NOT NULL,
 [fecFecha] datetime,
+[numCdAlmacen] int DEFAULT 0,
+[strDescripcion] nvarchar(max),
 [strNumAlbaran] nvarchar(50),
-[strReferencia] nvarchar(255)) ON [PRIMARY]
+[strReferencia] nvarchar(255),
+[strEan] nvarchar(50),
+[strLote] nvarchar(255),
+[numCantidad] float DEFAULT 0,
+[numPendientes] real DEFAULT 0,
+[strNombre] nvarchar(255),
+[strNombreRecoge] nvarchar(255),
+[memIncidencias] ntext,
+[strNumOrdenRep] nvarchar(12),
+[bolReparacion] bit DEFAULT 0,
+[strAgendaDev] nvarchar(255),
+[nIdConAlbProve] int DEFAULT 0,
+ CONSTRAINT [PK_ConAlbProveedores_Dev] PRIMARY KEY CLUSTERED ([numID] ASC)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[ConAlbProveedores_Seg](
 [strDescripcion] nvarchar(max),
@@ -1455,6 +1486,7 @@ CREATE TABLE [dbo].[ConFacClientes](
 [bolItalica] bit DEFAULT 0,
 [bolLote] bit DEFAULT 0,
 [bolNegrita] bit DEFAULT 0,
+[bolNoMostrar] bit DEFAULT 0,
 [bolSubRayado] bit DEFAULT 0,
 [bolTachado] bit DEFAULT 0,
 [fecFecha] datetime,
@@ -1547,6 +1579,7 @@ CREATE TABLE [dbo].[ConFacProveedores](
 [bolItalica] bit DEFAULT 0,
 [bolLote] bit DEFAULT 0,
 [bolNegrita] bit DEFAULT 0,
+[bolNoMostrar] bit DEFAULT 0,
 [bolSeleccionLinea] bit DEFAULT 0,
 [bolSubRayado] bit DEFAULT 0,
 [bolTachado] bit DEFAULT 0,
@@ -1930,6 +1963,7 @@ CREATE TABLE [dbo].[ConPedClientes](
 [bolItalica] bit DEFAULT 0,
 [bolLote] bit DEFAULT 0,
 [bolNegrita] bit DEFAULT 0,
+[bolNoMostrar] bit DEFAULT 0,
 [bolSeleccionLinea] bit DEFAULT 0,
 [bolSelected] bit DEFAULT 0,
 [bolSubRayado] bit DEFAULT 0,
@@ -2035,6 +2069,7 @@ CREATE TABLE [dbo].[ConPedProveedores](
 [bolItalica] bit DEFAULT 0,
 [bolLote] bit DEFAULT 0,
 [bolNegrita] bit DEFAULT 0,
+[bolNoMostrar] bit DEFAULT 0,
 [bolSeleccionLinea] bit DEFAULT 0,
 [bolSubRayado] bit DEFAULT 0,
 [bolTachado] bit DEFAULT 0,
@@ -2114,6 +2149,7 @@ CREATE TABLE [dbo].[ConPreClientes](
 [bolItalica] bit DEFAULT 0,
 [bolLote] bit DEFAULT 0,
 [bolNegrita] bit DEFAULT 0,
+[bolNoMostrar] bit DEFAULT 0,
 [bolSeleccionLinea] bit DEFAULT 0,
 [bolSubRayado] bit DEFAULT 0,
 [bolTachado] bit DEFAULT 0,
@@ -2341,6 +2377,10 @@ CREATE TABLE [dbo].[ConProve](
 GO
 CREATE TABLE [dbo].[Contadores](
 [A] int DEFAULT 0,
+[B] int DEFAULT 0,
+[C] int DEFAULT 0,
+[D] int DEFAULT 0,
+[E] int DEFAULT 0,
 [NomTabla] nvarchar(255)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[ConTranspo](
