@@ -189,6 +189,7 @@ Public Class Traductor
         Funciones(r)
         Top(r)
         Concatenar(r, dicTipos)
+        SumarDias(r, dicTipos)
         Bits(r, dicTipos)
         Return r
     End Function
@@ -297,6 +298,22 @@ Public Class Traductor
                 vistos.Add(c)
                 If bTexto AndAlso Not bNumero Then l(c) = New Tok("o"c, "||")
             Next
+        Next
+    End Sub
+
+    ' A datetime column plus a number: T-SQL adds that many days (SQLite would add it to the year).
+    Private Shared Sub SumarDias(l As List(Of Tok), dicTipos As Dictionary(Of String, String))
+        For j = l.Count - 2 To 1 Step -1
+            If Not l(j).Es("+") OrElse Not l(j - 1).EsNombre OrElse dicTipos.GetValueOrDefault(l(j - 1).strTexto) <> "fecha" Then Continue For
+            Dim ini = OperandoAtras(l, j - 1), fin = OperandoDelante(l, j + 1)
+            If ini < 0 OrElse fin < 0 OrElse Not EsNumero(l, j + 1, fin, dicTipos) OrElse dicTipos.GetValueOrDefault(l(fin).strTexto) = "fecha" Then Continue For
+            Dim nuevo = Tokens("TS_DATEADD('d',")
+            nuevo.AddRange(l.GetRange(j + 1, fin - j))
+            nuevo.Add(New Tok("o"c, ","))
+            nuevo.AddRange(l.GetRange(ini, j - ini))
+            nuevo.Add(New Tok("o"c, ")"))
+            l.RemoveRange(ini, fin - ini + 1) : l.InsertRange(ini, nuevo)
+            j = ini
         Next
     End Sub
 

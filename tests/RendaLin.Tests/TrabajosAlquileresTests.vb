@@ -276,8 +276,9 @@ Public Class TrabajosAlquileresTests
         Assert.Contains("Debe Seleccionar al menos una Referencia", p.Mensajes)
         Assert.Equal(2L, CLng(p.Sql("SELECT COUNT(*) FROM ConPedProveedores WHERE strReferencia IN ('R19031', 'R19032')")))
     End Sub
-    ' Devolución de alquiler (nbDevolucionAlq) of a rental delivery note of 3 + 2 units: returning 5 of the first line is
-    ' refused; 1 is returned, recorded with the 2 still pending, and the warehouse has 1 fewer rented out.
+    ' Devolución de alquiler (nbDevolucionAlq) of a rental delivery note of 3 + 2 units for 1 day: the lines show the
+    ' last day of return (the note's date + its days); returning 5 of the first line is refused; 1 is returned, recorded
+    ' with the 2 still pending, and the warehouse has 1 fewer rented out.
     <Fact>
     Public Sub ParteDelAlbaranDeAlquilerSeDevuelve()
         p.Sql("INSERT INTO Clientes (numCdCliente, strNombre) VALUES (19200, 'Cliente 19200')")
@@ -294,6 +295,7 @@ Public Class TrabajosAlquileresTests
                      Programa.DobleClic(CType(f, frmBusquedasDocs).GridControl)
                      Return True
                  End Function)
+        Dim vMaxima As Object = Nothing
         p.Mensajes.Clear()
         Try
             p.Ejecutar(Sub() p.Principal.RibbonControl1.Items("btnAlbaranesV").PerformClick())
@@ -302,6 +304,7 @@ Public Class TrabajosAlquileresTests
                          If f.GetType() IsNot GetType(frmDevolArticulos) Then Return False
                          Dim fd = CType(f, frmDevolArticulos)
                          fd.grdLineasView.FocusedRowHandle = fd.grdLineasView.LocateByValue("strReferencia", "R19201")
+                         vMaxima = fd.grdLineasView.GetFocusedRowCellValue("FecFechaMax")
                          For Each n In {5, 1}
                              fd.txtCantidadADevolver.EditValue = n
                              fd.cmdDevolParcial.PerformClick()
@@ -314,6 +317,7 @@ Public Class TrabajosAlquileresTests
         Finally
             p.Recoger()
         End Try
+        Assert.Equal(CObj(Today.AddDays(1)), vMaxima)
         Assert.Contains("No se pueden Devolver mas Unidades de las Alquiladas", p.Mensajes)
         Assert.Equal(1.0, CDbl(p.Sql("SELECT numDevAlq FROM ConAlbClientes WHERE nIdConAlbCliente=19201")))
         Assert.Equal(0.0, CDbl(p.Sql("SELECT numDevAlq FROM ConAlbClientes WHERE nIdConAlbCliente=19202")))
