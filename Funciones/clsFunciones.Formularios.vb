@@ -30,7 +30,8 @@ Partial Public Class clsFunciones
         Return d
     End Function
 
-    ' Valor para una columna según su tipo: vacío es 0 en números y lógicos, NULL en fechas.
+    ' Valor para una columna según su tipo: vacío es 0 en números y lógicos, NULL en fechas; una hora sola
+    ' ("HH:mm") va al día base de SQL Server (1/1/1900), como el servidor guarda ese mismo texto.
     Private Shared Function Tipar(ByVal v As Object, ByVal col As DataColumn) As Object
         Dim t As Type = col.DataType
         If TypeOf v Is Image Then Return ImagenABytes(v)
@@ -39,7 +40,7 @@ Partial Public Class clsFunciones
             Return If(col.MaxLength > 0 AndAlso s.Length > col.MaxLength, s.Substring(0, col.MaxLength), s)
         End If
         If t Is GetType(Boolean) Then Return If(Not EsNulo(v) AndAlso CStr(v) <> "" AndAlso CBool(v), 1, 0)
-        If t Is GetType(Date) Then Return If(Not EsNulo(v) AndAlso IsDate(v), CObj(CDate(v)), Nothing)
+        If t Is GetType(Date) Then Return If(Not EsNulo(v) AndAlso IsDate(v), CObj(If(CDate(v).Date = Date.MinValue, #1/1/1900#.Add(CDate(v).TimeOfDay), CDate(v))), Nothing)
         If t Is GetType(Byte()) Then Return If(TypeOf v Is Byte(), v, Nothing)
         If t Is GetType(Guid) OrElse t Is GetType(Object) Then Return If(EsNulo(v), Nothing, v)
         If TypeOf v Is Boolean Then Return If(CBool(v), 1, 0)
