@@ -403,7 +403,7 @@ Module modCalculos
             'Si ya existe el articulo y el cliente modificamos el precio
             If dtsConsulta2.Rows.Count = 1 Then
                 If toads("strReferencia") <> "." Then
-                    lSql = "UPDATE DtosEspeciales SET numPrecio=" & objFunciones.PuntosXComas(toads("numPrecio"), False) &
+                    lSql = "UPDATE DtosEspeciales SET numPrecio=" & objFunciones.PuntosXComas(toads(If(sTipoCliPro = "Cliente", "numPrecio", "numCoste")), False) &
                                     ", numDtoReal=" & objFunciones.PuntosXComas(toads("numDto"), False) &
                                     " WHERE strReferencia='" & toads("strReferencia") & "' AND numCodigo=" & nCodigo & " AND sTipo='" & sTipoCliPro & "'"
                     objFunciones.ExecuteSql(lSql)

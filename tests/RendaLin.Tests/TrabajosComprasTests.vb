@@ -268,4 +268,28 @@ Public Class TrabajosComprasTests
         Assert.Equal(42.35, CDbl(p.Sql("SELECT SUM(EURODEBE) FROM XDiario WHERE SUBCTA='40023000' AND TABLA='CajaMovi'")), 2)
         Assert.Equal(42.35, CDbl(p.Sql("SELECT SUM(EUROHABER) FROM XDiario WHERE SUBCTA='57023000' AND TABLA='CajaMovi'")), 2)
     End Sub
+    ' Actualizar precios y dtos. (aceActuCondPreDto) de un pedido a proveedor: refused before the order is saved; then the
+    ' supplier's special prices of its two references, one there already and one new, take the lines' costs.
+    <Fact>
+    Public Sub UnPedidoDeProveedorActualizaSusPreciosEspeciales()
+        Datos(12040)
+        p.Sql("INSERT INTO DtosEspeciales (numID, numCodigo, strReferencia, numPrecio, numDtoReal, sTipo) VALUES (12040, 12040, 'R12041', 1, 0, 'Proveedor')")
+        Dim f = p.Nuevo(Of frmPedidosProve)("btnPedidosC")
+        Try
+            p.Ejecutar(Sub()
+                           Elegir(f, "Proveedor 12040")
+                           Programa.Linea(f, "R12041", 2, 10)
+                           Programa.Linea(f, "R12042", 3, 5)
+                           Barra(f, "aceActuCondPreDto")
+                           Assert.Contains("Seleccione un Pedido.", p.Mensajes)
+                           Barra(f, "aceValidar")
+                           Barra(f, "aceActuCondPreDto")
+                       End Sub)
+            Assert.Empty(p.Errores)
+            Assert.Equal(10.0, CDbl(p.Sql("SELECT numPrecio FROM DtosEspeciales WHERE numCodigo=12040 AND sTipo='Proveedor' AND strReferencia='R12041'")))
+            Assert.Equal(5.0, CDbl(p.Sql("SELECT numPrecio FROM DtosEspeciales WHERE numCodigo=12040 AND sTipo='Proveedor' AND strReferencia='R12042'")))
+        Finally
+            p.Recoger()
+        End Try
+    End Sub
 End Class
