@@ -191,7 +191,7 @@ Partial Public Class frmAlbaranesProve
                 sSql = "UPDATE ConAlbProveedores SET " & e.Column.FieldName & "='" &
                     objFunciones.CaracterNoValido(e.Value) & "' WHERE strReferencia ='" & Replace(sReferencia, "'", "''") & "' " &
                     "AND nIdConAlbProve=" & nIdConAlbProveedor & " AND strNumAlbaran='" & Replace(sNumDoc, "'", "''") & "'"
-            Case Type.GetType("System.Single"), Type.GetType("System.Decimal")
+            Case Type.GetType("System.Single"), Type.GetType("System.Decimal"), Type.GetType("System.Double")
                 sSql = "UPDATE ConAlbProveedores SET " & e.Column.FieldName & "=" &
                     objFunciones.PuntosXComas(objFunciones.QuitarNuloN(e.Value), False) & " WHERE strReferencia ='" & Replace(sReferencia, "'", "''") & "' " &
                     "AND nIdConAlbProve=" & nIdConAlbProveedor & " AND strNumAlbaran='" & Replace(sNumDoc, "'", "''") & "'"

@@ -205,7 +205,7 @@ Partial Class frmFacturasProve
                             e.Value) + "' WHERE strReferencia ='" + sRefe + "'" +
                         " AND nIdConFacProve=" + idConFacProve.ToString +
                         " AND strNumFactura='" + strNumDoc + "'"
-        ElseIf sTipoCampo = GetType(Single) Or sTipoCampo = GetType(Decimal) Then
+        ElseIf sTipoCampo = GetType(Single) Or sTipoCampo = GetType(Decimal) Or sTipoCampo = GetType(Double) Then
             sConsulta = "UPDATE ConFacProveedores SET " + e.Column.FieldName + "=" +
                         objFunciones.PuntosXComas(
                             objFunciones.QuitarNuloN(e.Value)) + " WHERE strReferencia ='" + sRefe +

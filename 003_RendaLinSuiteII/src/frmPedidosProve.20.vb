@@ -180,7 +180,7 @@ Partial Public Class frmPedidosProve
         If bEsString = True Then
             SqlDet = "UPDATE ConPedProveedores SET " & e.Column.FieldName & "='" & objFunciones.CaracterNoValido(e.Value) & "' WHERE strReferencia ='" & Replace(sRef, "'", "''") & "' AND nIdConPedProve=" & nIdConPresupuesto & " AND strNumPedido='" & Replace(sNumDoc, "'", "''") & "'"
         Else
-            Dim bEsNumerico As Boolean = e.Column.ColumnType = GetType(Single) OrElse e.Column.ColumnType = GetType(Decimal)
+            Dim bEsNumerico As Boolean = e.Column.ColumnType = GetType(Single) OrElse e.Column.ColumnType = GetType(Decimal) OrElse e.Column.ColumnType = GetType(Double)
             If bEsNumerico = True Then
                 SqlDet = "UPDATE ConPedProveedores SET " & e.Column.FieldName & "=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(e.Value), False) & " WHERE strReferencia ='" & Replace(sRef, "'", "''") & "' AND nIdConPedProve=" & nIdConPresupuesto & " AND strNumPedido='" & Replace(sNumDoc, "'", "''") & "'"
             Else

@@ -292,4 +292,39 @@ Public Class TrabajosComprasTests
             p.Recoger()
         End Try
     End Sub
+    ' Descuento por fórmula (cmdDescuentos) de una línea de un pedido a proveedor, al editarlo: refused on an article
+    ' without discounts; on the other line the formula given in its window is saved with the line and its discount.
+    <Fact>
+    Public Sub UnaLineaDePedidoDeProveedorTomaSuFormulaDeDescuento()
+        Datos(12050)
+        Dim f = p.Nuevo(Of frmPedidosProve)("btnPedidosC")
+        p.Cuando(Function(d)
+                     If d.GetType() IsNot GetType(Auxiliares.frmFormulaDto) Then Return False
+                     Programa.Buscar(Of BaseEdit)(d, "txtFormula").EditValue = "10+5"
+                     d.Close()
+                     Return True
+                 End Function)
+        Try
+            p.Ejecutar(Sub()
+                           Elegir(f, "Proveedor 12050")
+                           Programa.Linea(f, "R12051", 2, 10)
+                           Programa.Linea(f, "R12052", 3, 5)
+                           Barra(f, "aceValidar")
+                           Barra(f, "aceEditar")
+                           p.Sql("UPDATE Articulos SET bolSinDto=1 WHERE strReferencia='R12051'")
+                           For Each sRef In {"R12051", "R12052"}
+                               f.GridDetallesView.FocusedRowHandle = f.GridDetallesView.LocateByValue("strReferencia", sRef)
+                               Clic(f.cmdDescuentos)
+                           Next
+                           Assert.Contains("Este Artículo NO Admite Descuentos", p.Mensajes)
+                           Barra(f, "aceValidar")
+                       End Sub)
+            Assert.True(p.EsperarPasos())
+            SinErrores()
+            Assert.Equal("10+5", CStr(p.Sql("SELECT strFormulaDto FROM ConPedProveedores WHERE strReferencia='R12052'")))
+            Assert.Equal(14.5, CDbl(p.Sql("SELECT numDto FROM ConPedProveedores WHERE strReferencia='R12052'")), 2)
+        Finally
+            p.Recoger()
+        End Try
+    End Sub
 End Class
