@@ -100,31 +100,31 @@ Public Class TrabajosFacturacionTests
     ' being made; once saved with two lines, the other customer picked and validated, each is saved with that customer.
     <Fact>
     Public Sub UnPresupuestoYUnaFacturaCambianDeCliente()
-        p.Sql("INSERT INTO TiposIva (numCodigo, numTpcIva) VALUES (24000, 21)")
-        p.Sql("INSERT INTO FormasPago (numCdFormaPago, strNombre, numVtos, num1erVto) VALUES (24000, 'CONTADO', 1, '0')")
-        For Each n In {24001, 24002}
-            p.Sql("INSERT INTO Clientes (numCdCliente, strNombre, numCdFormaPago, strRegiIva) VALUES (@p0, @p1, 24000, 'General')", n, "Cliente " & n)
-            p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion, numCdTipoIva, numPVP, bolCompraVenta) VALUES (@p0, @p0, 24000, 10, 1)", "REF" & n)
+        p.Sql("INSERT INTO TiposIva (numCodigo, numTpcIva) VALUES (33000, 21)")
+        p.Sql("INSERT INTO FormasPago (numCdFormaPago, strNombre, numVtos, num1erVto) VALUES (33000, 'CONTADO', 1, '0')")
+        For Each n In {33001, 33002}
+            p.Sql("INSERT INTO Clientes (numCdCliente, strNombre, numCdFormaPago, strRegiIva) VALUES (@p0, @p1, 33000, 'General')", n, "Cliente " & n)
+            p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion, numCdTipoIva, numPVP, bolCompraVenta) VALUES (@p0, @p0, 33000, 10, 1)", "REF" & n)
             p.Sql("INSERT INTO Almacen1 (IdArticulo, numIdAlmacen, numStock) VALUES (@p0, 1, 100)", "REF" & n)
         Next
-        For Each d In {({"btnPresupuestosV", "PreClientes", "strNumPresupuesto"}), ({"btnFacturasV", "FacClientes", "strNumFactura"})}
-            Dim f = p.Nuevo(Of Form)(d(0))
+        For Each d In {({"btnPresupuestosV", "PreClientes", "frmPresupuestosClientes"}), ({"btnFacturasV", "FacClientes", "frmFacturasClientes"})}
+            p.Nuevo(Of Form)(d(0))
             Try
                 p.Ejecutar(Sub()
-                               f = Application.OpenForms.Cast(Of Form).Last(Function(x) x.GetType().Name.EndsWith(d(1).Substring(3)))
+                               Dim f = Application.OpenForms.Cast(Of Form).First(Function(x) x.GetType().Name = d(2))
                                Dim nb = f.GetType().GetProperty("nbCambioEmpresa", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
-                               Programa.Elegir(f, "slueNombre", "numCdCliente", 24001)
-                               Programa.Linea(f, "REF24001", 1, 10)
-                               Programa.Linea(f, "REF24002", 2, 10)
+                               Programa.Elegir(f, "slueNombre", "numCdCliente", 33001)
+                               Programa.Linea(f, "REF33001", 1, 10)
+                               Programa.Linea(f, "REF33002", 2, 10)
                                nb.PerformClick()
                                Assert.Contains("Sólo se permite el Cambio de Empresa en MODO CONSULTAS.", p.Mensajes)
                                CallByName(CallByName(f, "CtlBarraMtoGestion1", CallType.Get), "aceValidar", CallType.Get).PerformClick()
                                nb.PerformClick()
-                               Programa.Elegir(f, "slueNombre", "numCdCliente", 24002)
+                               Programa.Elegir(f, "slueNombre", "numCdCliente", 33002)
                                CallByName(CallByName(f, "CtlBarraMtoGestion1", CallType.Get), "aceValidar", CallType.Get).PerformClick()
                            End Sub)
-                Assert.Equal(24002, CInt(p.Sql($"SELECT numCdCliente FROM {d(1)} WHERE strNomCliente='Cliente 24002'")))
-                Assert.Equal(0, CInt(p.Sql($"SELECT COUNT(*) FROM {d(1)} WHERE numCdCliente=24001")))
+                Assert.Equal(33002, CInt(p.Sql($"SELECT numCdCliente FROM {d(1)} WHERE strNomCliente='Cliente 33002'")))
+                Assert.Equal(0, CInt(p.Sql($"SELECT COUNT(*) FROM {d(1)} WHERE numCdCliente=33001")))
             Finally
                 p.Recoger()
             End Try
