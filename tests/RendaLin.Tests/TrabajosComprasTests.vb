@@ -268,4 +268,63 @@ Public Class TrabajosComprasTests
         Assert.Equal(42.35, CDbl(p.Sql("SELECT SUM(EURODEBE) FROM XDiario WHERE SUBCTA='40023000' AND TABLA='CajaMovi'")), 2)
         Assert.Equal(42.35, CDbl(p.Sql("SELECT SUM(EUROHABER) FROM XDiario WHERE SUBCTA='57023000' AND TABLA='CajaMovi'")), 2)
     End Sub
+    ' Actualizar precios y dtos. (aceActuCondPreDto) de un pedido a proveedor: refused before the order is saved; then the
+    ' supplier's special prices of its two references, one there already and one new, take the lines' costs.
+    <Fact>
+    Public Sub UnPedidoDeProveedorActualizaSusPreciosEspeciales()
+        Datos(12040)
+        p.Sql("INSERT INTO DtosEspeciales (numID, numCodigo, strReferencia, numPrecio, numDtoReal, sTipo) VALUES (12040, 12040, 'R12041', 1, 0, 'Proveedor')")
+        Dim f = p.Nuevo(Of frmPedidosProve)("btnPedidosC")
+        Try
+            p.Ejecutar(Sub()
+                           Elegir(f, "Proveedor 12040")
+                           Programa.Linea(f, "R12041", 2, 10)
+                           Programa.Linea(f, "R12042", 3, 5)
+                           Barra(f, "aceActuCondPreDto")
+                           Assert.Contains("Seleccione un Pedido.", p.Mensajes)
+                           Barra(f, "aceValidar")
+                           Barra(f, "aceActuCondPreDto")
+                       End Sub)
+            Assert.Empty(p.Errores)
+            Assert.Equal(10.0, CDbl(p.Sql("SELECT numPrecio FROM DtosEspeciales WHERE numCodigo=12040 AND sTipo='Proveedor' AND strReferencia='R12041'")))
+            Assert.Equal(5.0, CDbl(p.Sql("SELECT numPrecio FROM DtosEspeciales WHERE numCodigo=12040 AND sTipo='Proveedor' AND strReferencia='R12042'")))
+        Finally
+            p.Recoger()
+        End Try
+    End Sub
+    ' Descuento por fórmula (cmdDescuentos) de una línea de un pedido a proveedor, al editarlo: refused on an article
+    ' without discounts; on the other line the formula given in its window is saved with the line and its discount.
+    <Fact>
+    Public Sub UnaLineaDePedidoDeProveedorTomaSuFormulaDeDescuento()
+        Datos(12050)
+        Dim f = p.Nuevo(Of frmPedidosProve)("btnPedidosC")
+        p.Cuando(Function(d)
+                     If d.GetType() IsNot GetType(Auxiliares.frmFormulaDto) Then Return False
+                     Programa.Buscar(Of BaseEdit)(d, "txtFormula").EditValue = "10+5"
+                     d.Close()
+                     Return True
+                 End Function)
+        Try
+            p.Ejecutar(Sub()
+                           Elegir(f, "Proveedor 12050")
+                           Programa.Linea(f, "R12051", 2, 10)
+                           Programa.Linea(f, "R12052", 3, 5)
+                           Barra(f, "aceValidar")
+                           Barra(f, "aceEditar")
+                           p.Sql("UPDATE Articulos SET bolSinDto=1 WHERE strReferencia='R12051'")
+                           For Each sRef In {"R12051", "R12052"}
+                               f.GridDetallesView.FocusedRowHandle = f.GridDetallesView.LocateByValue("strReferencia", sRef)
+                               Clic(f.cmdDescuentos)
+                           Next
+                           Assert.Contains("Este Artículo NO Admite Descuentos", p.Mensajes)
+                           Barra(f, "aceValidar")
+                       End Sub)
+            Assert.True(p.EsperarPasos())
+            SinErrores()
+            Assert.Equal("10+5", CStr(p.Sql("SELECT strFormulaDto FROM ConPedProveedores WHERE strReferencia='R12052'")))
+            Assert.Equal(14.5, CDbl(p.Sql("SELECT numDto FROM ConPedProveedores WHERE strReferencia='R12052'")), 2)
+        Finally
+            p.Recoger()
+        End Try
+    End Sub
 End Class
