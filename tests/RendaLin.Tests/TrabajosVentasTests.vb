@@ -205,4 +205,146 @@ Public Class TrabajosVentasTests
         Assert.Contains("c11020@rendalin.local", sCorreos)
         Assert.Contains("c11021@rendalin.local", sCorreos)
     End Sub
+
+    ' A document of customer n typed in its window from the ribbon (REF<n+1> 1 and REF<n+2> 2, at 10) and saved,
+    ' then the action on the window (antes: before its lines).
+    Private Sub Documento(Of T As Form)(sBoton As String, n As Integer, accion As Action(Of T), Optional antes As Action(Of T) = Nothing)
+        Datos(n, n + 1, n + 2)
+        Nuevo(Of T)(sBoton, Sub(f)
+                                Cliente(f, n)
+                                If antes IsNot Nothing Then antes(f)
+                                Lineas(f, {"REF" & (n + 1), 1, 10}, {"REF" & (n + 2), 2, 10})
+                                Barra(f, "aceValidar")
+                                accion(f)
+                            End Sub)
+    End Sub
+
+    ' The document that an element made, as the window it opens in shows it (run inside the action): its customer,
+    ' its lines (the first names the source) and its total. Its number.
+    Private Shared Function Abierto(Of T As Form)(nCliente As Integer, nLineas As Integer, nTotal As Double) As String
+        Dim f = Application.OpenForms.OfType(Of T).First()
+        Assert.Equal(nCliente, CInt(CallByName(f, "txtCodigo", CallType.Get).EditValue))
+        Assert.Equal(nLineas, CInt(CallByName(CallByName(f, "GridDetallesView", CallType.Get), "RowCount", CallType.Get)))
+        Assert.Equal(nTotal, CDbl(CallByName(f, "txtImporteTotal", CallType.Get).EditValue), 2)
+        Return CStr(CallByName(f, "txtNumeroDoc", CallType.Get).Text)
+    End Function
+
+    ' No line of the kind is left under the user's temporary number.
+    Private Sub SinTemporales(sTablaCon As String, sCampo As String)
+        Assert.Equal(0, CInt(p.Sql($"SELECT COUNT(*) FROM {sTablaCon} WHERE {sCampo}=@p0", CStr(Funciones.clsFunciones.UsuarioNum))))
+    End Sub
+
+    ' Crear Pedido de un presupuesto (cmdFacturarDoc): refused while the quote is being made; saved, it becomes an
+    ' order of its two lines, served and confirmed; with "only ticked lines" and one line ticked, an order of that line.
+    <Fact>
+    Public Sub UnPresupuestoPasaAPedido()
+        Dim sPed As String = Nothing
+        Documento(Of frmPresupuestosClientes)("btnPresupuestosV", 11030, Sub(f)
+                                                                             f.cmdFacturarDoc.PerformClick()
+                                                                             sPed = Abierto(Of frmPedidosClientes)(11030, 3, 36.3)
+                                                                         End Sub, Sub(f) f.cmdFacturarDoc.PerformClick())
+        Assert.Equal("Debe estar en MODO CONSULTAS", p.Mensajes(0))
+        Dim sPre = CStr(p.Sql("SELECT strNumPresupuesto FROM PreClientes WHERE numCdCliente=11030"))
+        Assert.Equal(2, CInt(p.Sql("SELECT COUNT(*) FROM ConPedClientes WHERE strNumPedido=@p0 AND sNumPresupuesto=@p1 AND nIdConPreCliente<>0", sPed, sPre)))
+        Assert.Equal(0, CInt(p.Sql("SELECT COUNT(*) FROM ConPreClientes WHERE strNumPresupuesto=@p0 AND numServidas<>numCantidad", sPre)))
+        Assert.Equal("Confirmado", CStr(p.Sql("SELECT strEstado FROM PreClientes WHERE strNumPresupuesto=@p0", sPre)))
+        Documento(Of frmPresupuestosClientes)("btnPresupuestosV", 11033, Sub(f)
+                                                                             f.chkSeleccionLineas.Checked = True
+                                                                             f.gridDetallesView.SetRowCellValue(f.gridDetallesView.LocateByValue("strReferencia", "REF11035"), "bolSeleccionLinea", True)
+                                                                             f.cmdFacturarDoc.PerformClick()
+                                                                             sPed = Abierto(Of frmPedidosClientes)(11033, 2, 24.2)
+                                                                         End Sub)
+        Assert.Equal("REF11035", CStr(p.Sql("SELECT strReferencia FROM ConPedClientes WHERE strNumPedido=@p0 AND bolAnotacion=0", sPed)))
+        Assert.Equal("REF11034", CStr(p.Sql("SELECT strReferencia FROM ConPreClientes WHERE strReferencia LIKE 'REF1103_' AND numServidas<>numCantidad")))
+        SinTemporales("ConPedClientes", "strNumPedido")
+    End Sub
+
+    ' Crear Albarán de un pedido (cmdFacturarDoc): the saved order becomes a delivery note of its lines, which takes
+    ' its units out of stock once; the order's lines are served.
+    <Fact>
+    Public Sub UnPedidoPasaAAlbaran()
+        Dim sAlb As String = Nothing
+        Documento(Of frmPedidosClientes)("btnPedidosV", 11040, Sub(f)
+                                                                   f.cmdFacturarDoc.PerformClick()
+                                                                   sAlb = Abierto(Of frmAlbaranesClientes)(11040, 3, 36.3)
+                                                               End Sub)
+        Dim sPed = CStr(p.Sql("SELECT strNumPedido FROM PedClientes WHERE numCdCliente=11040"))
+        Assert.Equal(2, CInt(p.Sql("SELECT COUNT(*) FROM ConAlbClientes WHERE strNumAlbaran=@p0 AND sNumPedido=@p1 AND nIdConPedCliente<>0", sAlb, sPed)))
+        Assert.Equal(0, CInt(p.Sql("SELECT COUNT(*) FROM ConPedClientes WHERE strNumPedido=@p0 AND numServidas<>numCantidad", sPed)))
+        Assert.Equal(197.0, CDbl(p.Sql("SELECT SUM(numStock) FROM Almacen1 WHERE IdArticulo IN ('REF11041', 'REF11042')")))
+        SinTemporales("ConAlbClientes", "strNumAlbaran")
+    End Sub
+
+    ' Crear Factura de un albarán (cmdFacturarDoc): the saved delivery note becomes an invoice of its lines, with its
+    ' due and no second stock movement; the note's lines are served.
+    <Fact>
+    Public Sub UnAlbaranPasaAFactura()
+        Dim sFac As String = Nothing
+        Documento(Of frmAlbaranesClientes)("btnAlbaranesV", 11050, Sub(f)
+                                                                       f.cmdFacturarDoc.PerformClick()
+                                                                       sFac = Abierto(Of frmFacturasClientes)(11050, 3, 36.3)
+                                                                   End Sub)
+        Dim sAlb = CStr(p.Sql("SELECT strNumAlbaran FROM AlbClientes WHERE numCdCliente=11050"))
+        Assert.Equal(2, CInt(p.Sql("SELECT COUNT(*) FROM ConFacClientes WHERE strNumFactura=@p0 AND sNumAlbaran=@p1 AND nIdConAlbCliente<>0", sFac, sAlb)))
+        Assert.Equal(0, CInt(p.Sql("SELECT COUNT(*) FROM ConAlbClientes WHERE strNumAlbaran=@p0 AND numServidas<>numCantidad", sAlb)))
+        Assert.Equal(197.0, CDbl(p.Sql("SELECT SUM(numStock) FROM Almacen1 WHERE IdArticulo IN ('REF11051', 'REF11052')")))
+        Assert.Equal(36.3, CDbl(p.Sql("SELECT SUM(numImporteVto) FROM VtosClientes WHERE strNumFactura=@p0", sFac)), 2)
+        SinTemporales("ConFacClientes", "strNumFactura")
+    End Sub
+
+    ' Factura de un presupuesto (cmdCrearFacDePresu "Factura"): the saved quote becomes an invoice of its lines, with
+    ' its due, and names it; asked again, it says that the quote has its invoice and makes none.
+    <Fact>
+    Public Sub UnPresupuestoPasaAFactura()
+        Dim sFac As String = Nothing
+        Documento(Of frmPresupuestosClientes)("btnPresupuestosV", 11060, Sub(f)
+                                                                             f.cmdCrearFacDePresu.PerformClick()
+                                                                             sFac = Abierto(Of frmFacturasClientes)(11060, 3, 36.3)
+                                                                             f.cmdCrearFacDePresu.PerformClick()
+                                                                         End Sub)
+        Assert.StartsWith("Se ha Encontrado una Factura Asociada a este Presupuesto", p.Mensajes.Last())
+        Dim sPre = CStr(p.Sql("SELECT strNumPresupuesto FROM PreClientes WHERE numCdCliente=11060"))
+        Assert.Equal(sFac, CStr(p.Sql("SELECT strNumFactura FROM PreClientes WHERE strNumPresupuesto=@p0", sPre)))
+        Assert.Equal(1, CInt(p.Sql("SELECT COUNT(*) FROM FacClientes WHERE numCdCliente=11060")))
+        Assert.Equal(2, CInt(p.Sql("SELECT COUNT(*) FROM ConFacClientes WHERE strNumFactura=@p0 AND sNumPresupuesto=@p1 AND nIdConPreCliente<>0", sFac, sPre)))
+        Assert.Equal(36.3, CDbl(p.Sql("SELECT SUM(numImporteVto) FROM VtosClientes WHERE strNumFactura=@p0", sFac)), 2)
+        SinTemporales("ConFacClientes", "strNumFactura")
+    End Sub
+
+    ' Crear varios pedidos (nbCrearVariosPed) of a rental quote (a rental company, series A a rental one): its two
+    ' lines (a coefficient of 1 for one day), of different start dates, become two orders, one a date, each asked for.
+    <Fact>
+    Public Sub UnPresupuestoDeAlquilerPasaAUnPedidoPorFecha()
+        Datos(11070, 11071, 11072)
+        Dim sPed As String = Nothing
+        p.Sql("UPDATE SeriesCli SET bolAlquiler=1 WHERE sIdSerie='A'")
+        p.Sql("INSERT INTO Coeficientes (numDia, numCoef) VALUES (1, 1)")
+        p.Ejecutar(Sub() modInicio.objConfiguracion.struConfiGeneral.bEsEmpresaAlquiler = True)
+        Try
+            Nuevo(Of frmPresupuestosClientes)("btnPresupuestosV", Sub(f)
+                                                                      Cliente(f, 11070)
+                                                                      Programa.Elegir(f, "slueSerie", "sIdSerie", "A")
+                                                                      For i = 1 To 2
+                                                                          f.dtInicio.EditValue = Today.AddDays(2 * i)
+                                                                          f.dtFin.EditValue = Today.AddDays(2 * i + 1)
+                                                                          Lineas(f, {"REF" & (11070 + i), i, 10})
+                                                                      Next
+                                                                      Barra(f, "aceValidar")
+                                                                      f.nbCrearVariosPed.PerformClick()
+                                                                      sPed = Abierto(Of frmPedidosClientes)(11070, 2, 24.2)
+                                                                  End Sub)
+        Finally
+            p.Ejecutar(Sub() modInicio.objConfiguracion.struConfiGeneral.bEsEmpresaAlquiler = False)
+            p.Sql("UPDATE SeriesCli SET bolAlquiler=0 WHERE sIdSerie='A'")
+            p.Sql("DELETE FROM Coeficientes WHERE numDia=1")
+        End Try
+        Assert.Equal(2, p.Mensajes.Where(Function(m) m.StartsWith("¿Desea Crear un Pedido con Fecha")).Count())
+        For i = 1 To 2
+            Dim sNum = CStr(p.Sql("SELECT strNumPedido FROM ConPedClientes WHERE strReferencia=@p0", "REF" & (11070 + i)))
+            Assert.Equal(Today.AddDays(2 * i), CDate(p.Sql("SELECT fecFechaSolicitud FROM PedClientes WHERE strNumPedido=@p0 AND numCdCliente=11070", sNum)))
+            Assert.Equal(2, CInt(p.Sql("SELECT COUNT(*) FROM ConPedClientes WHERE strNumPedido=@p0", sNum)))
+        Next
+        Assert.Equal(sPed, CStr(p.Sql("SELECT strNumPedido FROM ConPedClientes WHERE strReferencia='REF11072'")))
+        SinTemporales("ConPedClientes", "strNumPedido")
+    End Sub
 End Class

@@ -51,6 +51,7 @@ CREATE TABLE [dbo].[AlbClientes](
 [numCantidad] float DEFAULT 0,
 [numCdCliente] int DEFAULT 0,
 [numCdCtaBancaria] int DEFAULT 0,
+[numCdDivisa] int DEFAULT 0,
 [numCdFormaPago] int DEFAULT 0,
 [numCdRepresentante] int DEFAULT 0,
 [numCdTransportista] int DEFAULT 0,
@@ -68,9 +69,13 @@ CREATE TABLE [dbo].[AlbClientes](
 [numImpRectencion] float DEFAULT 0,
 [numIMPTOTALesp] float DEFAULT 0,
 [numIVAesp] float DEFAULT 0,
+[numMaxGC] float DEFAULT 0,
+[numMinGC] float DEFAULT 0,
 [numOrdenAvisosAlq] int DEFAULT 0,
 [numPeso] float DEFAULT 0,
+[numPorComi] float DEFAULT 0,
 [numPorDtoPP] float DEFAULT 0,
+[numPorGC] float DEFAULT 0,
 [numPorRecFin] real DEFAULT 0,
 [numPorRetencion] float DEFAULT 0,
 [numPortes] float DEFAULT 0,
@@ -106,7 +111,8 @@ CREATE TABLE [dbo].[AlbClientes](
 [strRecogida] nvarchar(100),
 [strRegiIva] nvarchar(255),
 [strSerie] nvarchar(255),
-[strSuDocumento] nvarchar(255)) ON [PRIMARY]
+[strSuDocumento] nvarchar(255),
+[strUsuario] nvarchar(50)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[AlbProveedores](
 [numImporteIrpf] float DEFAULT 0,
@@ -1443,6 +1449,7 @@ CREATE TABLE [dbo].[ConCliente](
 GO
 CREATE TABLE [dbo].[ConFacClientes](
 [bolAnotacion] bit DEFAULT 0,
+[nIdConPreCliente] int DEFAULT 0,
 [nTpcSobreCoste] real DEFAULT 0,
 [nTpcSobreVenta] real DEFAULT 0,
 [numCdDto] tinyint DEFAULT 0,
@@ -3698,6 +3705,7 @@ CREATE TABLE [dbo].[FacClientes](
 [numCdCliente] int DEFAULT 0,
 [numCdContrato] int DEFAULT 0,
 [numCdCtaBancaria] int DEFAULT 0,
+[numCdDivisa] int DEFAULT 0,
 [numCdFormaPago] int DEFAULT 0,
 [numCdPartida] int DEFAULT 0,
 [numCdRepresentante] int DEFAULT 0,
@@ -3715,8 +3723,12 @@ CREATE TABLE [dbo].[FacClientes](
 [numImpRectencion] float DEFAULT 0,
 [numIMPTOTALesp] float DEFAULT 0,
 [numIVAesp] float DEFAULT 0,
+[numMaxGC] float DEFAULT 0,
+[numMinGC] float DEFAULT 0,
 [numPeso] float DEFAULT 0,
+[numPorComi] float DEFAULT 0,
 [numPorDtoPP] float DEFAULT 0,
+[numPorGC] float DEFAULT 0,
 [numPorRecFin] float DEFAULT 0,
 [numPorReP] float DEFAULT 0,
 [numPorRetencion] float DEFAULT 0,
@@ -3752,7 +3764,8 @@ CREATE TABLE [dbo].[FacClientes](
 [strRecogida] nvarchar(100),
 [strRegiIva] nvarchar(255),
 [strSerie] nvarchar(255),
-[strSuDocumento] nvarchar(255)) ON [PRIMARY]
+[strSuDocumento] nvarchar(255),
+[strUsuario] nvarchar(50)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[FacProveedores](
 [bDtoPorImp] bit DEFAULT 0,
@@ -4690,6 +4703,7 @@ CREATE TABLE [dbo].[PedClientes](
 [numBultos] float DEFAULT 0,
 [numCdCliente] int DEFAULT 0,
 [numCdCtaBancaria] int DEFAULT 0,
+[numCdDivisa] int DEFAULT 0,
 [numCdFormaPago] int DEFAULT 0,
 [numCdRepresentante] int DEFAULT 0,
 [numCdTransportista] int DEFAULT 0,
@@ -4706,9 +4720,13 @@ CREATE TABLE [dbo].[PedClientes](
 [numImpRectencion] float DEFAULT 0,
 [numIMPTOTALesp] float DEFAULT 0,
 [numIVAesp] float DEFAULT 0,
+[numMaxGC] float DEFAULT 0,
+[numMinGC] float DEFAULT 0,
 [numOrdenAvisosAlq] int DEFAULT 0,
 [numPeso] float DEFAULT 0,
+[numPorComi] float DEFAULT 0,
 [numPorDtoPP] float DEFAULT 0,
+[numPorGC] float DEFAULT 0,
 [numPorRecFin] real DEFAULT 0,
 [numPorRetencion] float DEFAULT 0,
 [numPortes] float DEFAULT 0,
@@ -4744,7 +4762,8 @@ CREATE TABLE [dbo].[PedClientes](
 [strRegiIva] nvarchar(255),
 [strSerie] nvarchar(255),
 [strSuDocumento] nvarchar(255),
-[strTieneOrden] nvarchar(12)) ON [PRIMARY]
+[strTieneOrden] nvarchar(12),
+[strUsuario] nvarchar(50)) ON [PRIMARY]
 GO
 CREATE TABLE [dbo].[PedProveedores](
 [numImporteIrpf] float DEFAULT 0,
@@ -4874,6 +4893,7 @@ CREATE TABLE [dbo].[PreClientes](
 [numBultos] float DEFAULT 0,
 [numCdCliente] int DEFAULT 0,
 [numCdCtaBancaria] int DEFAULT 0,
+[numCdDivisa] int DEFAULT 0,
 [numCdFormaPago] int DEFAULT 0,
 [numCdRepresentante] int DEFAULT 0,
 [numCdTransportista] int DEFAULT 0,
@@ -4891,9 +4911,13 @@ CREATE TABLE [dbo].[PreClientes](
 [numImpRectencion] float DEFAULT 0,
 [numIMPTOTALesp] float DEFAULT 0,
 [numIVAesp] float DEFAULT 0,
+[numMaxGC] float DEFAULT 0,
+[numMinGC] float DEFAULT 0,
 [numOrdenAvisosAlq] int DEFAULT 0,
 [numPeso] float DEFAULT 0,
+[numPorComi] float DEFAULT 0,
 [numPorDtoPP] float DEFAULT 0,
+[numPorGC] float DEFAULT 0,
 [numPorRecFin] real DEFAULT 0,
 [numPorRetencion] float DEFAULT 0,
 [numPortes] float DEFAULT 0,
