@@ -347,4 +347,38 @@ Public Class TrabajosVentasTests
         Assert.Equal(sPed, CStr(p.Sql("SELECT strNumPedido FROM ConPedClientes WHERE strReferencia='REF11072'")))
         SinTemporales("ConPedClientes", "strNumPedido")
     End Sub
+
+    ' The same passing on, of a supplier's order and then its delivery note, in a rental company (invoicing before the
+    ' return allowed): "Crear Albarán" and "Factura" each make their document, of the two lines.
+    <Fact>
+    Public Sub EnUnaEmpresaDeAlquilerUnPedidoDeProveedorPasaAAlbaranYAFactura()
+        Datos(11080, 11081, 11082)
+        p.Sql("INSERT INTO Proveedores (numCdProveedor, strNombre, numCdFormaPago, strRegiIva) VALUES (11080, 'Proveedor 11080', 11080, 'General')")
+        p.Ejecutar(Sub()
+                       modInicio.objConfiguracion.struConfiGeneral.bEsEmpresaAlquiler = True
+                       modInicio.objConfiguracion.struConfiGeneral.PermitirFacSinDevol = True
+                   End Sub)
+        Try
+            Nuevo(Of frmPedidosProve)("btnPedidosC", Sub(f)
+                                                         Dim slue = Programa.Buscar(Of SearchLookUpEdit)(f, "slueNombre")
+                                                         slue.ShowPopup()
+                                                         slue.EditValue = "Proveedor 11080"
+                                                         slue.ClosePopup()
+                                                         Programa.Linea(f, "REF11081", 1, 10)
+                                                         Programa.Linea(f, "REF11082", 2, 10)
+                                                         Barra(f, "aceValidar")
+                                                         f.cmdFacturarDoc.PerformClick()
+                                                         Application.OpenForms.OfType(Of frmAlbaranesProve).First().cmdFacturarDoc.PerformClick()
+                                                     End Sub)
+        Finally
+            p.Ejecutar(Sub()
+                           modInicio.objConfiguracion.struConfiGeneral.bEsEmpresaAlquiler = False
+                           modInicio.objConfiguracion.struConfiGeneral.PermitirFacSinDevol = False
+                       End Sub)
+        End Try
+        Dim sAlb = CStr(p.Sql("SELECT strNumAlbaran FROM AlbProveedores WHERE numCdProvedor=11080"))
+        Dim sFac = CStr(p.Sql("SELECT strNumFactura FROM FacProveedores WHERE numCdProvedor=11080"))
+        Assert.Equal(2, CInt(p.Sql("SELECT COUNT(*) FROM ConAlbProveedores WHERE strNumAlbaran=@p0 AND bolAnotacion=0", sAlb)))
+        Assert.Equal(2, CInt(p.Sql("SELECT COUNT(*) FROM ConFacProveedores WHERE strNumFactura=@p0 AND sNumAlbaran=@p1", sFac, sAlb)))
+    End Sub
 End Class
