@@ -229,8 +229,10 @@ Public Class TrabajosVentasTests
         Return CStr(CallByName(f, "txtNumeroDoc", CallType.Get).Text)
     End Function
 
-    ' No line of the kind is left under the user's temporary number.
+    ' No SQL of the job failed (its error box names the statement), and no line of the kind is left under the user's
+    ' temporary number.
     Private Sub SinTemporales(sTablaCon As String, sCampo As String)
+        Assert.False(p.Mensajes.Any(Function(m) m.Contains("INSERT") OrElse m.Contains("UPDATE") OrElse m.Contains("SELECT") OrElse m.Contains("DELETE")), String.Join(" | ", p.Mensajes))
         Assert.Equal(0, CInt(p.Sql($"SELECT COUNT(*) FROM {sTablaCon} WHERE {sCampo}=@p0", CStr(Funciones.clsFunciones.UsuarioNum))))
     End Sub
 
@@ -380,5 +382,6 @@ Public Class TrabajosVentasTests
         Dim sFac = CStr(p.Sql("SELECT strNumFactura FROM FacProveedores WHERE numCdProvedor=11080"))
         Assert.Equal(2, CInt(p.Sql("SELECT COUNT(*) FROM ConAlbProveedores WHERE strNumAlbaran=@p0 AND bolAnotacion=0", sAlb)))
         Assert.Equal(2, CInt(p.Sql("SELECT COUNT(*) FROM ConFacProveedores WHERE strNumFactura=@p0 AND sNumAlbaran=@p1", sFac, sAlb)))
+        SinTemporales("ConFacProveedores", "strNumFactura")
     End Sub
 End Class
