@@ -350,8 +350,8 @@ Public Class TrabajosVentasTests
         SinTemporales("ConPedClientes", "strNumPedido")
     End Sub
 
-    ' The same passing on, of a supplier's order and then its delivery note, in a rental company (invoicing before the
-    ' return allowed): "Crear Albarán" and "Factura" each make their document, of the two lines.
+    ' The same passing on, of a supplier's order (with its dates) and then its delivery note, in a rental company
+    ' (invoicing before the return allowed): "Crear Albarán" and "Factura" each make their document, of the two lines.
     <Fact>
     Public Sub EnUnaEmpresaDeAlquilerUnPedidoDeProveedorPasaAAlbaranYAFactura()
         Datos(11080, 11081, 11082)
@@ -366,6 +366,8 @@ Public Class TrabajosVentasTests
                                                          slue.ShowPopup()
                                                          slue.EditValue = "Proveedor 11080"
                                                          slue.ClosePopup()
+                                                         f.dtFechaInicio.EditValue = Today
+                                                         f.dtFechaDevol.EditValue = Today.AddDays(1)
                                                          Programa.Linea(f, "REF11081", 1, 10)
                                                          Programa.Linea(f, "REF11082", 2, 10)
                                                          Barra(f, "aceValidar")
