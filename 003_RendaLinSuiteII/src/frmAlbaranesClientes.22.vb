@@ -248,7 +248,7 @@ Partial Public Class frmAlbaranesClientes
 			Case Type.GetType("System.String"), Type.GetType("System.DateTime")
 				sqlSelect = "UPDATE ConAlbClientes SET " & e.Column.FieldName & "='" & objFunciones.CaracterNoValido(e.Value) & "' WHERE strReferencia ='" & Replace(strReferencia, "'", "''") & "' AND nIdConAlbCliente=" & lngIdConAlbCliente & " AND strNumAlbaran='" & Replace(strNumAlbaran, "'", "''") & "'"
 
-			Case Type.GetType("System.Single"), Type.GetType("System.Decimal")
+			Case Type.GetType("System.Single"), Type.GetType("System.Decimal"), Type.GetType("System.Double")
 				sqlSelect = "UPDATE ConAlbClientes SET " & e.Column.FieldName & "=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(e.Value), False) & " WHERE strReferencia ='" & Replace(strReferencia, "'", "''") & "' AND nIdConAlbCliente=" & lngIdConAlbCliente & " AND strNumAlbaran='" & Replace(strNumAlbaran, "'", "''") & "'"
 
 			Case Type.GetType("System.Boolean")

@@ -125,7 +125,7 @@ Partial Public Class frmAlmacenEAN2
             Case GetType(System.String), GetType(System.DateTime)
                 sSql = "UPDATE Articulos_Ean SET " & e.Column.FieldName & "='" & objFunciones.CaracterNoValido(e.Value) & "' WHERE numID =" & View.GetRowCellValue(e.RowHandle, "numID")
                 objFunciones.ExecuteSql(sSql)
-            Case GetType(System.Single), GetType(System.Decimal), GetType(System.Int32)
+            Case GetType(System.Single), GetType(System.Decimal), GetType(System.Int32), GetType(System.Double)
                 sSql = "UPDATE Articulos_Ean SET " & e.Column.FieldName & "=" & objFunciones.PuntosXComas(e.Value, False) & " WHERE numID =" & View.GetRowCellValue(e.RowHandle, "numID")
                 objFunciones.ExecuteSql(sSql)
             Case GetType(System.Boolean)

@@ -249,7 +249,7 @@ Public Class frmDtoPrecioEspecial
             Select Case e.Column.ColumnType
                 Case Type.GetType("System.String"), Type.GetType("System.DateTime")
                     strActualizacion = "UPDATE DtosEspeciales SET " & e.Column.FieldName & "='" & objFunciones.CaracterNoValido(e.Value) & "' WHERE numID=" & GridDetallesView.GetRowCellValue(e.RowHandle, "numID") & " AND sTipo='" & sTipo & "'"
-                Case Type.GetType("System.Single"), Type.GetType("System.Decimal"), Type.GetType("System.Int32")
+                Case Type.GetType("System.Single"), Type.GetType("System.Decimal"), Type.GetType("System.Int32"), Type.GetType("System.Double")
                     strActualizacion = "UPDATE DtosEspeciales SET " & e.Column.FieldName & "=" & objFunciones.PuntosXComas(e.Value, False) & " WHERE numID=" & GridDetallesView.GetRowCellValue(e.RowHandle, "numID") & " AND sTipo='" & sTipo & "'"
                 Case Type.GetType("System.Boolean")
                     strActualizacion = "UPDATE DtosEspeciales SET " & e.Column.FieldName & "=" & CStr(CLng(e.Value)) & " WHERE numID=" & GridDetallesView.GetRowCellValue(e.RowHandle, "numID") & " AND sTipo='" & sTipo & "'"

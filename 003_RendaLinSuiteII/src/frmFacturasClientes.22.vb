@@ -155,7 +155,7 @@ Partial Public Class frmFacturasClientes
         Select Case e.Column.ColumnType
             Case System.Type.GetType("System.String"), System.Type.GetType("System.DateTime")
                 sCon = "UPDATE ConFacClientes SET " & e.Column.FieldName & "='" & objFunciones.CaracterNoValido(e.Value) + "' WHERE strReferencia ='" + Replace(strRef, "'", "''") + "' AND nIdConFacCliente=" & numId & " AND strNumFactura='" + Replace(strNumero, "'", "''") + "'"
-            Case System.Type.GetType("System.Single"), System.Type.GetType("System.Decimal")
+            Case System.Type.GetType("System.Single"), System.Type.GetType("System.Decimal"), System.Type.GetType("System.Double")
                 sCon = "UPDATE ConFacClientes SET " & e.Column.FieldName & "=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(e.Value), False) + " WHERE strReferencia ='" + Replace(strRef, "'", "''") + "' AND nIdConFacCliente=" & numId & " AND strNumFactura='" + Replace(strNumero, "'", "''") + "'"
             Case System.Type.GetType("System.Boolean")
                 sCon = "UPDATE ConFacClientes SET " & e.Column.FieldName & "=" & CLng(e.Value) & " WHERE strReferencia ='" + Replace(strRef, "'", "''") + "' AND nIdConFacCliente=" & numId & " AND strNumFactura='" + Replace(strNumero, "'", "''") + "'"

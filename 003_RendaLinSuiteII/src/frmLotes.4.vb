@@ -68,7 +68,7 @@ Partial Public Class frmLotes
                                 "', numImporte=" & objFunciones.PuntosXComas(Importe, False)
                         sSql = sSql & " WHERE strReferencia='" & TextoSql(grdDetallesView.GetRowCellValue(e.RowHandle, "strReferencia")) & "' AND nIdLote=" & grdDetallesView.GetRowCellValue(e.RowHandle, "nIdLote")
 
-                    Case System.Type.GetType("System.Single"), System.Type.GetType("System.Decimal")
+                    Case System.Type.GetType("System.Single"), System.Type.GetType("System.Decimal"), System.Type.GetType("System.Double")
                         sSql = "UPDATE Lotes SET " & e.Column.FieldName & "=" & objFunciones.PuntosXComas(e.Value, False) &
                                 ", numImporte=" & objFunciones.PuntosXComas(Importe, False)
                         sSql = sSql & " WHERE strReferencia='" & TextoSql(grdDetallesView.GetRowCellValue(e.RowHandle, "strReferencia")) & "' AND nIdLote=" & grdDetallesView.GetRowCellValue(e.RowHandle, "nIdLote")

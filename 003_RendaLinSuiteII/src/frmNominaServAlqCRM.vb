@@ -644,7 +644,7 @@ Public Class frmNominaServAlqCRM
         If e.Column.ColumnType = Type.GetType("System.DateTime") Then
             sSql = "UPDATE CRM_Nomina_Operarios SET " & sColfecPago & "='" & objFunciones.QuitarNulo(e.Value) & "' WHERE numCdOperario =" & view.GetFocusedRowCellValue("numCdOperario")
         Else
-            If e.Column.ColumnType = Type.GetType("System.Single") Or e.Column.ColumnType = Type.GetType("System.Decimal") Or e.Column.ColumnType = Type.GetType("System.Int32") Then
+            If e.Column.ColumnType = Type.GetType("System.Single") Or e.Column.ColumnType = Type.GetType("System.Decimal") Or e.Column.ColumnType = Type.GetType("System.Int32") Or e.Column.ColumnType = Type.GetType("System.Double") Then
                 sSql = "UPDATE CRM_Nomina_Operarios SET " & sColImporte & "=" & objFunciones.PuntosXComas(e.Value, False) & " WHERE numCdOperario =" & view.GetFocusedRowCellValue("numCdOperario")
             Else
                 If e.Column.ColumnType = Type.GetType("System.Boolean") Then

@@ -222,7 +222,7 @@ Partial Public Class frmOperarios
         Select Case e.Column.ColumnType
             Case GetType(String), GetType(DateTime)
                 sSQL = "UPDATE Operarios_Material SET " & e.Column.FieldName & "='" & objFunciones.CaracterNoValido(e.Value) & "' WHERE numID =" & grdMueView.GetRowCellValue(e.RowHandle, "numID")
-            Case GetType(Single), GetType(Decimal), GetType(Int32)
+            Case GetType(Single), GetType(Decimal), GetType(Int32), GetType(Double)
                 sSQL = "UPDATE Operarios_Material SET " & e.Column.FieldName & "=" & objFunciones.PuntosXComas(e.Value, False) & " WHERE numID =" & grdMueView.GetRowCellValue(e.RowHandle, "numID")
             Case GetType(Boolean)
                 Dim svalor As String = "0"

@@ -351,7 +351,7 @@ Partial Public Class frmPedidosClientes
                 e.Column.FieldName & "='" & objFunciones.CaracterNoValido(e.Value) & _
                 "' WHERE strReferencia ='" & objFunciones.CaracterNoValido(Ref) & "' AND nIdConPedCliente=" & idLinea & _
                 " AND strNumPedido='" & objFunciones.CaracterNoValido(strNumero) & "'"
-            Case Type.GetType("System.Single"), Type.GetType("System.Decimal")
+            Case Type.GetType("System.Single"), Type.GetType("System.Decimal"), Type.GetType("System.Double")
                 wQuery = "UPDATE ConPedClientes SET " & _
                 e.Column.FieldName & "=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(e.Value)) & _
                 " WHERE strReferencia ='" & objFunciones.CaracterNoValido(Ref) & "' AND nIdConPedCliente=" & idLinea & _

@@ -217,7 +217,7 @@ Partial Public Class frmPresupuestosClientes
                 strSql = "UPDATE ConPreClientes SET " & e.Column.FieldName & "='" & objFunciones.CaracterNoValido(e.Value) &
                     "' WHERE strReferencia ='" & sqlReferencia & "' AND nIdConPreCliente=" & nIdConsulta & " AND strNumPresupuesto='" & sqlNumero & "'"
 
-            Case GetType(Single), GetType(Decimal)
+            Case GetType(Single), GetType(Decimal), GetType(Double)
 
                 strSql = "UPDATE ConPreClientes SET " & e.Column.FieldName & "=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(e.Value), False) &
                         " WHERE strReferencia ='" & sqlReferencia & "' AND nIdConPreCliente=" & nIdConsulta & " AND strNumPresupuesto='" & sqlNumero & "'"

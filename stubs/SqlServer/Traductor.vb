@@ -428,6 +428,9 @@ Public Class Traductor
             Dim c = Cierre(e, k)
             If e(k + 1).Es("max") Then lTipo(0).strTexto &= "_max" Else lTipo.AddRange(e.GetRange(k, c - k + 1))
             k = c + 1
+        ElseIf strTipo.Equals("real", StringComparison.OrdinalIgnoreCase) Then
+            ' real is float(24): so declared, SQLite reports it as real, not as its storage class REAL (float).
+            lTipo = Tokens("real(24)")
         End If
         Dim bNoNulo = False, lResto As New List(Of Tok)
         bIdentidad = False : bPK = False
