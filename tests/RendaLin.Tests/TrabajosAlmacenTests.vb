@@ -2,7 +2,7 @@ Imports System.Data.SqlClient
 Imports DevExpress.XtraEditors
 Imports RendaLin.Suite.II
 
-' Jobs of the warehouse and reference windows, checked on the database (rows 9700-9799; the inventory list 26050-26059).
+' Jobs of the warehouse and reference windows, checked on the database (rows 9700-9799; the inventory list 26050-26059; a lot's and EANs' grid changes 36100-36199).
 <Collection("Programa")>
 Public Class TrabajosAlmacenTests
     Private ReadOnly p As Programa
@@ -538,5 +538,58 @@ Public Class TrabajosAlmacenTests
             Assert.Equal(nStock, CInt(p.Sql("SELECT numStock FROM Articulos_Ean WHERE numID=@p0", n)))
             Assert.Equal(nStock, CInt(p.Sql("SELECT numStock FROM Almacen1 WHERE IdArticulo=@p0", "R" & n)))
         Next
+    End Sub
+
+    ' Lotes → Modificar: a line's quantity typed in the lot's grid is saved with its amount worked out again, and the
+    ' lot's totals follow.
+    <Fact>
+    Public Sub LaCantidadDeUnaLineaDelLoteSeGuarda()
+        p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion, bolLote) VALUES ('L36100', 'Lote 36100', 1)")
+        For Each n In {36101, 36102}
+            p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES (@p0, @p1)", "R" & n, "Pieza " & n)
+            p.Sql("INSERT INTO Lotes (nIdLote, nNumLineaDocumento, strLote, strReferencia, strDescripcion, numCantidad, numCoste, numPrecio, numImporte) VALUES (@p0, @p1, 'L36100', @p2, @p3, 1, 4, 10, 10)", n, n - 36100, "R" & n, "Pieza " & n)
+        Next
+        Dim bTecleado As Boolean, sTotales As String = Nothing
+        p.EnVentana(Of frmLotes)("btnLotes", Sub(f)
+                                               f.GridLotesView.FocusedRowHandle = f.GridLotesView.LocateByValue("strReferencia", "L36100")
+                                               f.aceModificar.PerformClick()
+                                               bTecleado = TeclearCelda(f.grdDetalles, f.grdDetallesView.LocateByValue("strReferencia", "R36101"), "numCantidad", "3")
+                                               sTotales = CDbl(f.txtImpoVenta.EditValue) & "/" & CDbl(f.txtImpoCoste.EditValue)
+                                           End Sub)
+        Assert.True(bTecleado)
+        Assert.Empty(p.Mensajes)
+        Assert.Equal(3.0, CDbl(p.Sql("SELECT numCantidad FROM Lotes WHERE nIdLote=36101")))
+        Assert.Equal(30.0, CDbl(p.Sql("SELECT numImporte FROM Lotes WHERE nIdLote=36101")))
+        Assert.Equal("40/16", sTotales)
+    End Sub
+
+    ' Códigos de barras: in an article's opened row, the lost units and the cost changed in two of its EANs are saved
+    ' for each, and the costs give the article's inventory value; an EAN with no serial number is not made one for sale.
+    <Fact>
+    Public Sub LasPerdidasYElCosteDeSusEanSeGuardan()
+        p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES ('R36110', 'Artículo 36110')")
+        p.Sql("INSERT INTO Almacen1 (IdArticulo, numIdAlmacen, numStock, nDisponibleEans) VALUES ('R36110', 1, 2, 2)")
+        Dim cambios = {({36111, 2, 12.5}), ({36112, 3, 15})}
+        For Each c In cambios
+            p.Sql("INSERT INTO Articulos_Ean (numID, strReferencia, strDescripcion, strEan, numCdAlmacen, numStock, numCoste) VALUES (@p0, 'R36110', 'Artículo 36110', @p1, 1, 1, 10)", CInt(c(0)), "E" & c(0))
+        Next
+        Dim nValor As Double
+        p.EnVentana(Of frmAlmacenEAN2)("btnEan", Sub(f)
+                                                   Dim h = f.grdArtiView.LocateByValue("strReferencia", "R36110"), v = f.grdEanView
+                                                   f.grdArtiView.FocusedRowHandle = h
+                                                   f.grdArtiView.ExpandMasterRow(h)
+                                                   For Each c In cambios
+                                                       v.SetRowCellValue(v.LocateByValue("numID", CInt(c(0))), "nAgendaPend", c(1))
+                                                       v.SetRowCellValue(v.LocateByValue("numID", CInt(c(0))), "numCoste", c(2))
+                                                   Next
+                                                   v.SetRowCellValue(v.LocateByValue("numID", 36111), "bEanVenta", True)
+                                                   nValor = CDbl(f.grdArtiView.GetRowCellValue(h, "numValorInven"))
+                                               End Sub)
+        Assert.Equal({"No se Puede convertir un Código de Barras en Venta si no tiene Número de Serie"}, p.Mensajes)
+        For Each c In cambios
+            Assert.Equal(c(1) & "/" & c(2), CDbl(p.Sql("SELECT nAgendaPend FROM Articulos_Ean WHERE numID=@p0", CInt(c(0)))) & "/" & CDbl(p.Sql("SELECT numCoste FROM Articulos_Ean WHERE numID=@p0", CInt(c(0)))))
+        Next
+        Assert.False(CBool(p.Sql("SELECT bEanVenta FROM Articulos_Ean WHERE numID=36111")))
+        Assert.Equal(27.5, nValor)
     End Sub
 End Class
