@@ -171,4 +171,55 @@ Public Class TrabajosFicherosTests
         Assert.Equal("Cambiado 10080", p.Sql("SELECT strTitulo FROM SubCuentas WHERE strCodigo='62410080'"))
         Assert.Equal("Cambiado 10081", p.Sql("SELECT strTitulo FROM SubCuentas WHERE strCodigo='62410081'"))
     End Sub
+
+    ' Precios y descuentos especiales (btnCondiEspDto) of a customer's and of a supplier's card: OK with nothing chosen
+    ' is refused; a reference added there and then changed in its grid keeps its new price and discount.
+    <Fact>
+    Public Sub UnPrecioEspecialCambiadoEnLaRejillaSeGraba()
+        p.Sql("INSERT INTO Clientes (numCdCliente, strNombre) VALUES (36201, 'Cliente 36201')")
+        p.Sql("INSERT INTO Proveedores (numCdProveedor, strNombre) VALUES (36202, 'Proveedor 36202')")
+        p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES ('R36201', 'Artículo 36201')")
+        For Each t In {({"btnClientes", "frmClientes", "Cliente", "36201"}), ({"btnProveedores", "frmProveedores", "Proveedor", "36202"})}
+            p.Mensajes.Clear()
+            ' The card: its row double-clicked in the search list, then the button once the record is shown.
+            p.Cuando(Function(f)
+                         If f.GetType().Name <> t(1) Then Return False
+                         Dim b = Programa.Buscar(Of ctlBusquedas)(f, "CtlBusquedas1")
+                         b.grdBuscarView.FocusedRowHandle = b.grdBuscarView.LocateByValue(b.grdBuscarView.Columns(0).FieldName, t(3))
+                         Programa.DobleClic(b.grdBuscar)
+                         Return True
+                     End Function)
+            p.Cuando(Function(f)
+                         If f.GetType().Name <> t(1) OrElse Not Programa.Buscar(Of Control)(f, "btnCondiEspDto").Visible Then Return False
+                         Programa.Clic(f, "btnCondiEspDto")
+                         Return True
+                     End Function)
+            ' In the window: OK with nothing chosen; the reference at price 5 added; its price and discount changed.
+            Dim pasos As New List(Of Func(Of frmDtoPrecioEspecial, Boolean)) From {
+                Function(d)
+                    Programa.Clic(d, "btnAceptar")
+                    Return True
+                End Function,
+                Function(d)
+                    If p.Mensajes.Count = 0 Then Return False
+                    Programa.Elegir(d, "slueRef", "strReferencia", "R36201")
+                    d.txtPrecio.EditValue = 5
+                    Programa.Clic(d, "btnAceptar")
+                    Return True
+                End Function,
+                Function(d)
+                    If d.GridDetallesView.RowCount = 0 Then Return False
+                    d.GridDetallesView.SetRowCellValue(0, "numPrecio", 7.5)
+                    d.GridDetallesView.SetRowCellValue(0, "numDtoReal", 12.0)
+                    Return Cerrar(d)
+                End Function}
+            For Each paso In pasos
+                p.Cuando(Function(f) TypeOf f Is frmDtoPrecioEspecial AndAlso paso(CType(f, frmDtoPrecioEspecial)))
+            Next
+            p.Pulsar(t(0))
+            Dim valores = {"numPrecio", "numDtoReal"}.Select(Function(c) CDbl(p.Sql("SELECT " & c & " FROM DtosEspeciales WHERE numCodigo=@p0 AND sTipo=@p1", CInt(t(3)), t(2)))).ToArray()
+            Assert.True({7.5, 12.0}.SequenceEqual(valores), t(2) & ": " & String.Join(", ", valores) & " " & String.Join(" | ", p.Mensajes))
+            Assert.Equal({"Seleccione una Referencia ó SubFamilia"}, p.Mensajes.ToArray())
+        Next
+    End Sub
 End Class
