@@ -60,6 +60,16 @@ Public Class FuncionesDatosTests
         Assert.Equal("0.2.2.5", f.Vinculo("ConfiguracionGeneral", "strVersionBD", "Id", "1", NumTipoDato.Numerico, NumTipoDato.Caracter, ""))
         Assert.False(f.ExecuteSql("UPDATE TablaQueNoExiste SET x=1"))
     End Sub
+
+    ' As SQL Server returns them: a real column as Single (4 bytes), a float one as Double.
+    <Fact>
+    Public Sub UnaColumnaRealVuelveComoSingleYUnaFloatComoDouble()
+        Assert.True(f.ExecuteSql("INSERT INTO CRM_GastosEvento (numID, numDietas, nPorRenta) VALUES (36900, 3.5, 2.25)"))
+        Dim dt = f.LlenarDataTable("SELECT numDietas, nPorRenta FROM CRM_GastosEvento WHERE numID=36900")
+        Assert.Equal(GetType(Single), dt.Columns("numDietas").DataType)
+        Assert.Equal(GetType(Double), dt.Columns("nPorRenta").DataType)
+        Assert.Equal(3.5F, dt.Rows(0).Field(Of Single)("numDietas"))
+    End Sub
 End Class
 
 ' Jobs that stopped in the library Funciones, run from the ribbon (rows 16020-16049).
