@@ -527,4 +527,82 @@ Public Class TrabajosOperariosTests
         Next
     End Sub
 
+    ' La ficha del operario n, abierta con doble clic en su nombre en el listado de la ventana de operarios.
+    Private Shared Sub AbrirOperario(f As frmOperarios, n As Integer)
+        Dim v = f.CtlBusquedas1.grdBuscarView
+        v.FocusedRowHandle = v.LocateByValue("numCodigo", n)
+        v.FocusedColumn = v.Columns("strNombre")
+        Programa.DobleClic(f.CtlBusquedas1.grdBuscar, False)
+    End Sub
+
+    ' Muestras del operario: la cantidad escrita en la rejilla (columna float) queda en su línea, no en la otra.
+    <Fact>
+    Public Sub LaCantidadDeUnaMuestraSeGuarda()
+        Operario(36301, "Irene")
+        For Each n In {36301, 36302}
+            p.Sql("INSERT INTO Operarios_Material (numID, numCdOperario, numCdAlmacen, strReferencia, strDescripcion, numCantidad) VALUES (@p0, 36301, 1, @p1, 'Camiseta', 1)", n, "R" & n)
+        Next
+        p.EnVentana(Of frmOperarios)("btnOperarios", Sub(f)
+                                                         AbrirOperario(f, 36301)
+                                                         f.nbMuestras.PerformClick()
+                                                         Dim v = f.grdMuestrasView
+                                                         v.SetRowCellValue(v.LocateByValue("numID", 36302), "numCantidad", 3.0)
+                                                     End Sub)
+        Assert.Equal("", String.Join(" | ", p.Mensajes))
+        Assert.Equal(1.0, CDbl(p.Sql("SELECT numCantidad FROM Operarios_Material WHERE numID=36301")))
+        Assert.Equal(3.0, CDbl(p.Sql("SELECT numCantidad FROM Operarios_Material WHERE numID=36302")))
+    End Sub
+
+    ' Nómina de servicios del mes en curso: el importe escrito en el día de un operario queda en la columna
+    ' del mes de su nómina, no en la del otro operario.
+    <Fact>
+    Public Sub ElImporteDelDiaQuedaEnLaNominaDelMes()
+        Dim sMes = {"nEnero", "nFebrero", "nMarzo", "nAbril", "nMayo", "nJunio", "nJulio", "nAgosto", "nSeptiembre", "nOctubre", "nNoviembre", "nDiciembre"}(Now.Month - 1)
+        For Each n In {36310, 36311}
+            Operario(n, "Nomina " & n)
+            p.Sql("INSERT INTO CRM_HojasRuta_Operarios (numID, numCdOperario, fecFechaDia, numImporteDia) VALUES (@p0, @p0, @p1, 60)", n, New Date(Now.Year, Now.Month, 5))
+            p.Sql("INSERT INTO CRM_Nomina_Operarios (numId, numCdOperario, numAño) VALUES (@p0, @p0, @p1)", n, Now.Year)
+        Next
+        p.EnVentana(Of frmNominaServAlqCRM)("btnNominaServAlqCRM", Sub(f)
+                                                                       Dim v = f.grdNominaView
+                                                                       v.FocusedRowHandle = v.LocateByValue("numCdOperario", 36311)
+                                                                       v.SetRowCellValue(v.FocusedRowHandle, "numDia5", 80.0)
+                                                                   End Sub)
+        Assert.Equal("", String.Join(" | ", p.Mensajes))
+        Assert.Equal(0D, CDec(p.Sql($"SELECT {sMes} FROM CRM_Nomina_Operarios WHERE numCdOperario=36310")))
+        Assert.Equal(80D, CDec(p.Sql($"SELECT {sMes} FROM CRM_Nomina_Operarios WHERE numCdOperario=36311")))
+    End Sub
+
+    ' Pagos de eventos del operario: en un día con las dietas ya pagadas pregunta y, con No, no las cambia; en otro,
+    ' las dietas escritas (columna real) quedan en su gasto y en su día de la hoja de ruta.
+    <Fact>
+    Public Sub LasDietasDelEventoSeGuardan()
+        Operario(36320, "Julia")
+        EventoCRM(36320, "Boda 36320")
+        For Each n In {36320, 36321}
+            p.Sql("INSERT INTO CRM_HojasRuta_Operarios (numID, strNumHojaRuta, numCdOperario, numIdEvento, fecFechaDia, numDietas) VALUES (@p0, 'HR36320', 36320, 36320, @p1, 2)", n, New Date(2027, 3, n - 36310))
+            p.Sql("INSERT INTO CRM_GastosEvento (numID, numIdEvento, numCdOperario, numIdHROperario, strNumHojaRuta, fDiaEvento, numDietas, bolPagadoDietas) VALUES (@p0, 36320, 36320, @p0, 'HR36320', @p1, 2, @p2)", n, New Date(2027, 3, n - 36310), n = 36320)
+        Next
+        Try
+            p.EnVentana(Of frmOperarios)("btnOperarios", Sub(f)
+                                                             AbrirOperario(f, 36320)
+                                                             f.nbPagosEventos.PerformClick()
+                                                             Dim v = f.GridEventosView
+                                                             For Each n In {36320, 36321}
+                                                                 p.Respuesta = If(n = 36320, DialogResult.No, DialogResult.Yes)
+                                                                 v.FocusedRowHandle = v.LocateByValue("numID", n)
+                                                                 v.SetRowCellValue(v.FocusedRowHandle, "numDietas", 3.5F)
+                                                             Next
+                                                         End Sub)
+        Finally
+            p.Respuesta = DialogResult.Yes
+        End Try
+        Assert.StartsWith("El Pago de las dietas de este Evento ya ha sido REALIZADO", String.Join(" | ", p.Mensajes))
+        Assert.Single(p.Mensajes)
+        For Each s In {"CRM_GastosEvento", "CRM_HojasRuta_Operarios"}
+            Assert.Equal(2.0, CDbl(p.Sql($"SELECT numDietas FROM {s} WHERE numID=36320")))
+            Assert.Equal(3.5, CDbl(p.Sql($"SELECT numDietas FROM {s} WHERE numID=36321")))
+        Next
+    End Sub
+
 End Class
