@@ -386,4 +386,33 @@ Public Class TrabajosVentasTests
         Assert.Equal(2, CInt(p.Sql("SELECT COUNT(*) FROM ConFacProveedores WHERE strNumFactura=@p0 AND sNumAlbaran=@p1", sFac, sAlb)))
         SinTemporales("ConFacProveedores", "strNumFactura")
     End Sub
+
+    ' A saved document's line edited in its grid (Editar): its quantity 2 -> 3 and its discount 0 -> 10 % are saved with
+    ' the line's amount and the document's total, in the four windows; a discount on an article that takes none is refused.
+    <Fact>
+    Public Sub UnaLineaEditadaEnLaRejillaSeGuarda()
+        For Each d In {({"btnPresupuestosV", "PreClientes", "strNumPresupuesto", "numTotalPresupuesto", "36000"}), ({"btnPedidosV", "PedClientes", "strNumPedido", "numTotalPedido", "36010"}),
+                       ({"btnAlbaranesV", "AlbClientes", "strNumAlbaran", "numTotalAlbaran", "36020"}), ({"btnFacturasV", "FacClientes", "strNumFactura", "numTotalFactura", "36030"})}
+            Dim n = CInt(d(4))
+            Datos(n, n + 1, n + 2)
+            p.Sql("UPDATE Articulos SET bolSinDto=1 WHERE strReferencia=@p0", "REF" & (n + 1))
+            Nuevo(Of Form)(d(0), Sub(f)
+                                     f = Application.OpenForms.Cast(Of Form).Last(Function(x) x.GetType().Name.StartsWith("frm") AndAlso x.GetType().Name.EndsWith("Clientes"))
+                                     Cliente(f, n)
+                                     Lineas(f, {"REF" & (n + 1), 1, 10}, {"REF" & (n + 2), 2, 10})
+                                     Barra(f, "aceValidar")
+                                     Barra(f, "aceEditar")
+                                     Dim v = CType(f.GetType().GetProperty("GridDetallesView", BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.IgnoreCase).GetValue(f), GridView)
+                                     For Each c In {({n + 1, "numDto", 10}), ({n + 2, "numCantidad", 3}), ({n + 2, "numDto", 10})}
+                                         v.FocusedRowHandle = v.LocateByValue("strReferencia", "REF" & c(0))
+                                         v.SetRowCellValue(v.FocusedRowHandle, CStr(c(1)), c(2))
+                                     Next
+                                     Barra(f, "aceValidar")
+                                 End Sub)
+            Assert.Equal({"Este Artículo NO Admite Descuento"}, p.Mensajes)
+            Dim sNum = CStr(p.Sql($"SELECT {d(2)} FROM {d(1)} WHERE numCdCliente=@p0", n))
+            Assert.Equal({3.0, 10.0, 27.0}, {"numCantidad", "numDto", "numImporte"}.Select(Function(c) Math.Round(CDbl(p.Sql($"SELECT {c} FROM Con{d(1)} WHERE {d(2)}=@p0 AND strReferencia=@p1", sNum, "REF" & (n + 2))), 2)))
+            Assert.Equal(44.77, CDbl(p.Sql($"SELECT {d(3)} FROM {d(1)} WHERE {d(2)}=@p0", sNum)), 2)
+        Next
+    End Sub
 End Class
