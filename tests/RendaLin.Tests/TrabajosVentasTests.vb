@@ -54,9 +54,9 @@ Public Class TrabajosVentasTests
         ctl.GetType().GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ctl, {New KeyEventArgs(Keys.Enter)})
     End Sub
 
-    ' A control of the window by its field.
+    ' A control of the window by its field (as VB names it, in any case: the quote window's is gridDetallesView).
     Private Shared Function Campo(o As Object, sNombre As String) As Object
-        Return o.GetType().GetProperty(sNombre, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(o)
+        Return o.GetType().GetProperty(sNombre, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.IgnoreCase).GetValue(o)
     End Function
 
     Private Shared Sub Barra(f As Form, sOpcion As String)
@@ -402,7 +402,7 @@ Public Class TrabajosVentasTests
                                      Lineas(f, {"REF" & (n + 1), 1, 10}, {"REF" & (n + 2), 2, 10})
                                      Barra(f, "aceValidar")
                                      Barra(f, "aceEditar")
-                                     Dim v = CType(f.GetType().GetProperty("GridDetallesView", BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.IgnoreCase).GetValue(f), GridView)
+                                     Dim v = CType(Campo(f, "GridDetallesView"), GridView)
                                      For Each c In {({n + 1, "numDto", 10}), ({n + 2, "numCantidad", 3}), ({n + 2, "numDto", 10})}
                                          v.FocusedRowHandle = v.LocateByValue("strReferencia", "REF" & c(0))
                                          v.SetRowCellValue(v.FocusedRowHandle, CStr(c(1)), c(2))
