@@ -15,7 +15,8 @@ Imports DevExpress.XtraGrid.Views.Grid
 Public Class clsDesignerGridBand
 
     ' Ejecuta sSql y devuelve la tabla (con nombre sTabla). La primera vez (bPrimeraVez False) crea
-    ' las columnas del diseño; las recargas conservan las columnas que el usuario tiene en pantalla.
+    ' las columnas del diseño y deja sTabla en el Tag de la vista (el programa reconoce la rejilla por
+    ' él); las recargas conservan las columnas que el usuario tiene en pantalla, y su Tag.
     ' bBloquearColumnas deja las columnas sin edición (el llamador abre con AllowEdit las que se editan,
     ' como las líneas de los documentos); la vista conserva el Editable que le da su código.
     Public Function CrearColumnasGrid(ByVal grid As GridControl, ByVal view As GridView, ByVal sBanda As String, ByVal sDatos(,) As String, ByVal sTitulo As String,
@@ -25,6 +26,7 @@ Public Class clsDesignerGridBand
         Dim dt As DataTable = If(bOtraBD AndAlso cnOtraBD IsNot Nothing, LlenarTablaGridOtraBD(sTabla, sSql, cnOtraBD), LlenarTablaGrid(sTabla, sSql))
         If Not bPrimeraVez Then
             CrearColumnas(grid, view, sBanda, sDatos, sTitulo, view.OptionsBehavior.Editable)
+            view.Tag = sTabla
             For Each col As GridColumn In view.Columns
                 col.OptionsColumn.AllowEdit = Not bBloquearColumnas
             Next
@@ -37,9 +39,11 @@ Public Class clsDesignerGridBand
     Public Sub CrearColumnasBandedGridView(ByVal grid As GridControl, ByVal view As GridView, ByVal sBanda As String, ByVal sDatos(,) As String, ByVal sTitulo As String,
                                            ByVal sTabla As String)
         CrearColumnas(grid, view, sBanda, sDatos, sTitulo, False)
+        view.Tag = sTabla
     End Sub
 
-    ' Tabla vacía con una columna por entrada del diseño (en su orden y con el tipo de su formato).
+    ' Tabla vacía con una columna por entrada del diseño (en su orden y con el tipo de su formato);
+    ' las columnas nuevas dejan sTabla en el Tag de la vista, como en CrearColumnasGrid.
     Public Function CrearColumnasGridView(ByVal grid As GridControl, ByVal view As GridView, ByVal sDatos(,) As String, ByVal sTitulo As String, ByVal sTabla As String,
                                           Optional ByVal bPrimeraVez As Boolean = False, Optional ByVal bEditable As Boolean = False,
                                           Optional ByVal bPie As Boolean = False) As DataTable
@@ -61,6 +65,7 @@ Public Class clsDesignerGridBand
         ' A view with no columns yet gets them even when the caller marks it as not the first time.
         If Not bPrimeraVez OrElse view.Columns.Count = 0 Then
             CrearColumnas(grid, view, "", sDatos, sTitulo, bEditable)
+            view.Tag = sTabla
             view.OptionsView.ShowFooter = bPie
         End If
         Return dt
