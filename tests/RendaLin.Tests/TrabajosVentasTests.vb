@@ -415,4 +415,38 @@ Public Class TrabajosVentasTests
             Assert.Equal(44.77, CDbl(p.Sql($"SELECT {d(3)} FROM {d(1)} WHERE {d(2)}=@p0", sNum)), 2)
         Next
     End Sub
+
+    ' Enviado E-mail and Archivado ticked on a row of the search of customer quotes and of delivery notes (btnPresupuestosV,
+    ' btnAlbaranesV, a modal window): both are saved on that document, the other of the customer stays unticked; no error box.
+    <Fact>
+    Public Sub LasMarcasDeEnviadoYArchivadoSeGuardan()
+        For Each d In {({"btnPresupuestosV", "PreClientes", "strNumPresupuesto", "39000"}), ({"btnAlbaranesV", "AlbClientes", "strNumAlbaran", "39010"})}
+            Dim n = CInt(d(3)), sNums = {"A20260" & n, "A20260" & (n + 1)}
+            For Each sNum In sNums
+                p.Sql($"INSERT INTO {d(1)} ({d(2)}, strSerie, fecFecha, numCdCliente, strNomCliente) VALUES (@p0, 'A', @p1, @p2, @p3)", sNum, Today, n, "Cliente " & n)
+                p.Sql($"INSERT INTO Con{d(1)} ({d(2)}, strReferencia, strDescripcion, numCantidad, numPrecio, numImporte) VALUES (@p0, 'REF', 'Linea', 1, 10, 10)", sNum)
+            Next
+            p.Cuando(Function(f)
+                         If f.GetType() IsNot GetType(frmBusquedasDocs) Then Return False
+                         Dim v = CType(f, frmBusquedasDocs).BandedGridView1
+                         v.FocusedRowHandle = v.LocateByValue(d(2), sNums(0))
+                         v.SetRowCellValue(v.FocusedRowHandle, "bolEnviado", True)
+                         v.SetRowCellValue(v.FocusedRowHandle, "bolArchivado", True)
+                         f.Close()
+                         Return True
+                     End Function)
+            p.Mensajes.Clear()
+            Try
+                p.Ejecutar(Sub() p.Principal.RibbonControl1.Items(d(0)).PerformClick())
+                Assert.True(p.EsperarPasos(), String.Join(" | ", p.Mensajes))
+                Assert.Empty(p.Errores)
+            Finally
+                p.Recoger()
+            End Try
+            Assert.Empty(p.Mensajes)
+            Dim marcas = Function(sNum As String) {"bolEnviado", "bolArchivado"}.Select(Function(c) CBool(p.Sql($"SELECT {c} FROM {d(1)} WHERE {d(2)}=@p0", sNum)))
+            Assert.Equal({True, True}, marcas(sNums(0)))
+            Assert.Equal({False, False}, marcas(sNums(1)))
+        Next
+    End Sub
 End Class
