@@ -605,4 +605,90 @@ Public Class TrabajosOperariosTests
         Next
     End Sub
 
+    ' Las ventanas abiertas que se ven, por su tipo (menos la principal).
+    Private Shared Function Ventanas() As String
+        Return String.Join(",", Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible AndAlso Not TypeOf f Is frmMain).Select(Function(f) f.GetType().Name))
+    End Function
+
+    ' El doble clic abre lo que nombra la celda en la tabla de su rejilla (filas de prueba 39050-39099): el código de un
+    ' operario del listado abre ese operario y no la ficha de proveedores; el albarán de la agenda de devoluciones
+    ' pendientes abre el del cliente y no el del proveedor; la imagen de una línea de una factura de cliente abre la
+    ' galería de esa línea. Ninguno avisa.
+    <Fact>
+    Public Sub ElDobleClicAbreLoQueNombraLaCelda()
+        Operario(39050, "Lucas")
+        Operario(39051, "Marta")
+        p.Sql("INSERT INTO Clientes (numCdCliente, strNombre) VALUES (39050, 'Cliente 39050')")
+        For Each n In {39052, 39053}
+            p.Sql("INSERT INTO AlbClientes (strNumAlbaran, strSerie, fecFecha, numCdCliente, strNomCliente, bolArchivado) VALUES (@p0, 'A', @p1, 39050, 'Cliente 39050', 0)", "A20270" & n, Today)
+            p.Sql("INSERT INTO AgendaPendienteDev (Id, fecPrevistaDevo, strNumAlbaran, numCdCliente, strNombre, strReferencia, strDescripcion, numCantidad, numCdAlmacen, bAnulado) VALUES (@p0, @p1, @p2, 39050, 'Cliente 39050', @p3, 'Foco', 1, 1, 0)", n, Today, "A20270" & n, "R" & n)
+        Next
+        p.Sql("INSERT INTO FacClientes (strNumFactura, strSerie, fecFecha, numCdCliente, strNomCliente, bolArchivado) VALUES ('A2027039054', 'A', @p0, 39050, 'Cliente 39050', 0)", Today)
+        ' Las líneas no llevan imagen: al cerrarse con una, la galería la guarda por c:/temp/img.jpg, que bajo Mono falla (GDI+).
+        For Each n In {39054, 39055}
+            p.Sql("INSERT INTO ConFacClientes (nIdConFacCliente, nNumLineaDocumento, strNumFactura, strReferencia, strDescripcion, numCantidad, numPrecio) VALUES (@p0, @p1, 'A2027039054', @p2, 'Foco', 1, 5)", n, n - 39053, "R" & n)
+        Next
+        Dim sOperario = "", sAlbaran = "", sGaleria = ""
+        p.Mensajes.Clear()
+        p.Cuando(Function(f)
+                   If Not TypeOf f Is frmOperarios Then Return False
+                   Dim v = CType(f, frmOperarios).CtlBusquedas1.grdBuscarView
+                   v.FocusedRowHandle = v.LocateByValue("numCodigo", 39051)
+                   v.FocusedColumn = v.Columns("numCodigo")
+                   Programa.DobleClic(v.GridControl)
+                   Return True
+               End Function)
+        p.Cuando(Function(f)
+                   If Not TypeOf f Is frmOperarios OrElse CStr(Programa.Buscar(Of BaseEdit)(f, "txtCodigo").EditValue) <> "39051" Then Return False
+                   sOperario = Programa.Buscar(Of BaseEdit)(f, "txtNombre").Text & " " & Ventanas()
+                   Return True
+               End Function)
+        p.Pulsar("btnOperarios")
+        p.Cuando(Function(f)
+                   If Not TypeOf f Is frmAgendaDev Then Return False
+                   Dim v = CType(f, frmAgendaDev).grdAgendaDevView
+                   v.FocusedRowHandle = v.LocateByValue("Id", 39053)
+                   v.FocusedColumn = v.Columns("strNumAlbaran")
+                   Programa.DobleClic(v.GridControl)
+                   Return True
+               End Function)
+        ' El albarán que se abra, del cliente o del proveedor.
+        p.Cuando(Function(f)
+                   If Not f.Name.StartsWith("frmAlbaranes") Then Return False
+                   sAlbaran = Programa.Buscar(Of BaseEdit)(f, "txtNumeroDoc").Text & " " & Ventanas()
+                   Return True
+               End Function)
+        p.Pulsar("cmdAgendPend")
+        Assert.Equal("Marta frmOperarios", sOperario)
+        Assert.Equal("A2027039053 frmAgendaDev,frmAlbaranesClientes", sAlbaran)
+        Assert.Equal("", String.Join(" | ", p.Mensajes))
+        p.Cuando(Function(f)
+                   If Not TypeOf f Is frmBusquedasDocs Then Return False
+                   Dim v = CType(f, frmBusquedasDocs).BandedGridView1
+                   v.FocusedRowHandle = v.LocateByValue("strNumFactura", "A2027039054")
+                   Programa.DobleClic(v.GridControl)
+                   Return True
+               End Function)
+        p.Cuando(Function(f)
+                   If Not TypeOf f Is frmFacturasClientes OrElse CType(f, frmFacturasClientes).txtNumeroDoc.Text <> "A2027039054" Then Return False
+                   Dim v = CType(f, frmFacturasClientes).GridDetallesView
+                   v.FocusedRowHandle = v.LocateByValue("nIdConFacCliente", 39055)
+                   v.FocusedColumn = v.Columns("imgImagenes")
+                   Programa.DobleClic(v.GridControl)
+                   Return True
+               End Function)
+        p.Cuando(Function(f)
+                   If Not TypeOf f Is frmGaleriaImagenes Then Return False
+                   Dim g = CType(f, frmGaleriaImagenes)
+                   sGaleria = $"{g.sTipoDoc} {g.sNumDocumento} {g.nIdLinea} {g.strReferencia}"
+                   f.Close()
+                   Return True
+               End Function)
+        p.Pulsar("btnFacturasV")
+        Assert.Equal("ConFacClientes A2027039054 39055 R39055", sGaleria)
+        Assert.Equal("", String.Join(" | ", p.Mensajes))
+        ' Al cerrarse, la galería guarda la fila de imágenes de esa línea.
+        Assert.Equal("ConFacClientes A2027039054 R39055", p.Sql("SELECT sTipoDoc + ' ' + strNumDocumento + ' ' + strReferencia FROM ImagenesLineasDoc WHERE nIdConLinea=39055"))
+    End Sub
+
 End Class
