@@ -610,6 +610,13 @@ Public Class TrabajosOperariosTests
         Return String.Join(",", Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible AndAlso Not TypeOf f Is frmMain).Select(Function(f) f.GetType().Name))
     End Function
 
+    ' Doble clic en la celda sColumna de la fila donde sCampo vale v (sin columna: en la fila).
+    Private Shared Sub DobleClicCelda(v As DevExpress.XtraGrid.Views.Grid.GridView, sCampo As String, valor As Object, Optional sColumna As String = Nothing)
+        v.FocusedRowHandle = v.LocateByValue(sCampo, valor)
+        If sColumna IsNot Nothing Then v.FocusedColumn = v.Columns(sColumna)
+        Programa.DobleClic(v.GridControl)
+    End Sub
+
     ' El doble clic abre lo que nombra la celda en la tabla de su rejilla (filas de prueba 39050-39099): el código de un
     ' operario del listado abre ese operario y no la ficha de proveedores; el albarán de la agenda de devoluciones
     ' pendientes abre el del cliente y no el del proveedor; la imagen de una línea de una factura de cliente abre la
@@ -632,10 +639,7 @@ Public Class TrabajosOperariosTests
         p.Mensajes.Clear()
         p.Cuando(Function(f)
                    If Not TypeOf f Is frmOperarios Then Return False
-                   Dim v = CType(f, frmOperarios).CtlBusquedas1.grdBuscarView
-                   v.FocusedRowHandle = v.LocateByValue("numCodigo", 39051)
-                   v.FocusedColumn = v.Columns("numCodigo")
-                   Programa.DobleClic(v.GridControl)
+                   DobleClicCelda(CType(f, frmOperarios).CtlBusquedas1.grdBuscarView, "numCodigo", 39051, "numCodigo")
                    Return True
                End Function)
         p.Cuando(Function(f)
@@ -646,10 +650,7 @@ Public Class TrabajosOperariosTests
         p.Pulsar("btnOperarios")
         p.Cuando(Function(f)
                    If Not TypeOf f Is frmAgendaDev Then Return False
-                   Dim v = CType(f, frmAgendaDev).grdAgendaDevView
-                   v.FocusedRowHandle = v.LocateByValue("Id", 39053)
-                   v.FocusedColumn = v.Columns("strNumAlbaran")
-                   Programa.DobleClic(v.GridControl)
+                   DobleClicCelda(CType(f, frmAgendaDev).grdAgendaDevView, "Id", 39053, "strNumAlbaran")
                    Return True
                End Function)
         ' El albarán que se abra, del cliente o del proveedor.
@@ -664,17 +665,12 @@ Public Class TrabajosOperariosTests
         Assert.Equal("", String.Join(" | ", p.Mensajes))
         p.Cuando(Function(f)
                    If Not TypeOf f Is frmBusquedasDocs Then Return False
-                   Dim v = CType(f, frmBusquedasDocs).BandedGridView1
-                   v.FocusedRowHandle = v.LocateByValue("strNumFactura", "A2027039054")
-                   Programa.DobleClic(v.GridControl)
+                   DobleClicCelda(CType(f, frmBusquedasDocs).BandedGridView1, "strNumFactura", "A2027039054")
                    Return True
                End Function)
         p.Cuando(Function(f)
                    If Not TypeOf f Is frmFacturasClientes OrElse CType(f, frmFacturasClientes).txtNumeroDoc.Text <> "A2027039054" Then Return False
-                   Dim v = CType(f, frmFacturasClientes).GridDetallesView
-                   v.FocusedRowHandle = v.LocateByValue("nIdConFacCliente", 39055)
-                   v.FocusedColumn = v.Columns("imgImagenes")
-                   Programa.DobleClic(v.GridControl)
+                   DobleClicCelda(CType(f, frmFacturasClientes).GridDetallesView, "nIdConFacCliente", 39055, "imgImagenes")
                    Return True
                End Function)
         p.Cuando(Function(f)
