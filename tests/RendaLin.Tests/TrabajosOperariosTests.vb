@@ -610,7 +610,7 @@ Public Class TrabajosOperariosTests
         Return String.Join(",", Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible AndAlso Not TypeOf f Is frmMain).Select(Function(f) f.GetType().Name))
     End Function
 
-    ' Doble clic en la celda sColumna de la fila donde sCampo vale v (sin columna: en la fila).
+    ' Doble clic en la celda sColumna de la fila donde sCampo vale valor (sin columna: en la fila).
     Private Shared Sub DobleClicCelda(v As DevExpress.XtraGrid.Views.Grid.GridView, sCampo As String, valor As Object, Optional sColumna As String = Nothing)
         v.FocusedRowHandle = v.LocateByValue(sCampo, valor)
         If sColumna IsNot Nothing Then v.FocusedColumn = v.Columns(sColumna)
