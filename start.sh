@@ -12,7 +12,7 @@ dotnet build 003_RendaLinSuiteII/src/RendaLinSuiteII.vbproj -v q -nologo
 dotnet build stubs/SqlServer/SqlServer.vbproj -v q -nologo
 dotnet build stubs/SmtpServer/SmtpServer.vbproj -v q -nologo
 BIN=$PWD/003_RendaLinSuiteII/src/bin/Debug/net48
-mkdir -p run/C:/Temp run/correo
+mkdir -p run/C:/Temp run/c:/temp run/correo
 cd run
 dotnet ../stubs/SqlServer/bin/Debug/net10.0/SqlServer.dll --port 1433 --data bd --user sa --password RendaLin.1 \
   --create RendaLin="$BIN/BD/EsquemaBD.sql" > sqlserver.log 2>&1 &

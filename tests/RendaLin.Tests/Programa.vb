@@ -36,6 +36,8 @@ Public Class Programa
         File.Copy(Path.Combine(sDir, "nuevo.xlsx"), Path.Combine(Application.StartupPath, "nuevo.xlsx"), True)
         ' The file that the update check's download leaves, with the exe's own version.
         Directory.CreateDirectory("C:/Temp")
+        ' The lines' image gallery writes its snapshot to c:/temp as written, another folder than C:/Temp here.
+        Directory.CreateDirectory("c:/temp")
         ' The user's desktop, where Mono's file dialog may start (a box that it is missing would stop the dialog).
         Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory))
         File.WriteAllText("C:/Temp/VersionGPSII.ini", New Scripting.FileSystemObject().GetFileVersion(sJunto) & vbCrLf)
@@ -275,6 +277,18 @@ Public Class Programa
         Dim a As Action = Sub() GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(t, {EventArgs.Empty})
         If bDespues Then Despues(g, a) Else a()
     End Sub
+
+    ' A step for Cuando: in Mono's file dialog, the file's name typed and its button clicked.
+    Public Shared Function DialogoFichero(sFichero As String) As Func(Of Form, Boolean)
+        Return Function(f)
+                   If f.GetType().Name <> "DialogForm" Then Return False
+                   Dim d = f.GetType().GetFields(BindingFlags.NonPublic Or BindingFlags.Instance).Select(Function(c) c.GetValue(f)).OfType(Of FileDialog)().First()
+                   Dim campo = Function(sCampo As String) GetType(FileDialog).GetField(sCampo, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d)
+                   CType(campo("fileNameComboBox"), ComboBox).Text = sFichero
+                   CType(campo("openSaveButton"), Button).PerformClick()
+                   Return True
+               End Function
+    End Function
 
     Public Shared Function Tabla(f As Control, sGrid As String) As DataTable
         Return CType(Buscar(Of DevExpress.XtraGrid.GridControl)(f, sGrid).DataSource, DataTable)
