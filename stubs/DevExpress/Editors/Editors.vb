@@ -814,6 +814,10 @@ Namespace DevExpress.XtraEditors
         End Sub
         Protected Overrides Sub OnTextoEditor()
         End Sub
+        ' La captura del control tal como se ve: Mono pinta solo el control y no sus hijos, así que la pinta el editor con su imagen.
+        Public Shadows Sub DrawToBitmap(bitmap As Bitmap, targetBounds As Rectangle)
+            Editor.DrawToBitmap(bitmap, targetBounds)
+        End Sub
         Public Property Image As Image
             Get
                 If TypeOf oValor Is Image Then Return CType(oValor, Image)
