@@ -620,7 +620,7 @@ Public Class TrabajosOperariosTests
     ' El doble clic abre lo que nombra la celda en la tabla de su rejilla (filas de prueba 39050-39099): el código de un
     ' operario del listado abre ese operario y no la ficha de proveedores; el albarán de la agenda de devoluciones
     ' pendientes abre el del cliente y no el del proveedor; la imagen de una línea de una factura de cliente abre la
-    ' galería de esa línea. Ninguno avisa.
+    ' galería de esa línea, y la imagen importada en ella se guarda al cerrarla. Ninguno avisa.
     <Fact>
     Public Sub ElDobleClicAbreLoQueNombraLaCelda()
         Operario(39050, "Lucas")
@@ -631,11 +631,16 @@ Public Class TrabajosOperariosTests
             p.Sql("INSERT INTO AgendaPendienteDev (Id, fecPrevistaDevo, strNumAlbaran, numCdCliente, strNombre, strReferencia, strDescripcion, numCantidad, numCdAlmacen, bAnulado) VALUES (@p0, @p1, @p2, 39050, 'Cliente 39050', @p3, 'Foco', 1, 1, 0)", n, Today, "A20270" & n, "R" & n)
         Next
         p.Sql("INSERT INTO FacClientes (strNumFactura, strSerie, fecFecha, numCdCliente, strNomCliente, bolArchivado) VALUES ('A2027039054', 'A', @p0, 39050, 'Cliente 39050', 0)", Today)
-        ' Las líneas no llevan imagen: al cerrarse con una, la galería la guarda por c:/temp/img.jpg, que bajo Mono falla (GDI+).
         For Each n In {39054, 39055}
             p.Sql("INSERT INTO ConFacClientes (nIdConFacCliente, nNumLineaDocumento, strNumFactura, strReferencia, strDescripcion, numCantidad, numPrecio) VALUES (@p0, @p1, 'A2027039054', @p2, 'Foco', 1, 5)", n, n - 39053, "R" & n)
         Next
-        Dim sOperario = "", sAlbaran = "", sGaleria = ""
+        Dim sOperario = "", sAlbaran = "", sGaleria = "", sImagen = "", sReabierta = ""
+        ' La imagen que se importa en la galería de la línea.
+        Dim sFichero = IO.Path.Combine(IO.Path.GetTempPath(), "galeria-" & Guid.NewGuid().ToString("N") & ".png")
+        Using bmp As New Drawing.Bitmap(150, 100), gr = Drawing.Graphics.FromImage(bmp)
+            gr.Clear(Drawing.Color.Red)
+            bmp.Save(sFichero, Drawing.Imaging.ImageFormat.Png)
+        End Using
         p.Mensajes.Clear()
         p.Cuando(Function(f)
                    If Not TypeOf f Is frmOperarios Then Return False
@@ -677,14 +682,39 @@ Public Class TrabajosOperariosTests
                    If Not TypeOf f Is frmGaleriaImagenes Then Return False
                    Dim g = CType(f, frmGaleriaImagenes)
                    sGaleria = $"{g.sTipoDoc} {g.sNumDocumento} {g.nIdLinea} {g.strReferencia}"
+                   Programa.Clic(f, "cmdImagen1")
+                   Return True
+               End Function)
+        p.Cuando(Programa.DialogoFichero(sFichero))
+        ' Con la imagen en el hueco 1, la galería se cierra; abierta de nuevo, el hueco 1 la muestra (roja en su centro).
+        p.Cuando(Function(f)
+                   Dim img = If(TypeOf f Is frmGaleriaImagenes, Programa.Buscar(Of PictureEdit)(f, "picImage1").Image, Nothing)
+                   If img Is Nothing Then Return False
+                   sImagen = $"{img.Width}x{img.Height}"
+                   f.Close()
+                   Return True
+               End Function)
+        p.Cuando(Function(f)
+                   If Not TypeOf f Is frmFacturasClientes OrElse Application.OpenForms.OfType(Of frmGaleriaImagenes)().Any(Function(g) g.Visible) Then Return False
+                   DobleClicCelda(CType(f, frmFacturasClientes).GridDetallesView, "nIdConFacCliente", 39055, "imgImagenes")
+                   Return True
+               End Function)
+        p.Cuando(Function(f)
+                   If Not TypeOf f Is frmGaleriaImagenes Then Return False
+                   Dim img = CType(Programa.Buscar(Of PictureEdit)(f, "picImage1").Image, Drawing.Bitmap)
+                   Dim px = If(img Is Nothing, Drawing.Color.Empty, img.GetPixel(img.Width \ 2, img.Height \ 2))
+                   sReabierta = If(px.R > 200 AndAlso px.G < 60 AndAlso px.B < 60, "roja", px.ToString())
                    f.Close()
                    Return True
                End Function)
         p.Pulsar("btnFacturasV")
         Assert.Equal("ConFacClientes A2027039054 39055 R39055", sGaleria)
+        Assert.Equal("150x100", sImagen)
+        Assert.Equal("roja", sReabierta)
         Assert.Equal("", String.Join(" | ", p.Mensajes))
-        ' Al cerrarse, la galería guarda la fila de imágenes de esa línea.
+        ' Al cerrarse, la galería guarda la fila de imágenes de esa línea, con la imagen.
         Assert.Equal("ConFacClientes A2027039054 R39055", p.Sql("SELECT sTipoDoc + ' ' + strNumDocumento + ' ' + strReferencia FROM ImagenesLineasDoc WHERE nIdConLinea=39055"))
+        Assert.Equal(1, CInt(p.Sql("SELECT COUNT(*) FROM ImagenesLineasDoc WHERE nIdConLinea=39055 AND imgFoto IS NOT NULL")))
     End Sub
 
 End Class

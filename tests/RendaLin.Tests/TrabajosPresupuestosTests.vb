@@ -173,15 +173,8 @@ Public Class TrabajosPresupuestosTests
                      f.BeginInvoke(Sub() Campo(f, "nbRuta").PerformClick())
                      Return True
                  End Function)
-        p.Cuando(Function(f)
-                     ' Mono's file dialog: the file's name typed and "Open" clicked.
-                     If f.GetType().Name <> "DialogForm" Then Return False
-                     Dim d = f.GetType().GetFields(BindingFlags.NonPublic Or BindingFlags.Instance).Select(Function(c) c.GetValue(f)).OfType(Of FileDialog)().First()
-                     Dim c2 = Function(s As String) GetType(FileDialog).GetField(s, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d)
-                     CType(c2("fileNameComboBox"), ComboBox).Text = IO.Path.Combine(sDir, "Informe 20200.axs")
-                     CType(c2("openSaveButton"), Button).PerformClick()
-                     Return True
-                 End Function)
+        ' Mono's file dialog: the file's name typed and "Open" clicked.
+        p.Cuando(Programa.DialogoFichero(IO.Path.Combine(sDir, "Informe 20200.axs")))
         p.Cuando(Function(f)
                      If f.GetType().Name <> "frmImportaInfo" OrElse Campo(f, "lstFiles").ItemCount = 0 Then Return False
                      Dim l = Campo(f, "lstFiles")

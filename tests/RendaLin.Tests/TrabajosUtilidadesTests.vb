@@ -105,14 +105,7 @@ Public Class TrabajosUtilidadesTests
         Dim editor As Func(Of Control, Control) = Function(c) If(TypeOf c Is RichTextBox OrElse TypeOf c Is DataGridView, c, c.Controls.Cast(Of Control).Select(Function(h) editor(h)).FirstOrDefault(Function(h) h IsNot Nothing))
         Dim abrir = Function() editor(Application.OpenForms.Cast(Of Form).Last(Function(f) editor(f) IsNot Nothing))
         ' Mono's file dialog: the file's name typed and its button clicked.
-        Dim dialogo = Function(f As Form)
-                          If f.GetType().Name <> "DialogForm" Then Return False
-                          Dim d = f.GetType().GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Select(Function(c) c.GetValue(f)).OfType(Of FileDialog)().First()
-                          Dim campo = Function(sCampo As String) GetType(FileDialog).GetField(sCampo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(d)
-                          CType(campo("fileNameComboBox"), ComboBox).Text = sFichero
-                          CType(campo("openSaveButton"), Button).PerformClick()
-                          Return True
-                      End Function
+        Dim dialogo = Programa.DialogoFichero(sFichero)
         Try
             For Each tecla In {Keys.S, Keys.O}
                 p.Cuando(dialogo)
