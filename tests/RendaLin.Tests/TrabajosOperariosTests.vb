@@ -673,11 +673,14 @@ Public Class TrabajosOperariosTests
                    DobleClicCelda(CType(f, frmBusquedasDocs).BandedGridView1, "strNumFactura", "A2027039054")
                    Return True
                End Function)
-        p.Cuando(Function(f)
-                   If Not TypeOf f Is frmFacturasClientes OrElse CType(f, frmFacturasClientes).txtNumeroDoc.Text <> "A2027039054" Then Return False
-                   DobleClicCelda(CType(f, frmFacturasClientes).GridDetallesView, "nIdConFacCliente", 39055, "imgImagenes")
-                   Return True
-               End Function)
+        ' La galería de la segunda línea, abierta desde la factura cuando no hay otra a la vista.
+        Dim abrirGaleria = Function(f As Form)
+                               If Not TypeOf f Is frmFacturasClientes OrElse CType(f, frmFacturasClientes).txtNumeroDoc.Text <> "A2027039054" OrElse
+                                   Application.OpenForms.OfType(Of frmGaleriaImagenes)().Any(Function(g) g.Visible) Then Return False
+                               DobleClicCelda(CType(f, frmFacturasClientes).GridDetallesView, "nIdConFacCliente", 39055, "imgImagenes")
+                               Return True
+                           End Function
+        p.Cuando(abrirGaleria)
         p.Cuando(Function(f)
                    If Not TypeOf f Is frmGaleriaImagenes Then Return False
                    Dim g = CType(f, frmGaleriaImagenes)
@@ -694,11 +697,7 @@ Public Class TrabajosOperariosTests
                    f.Close()
                    Return True
                End Function)
-        p.Cuando(Function(f)
-                   If Not TypeOf f Is frmFacturasClientes OrElse Application.OpenForms.OfType(Of frmGaleriaImagenes)().Any(Function(g) g.Visible) Then Return False
-                   DobleClicCelda(CType(f, frmFacturasClientes).GridDetallesView, "nIdConFacCliente", 39055, "imgImagenes")
-                   Return True
-               End Function)
+        p.Cuando(abrirGaleria)
         p.Cuando(Function(f)
                    If Not TypeOf f Is frmGaleriaImagenes Then Return False
                    Dim img = CType(Programa.Buscar(Of PictureEdit)(f, "picImage1").Image, Drawing.Bitmap)
