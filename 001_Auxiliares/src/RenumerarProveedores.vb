@@ -9,6 +9,7 @@ Public Class RenumerarProveedores
             txtCodigo.Focus()
         Else
             CambiaTodosLosCodigos()
+            txtCodigoMasAlto.EditValue = objFunciones.LlenarDataTable("SELECT MAX(numCdProveedor) AS nCodigo FROM Proveedores").Rows(0)("nCodigo")
         End If
     End Sub
 
@@ -97,16 +98,16 @@ Public Class RenumerarProveedores
 
         editSubcta.Text = ""
         If bAcreedor = True Then
-            editSubcta.Text = ("41" + editSubcta.Text.PadRight(objConfiguracion.struConfiGeneral.DigitosConta - 1 - Len(Str(txtCodigoNuevo.EditValue)), "0"c) & txtCodigoNuevo.EditValue)
+            editSubcta.Text = ("41" + editSubcta.Text.PadRight(objConfiguracion.struConfiGeneral.DigitosConta - 2, "0"c))
         Else
-            editSubcta.Text = ("40" + editSubcta.Text.PadRight(objConfiguracion.struConfiGeneral.DigitosConta - 1 - Len(Str(txtCodigoNuevo.EditValue)), "0"c) & txtCodigoNuevo.EditValue)
+            editSubcta.Text = ("40" + editSubcta.Text.PadRight(objConfiguracion.struConfiGeneral.DigitosConta - 2, "0"c))
         End If
 
         Dim nAux As Long = editSubcta.Text
         nAux = nAux + Codigo
         ' The inserted sub-account is marked bolNoEditar = 1. The title goes through
         ' CaracterNoValido before being quoted.
-        strSql = "INSERT INTO SubCuentas (strCodigo,strTitulo,bolNoEditar,strEpigrafe) VALUES ('" & nAux & "','" & objFunciones.CaracterNoValido(Titulo) & "',1,'" & Microsoft.VisualBasic.Left(Codigo, 2) & "')"
+        strSql = "INSERT INTO SubCuentas (strCodigo,strTitulo,bolNoEditar,strEpigrafe) VALUES ('" & nAux & "','" & objFunciones.CaracterNoValido(Titulo) & "',1,'" & Microsoft.VisualBasic.Left(CStr(nAux), 2) & "')"
         objFunciones.ExecuteSql(strSql)
 
     End Sub
@@ -162,6 +163,7 @@ Public Class RenumerarProveedores
         ' numCdProveedor first.
         numCodigoViejo = CStr(reg.Row.ItemArray(0))
         Call CambiarCodigoProveedor(numCodigoViejo)
+        txtCodigoMasAlto.EditValue = objFunciones.LlenarDataTable("SELECT MAX(numCdProveedor) AS nCodigo FROM Proveedores").Rows(0)("nCodigo")
         txtCodigoNuevo.EditValue = 0
         ' Reloads the lookup so it shows the new code.
         objSlueGrid.CargarCliPro(slueDeProveedorView, slueDeProveedor, "Proveedores", "numCdProveedor", False)
@@ -221,7 +223,6 @@ Public Class RenumerarProveedores
             objFunciones.ExecuteSql("UPDATE XSUBCTA SET cod='" & strAux & "' WHERE cod='" & drow("strCtaContable") & "'")
 
             'Sustituyo la Subcuenta por la Nueva
-            objFunciones.ExecuteSql("DELETE FROM SubCuentas WHERE strCodigo='" & drow("strCtaContable") & "'")
             objFunciones.ExecuteSql("UPDATE SubCuentas SET strCodigo='" & strAux & "' WHERE strCodigo='" & drow("strCtaContable") & "'")
         End If
     End Sub
