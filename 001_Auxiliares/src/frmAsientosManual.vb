@@ -83,11 +83,11 @@ Public Class frmAsientosManual
         sCampos = sCampos & ",strConcepto"
         sValores = sValores & ",'" & Replace(objFunciones.QuitarNulo(txtConcepto.Text), "'", "''") & "'"
         sCampos = sCampos & ",numDebe"
-        ' CSng narrows the amount to Single, about 7 significant digits. 12345.67 is kept, while
-        ' larger amounts such as 1234567.89 may not keep their cents.
-        sValores = sValores & "," & objFunciones.PuntosXComas(CSng(txtImpDebe.EditValue), False)
+        ' CDbl keeps the amount as Double, about 15 significant digits, so amounts such as
+        ' 1234567.89 keep their cents.
+        sValores = sValores & "," & objFunciones.PuntosXComas(CDbl(txtImpDebe.EditValue), False)
         sCampos = sCampos & ",numHaber"
-        sValores = sValores & "," & objFunciones.PuntosXComas(CSng(txtImpHaber.EditValue), False)
+        sValores = sValores & "," & objFunciones.PuntosXComas(CDbl(txtImpHaber.EditValue), False)
         sInsert = sInsert & sCampos & ") VALUES (" & sValores & ")"
         objFunciones.ExecuteSql(sInsert)
 
@@ -160,13 +160,14 @@ Public Class frmAsientosManual
         BandedGridView2.ExpandAllGroups()
     End Sub
     ''' <summary>
-    ''' Reopens a flagged entry as a draft. It deletes the entry's XDiario rows so that validating
-    ''' again does not write them a second time.
+    ''' Reopens a flagged entry as a draft. It deletes the entry's XDiario and XsubCta rows so that
+    ''' validating again does not write them a second time.
     ''' </summary>
     Private Sub EditarAsiento()
         Dim sSql As String
         sSql = "UPDATE Asientos_tmp SET bolPasado=0 WHERE numAsiento=" & CLng(txtNumAsiento.EditValue) : objFunciones.ExecuteSql(sSql)
         sSql = "DELETE FROM XDiario WHERE ASIEN=" & BandedGridView2.GetFocusedRowCellValue("numAsiento") : objFunciones.ExecuteSql(sSql)
+        clsAuxiliares.Ejecutar("DELETE FROM XsubCta WHERE ASIEN=@ASIEN", New System.Data.SqlClient.SqlParameter("@ASIEN", BandedGridView2.GetFocusedRowCellValue("numAsiento")))
         ' Shows only the reopened entry's lines. A later CargarRejilla shows all drafts again.
         sSql = "SELECT * FROM Asientos_tmp WHERE numAsiento=" & CLng(txtNumAsiento.EditValue) : CreaColumnsGridAsientos("Asientos_tmp", sSql)
         NavigationFrame1.SelectedPageIndex = 0 : nbMovimientos.Visible = True : nbIntroAsiento.Visible = False
@@ -219,8 +220,8 @@ Public Class frmAsientosManual
             sCampos = sCampos & ",SUBCTA" : sValores = sValores & ",'" & Replace(oRegistro("strCuenta") & "", "'", "''") & "'"
             sCampos = sCampos & ",TITULO" : sValores = sValores & ",'" & Replace(oRegistro("strTitulo") & "", "'", "''") & "'"
             sCampos = sCampos & ",CONCEPTO" : sValores = sValores & ",'" & Replace(oRegistro("strConcepto") & "", "'", "''") & "'"
-            sCampos = sCampos & ",EURODEBE" : sValores = sValores & "," & objFunciones.PuntosXComas(CSng(oRegistro("numDebe")), False)
-            sCampos = sCampos & ",EUROHABER" : sValores = sValores & "," & objFunciones.PuntosXComas(CSng(oRegistro("numHaber")), False)
+            sCampos = sCampos & ",EURODEBE" : sValores = sValores & "," & objFunciones.PuntosXComas(CDbl(oRegistro("numDebe")), False)
+            sCampos = sCampos & ",EUROHABER" : sValores = sValores & "," & objFunciones.PuntosXComas(CDbl(oRegistro("numHaber")), False)
             sCampos = sCampos & ",MONEDAUSO" : sValores = sValores & ",2"
             ' The series fills both sCLAVE and SERIE.
             sCampos = sCampos & ",sCLAVE" : sValores = sValores & ",'" & Replace(oRegistro("strSerie") & "", "'", "''") & "'"
@@ -249,7 +250,7 @@ Public Class frmAsientosManual
         objSlueGrid.CargarSubCuentas(slueCuentaView, slueCuenta)
         objSlueGrid.CargarSeries("SeriesCli", slueViewSerie, slueSerie, "")
         dtpFecFecha.EditValue = Now()
-        CargarRejilla() : txtNumAsiento.EditValue = 0
+        txtNumAsiento.EditValue = 0 : CargarRejilla()
     End Sub
 
     Private Sub frmAsientosManual_Closed(sender As Object, e As EventArgs) Handles MyBase.Closed
@@ -299,8 +300,9 @@ Public Class frmAsientosManual
         Dim iRes As MsgBoxResult
         Dim bRes As Boolean
         If BandedGridView2.RowCount = 0 Then Exit Sub
-        ' The lookup runs on every key press before the Delete test. On an entry with the flag
-        ' set, any key shows the message.
+        If e.KeyCode <> Keys.Delete Then Exit Sub
+        ' The lookup runs only for the Delete key. On an entry with the flag set, the message
+        ' is shown.
         bRes = objFunciones.Vinculo("XDIARIO", "BOLTRAS", "ASIEN", BandedGridView2.GetFocusedRowCellValue("numAsiento"), NumTipoDato.Numero, NumTipoDato.Booleano, "")
         If bRes = True Then
             objMsgBoxVoz.Show("Asiento contabilizado, No se puede eliminar", False, False, False, "", "")
@@ -308,11 +310,12 @@ Public Class frmAsientosManual
             If e.KeyCode = Keys.Delete Then
                 iRes = objMsgBoxVoz.Show("¿Desea Eliminar el Asiento?", False, True, False, "", "")
                 If iRes = MsgBoxResult.Yes Then
-                    ' Removes the entry from both the draft table and XDiario, by entry number.
+                    ' Removes the entry from the draft table, XDiario and XsubCta, by entry number.
                     sSql = "DELETE FROM Asientos_tmp WHERE numAsiento=" & BandedGridView2.GetFocusedRowCellValue("numAsiento")
                     objFunciones.ExecuteSql(sSql)
                     sSql = "DELETE FROM XDiario WHERE ASIEN=" & BandedGridView2.GetFocusedRowCellValue("numAsiento")
                     objFunciones.ExecuteSql(sSql)
+                    clsAuxiliares.Ejecutar("DELETE FROM XsubCta WHERE ASIEN=@ASIEN", New System.Data.SqlClient.SqlParameter("@ASIEN", BandedGridView2.GetFocusedRowCellValue("numAsiento")))
                     CargarRejillaPas()
                 End If
             End If
