@@ -116,8 +116,8 @@ Partial Public Class frmAuxiliar
 
                             End Try
                             objFunciones.GuardarImagen("CRM", "ID", e.Column.FieldName, 1, img, CStr(BandedGridView1.GetRowCellValue(e.RowHandle, "ID")), "")
-                            Exit Sub
                         End If
+                        Exit Sub
                     Case Else
                         sSql = "UPDATE " + sTabla & " SET " & e.Column.FieldName & "=" & objFunciones.PuntosXComas(CSng(e.Value), False) & " WHERE " + sColumCP & " =" & BandedGridView1.GetRowCellValue(e.RowHandle, sColumCP)
                 End Select
