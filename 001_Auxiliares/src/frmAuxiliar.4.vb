@@ -121,7 +121,9 @@ Partial Public Class frmAuxiliar
                     BandedGridView1.Columns("nColor1").Visible = False
                     BandedGridView1.Columns("nColorTexto").Visible = False
                     BandedGridView1.Columns("ID").Visible = False
-                    BandedGridView1.Columns("IdEtapa").Visible = False
+                    For Each colEtapa As BandedGridColumn In BandedGridView1.Columns
+                        If colEtapa.FieldName = "IdEtapa" Then colEtapa.Visible = False
+                    Next
                     BandedGridView1.Columns("bMostrarCalendario").OptionsColumn.AllowEdit = True
                     BandedGridView1.Columns("imgFoto").OptionsColumn.AllowEdit = True
                     ' This column is editable even though it is not one of the SELECT fields.
