@@ -119,7 +119,7 @@ Partial Public Class frmAuxiliar
                 sValores = sValores & ",'" & objFunciones.CaracterNoValido(txtPaisFE.Text) & "'"
 
                 lSql = "INSERT INTO " & sTabla & " (numId, numCdCliente, strNombre, strNumero, strTipoRol, strContacto, strEmail, strTel, strNotas, strDomici, strCodPos, strPoblaci, strProvinc, strPais) VALUES (" & sValores & ")"
-                strAcciones = "ALTA" & vbCrLf & "Centro Administrativo: " & vbCrLf & txtIDCategoria.EditValue & " Número: " & txtNumeroFE.Text
+                strAcciones = "ALTA" & vbCrLf & "Centro Administrativo: " & vbCrLf & txtIdFE.EditValue & " Número: " & txtNumeroFE.Text
             Case "Categorias"
                 sValores = txtIDCategoria.EditValue
                 sValores = sValores & ",'" & objFunciones.CaracterNoValido(txtCategoria.Text) & "'"
@@ -272,7 +272,7 @@ Partial Public Class frmAuxiliar
                 sValores = sValores & "," & objFunciones.PuntosXComas(txtDeImporte.EditValue, False)
 
 
-                lSql = "INSERT INTO " & sTabla & " (numId, numCdFormaPago, strNombre, numCodigo, strTipo, numDeImporte, numAImporte) VALUES (" & sValores & ")"
+                lSql = "INSERT INTO " & sTabla & " (numId, numCdFormaPago, strNombre, numCodigo, strTipo, numAImporte, numDeImporte) VALUES (" & sValores & ")"
                 strAcciones = "ALTA" & vbCrLf & "Forma de pago no Aceptada: " & vbCrLf & txtNombreFPNo.Text
 
             Case "Arti_Prove"
@@ -430,7 +430,7 @@ Partial Public Class frmAuxiliar
                 lSql = "INSERT INTO " & sTabla & " (numCdAlmacen, strEncargadoAlma, strNomAlmacen, strDomiciAlma, strCodPosAlma, strPoblaciAlma, strProviAlma, strPaisAlma, strEmailAlma, strTelefonoAlma, strFaxAlma) VALUES (" & sValores & ")"
 
                 CrearTablaAlmacen(txtCdAlmcenAlma.EditValue)
-                strAcciones = "ALTA" & vbCrLf & "Sub Familia: " & vbCrLf & txtCodigoSubFamilia.Text
+                strAcciones = "ALTA" & vbCrLf & "Almacén: " & vbCrLf & txtCdAlmcenAlma.EditValue & " Nombre: " & txtNombreAlma.Text
             Case "SubFamilias"
                 sTablaValidar = objFunciones.Vinculo(sTabla, "strCdSubFamilia", "strCdSubFamilia", txtCodigoSubFamilia.Text, NumTipoDato.Texto, NumTipoDato.Texto, "")
                 If sTablaValidar = "" Then
