@@ -434,6 +434,7 @@ Partial Public Class frmAuxiliar
                 frmEv.txtIdTipoEvento.EditValue = BandedGridView1.GetFocusedRowCellValue("nCdEvento")
                 frmEv.txtTipoEvento.Text = BandedGridView1.GetFocusedRowCellValue("sNombreEvento")
                 frmEv.ShowDialog()
+                frmEv.Dispose()
             Case "colstrCodBarrasAgrupacion"
                 ' Printing needs a label format. Without one, the print panel is opened, the
                 ' format list drops down, and nothing is printed.
