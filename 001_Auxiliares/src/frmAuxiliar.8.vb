@@ -12,6 +12,8 @@ Partial Public Class frmAuxiliar
         Dim lCampos As String
         Dim sTexto As String
 
+        If BandedGridView1.GetFocusedDataRow() Is Nothing Then Exit Sub
+
         ' obtenemos el proximo id
         txtIdFE.EditValue = objFunciones.ContadorPorMaximo(sTabla, "numId")
 
