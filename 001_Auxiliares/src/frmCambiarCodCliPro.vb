@@ -27,6 +27,11 @@ Public Class frmCambiarCodCliPro
             slueNombre.ShowPopup()
             Exit Sub
         End If
+        If Object.Equals(slueNombreEliminar.EditValue, slueNombre.EditValue) Then
+            objMsgBoxVoz.Show("Seleccione un " & sTexto & " distinto al que se Eliminará", False, False, False, "", "")
+            slueNombre.ShowPopup()
+            Exit Sub
+        End If
         Resp = objMsgBoxVoz.Show("¿Desea Realizar el Cambio?", False, True, False, "", "")
         ' If the user answers No, the form stays open with both selections intact. The form closes
         ' after either merge branch.
@@ -63,7 +68,6 @@ Public Class frmCambiarCodCliPro
 
         ' Once this row is gone, its account code survives only in sSubCtaE.
         objFunciones.ExecuteSql("DELETE FROM Clientes WHERE numCdCliente=" & lClienteE)
-        objFunciones.ExecuteSql("DELETE FROM DomEnvioClien WHERE numIdCliente=" & lClienteE)
         ' Deletes the ledger subaccount whose code equals the eliminated client's account.
         objFunciones.ExecuteSql("DELETE FROM SubCuentas WHERE strCodigo='" & sSubCtaE & "'")
 
@@ -87,6 +91,7 @@ Public Class frmCambiarCodCliPro
         objFunciones.ExecuteSql("UPDATE CajaMovi SET numCodigo=" & lClienteG & ", strCuentaConta='" & sCta & "' WHERE numCodigo=" & lClienteE & " AND bolCobro=1")
         objFunciones.ExecuteSql("UPDATE ConCliente SET numCdCliente=" & lClienteG & " WHERE numCdCliente=" & lClienteE)
         objFunciones.ExecuteSql("UPDATE DomEnvioClien SET numIdCliente=" & lClienteG & " WHERE numIdCliente=" & lClienteE)
+        objFunciones.ExecuteSql("DELETE FROM DomEnvioClien WHERE numIdCliente=" & lClienteE)
         objFunciones.ExecuteSql("UPDATE DtosEspeciales SET numCodigo=" & lClienteG & " WHERE numCodigo=" & lClienteE & " AND sTipo='Cliente'")
         objFunciones.ExecuteSql("UPDATE etiquetas SET numCdCliente=" & lClienteG & " WHERE numCdCliente=" & lClienteE)
         objFunciones.ExecuteSql("UPDATE EtiTranspo SET numCdCliente=" & lClienteG & " WHERE numCdCliente=" & lClienteE)
@@ -127,9 +132,10 @@ Public Class frmCambiarCodCliPro
         objFunciones.ExecuteSql("UPDATE AlbProveedores SET numCdProvedor=" & lProveG & ",strNomProve='" & sNombre & "', strNifCif='" & sNifCif & "' WHERE numCdProvedor=" & lProveE)
         objFunciones.ExecuteSql("UPDATE Anulaciones_Docu SET numCodCliPro=" & lProveG & " WHERE numCodCliPro=" & lProveE & " AND (strTipoDocu='Ped_Compra' OR strTipoDocu='Pre_Compra')")
         objFunciones.ExecuteSql("UPDATE Arti_Prove SET numCdProve=" & lProveG & " WHERE numCdProve=" & lProveE)
-        ' numCdFabricante is set to the kept supplier on every article matched by numCdProveedor,
-        ' whatever its previous manufacturer value.
-        objFunciones.ExecuteSql("UPDATE Articulos SET numCdProveedor=" & lProveG & ", numCdFabricante=" & lProveG & " WHERE numCdProveedor=" & lProveE)
+        ' numCdFabricante is set to the kept supplier only on articles whose manufacturer was the
+        ' eliminated supplier.
+        objFunciones.ExecuteSql("UPDATE Articulos SET numCdProveedor=" & lProveG & " WHERE numCdProveedor=" & lProveE)
+        clsAuxiliares.Ejecutar("UPDATE Articulos SET numCdFabricante=@nGuardado WHERE numCdFabricante=@nEliminado", New System.Data.SqlClient.SqlParameter("@nGuardado", lProveG), New System.Data.SqlClient.SqlParameter("@nEliminado", lProveE))
         objFunciones.ExecuteSql("UPDATE BancosProveedores SET numCPRTA=" & lProveG & " WHERE numCPRTA=" & lProveE & " AND strTipo='Proveedor'")
         objFunciones.ExecuteSql("UPDATE Caja_Docu SET numCodigo=" & lProveG & " WHERE numCodigo=" & lProveE & " AND strTipo='Pago'")
         objFunciones.ExecuteSql("UPDATE CajaMovi SET numCodigo=" & lProveG & ", strCuentaConta='" & sCta & "' WHERE numCodigo=" & lProveE & " AND bolPago=1")
