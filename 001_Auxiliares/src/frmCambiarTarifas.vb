@@ -247,6 +247,11 @@ Public Class frmCambiarTarifas
             Case lblT4.Text
                 strTarifa = "numTarifa4"
         End Select
+        If strTarifa = "" Then
+            objMsgBoxVoz.Show("Debe Seleccionar la Tarifa Base", False, False, False, "", "")
+            cboTarifaBase.ShowPopup()
+            Exit Sub
+        End If
 
         Select Case cboTarifaAfectada.Text
             Case lblT0.Text
