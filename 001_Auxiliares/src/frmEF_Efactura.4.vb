@@ -50,6 +50,7 @@ Partial Public Class frmEF_Efactura
             ' "03-02-05-09-F123.xml" at 14:05:09 on the 3rd ("hh" is the 12-hour clock). Append
             ' False replaces any file already at that name.
             SW = New System.IO.StreamWriter(objConfiguracion.struConfiUsuarios.RutaPDF & "\" & Format(Now(), "dd-hh-mm-ss") & "-" & sNumDocumento & ".xml", False)
+            Try
 
             SW.WriteLine("<?xml version=" & DQ & "1.0" & DQ & " encoding=" & DQ & "ISO-8859-1" & DQ & "?>")
             SW.WriteLine("<fe:Facturae xmlns:ds=" & DQ & "http://www.w3.org/2000/09/xmldsig#" & DQ & " xmlns:fe = " & DQ & "http://www.facturae.es/Facturae/2009/v3.2/Facturae" & DQ & ">")
@@ -81,19 +82,19 @@ Partial Public Class frmEF_Efactura
             SW.WriteLine("<PersonTypeCode>" & txtTipoPersona.Text & "</PersonTypeCode>")
             SW.WriteLine("<ResidenceTypeCode>" & txtTipoResidencia.Text & "</ResidenceTypeCode>")
             ' The tax id is stripped of dashes, dots and spaces, upper-cased and prefixed with ES,
-            ' e.g. "b-12.345 678" becomes "ESB12345678". The result is stored back in the text
-            ' box.
+            ' e.g. "b-12.345 678" becomes "ESB12345678". The stripped id is stored back in the
+            ' text box; the prefixed one is only written.
             txtCifEmpresa.Text = Replace(txtCifEmpresa.Text, "-", "")
             txtCifEmpresa.Text = Replace(txtCifEmpresa.Text, ".", "")
             txtCifEmpresa.Text = Replace(txtCifEmpresa.Text, " ", "")
-            txtCifEmpresa.Text = "ES" & UCase(txtCifEmpresa.Text)
-            SW.WriteLine("<TaxIdentificationNumber>" & txtCifEmpresa.Text & "</TaxIdentificationNumber>")
+            Dim sCifEmpresa As String = "ES" & UCase(txtCifEmpresa.Text)
+            SW.WriteLine("<TaxIdentificationNumber>" & sCifEmpresa & "</TaxIdentificationNumber>")
             SW.WriteLine("</TaxIdentification>")
             SW.WriteLine("<LegalEntity>")
-            SW.WriteLine("<CorporateName>" & txtNombreEmpresa.Text & "</CorporateName>")
-            SW.WriteLine("<TradeName>" & txtNombreEmpresa.Text & "</TradeName>")
+            SW.WriteLine("<CorporateName>" & System.Security.SecurityElement.Escape(txtNombreEmpresa.Text) & "</CorporateName>")
+            SW.WriteLine("<TradeName>" & System.Security.SecurityElement.Escape(txtNombreEmpresa.Text) & "</TradeName>")
             SW.WriteLine("<AddressInSpain>")
-            SW.WriteLine("<Address>" & txtDireccionEmpresa.Text & "</Address>")
+            SW.WriteLine("<Address>" & System.Security.SecurityElement.Escape(txtDireccionEmpresa.Text) & "</Address>")
             SW.WriteLine("<PostCode>" & txtCodPosEmpresa.Text & "</PostCode>")
             SW.WriteLine("<Town>" & txtPoblacionEmpresa.Text & "</Town>")
             SW.WriteLine("<Province>" & txtProvinciaEmpresa.Text & "</Province>")
@@ -116,8 +117,8 @@ Partial Public Class frmEF_Efactura
             txtCif.Text = Replace(txtCif.Text, "-", "")
             txtCif.Text = Replace(txtCif.Text, ".", "")
             txtCif.Text = Replace(txtCif.Text, " ", "")
-            txtCif.Text = "ES" & UCase(txtCif.Text)
-            SW.WriteLine("<TaxIdentificationNumber>" & txtCif.Text & "</TaxIdentificationNumber>")
+            Dim sCif As String = "ES" & UCase(txtCif.Text)
+            SW.WriteLine("<TaxIdentificationNumber>" & sCif & "</TaxIdentificationNumber>")
             SW.WriteLine("</TaxIdentification>")
             ' Role codes follow the fields: receiver (R) is 02, payer (P) is 03 and fiscal (F) is
             ' 01. Each centre code is also written as its Name.
@@ -127,7 +128,7 @@ Partial Public Class frmEF_Efactura
             SW.WriteLine("<RoleTypeCode>02</RoleTypeCode>")
             SW.WriteLine("<Name>" & txtNumeroR.Text & "</Name>")
             SW.WriteLine("<AddressInSpain>")
-            SW.WriteLine("<Address>" & txtDirR.Text & "</Address>")
+            SW.WriteLine("<Address>" & System.Security.SecurityElement.Escape(txtDirR.Text) & "</Address>")
             SW.WriteLine("<PostCode>" & txtCPR.Text & "</PostCode>")
             SW.WriteLine("<Town>" & txtPobR.Text & "</Town>")
             SW.WriteLine("<Province>" & txtProvR.Text & "</Province>")
@@ -139,10 +140,10 @@ Partial Public Class frmEF_Efactura
             SW.WriteLine("<RoleTypeCode>03</RoleTypeCode>")
             SW.WriteLine("<Name>" & txtNumeroP.Text & "</Name>")
             SW.WriteLine("<AddressInSpain>")
-            SW.WriteLine("<Address>" & txtDirP.Text & "</Address>")
+            SW.WriteLine("<Address>" & System.Security.SecurityElement.Escape(txtDirP.Text) & "</Address>")
             SW.WriteLine("<PostCode>" & txtCPP.Text & "</PostCode>")
             SW.WriteLine("<Town>" & txtPobP.Text & "</Town>")
-            SW.WriteLine("<Province>" & txtPobP.Text & "</Province>")
+            SW.WriteLine("<Province>" & txtProvP.Text & "</Province>")
             SW.WriteLine("<CountryCode>ESP</CountryCode>")
             SW.WriteLine("</AddressInSpain>")
             SW.WriteLine("</AdministrativeCentre>")
@@ -151,7 +152,7 @@ Partial Public Class frmEF_Efactura
             SW.WriteLine("<RoleTypeCode>01</RoleTypeCode>")
             SW.WriteLine("<Name>" & txtNumeroF.Text & "</Name>")
             SW.WriteLine("<AddressInSpain>")
-            SW.WriteLine("<Address>" & txtDirF.Text & "</Address>")
+            SW.WriteLine("<Address>" & System.Security.SecurityElement.Escape(txtDirF.Text) & "</Address>")
             SW.WriteLine("<PostCode>" & txtCPF.Text & "</PostCode>")
             SW.WriteLine("<Town>" & txtPobF.Text & "</Town>")
             SW.WriteLine("<Province>" & txtProvF.Text & "</Province>")
@@ -160,10 +161,10 @@ Partial Public Class frmEF_Efactura
             SW.WriteLine("</AdministrativeCentre>")
             SW.WriteLine("</AdministrativeCentres>")
             SW.WriteLine("<LegalEntity>")
-            SW.WriteLine("<CorporateName>" & txtNombre.Text & "</CorporateName>")
-            SW.WriteLine("<TradeName>" & txtNombre.Text & "</TradeName>")
+            SW.WriteLine("<CorporateName>" & System.Security.SecurityElement.Escape(txtNombre.Text) & "</CorporateName>")
+            SW.WriteLine("<TradeName>" & System.Security.SecurityElement.Escape(txtNombre.Text) & "</TradeName>")
             SW.WriteLine("<AddressInSpain>")
-            SW.WriteLine("<Address>" & txtDomicilio.Text & "</Address>")
+            SW.WriteLine("<Address>" & System.Security.SecurityElement.Escape(txtDomicilio.Text) & "</Address>")
             SW.WriteLine("<PostCode>" & txtCodPos.Text & "</PostCode>")
             SW.WriteLine("<Town>" & txtPoblacion.Text & "</Town>")
             SW.WriteLine("<Province>" & txtProvincia.Text & "</Province>")
@@ -237,7 +238,7 @@ Partial Public Class frmEF_Efactura
             dtLinea = objFunciones.LlenarDataTable(sSQL)
             For Each drlinea In dtLinea.Rows
                 SW.WriteLine("<InvoiceLine>")
-                SW.WriteLine("<ItemDescription>" & drlinea.Item("strDescripcion") & "</ItemDescription>")
+                SW.WriteLine("<ItemDescription>" & System.Security.SecurityElement.Escape(drlinea.Item("strDescripcion").ToString()) & "</ItemDescription>")
                 ' "###.00" always gives two decimals but no leading zero below 1, e.g. 0.5 gives
                 ' ".50" with the current culture's separator.
                 SW.WriteLine("<Quantity>" & objFunciones.PuntosXComas(Format(drlinea.Item("numCantidad"), "###.00"), False) & "</Quantity>")
@@ -312,7 +313,7 @@ Partial Public Class frmEF_Efactura
             SW.WriteLine("<BankCode>" & txtEntidad.Text & "</BankCode>")
             SW.WriteLine("<BranchCode>" & txtSucursal.Text & "</BranchCode>")
             SW.WriteLine("<BranchInSpainAddress>")
-            SW.WriteLine("<Address>" & txtDomicilioB.Text & "</Address>")
+            SW.WriteLine("<Address>" & System.Security.SecurityElement.Escape(txtDomicilioB.Text) & "</Address>")
             SW.WriteLine("<PostCode>" & txtCodPosB.Text & "</PostCode>")
             SW.WriteLine("<Town>" & txtPoblacionB.Text & "</Town>")
             SW.WriteLine("<Province>" & txtProvinciaB.Text & "</Province>")
@@ -326,7 +327,9 @@ Partial Public Class frmEF_Efactura
             SW.WriteLine("</fe:Facturae> ")
             ' Each file is flushed and closed before the next header row opens its own writer.
             SW.Flush()
+            Finally
             SW.Close()
+            End Try
         Next
         Me.Close()
     End Sub
