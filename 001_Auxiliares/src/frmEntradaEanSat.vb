@@ -85,9 +85,9 @@ Public Class frmEntradaEanSat
                     objMsgBoxVoz.Show("El Código de Barras no está Pendiente de Devolución o no existe", False, False, False, "", "")
                     Exit Sub
                 Case 1
-                    ' This marks every row with this EAN whose numSalidas is exactly 1.
+                    ' This marks the row with this EAN whose numSalidas is above 0.
                     sSql = "UPDATE OrdenesCargaEAN SET bolAvisoEnvioSat=1 WHERE strEan='" & Replace(txtCodBarras.Text, "'", "''") &
-                          "' AND numSalidas=1"
+                          "' AND numSalidas>0"
                     objFunciones.ExecuteSql(sSql)
                     ' The text is cleared only on success, so a rejected code stays in the box.
                     txtCodBarras.Text = ""
