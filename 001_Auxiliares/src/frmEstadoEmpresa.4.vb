@@ -100,7 +100,7 @@ Partial Public Class frmEstadoEmpresa
             campoSparkLines(c).Caption = "Gráfico"
             campoSparkLines(c).Width = 255
 
-            campoSparkLines(c).UnboundType = DevExpress.Data.UnboundColumnType.Decimal
+            campoSparkLines(c).UnboundType = DevExpress.Data.UnboundColumnType.Object
 
             campoSparkLines(c).OwnerBand = grdAuxiliarView.Bands(0)
             campoSparkLines(c).Visible = True
@@ -148,7 +148,7 @@ Partial Public Class frmEstadoEmpresa
 
     Private Sub AsientosManual()
         Dim lSql As String
-        Dim impAnual As Single
+        Dim impAnual As Decimal
         Dim dtAsen As DataTable
         Dim drAsen As DataRow
         Dim drTmp As DataRow
@@ -158,7 +158,7 @@ Partial Public Class frmEstadoEmpresa
         Dim mes As Integer
         ' The array has 13 slots (0 to 12) so it can be indexed directly by month number. For
         ' example, Importes(3) is March.
-        Dim Importes(12) As Single
+        Dim Importes(12) As Decimal
 
         ' A year of 0 is replaced by the current year before it is written to numYear on every
         ' inserted row.
@@ -177,16 +177,16 @@ Partial Public Class frmEstadoEmpresa
                 Cuenta = objFunciones.QuitarNulo(drTmp("strCuenta"))
                 Titulo = objFunciones.QuitarNulo(drTmp("strTitulo"))
 
-                ' Accounts starting with 6 accumulate the Haber column and are stored as 'Gastos'.
-                ' Every other account accumulates Debe and is stored as 'Entradas'.
+                ' Accounts starting with 6 accumulate the Debe column and are stored as 'Gastos'.
+                ' Every other account accumulates Haber and is stored as 'Entradas'.
                 If Strings.Left(Cuenta, 1) = "6" Then
                     ' DATEPART(mm) yields 1 to 12, which matches the month slots of Importes. Slot
                     ' 0 is never used.
-                    Importes(CInt(drTmp("Mes"))) += objFunciones.QuitarNuloN(drTmp("Haber"))
-                    impAnual = impAnual + objFunciones.QuitarNuloN(drTmp("Haber"))
-                Else
                     Importes(CInt(drTmp("Mes"))) += objFunciones.QuitarNuloN(drTmp("Debe"))
                     impAnual = impAnual + objFunciones.QuitarNuloN(drTmp("Debe"))
+                Else
+                    Importes(CInt(drTmp("Mes"))) += objFunciones.QuitarNuloN(drTmp("Haber"))
+                    impAnual = impAnual + objFunciones.QuitarNuloN(drTmp("Haber"))
                 End If
             Next
 
