@@ -3,10 +3,10 @@ Partial Public Class frmEstadoEmpresa
 
     Private Sub DatosVentasCompras()
         Dim strSql As String
-        ' New Single(12) gives slots 0 to 12, so the month number 1 to 12 from DATEPART is used
+        ' New Decimal(12) gives slots 0 to 12, so the month number 1 to 12 from DATEPART is used
         ' directly as the index and slot 0 stays unused.
-        Dim strSuma() As Single = New Single(12) {}
-        Dim SumaAnual As Single
+        Dim strSuma() As Decimal = New Decimal(12) {}
+        Dim SumaAnual As Decimal
         Dim cuenta As String
         Dim Descripcion As String
         Dim Mes As Integer
@@ -146,8 +146,8 @@ Partial Public Class frmEstadoEmpresa
 
     Private Sub DatosSalidasEntradas()
         Dim strSql As String
-        Dim strSuma() As Single = New Single(12) {}
-        Dim SumaAnual As Single
+        Dim strSuma() As Decimal = New Decimal(12) {}
+        Dim SumaAnual As Decimal
         Dim cuenta As String
         Dim Descripcion As String
         Dim Mes As Integer
