@@ -29,7 +29,7 @@ Partial Public Class frmEstadoEmpresa
         ' string, so no filter is added.
         If objFunciones.QuitarNulo(slueSerie.EditValue) <> "" Then sWHere = " AND LEFT(strNumRecibo,1)='" & Replace(Strings.Left(slueSerie.EditValue, 1), "'", "''") & "'"
 
-        strSQL = "SELECT DATEPART(mm, fecFechaVto) AS Mes, numPendienteVto FROM VtosClientes" & " WHERE (YEAR(fecFechaVto) = " & Val(objFunciones.QuitarNulo(txtAño.EditValue)) & ") AND (numPendienteVto <> 0) " & sWHere & " GROUP BY DATEPART(mm, fecFechaVto), numPendienteVto ORDER BY mes "
+        strSQL = "SELECT DATEPART(mm, fecFechaVto) AS Mes, SUM(numPendienteVto) AS numPendienteVto FROM VtosClientes" & " WHERE (YEAR(fecFechaVto) = " & Val(objFunciones.QuitarNulo(txtAño.EditValue)) & ") AND (numPendienteVto <> 0) " & sWHere & " GROUP BY DATEPART(mm, fecFechaVto) ORDER BY mes "
         myTable = objFunciones.LlenarDataTable(strSQL)
 
         sCobros = 0
@@ -63,7 +63,7 @@ Partial Public Class frmEstadoEmpresa
             iNumMeses(iCont) = 0
         Next
 
-        strSQL = "SELECT DATEPART(mm, fecFechaVto) AS Mes, numPendienteVto FROM VtosProveedores" & " WHERE (YEAR(fecFechaVto) = " & Val(objFunciones.QuitarNulo(txtAño.EditValue)) & ") AND (numPendienteVto <> 0) " & sWHere & " GROUP BY DATEPART(mm, fecFechaVto), numPendienteVto ORDER BY mes "
+        strSQL = "SELECT DATEPART(mm, fecFechaVto) AS Mes, SUM(numPendienteVto) AS numPendienteVto FROM VtosProveedores" & " WHERE (YEAR(fecFechaVto) = " & Val(objFunciones.QuitarNulo(txtAño.EditValue)) & ") AND (numPendienteVto <> 0) " & sWHere & " GROUP BY DATEPART(mm, fecFechaVto) ORDER BY mes "
         myTable = objFunciones.LlenarDataTable(strSQL)
 
         sPagos = 0
