@@ -29,7 +29,7 @@ Public Class frmEtiquetaTrans
         objFunciones.InicializaForm(Me, "")
 
         ' Borramos antes de entrar, por si hubo fallo de luz
-        objFunciones.ExecuteSql("DELETE FROM EtiTranspo WHERE strCodUsuario='" & Replace(txtCodUsuario.Text, "'", "''") & "'")
+        objFunciones.ExecuteSql("DELETE FROM EtiTranspo WHERE strCodUsuario='" & Replace(CStr(objFunciones.UsuarioNum), "'", "''") & "'")
 
         Call objSlueGrid.CargarTransportistas(slueViewTransportista, slueTransportista)
         Call Formatos()
@@ -96,7 +96,7 @@ Public Class frmEtiquetaTrans
             Exit Sub
         Else
             If Me.txtInfoDomicilio.Text = "" Then
-                Me.txtInfoDomicilio.Text = CType(iRow, DataRowView).Row.ItemArray(1)
+                Me.txtInfoDomicilio.Text = objFunciones.QuitarNulo(CType(iRow, DataRowView).Row.ItemArray(1))
                 Me.txtInfoDomicilio.Text = Me.txtInfoDomicilio.Text & "   " & CType(iRow, DataRowView).Row.ItemArray(3)
                 Me.txtInfoDomicilio.Text = Me.txtInfoDomicilio.Text & "   " & CType(iRow, DataRowView).Row.ItemArray(4)
                 Me.txtInfoDomicilio.Text = Me.txtInfoDomicilio.Text & "   " & CType(iRow, DataRowView).Row.ItemArray(5)
@@ -104,14 +104,14 @@ Public Class frmEtiquetaTrans
             End If
         End If
 
-        Me.txtNombre.Text = CType(iRow, DataRowView).Row.ItemArray(1)
-        Me.txtDomicilio.Text = CType(iRow, DataRowView).Row.ItemArray(3)
-        Me.txtCodPos.Text = CType(iRow, DataRowView).Row.ItemArray(4)
-        Me.txtPoblacion.Text = CType(iRow, DataRowView).Row.ItemArray(5)
-        Me.txtProvincia.Text = CType(iRow, DataRowView).Row.ItemArray(6)
-        Me.txtPais.Text = CType(iRow, DataRowView).Row.ItemArray(7)
-        Me.txtTel.Text = CType(iRow, DataRowView).Row.ItemArray(8)
-        Me.txtNif.Text = CType(iRow, DataRowView).Row.ItemArray(2)
+        Me.txtNombre.Text = objFunciones.QuitarNulo(CType(iRow, DataRowView).Row.ItemArray(1))
+        Me.txtDomicilio.Text = objFunciones.QuitarNulo(CType(iRow, DataRowView).Row.ItemArray(3))
+        Me.txtCodPos.Text = objFunciones.QuitarNulo(CType(iRow, DataRowView).Row.ItemArray(4))
+        Me.txtPoblacion.Text = objFunciones.QuitarNulo(CType(iRow, DataRowView).Row.ItemArray(5))
+        Me.txtProvincia.Text = objFunciones.QuitarNulo(CType(iRow, DataRowView).Row.ItemArray(6))
+        Me.txtPais.Text = objFunciones.QuitarNulo(CType(iRow, DataRowView).Row.ItemArray(7))
+        Me.txtTel.Text = objFunciones.QuitarNulo(CType(iRow, DataRowView).Row.ItemArray(8))
+        Me.txtNif.Text = objFunciones.QuitarNulo(CType(iRow, DataRowView).Row.ItemArray(2))
     End Sub
 
     Private Sub txtBultos_EditValueChanged(sender As Object, e As EventArgs) Handles txtBultos.EditValueChanged
