@@ -224,13 +224,25 @@ Public Class frmEtiquetas
     Private Sub grdEtiquetas_KeyDown(sender As Object, e As KeyEventArgs) Handles grdEtiquetas.KeyDown
         If e.KeyCode = Keys.Delete Then
             If grdEtiquetasView.SelectedRowsCount = 0 Then Exit Sub
-            ' Only a single selected row asks for confirmation and is deleted from the table.
+            ' The selected rows are deleted from the table only after confirmation.
             If grdEtiquetasView.SelectedRowsCount = 1 Then
                 Dim resul As MsgBoxResult = objMsgBoxVoz.Show("¿Desea Eliminar la Referencia " & vbCrLf & grdEtiquetasView.GetFocusedRowCellValue("strReferencia") & " " & grdEtiquetasView.GetFocusedRowCellValue("strDescripcion") & ".?", False, True, False, "", "")
 
                 If resul = MsgBoxResult.Yes Then
                     ' The row to delete is identified by the numID of the focused row.
                     objFunciones.ExecuteSql("DELETE FROM Etiquetas WHERE numID=" & grdEtiquetasView.GetFocusedRowCellValue("numID"))
+                Else
+                    Exit Sub
+                End If
+            Else
+                Dim resul As MsgBoxResult = objMsgBoxVoz.Show("¿Desea Eliminar las " & grdEtiquetasView.SelectedRowsCount & " Referencias seleccionadas.?", False, True, False, "", "")
+
+                If resul = MsgBoxResult.Yes Then
+                    For Each h As Integer In grdEtiquetasView.GetSelectedRows()
+                        If h >= 0 Then
+                            clsAuxiliares.Ejecutar("DELETE FROM Etiquetas WHERE numID=@numID", New System.Data.SqlClient.SqlParameter("@numID", grdEtiquetasView.GetRowCellValue(h, "numID")))
+                        End If
+                    Next
                 Else
                     Exit Sub
                 End If
