@@ -54,7 +54,7 @@ Public Class frmFusionMov
         Dim strSql As String
 
         With grdReferenciasView
-            For I As Integer = 0 To .RowCount
+            For I As Integer = 0 To .RowCount - 1
                 ' The rows to merge are picked by their bolSelected cell value, not by the view's
                 ' selected-row collection.
                 If .GetRowCellValue(I, "bolSelected") = True Then
