@@ -263,7 +263,7 @@ Public Class frmRecodificarRef
     End Sub
     Private Sub aceRecodificar_Click(ByVal sender As Object, ByVal e As EventArgs) Handles aceRecodificar.Click
         Dim objWorkBook As IWorkbook = SpreadsheetControl1.Document
-        ' The first worksheet is processed whichever sheet is active.
+        ' The first worksheet is processed, and it is made active before any row is renamed.
         Dim objWorksheet As Worksheet = objWorkBook.Worksheets(0)
         Dim rg As CellRange = objWorksheet.GetUsedRange()
         Dim nRes As MsgBoxResult, sCabecera As String
@@ -276,6 +276,7 @@ Public Class frmRecodificarRef
             Dim j As Integer
 
             objMsgBoxVoz.Show("NO TOQUE NADA HASTA QUE TERMINE EL PROCESO", False, False, False, "", "")
+            objWorkBook.Worksheets.ActiveWorksheet = objWorksheet
 
             If objWorksheet.Cells(0, 0).DisplayText = "Referencia Original" Then
                 sCabecera = objWorksheet.Cells(0, 0).DisplayText
@@ -284,13 +285,15 @@ Public Class frmRecodificarRef
                 For j = 1 To 4
                     sCabecera = sCabecera & " " & objWorksheet.Cells(0, j).DisplayText
                 Next
-                ' Only the length of the joined header is compared: 19 + 16 + 14 + 17 + 11
-                ' characters plus four spaces gives 81. The check runs only when A1 reads
-                ' "Referencia Original"; otherwise the rows are processed without it.
-                If Len(sCabecera) <> Len("Referencia Original Referencia Nueva Código Familia Código Subfamilia Descripción") Then
+                ' The joined header must match the expected text exactly. When A1 does not read
+                ' "Referencia Original" the rows are not processed either.
+                If sCabecera <> "Referencia Original Referencia Nueva Código Familia Código Subfamilia Descripción" Then
                     objMsgBoxVoz.Show("El Archivo en Excel no es correcto, las columnas no están en orden o no coinciden con el formato definido por la aplicación. Consulte con el supervisor o el proveedor de la aplicación.", False, False, False, "", "")
                     Exit Sub
                 End If
+            Else
+                objMsgBoxVoz.Show("El Archivo en Excel no es correcto, las columnas no están en orden o no coinciden con el formato definido por la aplicación. Consulte con el supervisor o el proveedor de la aplicación.", False, False, False, "", "")
+                Exit Sub
             End If
 
             ' Row 0 is the header, so the loop starts at 1. RowCount comes from the used range,
@@ -302,10 +305,12 @@ Public Class frmRecodificarRef
                 sRef = objFunciones.Vinculo("Articulos", "strReferencia", "strReferencia", objWorksheet.Cells(j, 0).DisplayText, NumTipoDato.tpCadena, NumTipoDato.tpCadena, "")
                 sNewRef = objWorksheet.Cells(j, 1).DisplayText
 
-                ' Column F gets one of three outcomes: old code missing, reference renamed, or new
-                ' code already in use.
+                ' Column F gets one of four outcomes: old code missing, new code missing, reference
+                ' renamed, or new code already in use.
                 If sRef = "" Then
                     objWorksheet.Cells(j, 5).Value = "No Existe la Referencia"
+                ElseIf sNewRef = "" Then
+                    objWorksheet.Cells(j, 5).Value = "No se puede Recodificar, falta la Referencia Nueva"
                 Else
                     ' The new code must not already exist in Articulos. Renaming onto a code in
                     ' use would leave two articles sharing one strReferencia, so such rows are
@@ -332,6 +337,7 @@ Public Class frmRecodificarRef
     Private Sub aceGuardar_Click(ByVal sender As Object, ByVal e As EventArgs) Handles aceGuardar.Click
 
         ' Writes the whole workbook, including the outcomes in column F, always to the same file.
+        System.IO.Directory.CreateDirectory("C:\Temp")
         SpreadsheetControl1.SaveDocument("C:\Temp\Recodificar-Articulos.xlsx")
         objMsgBoxVoz.Show("Archivo Guardado en C:\Temp\Recodificar-Articulos.xlsx", False, False, False, "", "")
     End Sub
