@@ -60,6 +60,7 @@ Public Class frmRenomRef
     Private Sub Renombrar()
         ' The check result lives only in txtMensaje's text, so these literals must match the ones
         ' set in ComprobarCodigo exactly.
+        If txtMensaje.Text = "*** CÓDIGO LIBRE ***" Then ComprobarCodigo()
         If txtMensaje.Text = "¡¡¡ EL CÓDIGO YA EXISTE ¡¡¡" Then
             Exit Sub
         End If
