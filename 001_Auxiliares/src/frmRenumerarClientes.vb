@@ -11,6 +11,8 @@ Public Class frmRenumerarClientes
         End If
 
         RenumerarClientes()
+
+        txtCodigoMasAlto.EditValue = objFunciones.LlenarDataTable("SELECT MAX(numCdCliente) AS nCodigo FROM Clientes").Rows(0)("nCodigo")
     End Sub
 
     ''' <summary>
@@ -104,16 +106,15 @@ Public Class frmRenumerarClientes
         Dim lCodigo As Long
 
         txtCtaCorta.Text = ""
-        ' The base account is built from txtCodigoNuevo, and Codigo is then added to it as a
-        ' number. With txtCodigoNuevo at 0 and DigitosConta 8, Str(0) is " 0", giving "43000000",
+        ' The base account is built from a code of 0, and Codigo is then added to it as a
+        ' number. With DigitosConta 8, Str(0) is " 0", giving "43000000",
         ' and code 501 then gives 43000501.
-        txtCtaCorta.Text = "43" & txtCtaCorta.Text.PadRight(objConfiguracion.struConfiGeneral.DigitosConta - 1 - Len(Str(txtCodigoNuevo.EditValue)), "0") & txtCodigoNuevo.EditValue
+        txtCtaCorta.Text = "43" & txtCtaCorta.Text.PadRight(objConfiguracion.struConfiGeneral.DigitosConta - 1 - Len(Str(0)), "0") & 0
 
         lCodigo = CLng(txtCtaCorta.Text)
         lCodigo = lCodigo + CDbl(Codigo)
-        ' The epigraph is the first two characters of the customer code passed in, not of the
-        ' account.
-        strSQL = "INSERT INTO SubCuentas (strCodigo,strTitulo,bolNoEditar,strEpigrafe) VALUES ('" & lCodigo & "','" & objFunciones.CaracterNoValido(Titulo) & "',1,'" & Microsoft.VisualBasic.Left(Codigo, 2) & "')"
+        ' The epigraph is the first two characters of the account.
+        strSQL = "INSERT INTO SubCuentas (strCodigo,strTitulo,bolNoEditar,strEpigrafe) VALUES ('" & lCodigo & "','" & objFunciones.CaracterNoValido(Titulo) & "',1,'" & Microsoft.VisualBasic.Left(CStr(lCodigo), 2) & "')"
         objFunciones.ExecuteSql(strSQL)
     End Sub
 
@@ -170,6 +171,8 @@ Public Class frmRenumerarClientes
         Codigo = CStr(fila.Row.ItemArray(0))
 
         CambiarCodigoCliente(Codigo)
+
+        txtCodigoMasAlto.EditValue = objFunciones.LlenarDataTable("SELECT MAX(numCdCliente) AS nCodigo FROM Clientes").Rows(0)("nCodigo")
 
         txtCodigoNuevo.EditValue = 0
         ' The lookup is reloaded so that it lists the customer under its new code.
