@@ -24,6 +24,7 @@ Public Class frmInformesList
 #Region "Variables"
     Dim bNuevoFiltro As Boolean = False
     Dim bActivate As Boolean
+    Dim idFiltroEditado As Integer = 0
 #End Region
 
     Private Sub CargaInfos(sGrupo As String)
@@ -163,7 +164,7 @@ Public Class frmInformesList
             sStr = sStr & ",strFiltroSql='" & Trim(sFiltro) & "'"
 
             Dim sSql As String
-            sSql = "UPDATE InformesFiltros SET " & sStr & " WHERE idInfoCon=" & grdFiltrosView.GetFocusedRowCellValue("idInfoCon")
+            sSql = "UPDATE InformesFiltros SET " & sStr & " WHERE idInfoCon=" & idFiltroEditado
             objFunciones.ExecuteSql(sSql)
 
             CargaFiltros()
@@ -225,6 +226,7 @@ Public Class frmInformesList
             Dim sSql As String
             sSql = "INSERT INTO InformesFiltros (" & sStr & ") VALUES (" & sValores & ")"
             objFunciones.ExecuteSql(sSql)
+            idFiltroEditado = idContador
             CargaFiltros()
             bNuevoFiltro = False
             btnGuardar.Visible = False
@@ -281,11 +283,11 @@ Public Class frmInformesList
                     sOrden = ""
                 End If
                 If cboCampoOrdenaReal2.Text <> "" Then
-                    sOrden = sOrden & ", " & cboTablaOrdena2.Text & "." & cboCampoOrdenaReal2.Text
+                    sOrden = sOrden & If(sOrden = "", " ORDER BY ", ", ") & cboTablaOrdena2.Text & "." & cboCampoOrdenaReal2.Text
 
                 End If
                 If cboCampoOrdenaReal3.Text <> "" Then
-                    sOrden = sOrden & ", " & cboTablaOrdena3.Text & "." & cboCampoOrdenaReal3.Text
+                    sOrden = sOrden & If(sOrden = "", " ORDER BY ", ", ") & cboTablaOrdena3.Text & "." & cboCampoOrdenaReal3.Text
                 End If
                 If sOrden <> "" Then sOrden = sOrden & " " & sAscDesc
             End If
@@ -516,14 +518,14 @@ Public Class frmInformesList
             End Select
 
         Else
-            Select Case cboTipoCampo.Text
+            Select Case If(Microsoft.VisualBasic.Left(cboCampoReal.Text, 1) = LCase("b"), "Boolean", cboTipoCampo.Text)
                 Case "String", "200" To "203"
                     txtCriterio1.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.None
                     txtCriterio1.Visible = True
 
-                Case "135"
+                Case "DateTime", "135", "7"
                     Fecha1.Visible = True
-                Case "11"
+                Case "Boolean", "11"
                     chkSiNo.Visible = True
 
                 Case Else
@@ -789,6 +791,7 @@ Public Class frmInformesList
         Next i
         lstSql.Items.Add(sFrase & sStr)
 
+        idFiltroEditado = CInt(grdFiltrosView.GetFocusedRowCellValue("idInfoCon"))
         bNuevoFiltro = False
         btnNuevoFiltro.Visible = False
         btnGuardar.Visible = False
@@ -823,6 +826,7 @@ Public Class frmInformesList
             objMsgBoxVoz.Show("Seleccione un Informe", False, False, False, "", "")
             WizardControl1.SelectedPageIndex = 0
             slueInformes.Focus()
+            e.Handled = True
             Exit Sub
         End If
         bNuevoFiltro = False
