@@ -191,10 +191,8 @@ Partial Public Class frmAlbaranesProve
         sValores = sValores & ",numCdCtaBancaria=" & objFunciones.QuitarNuloN(slueIdBanco.EditValue)
         sValores = sValores & ",bolImpresa=" & CLng(chkImpreso.Checked)
         sValores = sValores & ",bolEnviado=" & CLng(chkEnviado.Checked)
-        ' Only added when ticked. Unticking the box never resets the stored bolAlquiler to 0.
-        If chkAlquiler.Checked = True Then
-            sValores = sValores & ",bolAlquiler=" & CLng(chkAlquiler.Checked)
-        End If
+        ' Always written, so unticking the box resets the stored bolAlquiler to 0.
+        sValores = sValores & ",bolAlquiler=" & CLng(chkAlquiler.Checked)
         sValores = sValores & ",strNifCif='" & objFunciones.CaracterNoValido(txtCif.Text) & "'"
         sValores = sValores & ",strNomSolicita='" & objFunciones.CaracterNoValido(txtSolicitadoPor.Text) & "'"
         sValores = sValores & ",strGrupoMat='" & objFunciones.CaracterNoValido(cboGrupoDoc.Text) & "'"
@@ -254,6 +252,7 @@ Partial Public Class frmAlbaranesProve
 
         ' The box is cleared before the lookup, so if Vinculo throws, the box stays unticked
         ' rather than keeping the previous series' value.
+        Dim bolDevolVacia As Boolean = Not IsDate(dtFechaDevol.EditValue)
         chkAlquiler.Checked = False
         chkAlquiler.Checked = objFunciones.Vinculo("SeriesPro", "bolAlquiler", "sIdSerie", sSerie, Funciones.NumTipoDato.CadenaTexto, Funciones.NumTipoDato.Logicos, "")
 
@@ -276,10 +275,9 @@ Partial Public Class frmAlbaranesProve
                 ' from the document date before the days are added. Example: document date 10/05,
                 ' DiasDuraEvento 3, empty return date gives 10/05 and then 13/05.
                 If IsDate(dtFechaDevol.EditValue) Then
-                    ' The days are added on every call while adding, including to a return date
-                    ' the user typed. Calling this twice moves the date forward twice. With 3
-                    ' days, 13/05 becomes 16/05.
-                    If CtlBarraMtoGestion1.ModoBarra = "ALTAS" Then
+                    ' The days are added only while adding and only when the return date was
+                    ' empty on entry, so a date the user typed or a later call leaves it as is.
+                    If CtlBarraMtoGestion1.ModoBarra = "ALTAS" AndAlso bolDevolVacia Then
                         ' The IsDate check above keeps this conversion from EditValue to Date from
                         ' throwing.
                         Dim dtFechaSalida As Date = dtFechaDevol.EditValue
