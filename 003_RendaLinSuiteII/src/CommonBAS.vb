@@ -11,7 +11,7 @@ Module CommonBAS
         ' the growing ID.
         Do
             Randomize()
-            intTmp = Int(Rnd() * 45 + 1)   'contains one of 45 possibilities
+            intTmp = Int(Rnd() * Len(abc) + 1)   'contains one of Len(abc) possibilities
             c = vDataSeed & Mid$(abc, intTmp, 1)
             vDataSeed = c & Int(Rnd() * 23 + 6)  'these numbers have been randomly chosen (optional)
             uMax = uMax + 1
