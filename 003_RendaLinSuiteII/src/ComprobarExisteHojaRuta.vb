@@ -19,12 +19,12 @@ Module ComprobarExisteHojaRuta
 
         Dim nTicksInicio As Long = FechaIni.Ticks
         Dim nTicksSiguiente As Long = FechaIni.AddDays(1).Ticks
-        ' The step is one day in ticks (864,000,000,000). The last day is included only if its
-        ' time is no earlier than FechaIni's. With 5th 09:00 to 7th 08:00, only the 5th and 6th
-        ' are covered. No sheet is made when FechaFin is before FechaIni.
+        ' The step is one day in ticks (864,000,000,000). The loop runs over whole days, so the
+        ' last day is included whatever its time. With 5th 09:00 to 7th 08:00, the 5th, 6th and 7th
+        ' are covered. No sheet is made when FechaFin's day is before FechaIni's.
         Dim nTicksDia As Long = nTicksSiguiente - nTicksInicio
 
-        For nTicks As Long = FechaIni.Ticks To FechaFin.Ticks Step nTicksDia
+        For nTicks As Long = FechaIni.Date.Ticks To FechaFin.Date.Ticks Step nTicksDia
             'Ver todas las fechas incluidas en la reunión y comprobar si existe hoja de ruta de este tipo de evento ese día
             'Si no existe la creamos
             FechaHojaRuta = New Date(nTicks)
