@@ -87,11 +87,16 @@ Partial Public Class frmGestionCajas
     End Sub
 
     ''' <summary>
-    ''' The date is reset to the current time on every activation. When the displayed text changes,
+    ''' The date is set to the current time on the first activation only. When the displayed text changes,
     ''' dtFecha_TextChanged loads or creates the cash box for that date.
     ''' </summary>
+    Private bFechaInicializada As Boolean
+
     Private Sub frmGestionCajas_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
-        dtFecha.EditValue = Now()
+        If Not bFechaInicializada Then
+            bFechaInicializada = True
+            dtFecha.EditValue = Now()
+        End If
         If bNoActivatedForm Then
         End If
     End Sub
