@@ -133,7 +133,9 @@ Partial Public Class frmPresupuestosClientes
                     ' Days are recomputed here because the coefficient row is keyed by the day
                     ' count (numDia). For example, a 3-day rental reads the coefficient stored for
                     ' day 3.
-                    txtDiasAlq.EditValue = DateDiff(DateInterval.Day, CDate(dtFechaInicio.EditValue), CDate(dtFechaDevol.EditValue)) + 1
+                    If IsDate(dtFechaInicio.EditValue) = True And IsDate(dtFechaDevol.EditValue) = True Then
+                        txtDiasAlq.EditValue = DateDiff(DateInterval.Day, CDate(dtFechaInicio.EditValue), CDate(dtFechaDevol.EditValue)) + 1
+                    End If
                     ' Buscar coeficiente que corresponde a NUM días de Alquiler
                     Dim nCoeficiente As Single
                     nCoeficiente = CSng(objFunciones.Vinculo("Coeficientes", "numCoef", "numDia", txtDiasAlq.EditValue, 0, 0, ""))
@@ -213,9 +215,14 @@ Partial Public Class frmPresupuestosClientes
             objMsgBoxVoz.Show("Seleccione una Referencia para Consultar la Disponibilidad", False, False, False, "", "")
             Exit Sub
         Else
+            If IsDate(gridDetallesView.GetRowCellValue(gridDetallesView.FocusedRowHandle, "fecFechaInicio")) = False Or IsDate(gridDetallesView.GetRowCellValue(gridDetallesView.FocusedRowHandle, "fecFechaFin")) = False Then
+                objMsgBoxVoz.Show("La Línea no tiene Fechas para Consultar la Disponibilidad", False, False, False, "", "")
+                Exit Sub
+            End If
             Dim frmPd As New frmDisponibilidadMultiAlmacen
             frmPd.AnalizarDisponibilidadReferencia(CStr(gridDetallesView.GetRowCellValue(gridDetallesView.FocusedRowHandle, "strReferencia")), CDate(gridDetallesView.GetRowCellValue(gridDetallesView.FocusedRowHandle, "fecFechaInicio")), CDate(gridDetallesView.GetRowCellValue(gridDetallesView.FocusedRowHandle, "fecFechaFin")), 0)
             frmPd.ShowDialog()
+            frmPd.Dispose()
 
             CtlBarraMtoGestion1.aceDisponibilidad.Expanded = True
         End If
@@ -351,6 +358,7 @@ Partial Public Class frmPresupuestosClientes
         objForm.CtlDocumentosVinculos.cmdIncluirVinculos.Visible = False
         CerrarFrmEspere()
         objForm.ShowDialog()
+        objForm.Dispose()
 
 
     End Sub
@@ -373,6 +381,8 @@ Partial Public Class frmPresupuestosClientes
                 End If
             End If
         End If
+
+        frmS.Dispose()
 
         ' Notifications are refreshed whether or not follow-up changed.
         NotificacionesBarra()
