@@ -273,7 +273,7 @@ Partial Public Class frmProveedores
             ' the form in its previous mode.
             Dim Bloqueo = objBloqueos.BloqueoDeRegistro("Proveedores", txtCodigo.EditValue)
             If Bloqueo = True Then
-                objMsgBoxVoz.Show("Proveedor Bloqueado por el Usuario " & objFunciones.Usuario, False, False, False, "", "")
+                objMsgBoxVoz.Show("Proveedor Bloqueado por otro Usuario", False, False, False, "", "")
                 Return
             End If
 
