@@ -31,8 +31,14 @@ Public Structure SqlDbConfi
                 Return String.Format("data source={0};integrated security=SSPI;{1}", Server, catalog)
             Else
                 ' SQL Server Authentication
-                Return String.Format("data source={0};user id={1};password={2};{3}", Server, Login, Password, catalog)
+                Return String.Format("data source={0};user id={1};password={2};{3}", Server, QuoteValue(Login), QuoteValue(Password), catalog)
             End If
         End Get
     End Property
+
+    Private Shared Function QuoteValue(ByVal value As String) As String
+        If value Is Nothing Then Return value
+        If value.IndexOfAny(New Char() {";"c, "="c, """"c, "'"c}) < 0 AndAlso value.Trim() = value Then Return value
+        Return """" & value.Replace("""", """""") & """"
+    End Function
 End Structure
