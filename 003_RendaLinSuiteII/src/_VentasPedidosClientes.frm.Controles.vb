@@ -243,7 +243,9 @@ Partial Public Class frmPedidosClientes
                 If struControlArticulo.bCoeficientePorUno Then
                     strValores &= ",1"
                 Else
-                    txtDiasAlq.EditValue = DateDiff(DateInterval.Day, dtFechaInicio.EditValue, dtFechaDevol.EditValue) + 1 'dias
+                    If IsDate(dtFechaInicio.EditValue) And IsDate(dtFechaDevol.EditValue) Then
+                        txtDiasAlq.EditValue = DateDiff(DateInterval.Day, dtFechaInicio.EditValue, dtFechaDevol.EditValue) + 1 'dias
+                    End If
                     nCoefi = objFunciones.Vinculo("Coeficientes", "numCoef", "numDia", txtDiasAlq.EditValue)
                     strValores &= "," & objFunciones.PuntosXComas(nCoefi)
                 End If
@@ -288,6 +290,7 @@ Partial Public Class frmPedidosClientes
                     Dim frmbv As New frmSelecPresuPedido
                     frmbv.sNumPedido = txtNumeroDoc.Text
                     frmbv.ShowDialog()
+                    frmbv.Dispose()
                     ' With several quotes, InsertarLineaPresupuesto uses whatever sNumPresuIgualar
                     ' holds once the dialog closes. This method does not assign it on this path.
                     InsertarLineaPresupuesto(CStr(txtNumeroDoc.Text), nIdLinea, sNumPresuIgualar, chkAlquiler.Checked)
@@ -326,6 +329,9 @@ Partial Public Class frmPedidosClientes
         If txtNumeroDoc.Text = "" Then
             objMsgBoxVoz.Show("Seleccione una Referencia para Consultar la Disponibilidad", False, False)
             Exit Sub
+        ElseIf Not IsDate(GridDetallesView.GetRowCellValue(GridDetallesView.FocusedRowHandle, "fecFechaInicio")) Or Not IsDate(GridDetallesView.GetRowCellValue(GridDetallesView.FocusedRowHandle, "fecFechaFin")) Then
+            objMsgBoxVoz.Show("Esta Línea no tiene Fechas para Consultar la Disponibilidad", False, False)
+            Exit Sub
         Else
             Dim frmd As New frmDisponibilidadMultiAlmacen
             ' Availability is checked for the focused line's reference over that line's own start
@@ -334,6 +340,7 @@ Partial Public Class frmPedidosClientes
                                                   GridDetallesView.GetRowCellValue(GridDetallesView.FocusedRowHandle, "fecFechaInicio"),
                                                   GridDetallesView.GetRowCellValue(GridDetallesView.FocusedRowHandle, "fecFechaFin"), 0)
             frmd.ShowDialog()
+            frmd.Dispose()
         End If
     End Sub
 
