@@ -82,7 +82,7 @@ Public Class clsEventosBANDEDGRID
                 End If
             End If
 
-            info = New ToolTipControlInfo(hi.HitTest, "")
+            If info Is Nothing Then info = New ToolTipControlInfo(hi.HitTest, "")
 
             info.SuperTip = sToolTip
         Finally
@@ -560,6 +560,7 @@ Public Class clsEventosBANDEDGRID
                         frmGales.lblInfoDoc2.Text = "    " & UCase(view.GetFocusedRowCellValue("strDescripcion")) & "   (" & sReferencia & ")"
                         frmGales.CargaImagenes(mySQl)
                         frmGales.ShowDialog()
+                        frmGales.Dispose()
                         Exit Sub
                     End If
 
@@ -682,6 +683,7 @@ Public Class clsEventosBANDEDGRID
                         ' This branch gives a GIF byte array and the next gives an Image object,
                         ' so the column's editor has to accept both forms.
                         e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.ToByteArray(high, System.Drawing.Imaging.ImageFormat.Gif)
+                        high.Dispose()
                     End If
                     If objFunciones.QuitarNuloN(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("numCantidad"))) = view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("numServidas")) Then
                         e.Value = My.Resources.Completado
@@ -708,15 +710,15 @@ Public Class clsEventosBANDEDGRID
 
                 If (e.Column.FieldName = "imgVto") Then
 
-                    ' Pending equal to the full amount means nothing has been paid and shows the
-                    ' warning icon; any other pending amount shows Completado, even a partial
-                    ' payment. For example, an amount of 100 with 100 pending shows the warning,
-                    ' and 40 pending shows Completado.
-                    If view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("numPendienteVto")) = view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("numImporteVto")) Then
+                    ' Any amount still pending shows the warning icon; nothing pending shows
+                    ' Completado. For example, an amount of 100 with 100 or 40 pending shows the
+                    ' warning, and 0 pending shows Completado.
+                    If view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("numPendienteVto")) <> 0 Then
                         Dim high As Image = My.Resources.high
                         e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.ToByteArray(high, System.Drawing.Imaging.ImageFormat.Gif)
+                        high.Dispose()
                     Else
-                        If view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("numPendienteVto")) <> view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("numImporteVto")) Then
+                        If view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("numPendienteVto")) = 0 Then
                             e.Value = My.Resources.Completado
                         End If
                     End If
@@ -728,6 +730,7 @@ Public Class clsEventosBANDEDGRID
                     If objFunciones.QuitarNuloN(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("numCantidad"))) <> view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("numDevAlq")) Then
                         Dim high As Image = My.Resources.high
                         e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.ToByteArray(high, System.Drawing.Imaging.ImageFormat.Gif)
+                        high.Dispose()
                     Else
                         e.Value = My.Resources.Completado
                     End If
