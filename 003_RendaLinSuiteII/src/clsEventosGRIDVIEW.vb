@@ -67,9 +67,9 @@ Public Class clsEventosGRIDVIEW
             Dim hi As GridHitInfo = view1.CalcHitInfo(e.ControlMousePosition)
             Dim col As GridColumn = hi.Column
 
-            ' The product image is fetched only when the hit is on the row indicator and the
+            ' The product image is fetched only when the hit is on a row cell and the
             ' column is one of the two image columns.
-            If hi.HitTest = GridHitTest.RowIndicator Then
+            If hi.HitTest = GridHitTest.RowCell Then
                 If (col.FieldName = "imgImagenes" Or col.FieldName = "imgToolTip") Then
                     info = New ToolTipControlInfo(GridHitTest.RowIndicator.ToString + hi.RowHandle.ToString(), "Row Handle: " + hi.RowHandle.ToString())
 
@@ -102,9 +102,9 @@ Public Class clsEventosGRIDVIEW
             End If
 
 
-            ' Every hover over a view builds an info object and replaces any set above; superTip1
-            ' has items only when the row-indicator branch ran, otherwise it is empty.
-            info = New ToolTipControlInfo(hi.HitTest, "")
+            ' An info object is built here only when none was set above; superTip1 has items
+            ' only when the row-cell branch ran, otherwise it is empty.
+            If info Is Nothing Then info = New ToolTipControlInfo(hi.HitTest, "")
             'Assign the superTip to the tooltip control info's SuperTip property.
             info.SuperTip = superTip1
 
@@ -542,6 +542,7 @@ Public Class clsEventosGRIDVIEW
                     frmImg.CargaImagenes(sWHERE)
 
                     frmImg.ShowDialog()
+                    frmImg.Dispose()
                     Exit Sub
                 Case "imgImpresionRec"
                     ' Removes "Con" from the tag, so "ConFacClientes" and "FacClientes" preview
@@ -644,6 +645,7 @@ Public Class clsEventosGRIDVIEW
                     If objFunciones.QuitarNuloN(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("numCantidad"))) <> view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("numServidas")) Then
                         Dim image As System.Drawing.Image = My.Resources.high
                         e.Value = ByteImageConverter.ToByteArray(image, System.Drawing.Imaging.ImageFormat.Gif)
+                        image.Dispose()
                     End If
                     If objFunciones.QuitarNuloN(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("numCantidad"))) = view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("numServidas")) Then
                         e.Value = My.Resources.Completado
@@ -659,14 +661,15 @@ Public Class clsEventosGRIDVIEW
                 End If
 
                 If e.Column.FieldName = "imgVto" Then
-                    ' Only a receipt with nothing collected yet shows "high"; any other pending
-                    ' amount shows Completado. With an amount of 100, pending 100 gives "high" and
-                    ' pending 40 or 0 gives Completado.
-                    If view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("numPendienteVto")) = view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("numImporteVto")) Then
+                    ' A receipt with any amount still pending shows "high"; one with nothing
+                    ' pending shows Completado. With an amount of 100, pending 100 or 40 gives
+                    ' "high" and pending 0 gives Completado.
+                    If view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("numPendienteVto")) <> 0 Then
                         Dim image As System.Drawing.Image = My.Resources.high
                         e.Value = ByteImageConverter.ToByteArray(image, System.Drawing.Imaging.ImageFormat.Gif)
+                        image.Dispose()
                         Exit Sub
-                    ElseIf view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("numPendienteVto")) <> view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("numImporteVto")) Then
+                    ElseIf view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("numPendienteVto")) = 0 Then
                         e.Value = My.Resources.Completado
                     End If
                 End If
@@ -677,6 +680,7 @@ Public Class clsEventosGRIDVIEW
                     If objFunciones.QuitarNuloN(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("numCantidad"))) <> view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("numDevAlq")) Then
                         Dim image As System.Drawing.Image = My.Resources.high
                         e.Value = ByteImageConverter.ToByteArray(image, System.Drawing.Imaging.ImageFormat.Gif)
+                        image.Dispose()
                     Else
                         e.Value = My.Resources.Completado
                     End If
