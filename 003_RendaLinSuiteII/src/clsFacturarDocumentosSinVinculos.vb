@@ -631,7 +631,7 @@ Public Class clsFacturarDocumentosSinVinculos
                 sValCampos = sValCampos & ",'" & DuplicarComillas(objFunciones.QuitarNulo(drDoc.Item("strNomCliente"))) & "'"
 
                 sCampos = sCampos & "," & struCmposDocu.sIdLineaDomicilio
-                sValCampos = sValCampos & "," & objFunciones.QuitarNulo(drDoc.Item(struCmposDocu.sIdLineaDomicilio))
+                sValCampos = sValCampos & "," & objFunciones.QuitarNuloN(drDoc.Item(struCmposDocu.sIdLineaDomicilio))
 
                 sCampos = sCampos & ",strEnvio"
                 sValCampos = sValCampos & ",'" & DuplicarComillas(objFunciones.QuitarNulo(drDoc.Item("strEnvio"))) & "'"
