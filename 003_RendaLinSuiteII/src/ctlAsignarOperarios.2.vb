@@ -131,10 +131,11 @@ Partial Public Class ctlAsignarOperarios
     End Sub
 
     ''' <summary>
-    ''' Runs on every popup close, including cancelled ones. The project is therefore read from the
-    ''' view's focused row rather than from the edit value.
+    ''' Runs on every popup close. A cancelled close leaves the selection as it was; otherwise the
+    ''' project is read from the view's focused row rather than from the edit value.
     ''' </summary>
     Private Sub slueProyectos_Closed(sender As Object, e As DevExpress.XtraEditors.Controls.ClosedEventArgs) Handles slueProyectos.Closed
+        If e.CloseMode = DevExpress.XtraEditors.Controls.PopupCloseMode.Cancel Then Return
         PanelBajo.Visible = False
         nIdProyecto = slueProyectosView.GetFocusedRowCellValue("numIdProyecto")
         txtProyectoSeleccionado.Text = slueProyectosView.GetFocusedRowCellValue("sDescriProyecto")
