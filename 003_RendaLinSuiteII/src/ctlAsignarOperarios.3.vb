@@ -175,7 +175,7 @@ Partial Public Class ctlAsignarOperarios
             dr = dt.Rows(0)
         End If
 
-        lblInfo.Text = "               " & UCase(sNombreEvento) & "      Día: " & Format(dr("fecDiaEvento"), "dddd d MMMM")
+        lblInfo.Text = "               " & UCase(sNombreEvento) & "      Día: " & Format(fFechaDia, "dddd d MMMM")
         PanelBajo.Visible = True
         CargarOperariosEvento()
     End Sub
@@ -307,6 +307,8 @@ Partial Public Class ctlAsignarOperarios
                 End If
             Next
 
+        Else
+            sWhereEventos = " 1=0 "
         End If
 
         cSql = " SELECT CRM_Eventos.strNombreCliente, CRM_HojasRuta.strNumHojaRuta, CRM_HojasRuta.fecDiaEvento, CRM_HojasRuta.memObservaciones, CRM_HojasRuta.nIdEvento
