@@ -37,7 +37,7 @@ Partial Public Class ctlAsignarOperarios
             Dim RowOperariosHR As DataRow = dtOperariosHR.Rows(0)
             For Each RowOperariosHR In dtOperariosHR.Rows
                 If RowOperariosHR("numCdOperario") = 0 Then bExisteSinAvisar = True
-                If RowOperariosHR("bConfirmado") = True Then bExisteAvisadoSinConfirmar = True
+                If RowOperariosHR("bConfirmado") = False Then bExisteAvisadoSinConfirmar = True
             Next
             If bExisteSinAvisar Then stripeAvisados.Style.SetBackgroundColor(Color.Red)
             If bExisteAvisadoSinConfirmar Then stripe.Style.SetBackgroundColor(Color.Yellow)
@@ -129,7 +129,7 @@ Partial Public Class ctlAsignarOperarios
 
         If e.Column.ColumnType = GetType(Single) Or e.Column.ColumnType = GetType(Decimal) Or e.Column.ColumnType = GetType(Integer) Then
 
-            If e.Column.FieldName = "numCdOperario" And e.Value > 0 Then
+            If e.Column.FieldName = "numCdOperario" AndAlso objFunciones.QuitarNuloN(e.Value) > 0 Then
                 Dim Nombre As String = objFunciones.Vinculo("Operarios", "strNombre", "numCodigo", objFunciones.QuitarNulo(e.Value), Funciones.NumTipoDato.Text, Funciones.NumTipoDato.Numero, "")
                 Nombre &= " " & objFunciones.Vinculo("Operarios", "strApellidos", "numCodigo", objFunciones.QuitarNulo(e.Value), Funciones.NumTipoDato.Text, Funciones.NumTipoDato.Numero, "")
 
@@ -185,7 +185,7 @@ Partial Public Class ctlAsignarOperarios
 
             End If
 
-            If e.Column.FieldName = "numCdCalidad" And e.Value > 0 Then
+            If e.Column.FieldName = "numCdCalidad" AndAlso objFunciones.QuitarNuloN(e.Value) > 0 Then
                 strSQL = "UPDATE CRM_HojasRuta_Operarios SET " & e.Column.FieldName & "='" & objFunciones.QuitarNulo(e.Value) & "' WHERE numId=" & numId
                 objFunciones.ExecuteSql(strSQL)
             End If
