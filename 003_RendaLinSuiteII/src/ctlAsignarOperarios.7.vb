@@ -93,6 +93,7 @@ Partial Public Class ctlAsignarOperarios
         End If
 
         CitasGeneral.ShowDialog()
+        CitasGeneral.Dispose()
 
 
     End Sub
@@ -200,7 +201,7 @@ Partial Public Class ctlAsignarOperarios
 
         ' A slot that already has an operario is never overwritten; only rows whose numCdOperario
         ' is 0 accept a drop.
-        If gridOperariosHRView.GetRowCellValue(hi.RowHandle, "numCdOperario") <> 0 Then
+        If Not hi.InRow OrElse gridOperariosHRView.GetRowCellValue(hi.RowHandle, "numCdOperario") <> 0 Then
             Exit Sub
         End If
 
