@@ -29,6 +29,7 @@ Public Class ctlBusquedas
         Dim sAccesorio As String
         Dim oTipoCampo As Type
         Dim imagen As Image = Nothing
+        Dim stream As MemoryStream = Nothing
 
         If bCanceloCambio Then
             bCanceloCambio = False
@@ -75,9 +76,9 @@ Public Class ctlBusquedas
         Select Case oTipoCampo
 
             Case System.Type.GetType("System.String")
-                sSql = "UPDATE " & sTabla & " SET " & e.Column.FieldName & "=" & sCaracter & objFunciones.CaracterNoValido(e.Value) & sCaracter & " WHERE " & sCampoCodigo & "=" & sCaracter & grdBuscarView.GetRowCellValue(e.RowHandle, sCampoCodigo) & sCaracter
+                sSql = "UPDATE " & sTabla & " SET " & e.Column.FieldName & "=" & sCaracter & objFunciones.CaracterNoValido(e.Value) & sCaracter & " WHERE " & sCampoCodigo & "=" & sCaracter & Replace(grdBuscarView.GetRowCellValue(e.RowHandle, sCampoCodigo) & "", "'", "''") & sCaracter
             Case System.Type.GetType("System.Boolean")
-                sSql = "UPDATE " & sTabla & " SET " & e.Column.FieldName & "=" & CLng(e.Value) & " WHERE " & sCampoCodigo & "=" & sCaracter & grdBuscarView.GetRowCellValue(e.RowHandle, sCampoCodigo) & sCaracter
+                sSql = "UPDATE " & sTabla & " SET " & e.Column.FieldName & "=" & CLng(e.Value) & " WHERE " & sCampoCodigo & "=" & sCaracter & Replace(grdBuscarView.GetRowCellValue(e.RowHandle, sCampoCodigo) & "", "'", "''") & sCaracter
             Case Else
 
                 If e.Column.FieldName = "imgFoto" Then
@@ -86,7 +87,7 @@ Public Class ctlBusquedas
                         Dim byteArray() As Byte = DirectCast(grdBuscarView.GetRowCellValue(e.RowHandle, e.Column.FieldName), Byte())
 
                         ' Crear un objeto MemoryStream a partir del arreglo de bytes
-                        Dim stream As MemoryStream = New IO.MemoryStream(byteArray)
+                        stream = New IO.MemoryStream(byteArray)
 
                         ' Crear un objeto Image a partir del MemoryStream
                         imagen = Image.FromStream(stream)
@@ -101,9 +102,12 @@ Public Class ctlBusquedas
                         objFunciones.GuardarImagen("ControlVehiculos", sCampoCodigo, e.Column.FieldName, 1, imagen, grdBuscarView.GetRowCellValue(e.RowHandle, sCampoCodigo), "")
                     End If
 
+                    If imagen IsNot Nothing Then imagen.Dispose()
+                    If stream IsNot Nothing Then stream.Dispose()
+
                     Return
                 End If
-                sSql = "UPDATE " & sTabla & " SET " & e.Column.FieldName & "=" & objFunciones.PuntosXComas(e.Value, False) & " WHERE " & sCampoCodigo & "=" & sCaracter & grdBuscarView.GetRowCellValue(e.RowHandle, sCampoCodigo) & sCaracter
+                sSql = "UPDATE " & sTabla & " SET " & e.Column.FieldName & "=" & objFunciones.PuntosXComas(e.Value, False) & " WHERE " & sCampoCodigo & "=" & sCaracter & Replace(grdBuscarView.GetRowCellValue(e.RowHandle, sCampoCodigo) & "", "'", "''") & sCaracter
         End Select
 
         objFunciones.ExecuteSql(sSql)
