@@ -24,7 +24,7 @@ Public Class ctlContratos
         If nCliente > 0 Then sWhere = " WHERE Contratos.numCdCliente=" & nCliente
 
         ' The LEFT OUTER JOIN keeps contracts that have no invoices. For those rows SUM finds
-        ' nothing, so numTot and numPend come back NULL.
+        ' nothing, so numTot and numPend come back NULL; numPend is filled in after loading.
         sSQL = "SELECT DISTINCT SUM(FacClientes.numTotalFactura) AS numTot, Contratos.strContrato, Contratos.numID, Contratos.fecFechaInicio, " &
                "Contratos.fecFechaFin, Contratos.numBaseImp, Contratos.numIva, Contratos.numTotal, Contratos.strNomCliente, " &
                "Contratos.numTotal - SUM( FacClientes.numTotalFactura) AS numPend FROM Contratos LEFT OUTER JOIN " &
@@ -48,6 +48,11 @@ Public Class ctlContratos
         tabla = oGridBand.CrearColumnasGrid(grdControl, grdControlView, "Contratos", odglCONTRA.sDatosGridView, "Contratos", "Contratos", sSQL, False, bPrimeracon, False, False, False, Nothing)
 
         ds.Tables.Add(tabla)
+
+        ' Contracts without invoices still owe their full amount.
+        For Each fila As DataRow In tabla.Rows
+            If IsDBNull(fila("numPend")) Then fila("numPend") = fila("numTotal")
+        Next
 
         objFunciones.CrearGrupoGRID(Me.grdControl, Me.grdControlView, "strNomCliente", True, 1)
 
