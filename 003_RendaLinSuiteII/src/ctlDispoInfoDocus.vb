@@ -453,9 +453,10 @@ Public Class ctlDispoInfoDocus
                     ' grid.
                     If (objFunciones.QuitarNulo(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("sDispo"))) = "NO") Then
 
-                        Dim marca As Image = My.Resources.NoDisponibles
-                        e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.
-                          ToByteArray(marca, System.Drawing.Imaging.ImageFormat.Gif)
+                        Using marca As Image = My.Resources.NoDisponibles
+                            e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.
+                              ToByteArray(marca, System.Drawing.Imaging.ImageFormat.Gif)
+                        End Using
 
                     End If
                     If (objFunciones.QuitarNulo(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("sDispo"))) = "SI") Then
@@ -480,9 +481,10 @@ Public Class ctlDispoInfoDocus
                 If e.Column.FieldName = "imgNoDisponibles" Then
                     If (objFunciones.QuitarNulo(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("sDispo"))) = "NO") Then
 
-                        Dim marca As Image = My.Resources.NoDisponibles
-                        e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.
-                          ToByteArray(marca, System.Drawing.Imaging.ImageFormat.Gif)
+                        Using marca As Image = My.Resources.NoDisponibles
+                            e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.
+                              ToByteArray(marca, System.Drawing.Imaging.ImageFormat.Gif)
+                        End Using
 
                     End If
                     If (objFunciones.QuitarNulo(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("sDispo"))) = "SI") Then
@@ -507,9 +509,10 @@ Public Class ctlDispoInfoDocus
                 If e.Column.FieldName = "imgNoDisponibles" Then
                     If (objFunciones.QuitarNulo(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("sDispo"))) = "NO") Then
 
-                        Dim marca As Image = My.Resources.NoDisponibles
-                        e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.
-                          ToByteArray(marca, System.Drawing.Imaging.ImageFormat.Gif)
+                        Using marca As Image = My.Resources.NoDisponibles
+                            e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.
+                              ToByteArray(marca, System.Drawing.Imaging.ImageFormat.Gif)
+                        End Using
 
                     End If
                     If (objFunciones.QuitarNulo(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("sDispo"))) = "SI") Then
@@ -534,9 +537,10 @@ Public Class ctlDispoInfoDocus
                 If e.Column.FieldName = "imgNoDisponibles" Then
                     If (objFunciones.QuitarNulo(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("sDispo"))) = "NO") Then
 
-                        Dim marca As Image = My.Resources.NoDisponibles
-                        e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.
-                          ToByteArray(marca, System.Drawing.Imaging.ImageFormat.Gif)
+                        Using marca As Image = My.Resources.NoDisponibles
+                            e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.
+                              ToByteArray(marca, System.Drawing.Imaging.ImageFormat.Gif)
+                        End Using
 
                     End If
                     If (objFunciones.QuitarNulo(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("sDispo"))) = "SI") Then
@@ -561,9 +565,10 @@ Public Class ctlDispoInfoDocus
                 If e.Column.FieldName = "imgNoDisponibles" Then
                     If (objFunciones.QuitarNulo(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("sDispo"))) = "NO") Then
 
-                        Dim marca As Image = My.Resources.NoDisponibles
-                        e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.
-                          ToByteArray(marca, System.Drawing.Imaging.ImageFormat.Gif)
+                        Using marca As Image = My.Resources.NoDisponibles
+                            e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.
+                              ToByteArray(marca, System.Drawing.Imaging.ImageFormat.Gif)
+                        End Using
 
                     End If
                     If (objFunciones.QuitarNulo(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("sDispo"))) = "SI") Then
