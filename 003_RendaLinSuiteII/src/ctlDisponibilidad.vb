@@ -11,6 +11,7 @@ Public Class ctlDisponibilidad
     Dim nCantidad As Single
     Dim sTablaDoc As String
     Dim nIdAlmacen As Integer = 1
+    Dim bAsignandoFechas As Boolean
 
     Public Function AnalizarDisponibilidadReferencia(sRef As String, sFechaInicio As Date, sFechaFin As Date, nCanti As Single) As Boolean
 
@@ -62,15 +63,20 @@ Public Class ctlDisponibilidad
                 End If
 
                 ' Dates passed in only fill empty editors. After that, the editor values override
-                ' the parameters. Setting EditValue can raise TextChanged, which runs this
-                ' analysis again once both editors hold dates.
-                If Not IsDate(dtInicio.EditValue) Then
-                    dtInicio.EditValue = sFechaInicio
-                End If
+                ' the parameters. Setting EditValue can raise TextChanged, which is ignored
+                ' while bAsignandoFechas is set.
+                bAsignandoFechas = True
+                Try
+                    If Not IsDate(dtInicio.EditValue) Then
+                        dtInicio.EditValue = sFechaInicio
+                    End If
 
-                If Not IsDate(dtFin.EditValue) Then
-                    dtFin.EditValue = sFechaFin
-                End If
+                    If Not IsDate(dtFin.EditValue) Then
+                        dtFin.EditValue = sFechaFin
+                    End If
+                Finally
+                    bAsignandoFechas = False
+                End Try
 
                 sFechaInicio = dtInicio.EditValue
                 sFechaFin = dtFin.EditValue
@@ -323,6 +329,7 @@ Public Class ctlDisponibilidad
     Private Sub dtInicio_TextChanged(sender As Object, e As EventArgs) Handles dtInicio.TextChanged
         ' TextChanged fires while typing, so the analysis only runs again once both editors parse
         ' as dates. It always discounts no quantity.
+        If bAsignandoFechas Then Exit Sub
         If Not IsDate(dtInicio.EditValue) Or Not IsDate(dtFin.EditValue) Then Exit Sub
         Dim blRes As Boolean = AnalizarDisponibilidadReferencia(sReferencia, dtInicio.EditValue, dtFin.EditValue, Nothing)
 
@@ -330,6 +337,7 @@ Public Class ctlDisponibilidad
     End Sub
 
     Private Sub dtFin_TextChanged(sender As Object, e As EventArgs) Handles dtFin.TextChanged
+        If bAsignandoFechas Then Exit Sub
         If Not IsDate(dtInicio.EditValue) Or Not IsDate(dtFin.EditValue) Then Exit Sub
         Dim blRes As Boolean = AnalizarDisponibilidadReferencia(sReferencia, dtInicio.EditValue, dtFin.EditValue, Nothing)
         grdDisponibilidad.Focus()
