@@ -9,6 +9,8 @@ Imports DevExpress.XtraGrid.Columns
 Partial Public Class ctlEstrategiaComercial
     Inherits DevExpress.XtraEditors.XtraUserControl
 
+    Private mEstadosRepo As RepositoryItemComboBox
+
     ''' <summary>
     ''' Rebuilds the quotes grid for the sales rep on the focused row. Month cells narrow it to one
     ''' month, and any other cell lists the whole chosen year.
@@ -105,10 +107,8 @@ Partial Public Class ctlEstrategiaComercial
                        " strNomCliente, strObserva, fecFechaEntrega, fecFechaSolicitud, numCdRepresentante FROM PreClientes GROUP BY strNumPresupuesto, fecFecha, fecFechaConfirmado, numBenefMB, numTotalImporte, strNomCliente, strObserva, fecFechaEntrega, fecFechaSolicitud, numCdRepresentante 
                   HAVING (DATEPART(yyyy, fecFechaConfirmado) = " & sAñoElegido & ") AND numCdRepresentante=" & grdRepresView.GetRowCellValue(grdRepresView.FocusedRowHandle, "numCdRepre") & " ORDER BY strNumPresupuesto"
                 grdPresupuestos.DataSource = objDesignerGridBand.CrearColumnasGrid(grdPresupuestos, grdPresupuestosView, "Listado Presupuestos", objDisenoGrid.sDatosGridView, "Listado de Presupuestos del Comercial " & sRepre & " Año " & sAñoElegido, "PreClientes", tsSQL, False, bPrima, False, False, False, Nothing)
-                ' Returns before the rep lookup, status editor, read-only flag, totals and
-                ' visibility check. A whole-year list therefore shows those only as far as an
-                ' earlier month click left them on the view.
-                Exit Sub
+                ' The whole-year list then gets the same rep lookup, status editor, read-only flag,
+                ' totals and visibility check as a month list.
         End Select
 
         ' This must run after CrearColumnasGrid, because the lookup attaches to the
@@ -118,14 +118,18 @@ Partial Public Class ctlEstrategiaComercial
         ' the bare number.
         objDesignerGridBand.LlenarSlueEnGrid(tsSQL, grdPresupuestosView, "numCdRepresentante", "Código", 80, "strNombre", "Representantes", 150, "numCdRepresentante")
 
-        ' A fresh combo box is built and added to RepositoryItems on every month click.
-        Dim sestados As New RepositoryItemComboBox()
-        sestados.Items.AddRange({"Confirmado", "Pendiente", "Rechazado", "Finalizado", "Proceso"})
-        ' With the text editor disabled, a status can only be picked from the five listed values,
-        ' never typed.
-        sestados.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
-        ' The item is registered with the grid before it is assigned as ColumnEdit.
-        Me.grdPresupuestos.RepositoryItems.Add(sestados)
+        ' The combo box is built and added to RepositoryItems once, then reused on later clicks.
+        Dim sestados As RepositoryItemComboBox = mEstadosRepo
+        If sestados Is Nothing Then
+            sestados = New RepositoryItemComboBox()
+            sestados.Items.AddRange({"Confirmado", "Pendiente", "Rechazado", "Finalizado", "Proceso"})
+            ' With the text editor disabled, a status can only be picked from the five listed values,
+            ' never typed.
+            sestados.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+            ' The item is registered with the grid before it is assigned as ColumnEdit.
+            Me.grdPresupuestos.RepositoryItems.Add(sestados)
+            mEstadosRepo = sestados
+        End If
         CType(Me.grdPresupuestosView.Columns.Item("strEstado"), GridColumn).ColumnEdit = sestados
 
         ' From here on, CrearColumnasGrid receives True on later clicks.
