@@ -91,8 +91,8 @@ Partial Public Class ctlEstrategiaComercial
         If dtStr1.Rows.Count = 0 Then Exit Sub
         If dtStr1.Rows.Count > 0 Then drFila1 = dtStr1.Rows(0)
         If drFila Is Nothing Then Exit Sub
-        ' Single keeps about seven significant digits, so percentages and differences on large
-        ' margins are rounded before they are stored.
+        ' Single keeps about seven significant digits, so percentages are rounded before they are
+        ' stored.
         Dim PORCEN_ENE As Single
         Dim PORCEN_FEB As Single
         Dim PORCEN_MAR As Single
@@ -110,21 +110,21 @@ Partial Public Class ctlEstrategiaComercial
 
         ' Achieved as a percentage of target. With a target of 2000 and an achieved margin of
         ' 1500, the result is 75. With an achieved margin of 2500, it is 125.
-        PORCEN_ENE = 100 / drFila("numEne") * drFila1("numEne")
-        PORCEN_FEB = 100 / drFila("numFeb") * drFila1("numFeb")
-        PORCEN_MAR = 100 / drFila("numMar") * drFila1("numMar")
-        PORCEN_ABR = 100 / drFila("numAbr") * drFila1("numAbr")
-        PORCEN_MAY = 100 / drFila("numMay") * drFila1("numMay")
-        PORCEN_JUN = 100 / drFila("numJun") * drFila1("numJun")
-        PORCEN_JUL = 100 / drFila("numJul") * drFila1("numJul")
-        PORCEN_AGO = 100 / drFila("numAgo") * drFila1("numAgo")
-        PORCEN_SEP = 100 / drFila("numSep") * drFila1("numSep")
-        PORCEN_OCT = 100 / drFila("numOct") * drFila1("numOct")
-        PORCEN_NOV = 100 / drFila("numNov") * drFila1("numNov")
-        PORCEN_DIC = 100 / drFila("numDic") * drFila1("numDic")
+        PORCEN_ENE = PorcentajeConseguido(drFila("numEne"), drFila1("numEne"))
+        PORCEN_FEB = PorcentajeConseguido(drFila("numFeb"), drFila1("numFeb"))
+        PORCEN_MAR = PorcentajeConseguido(drFila("numMar"), drFila1("numMar"))
+        PORCEN_ABR = PorcentajeConseguido(drFila("numAbr"), drFila1("numAbr"))
+        PORCEN_MAY = PorcentajeConseguido(drFila("numMay"), drFila1("numMay"))
+        PORCEN_JUN = PorcentajeConseguido(drFila("numJun"), drFila1("numJun"))
+        PORCEN_JUL = PorcentajeConseguido(drFila("numJul"), drFila1("numJul"))
+        PORCEN_AGO = PorcentajeConseguido(drFila("numAgo"), drFila1("numAgo"))
+        PORCEN_SEP = PorcentajeConseguido(drFila("numSep"), drFila1("numSep"))
+        PORCEN_OCT = PorcentajeConseguido(drFila("numOct"), drFila1("numOct"))
+        PORCEN_NOV = PorcentajeConseguido(drFila("numNov"), drFila1("numNov"))
+        PORCEN_DIC = PorcentajeConseguido(drFila("numDic"), drFila1("numDic"))
         ' The yearly percentage uses the numTotalObjetivo columns of both rows. It is not an
         ' average of the monthly percentages.
-        PORCEN_TOT = 100 / drFila("numTotalObjetivo") * drFila1("numTotalObjetivo")
+        PORCEN_TOT = PorcentajeConseguido(drFila("numTotalObjetivo"), drFila1("numTotalObjetivo"))
 
         ' The derived rows are overwritten with values computed only from the two source rows, so
         ' running this again gives the same result.
@@ -145,21 +145,21 @@ Partial Public Class ctlEstrategiaComercial
                " WHERE numAño=" & sAñoElegido & " AND strTipo='OBJETIVOS MARGEN BRUTO CONSEGUIDOS'"
         objFunciones.ExecuteSql(vSql)
 
-        ' A Single that is never assigned stays 0. That is how a month with nothing missing ends
+        ' A Decimal that is never assigned stays 0. That is how a month with nothing missing ends
         ' up as 0 in the UPDATE below.
-        Dim DIF_MARG_BRUT_ENE As Single
-        Dim DIF_MARG_BRUT_FEB As Single
-        Dim DIF_MARG_BRUT_MAR As Single
-        Dim DIF_MARG_BRUT_ABR As Single
-        Dim DIF_MARG_BRUT_MAY As Single
-        Dim DIF_MARG_BRUT_JUN As Single
-        Dim DIF_MARG_BRUT_JUL As Single
-        Dim DIF_MARG_BRUT_AGO As Single
-        Dim DIF_MARG_BRUT_SEP As Single
-        Dim DIF_MARG_BRUT_OCT As Single
-        Dim DIF_MARG_BRUT_NOV As Single
-        Dim DIF_MARG_BRUT_DIC As Single
-        Dim DIF_MARG_BRUT_TOT As Single
+        Dim DIF_MARG_BRUT_ENE As Decimal
+        Dim DIF_MARG_BRUT_FEB As Decimal
+        Dim DIF_MARG_BRUT_MAR As Decimal
+        Dim DIF_MARG_BRUT_ABR As Decimal
+        Dim DIF_MARG_BRUT_MAY As Decimal
+        Dim DIF_MARG_BRUT_JUN As Decimal
+        Dim DIF_MARG_BRUT_JUL As Decimal
+        Dim DIF_MARG_BRUT_AGO As Decimal
+        Dim DIF_MARG_BRUT_SEP As Decimal
+        Dim DIF_MARG_BRUT_OCT As Decimal
+        Dim DIF_MARG_BRUT_NOV As Decimal
+        Dim DIF_MARG_BRUT_DIC As Decimal
+        Dim DIF_MARG_BRUT_TOT As Decimal
 
         ' For each month, the missing amount is target minus achieved, but only while achieved is
         ' positive and not above target. If achieved is above target, the value stays 0. If
@@ -331,4 +331,10 @@ Partial Public Class ctlEstrategiaComercial
                " WHERE numAño=" & sAñoElegido & " AND strTipo='OBJETIVOS MARGEN BRUTO SUPERADOS'"
         objFunciones.ExecuteSql(vSql)
     End Sub
+
+    Private Function PorcentajeConseguido(ByVal vObjetivo As Object, ByVal vConseguido As Object) As Single
+        If IsDBNull(vObjetivo) OrElse IsDBNull(vConseguido) Then Return 0
+        If CDbl(vObjetivo) = 0 Then Return 0
+        Return CSng(100 / CDbl(vObjetivo) * CDbl(vConseguido))
+    End Function
 End Class
