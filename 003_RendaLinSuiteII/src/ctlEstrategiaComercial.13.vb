@@ -140,7 +140,7 @@ Partial Public Class ctlEstrategiaComercial
             objMsgBoxVoz.Show("Sólo se Pueden Modificar Presupuestos si el Estado es Confirmado o Finallizado", False, False, False, "", "")
             Me.cmdPreSinMG.PerformClick()
         Else
-            objFunciones.ExecuteSql(str)
+            If Not String.IsNullOrEmpty(str) Then objFunciones.ExecuteSql(str)
             Me.cmdPreSinMG.PerformClick()
             RefrescarRepre()
         End If
