@@ -173,9 +173,10 @@ Partial Public Class ctlEstrategiaComercial
 
             If dTabla.Rows.Count > 0 Then
                 oRow = dTabla.Rows(0)
-                If objFunciones.QuitarNuloN(oRow("Repre")) = 0 Then Exit Sub
-                txtMensualPC.EditValue = txtMensualTE.EditValue / oRow("Repre")
-                txtAnualPC.EditValue = txtMensualPC.EditValue * 12
+                If objFunciones.QuitarNuloN(oRow("Repre")) <> 0 Then
+                    txtMensualPC.EditValue = txtMensualTE.EditValue / oRow("Repre")
+                    txtAnualPC.EditValue = txtMensualPC.EditValue * 12
+                End If
             End If
             lblEquipo.Text = "EQUIPO COMPUESTO POR " & oRow("Repre") & " COMERCIALES"
         End If
@@ -208,19 +209,19 @@ Partial Public Class ctlEstrategiaComercial
 
             If dTablaCuenta.Rows.Count > 0 Then
                 SQL = "UPDATE EstrategiaComercial_Anual SET " &
-                       "numEne=" & objFunciones.PuntosXComas(oRow("Venta") / 12, False) & ", " &
-                       "numFeb=" & objFunciones.PuntosXComas(oRow("Venta") / 12, False) & ", " &
-                       "numMar=" & objFunciones.PuntosXComas(oRow("Venta") / 12, False) & ", " &
-                       "numAbr=" & objFunciones.PuntosXComas(oRow("Venta") / 12, False) & ", " &
-                       "numMay=" & objFunciones.PuntosXComas(oRow("Venta") / 12, False) & ", " &
-                       "numJun=" & objFunciones.PuntosXComas(oRow("Venta") / 12, False) & ", " &
-                       "numJul=" & objFunciones.PuntosXComas(oRow("Venta") / 12, False) & ", " &
-                       "numAgo=" & objFunciones.PuntosXComas(oRow("Venta") / 12, False) & ", " &
-                       "numSep=" & objFunciones.PuntosXComas(oRow("Venta") / 12, False) & ", " &
-                       "numOct=" & objFunciones.PuntosXComas(oRow("Venta") / 12, False) & ", " &
-                       "numNov=" & objFunciones.PuntosXComas(oRow("Venta") / 12, False) & ", " &
-                       "numDic=" & objFunciones.PuntosXComas(oRow("Venta") / 12, False) & ", " &
-                       "numTotalObjetivo=" & objFunciones.PuntosXComas(oRow("Venta"), False) &
+                       "numEne=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(oRow("Venta")) / 12, False) & ", " &
+                       "numFeb=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(oRow("Venta")) / 12, False) & ", " &
+                       "numMar=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(oRow("Venta")) / 12, False) & ", " &
+                       "numAbr=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(oRow("Venta")) / 12, False) & ", " &
+                       "numMay=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(oRow("Venta")) / 12, False) & ", " &
+                       "numJun=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(oRow("Venta")) / 12, False) & ", " &
+                       "numJul=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(oRow("Venta")) / 12, False) & ", " &
+                       "numAgo=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(oRow("Venta")) / 12, False) & ", " &
+                       "numSep=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(oRow("Venta")) / 12, False) & ", " &
+                       "numOct=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(oRow("Venta")) / 12, False) & ", " &
+                       "numNov=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(oRow("Venta")) / 12, False) & ", " &
+                       "numDic=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(oRow("Venta")) / 12, False) & ", " &
+                       "numTotalObjetivo=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(oRow("Venta")), False) &
                        " WHERE numAño=" & sAñoElegido & " AND strTipo='" & sTipo & "'"
                 objFunciones.ExecuteSql(SQL)
 
