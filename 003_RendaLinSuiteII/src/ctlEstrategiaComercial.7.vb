@@ -131,21 +131,21 @@ Partial Public Class ctlEstrategiaComercial
         End If
 
         Rem Facturación
-        Dim numEne As Single = (100 / drObj.Item("numEne")) * drConse.Item("numEne")
-        Dim numFeb As Single = (100 / drObj.Item("numFeb")) * drConse.Item("numFeb")
-        Dim numMar As Single = (100 / drObj.Item("numMar")) * drConse.Item("numMar")
-        Dim numAbr As Single = (100 / drObj.Item("numAbr")) * drConse.Item("numAbr")
-        Dim numMay As Single = (100 / drObj.Item("numMay")) * drConse.Item("numMay")
-        Dim numJun As Single = (100 / drObj.Item("numJun")) * drConse.Item("numJun")
-        Dim numJul As Single = (100 / drObj.Item("numJul")) * drConse.Item("numJul")
-        Dim numAgo As Single = (100 / drObj.Item("numAgo")) * drConse.Item("numAgo")
-        Dim numSep As Single = (100 / drObj.Item("numSep")) * drConse.Item("numSep")
-        Dim numOct As Single = (100 / drObj.Item("numOct")) * drConse.Item("numOct")
-        Dim numNov As Single = (100 / drObj.Item("numNov")) * drConse.Item("numNov")
-        Dim numDic As Single = (100 / drObj.Item("numDic")) * drConse.Item("numDic")
+        Dim numEne As Single = CalcularPorcentaje(drObj.Item("numEne"), drConse.Item("numEne"))
+        Dim numFeb As Single = CalcularPorcentaje(drObj.Item("numFeb"), drConse.Item("numFeb"))
+        Dim numMar As Single = CalcularPorcentaje(drObj.Item("numMar"), drConse.Item("numMar"))
+        Dim numAbr As Single = CalcularPorcentaje(drObj.Item("numAbr"), drConse.Item("numAbr"))
+        Dim numMay As Single = CalcularPorcentaje(drObj.Item("numMay"), drConse.Item("numMay"))
+        Dim numJun As Single = CalcularPorcentaje(drObj.Item("numJun"), drConse.Item("numJun"))
+        Dim numJul As Single = CalcularPorcentaje(drObj.Item("numJul"), drConse.Item("numJul"))
+        Dim numAgo As Single = CalcularPorcentaje(drObj.Item("numAgo"), drConse.Item("numAgo"))
+        Dim numSep As Single = CalcularPorcentaje(drObj.Item("numSep"), drConse.Item("numSep"))
+        Dim numOct As Single = CalcularPorcentaje(drObj.Item("numOct"), drConse.Item("numOct"))
+        Dim numNov As Single = CalcularPorcentaje(drObj.Item("numNov"), drConse.Item("numNov"))
+        Dim numDic As Single = CalcularPorcentaje(drObj.Item("numDic"), drConse.Item("numDic"))
         ' The yearly total is handled like the months. It is the stored total target against the
         ' stored total actual, not a sum of the monthly results.
-        Dim numTotalObjetivo As Single = (100 / drObj.Item("numTotalObjetivo")) * drConse.Item("numTotalObjetivo")
+        Dim numTotalObjetivo As Single = CalcularPorcentaje(drObj.Item("numTotalObjetivo"), drConse.Item("numTotalObjetivo"))
 
         ' The percentages overwrite the month and total columns of the 'CONSEGUIDOS' row. The
         ' column names stay the same in every result row, so each row's meaning comes only from
@@ -172,9 +172,8 @@ Partial Public Class ctlEstrategiaComercial
         ' Amount still missing. If the actual amount is zero or negative, the whole target is
         ' missing. If the actual amount exceeds the target, the variable keeps its default of 0.
         ' Example: target 1000 gives 600 for actual 400, 0 for actual 1200 and 1000 for actual 0.
-        Dim numEneFact As Single
-        ' Single keeps about seven significant digits, so large amounts are rounded when stored in
-        ' these variables.
+        Dim numEneFact As Decimal
+        ' Decimal holds the amounts in these variables without rounding them.
         If drConse.Item("numEne") > 0 Then
             If (drObj.Item("numEne") - drConse.Item("numEne")) >= 0 Then
                 numEneFact = (drObj.Item("numEne") - drConse.Item("numEne"))
@@ -183,7 +182,7 @@ Partial Public Class ctlEstrategiaComercial
             numEneFact = drObj.Item("numEne")
         End If
 
-        Dim numFebFact As Single
+        Dim numFebFact As Decimal
         If drConse.Item("numFeb") > 0 Then
             If (drObj.Item("numFeb") - drConse.Item("numFeb")) >= 0 Then
                 numFebFact = (drObj.Item("numFeb") - drConse.Item("numFeb"))
@@ -192,7 +191,7 @@ Partial Public Class ctlEstrategiaComercial
             numFebFact = drObj.Item("numFeb")
         End If
 
-        Dim numMarFact As Single
+        Dim numMarFact As Decimal
         If drConse.Item("numMar") > 0 Then
             If (drObj.Item("numMar") - drConse.Item("numMar")) >= 0 Then
                 numMarFact = (drObj.Item("numMar") - drConse.Item("numMar"))
@@ -201,7 +200,7 @@ Partial Public Class ctlEstrategiaComercial
             numMarFact = drObj.Item("numMar")
         End If
 
-        Dim numAbrFact As Single
+        Dim numAbrFact As Decimal
         If drConse.Item("numAbr") > 0 Then
             If (drObj.Item("numAbr") - drConse.Item("numAbr")) >= 0 Then
                 numAbrFact = (drObj.Item("numAbr") - drConse.Item("numAbr"))
@@ -210,7 +209,7 @@ Partial Public Class ctlEstrategiaComercial
             numAbrFact = drObj.Item("numAbr")
         End If
 
-        Dim numMayFact As Single
+        Dim numMayFact As Decimal
         If drConse.Item("numMay") > 0 Then
             If (drObj.Item("numMay") - drConse.Item("numMay")) >= 0 Then
                 numMayFact = (drObj.Item("numMay") - drConse.Item("numMay"))
@@ -219,7 +218,7 @@ Partial Public Class ctlEstrategiaComercial
             numMayFact = drObj.Item("numMay")
         End If
 
-        Dim numJunFact As Single
+        Dim numJunFact As Decimal
         If drConse.Item("numJun") > 0 Then
             If (drObj.Item("numJun") - drConse.Item("numJun")) >= 0 Then
                 numJunFact = (drObj.Item("numJun") - drConse.Item("numJun"))
@@ -228,7 +227,7 @@ Partial Public Class ctlEstrategiaComercial
             numJunFact = drObj.Item("numJun")
         End If
 
-        Dim numJulFact As Single
+        Dim numJulFact As Decimal
         If drConse.Item("numJul") > 0 Then
             If (drObj.Item("numJul") - drConse.Item("numJul")) >= 0 Then
                 numJulFact = (drObj.Item("numJul") - drConse.Item("numJul"))
@@ -237,7 +236,7 @@ Partial Public Class ctlEstrategiaComercial
             numJulFact = drObj.Item("numJul")
         End If
 
-        Dim numAgoFact As Single
+        Dim numAgoFact As Decimal
         If drConse.Item("numAgo") > 0 Then
             If (drObj.Item("numAgo") - drConse.Item("numAgo")) >= 0 Then
                 numAgoFact = (drObj.Item("numAgo") - drConse.Item("numAgo"))
@@ -246,7 +245,7 @@ Partial Public Class ctlEstrategiaComercial
             numAgoFact = drObj.Item("numAgo")
         End If
 
-        Dim numSepFact As Single
+        Dim numSepFact As Decimal
         If drConse.Item("numSep") > 0 Then
             If (drObj.Item("numSep") - drConse.Item("numSep")) >= 0 Then
                 numSepFact = (drObj.Item("numSep") - drConse.Item("numSep"))
@@ -255,7 +254,7 @@ Partial Public Class ctlEstrategiaComercial
             numSepFact = drObj.Item("numSep")
         End If
 
-        Dim numOctFact As Single
+        Dim numOctFact As Decimal
         If drConse.Item("numOct") > 0 Then
             If (drObj.Item("numOct") - drConse.Item("numOct")) >= 0 Then
                 numOctFact = (drObj.Item("numOct") - drConse.Item("numOct"))
@@ -264,7 +263,7 @@ Partial Public Class ctlEstrategiaComercial
             numOctFact = drObj.Item("numOct")
         End If
 
-        Dim numNovFact As Single
+        Dim numNovFact As Decimal
         If drConse.Item("numNov") > 0 Then
             If (drObj.Item("numNov") - drConse.Item("numNov")) >= 0 Then
                 numNovFact = (drObj.Item("numNov") - drConse.Item("numNov"))
@@ -273,7 +272,7 @@ Partial Public Class ctlEstrategiaComercial
             numNovFact = drObj.Item("numNov")
         End If
 
-        Dim numDicFact As Single
+        Dim numDicFact As Decimal
         If drConse.Item("numDic") > 0 Then
             If (drObj.Item("numDic") - drConse.Item("numDic")) >= 0 Then
                 numDicFact = (drObj.Item("numDic") - drConse.Item("numDic"))
@@ -282,7 +281,7 @@ Partial Public Class ctlEstrategiaComercial
             numDicFact = drObj.Item("numDic")
         End If
 
-        Dim numTotalObjetivoFact As Single
+        Dim numTotalObjetivoFact As Decimal
         If drConse.Item("numTotalObjetivo") > 0 Then
             If (drObj.Item("numTotalObjetivo") - drConse.Item("numTotalObjetivo")) >= 0 Then
                 numTotalObjetivoFact = (drObj.Item("numTotalObjetivo") - drConse.Item("numTotalObjetivo"))
@@ -425,6 +424,13 @@ Partial Public Class ctlEstrategiaComercial
                 " WHERE numAño=" & sAñoElegido & " AND strTipo='OBJETIVOS FACTURACIÓN SUPERADOS'"
         objFunciones.ExecuteSql(strSql)
     End Sub
+
+    Private Function CalcularPorcentaje(ByVal objObjetivo As Object, ByVal objConseguido As Object) As Single
+        If IsDBNull(objObjetivo) OrElse IsDBNull(objConseguido) OrElse CDbl(objObjetivo) = 0 Then
+            Return 0
+        End If
+        Return CSng((100 / CDbl(objObjetivo)) * CDbl(objConseguido))
+    End Function
 #End Region
 
 End Class
