@@ -24,6 +24,9 @@ Public Class ctlGaleriaImagenes
     Public Sub CargaImagenes(ByVal sFiltro As String)
         ' Kept so that adding or deleting an image reloads the same set of rows.
         sFiltroP = sFiltro
+        For Each gi As DevExpress.XtraBars.Ribbon.GalleryItem In group1.Items
+            If gi.Image IsNot Nothing Then gi.Image.Dispose()
+        Next
         group1.Items.Clear()
         ' sFiltro is appended verbatim, so it must be empty or start with a WHERE clause. An empty
         ' filter loads every row.
@@ -52,7 +55,7 @@ Public Class ctlGaleriaImagenes
 
     Public Sub OpenImage(ByVal strRefe As String, ByVal nIdLinea As Integer, ByVal sTipoDoc As String, ByVal sNumDocumento As String)
         Dim openDialog As New OpenFileDialog()
-        Dim i As Image
+        Dim i As Image = Nothing
         Try
             Dim imageFilter As String = "*.jpg: JPEG Image |*.jpg" & "|*.bmp: Windows Bitmap |*.bmp" & "|*.gif: CompuServe GIF |*.gif" & "|*.png: Portable Network Graphics |*.png"
             openDialog.Filter = imageFilter
@@ -82,13 +85,19 @@ Public Class ctlGaleriaImagenes
                     Dim sSqlInsert As String = "INSERT INTO ImagenesLineasDoc (" & sCampos & " ) VALUES (" & sDatos & ")"
                     objFunciones.ExecuteSql(sSqlInsert)
 
-                    objFunciones.GuardarImagen("ImagenesLineasDoc", "nID", "imgFoto", 0, i, nID, "Open")
+                    Try
+                        objFunciones.GuardarImagen("ImagenesLineasDoc", "nID", "imgFoto", 0, i, nID, "Open")
+                    Catch
+                        EjecutarPar("DELETE FROM ImagenesLineasDoc WHERE nID=@p0", nID)
+                        Throw
+                    End Try
                 Catch ex As Exception
                     objMsgBoxVoz.Show("Archivo Incorrecto", False, False, False, "", "")
                 End Try
             End If
         Finally
             openDialog.Dispose()
+            If i IsNot Nothing Then i.Dispose()
         End Try
     End Sub
     Private Sub frmGaleriaImagenes_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
@@ -113,6 +122,7 @@ Public Class ctlGaleriaImagenes
                 sSql = "DELETE FROM ImagenesLineasDoc WHERE nID=" & item.ImageIndex
                 objFunciones.ExecuteSql(sSql)
                 GalleryControl1.Gallery.Groups(0).Items.Remove(item)
+                If item.Image IsNot Nothing Then item.Image.Dispose()
                 CargaImagenes(sFiltroP)
             End If
         End If
