@@ -18,6 +18,7 @@ Partial Public Class ctlInfoEvento
         Dim Resp As MsgBoxResult
 
         If e.KeyCode = Keys.Delete Then
+            If grdAlojaView.IsGroupRow(grdAlojaView.FocusedRowHandle) Then Exit Sub
             Resp = objMsgBoxVoz.Show("¿Desea Eliminar este Hotel?", False, True, False, "", "")
             If Resp = MsgBoxResult.Yes Then
                 sSQL = "DELETE FROM CRM_Eventos_Alojamiento WHERE numID=" & grdAlojaView.GetFocusedRowCellValue("numID")
@@ -159,6 +160,7 @@ Partial Public Class ctlInfoEvento
         Dim Resp As MsgBoxResult
 
         If e.KeyCode = Keys.Delete Then
+            If grdEmpresasExtView.IsGroupRow(grdEmpresasExtView.FocusedRowHandle) Then Exit Sub
             Resp = objMsgBoxVoz.Show("¿Desea Eliminar la Empresa Externa?", False, True, False, "", "")
             If Resp = MsgBoxResult.Yes Then
                 sSQL = "DELETE FROM CRM_Eventos_EmpresasExt WHERE numID=" & grdEmpresasExtView.GetFocusedRowCellValue("numID")
