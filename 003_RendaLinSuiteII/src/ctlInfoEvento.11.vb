@@ -79,7 +79,7 @@ Partial Public Class ctlInfoEvento
         Dim dTbl As DataTable
 
 
-        sDatos = "SELECT  numID, strNombreArchivo, strObservaciones, strExt FROM CRM_Eventos_Adjuntos WHERE numIdEvento=" & nIdEvento & " AND numIdProyecto=" & txtIdProyecto.EditValue
+        sDatos = "SELECT  numID, strNombreArchivo, strObservaciones, strExt FROM CRM_Eventos_Adjuntos WHERE numIdEvento=" & nIdEvento & If(txtIdProyecto.EditValue Is Nothing OrElse IsDBNull(txtIdProyecto.EditValue), " AND numIdProyecto IS NULL", " AND numIdProyecto=" & txtIdProyecto.EditValue)
 
         Gv.sDatosGridView = {{"Archivo", "strNombreArchivo", "350", "Texto"},
                              {"Observaciones", "strObservaciones", "500", "Texto"},
@@ -193,7 +193,7 @@ Partial Public Class ctlInfoEvento
             dRow = dTbl.Rows(0)
             If IsDBNull(dRow("memFichero")) Then 'Si el campo memFicheo esta vacio
                 'comprobamos si está guardada la Ruta
-                If objFunciones.QuitarNulo(dRow("strRutaImagen")) <> "" Then
+                If dRow.Table.Columns.Contains("strRutaImagen") AndAlso objFunciones.QuitarNulo(dRow("strRutaImagen")) <> "" Then
                     sNombreArchivo = dRow("strRutaImagen")
                     sExiste = IO.File.Exists(sNombreArchivo)
                     If Not CBool(sExiste) Then
@@ -252,7 +252,7 @@ Partial Public Class ctlInfoEvento
         Dim dRow As DataRow
         Dim sExiste As String
 
-        sSql = "SELECT memFichero, strNombreArchivo FROM Docu_Fotos WHERE numID=" & grdPdfEventoView.GetFocusedRowCellValue("numID")
+        sSql = "SELECT memFichero, strNombreArchivo, strRutaImagen FROM Docu_Fotos WHERE numID=" & grdPdfEventoView.GetFocusedRowCellValue("numID")
 
         dTbl = objFunciones.LlenarDataTable(sSql)
         If dTbl.Rows.Count > 0 Then
