@@ -219,7 +219,11 @@ Partial Public Class ctlInfoEvento
 
             Case Type.GetType("System.String"), Type.GetType("System.DateTime")
 
-                sSql = "UPDATE CRM_Eventos_Info SET " & e.Column.FieldName & "='" & Replace(UCase(e.Value), "'", "''") & "' WHERE numID=" & grdProyectosView.GetRowCellValue(e.RowHandle, "numID")
+                If TypeOf e.Value Is Date Then
+                    sSql = "UPDATE CRM_Eventos_Info SET " & e.Column.FieldName & "='" & CDate(e.Value).ToString("yyyyMMdd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "' WHERE numID=" & grdProyectosView.GetRowCellValue(e.RowHandle, "numID")
+                Else
+                    sSql = "UPDATE CRM_Eventos_Info SET " & e.Column.FieldName & "='" & Replace(UCase(e.Value), "'", "''") & "' WHERE numID=" & grdProyectosView.GetRowCellValue(e.RowHandle, "numID")
+                End If
                 objFunciones.ExecuteSql(sSql)
                 objSlueGrid.CargarProyectosEvento(slueProyectosView, slueProyectos, nIdEvento)
                 slueProyectos.EditValue = txtIdProyecto.EditValue
