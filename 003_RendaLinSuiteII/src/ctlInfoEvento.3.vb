@@ -146,7 +146,9 @@ Partial Public Class ctlInfoEvento
     doc.ExportToPdf("C:\Temp\100.pdf")
 
     Document = New iTextSharp.text.Document
-    PdfWriter = iTextSharp.text.pdf.PdfWriter.GetInstance(Document, New FileStream(CarpetaPDF, FileMode.Create))
+    Dim fsPdf As New FileStream(CarpetaPDF, FileMode.Create)
+    Try
+    PdfWriter = iTextSharp.text.pdf.PdfWriter.GetInstance(Document, fsPdf)
     Document.Open()
 
     'INSERTAMOS EN PRIMER LUGAR EL PDF DE LA HOJA DE RUTA
@@ -206,8 +208,14 @@ Partial Public Class ctlInfoEvento
       End If
     Next
 
-    Document.Close()
-    PdfWriter.Close()
+    Finally
+      Try
+        Document.Close()
+        If PdfWriter IsNot Nothing Then PdfWriter.Close()
+      Finally
+        fsPdf.Dispose()
+      End Try
+    End Try
 
     For nPdf = 0 To grdAdjuntosView.RowCount
       If grdAdjuntosView.GetRowCellValue(nPdf, "bolSelected") = True Then
@@ -358,6 +366,7 @@ Partial Public Class ctlInfoEvento
   Private Sub grdAptoView_KeyDown(sender As Object, e As KeyEventArgs) Handles grdAptoView.KeyDown
 
     If e.KeyCode = Keys.Delete Then
+      If grdAptoView.IsGroupRow(grdAptoView.FocusedRowHandle) Then Exit Sub
 
       Dim sSql As String
       Dim miResultado As Microsoft.VisualBasic.MsgBoxResult
