@@ -15,6 +15,9 @@ Imports DevExpress.XtraEditors
 Partial Public Class ctlInfoEvento
     Inherits DevExpress.XtraEditors.XtraUserControl
 
+    Private riceTurnoOperarios As RepositoryItemComboBox
+    Private riceCategoriaOperarios As RepositoryItemComboBox
+
     ''' <summary>
     ''' This rebuilds the workers grid for nIdEvento and the project in txtIdProyecto. Both must
     ''' hold numeric values before it is called, because they are concatenated into the query.
@@ -109,8 +112,13 @@ Partial Public Class ctlInfoEvento
         ' typing with autocomplete.
         riceTurno.Items.AddRange(New String() {"Primero", "Segundo", "Tercero", "Cuarto"})
         riceTurno.TextEditStyle = TextEditStyles.HideTextEditor
-        grdDocumentos.RepositoryItems.Add(riceTurno)
+        GridTecnicos.RepositoryItems.Add(riceTurno)
         GridTecnicoslView.Columns.ColumnByFieldName("strTurno").ColumnEdit = riceTurno
+        If riceTurnoOperarios IsNot Nothing Then
+            GridTecnicos.RepositoryItems.Remove(riceTurnoOperarios)
+            riceTurnoOperarios.Dispose()
+        End If
+        riceTurnoOperarios = riceTurno
 
         'Categorías
         Dim riceCategoria As New RepositoryItemComboBox
@@ -130,8 +138,13 @@ Partial Public Class ctlInfoEvento
 
             riceCategoria.TextEditStyle = TextEditStyles.Standard
             riceCategoria.AutoComplete = True
-            grdDocumentos.RepositoryItems.Add(riceCategoria)
+            GridTecnicos.RepositoryItems.Add(riceCategoria)
             GridTecnicoslView.Columns.ColumnByFieldName("strCategoria").ColumnEdit = riceCategoria
+            If riceCategoriaOperarios IsNot Nothing Then
+                GridTecnicos.RepositoryItems.Remove(riceCategoriaOperarios)
+                riceCategoriaOperarios.Dispose()
+            End If
+            riceCategoriaOperarios = riceCategoria
         End If
 
         GridTecnicoslView.Columns.ColumnByFieldName("numCdOperario").OptionsColumn.AllowEdit = True
