@@ -78,7 +78,7 @@ Partial Public Class ctlInfoEvento
                 objFunciones.ExecuteSql(sql)
 
             Case System.Type.GetType("System.Single"), System.Type.GetType("System.Decimal"), System.Type.GetType("System.Int32")
-                If e.Column.FieldName = "numCdOperario" And e.Value > 0 Then
+                If e.Column.FieldName = "numCdOperario" AndAlso objFunciones.QuitarNuloN(e.Value) > 0 Then
                     Dim strNomOp As String
                     strNomOp = objFunciones.Vinculo("Operarios", "strNombre", "numCodigo", objFunciones.QuitarNulo(e.Value), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Caracter, "")
                     strNomOp = strNomOp & " " & objFunciones.Vinculo("Operarios", "strApellidos", "numCodigo", objFunciones.QuitarNulo(e.Value), Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Caracter, "")
@@ -158,7 +158,7 @@ Partial Public Class ctlInfoEvento
 
                 End If
 
-                If e.Column.FieldName = "numCdCalidad" And e.Value > 0 Then
+                If e.Column.FieldName = "numCdCalidad" AndAlso objFunciones.QuitarNuloN(e.Value) > 0 Then
                     sql = "UPDATE CRM_HojasRuta_Operarios SET " & e.Column.FieldName & "='" & objFunciones.QuitarNulo(e.Value) & "' WHERE numId=" & numIdHROperario
                     objFunciones.ExecuteSql(sql)
                 End If
