@@ -148,11 +148,11 @@ Partial Public Class ctlInfoEvento
 
             ' Steps one day at a time from the start to the end of the event, inclusive.
             ' lIntervalo is one day in ticks (864,000,000,000), so a three-day event gives three
-            ' iterations. If the end is earlier than the start, the loop does not run and no sheet
+            ' iterations. If the end day is earlier than the start day, the loop does not run and no sheet
             ' is created.
-            For Dia As Long = fFechaInicial.Ticks To fFehaFinal.Ticks Step lIntervalo
+            For Dia As Long = fFechaInicial.Date.Ticks To fFehaFinal.Date.Ticks Step lIntervalo
                 fechaActual = New Date(Dia)
-                sSQL = "SELECT strNumHojaRuta FROM CRM_HojasRuta WHERE nIdEvento=" & nIdEvento & " AND fecDiaEvento='" & fechaActual & "'"
+                sSQL = "SELECT strNumHojaRuta FROM CRM_HojasRuta WHERE nIdEvento=" & nIdEvento & " AND fecDiaEvento='" & Format(fechaActual, "dd/MM/yyyy") & "'"
                 dt = objFunciones.LlenarDataTable(sSQL)
 
                 ' Only missing days get a sheet, so calling this again does not create a second
@@ -215,7 +215,9 @@ Partial Public Class ctlInfoEvento
             If dt.Rows.Count > 0 Then
                 dr = dt.Rows(0)
                 For Each dr In dt.Rows
-                    BuscarDocumentosOper(dr("numCdOperario"), objFunciones.QuitarNulo(dr("strNomOperario")))
+                    If Not IsDBNull(dr("numCdOperario")) Then
+                        BuscarDocumentosOper(dr("numCdOperario"), objFunciones.QuitarNulo(dr("strNomOperario")))
+                    End If
                 Next
             End If
             ' bOperTieneDoc is set only when at least one file was written. It is reset at the
