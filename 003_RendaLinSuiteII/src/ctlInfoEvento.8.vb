@@ -406,7 +406,7 @@ Partial Public Class ctlInfoEvento
             Exit Sub
         End If
 
-        cmdAceptarContacto.Enabled = False
+        cmdAceptarHosp.Enabled = False
 
         sCampos = "numID"
         nID = objFunciones.Contador("CRM_Eventos_Hospitalidad", "A")
@@ -432,7 +432,7 @@ Partial Public Class ctlInfoEvento
 
         CargaHospitalidadEventos()
 
-        cmdAceptarContacto.Enabled = True
+        cmdAceptarHosp.Enabled = True
         txtTituloHosp.Text = ""
         txtDescripcionHosp.Text = ""
         txtGoogleHosp.Text = ""
