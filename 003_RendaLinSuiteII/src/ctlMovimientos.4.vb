@@ -30,7 +30,7 @@ Partial Public Class ctlMovimientos
         Dim TblVinculos As DataTable
 
         ' establece el tipo de documento base con los que se realiza el filtro
-        ssTipoComprasVentas = "Ventas"
+        ssTipoComprasVentas = "Compras"
         sTipoDoc = "Presupuestos"
 
         ' The arguments give the caption, the document-number column, the party code and name
