@@ -137,7 +137,7 @@ Partial Public Class ctlMovimientos
         Dim mDiseñoGrid As New DiseñoGrid
         Dim sOrdenGrid$ = ""
         Dim sFiltroGrid$ = ""
-        ssTipoComprasVentas = "Ventas"
+        ssTipoComprasVentas = "Compras"
         sTipoDoc = "Albaranes"
         mDiseñoGrid = MovimientosGrid("Albarán", "strNumAlbaran", "numCdProvedor", "strNomProve", "numCoste")
         objDesignerGridBand.CrearColumnasBandedGridView(GridControl, BandedGridView1, "Articulos", mDiseñoGrid.sDatosGridView, "Articulos", "ConAlbProveedores")
