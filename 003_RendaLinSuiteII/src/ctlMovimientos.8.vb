@@ -237,8 +237,8 @@ Partial Class ctlMovimientos
     ''' </summary>
     Private Sub ControlBotones(n As Integer)
 
-        ' Buttons are reset to the idle colours only for the Calmness and Sharpness palettes.
-        ' Under any other palette, earlier colours are left as they are.
+        ' Buttons are reset to the idle colours of the Calmness and Sharpness palettes.
+        ' Under any other palette, they are reset to the skin's default colours.
         If DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
             nbPreV.Appearance.BackColor = Color.WhiteSmoke
             nbPreV.Appearance.ForeColor = Color.Black
@@ -256,9 +256,7 @@ Partial Class ctlMovimientos
             nbAlbC.Appearance.ForeColor = Color.Black
             nbFacC.Appearance.BackColor = Color.WhiteSmoke
             nbFacC.Appearance.ForeColor = Color.Black
-        End If
-
-        If DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveSvgPaletteName = "Sharpness" Then
+        ElseIf DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveSvgPaletteName = "Sharpness" Then
             nbPreV.Appearance.BackColor = Color.Transparent
             nbPreV.Appearance.ForeColor = Color.White
             nbPedV.Appearance.BackColor = Color.Transparent
@@ -275,6 +273,23 @@ Partial Class ctlMovimientos
             nbAlbC.Appearance.ForeColor = Color.White
             nbFacC.Appearance.BackColor = Color.Transparent
             nbFacC.Appearance.ForeColor = Color.White
+        Else
+            nbPreV.Appearance.BackColor = Color.Empty
+            nbPreV.Appearance.ForeColor = Color.Empty
+            nbPedV.Appearance.BackColor = Color.Empty
+            nbPedV.Appearance.ForeColor = Color.Empty
+            nbAlbV.Appearance.BackColor = Color.Empty
+            nbAlbV.Appearance.ForeColor = Color.Empty
+            nbFacV.Appearance.BackColor = Color.Empty
+            nbFacV.Appearance.ForeColor = Color.Empty
+            nbPreC.Appearance.BackColor = Color.Empty
+            nbPreC.Appearance.ForeColor = Color.Empty
+            nbPedC.Appearance.BackColor = Color.Empty
+            nbPedC.Appearance.ForeColor = Color.Empty
+            nbAlbC.Appearance.BackColor = Color.Empty
+            nbAlbC.Appearance.ForeColor = Color.Empty
+            nbFacC.Appearance.BackColor = Color.Empty
+            nbFacC.Appearance.ForeColor = Color.Empty
         End If
 
         ' LimeGreen is the selection marker that CargarMovimientos tests. Changing this colour
