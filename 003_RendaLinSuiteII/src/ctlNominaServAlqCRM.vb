@@ -32,7 +32,7 @@ Public Class ctlNominaServAlqCRM
                     grdNominaView.FocusedRowHandle = grdNominaView.LocateByValue("numCdOperario", CInt(drHojas1.Item("numCdOperario")))
                     sSQL = "SELECT * FROM  CRM_GastosEvento WHERE bolPagadoDietas=0 AND fDiaEvento = '" & drHojas1.Item("fDiaEvento") & "' AND CRM_GastosEvento.strNumHojaRuta<>''  AND numCdOperario=" & drHojas1.Item("numCdOperario")
                     Dim dtHojas2 As DataTable = objFunciones.LlenarDataTable(sSQL)
-                    If dtHojas2.Rows.Count = 1 Then
+                    If dtHojas2.Rows.Count > 0 Then
                         Dim drHojas2 As DataRow = dtHojas2.Rows(0)
                         grdNominaView.SetRowCellValue(grdNominaView.FocusedRowHandle, fieldNamePagado, "parcial")
                     Else
@@ -396,7 +396,7 @@ Public Class ctlNominaServAlqCRM
                     grdNominaView.FocusedRowHandle = grdNominaView.LocateByValue("numCdOperario", CInt(drHojas1.Item("numCdOperario")))
                     sSql = "SELECT * FROM  CRM_GastosEvento WHERE bolPagadoDietas=0 AND fDiaEvento = '" & drHojas1.Item("fDiaEvento") & "' AND CRM_GastosEvento.strNumHojaRuta<>''  AND numCdOperario=" & drHojas1.Item("numCdOperario")
                     Dim dtHojas2 As DataTable = objFunciones.LlenarDataTable(sSql)
-                    If dtHojas2.Rows.Count = 1 Then
+                    If dtHojas2.Rows.Count > 0 Then
                         Dim drHojas2 As DataRow = dtHojas2.Rows(0)
                         grdNominaView.SetRowCellValue(grdNominaView.FocusedRowHandle, fieldNamePagado, "parcial")
                     Else
@@ -482,14 +482,16 @@ Public Class ctlNominaServAlqCRM
                         Dim iMes As Integer = fechaReset.Day
                         Dim fieldNamePagado As String = "bolPagadoDietas" & iMes
                         grdNominaView.FocusedRowHandle = grdNominaView.LocateByValue("numCdOperario", CInt(drHojas.Item("numCdOperario")))
-                        sSQL = "SELECT * FROM  CRM_GastosEvento WHERE bolPagadoDietas=0 AND fDiaEvento = '" & drHojas.Item("fDiaEvento") & "' AND CRM_GastosEvento.strNumHojaRuta<>''  AND numCdOperario=" & drHojas.Item("numCdOperario")
+                        sSQL = "SELECT * FROM  CRM_GastosEvento WHERE bolPagadoDietas=1 AND fDiaEvento = '" & drHojas.Item("fDiaEvento") & "' AND CRM_GastosEvento.strNumHojaRuta<>''  AND numCdOperario=" & drHojas.Item("numCdOperario")
                         Dim dtHojas2 As DataTable = objFunciones.LlenarDataTable(sSQL)
                         If dtHojas2.Rows.Count > 0 Then
                             Dim drHojas2 As DataRow = dtHojas2.Rows(0)
+                            grdNominaView.SetRowCellValue(grdNominaView.FocusedRowHandle, fieldNamePagado, "parcial")
+                        Else
                             grdNominaView.SetRowCellValue(grdNominaView.FocusedRowHandle, fieldNamePagado, "sinpa")
-                            view.SetFocusedRowCellValue("bolPagadoDietas", False)
-                            view.SetFocusedRowCellValue("fecFechaPagoDietas", Nothing)
                         End If
+                        view.SetFocusedRowCellValue("bolPagadoDietas", False)
+                        view.SetFocusedRowCellValue("fecFechaPagoDietas", Nothing)
                     End If
                 Next
             End If
