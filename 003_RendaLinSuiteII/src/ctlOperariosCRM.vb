@@ -79,12 +79,16 @@ Public Class ctlOperariosCRM
                 Case Type.GetType("System.String"), Type.GetType("System.DateTime")
                     sUPDATE = "UPDATE CRM_GastosEvento SET " & e.Column.FieldName & "='" & objFunciones.CaracterNoValido(e.Value) & "' WHERE numID =" & CRMGridView.GetRowCellValue(e.RowHandle, "numID")
                 Case Type.GetType("System.Single"), Type.GetType("System.Decimal"), Type.GetType("System.Int32")
-                    sUPDATE = "UPDATE CRM_GastosEvento SET " & e.Column.FieldName & "=" & objFunciones.PuntosXComas(CSng(e.Value), False) & " WHERE numID =" & CRMGridView.GetRowCellValue(e.RowHandle, "numID")
+                    sUPDATE = "UPDATE CRM_GastosEvento SET " & e.Column.FieldName & "=" & CDec(e.Value).ToString(System.Globalization.CultureInfo.InvariantCulture) & " WHERE numID =" & CRMGridView.GetRowCellValue(e.RowHandle, "numID")
                 Case Type.GetType("System.Boolean")
                     Dim sPositivo As String = "0"
                     If e.Value = True Then sPositivo = "1"
-                    sUPDATE = "UPDATE CRM_GastosEvento SET " & e.Column.FieldName & "=" & sPositivo & ", fecFechaPago='" & Format(Now, "dd/MM/yyyy") & "' WHERE numID =" & CRMGridView.GetRowCellValue(e.RowHandle, "numID")
-                    objView.SetFocusedRowCellValue("fecFechaPago", Format(Now, "dd/MM/yyyy"))
+                    If e.Value = True Then
+                        sUPDATE = "UPDATE CRM_GastosEvento SET " & e.Column.FieldName & "=" & sPositivo & ", fecFechaPago='" & Format(Now, "dd/MM/yyyy") & "' WHERE numID =" & CRMGridView.GetRowCellValue(e.RowHandle, "numID")
+                        objView.SetFocusedRowCellValue("fecFechaPago", Format(Now, "dd/MM/yyyy"))
+                    Else
+                        sUPDATE = "UPDATE CRM_GastosEvento SET " & e.Column.FieldName & "=" & sPositivo & " WHERE numID =" & CRMGridView.GetRowCellValue(e.RowHandle, "numID")
+                    End If
             End Select
             objFunciones.ExecuteSql(sUPDATE)
         End If
