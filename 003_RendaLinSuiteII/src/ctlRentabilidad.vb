@@ -31,7 +31,7 @@ Public Class ctlRentabilidad
     ''' </summary>
     Public Sub VentasRef(ByVal sRef As String)
         Dim strSql As String
-        Dim nImpAño As Single
+        Dim nImpAño As Decimal
         Dim aMeses() As String
         Dim nAñoMin As Long, nAñoMax As Long
         Dim dt As DataTable
@@ -134,7 +134,7 @@ Public Class ctlRentabilidad
     Public Sub ComprasVentas(ByVal nCodigo As Long, ByVal sCliPro As String)
         Dim ventas As Series = New Series("Ventas", ViewType.Bar)
         Dim strSql As String
-        Dim nImpAño As Single
+        Dim nImpAño As Decimal
         Dim aMeses() As String
         Dim dt As DataTable
         Dim dr As DataRow
@@ -238,7 +238,7 @@ Public Class ctlRentabilidad
     Public Sub VentasRepresentante(ByVal nCodigo As Long, ByVal sNombre As String)
         Dim ventas As Series = New Series("Ventas", ViewType.Bar)
         Dim strSql As String
-        Dim nImpAño As Single
+        Dim nImpAño As Decimal
         Dim aMeses() As String
         Dim dt As DataTable
         Dim dr As DataRow
@@ -333,7 +333,7 @@ Public Class ctlRentabilidad
     Public Sub VentasTransportista(ByVal nCodigo As Long, ByVal sNombre As String)
         Dim ventas As Series = New Series("Portes", ViewType.Bar)
         Dim strSql As String
-        Dim nImpAño As Single
+        Dim nImpAño As Decimal
         Dim aMeses() As String
         Dim dt As DataTable
         Dim dr As DataRow
@@ -366,8 +366,8 @@ Public Class ctlRentabilidad
             ' Same year bounds and day-first date literals as the other monthly queries.
             strSql = "SELECT  YEAR(FacClientes.fecFecha) AS Año, DATEPART(mm, FacClientes.fecFecha) AS Mes, " _
                   & "SUM(FacClientes.numPortes) AS Suma " _
-                  & "FROM FacClientes INNER JOIN   ConFacClientes ON FacClientes.strNumFactura = ConFacClientes.strNumFactura " _
-                  & "WHERE FacClientes.fecFecha >='01/01/" & nAño & "' AND FacClientes.fecFecha <='31/12/" & nAño & "' AND (FacClientes.numCdTransportista = " & nCodigo & ") GROUP BY YEAR(FacClientes.fecFecha), DATEPART(mm, FacClientes.fecFecha) ORDER BY Año, Mes"
+                  & "FROM FacClientes WHERE EXISTS (SELECT * FROM ConFacClientes WHERE FacClientes.strNumFactura = ConFacClientes.strNumFactura) " _
+                  & "AND FacClientes.fecFecha >='01/01/" & nAño & "' AND FacClientes.fecFecha <='31/12/" & nAño & "' AND (FacClientes.numCdTransportista = " & nCodigo & ") GROUP BY YEAR(FacClientes.fecFecha), DATEPART(mm, FacClientes.fecFecha) ORDER BY Año, Mes"
             dt = objFunciones.LlenarDataTable(strSql)
             ' Reset for each year so empty months plot as their own value instead of last year's.
             ReDim aMeses(12)
