@@ -241,10 +241,10 @@ Public Class ctlResumenAñoNominaHR
         e.Graphics.FillRectangle(backBrush, r)
         ' Inset by 2 horizontally only, so the text does not touch the border.
         r.Inflate(-2, 0)
+        If e.Column.SummaryItem.SummaryValue = 0 Then e.Appearance.ForeColor = e.Appearance.BackColor
         e.Appearance.DrawString(e.Cache, e.Info.DisplayText, r)
         ' Stops the grid from drawing the default footer over this one.
         e.Handled = True
-        If e.Column.SummaryItem.SummaryValue = 0 Then e.Appearance.ForeColor = e.Appearance.BackColor
     End Sub
 
     Private Function GetData() As DataTable
