@@ -43,6 +43,12 @@ Partial Public Class ctlResumenIva
 
         rsResumenIva = objFunciones.LlenarDataTable(sSQL)
 
+        ' Sum of the bases of the groups shown, used to share an amount discount between them.
+        Dim nBaseDto As Double = 0
+        For nFila As Integer = 0 To Math.Min(rsResumenIva.Rows.Count, 4) - 1
+            nBaseDto = nBaseDto + CDbl(objFunciones.QuitarNuloN(rsResumenIva.Rows(nFila)("BI")))
+        Next
+
         For Each dr As DataRow In rsResumenIva.Rows
             nCont = nCont + 1
 
@@ -88,9 +94,9 @@ Partial Public Class ctlResumenIva
                         End If
                     Else
                         If mportePorDto <> 0 Then
-                            ' In amount mode the full mportePorDto is subtracted from every group
-                            ' present. txtPorDtoComer is only set in percentage mode.
-                            txtImporteDtoComer1.EditValue = mportePorDto
+                            ' In amount mode mportePorDto is shared between the groups in proportion
+                            ' to their base. txtPorDtoComer is only set in percentage mode.
+                            txtImporteDtoComer1.EditValue = If(nBaseDto <> 0, mportePorDto * CDbl(objFunciones.QuitarNuloN(dr("BI"))) / nBaseDto, 0)
                             txtBaseImponible1.EditValue = txtBaseImponible1.EditValue - txtImporteDtoComer1.EditValue
                             txtImporteIva1.EditValue = txtBaseImponible1.EditValue * txtPorIva1.EditValue / 100
                             txtImporteTotal1.EditValue = objFunciones.QuitarNuloN(txtBaseImponible1.EditValue) + objFunciones.QuitarNuloN(txtImporteIva1.EditValue) + objFunciones.QuitarNuloN(txtImporteRe1.EditValue)
@@ -116,7 +122,7 @@ Partial Public Class ctlResumenIva
                         End If
                     Else
                         If mportePorDto <> 0 Then
-                            txtImporteDtoComer2.EditValue = mportePorDto
+                            txtImporteDtoComer2.EditValue = If(nBaseDto <> 0, mportePorDto * CDbl(objFunciones.QuitarNuloN(dr("BI"))) / nBaseDto, 0)
                             txtBaseImponible2.EditValue = txtBaseImponible2.EditValue - txtImporteDtoComer2.EditValue
                             txtImporteIva2.EditValue = txtBaseImponible2.EditValue * txtPorIva2.EditValue / 100
                             txtImporteTotal2.EditValue = objFunciones.QuitarNuloN(txtBaseImponible2.EditValue) + objFunciones.QuitarNuloN(txtImporteIva2.EditValue) + objFunciones.QuitarNuloN(txtImporteRe2.EditValue)
@@ -142,7 +148,7 @@ Partial Public Class ctlResumenIva
                         End If
                     Else
                         If mportePorDto <> 0 Then
-                            txtImporteDtoComer3.EditValue = mportePorDto
+                            txtImporteDtoComer3.EditValue = If(nBaseDto <> 0, mportePorDto * CDbl(objFunciones.QuitarNuloN(dr("BI"))) / nBaseDto, 0)
                             txtBaseImponible3.EditValue = txtBaseImponible3.EditValue - txtImporteDtoComer3.EditValue
                             txtImporteIva3.EditValue = txtBaseImponible3.EditValue * txtPorIva3.EditValue / 100
                             txtImporteTotal3.EditValue = objFunciones.QuitarNuloN(txtBaseImponible3.EditValue) + objFunciones.QuitarNuloN(txtImporteIva3.EditValue) + objFunciones.QuitarNuloN(txtImporteRe3.EditValue)
@@ -168,7 +174,7 @@ Partial Public Class ctlResumenIva
                         End If
                     Else
                         If mportePorDto <> 0 Then
-                            txtImporteDtoComer4.EditValue = mportePorDto
+                            txtImporteDtoComer4.EditValue = If(nBaseDto <> 0, mportePorDto * CDbl(objFunciones.QuitarNuloN(dr("BI"))) / nBaseDto, 0)
                             txtBaseImponible4.EditValue = txtBaseImponible4.EditValue - txtImporteDtoComer4.EditValue
                             txtImporteIva4.EditValue = txtBaseImponible4.EditValue * txtPorIva4.EditValue / 100
                             txtImporteTotal4.EditValue = objFunciones.QuitarNuloN(txtBaseImponible4.EditValue) + objFunciones.QuitarNuloN(txtImporteIva4.EditValue) + objFunciones.QuitarNuloN(txtImporteRe4.EditValue)
