@@ -335,7 +335,7 @@ Partial Public Class ctlVencimientosII
 
                 'formas de pago
                 sConsSQL = "SELECT numCdFormaPago, strNombre FROM FormasPago"
-                objDesignerGridBand.LlenarSlueEnGrid(sConsSQL, Me.GridVtosViewT, "numCdFormaPago",
+                objDesignerGridBand.LlenarSlueEnGrid(sConsSQL, Me.GridRemesaViewT, "numCdFormaPago",
                                               "Forma de Pago", 80, "strNombre", "Nombre", 150, "numCdFormaPago", False, False, False, "", "", 0, False, Nothing)
 
                 GridRemesaViewT.OptionsView.ShowViewCaption = False
@@ -426,6 +426,8 @@ Partial Public Class ctlVencimientosII
             dTAgrupaciones = objDesignerGridBand.CrearColumnasGrid(Me.GridTesoreria, Me.GridAgrupacionesViewT, "Recibos Incluídos             Seleccione un Recibo y Pulse la Tecla SUPR para Excluirlo de la Agrupación",
                                                                DG.sDatosGridView, "Composición Agrupación", sTablaAgruVtos, sConsSQL, False, False, False, False, False, Nothing)
 
+            GridAgrupacionesViewT.Columns("numImporteVto").Summary.Clear()
+            GridAgrupacionesViewT.Columns("numPendienteVto").Summary.Clear()
             GridAgrupacionesViewT.Columns("numImporteVto").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() _
                             {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numImporteVto", "{0:c2}")})
             GridAgrupacionesViewT.Columns("numPendienteVto").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() _
@@ -528,6 +530,8 @@ Partial Public Class ctlVencimientosII
             dTAgrupaciones = objDesignerGridBand.CrearColumnasGrid(Me.GridTesoreria, Me.GridAgrupacionesViewT, "Recibos Incluídos             Seleccione un Recibo y Pulse la Tecla SUPR para Excluirlo de la Agrupación",
                                                                DG.sDatosGridView, "Composición Agrupación", sTablaAgruVtos, sConsSQL, False, False, False, False, False, Nothing)
 
+            GridAgrupacionesViewT.Columns("numImporteVto").Summary.Clear()
+            GridAgrupacionesViewT.Columns("numPendienteVto").Summary.Clear()
             GridAgrupacionesViewT.Columns("numImporteVto").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() _
                             {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numImporteVto", "{0:c2}")})
             GridAgrupacionesViewT.Columns("numPendienteVto").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() _
