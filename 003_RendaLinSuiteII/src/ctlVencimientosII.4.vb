@@ -81,6 +81,12 @@ Partial Public Class ctlVencimientosII
                 GridVtosViewT.SetFocusedRowCellValue(e.Column.FieldName, nValorOculto)
                 Exit Sub
             ElseIf GridVtosViewT.GetFocusedRowCellValue("numPendienteVto") < 0 And nValorOculto < 0 Then
+                If Strings.Left(GridVtosViewT.GetFocusedRowCellValue("strNumRecibo"), 2) = "AG" Then
+                    objMsgBoxVoz.Show("No se Puede Partir un Recibo Agrupado.", False, False, False, "", "")
+                    bCanceloCambio = True
+                    GridVtosViewT.SetFocusedRowCellValue(e.Column.FieldName, nValorOculto)
+                    Exit Sub
+                End If
             ElseIf GridVtosViewT.GetFocusedRowCellValue("numPendienteVto") >= nValorOculto Then
                 objMsgBoxVoz.Show("El Importe no puede ser mayor o igual al del recibo seleccionado.", False, False, False, "", "")
                 bCanceloCambio = True
@@ -98,7 +104,7 @@ Partial Public Class ctlVencimientosII
         If e.Column.FieldName = "numPendienteVto" Then
             nPosicionRow = GridVtosViewT.FocusedRowHandle + 1
             PartirVencimiento(GridVtosViewT.GetFocusedDisplayText(), sAntiguoValor, e, GridVtosViewT.GetFocusedRowCellValue("strNumRecibo"), GridVtosViewT.GetFocusedRowCellValue("strNumFactura"), GridVtosViewT.GetFocusedRowCellValue("fecFechaVto"),
-                             GridVtosViewT.GetFocusedRowCellValue(sNombreCdCliPro), GridVtosViewT.GetFocusedRowCellValue("numCdCtaBancaria"), GridVtosViewT.GetFocusedRowCellValue("strNombre"), GridVtosViewT.GetFocusedRowCellValue("fecFechaFactura"), GridVtosViewT.GetFocusedRowCellValue("numCdFormaPago"), objFunciones.QuitarNulo(GridVtosViewT.GetFocusedRowCellValue("strControl")))
+                             GridVtosViewT.GetFocusedRowCellValue(sNombreCdCliPro), objFunciones.QuitarNuloN(GridVtosViewT.GetFocusedRowCellValue("numCdCtaBancaria")), GridVtosViewT.GetFocusedRowCellValue("strNombre"), If(IsDBNull(GridVtosViewT.GetFocusedRowCellValue("fecFechaFactura")), Nothing, GridVtosViewT.GetFocusedRowCellValue("fecFechaFactura")), GridVtosViewT.GetFocusedRowCellValue("numCdFormaPago"), objFunciones.QuitarNulo(GridVtosViewT.GetFocusedRowCellValue("strControl")))
 
             Dim sMensaje As String = "Se Ha Generado un Recibo Nuevo del Vencimiento..... " & GridVtosViewT.GetFocusedRowCellValue("strNumRecibo") &
                                      "..... Dejando un Valor Pendiente de: " &
@@ -126,12 +132,14 @@ Partial Public Class ctlVencimientosII
         End If
         objFunciones.ExecuteSql(sInstruccion)
 
+        If e.Column.FieldName = "fecFechaVto" Then
         If sTablaVtos = "VtosProveedores" Then
             sInstruccion = "UPDATE CalendarioGeneral SET fFechaIni='" & Replace(e.Value & "", "'", "''") & "', fFechaFin='" & Replace(e.Value & "", "'", "''") & "'  WHERE nIdDocumento='" & sReciboSQL & "' AND sTipoCita='PAGO PENDIENTE'"
         Else
             sInstruccion = "UPDATE CalendarioGeneral SET fFechaIni='" & Replace(e.Value & "", "'", "''") & "', fFechaFin='" & Replace(e.Value & "", "'", "''") & "'  WHERE nIdDocumento='" & sReciboSQL & "' AND sTipoCita='COBRO PENDIENTE'"
         End If
         objFunciones.ExecuteSql(sInstruccion)
+        End If
 
     End Sub
 
@@ -198,7 +206,7 @@ Partial Public Class ctlVencimientosII
         sCampos = sCampos + ",strNumFactura"
         sValores = sValores + ",'" + sFacturaSQL + "'"
         sCampos = sCampos + ",fecFechaFactura"
-        sValores = sValores + ",'" + fFechaFactura + "'"
+        sValores = sValores + "," + If(fFechaFactura = Nothing, "NULL", "'" & fFechaFactura & "'")
         sCampos = sCampos + ",numCdFormaPago"
         sValores = sValores + ",'" & objFunciones.QuitarNuloN(numCdFormaPago) & "'"
         sCampos = sCampos + "," + sNombreCdCliPro
