@@ -25,7 +25,7 @@ Partial Public Class ctlVencimientosII
 
         Dim nNumSeleccion As Integer
         Dim bBolDistintoCliPro As Boolean
-        Dim nImporte As Single
+        Dim nImporte As Double
 
         For nFila As Integer = 0 To GridVtosViewT.RowCount
             If GridVtosViewT.GetRowCellValue(nFila, "bolSeleccionTMP") = True Then
@@ -42,9 +42,9 @@ Partial Public Class ctlVencimientosII
                         Exit Sub
                     End If
                 End If
-                ' Each ticked row overwrites the flag, so after the loop it reflects only the last
-                ' ticked row's invoice compared with the first.
-                If sPrimerNumFactura <> GridVtosViewT.GetRowCellValue(nFila, "strNumFactura") Then
+                ' Once any ticked row's invoice differs from the first, the flag stays set for the
+                ' rest of the loop.
+                If bBolDistintoCliPro OrElse sPrimerNumFactura <> GridVtosViewT.GetRowCellValue(nFila, "strNumFactura") Then
                     bBolDistintoCliPro = True
                 Else
                     bBolDistintoCliPro = False
@@ -83,7 +83,8 @@ Partial Public Class ctlVencimientosII
     ''' </summary>
     Private Sub AgruparVtosFactura()
         Dim sSQL, StrCampos, StrValores, sDocumento, strComando As String
-        Dim nImportes As Single
+        Dim nImportes As Double
+        Dim nPendientes As Double
         Dim nId As Long
         Dim nCdFormaPago, nCdBanco As Integer
         Dim fFechaFra As Date
@@ -101,6 +102,7 @@ Partial Public Class ctlVencimientosII
         For nFila As Integer = 0 To GridVtosViewT.RowCount
             If GridVtosViewT.GetRowCellValue(nFila, "bolSeleccionTMP") = True Then
                 nImportes += GridVtosViewT.GetRowCellValue(nFila, "numImporteVto")
+                nPendientes += GridVtosViewT.GetRowCellValue(nFila, "numPendienteVto")
                 ' Each ticked row overwrites these values, so the new instalment takes its invoice
                 ' date, payment method, bank and control from the last ticked row.
                 fFechaFra = GridVtosViewT.GetRowCellValue(nFila, "fecFechaFactura")
@@ -168,7 +170,7 @@ Partial Public Class ctlVencimientosII
         StrCampos += ",numImporteVto"
         StrValores += "," & objFunciones.PuntosXComas(nImportes, False)
         StrCampos += ",numPendienteVto"
-        StrValores += "," & objFunciones.PuntosXComas(nImportes, False)
+        StrValores += "," & objFunciones.PuntosXComas(nPendientes, False)
         StrCampos += ",strConcepto"
         StrValores += ",'Fra.Nº " & TextoSql(sNumFactura) & " de " & Format(Now, "dd/MM/yyyy") & "-" & TextoSql(sNombre) & "'"
         StrCampos += ",bolPendiente"
@@ -321,10 +323,9 @@ Partial Public Class ctlVencimientosII
     End Sub
     ''' <summary>
     ''' Inserts the grouped instalment dated today. Payment method and bank come from the party's
-    ''' own record in sTablaCliPro, not from the grouped instalments. The Double total arrives here
-    ''' as Single.
+    ''' own record in sTablaCliPro, not from the grouped instalments.
     ''' </summary>
-    Private Sub CrearVtoAgrupado(ByVal sNumAgrupa As String, ByVal nImpAgrupacion As Single, ByVal sConcepto As String, ByVal scontrol As String)
+    Private Sub CrearVtoAgrupado(ByVal sNumAgrupa As String, ByVal nImpAgrupacion As Double, ByVal sConcepto As String, ByVal scontrol As String)
         Dim Cabeceras, Valores As String
         Dim nCdFormaPago, nCdBanco As Integer
         Dim nId As Long
