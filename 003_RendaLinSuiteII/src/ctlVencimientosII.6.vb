@@ -131,6 +131,7 @@ Partial Public Class ctlVencimientosII
         If e.KeyCode = Keys.Delete Then
 
             Dim oView = TryCast(GridTesoreria.FocusedView, BandedGridView)
+            If oView.GetDataRow(oView.FocusedRowHandle) Is Nothing Then Exit Sub
 
             DesagruparVto(oView.GetDataRow(oView.FocusedRowHandle)("strNumRecibo").ToString, oView.GetDataRow(oView.FocusedRowHandle)("strNumAgrupacion").ToString, oView.GetDataRow(oView.FocusedRowHandle)("fecFechaVto"), oView.GetDataRow(oView.FocusedRowHandle)("numImporteVto"), oView.GetDataRow(oView.FocusedRowHandle)("strNombre"))
         End If
