@@ -22,6 +22,8 @@ Public Class frmAñadirPacks
 
     Private Sub cmdAdd_Click(sender As Object, e As EventArgs) Handles cmdAdd.Click
 
+        sLote = GridLotesView.GetFocusedRowCellValue("strReferencia")
+
         If sLote = "" Then
             objMsgBoxVoz.Show("Seleccione un Pack", False, False, False, "", "")
             Exit Sub
