@@ -250,6 +250,11 @@ Public Class frmAgendaDev
         ' Fills sNFactura, which the line insert and the invoice opening below both read. If the
         ' customer is not found, nothing is inserted and sNFactura stays empty.
         CrearCabeceraFactura()
+        If sNFactura = "" Then
+            CerrarFrmEspere()
+            objMsgBoxVoz.Show("No se ha Encontrado el Cliente", False, False, False, "", "")
+            Exit Sub
+        End If
 
         strSQL = "UPDATE AgendaPendienteDev SET bAnulado=1 WHERE Id=" & grdAgendaDevView.GetFocusedRowCellValue("Id")
         objFunciones.ExecuteSql(strSQL)
@@ -260,7 +265,7 @@ Public Class frmAgendaDev
 
         ' The EAN row is removed only when the article's bolConfirCantLaser is False. This delete
         ' matches on EAN alone, in any warehouse.
-        If grdAgendaDevView.GetFocusedRowCellValue("strEan") <> "" Then
+        If objFunciones.QuitarNulo(grdAgendaDevView.GetFocusedRowCellValue("strEan")) <> "" Then
             Dim bConfirLectur As Boolean = objFunciones.Vinculo("Articulos", "bolConfirCantLaser", "strReferencia", grdAgendaDevView.GetFocusedRowCellValue("strReferencia"), NumTipoDato.fgTexto, NumTipoDato.fgBooleano, "")
             If bConfirLectur = False Then
                 strSQL = "DELETE FROM Articulos_Ean WHERE strEan='" & TextoSql(objFunciones.QuitarNulo(grdAgendaDevView.GetFocusedRowCellValue("strEan"))) & "'"
