@@ -249,15 +249,20 @@ Partial Public Class frmAlbaranesClientes
                     Case "CAMBIO SERIE"
                         Dim sDocCambiado As String = txtNumeroDoc.Text
 
-                        ' Pending-return notices of the old number are deleted before the number
-                        ' changes, because they would no longer match any note.
-                        objFunciones.ExecuteSql("DELETE FROM AvisosAlquiler WHERE strNumDocumento='" & Replace(txtNumeroDoc.Text, "'", "''") & "' AND bDevolPend=1")
-
                         iPos = 0
                         txtNumero.EditValue = 0
                         ' A series change always takes a new number from the counter of the newly
                         ' selected series.
                         txtNumero.EditValue = objFunciones.Contador("ALBARANESVENTAS" & CStr(CInt(txtAño.EditValue)), CStr(slueSerie.EditValue))
+                        If CInt(txtNumero.EditValue) = 0 Then
+                            bNoCerrar = False
+                            Exit Sub
+                        End If
+
+                        ' Pending-return notices of the old number are deleted before the number
+                        ' changes, because they would no longer match any note.
+                        objFunciones.ExecuteSql("DELETE FROM AvisosAlquiler WHERE strNumDocumento='" & Replace(txtNumeroDoc.Text, "'", "''") & "' AND bDevolPend=1")
+
                         txtNumeroDoc.Text = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, CInt(txtAño.EditValue), CStr(txtNumero.EditValue))
                         CambiarSerie(sDocCambiado, txtNumeroDoc.Text, "AlbClientes", "ConAlbClientes", "strNumAlbaran", "Alb Ven")
                         sCambios = "CAMBIO SERIE" & Chr(13) & Chr(10) & "Albarán Venta Nº: " & sDocCambiado & " por: " & txtNumeroDoc.Text
