@@ -83,7 +83,7 @@ Partial Public Class frmAlbaranesClientes
                         txtInfoBanco.Text = ""
                     Else
 
-                        txtInfoBanco.Text = CType(dr2, DataRowView).Row.ItemArray(1)
+                        txtInfoBanco.Text = objFunciones.QuitarNulo(CType(dr2, DataRowView).Row.ItemArray(1))
 
                         txtInfoBanco.Text = txtInfoBanco.Text & "   " & CType(dr2, DataRowView).Row.ItemArray(2)
 
@@ -100,7 +100,7 @@ Partial Public Class frmAlbaranesClientes
                         ' unchanged even if the address record differs.
                         If txtInfoDomicilio.Text = "" Then
 
-                            txtInfoDomicilio.Text = CType(dr3, DataRowView).Row.ItemArray(1)
+                            txtInfoDomicilio.Text = objFunciones.QuitarNulo(CType(dr3, DataRowView).Row.ItemArray(1))
                             txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & CType(dr3, DataRowView).Row.ItemArray(3)
                             txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & CType(dr3, DataRowView).Row.ItemArray(4)
                             txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & CType(dr3, DataRowView).Row.ItemArray(5)
@@ -370,7 +370,7 @@ Partial Public Class frmAlbaranesClientes
                     CtlBarraMtoGestion1.aceMoverLineas.Visible = True
                 End If
 
-                If GridDetallesView.RowCount > 20 Then
+                If GridDetallesView.RowCount > 30 Then
                     CerrarFrmEspere()
                 End If
 
