@@ -47,7 +47,7 @@ Partial Public Class frmAlbaranesClientes
         ' With no rows the totals stay at 0, and the AlbClientes update below still writes those
         ' zeros.
         If oTablaAux.Rows.Count > 0 Then
-            vReg = oTablaAux.Rows(0)
+            For Each vReg In oTablaAux.Rows
             ' The group code is escaped because it also goes inside quoted SQL.
             sCdPartEstad = Replace(objFunciones.QuitarNulo(vReg.Item("strCdPartEstad")), "'", "''")
             'Vemos si existe la PE en la tabla del documento
@@ -94,12 +94,13 @@ Partial Public Class frmAlbaranesClientes
             End If
 
 
-            ' The accumulators start at 0 on each call, so these totals come from the row read
+            ' The accumulators start at 0 on each call, so these totals come from the rows read
             ' above.
             fVatios = fVatios + objFunciones.QuitarNuloN(vReg.Item("Vatios"))
             fPeso = fPeso + objFunciones.QuitarNuloN(vReg.Item("PESO"))
             fVolumen = fVolumen + objFunciones.QuitarNuloN(vReg.Item("Volumen"))
             fPallets = fPallets + objFunciones.QuitarNuloN(vReg.Item("Pallets"))
+            Next
 
 
             ' Only weight and watts are rounded here; volume and pallets are stored as they are.
@@ -107,11 +108,10 @@ Partial Public Class frmAlbaranesClientes
             fVatios = objFunciones.Redondear(fVatios, 2)
 
 
-            ' This branches on the first letter of the statement just run on PartEstad_Docu. "I"
-            ' means the group row was new, so the total row is inserted. "U" means it already
-            ' existed, so the total row is updated. No other statement may be assigned to sSlq
-            ' before this point.
-            Select Case Microsoft.VisualBasic.Left(sSlq, 1)
+            ' This branches on whether the note already has a row in PartEstad_Total. "I"
+            ' means there is none, so the total row is inserted. "U" means it already
+            ' exists, so the total row is updated.
+            Select Case If(TablaPar("SELECT * FROM PartEstad_Total WHERE strNumDocumento=@p0 AND sTipoDoc='Alb Ven'", Replace(sNumero, "''", "'")).Rows.Count > 0, "U", "I")
 
                 Case "I"
 
