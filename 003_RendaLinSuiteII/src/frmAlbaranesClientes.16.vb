@@ -40,7 +40,7 @@ Partial Public Class frmAlbaranesClientes
         sSQL = sSQL & ",numTarifa=" & objFunciones.QuitarNuloN(txtTarifa.EditValue)
         sSQL = sSQL & ",bolImpresa=" & CLng(chkImpreso.Checked)
         sSQL = sSQL & ",bolEnviado=" & CLng(chkEnviado.Checked)
-        If chkAlquiler.Checked Then sSQL = sSQL & ",bolAlquiler=" & CLng(chkAlquiler.Checked)
+        sSQL = sSQL & ",bolAlquiler=" & CLng(chkAlquiler.Checked)
         sSQL = sSQL & ",bolModificado=" & CLng(chkModificado.Checked)
         sSQL = sSQL & ",strNifCif='" & objFunciones.CaracterNoValido(txtCif.Text) & "'"
         sSQL = sSQL & ",strNomSolicita='" & objFunciones.CaracterNoValido(txtSolicitadoPor.Text) & "'"
@@ -113,7 +113,7 @@ Partial Public Class frmAlbaranesClientes
             If chkAlquiler.Checked Then
                 If IsDate(dtFechaDevol.EditValue) Then
                     If CtlBarraMtoGestion1.ModoBarra = "ALTAS" Then
-                        Dim FechaDevolucion As Date = dtFechaDevol.EditValue
+                        Dim FechaDevolucion As Date = If(IsDate(dtFechaInicio.EditValue), dtFechaInicio.EditValue, dtFechaDevol.EditValue)
                         FechaDevolucion = FechaDevolucion.AddDays(objConfiguracion.struConfiGeneral.DiasDuraEvento)
                         dtFechaDevol.EditValue = FechaDevolucion
                     End If
