@@ -54,7 +54,7 @@ Partial Public Class frmAlbaranesClientes
                 Return False
             Else
                 ' The parentheses keep a negative change as a single signed term.
-                strSql = "UPDATE ConPedClientes SET numServidas=" & "numServidas+(" & objFunciones.PuntosXComas(nCantiCerrada) & ")" & " WHERE strReferencia='" & Replace(Convert.ToString(GridDetallesView.GetRowCellValue(nRow, "strReferencia")), "'", "''") & "'" & " AND strNumPedido='" & Replace(objFunciones.QuitarNulo(GridDetallesView.GetRowCellValue(nRow, "sNumPedido")), "'", "''") & "'" & " AND " & "nIdConPedCliente" & "=" & objFunciones.QuitarNulo(GridDetallesView.GetRowCellValue(nRow, "nIdConPedCliente"))
+                strSql = "UPDATE ConPedClientes SET numServidas=" & "numServidas+(" & objFunciones.PuntosXComas(nCantiCerrada) & ")" & " WHERE strReferencia='" & Replace(Convert.ToString(GridDetallesView.GetRowCellValue(nRow, "strReferencia")), "'", "''") & "'" & " AND strNumPedido='" & Replace(objFunciones.QuitarNulo(GridDetallesView.GetRowCellValue(nRow, "sNumPedido")), "'", "''") & "'" & " AND " & "nIdConPedCliente" & "=" & objFunciones.QuitarNuloN(GridDetallesView.GetRowCellValue(nRow, "nIdConPedCliente"))
                 objFunciones.ExecuteSql(strSql)
                 Return True
             End If
@@ -98,7 +98,7 @@ Partial Public Class frmAlbaranesClientes
                     drConPedClientes = dtConAlbCliente.Rows(0)
                     objDisponibilidad.CrearDisponibilidad("Pedido", drConPedClientes("strNumPedido"), drConPedClientes("strReferencia"), drConPedClientes("nIdConPedCliente"), drConPedClientes("numCdAlmacen"), drConPedClientes("fecFechaInicio"), drConPedClientes("fecFechaFin"), drConPedClientes("numCantidad") - drConPedClientes("numServidas"), "CREAR", lstProcesos)
                 End If
-                objDisponibilidad.CrearDisponibilidad("Albarán", txtNumeroDoc.Text, drConAlbClientes("strReferencia"), drConAlbClientes("nIdConAlbCliente"), drConAlbClientes("numCdAlmacen"), drConAlbClientes("fecFechaInicio"), drConAlbClientes("fecFechaFin"), drConAlbClientes("numCantidad") - drConAlbClientes("numServidas"), "MODIFICAR", lstProcesos)
+                objDisponibilidad.CrearDisponibilidad("Albarán", txtNumeroDoc.Text, drConAlbClientes("strReferencia"), drConAlbClientes("nIdConAlbCliente"), drConAlbClientes("numCdAlmacen"), drConAlbClientes("fecFechaInicio"), drConAlbClientes("fecFechaFin"), nCantiNueva - drConAlbClientes("numServidas"), "MODIFICAR", lstProcesos)
                 strSql = "SELECT  strReferencia, numCantidad, numServidas, numCdAlmacen, fecFechaInicio, fecFechaFin, strNumPedido, nIdConPedCliente FROM ConPedClientes WHERE strNumPedido = '" & Replace(Convert.ToString(drConAlbClientes("sNumPedido")), "'", "''") & "' AND nIdConPedCliente=" & drConAlbClientes("nIdConPedCliente")
                 dtConAlbCliente = objFunciones.LlenarDataTable(strSql)
                 If dtConAlbCliente.Rows.Count = 1 Then
@@ -109,7 +109,7 @@ Partial Public Class frmAlbaranesClientes
         Next
     End Sub
 
-    Private Sub seTarifa_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles seTamaño.Click
+    Private Sub seTarifa_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles seTarifa.Click
         ' An empty result means the reference is not in Articulos.
         Dim strReferencia As String = objFunciones.Vinculo("Articulos", "strReferencia", "strReferencia", txtReferencia.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "")
         If strReferencia <> "" Then
