@@ -118,7 +118,7 @@ Partial Public Class frmAlbaranesClientes
         iCdDivisa = objFunciones.Vinculo("Articulos", "numCdDivisa", "strReferencia", txtReferencia.Text, NumTipoDato.StrSQL, NumTipoDato.lngNumerico, "")
         fValorDivisa = objFunciones.Vinculo("Divisas", "numValor", "numCdDivisa", iCdDivisa, NumTipoDato.lngNumerico, NumTipoDato.lngNumerico, "")
         sCampos &= ",numValorDivisa" : sValores &= "," & objFunciones.PuntosXComas(fValorDivisa, False)
-        sCuentaIva = objFunciones.Vinculo("TiposIva", "strCtaVentas", "numCodigo", sCuentaIva, NumTipoDato.lngNumerico, NumTipoDato.StrSQL, "")
+        sCuentaIva = objFunciones.Vinculo("TiposIva", "strCtaVentas", "numCodigo", iTipoIVA, NumTipoDato.lngNumerico, NumTipoDato.StrSQL, "")
         sCampos &= ",numTipoIVA" : sValores &= "," & objFunciones.PuntosXComas(fTipoIva, False)
         sCampos &= ",numTipoRE" : sValores &= "," & objFunciones.PuntosXComas(fTipoRecargo, False)
         If chkAlquiler.Checked Then
@@ -148,10 +148,10 @@ Partial Public Class frmAlbaranesClientes
                                           False, False, False, "", "")
                         slueCoeficientes.Text = 1 : slueCoeficientes.EditValue = 1
                     End If
-                    sValores &= "," & objFunciones.PuntosXComas(CSng(slueCoeficientes.Text), False)
+                    If slueCoeficientes.EditValue <> 0 Then sValores &= "," & objFunciones.PuntosXComas(CSng(slueCoeficientes.Text), False)
                 End If
                 'Coeficiente
-                If slueCoeficientes.EditValue = 0 Then
+                If Not struControlArticulo.bCoeficientePorUno And Not struControlArticulo.bNoAplicarCoef And slueCoeficientes.EditValue = 0 Then
                     sConsulta = "SELECT MAX(numCoef) AS Coef FROM Coeficientes"
                     dttfRec = objFunciones.LlenarDataTable(sConsulta)
                     If dttfRec.Rows.Count > 0 Then
