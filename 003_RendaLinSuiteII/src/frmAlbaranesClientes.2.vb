@@ -229,8 +229,9 @@ Partial Public Class frmAlbaranesClientes
             p2 = New Point(ri.Bounds.Right, ri.Bounds.Top - 1)
         End If
 
-        Dim pen As New Pen(Color.Red, 2)
-        e.Graphics.DrawLine(pen, p1, p2)
+        Using pen As New Pen(Color.Red, 2)
+            e.Graphics.DrawLine(pen, p1, p2)
+        End Using
     End Sub
     Private Sub GridDetallesView_Click(sender As Object, e As EventArgs) Handles GridDetallesView.Click
         If CtlBarraMtoGestion1.ModoBarra = "CONSULTAS" Then Exit Sub
@@ -256,6 +257,7 @@ Partial Public Class frmAlbaranesClientes
                 frmDevol.nCodigo = txtCodigo.EditValue
                 frmDevol.bAlquiler = chkAlquiler.Checked
                 frmDevol.ShowDialog()
+                frmDevol.Dispose()
                 ' The grid is reloaded after the returns dialog closes, so changes made in it show
                 ' up.
                 MostrarDetalles()
@@ -272,6 +274,7 @@ Partial Public Class frmAlbaranesClientes
                 frmGruposRefDocu.frmQueLLama = Me
                 frmGruposRefDocu.CargaGrupos()
                 frmGruposRefDocu.ShowDialog()
+                frmGruposRefDocu.Dispose()
 
             Case "imgNoDisponibles"
                 ' Availability is checked only on rental notes, and never for lines whose
