@@ -89,6 +89,7 @@ Partial Public Class frmAlbaranesClientes
             struControlArticulo.nStock = objFunciones.QuitarNuloN(Dr1("numStock"))
             lblStock.Text = "STOCK: " & struControlArticulo.nStock
         Else
+            struControlArticulo.nStock = 0
             lblStock.Text = "STOCK: 0"
         End If
     End Sub
@@ -250,7 +251,11 @@ Partial Public Class frmAlbaranesClientes
                     If objConfiguracion.struConfiGeneral.BloquearAlbDispo Then
                         objMsgBoxVoz.Show("No se Puede Añadir al Albarán esta Referencia", False, False, False, "Consulte la Disponibilidad del Material para las Fechas Solicitadas", "")
 
-                        btnOK.Visible = False
+                        NavigationFrameDetalle.SelectedPageIndex = 0
+                        btnOK.Enabled = True
+                        btnOK.Visible = True
+                        txtReferencia.Focus()
+                        Exit Sub
                     End If
                 End If
             End If
@@ -297,6 +302,7 @@ Partial Public Class frmAlbaranesClientes
 
             txtPorDto.EditValue = FrmFDto.txtDtoReal.EditValue
             sFormulaDto = FrmFDto.txtFormula.Text
+            FrmFDto.Dispose()
         End If
     End Sub
 
