@@ -311,7 +311,7 @@ Partial Public Class frmAlbaranesClientes
         If chkAlquiler.Checked = True Then
             If objConfiguracion.struConfiGeneral.PermitirFacSinDevol = False Then
                 If objConfiguracion.struConfiGeneral.UtilEan = False Then
-                    For R As Integer = 0 To GridDetallesView.RowCount
+                    For R As Integer = 0 To GridDetallesView.RowCount - 1
                         If GridDetallesView.GetRowCellValue(R, "numDevAlq") <> GridDetallesView.GetRowCellValue(R, "numCantidad") Then
                             objMsgBoxVoz.Show("No se puede Crear la Factura hasta que no se realice la Devolución del Material Alquilado.", False, False, False, "", "")
                             Exit Sub
@@ -344,6 +344,7 @@ Partial Public Class frmAlbaranesClientes
         strNumDocNew = CrearDocumento("Albaran Venta", txtNumeroDoc.Text, Nothing, "", False, False)
 
         If strNumDocNew = "" Then
+            CerrarFrmEspere()
             Exit Sub
         Else
             Funciones.clsFunciones.sItemBuscarKeyDown = strNumDocNew
@@ -499,9 +500,12 @@ Partial Public Class frmAlbaranesClientes
                 frmOrdenCar.CargarControlOrden(dtNumPedido.Item("sNumPedido"), False)
                 frmOrdenCar.ShowDialog()
             Else
-                objMsgBoxVoz.Show("Este Albarán No tiene ninguna Orden de Carga Asociada", False, False, False, "", "")
+                objMsgBoxVoz.Show("Este Albarán tiene varias Órdenes de Carga Asociadas", False, False, False, "", "")
                 Exit Sub
             End If
+        Else
+            objMsgBoxVoz.Show("Este Albarán No tiene ninguna Orden de Carga Asociada", False, False, False, "", "")
+            Exit Sub
         End If
 
     End Sub
