@@ -126,7 +126,7 @@ Partial Public Class frmAlbaranesClientes
         ' analysis.
         dtDispo.Clear()
 
-        If IsDate(sFechaInicio) = False Or IsDate(sFechaFin) = False Then
+        If IsDate(sFechaInicio) = False Or IsDate(sFechaFin) = False Or sFechaInicio = Date.MinValue Or sFechaFin = Date.MinValue Then
             grdDisponibilidad.Visible = False
             Return False
         End If
@@ -222,8 +222,6 @@ Partial Public Class frmAlbaranesClientes
 
                 If nDisponibles < 0 Then
                     bNoDispo = True
-                Else
-                    bNoDispo = False
                 End If
             End If
 
@@ -413,6 +411,7 @@ Partial Public Class frmAlbaranesClientes
                     If CDbl(objFunciones.QuitarNulo(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("nDispo")))) < 0 Then
                         Dim imgNoDispo As Image = My.Resources.NoDisponibles
                         e.Value = ByteImageConverter.ToByteArray(imgNoDispo, ImageFormat.Gif)
+                        imgNoDispo.Dispose()
                     End If
 
                     If CDbl(objFunciones.QuitarNulo(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("nDispo")))) >= 0 Then
@@ -440,6 +439,7 @@ Partial Public Class frmAlbaranesClientes
                 Dim frmDisponibilidad As New frmDisponibilidadMultiAlmacen
                 frmDisponibilidad.AnalizarDisponibilidadReferencia(txtReferencia.Text, dtInicio.EditValue, dtFin.EditValue, txtCantidad.EditValue)
                 frmDisponibilidad.ShowDialog()
+                frmDisponibilidad.Dispose()
         End Select
     End Sub
 
@@ -485,6 +485,7 @@ Partial Public Class frmAlbaranesClientes
         End If
 
         frmImportar.ShowDialog()
+        frmImportar.Dispose()
 
         ' Runs after the import dialog closes, so prices are recalculated over the imported lines
         ' together with the existing ones.
