@@ -35,7 +35,7 @@ Partial Public Class frmAlbaranesClientes
                     Dim NumCantidad As Single = CSng(modInicio.objFunciones.QuitarNuloN(GridDetallesView.GetRowCellValue(i, "numCantidad")))
                     Dim numServida As Single = CSng(modInicio.objFunciones.QuitarNuloN(GridDetallesView.GetRowCellValue(i, "numServidas")))
                     Dim sNumPedido As String = modInicio.objFunciones.QuitarNulo(GridDetallesView.GetRowCellValue(i, "sNumPedido")) 'del pedido
-                    Dim lIdConPedCliente As Long = modInicio.objFunciones.QuitarNulo(GridDetallesView.GetRowCellValue(i, "nIdConPedCliente")) 'del pedido
+                    Dim lIdConPedCliente As Long = CLng(modInicio.objFunciones.QuitarNuloN(GridDetallesView.GetRowCellValue(i, "nIdConPedCliente"))) 'del pedido
                     '************************************************************************************
                     If modInicio.objConfiguracion.struConfiGeneral.ControlDisponibilidad = True And sReferencia <> "." And chkAlquiler.Checked = True Then
                         If modInicio.objConfiguracion.struConfiGeneral.UtilEan = False Then
@@ -254,6 +254,7 @@ Partial Public Class frmAlbaranesClientes
         modInicio.objFunciones.ExecuteSql("UPDATE ConAlbClientes SET strFormulaDto='" & Replace(pDto.txtFormula.Text, "'", "''") & "' WHERE nIdConAlbCliente=" & nIdLinea)
         GridDetallesView.SetRowCellValue(GridDetallesView.FocusedRowHandle, "numDto", pDto.txtDtoReal.EditValue)
         GridDetallesView.SetRowCellValue(GridDetallesView.FocusedRowHandle, "strFormulaDto", pDto.txtFormula.Text)
+        pDto.Dispose()
         GridDetallesView.FocusedRowHandle = lFicha
     End Sub
 
