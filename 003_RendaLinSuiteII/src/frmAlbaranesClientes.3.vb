@@ -39,7 +39,7 @@ Partial Public Class frmAlbaranesClientes
             If feFuenteLinea.Text = "" Then
                 feFuenteLinea.Text = "Segoe UI"
             End If
-            seTamaño.EditValue = View.GetRowCellValue(e.RowHandle, "numFuenteSize")
+            seTamaño.EditValue = objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numFuenteSize"))
             If CInt(seTamaño.EditValue) = 0 Then
                 seTamaño.EditValue = 8
             End If
@@ -215,13 +215,13 @@ Partial Public Class frmAlbaranesClientes
                 e.Appearance.Font = New Font(CStr(View.GetRowCellValue(e.RowHandle, "strFuenteDescri")), CInt(View.GetRowCellValue(e.RowHandle, "numFuenteSize")))
             End If
 
-            If CInt(View.GetRowCellValue(e.RowHandle, "numColorFuente")) <> 0 Then
+            If CInt(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numColorFuente"))) <> 0 Then
                 Dim nColorFuente As Long = CLng(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numColorFuente")))
                 If nColorFuente <> -16777220 Then
                     e.Appearance.ForeColor = System.Drawing.Color.FromArgb(CInt(nColorFuente))
                 End If
             End If
-            If CInt(View.GetRowCellValue(e.RowHandle, "numColorFondo")) <> 0 Then
+            If CInt(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numColorFondo"))) <> 0 Then
                 Dim nColorFondo As Integer = CInt(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numColorFondo")))
                 e.Appearance.BackColor = System.Drawing.Color.FromArgb(nColorFondo)
                 ' BackColor2 is set too, so a gradient fill still shows one solid colour.
