@@ -82,7 +82,7 @@ Partial Public Class frmAlbaranesClientes
     ''' changed in ALTAS or edit mode.
     ''' </summary>
     Private Sub btnDomicilios_Click(sender As Object, e As EventArgs) Handles btnDomicilios.Click
-        If CInt(txtCodigo.EditValue) = 0 Then Exit Sub
+        If Val(If(txtCodigo.EditValue, "").ToString()) = 0 Then Exit Sub
         If CtlBarraMtoGestion1.ModoBarra = "CONSULTAS" Then
             objMsgBoxVoz.Show("Para Crear un Domicilio Nuevo debe estar en MODO ALTAS ó EDICIÓN")
         Else
@@ -111,7 +111,7 @@ Partial Public Class frmAlbaranesClientes
             Else
                 ' The summary is built from columns 1, 3, 4, 5 and 6 of the lookup row by
                 ' position. A different column order in the lookup source changes what is shown.
-                txtInfoDomicilio.Text = CType(Row, DataRowView).Row.ItemArray(1)
+                txtInfoDomicilio.Text = objFunciones.QuitarNulo(CType(Row, DataRowView).Row.ItemArray(1))
                 txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & CType(Row, DataRowView).Row.ItemArray(3)
                 txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & CType(Row, DataRowView).Row.ItemArray(4)
                 txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & CType(Row, DataRowView).Row.ItemArray(5)
@@ -147,7 +147,7 @@ Partial Public Class frmAlbaranesClientes
                 txtInfoBanco.Text = ""
             Else
                 ' Columns 1 and 2 are read by position, as in the address summary.
-                txtInfoBanco.Text = CType(Row, DataRowView).Row.ItemArray(1)
+                txtInfoBanco.Text = objFunciones.QuitarNulo(CType(Row, DataRowView).Row.ItemArray(1))
                 txtInfoBanco.Text = txtInfoBanco.Text & "   " & CType(Row, DataRowView).Row.ItemArray(2)
             End If
 
@@ -485,7 +485,7 @@ Partial Public Class frmAlbaranesClientes
         If CtlBarraMtoGestion1.ModoBarra <> "CONSULTAS" Then
             CalcularIva()
         Else
-            txtImpDtoComercial.EditValue = objFunciones.Vinculo("PreClientes", "numDescuentoPP", "strNumPresupuesto", txtNumeroDoc.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "")
+            txtImpDtoComercial.EditValue = objFunciones.Vinculo("AlbClientes", "numDescuentoPP", "strNumAlbaran", txtNumeroDoc.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "")
         End If
     End Sub
 
