@@ -30,7 +30,7 @@ Partial Public Class frmAlbaranesClientes
     ''' series is chosen.
     ''' </summary>
     Private Sub txtAño_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtAño.TextChanged
-        If objFunciones.QuitarNulo(slueSerie.EditValue) <> "" Then lblUltimoNum.Caption = "Ultimo Número: " & CStr(objFunciones.Vinculo("Contadores", slueSerie.EditValue, "NomTabla", "ALBARANESVENTAS" & CInt(txtAño.EditValue), NumTipoDato.toCadena, NumTipoDato.toCombo, ""))
+        If objFunciones.QuitarNulo(slueSerie.EditValue) <> "" AndAlso IsNumeric(txtAño.EditValue) Then lblUltimoNum.Caption = "Ultimo Número: " & CStr(objFunciones.Vinculo("Contadores", slueSerie.EditValue, "NomTabla", "ALBARANESVENTAS" & CInt(txtAño.EditValue), NumTipoDato.toCadena, NumTipoDato.toCombo, ""))
     End Sub
 
     ''' <summary>
@@ -238,7 +238,7 @@ Partial Public Class frmAlbaranesClientes
     ''' </summary>
     Private Sub CtlBarraMtoGestion1_ClickDocDeDoc() Handles CtlBarraMtoGestion1.ClickDocDeDoc
         If objConfiguracion.struConfiUsuarios.ClienteAsignado <> 0 Then Exit Sub
-        Dim f As New frmCrearDocDeDocNew()
+        Using f As New frmCrearDocDeDocNew()
         ' When creating, the typed number is rejected if a delivery note with that number already
         ' exists. Otherwise the new lines would be added to that existing note.
         If CtlBarraMtoGestion1.ModoBarra = "ALTAS" Then
@@ -333,6 +333,7 @@ Partial Public Class frmAlbaranesClientes
                 MostrarTotales()
             End If
         End If
+        End Using
     End Sub
 
     Private Sub CtlBarraMtoGestion1_ClickCancelar() Handles CtlBarraMtoGestion1.ClickCancelar
