@@ -223,7 +223,7 @@ Partial Public Class frmAlbaranesClientes
                 If struControlArticulo.bCoeficientePorUno = True Then
                     StrDatos = StrDatos & ",1"
                 Else
-                    txtDiasAlq.EditValue = DateDiff(DateInterval.Day, CDate(dtFechaInicio.EditValue), CDate(dtFechaDevol.EditValue)) + 1
+                    If IsDate(dtFechaInicio.EditValue) = True And IsDate(dtFechaDevol.EditValue) = True Then txtDiasAlq.EditValue = DateDiff(DateInterval.Day, CDate(dtFechaInicio.EditValue), CDate(dtFechaDevol.EditValue)) + 1
                     Dim numValCoef As Single
                     numValCoef = objFunciones.Vinculo("Coeficientes", "numCoef", "numDia", txtDiasAlq.EditValue, NumTipoDato.CampoNumerico, NumTipoDato.CampoNumerico, "")
                     StrDatos = StrDatos & "," & objFunciones.PuntosXComas(numValCoef, False)
@@ -300,6 +300,10 @@ Partial Public Class frmAlbaranesClientes
         End If
 
         ' The check uses the selected line's own start and end dates.
+        If IsDate(GridDetallesView.GetRowCellValue(GridDetallesView.FocusedRowHandle, "fecFechaInicio")) = False Or IsDate(GridDetallesView.GetRowCellValue(GridDetallesView.FocusedRowHandle, "fecFechaFin")) = False Then
+            objMsgBoxVoz.Show("La Línea no tiene Fechas para Consultar la Disponibilidad", False, False, False, "", "")
+            Exit Sub
+        End If
         frmDisponibilidadMultiAlmacen.AnalizarDisponibilidadReferencia(GridDetallesView.GetRowCellValue(GridDetallesView.FocusedRowHandle, "strReferencia"), GridDetallesView.GetRowCellValue(GridDetallesView.FocusedRowHandle, "fecFechaInicio"), GridDetallesView.GetRowCellValue(GridDetallesView.FocusedRowHandle, "fecFechaFin"), 0)
 
         frmDisponibilidadMultiAlmacen.ShowDialog()
