@@ -29,7 +29,7 @@ Partial Public Class frmAlbaranesClientes
         ' The wait form is closed before ShowDialog, because ShowDialog blocks until the dialog is
         ' closed.
         CerrarFrmEspere()
-        objDocumentosVinculados.ShowDialog()
+        objDocumentosVinculados.ShowDialog() : objDocumentosVinculados.Dispose()
     End Sub
     Private Sub CtlBarraMtoGestion1_ClickVencimientos() Handles CtlBarraMtoGestion1.ClickVencimientos
         ' Users who may not see prices cannot open due payments.
@@ -59,7 +59,7 @@ Partial Public Class frmAlbaranesClientes
                 InsertarLineaControlAlquiler(txtNumeroDoc.Text, "Albarán Venta", objFunciones.Usuario, "EDITAR")
             End If
         End If
-        NotificacionesBarra()
+        NotificacionesBarra() : lfrmSeguimiento.Dispose()
     End Sub
     Private Sub CtlBarraMtoGestion1_ClickAdjuntos() Handles CtlBarraMtoGestion1.ClickAdjuntos
         ' A note with no number has nothing to attach files to.
