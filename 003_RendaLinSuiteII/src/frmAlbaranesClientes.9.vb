@@ -118,14 +118,14 @@ Partial Public Class frmAlbaranesClientes
                 ' provisional lines still exist, before they are deleted below.
                 AlmacenYDocsVinculados()
 
-                If bAlmacenNegOScero Then
-                    For i As Integer = 0 To GridDetallesView.RowCount - 1
-                        bAlmacenNegOScero = objFunciones.Vinculo("Articulos", "bolCompraVenta", "strReferencia", GridDetallesView.GetRowCellValue(i, "strReferencia"), 1, 3)
+                For i As Integer = 0 To GridDetallesView.RowCount - 1
+                    bAlmacenNegOScero = objFunciones.Vinculo("Articulos", "bolCompraVenta", "strReferencia", GridDetallesView.GetRowCellValue(i, "strReferencia"), 1, 3)
+                    If bAlmacenNegOScero Then
                         objFunciones.MoverAlmacenCompraVenta("ENTRADA", objFunciones.QuitarNulo(GridDetallesView.GetRowCellValue(i, "strReferencia")),
                                                              objFunciones.QuitarNuloN(GridDetallesView.GetRowCellValue(i, "numCdAlmacen")),
                                                            objFunciones.QuitarNuloN(GridDetallesView.GetRowCellValue(i, "numCantidad")), 0)
-                    Next
-                End If
+                    End If
+                Next
                 If objConfiguracion.struConfiGeneral.ControlDisponibilidad And chkAlquiler.Checked Then objDisponibilidad.EliminarDisponibilidad("Albarán", txtNumeroDoc.Text)
                 ' During ALTAS the lines are stored under the user's number as a provisional
                 ' document number, so that is the key deleted here.
