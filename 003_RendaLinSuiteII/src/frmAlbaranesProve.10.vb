@@ -225,6 +225,11 @@ Partial Public Class frmAlbaranesProve
                 iPos = 0
                 txtNumero.EditValue = 0
                 txtNumero.EditValue = objFunciones.Contador("ALBARANESCOMPRAS" & CInt(txtAño.EditValue), slueSerie.EditValue)
+                If CInt(txtNumero.EditValue) = 0 Then
+                    If chkAlquiler.Checked Then objAvisosAlquiler.DevolPendientesProve(strNumNew)
+                    bNoCerrar = False
+                    Exit Sub
+                End If
                 txtNumeroDoc.Text = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, txtAño.EditValue, txtNumero.EditValue)
 
                 CambiarSerie(strNumNew, txtNumeroDoc.Text, "AlbProveedores", "ConAlbProveedores", "strNumAlbaran", "Alb Com")
