@@ -183,8 +183,8 @@ Partial Public Class frmAlbaranesProve
                     "GROUP BY Articulos.strCdPartEstad,PartEstad.strDescripcion"
         dtPartidas = objFunciones.LlenarDataTable(strSQL)
         If dtPartidas.Rows.Count > 0 Then
-            ' Only the first category row returned is written and totalled.
-            drPartidas = dtPartidas.Rows(0)
+            ' Every category row returned is written and totalled.
+            For Each drPartidas In dtPartidas.Rows
             strSQL = "SELECT * FROM PartEstad_Docu WHERE strNumDocumento='" & Replace(sNumero, "'", "''") & "' AND sTipoDoc='Alb Com' AND strCdPartEstad='" & Replace(drPartidas.Item("strCdPartEstad").ToString(), "'", "''") & "'"
             dtPartDocu = objFunciones.LlenarDataTable(strSQL)
 
@@ -221,17 +221,17 @@ Partial Public Class frmAlbaranesProve
                 objFunciones.ExecuteSql(strSQL)
             End If
 
-            ' The totals start at zero, so after these additions they equal that one row's values.
+            ' The totals start at zero and add up the values of every category row.
             nVatios += objFunciones.QuitarNuloN(drPartidas.Item("Vatios"))
             nPeso += objFunciones.QuitarNuloN(drPartidas.Item("PESO"))
             nVolumen += objFunciones.QuitarNuloN(drPartidas.Item("Volumen"))
             nPallets += objFunciones.QuitarNuloN(drPartidas.Item("Pallets"))
+            Next
             nPeso = objFunciones.Redondear(nPeso, 2)
             nVatios = objFunciones.Redondear(nVatios, 2)
 
-            ' strSQL still holds the INSERT or UPDATE just run on PartEstad_Docu, so its first
-            ' letter decides whether PartEstad_Total gets a new row or an update.
-            Select Case Strings.Left(strSQL, 1)
+            ' If the note already has a row in PartEstad_Total it gets an update; otherwise a new row.
+            Select Case If(TablaPar("SELECT * FROM PartEstad_Total WHERE strNumDocumento=@p0 AND sTipoDoc='Alb Com'", sNumero).Rows.Count > 0, "U", "I")
                 Case "I"
                     sCampos = "strNumDocumento"
                     sVal = "'" & Replace(sNumero, "'", "''") & "'"
