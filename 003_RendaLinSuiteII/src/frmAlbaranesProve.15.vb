@@ -124,13 +124,14 @@ Partial Public Class frmAlbaranesProve
             HistoricoAlmacen(slueAlmacen.EditValue, txtReferencia.Text)
             ' The stored thumbnail wins, and the file path is only a fallback when no thumbnail
             ' comes back.
+            If picImage.Image IsNot Nothing Then picImage.Image.Dispose()
             picImage.Image = (objFunciones.Vinculo("ArticulosImagen", "imgFotoMini", "strReferencia", txtReferencia.Text, 1, 4, ""))
             If picImage.Image Is Nothing Then
                 'Cargamos la Primera Imagen en el Control de Imagen
                 If objFunciones.QuitarNulo(Registro.Item("strRutaImagen")) <> "" Then
                     Dim FileExist As Boolean = System.IO.File.Exists(Registro("strRutaImagen"))
                     If FileExist Then
-                        picImage.Image = System.Drawing.Image.FromFile(objFunciones.QuitarNulo(Registro.Item("strRutaImagen")))
+                        picImage.Image = System.Drawing.Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(objFunciones.QuitarNulo(Registro.Item("strRutaImagen")))))
                         picImage.Visible = True
                         Dim sReferImag As String = objFunciones.Vinculo("ArticulosImagen", "strReferencia", "strReferencia", txtReferencia.Text, 1, 1, "")
                         ' With no ArticulosImagen row yet, one is created, the path is cleared and
