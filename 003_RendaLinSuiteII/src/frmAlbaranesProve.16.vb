@@ -195,7 +195,7 @@ Partial Public Class frmAlbaranesProve
                     End If
                     strCodigo = strCodigo & "," & objFunciones.PuntosXComas(slueCoeficientes.Text)
                 End If
-                If slueCoeficientes.EditValue = 0 Then
+                If slueCoeficientes.EditValue = 0 And struControlArticulo.bCoeficientePorUno = False And struControlArticulo.bNoAplicarCoef = False Then
                     SqlV = "SELECT MAX(numCoef) AS Coef FROM Coeficientes"
                     RsTemp = objFunciones.LlenarDataTable(SqlV)
                     If RsTemp.Rows.Count > 0 Then
