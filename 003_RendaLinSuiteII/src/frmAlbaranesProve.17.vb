@@ -166,11 +166,11 @@ Partial Public Class frmAlbaranesProve
     ''' add.
     ''' </summary>
     Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
+        btnOK.Enabled = False
         NavigationFrameDetalle.SelectedPageIndex = 6
         lstProcesos.Items.Clear()
         Application.DoEvents()
         GridHisto.Visible = False
-        btnOK.Enabled = False
 
         ' The availability check runs only for rental lines, when the setting is on and the
         ' reference is not ".".
@@ -220,6 +220,7 @@ Partial Public Class frmAlbaranesProve
             frm.ShowDialog()
             txtPorDto.EditValue = frm.txtDtoReal.EditValue
             sFormulaDto = frm.txtFormula.Text
+            frm.Dispose()
         End If
     End Sub
 
@@ -369,7 +370,7 @@ Partial Public Class frmAlbaranesProve
             'CASO PARA CONSULTAR SI HAY REFERENCIA POR REFERENCIA PROVEEDOR
             sStrSQL = "SELECT * FROM Busquedas WHERE sTabla='Articulos' AND sCampo='strRefProve'"
             dtRes = objFunciones.LlenarDataTable(sStrSQL)
-            If dtRes.Rows.Count > 0 Then
+            If dtRes.Rows.Count > 0 AndAlso dtRes.Rows(0)("bActivo") = True Then
                 drRes = dtRes.Rows(0)
                 ' Without "contains", the value must match the configured field exactly, and the
                 ' model is tried next if it doesn't.
