@@ -74,7 +74,7 @@ Partial Public Class frmAlbaranesProve
             ' For a rented delivery note, the rental control entry is marked ELIMINAR and pending
             ' supplier returns are processed before the invoice is created.
             If Me.chkAlquiler.EditValue = True Then
-                InsertarLineaControlAlquiler(strNumFactura, "Albarán Compra", objFunciones.Usuario, "ELIMINAR")
+                InsertarLineaControlAlquiler(Me.txtNumeroDoc.Text, "Albarán Compra", objFunciones.Usuario, "ELIMINAR")
 
                 objAvisosAlquiler.DevolPendientesProve(Me.txtNumeroDoc.Text, True)
             End If
@@ -93,6 +93,7 @@ Partial Public Class frmAlbaranesProve
             ' An empty number means no invoice was created, so no comments are copied and no
             ' invoice is opened.
             If strNumFactura = "" Then
+                CerrarFrmEspere()
                 Exit Sub
             End If
 
