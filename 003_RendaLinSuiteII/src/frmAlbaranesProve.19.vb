@@ -99,9 +99,9 @@ Partial Public Class frmAlbaranesProve
             Else
                 If objConfiguracion.struConfiGeneral.bNoUsarCoef Then
                     nValor = 1
-                    sSql = "UPDATE ConPreClientes SET numCoeficiente=" & objFunciones.PuntosXComas(nValor, False) & " " &
-                        "WHERE strReferencia ='" & Replace(sReferencia, "'", "''") & "' AND nIdConPreCliente=" & nIdConAlbProveedor & " " &
-                        "AND strNumPresupuesto='" & Replace(sNumDoc, "'", "''") & "'"
+                    sSql = "UPDATE ConAlbProveedores SET numCoeficiente=" & objFunciones.PuntosXComas(nValor, False) & " " &
+                        "WHERE strReferencia ='" & Replace(sReferencia, "'", "''") & "' AND nIdConAlbProve=" & nIdConAlbProveedor & " " &
+                        "AND strNumAlbaran='" & Replace(sNumDoc, "'", "''") & "'"
                     objFunciones.ExecuteSql(sSql)
                     gridViewLineasDetalle.SetRowCellValue(e.RowHandle, "numCoeficiente", nValor)
                 Else
