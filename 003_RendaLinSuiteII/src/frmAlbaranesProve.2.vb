@@ -105,9 +105,10 @@ Partial Public Class frmAlbaranesProve
                 p1 = New Point(ri.Bounds.Left, ri.Bounds.Top - 1)
                 p2 = New Point(ri.Bounds.Right, ri.Bounds.Top - 1)
             End If
-            Dim pen As New Pen(Color.Red, 2)
+            Using pen As New Pen(Color.Red, 2)
 
-            e.Graphics.DrawLine(pen, p1, p2)
+                e.Graphics.DrawLine(pen, p1, p2)
+            End Using
     End Sub
 
     Private Sub GridDetallesView_Click(sender As Object, e As EventArgs) Handles GridDetallesView.Click
