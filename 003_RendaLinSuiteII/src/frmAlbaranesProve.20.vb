@@ -94,8 +94,17 @@ Partial Public Class frmAlbaranesProve
                 dtPend = objFunciones.Vinculo("Almacen" & nAlma, "nAgendaPend", "IdArticulo", sRef, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "")
                 ' A day with no ControlDisponibles rows has no movements, so availability comes
                 ' from the warehouse figures and nCanti alone, and all movement columns are zero.
-                dtDispo.Rows.Add(DateCurrent, dtEntra, My.Resources.Resources.Completado, dtEntra - dtRepa - dtPend - nCanti, 0, 0, 0, 0, 0, nAlma)
-                bSinStock = False
+                dtDispoAux = dtEntra - dtRepa - dtPend + nCanti
+                If dtDispoAux >= 0 Then
+                    If bUtilizarRejilla = True Then
+                        dtDispo.Rows.Add(DateCurrent, dtEntra, My.Resources.Resources.Completado, dtDispoAux, 0, 0, 0, 0, 0, nAlma)
+                    End If
+                Else
+                    If bUtilizarRejilla = True Then
+                        dtDispo.Rows.Add(DateCurrent, dtEntra, My.Resources.Resources.NoDisponibles, dtDispoAux, 0, 0, 0, 0, 0, nAlma)
+                    End If
+                    bSinStock = True
+                End If
             End If
 
         Next
