@@ -45,6 +45,7 @@ Partial Public Class frmAlbaranesProve
 
         GridDetallesView.SetRowCellValue(GridDetallesView.FocusedRowHandle, "numDto", frmDescuentos.txtDtoReal.EditValue)
         GridDetallesView.SetRowCellValue(GridDetallesView.FocusedRowHandle, "strFormulaDto", frmDescuentos.txtFormula.Text)
+        frmDescuentos.Dispose()
 
         GridDetallesView.FocusedRowHandle = nFilaActual
 
@@ -96,7 +97,7 @@ Partial Public Class frmAlbaranesProve
         MBRES = objMsgBoxVoz.Show("¿Desea Duplicar este Albarán?", False, True, False, "", "")
         If MBRES = MsgBoxResult.No Then Exit Sub
 
-        MBRES = objMsgBoxVoz.Show("¿Desea Utilizar el Año Actual del Albarán?" & vbCrLf & vbCrLf & "NOTA:", False, False, False, "Cuando se Active el MODO DUPLICAR", "Antes de Validar puede Cambiar el Año, la Serie, Cliente, Forma de Pago, etc...")
+        MBRES = objMsgBoxVoz.Show("¿Desea Utilizar el Año Actual del Albarán?" & vbCrLf & vbCrLf & "NOTA:", False, True, False, "Cuando se Active el MODO DUPLICAR", "Antes de Validar puede Cambiar el Año, la Serie, Cliente, Forma de Pago, etc...")
 
         BloquearControlesCONSULTA(True)
 
