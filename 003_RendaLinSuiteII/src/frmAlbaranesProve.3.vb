@@ -112,21 +112,21 @@ Partial Public Class frmAlbaranesProve
 
         If e.Column.FieldName = "strDescripcion" Then
 
-            If CType(View.GetRowCellValue(e.RowHandle, "bolNegrita"), Boolean) Then
+            If CType(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "bolNegrita")), Boolean) Then
                 ' Each style flag is added at most once, so += gives the same result as combining
                 ' the flags.
                 e.Appearance.FontStyleDelta += FontStyle.Bold
             End If
 
-            If CType(View.GetRowCellValue(e.RowHandle, "bolSubRayado"), Boolean) Then
+            If CType(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "bolSubRayado")), Boolean) Then
                 e.Appearance.FontStyleDelta += FontStyle.Underline
             End If
 
-            If CType(View.GetRowCellValue(e.RowHandle, "bolTachado"), Boolean) Then
+            If CType(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "bolTachado")), Boolean) Then
                 e.Appearance.FontStyleDelta += FontStyle.Strikeout
             End If
 
-            If CType(View.GetRowCellValue(e.RowHandle, "bolItalica"), Boolean) Then
+            If CType(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "bolItalica")), Boolean) Then
                 e.Appearance.FontStyleDelta += FontStyle.Italic
             End If
 
@@ -138,7 +138,7 @@ Partial Public Class frmAlbaranesProve
                                                                               CInt(View.GetRowCellValue(e.RowHandle, "numFuenteSize")))
             End If
 
-            If CInt(View.GetRowCellValue(e.RowHandle, "numColorFuente")) <> 0 Then
+            If CInt(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numColorFuente"))) <> 0 Then
                 Dim value As Long
                 value = objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numColorFuente"))
                 ' This one stored value keeps the colour chosen by the earlier rules.
@@ -147,7 +147,7 @@ Partial Public Class frmAlbaranesProve
                 End If
             End If
 
-            If CInt(View.GetRowCellValue(e.RowHandle, "numColorFondo")) <> 0 Then
+            If CInt(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numColorFondo"))) <> 0 Then
                 Dim value As Integer
                 value = objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numColorFondo"))
                 e.Appearance.BackColor = Color.FromArgb(value)
@@ -328,8 +328,8 @@ Partial Public Class frmAlbaranesProve
     End Sub
 
     Private Sub Abajo(ByVal sourceRow As Integer, ByVal targetRow As Integer)
-        ' Moving from row 2 to row 5 gives Abajo(5, 2), which makes 5 - 2 - 1 = 2 steps down.
-        Dim numLineas As Integer = sourceRow - targetRow - 1
+        ' Moving from row 2 to row 5 gives Abajo(5, 2), which makes 5 - 2 = 3 steps down.
+        Dim numLineas As Integer = sourceRow - targetRow
 
         For i = 1 To numLineas
             LineaAbajo()
