@@ -156,6 +156,7 @@ Partial Public Class frmAlbaranesProve
         frm.sIdLinea = "nIdConAlbProve"
         frm.CargaGrupos()
         frm.ShowDialog()
+        frm.Dispose()
 
     End Sub
     Private Sub btnActuFechas_Click(sender As Object, e As EventArgs) Handles btnActuFechas.Click
@@ -280,7 +281,7 @@ Partial Public Class frmAlbaranesProve
         ' In CONSULTAS mode the field is reloaded from the stored record instead of keeping an
         ' edit; in the other modes the taxes are recalculated.
         If CtlBarraMtoGestion1.ModoBarra = "CONSULTAS" Then
-            txtImpDtoComercial.EditValue = objFunciones.Vinculo("PreClientes", "numDescuentoPP", "strNumPresupuesto", txtNumeroDoc.Text, NumTipoDato.Texto, NumTipoDato.Entero, "")
+            txtImpDtoComercial.EditValue = objFunciones.Vinculo("AlbProveedores", "numDescuentoPP", "strNumAlbaran", txtNumeroDoc.Text, NumTipoDato.Texto, NumTipoDato.Entero, "")
         Else
             CalcularIva()
         End If
@@ -336,7 +337,7 @@ Partial Public Class frmAlbaranesProve
         End If
     End Sub
     Private Sub txtAño_TextChanged(sender As Object, e As EventArgs) Handles txtAño.TextChanged
-        If objFunciones.QuitarNulo(slueSerie.EditValue) <> "" Then
+        If objFunciones.QuitarNulo(slueSerie.EditValue) <> "" AndAlso IsNumeric(txtAño.EditValue) Then
             ' The last number is read from the Contadores row whose NomTabla is "ALBARANESCOMPRAS"
             ' plus the year, in the column named after the series. Without a series there is no
             ' column to read, so the label is left unchanged.
