@@ -229,6 +229,8 @@ Partial Public Class frmAlbaranesProve
 
         End If
 
+        frmVentana.Dispose()
+
     End Sub
 
     Private Sub CtlBarraMtoGestion1_ClickCancelar() Handles CtlBarraMtoGestion1.ClickCancelar
@@ -280,6 +282,8 @@ Partial Public Class frmAlbaranesProve
     End Sub
 
     Private Sub CtlBarraMtoGestion1_ClickAnularPendientes() Handles CtlBarraMtoGestion1.ClickAnularPendientes
+
+        If objConfiguracion.struConfiUsuarios.ClienteAsignado <> 0 Then Exit Sub
 
         ' Only a saved note shown in query mode can have its pending lines cancelled.
         If CtlBarraMtoGestion1.ModoBarra = "CONSULTAS" And Not txtNumeroDoc.Text = "" Then
