@@ -121,9 +121,11 @@ Partial Public Class frmAlbaranesProve
                 If struControlArticulo.bCoeficientePorUno = True Then
                     strDatos = strDatos & ",1"
                 Else
-                    ' Unlike the guarded calculation above, this needs both dates to be valid,
+                    ' Like the calculation above, this runs only when both dates are valid,
                     ' because CDate fails on an empty or invalid date.
-                    txtDiasAlq.EditValue = DateDiff(DateInterval.Day, CDate(dtFechaInicio.EditValue), CDate(dtFechaDevol.EditValue)) + 1
+                    If IsDate(dtFechaInicio.EditValue) And IsDate(dtFechaDevol.EditValue) Then
+                        txtDiasAlq.EditValue = DateDiff(DateInterval.Day, CDate(dtFechaInicio.EditValue), CDate(dtFechaDevol.EditValue)) + 1
+                    End If
 
                     Dim numCoeficiente As Single = objFunciones.Vinculo("Coeficientes", "numCoef", "numDia", txtDiasAlq.EditValue, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "")
                     strDatos = strDatos & "," & objFunciones.PuntosXComas(numCoeficiente, False)
@@ -212,6 +214,10 @@ Partial Public Class frmAlbaranesProve
 
         If txtNumeroDoc.Text = "" Then
             objMsgBoxVoz.Show("Seleccione una Referencia para Consultar la Disponibilidad", False, False, False, "", "")
+            Exit Sub
+        ElseIf Not IsDate(GridDetallesView.GetRowCellValue(GridDetallesView.FocusedRowHandle, "fecFechaInicio")) Or
+               Not IsDate(GridDetallesView.GetRowCellValue(GridDetallesView.FocusedRowHandle, "fecFechaFin")) Then
+            objMsgBoxVoz.Show("Esta Línea no tiene Fechas para Consultar la Disponibilidad", False, False, False, "", "")
             Exit Sub
         Else
             Dim frmDis As New frmDisponibilidadMultiAlmacen
