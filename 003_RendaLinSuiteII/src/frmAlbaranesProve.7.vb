@@ -505,6 +505,15 @@ Partial Public Class frmAlbaranesProve
         End If
 
 
+        For i = 0 To grdVistaDetalle.SelectedRowsCount - 1
+            If grdVistaDetalle.GetSelectedRows(i) >= 0 Then
+                If objFunciones.QuitarNulo(grdVistaDetalle.GetRowCellValue(grdVistaDetalle.GetSelectedRows(i), "strReferencia")) <> "." AndAlso CDbl(grdVistaDetalle.GetRowCellValue(grdVistaDetalle.GetSelectedRows(i), "numServidas")) > 0 Then
+                    objMsgBoxVoz.Show("No se puede Eliminar una Referencia con Cantidades Facturadas.", False, False, False, "", "")
+                    Exit Sub
+                End If
+            End If
+        Next
+
         ' With line moving active, lines are renumbered before any deletion.
         If bMoverLineasActivado Then
             Call RenumerarLineas(True)
@@ -524,9 +533,9 @@ Partial Public Class frmAlbaranesProve
                 If objFunciones.QuitarNulo(grdVistaDetalle.GetRowCellValue(NRow, "strReferencia")) = "." Then
                     EliminarLinea(NRow)
                 Else
-                    ' A line with any quantity in numServidas cannot be deleted. Hitting one stops
-                    ' the loop and skips the grid removal, the totals and the statistics below.
-                    If CInt(grdVistaDetalle.GetRowCellValue(NRow, "numServidas")) > 0 Then
+                    ' A line with any quantity in numServidas cannot be deleted. Such lines were
+                    ' refused above, before any line was deleted.
+                    If CDbl(grdVistaDetalle.GetRowCellValue(NRow, "numServidas")) > 0 Then
                         objMsgBoxVoz.Show("No se puede Eliminar una Referencia con Cantidades Facturadas.", False, False, False, "", "")
                         Exit Sub
 
