@@ -59,12 +59,17 @@ Partial Public Class frmAlbaranesProve
                                         objMsgBoxVoz.Show("No se puede Modificar las Fechas en las Líneas de Detalles que vengan de Otro Pedido", False, False, False,
                                         "", "")
 
-                                        Dim F As Date
-                                        F = objFunciones.Vinculo("AlbProveedores", "fecFechaSolicitud", "strNumAlbaran", txtNumeroDoc.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Fecha, "")
-                                        Me.dtFechaInicio.EditValue = F
-                                        Dim F2 As Date
-                                        F2 = objFunciones.Vinculo("AlbProveedores", "fecFechaEntrega", "strNumAlbaran", txtNumeroDoc.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Fecha, "")
-                                        Me.dtFechaDevol.EditValue = F2
+                                        If txtNumeroDoc.Text = "" Then
+                                            Me.dtFechaInicio.EditValue = dtInicio.EditValue
+                                            Me.dtFechaDevol.EditValue = dtFin.EditValue
+                                        Else
+                                            Dim F As Date
+                                            F = objFunciones.Vinculo("AlbProveedores", "fecFechaSolicitud", "strNumAlbaran", txtNumeroDoc.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Fecha, "")
+                                            Me.dtFechaInicio.EditValue = F
+                                            Dim F2 As Date
+                                            F2 = objFunciones.Vinculo("AlbProveedores", "fecFechaEntrega", "strNumAlbaran", txtNumeroDoc.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Fecha, "")
+                                            Me.dtFechaDevol.EditValue = F2
+                                        End If
 
                                         Exit Sub
                                     End If
