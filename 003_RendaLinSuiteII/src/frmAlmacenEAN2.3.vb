@@ -303,6 +303,10 @@ Partial Public Class frmAlmacenEAN2
             grdEanView.Columns("strNumSerie").Visible = True
             grdEanView.Columns("fecFechaCompra").Visible = True
             grdEanView.Columns("fecFechaRevision").Visible = True
+            grdEanView.Columns("numSalidas").Visible = True
+            grdEanView.Columns("nAgendaPend").Visible = True
+            grdEanView.Columns("nReparaciones").Visible = True
+            grdEanView.Columns("numEnRevision").Visible = True
             grdEanView.Columns("bolConfirCantLaser").Visible = False
             grdEanView.Columns("numStock").Visible = False
 
