@@ -70,7 +70,7 @@ Partial Public Class frmAlmacenEAN2
         ' plus N days. For example, 15 gives the next 15 days, both ends included. Val returns 0
         ' for text with no leading number, which narrows the window to today only.
         Dim sSQL As String = "Select DISTINCT fecFechaRevision, numID, strDescripcion, strReferencia, strNumSerie, strCodFamilia, " +
-                                 "strCodSubFamilia, strEan, strNumSerieFabrica " +
+                                 "strCodSubFamilia, strEan, sTagRfid, strNumSerieFabrica " +
                              "FROM Articulos_Ean " +
                              "WHERE (fecFechaRevision >= CONVERT(Date, GETDATE())) And (fecFechaRevision <= CONVERT(Date, DATEADD(dd, " & CInt(Val(Convert.ToString(txtDias.EditValue))) & ", GETDATE())))"
 
@@ -166,7 +166,7 @@ Partial Public Class frmAlmacenEAN2
             aceImprimir.Expanded = True
             objMsgBoxVoz.Show("Seleccione un Formato de Etiquetas", False, False, False, "", "")
             If AccordionControl1.Visible = False Then AccordionControl1.Visible = True
-            AccordionControl1.OptionsMinimizing.State = DevExpress.XtraBars.Navigation.AccordionControlState.Minimized
+            AccordionControl1.OptionsMinimizing.State = DevExpress.XtraBars.Navigation.AccordionControlState.Normal
             ' Lets pending layout and paint messages run before the lookup popup opens.
             Application.DoEvents()
             slueFormatos.ShowPopup()
