@@ -92,10 +92,9 @@ Partial Public Class frmAlmacenEAN2
         objFunciones.ExecuteSql(sSql)
 
         ' Moves one unit from available to pending in the warehouse totals. Both counters change
-        ' in one statement so the totals stay in step. The table is sTablaAlma, which is set only
-        ' when the warehouse lookup closes. The availability check above instead reads "Almacen"
-        ' plus slueAlmacen.EditValue.
-        sSql = "UPDATE " & sTablaAlma & " SET nAgendaPend=nAgendaPend+(1), nDisponibleEans=nDisponibleEans-(1)" &
+        ' in one statement so the totals stay in step. The table is "Almacen" plus
+        ' slueAlmacen.EditValue, the same one the availability check above reads.
+        sSql = "UPDATE " & "Almacen" & Me.slueAlmacen.EditValue & " SET nAgendaPend=nAgendaPend+(1), nDisponibleEans=nDisponibleEans-(1)" &
             " WHERE IdArticulo='" & Replace(objFunciones.QuitarNulo(GridView.GetRowCellValue(GridView.FocusedRowHandle, "strReferencia")), "'", "''") & "'"
         objFunciones.ExecuteSql(sSql)
 
@@ -205,7 +204,7 @@ Partial Public Class frmAlmacenEAN2
     Private Sub slueAlmacen_Closed(sender As Object, e As ClosedEventArgs) Handles slueAlmacen.Closed
         ' The warehouse table name is "Almacen" followed by the code, for example code 3 gives
         ' "Almacen3". The grid is then reloaded for that warehouse.
-        sTablaAlma = "Almacen" & Me.slueViewAlmacen.GetFocusedRowCellValue("numCdAlmacen")
+        sTablaAlma = "Almacen" & Me.slueAlmacen.EditValue
         AbrirFrmEspere()
         CargarEanReferencia(False)
         CerrarFrmEspere()
