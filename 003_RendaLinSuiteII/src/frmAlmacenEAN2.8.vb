@@ -103,7 +103,7 @@ Partial Public Class frmAlmacenEAN2
                     sIdEan &= ",'" & EscaparSql(objFunciones.Vinculo("Articulos", "strDescripcion", "strReferencia", dr("STRREF"), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "")) & "'"
 
                     sCampos &= ",strNumSerie"
-                    sIdEan &= ",'" & EscaparSql(dr("STRREF")) & "-" & EscaparSql(sFamilia) & "-" & EscaparSql(sSubFamilia) & "-" & "/" & nCont & "'"
+                    sIdEan &= ",'" & EscaparSql(dr("STRREF")) & "-" & EscaparSql(sFamilia) & "-" & EscaparSql(sSubFamilia) & "-" & "/1'"
 
                     sCampos &= ",strCodFamilia"
                     sIdEan &= ",'" & EscaparSql(objFunciones.QuitarNulo(sFamilia)) & "'"
@@ -122,7 +122,7 @@ Partial Public Class frmAlmacenEAN2
                     sIdEan &= ",1"
 
                     sCampos &= ",numStock"
-                    sIdEan &= "," & dr("canti")
+                    sIdEan &= "," & objFunciones.PuntosXComas(dr("canti"), False)
 
                     sSql = "INSERT INTO Articulos_Ean (" & sCampos & ") VALUES (" & sIdEan & ")"
                     objFunciones.ExecuteSql(sSql)
