@@ -34,10 +34,10 @@ Partial Public Class frmAlmacenEAN2
             Dim bolConfirCantLaser As Boolean = rrAg("bolConfirCantLaser")
             For Each rrAg In rrData.Rows
                 If rrAg("bolConfirCantLaser") = 0 Then
-                    sSql = "UPDATE " & sTablaAlma & " SET numStock=" & objFunciones.PuntosXComas(rrAg("nEans"), False) & " WHERE IdArticulo='" & TextoSql(rrAg("strReferencia")) & "'"
+                    sSql = "UPDATE " & sTablaAlma & " SET numStock=numStock+(" & objFunciones.PuntosXComas(rrAg("nEans"), False) & ") WHERE IdArticulo='" & TextoSql(rrAg("strReferencia")) & "'"
                     objFunciones.ExecuteSql("UPDATE Articulos_Ean SET bolConfirCantLaser=0, numStock=0 WHERE strReferencia='" & TextoSql(rrAg("strReferencia")) & "' AND numCdAlmacen=" & slueAlmacen.EditValue)
                 Else
-                    sSql = "UPDATE " & sTablaAlma & " SET numStock=" & objFunciones.PuntosXComas(rrAg("numStock"), False) & " WHERE IdArticulo='" & TextoSql(rrAg("strReferencia")) & "'"
+                    sSql = "UPDATE " & sTablaAlma & " SET numStock=numStock+(" & objFunciones.PuntosXComas(rrAg("numStock"), False) & ") WHERE IdArticulo='" & TextoSql(rrAg("strReferencia")) & "'"
                 End If
                 objFunciones.ExecuteSql(sSql)
             Next
