@@ -181,7 +181,7 @@ Partial Public Class frmAlmacenEAN2
         Else
             slueAlmacen.EditValue = objConfiguracion.struConfiUsuarios.AlmaPredetV
         End If
-        sTablaAlma = "Almacen" & objConfiguracion.struConfiUsuarios.AlmaPredetV
+        sTablaAlma = "Almacen" & slueAlmacen.EditValue
 
         If Not objConfiguracion.struConfiGeneral.bMultiAlmacen Then
             slueAlmacen.Enabled = False
@@ -268,10 +268,10 @@ Partial Public Class frmAlmacenEAN2
             Dim bConfirCantLaser As Boolean = drSql("bolConfirCantLaser")
             For Each drSql In dtSql.Rows
                 If drSql("bolConfirCantLaser") = 0 Then
-                    sSql = "UPDATE " & sTablaAlma & " SET numStock=" & objFunciones.PuntosXComas(drSql("nEans")) & " WHERE IdArticulo='" & TextoSql(drSql("strReferencia")) & "'"
+                    sSql = "UPDATE " & sTablaAlma & " SET numStock=numStock+(" & objFunciones.PuntosXComas(drSql("nEans")) & ") WHERE IdArticulo='" & TextoSql(drSql("strReferencia")) & "'"
                     objFunciones.ExecuteSql(("UPDATE Articulos_Ean SET bolConfirCantLaser=0, numStock=0 WHERE strReferencia='" & TextoSql(drSql("strReferencia")) & "' AND numCdAlmacen=" & slueAlmacen.EditValue))
                 Else
-                    sSql = "UPDATE " & sTablaAlma & " SET numStock=" & objFunciones.PuntosXComas(drSql("numStock")) & " WHERE IdArticulo='" & TextoSql(drSql("strReferencia")) & "'"
+                    sSql = "UPDATE " & sTablaAlma & " SET numStock=numStock+(" & objFunciones.PuntosXComas(drSql("numStock")) & ") WHERE IdArticulo='" & TextoSql(drSql("strReferencia")) & "'"
                 End If
                 objFunciones.ExecuteSql(sSql)
             Next drSql
