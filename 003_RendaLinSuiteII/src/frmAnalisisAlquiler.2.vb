@@ -53,6 +53,7 @@ Partial Public Class frmAnalisisAlquiler
         Dim drAux As DataRow
         Dim strSQL As String
         Dim nAno As Integer
+        Dim nAnoFin As Integer
         Dim strCampoNumDoc As String
         Dim strCampoNumDocConta As String
 
@@ -105,9 +106,8 @@ Partial Public Class frmAnalisisAlquiler
                             dtAux = objFunciones.LlenarDataTable(strSQL)
                             If dtAux.Rows.Count > 0 Then
                                 Dim drAcum As DataRow = dtAux.Rows(0)
-                                ' CSng narrows the summed amount to Single, which keeps about 7
-                                ' significant digits.
-                                strSQL = "UPDATE Analisis_Alquiler SET numImporteAnual=" & objFunciones.PuntosXComas(CSng(drAcum("Importe")), False) & " WHERE strReferencia = '" & Replace(CStr(drDoc("strReferencia")), "'", "''") & "' AND sTipoDoc = '" & sInfoDoc & "' AND numAño =" & nAno
+                                ' CDbl keeps the summed amount as Double, so cents are kept.
+                                strSQL = "UPDATE Analisis_Alquiler SET numImporteAnual=" & objFunciones.PuntosXComas(CDbl(drAcum("Importe")), False) & " WHERE strReferencia = '" & Replace(CStr(drDoc("strReferencia")), "'", "''") & "' AND sTipoDoc = '" & sInfoDoc & "' AND numAño =" & nAno
                                 objFunciones.ExecuteSql(strSQL)
                             End If
                         End If
@@ -128,9 +128,11 @@ Partial Public Class frmAnalisisAlquiler
 
                         ' Steps one day at a time from the start to the end date, both included. A
                         ' rental from 30 Jan to 2 Feb adds numCantidad twice to numMes1 and twice
-                        ' to numMes2. If fecFechaFin is before the start, nothing is added.
-                        For j As Long = nFechaInicio To drDoc("fecFechaFin").Ticks Step total
+                        ' to numMes2. If fecFechaFin is before the start, nothing is added. A
+                        ' line with no fecFechaFin counts up to today.
+                        For j As Long = nFechaInicio To If(IsDBNull(drDoc("fecFechaFin")), Now.Ticks, CDate(drDoc("fecFechaFin")).Ticks) Step total
                             Dim dFecha As New DateTime(j)
+                            If Year(dFecha) > nAnoFin Then nAnoFin = Year(dFecha)
                             ' Rows are kept per reference, warehouse, calendar year and document
                             ' type. A rental that crosses New Year writes to the row of each year
                             ' it covers.
@@ -197,19 +199,22 @@ Partial Public Class frmAnalisisAlquiler
         ' This recalculates numTotal for every row in the table, not only for this reference.
         objFunciones.ExecuteSql("UPDATE Analisis_Alquiler SET numTotal=numMes1+numMes2+numMes3+numMes4+numMes5+numMes6+numMes7+numMes8+numMes9+numMes10+numMes11+numMes12")
 
-        ' The loop closes a year only when a later one begins, so the last year is closed here.
+        ' The loop closes a year only when a later one begins, so the last year, and any later
+        ' year the last rentals run into, is closed here.
         ' drDoc is still the last row read, and every row has the same strReferencia.
         If nAno > 0 Then
+            For nAnoCierre As Integer = nAno To Math.Max(nAno, nAnoFin)
             'ACTUALIZA EL IMPORTE ANUAL
             strSQL = "SELECT SUM(nImporte) AS Importe, strReferencia, sTipoDoc, numAño FROM Analisis_Alquiler_Docs " &
-                                "WHERE strReferencia = '" & Replace(CStr(drDoc("strReferencia")), "'", "''") & "' AND sTipoDoc = '" & sInfoDoc & "' AND numAño =" & nAno & " " &
+                                "WHERE strReferencia = '" & Replace(CStr(drDoc("strReferencia")), "'", "''") & "' AND sTipoDoc = '" & sInfoDoc & "' AND numAño =" & nAnoCierre & " " &
                                 "GROUP BY strReferencia, sTipoDoc, numAño"
             dtAux = objFunciones.LlenarDataTable(strSQL)
             If dtAux.Rows.Count > 0 Then
                 Dim drAcum As DataRow = dtAux.Rows(0)
-                strSQL = "UPDATE Analisis_Alquiler SET numImporteAnual=" & objFunciones.PuntosXComas(CSng(drAcum("Importe")), False) & " WHERE strReferencia = '" & Replace(CStr(drDoc("strReferencia")), "'", "''") & "' AND sTipoDoc = '" & sInfoDoc & "' AND numAño =" & nAno
+                strSQL = "UPDATE Analisis_Alquiler SET numImporteAnual=" & objFunciones.PuntosXComas(CDbl(drAcum("Importe")), False) & " WHERE strReferencia = '" & Replace(CStr(drDoc("strReferencia")), "'", "''") & "' AND sTipoDoc = '" & sInfoDoc & "' AND numAño =" & nAnoCierre
                 objFunciones.ExecuteSql(strSQL)
             End If
+            Next
         End If
     End Sub
 End Class
