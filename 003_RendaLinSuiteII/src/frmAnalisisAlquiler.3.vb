@@ -349,8 +349,8 @@ Partial Public Class frmAnalisisAlquiler
 
         AbrirFrmEspere()
 
-        rowHandle = Me.grdAuxiliarView.RowCount
-        For i = 0 To rowHandle
+        rowHandle = Me.grdAuxiliarView.DataRowCount
+        For i = 0 To rowHandle - 1
             If Me.grdAuxiliarView.GetRowCellValue(i, "bolSelected") = True Then
                 ' Highlights the article currently being processed.
                 Me.grdAuxiliarView.SelectRow(i)
