@@ -12,7 +12,7 @@ Partial Public Class frmAnalisisAlquiler
 #Region "Graficos"
 
     ''' <summary>
-    ''' Clears the chart and adds one bar series per row of Analisis_Alquiler for the item, newest
+    ''' Clears the chart and adds one bar series per distinct year, warehouse and document type of Analisis_Alquiler for the item, newest
     ''' year first. Each series has twelve monthly points.
     ''' </summary>
     Private Sub CargarGrafico(ByVal sReferencia As String)
@@ -31,7 +31,7 @@ Partial Public Class frmAnalisisAlquiler
         ' matches a series' position in the collection. An early exit leaves the chart empty.
         ChartComparativa.Series.Clear()
         ' Single quotes in the reference are doubled so it stays inside the SQL string literal.
-        lSql = "SELECT numAño, numCdAlmacen, sTipoDoc FROM Analisis_Alquiler WHERE strReferencia='" & Replace(sReferencia, "'", "''") & "' ORDER BY  numAño DESC"
+        lSql = "SELECT DISTINCT numAño, numCdAlmacen, sTipoDoc FROM Analisis_Alquiler WHERE strReferencia='" & Replace(sReferencia, "'", "''") & "' ORDER BY  numAño DESC"
         dt = objFunciones.LlenarDataTable(lSql)
         If dt.Rows.Count > 0 Then
             dr = dt.Rows(0)
@@ -99,7 +99,7 @@ Partial Public Class frmAnalisisAlquiler
                 ' The legend text starts with "Año: " followed by the year. That prefix is 5
                 ' characters and a four-digit year is 4 more, and the check at the end of this
                 ' method relies on those 9 characters.
-                ChartComparativa.Series(nIndice).LegendText = "Año: " & nAño & " " & objFunciones.Vinculo("Almacenes", "strNomAlmacen", "numCdAlmacen", drMeses("numCdAlmacen"), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Entero, "") & " " & drMeses("sTipoDoc")
+                ChartComparativa.Series(nIndice).LegendText = "Año: " & nAño & " " & objFunciones.Vinculo("Almacenes", "strNomAlmacen", "numCdAlmacen", nAlmacen, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Entero, "") & " " & sTipoDoc
                 ' Advanced only after the series is filled, so the next row's series lands at the
                 ' next index.
                 nIndice += 1
