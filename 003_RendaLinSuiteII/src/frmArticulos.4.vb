@@ -132,7 +132,10 @@ Partial Public Class frmArticulos
                 DarDeAltaRefEnAlmacen()
 
 
-                If sNombreFich = "" Then
+                If picImage.Image IsNot Nothing Then
+                    If sNombreFich = "" Then
+                        EjecutarPar("INSERT INTO ArticulosImagen (strReferencia) VALUES (@p0)", txtReferencia.Text)
+                    End If
                     objFunciones.GuardarImagen("ArticulosImagen", "strReferencia", "imgFoto", 1, picImage.Image, txtReferencia.Text, picImage.ToolTipTitle)
                 End If
 
