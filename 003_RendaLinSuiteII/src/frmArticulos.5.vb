@@ -107,7 +107,7 @@ Partial Public Class frmArticulos
             If txtRutaImagen.Text <> "" Then
               Dim existe As Boolean = File.Exists(txtRutaImagen.Text)
               If existe Then
-                picImage.Image = System.Drawing.Image.FromFile(txtRutaImagen.Text)
+                picImage.Image = System.Drawing.Image.FromStream(New MemoryStream(File.ReadAllBytes(txtRutaImagen.Text)))
                 sImagen = objFunciones.Vinculo("ArticulosImagen", "strReferencia", "strReferencia", txtReferencia.Text, NumTipoDato.Cadena, NumTipoDato.Cadena, "")
                 If sImagen = "" Then
                   lSql = "INSERT INTO ArticulosImagen (strReferencia) VALUES ('" & Replace(txtReferencia.Text, "'", "''") & "')"
@@ -233,6 +233,7 @@ Partial Public Class frmArticulos
     strReferencia = txtReferencia.Text
 
     If objConfiguracion.struConfiGeneral.bCalcularSobreCoste = False Then
+      If sCual = "MargenTarifa" Then Return nMargen
       Return nImpoTarifa
     End If
 
