@@ -352,8 +352,10 @@ Partial Public Class frmArticulos
                 Dim Img As New System.Drawing.Bitmap(imgMini.Width, imgMini.Height)
                 imgMini.DrawToBitmap(Img, New Rectangle(0, 0, imgMini.Width, imgMini.Height))
                 Img.Save("C:\Temp\ImagenLinea" & nCont & ".jpg")
+                Img.Dispose()
                 Dim fs2 As New System.IO.FileStream("C:\Temp\ImagenLinea" & nCont & ".jpg", IO.FileMode.Open)
                 ImagenMini = System.Drawing.Image.FromStream(fs2)
+                ImagenMini.Dispose()
                 fs2.Close()
                 Dim Bmp As System.Drawing.Image
                 Bmp = Nothing
@@ -372,9 +374,11 @@ Partial Public Class frmArticulos
                 Porcentaje = 9500 / ALTO
                 myFileStream.Close()
                 myFileStream = Nothing
+                Dim BmpOriginal As System.Drawing.Image = Bmp
                 Bmp = Redimensionar(Bmp, Porcentaje, Porcentaje)
-                ' A new counter value is needed here. Bitmap.FromFile above keeps the first file
-                ' locked while Bmp lives, so saving over that name would fail.
+                BmpOriginal.Dispose()
+                ' A new counter value is used here, so the thumbnail is saved under its own name
+                ' and the first file is left as it is.
                 nCont = objFunciones.Contador("Ima", "A")
                 Bmp.Save("C:\Temp\ImagenLinea" & nCont & ".jpg")
                 imgMini.Image = System.Drawing.Bitmap.FromFile("C:\Temp\ImagenLinea" & nCont & ".jpg")
