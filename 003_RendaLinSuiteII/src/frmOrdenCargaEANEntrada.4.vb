@@ -117,7 +117,7 @@ Partial Public Class frmOrdenCargaEANEntrada
                             If drwFila.Item("numSalidas") < iCantidadDev Then iCantidadDev = drwFila.Item("numSalidas")
                             ' This lookup uses the textbox value, which may be the substituted EAN
                             ' rather than sEan.
-                            Dim bAvisoEnvioSat As Boolean = objFunciones.Vinculo("OrdenesCargaEAN", "bolAvisoEnvioSat", "strEan", txtCodBarras.Text, Funciones.NumTipoDato.eString, Funciones.NumTipoDato.eBoolean, "AND numSalidas=1")
+                            Dim bAvisoEnvioSat As Boolean = objFunciones.Vinculo("OrdenesCargaEAN", "bolAvisoEnvioSat", "strEan", txtCodBarras.Text, Funciones.NumTipoDato.eString, Funciones.NumTipoDato.eBoolean, "AND numSalidas>0")
                             If bAvisoEnvioSat = True Then
                                 objMsgBoxVoz.AlertaSonoraEnvioSat("")
                             End If
