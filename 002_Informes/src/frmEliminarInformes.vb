@@ -26,7 +26,7 @@ Public Class frmEliminarInformes
         ' Only an explicit No cancels; any other answer goes on to delete the ticked reports.
         If iRes = MsgBoxResult.No Then Exit Sub
 
-        For i = 0 To BandedGridView1.RowCount
+        For i = 0 To BandedGridView1.RowCount - 1
             If BandedGridView1.GetRowCellValue(i, "bolSelected") = True Then
                 ' A single quote in the report name is doubled so the name stays inside the SQL
                 ' string literal.
