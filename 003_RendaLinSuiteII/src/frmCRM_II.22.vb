@@ -115,7 +115,7 @@ Partial Public Class frmCRM_II
 
         ' Joins columns 1, 3, 4, 5 and 6 of the address row with three spaces. This depends on the
         ' column order of the address query.
-        txtInfoDomicilio.Text = CType(ro, DataRowView).Row.ItemArray(1)
+        txtInfoDomicilio.Text = objFunciones.QuitarNulo(CType(ro, DataRowView).Row.ItemArray(1))
         txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & CType(ro, DataRowView).Row.ItemArray(3)
         txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & CType(ro, DataRowView).Row.ItemArray(4)
         txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & CType(ro, DataRowView).Row.ItemArray(5)
