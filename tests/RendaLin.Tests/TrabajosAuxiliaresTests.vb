@@ -265,7 +265,9 @@ Public Class TrabajosAuxiliaresTests
     ' as no printer is here) and closes; the groupings window saves a grouping, lists it and loads its label formats.
     <Fact>
     Public Sub LaEtiquetaDeTransporteSeImprimeYLaAgrupacionSeGuarda()
-        p.Sql("INSERT INTO Clientes (numCdCliente, strNombre) VALUES (17062, 'Cliente 17062')")
+        p.Sql("INSERT INTO Clientes (numCdCliente, strNombre, numCdDomiEnvio) VALUES (17062, 'Cliente 17062', 1)")
+        ' Its shipping address has no NIF, phone or town: the label still opens with it.
+        p.Sql("INSERT INTO DomEnvioClien (numIdDomEnvio, numIdCliente, strNombre, strDomici) VALUES (1, 17062, 'Envío 17062', 'Calle 17062')")
         p.Sql("INSERT INTO InformesNew (sNombreReport, sGrupo, bFormato, sSql, sDescripcion) VALUES ('Etiqueta 17062', 'Etiquetas de Transporte', 1, 'SELECT nBulto, strNombre FROM EtiTranspo', 'Prueba')")
         Dim sDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "Impresiones")
         Dim antes = If(IO.Directory.Exists(sDir), IO.Directory.GetFiles(sDir, "Etiqueta 17062_*"), {})
@@ -314,6 +316,7 @@ Public Class TrabajosAuxiliaresTests
         Assert.Equal({"Seleccione un Informe antes de imprimir"}, p.Mensajes.ToArray())
         Assert.True(bCerrada, "cerrada")
         Assert.Single(IO.Directory.GetFiles(sDir, "Etiqueta 17062_*.pdf").Except(antes))
+        Assert.Equal("Calle 17062", p.Sql("SELECT strDomici FROM EtiTranspo WHERE numCdCliente=17062"))
         Assert.True(bListado, "listado")
         Assert.Contains("Agrupación 17063", agrupaciones)
         Assert.Equal(1, formatos)  ' the schema's grouping label
