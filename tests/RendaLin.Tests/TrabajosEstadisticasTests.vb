@@ -37,8 +37,11 @@ Public Class TrabajosEstadisticasTests
         p.Sql("INSERT INTO Clientes (numCdCliente, strNombre, strCtaContable) VALUES (10020, 'Cliente 10020', '4300010020')")
         p.Sql("INSERT INTO FacClientes (strNumFactura, strSerie, numCdCliente, fecFecha, numTotalImporte) VALUES ('E10020A', 'A', 10020, @p0, 100)", New Date(nAño, 1, 10))
         p.Sql("INSERT INTO FacClientes (strNumFactura, strSerie, numCdCliente, fecFecha, numTotalImporte) VALUES ('E10020B', 'A', 10020, @p0, 50)", New Date(nAño, 3, 10))
+        ' Another customer's month reaches six figures with cents: they are kept.
+        p.Sql("INSERT INTO Clientes (numCdCliente, strNombre, strCtaContable) VALUES (10021, 'Cliente 10021', '4300010021')")
+        p.Sql("INSERT INTO FacClientes (strNumFactura, strSerie, numCdCliente, fecFecha, numTotalImporte) VALUES ('E10021A', 'A', 10021, @p0, 123456.78)", New Date(nAño, 2, 10))
         Dim filas = Function(f As Form) Programa.Tabla(f, "grdAuxiliar").Select("numCodigo=10020 AND strTipo='Ventas'")
-        Dim n2010 As Integer = -1, fila As DataRow = Nothing
+        Dim n2010 As Integer = -1, fila As DataRow = Nothing, filaGrande As DataRow = Nothing
         p.Cuando(Function(f)
                      If f.GetType().Name <> "frmEstadoEmpresa" Then Return False
                      Poner(f, "txtAño", 2010)
@@ -55,6 +58,7 @@ Public Class TrabajosEstadisticasTests
         p.Cuando(Function(f)
                      If f.GetType().Name <> "frmEstadoEmpresa" OrElse filas(f).Length = 0 Then Return False
                      fila = filas(f)(0)
+                     filaGrande = Programa.Tabla(f, "grdAuxiliar").Select("numCodigo=10021 AND strTipo='Ventas'")(0)
                      f.Close()
                      Return True
                  End Function)
@@ -62,6 +66,7 @@ Public Class TrabajosEstadisticasTests
         Assert.Equal(0, n2010)
         Assert.Equal({100.0, 50.0, 150.0}, {CDbl(fila("numEnero")), CDbl(fila("numMarzo")), CDbl(fila("numImpAnual"))})
         Assert.Equal("4300010020 Cliente 10020", fila("strCuenta") & " " & fila("strTitulo"))
+        Assert.Equal({123456.78, 123456.78}, {CDbl(filaGrande("numFebrero")), CDbl(filaGrande("numImpAnual"))})
     End Sub
 
     ' Compras/Ventas: a year left at 0 takes the current one; each month holds the invoices less freight
