@@ -156,6 +156,13 @@ Public Class TrabajosEstadisticasTests
         p.Cuando(Function(f)
                      If f.GetType().Name <> "frmEtiquetas" OrElse filas(f).Length <> 4 Then Return False
                      nSuma = filas(f).Sum(Function(r) CDbl(r("numPrecio")))
+                     ' Two labels selected and deleted with the Delete key (confirmed) leave the table too.
+                     Dim v = CType(Programa.Buscar(Of DevExpress.XtraGrid.GridControl)(f, "grdEtiquetas").MainView, DevExpress.XtraGrid.Views.Grid.GridView)
+                     v.ClearSelection()
+                     For h = 0 To v.RowCount - 1
+                         If CStr(v.GetRowCellValue(h, "strReferencia")) Like "REF1005*" AndAlso CDbl(v.GetRowCellValue(h, "numPrecio")) <> 9 Then v.SelectRow(h)
+                     Next
+                     GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Programa.Buscar(Of Control)(f, "grdEtiquetas"), {New KeyEventArgs(Keys.Delete)})
                      f.Close()
                      Return True
                  End Function)
@@ -163,5 +170,6 @@ Public Class TrabajosEstadisticasTests
         Assert.Equal("Seleccione un Formato de Etiquetas", p.Mensajes(n0))
         Assert.Equal(38.0, nSuma)
         Assert.Equal(2, CInt(p.Sql("SELECT COUNT(*) FROM Etiquetas WHERE strReferencia='REF10051' AND strEan='8410010051' AND strUbicacion='Estante 10050'")))
+        Assert.Equal(2, CInt(p.Sql("SELECT COUNT(*) FROM Etiquetas WHERE strReferencia IN ('REF10050', 'REF10051')")))
     End Sub
 End Class
