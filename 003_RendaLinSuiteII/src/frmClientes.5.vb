@@ -189,7 +189,7 @@ Partial Public Class frmClientes
 
             If bBloqueo Then
 
-                objMsgBoxVoz.Show("Cliente Bloqueado por el Usuario " + objFunciones.Usuario, False, False, False, "", "")
+                objMsgBoxVoz.Show("Cliente Bloqueado por otro Usuario", False, False, False, "", "")
                 Exit Sub
             End If
 
