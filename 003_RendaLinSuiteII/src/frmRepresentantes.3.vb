@@ -101,7 +101,7 @@ Partial Public Class frmRepresentantes
         ' form does not enter edit mode.
         bBloqueo = objBloqueos.BloqueoDeRegistro("Representantes", txtCodigo.EditValue)
         If bBloqueo Then
-            objMsgBoxVoz.Show("Comercial Bloqueado por el Usuario " & objFunciones.Usuario, False, False, False, "", "")
+            objMsgBoxVoz.Show("Comercial Bloqueado por otro Usuario", False, False, False, "", "")
             Exit Sub
         End If
         CtlBarraMto.ControlModo("EDITAR")
