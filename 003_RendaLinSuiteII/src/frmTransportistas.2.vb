@@ -163,7 +163,7 @@ Partial Public Class frmTransportistas
         ' entered.
         Dim bBloqueo As Boolean = objBloqueos.BloqueoDeRegistro("Transportistas", txtCodigo.EditValue)
         If bBloqueo Then
-            objMsgBoxVoz.Show("Transportista Bloqueado por el Usuario " & objFunciones.Usuario, False, False, False, "", "") : Exit Sub
+            objMsgBoxVoz.Show("Transportista Bloqueado por otro Usuario", False, False, False, "", "") : Exit Sub
         End If
 
         CtlBarraMto.ControlModo("EDITAR")
