@@ -65,7 +65,7 @@ Public Class frmDevolArticulos
         Dim bBloqueo As Boolean = objBloqueos.BloqueoDeRegistro(sTabla, sNumAlbaran)
 
         If bBloqueo Then
-            objMsgBoxVoz.Show("Registro Bloqueado por el Usuario " & objFunciones.Usuario, False, False, False, "", "")
+            objMsgBoxVoz.Show("Registro Bloqueado por otro Usuario", False, False, False, "", "")
         Else
         End If
 
