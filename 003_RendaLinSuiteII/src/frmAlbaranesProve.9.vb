@@ -26,7 +26,7 @@ Partial Public Class frmAlbaranesProve
         bolBloqueo = objBloqueos.BloqueoDeRegistro("AlbProveedores", txtNumeroDoc.Text)
         If bolBloqueo Then
             '// registro bloqueado
-            objMsgBoxVoz.Show("Albarán Bloqueado por el Usuario " & objFunciones.Usuario, False, False, False, "", "")
+            objMsgBoxVoz.Show("Albarán Bloqueado por otro Usuario", False, False, False, "", "")
             Exit Sub
         End If
         ' The screen enters delete mode before the confirmation, and the No branch puts it back to
