@@ -774,7 +774,7 @@ Module modCrearDocumentoAuto
                 sCabecera = sCabecera & ",strNomCliente"            'Campo de Nombre del Cliente
                 sLinea = sLinea & ",'" & objFunciones.QuitarNulo(drDoc.Item("strNomCliente")) & "'"     'Valor de Nombre del Cliente
                 sCabecera = sCabecera & "," & struCmposDocu.sIdLineaDomicilio
-                sLinea = sLinea & "," & objFunciones.QuitarNulo(drDoc.Item(struCmposDocu.sIdLineaDomicilio))
+                sLinea = sLinea & "," & objFunciones.QuitarNuloN(drDoc.Item(struCmposDocu.sIdLineaDomicilio))
                 sCabecera = sCabecera & ",bolAsisTecnica"            'Campo de Asistencia Técnica
                 sLinea = sLinea & "," & CLng(drDoc.Item("bolAsisTecnica"))     'Valor de Asistencia Técnica
                 sCabecera = sCabecera & ",strEnvio"                                       'Campo de Envío
@@ -785,7 +785,7 @@ Module modCrearDocumentoAuto
                 sCabecera = sCabecera & ",strNomProve"            'Campo de Nombre del Proveedor
                 sLinea = sLinea & ",'" & objFunciones.QuitarNulo(drDoc.Item("strNomProve")) & "'"     'Valor de Nombre del Proveedor
                 sCabecera = sCabecera & "," & struCmposDocu.sIdLineaDomicilio
-                sLinea = sLinea & "," & objFunciones.QuitarNulo(drDoc.Item(struCmposDocu.sIdLineaDomicilio))
+                sLinea = sLinea & "," & objFunciones.QuitarNuloN(drDoc.Item(struCmposDocu.sIdLineaDomicilio))
             Case Else
 
         End Select
