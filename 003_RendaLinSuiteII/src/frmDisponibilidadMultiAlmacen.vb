@@ -287,6 +287,7 @@ Public Class frmDisponibilidadMultiAlmacen
                         If objFunciones.QuitarNulo(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("nCtdDisAlma" & d))) < 0 Then
                             Dim imNoCumple As Image = My.Resources.NoDisponibles
                             e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.ToByteArray(imNoCumple, System.Drawing.Imaging.ImageFormat.Gif)
+                            imNoCumple.Dispose()
                         End If
                         If objFunciones.QuitarNulo(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("nCtdDisAlma" & d))) >= 0 Then
                             e.Value = My.Resources.Completado
