@@ -16,6 +16,7 @@ Partial Public Class frmEvolucionRef
                         Dim img As Image = My.Resources.Resources.high
                         e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.ToByteArray(img,
                     System.Drawing.Imaging.ImageFormat.Gif)
+                        img.Dispose()
                     End If
                     If grdAuxiliarView.GetListSourceRowCellValue(e.ListSourceRowIndex, objColum) = 0 Then
                         e.Value = My.Resources.Resources.Warning_16x16
