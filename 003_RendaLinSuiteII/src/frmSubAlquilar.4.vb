@@ -379,6 +379,7 @@ Partial Class frmSubAlquilar
                     If objFunciones.QuitarNulo(View.GetListSourceRowCellValue(e.ListSourceRowIndex, View.Columns("sDispo"))) = "NO" Then
                         Dim ig As Image = My.Resources.NoDisponibles
                         e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.ToByteArray(ig, Imaging.ImageFormat.Gif)
+                        ig.Dispose()
                     End If
                     If objFunciones.QuitarNulo(View.GetListSourceRowCellValue(e.ListSourceRowIndex, View.Columns("sDispo"))) = "SI" Then
                         e.Value = My.Resources.Completado
@@ -417,6 +418,7 @@ Partial Class frmSubAlquilar
                         ' The two branches hand the column different value types: a byte array
                         ' here and an Image object below.
                         e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.ToByteArray(ig, Imaging.ImageFormat.Gif)
+                        ig.Dispose()
                     End If
                     If objFunciones.QuitarNulo(View.GetListSourceRowCellValue(e.ListSourceRowIndex, View.Columns("sDispo"))) = "SI" Then
                         e.Value = My.Resources.Completado
@@ -445,6 +447,7 @@ Partial Class frmSubAlquilar
                     If objFunciones.QuitarNulo(View.GetListSourceRowCellValue(e.ListSourceRowIndex, View.Columns("sDispo"))) = "NO" Then
                         Dim ig As Image = My.Resources.NoDisponibles
                         e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.ToByteArray(ig, Imaging.ImageFormat.Gif)
+                        ig.Dispose()
                     End If
                     If objFunciones.QuitarNulo(View.GetListSourceRowCellValue(e.ListSourceRowIndex, View.Columns("sDispo"))) = "SI" Then
                         e.Value = My.Resources.Completado
