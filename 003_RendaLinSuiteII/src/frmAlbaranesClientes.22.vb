@@ -14,6 +14,7 @@ Partial Public Class frmAlbaranesClientes
 						If objFunciones.QuitarNulo(objView.GetListSourceRowCellValue(e.ListSourceRowIndex, objView.Columns("sDispo"))) = "NO" Then
 							Dim img As Image = My.Resources.NoDisponibles
 							Dim bytes() As Byte = ByteImageConverter.ToByteArray(img, Imaging.ImageFormat.Gif)
+							img.Dispose()
 							e.Value = bytes
 							CtlBarraMtoGestion1.aceDisponibilidad.Expanded = True
 							CtlBarraMtoGestion1.cmdComprobarDispo.Visible = True
