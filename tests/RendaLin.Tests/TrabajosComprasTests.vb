@@ -81,6 +81,14 @@ Public Class TrabajosComprasTests
             Dim sAlb = CStr(p.Sql("SELECT strNumAlbaran FROM AlbProveedores WHERE numCdProvedor=12000"))
             Assert.Equal(42.35, CDbl(p.Sql("SELECT numTotalAlbaran FROM AlbProveedores WHERE strNumAlbaran=@p0", sAlb)), 2)
             Assert.Equal(5.0, CDbl(p.Sql("SELECT SUM(numStock) FROM Almacen1 WHERE IdArticulo IN ('R12001', 'R12002')")))
+            ' A stored rental note whose rental box is unticked and saved again is no longer a rental.
+            p.Sql("UPDATE AlbProveedores SET bolAlquiler=1 WHERE strNumAlbaran=@p0", sAlb)
+            p.Ejecutar(Sub()
+                           Barra(f, "aceEditar")
+                           f.chkAlquiler.Checked = False
+                           Barra(f, "aceValidar")
+                       End Sub)
+            Assert.False(CBool(p.Sql("SELECT bolAlquiler FROM AlbProveedores WHERE strNumAlbaran=@p0", sAlb)))
             p.Ejecutar(Sub() f.cmdFacturarDoc.PerformClick())
             Dim sFac = CStr(p.Sql("SELECT strNumFactura FROM FacProveedores WHERE numCdProvedor=12000"))
             Assert.Equal(42.35, CDbl(p.Sql("SELECT numTotalFactura FROM FacProveedores WHERE strNumFactura=@p0", sFac)), 2)
