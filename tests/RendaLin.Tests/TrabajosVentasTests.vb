@@ -300,6 +300,10 @@ Public Class TrabajosVentasTests
     Public Sub UnPresupuestoPasaAFactura()
         Dim sFac As String = Nothing
         Documento(Of frmPresupuestosClientes)("btnPresupuestosV", 11060, Sub(f)
+                                                                             ' Availability of a line without dates (not a rental) warns instead of failing.
+                                                                             f.gridDetallesView.FocusedRowHandle = 0
+                                                                             Barra(f, "aceDisponibilidad")
+                                                                             Assert.Equal("La Línea no tiene Fechas para Consultar la Disponibilidad", p.Mensajes.Last())
                                                                              f.cmdCrearFacDePresu.PerformClick()
                                                                              sFac = Abierto(Of frmFacturasClientes)(11060, 3, 36.3)
                                                                              f.cmdCrearFacDePresu.PerformClick()
