@@ -267,10 +267,10 @@ Public Class frmSelectorEventos
             dr = dtOperarios.Rows(0)
             For Each dr In dtOperarios.Rows
                 ' A row with numCdOperario 0 is a slot with no worker, which turns the
-                ' stripeAvisados bar red. Any confirmed row turns the stripe bar yellow. A sheet
+                ' stripeAvisados bar red. Any unconfirmed row turns the stripe bar yellow. A sheet
                 ' with no operator rows changes neither bar.
                 If dr("numCdOperario") = 0 Then HasOperario = True
-                If dr("bConfirmado") = True Then HasConfirmado = True
+                If dr("bConfirmado") = False Then HasConfirmado = True
             Next
             If HasOperario Then
                 element3.Style.SetBackgroundColor("@Red")
