@@ -177,6 +177,7 @@ Partial Public Class ctlInfoEvento
         Dim StrSql As String = ""
         Dim Resultado As MsgBoxResult
         If e.KeyCode = Keys.Delete Then
+            If grdVehiculosView.IsGroupRow(grdVehiculosView.FocusedRowHandle) Then Exit Sub
             Resultado = objMsgBoxVoz.Show("¿Desea Eliminar este Vehículo?" & vbNewLine & vbNewLine & grdVehiculosView.GetFocusedRowCellValue("strTipo") & "   " & grdVehiculosView.GetFocusedRowCellValue("strMatricula"), False, True, False, "", "")
             If Resultado = MsgBoxResult.Yes Then
                 StrSql = "DELETE FROM CRM_Eventos_Vehiculos WHERE numID=" & grdVehiculosView.GetFocusedRowCellValue("numID")
