@@ -17,9 +17,9 @@ Partial Public Class ctlEstrategiaComercial
 
     Private Sub grdEstrategiaView_CellValueChanged(sender As System.Object, e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles grdEstrategiaView.CellValueChanged
         Dim strSQL As String
-        Dim numBene As Single
-        Dim numTotalBene As Single
-        Dim numTotalVenta As Single
+        Dim numBene As Decimal
+        Dim numTotalBene As Decimal
+        Dim numTotalVenta As Decimal
 
         If e.Column.Name = "colnumTotalBene" Then Exit Sub
         If e.Column.Name = "colnumTotalVenta" Then Exit Sub
