@@ -223,6 +223,8 @@ Public Class TrabajosCRMTests
     <Fact>
     Public Sub ElTransporteDelEventoGuardaLaMatricula()
         EventoCRM(26020, "Evento 26020")
+        ' The event starts at a time of day: leaving its information and opening it again adds no second route sheet.
+        p.Sql("UPDATE CRM_Eventos SET fFechaEvento=@p0, fFechaEventoFin=@p0 WHERE numID=26020", New Date(2031, 4, 12, 10, 30, 0))
         p.Sql("INSERT INTO ControlVehiculos (numId, strMarca, strModelo, strTipoCV, strMatricula) VALUES (26020, 'Marca', 'Modelo', 'Furgoneta', '2602BCD')")
         p.Sql("INSERT INTO ControlVehiculos (numId, strMarca, strModelo, strTipoCV, strMatricula) VALUES (26021, 'Marca 2', 'Modelo', 'Camión', '2603BCD')")
         p.Mensajes.Clear()
@@ -239,12 +241,16 @@ Public Class TrabajosCRMTests
                          c.cmdAceptaVehiculo.PerformClick()
                          If nVehiculo = 26020 Then c.grdDiasEventoView.SelectRow(0) : c.cmdAceptaVehiculo.PerformClick()
                      Next
+                     c.cmdSalir.PerformClick()
+                     Programa.Clic(f, "cmdInfoEvento")
                      Return True
                  End Function)
+        p.Cuando(Function(f) f.Name = "frmCRM_II" AndAlso CType(Programa.Buscar(Of Control)(f, "NavigationMAIN"), DevExpress.XtraBars.Navigation.NavigationFrame).SelectedPageIndex = 2)
         p.Pulsar("btnCRM")
         Assert.Equal({"Seleccione un Día"}, p.Mensajes)
         For Each s In {"2602BCD Furgoneta Marca", "2603BCD Camión Marca 2"}
             Assert.Equal(1, CInt(p.Sql("SELECT COUNT(*) FROM CRM_Eventos_Vehiculos WHERE numIdEvento=26020 AND strMatricula + ' ' + strTipo + ' ' + strMarca=@p0", s)))
         Next
+        Assert.Equal(1, CInt(p.Sql("SELECT COUNT(*) FROM CRM_HojasRuta WHERE nIdEvento=26020")))
     End Sub
 End Class
