@@ -61,14 +61,22 @@ Public Class TrabajosAuxiliaresTests
     <Fact>
     Public Sub LaEstrategiaComercialMuestraSusGrupos()
         p.Sql("INSERT INTO EstrategiaComercial_Grupos (numCdGrupo, strDescripcion) VALUES (17020, 'Grupo 17020')")
+        ' A year whose strategy line has no sales (zero targets) and a quote confirmed in March: sales 80, margin 50.
+        p.Sql("INSERT INTO EstrategiaComercial (numID, numAño, numCdGrupo, strConcepto, numNumeroVentas, numCoste, numVenta, numBene, numTotalBene, numTotalVenta) VALUES (17020, 2041, 17020, 'Concepto 17020', 0, 0, 0, 0, 0, 0)")
+        p.Sql("INSERT INTO PreClientes (strNumPresupuesto, fecFechaConfirmado, strEstado, numTotalImporte, numBenefMB) VALUES ('P17020', @p0, 'Confirmado', 80, 50)", New Date(2041, 3, 15))
         Dim grupos As List(Of String) = Nothing
         p.EnVentana(Of frmEstrategiaComercial)("btnEstrategiaComercial", Sub(f)
                                                                              Dim c = f.CtlEstrategiaComercial1
                                                                              grupos = CType(c.slueGrupos.Properties.DataSource, DataTable).AsEnumerable().Select(Function(r) CStr(r("strDescripcion"))).ToList()
                                                                              c.cmdOKConcepto.PerformClick()
+                                                                             c.TabPane.SelectedPageIndex = 1
+                                                                             f.seAño.EditValue = 2041
                                                                          End Sub)
         Assert.Contains("Grupo 17020", grupos)
         Assert.Contains("Seleccione un Grupo", p.Mensajes)
+        ' The sales and margin exceeded in March are stored, though their targets are zero.
+        Assert.Equal(80, CInt(p.Sql("SELECT numMar FROM EstrategiaComercial_Anual WHERE numAño=2041 AND strTipo='OBJETIVOS FACTURACIÓN SUPERADOS'")))
+        Assert.Equal(50, CInt(p.Sql("SELECT numMar FROM EstrategiaComercial_Anual WHERE numAño=2041 AND strTipo='OBJETIVOS MARGEN BRUTO SUPERADOS'")))
     End Sub
 
     ' Bancos: in a carrier's and a representative's window the bank button asks for edit mode; there it opens frmBancos,
