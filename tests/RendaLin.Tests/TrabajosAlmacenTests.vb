@@ -466,14 +466,17 @@ Public Class TrabajosAlmacenTests
     End Sub
 
     ' Artículos (with a family among the search's tiles): each article double-clicked in the search opens in the
-    ' window, the second one too, and a change is saved to it (not while its description is empty).
+    ' window, the second one too, and a change is saved to it (not while its description is empty); leaving a retail
+    ' price changed, with prices not worked out on cost, keeps its margin.
     <Fact>
     Public Sub ElArticuloBuscadoSeAbreYGuardaUnCambio()
         p.Sql("INSERT INTO Familias (strCdFamilia, strDescripcion) VALUES ('F16010', 'Familia 16010')")
         p.Sql("INSERT INTO SubFamilias (strCdSubFamilia, strDescripcion) VALUES ('S16010', 'Subfamilia 16010')")
         p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion, strCodFamilia, strCodSubFamilia) VALUES ('R16010', 'Artículo 16010', 'F16010', 'S16010')")
+        p.Sql("UPDATE Articulos SET numPVP=100, numMargenPVP=30 WHERE strReferencia='R16010'")
         p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES ('R16011', 'Artículo 16011')")
         Dim abiertos As New List(Of String)
+        Dim nMargen As Double
         Dim Ficha = Function() Application.OpenForms.OfType(Of frmArticulos)().First()
         Try
             For Each sRef In {"R16011", "R16010"}
@@ -496,6 +499,9 @@ Public Class TrabajosAlmacenTests
                            Ficha().CtlBarraMtoArticulos1.aceValidar.PerformClick()
                            Ficha().txtDescripcion.Text = "Cambiado 16010"
                            Ficha().CtlBarraMtoArticulos1.aceValidar.PerformClick()
+                           Ficha().txtPVP.EditValue = 120
+                           GetType(Control).GetMethod("OnLostFocus", System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance).Invoke(Ficha().txtPVP, {EventArgs.Empty})
+                           nMargen = CDbl(Programa.Buscar(Of TextEdit)(Ficha(), "txtMargenPVP").EditValue)
                        End Sub)
         Finally
             p.Recoger()
@@ -503,6 +509,8 @@ Public Class TrabajosAlmacenTests
         Assert.Equal({"R16011", "R16010"}, abiertos)
         Assert.Contains("Introduzca una Descripción.", p.Mensajes)
         Assert.Equal("Cambiado 16010", p.Sql("SELECT strDescripcion FROM Articulos WHERE strReferencia='R16010'"))
+        Assert.Equal(30.0, nMargen)
+        Assert.Equal(30.0, CDbl(p.Sql("SELECT numMargenPVP FROM Articulos WHERE strReferencia='R16010'")))
     End Sub
     ' Types a value into a cell of the grid as the user does; False when the grid does not let the cell be edited.
     Private Shared Function TeclearCelda(g As DevExpress.XtraGrid.GridControl, h As Integer, sCampo As String, sValor As String) As Boolean
@@ -591,5 +599,19 @@ Public Class TrabajosAlmacenTests
         Next
         Assert.False(CBool(p.Sql("SELECT bEanVenta FROM Articulos_Ean WHERE numID=36111")))
         Assert.Equal(27.5, nValor)
+    End Sub
+
+    ' Códigos de barras → Recalcular: an article whose EANs hold differing stock values (one made earlier, counted
+    ' 1, and two made since, still 0) gets all three in its warehouse stock.
+    <Fact>
+    Public Sub ElRecalculoCuentaTodosLosEanDelArticulo()
+        p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES ('R36170', 'Artículo 36170')")
+        p.Sql("INSERT INTO Almacen1 (IdArticulo, numIdAlmacen, numStock, nDisponibleEans) VALUES ('R36170', 1, 1, 1)")
+        For Each n In {36171, 36172, 36173}
+            p.Sql("INSERT INTO Articulos_Ean (numID, strReferencia, strDescripcion, strEan, numCdAlmacen, numStock) VALUES (@p0, 'R36170', 'Artículo 36170', @p1, 1, @p2)", n, "E" & n, If(n = 36171, 1, 0))
+        Next
+        p.EnVentana(Of frmAlmacenEAN2)("btnEan", Sub(f) f.aceRecalcular.PerformClick())
+        Assert.Equal(3.0, CDbl(p.Sql("SELECT numStock FROM Almacen1 WHERE IdArticulo='R36170'")))
+        Assert.Equal(3.0, CDbl(p.Sql("SELECT nDisponibleEans FROM Almacen1 WHERE IdArticulo='R36170'")))
     End Sub
 End Class
