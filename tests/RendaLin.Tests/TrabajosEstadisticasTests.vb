@@ -172,4 +172,22 @@ Public Class TrabajosEstadisticasTests
         Assert.Equal(2, CInt(p.Sql("SELECT COUNT(*) FROM Etiquetas WHERE strReferencia='REF10051' AND strEan='8410010051' AND strUbicacion='Estante 10050'")))
         Assert.Equal(2, CInt(p.Sql("SELECT COUNT(*) FROM Etiquetas WHERE strReferencia IN ('REF10050', 'REF10051')")))
     End Sub
+
+    ' Comparativa de alquileres: an article's delivery-note lines of today, one of them still out (no end date), are
+    ' analysed into the month; the year's amount keeps its cents.
+    <Fact>
+    Public Sub ElAnalisisDeAlquileresCuentaLaLineaSinFin()
+        Dim dHoy As Date = Date.Today
+        p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES ('REF10060', 'Artículo 10060')")
+        p.Sql("INSERT INTO ConAlbClientes (nIdConAlbCliente, strNumAlbaran, strReferencia, numCantidad, numImporte, numCdAlmacen, fecFechaInicio, fecFechaFin) VALUES (10060, 'E10060A', 'REF10060', 2, 300000.1, 1, @p0, @p0)", dHoy)
+        p.Sql("INSERT INTO ConAlbClientes (nIdConAlbCliente, strNumAlbaran, strReferencia, numCantidad, numImporte, numCdAlmacen, fecFechaInicio) VALUES (10061, 'E10060B', 'REF10060', 1, 0.01, 1, @p0)", dHoy)
+        p.EnVentana(Of frmAnalisisAlquiler)("btnComparativaAlq", Sub(f)
+                                                                   f.chkAlb.Checked = True
+                                                                   f.grdAuxiliarView.FocusedRowHandle = f.grdAuxiliarView.LocateByValue("strReferencia", "REF10060")
+                                                                   f.cmdAnalizarRef.PerformClick()
+                                                               End Sub)
+        Dim sFila As String = " FROM Analisis_Alquiler WHERE strReferencia='REF10060' AND sTipoDoc='Alquilados' AND numAño=@p0"
+        Assert.Equal(3.0, CDbl(p.Sql("SELECT numMes" & dHoy.Month & sFila, dHoy.Year)))
+        Assert.Equal(300000.11, Math.Round(CDbl(p.Sql("SELECT numImporteAnual" & sFila, dHoy.Year)), 2))
+    End Sub
 End Class
