@@ -274,6 +274,10 @@ Partial Public Class frmFacturasClientes
                 ' new series.
                 txtNumero.EditValue = 0     '<== Si le damos la serie y el numero si que le asigna el mismo numero. Lo reseteamos
                 txtNumero.EditValue = objFunciones.Contador("FACTURAVENTAS" & CInt(txtAño.EditValue), slueSerie.EditValue)
+                If CInt(txtNumero.EditValue) = 0 Then
+                    bNoCerrar = False
+                    Exit Sub
+                End If
 
                 txtNumeroDoc.Text = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, txtAño.EditValue, txtNumero.EditValue)
                 ' CambiarSerie moves the header and its lines from the old number to the new one.
