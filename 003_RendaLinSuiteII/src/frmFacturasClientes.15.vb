@@ -48,7 +48,7 @@ Partial Public Class frmFacturasClientes
                 CtlBarraMtoGestion1.aceMultiseleccion.Visible = False
                 CtlBarraMtoGestion1.aceMoverLineas.Visible = True
             End If
-            If GridDetallesView.RowCount > 20 Then
+            If GridDetallesView.RowCount > 30 Then
                 Call CerrarFrmEspere()
             End If
         End If
@@ -84,9 +84,8 @@ Partial Public Class frmFacturasClientes
         ' failing on division by zero.
         SQL = "SELECT Articulos.strCdPartEstad, PartEstad.strDescripcion, ROUND(Sum(ConFacClientes.numImporte),2) AS Importe, ROUND(Sum(Articulos.numPeso*ConFacClientes.numCantidad),2) AS Peso, ROUND(Sum(Articulos.numVatios*ConFacClientes.numCantidad),2) AS Vatios, ROUND(Sum(ConFacClientes.numCantidad*Articulos.numVolumen),2) AS Volumen, ROUND(Sum(ConFacClientes.numCantidad * Articulos.numBultosPalets / (Articulos.numBultosPalets + 0.00001) / (Articulos.numBultosPalets + 0.00001)), 0) As Pallets FROM (ConFacClientes INNER JOIN Articulos ON ConFacClientes.strReferencia = Articulos.strReferencia) INNER JOIN PartEstad ON Articulos.strCdPartEstad = PartEstad.strCdPartEstad WHERE ConFacClientes.strNumFactura='" & Replace(sNumero, "'", "''") & "' GROUP BY Articulos.strCdPartEstad,PartEstad.strDescripcion"
         TM = objFunciones.LlenarDataTable(SQL)
-        ' Only the first grouped row (TM.Rows(0)) is read and written below.
         If TM.Rows.Count > 0 Then
-            Fila = TM.Rows(0)
+            For Each Fila In TM.Rows
             SQL = "SELECT * FROM PartEstad_Docu WHERE strNumDocumento='" & Replace(sNumero, "'", "''") & "' AND sTipoDoc='Fac Ven' AND strCdPartEstad='" & Replace(Fila("strCdPartEstad").ToString(), "'", "''") & "'"
             TM2 = objFunciones.LlenarDataTable(SQL)
             If TM2.Rows.Count > 0 Then
@@ -126,15 +125,13 @@ Partial Public Class frmFacturasClientes
             nPeso = nPeso + objFunciones.QuitarNuloN(Fila("PESO"))
             nVolumen = nVolumen + objFunciones.QuitarNuloN(Fila("Volumen"))
             nPallets = nPallets + objFunciones.QuitarNuloN(Fila("Pallets"))
+            Next
             ' Only weight and watts are rounded here. Volume and pallets keep the values already
             ' rounded by the query.
             nPeso = objFunciones.Redondear(nPeso, 2)
             nVatios = objFunciones.Redondear(nVatios, 2)
-            Accion = Strings.Left(SQL, 1)
-            ' Accion reuses the first letter of the statement just built for the group row: "I"
-            ' when PartEstad_Docu had no row for this invoice and group, "U" when it had one. The
-            ' totals row follows the same choice, so nothing may reassign SQL between the group
-            ' write and here.
+            ' "I" when the invoice has no PartEstad_Total row yet, "U" when it has one.
+            Accion = If(TablaPar("SELECT * FROM PartEstad_Total WHERE strNumDocumento=@p0 AND sTipoDoc='Fac Ven'", sNumero).Rows.Count > 0, "U", "I")
             Select Case Accion
                 Case "I" 'Hay que insertar el registro
                     SQL2 = "strNumDocumento"
