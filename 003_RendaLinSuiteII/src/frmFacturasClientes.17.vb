@@ -40,7 +40,7 @@ Partial Public Class frmFacturasClientes
         sSql = sSql & ",numTarifa=" & objFunciones.QuitarNuloN(txtTarifa.EditValue)
         sSql = sSql & ",bolImpresa=" & CLng(chkImpreso.Checked)
         sSql = sSql & ",bolEnviado=" & CLng(chkEnviado.Checked)
-        If chkAlquiler.Checked Then sSql = sSql & ",bolAlquiler=" & CLng(chkAlquiler.Checked)
+        sSql = sSql & ",bolAlquiler=" & CLng(chkAlquiler.Checked)
         sSql = sSql & ",bolModificado=" & CLng(chkModificado.Checked)
         sSql = sSql & ",strNifCif='" & objFunciones.CaracterNoValido(txtCif.Text) & "'"
         sSql = sSql & ",strNomSolicita='" & objFunciones.CaracterNoValido(txtSolicitadoPor.Text) & "'"
@@ -114,7 +114,7 @@ Partial Public Class frmFacturasClientes
             If chkAlquiler.Checked Then
                 If IsDate(dtFechaDevol.EditValue) Then
                     If CtlBarraMtoGestion1.ModoBarra = "ALTAS" Then
-                        Dim dFecha As Date = CDate(dtFechaDevol.EditValue)
+                        Dim dFecha As Date = If(IsDate(dtFechaInicio.EditValue), CDate(dtFechaInicio.EditValue), CDate(dtFechaDevol.EditValue))
                         dFecha = dFecha.AddDays(objConfiguracion.struConfiGeneral.DiasDuraEvento)
                         dtFechaDevol.EditValue = dFecha
                     End If
