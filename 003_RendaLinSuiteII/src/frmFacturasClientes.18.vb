@@ -93,7 +93,7 @@ Partial Public Class frmFacturasClientes
     End Sub
 
 
-    Private Sub seTarifa_Click(sender As Object, e As EventArgs) Handles seTamaño.Click
+    Private Sub seTarifa_Click(sender As Object, e As EventArgs) Handles seTarifa.Click
         Dim sReferencia As String
 
         sReferencia = CType(objFunciones.Vinculo("Articulos", "strReferencia", "strReferencia", txtReferencia.Text, 1, 1, ""), String)
