@@ -213,8 +213,9 @@ Partial Public Class frmFacturasClientes
             pointA = New System.Drawing.Point(ri.Bounds.Left, ri.Bounds.Top - 1)
             pointB = New System.Drawing.Point(ri.Bounds.Right, ri.Bounds.Top - 1)
         End If
-        Dim p As New Pen(Color.Red, 2)
-        e.Graphics.DrawLine(p, pointA, pointB)
+        Using p As New Pen(Color.Red, 2)
+            e.Graphics.DrawLine(p, pointA, pointB)
+        End Using
     End Sub
     Private Sub GridDetallesView_Click(sender As Object, e As EventArgs) Handles GridDetallesView.Click
         If CtlBarraMtoGestion1.ModoBarra = "CONSULTAS" Then Exit Sub
@@ -300,7 +301,7 @@ Partial Public Class frmFacturasClientes
             If feFuenteLinea.Text = "" Then
                 feFuenteLinea.Text = "Segoe UI"
             End If
-            seTamaño.EditValue = view.GetRowCellValue(e.RowHandle, "numFuenteSize")
+            seTamaño.EditValue = objFunciones.QuitarNuloN(view.GetRowCellValue(e.RowHandle, "numFuenteSize"))
             ' A size of 0 falls back to 8.
             If CInt(seTamaño.EditValue) = 0 Then
                 seTamaño.EditValue = 8
