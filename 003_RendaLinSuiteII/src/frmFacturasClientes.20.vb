@@ -206,7 +206,7 @@ Partial Public Class frmFacturasClientes
                                                                   0, "")
         strCampos &= ",numValorDivisa"
         strValores &= "," & modInicio.objFunciones.PuntosXComas(numValorDivi, False)
-        sCtaVentas = modInicio.objFunciones.Vinculo("TiposIva", "strCtaVentas", "numCodigo", sCtaVentas, 0, 1, "")
+        sCtaVentas = modInicio.objFunciones.Vinculo("TiposIva", "strCtaVentas", "numCodigo", iTipoIva, 0, 1, "")
         strCampos &= ",numTipoIVA"
         strValores &= "," & modInicio.objFunciones.PuntosXComas(numTpcIva, False)
         strCampos &= ",numTipoRE"
@@ -245,9 +245,9 @@ Partial Public Class frmFacturasClientes
                         slueCoeficientes.Text = 1
                         slueCoeficientes.EditValue = 1
                     End If
-                    strValores += "," + modInicio.objFunciones.PuntosXComas(slueCoeficientes.Text, False)
+                    If slueCoeficientes.EditValue <> 0 Then strValores += "," + modInicio.objFunciones.PuntosXComas(slueCoeficientes.Text, False)
                 End If
-                If slueCoeficientes.EditValue = 0 Then
+                If struControlArticulo.bCoeficientePorUno = False And struControlArticulo.bNoAplicarCoef = False And slueCoeficientes.EditValue = 0 Then
                     strSql = "SELECT MAX(numCoef) AS Coef FROM Coeficientes"
                     dtConsulta = modInicio.objFunciones.LlenarDataTable(strSql)
                     If dtConsulta.Rows.Count > 0 Then
