@@ -98,6 +98,7 @@ Partial Public Class frmFacturasClientes
             lblStock.Text = "STOCK: " & struControlArticulo.nStock
 
         Else
+            struControlArticulo.nStock = 0
             lblStock.Text = "STOCK: 0"
         End If
 
