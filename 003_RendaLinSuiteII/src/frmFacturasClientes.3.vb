@@ -113,7 +113,7 @@ Partial Public Class frmFacturasClientes
                 e.Appearance.Font = New Font(CStr(vist.GetRowCellValue(e.RowHandle, "strFuenteDescri")), CInt(vist.GetRowCellValue(e.RowHandle, "numFuenteSize")))
             End If
 
-            If CInt(vist.GetRowCellValue(e.RowHandle, "numColorFuente")) <> 0 Then
+            If CInt(objFunciones.QuitarNuloN(vist.GetRowCellValue(e.RowHandle, "numColorFuente"))) <> 0 Then
                 Dim i As Long = objFunciones.QuitarNuloN(vist.GetRowCellValue(e.RowHandle, "numColorFuente"))
                 ' This one stored value is skipped, leaving the default foreground.
                 If i <> -16777220 Then
@@ -121,7 +121,7 @@ Partial Public Class frmFacturasClientes
                 End If
             End If
 
-            If CInt(vist.GetRowCellValue(e.RowHandle, "numColorFondo")) <> 0 Then
+            If CInt(objFunciones.QuitarNuloN(vist.GetRowCellValue(e.RowHandle, "numColorFondo"))) <> 0 Then
                 Dim i As Integer = objFunciones.QuitarNuloN(vist.GetRowCellValue(e.RowHandle, "numColorFondo"))
                 e.Appearance.BackColor = Color.FromArgb(i)
                 e.Appearance.BackColor2 = Color.FromArgb(i)
@@ -371,7 +371,7 @@ Partial Public Class frmFacturasClientes
     Private Sub btnDomicilios_Click(sender As System.Object, e As System.EventArgs) Handles btnDomicilios.Click
         ' Needs a customer code first, because the address editor and the lookup are both filtered
         ' by it.
-        If CInt(txtCodigo.EditValue) = 0 Then Exit Sub
+        If Val(If(txtCodigo.EditValue, "").ToString()) = 0 Then Exit Sub
         If CtlBarraMtoGestion1.ModoBarra = "CONSULTAS" Then
             objMsgBoxVoz.Show("Para Crear un Domicilio Nuevo debe estar en MODO ALTAS ó EDICIÓN", False, False, False, "", "")
             Exit Sub
@@ -390,11 +390,11 @@ Partial Public Class frmFacturasClientes
         End If
         ' The summary reads columns by position (1, 3, 4, 5, 6). Changing the column order of the
         ' lookup's data source changes what is shown.
-        txtInfoDomicilio.Text = CStr(DirectCast(LineaFila, DataRowView).Row.ItemArray(1))
-        txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & CStr(DirectCast(LineaFila, DataRowView).Row.ItemArray(3))
-        txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & CStr(DirectCast(LineaFila, DataRowView).Row.ItemArray(4))
-        txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & CStr(DirectCast(LineaFila, DataRowView).Row.ItemArray(5))
-        txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & CStr(DirectCast(LineaFila, DataRowView).Row.ItemArray(6))
+        txtInfoDomicilio.Text = objFunciones.QuitarNulo(DirectCast(LineaFila, DataRowView).Row.ItemArray(1))
+        txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & objFunciones.QuitarNulo(DirectCast(LineaFila, DataRowView).Row.ItemArray(3))
+        txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & objFunciones.QuitarNulo(DirectCast(LineaFila, DataRowView).Row.ItemArray(4))
+        txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & objFunciones.QuitarNulo(DirectCast(LineaFila, DataRowView).Row.ItemArray(5))
+        txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & objFunciones.QuitarNulo(DirectCast(LineaFila, DataRowView).Row.ItemArray(6))
     End Sub
 
     Private Sub btnBanco_Click(sender As System.Object, e As System.EventArgs) Handles btnBanco.Click
@@ -418,8 +418,8 @@ Partial Public Class frmFacturasClientes
         End If
         ' The summary reads columns 1 and 2 by position, so it depends on the column order of the
         ' bank lookup's data source.
-        txtInfoBanco.Text = CStr(DirectCast(LineaFila, DataRowView).Row.ItemArray(1))
-        txtInfoBanco.Text = txtInfoBanco.Text & "   " & CStr(DirectCast(LineaFila, DataRowView).Row.ItemArray(2))
+        txtInfoBanco.Text = objFunciones.QuitarNulo(DirectCast(LineaFila, DataRowView).Row.ItemArray(1))
+        txtInfoBanco.Text = txtInfoBanco.Text & "   " & objFunciones.QuitarNulo(DirectCast(LineaFila, DataRowView).Row.ItemArray(2))
 
     End Sub
 
