@@ -356,7 +356,7 @@ Partial Public Class frmFacturasClientes
         If CtlBarraMtoGestion1.ModoBarra <> "CONSULTAS" Then
             CalcularIva()
         Else
-            txtImpDtoComercial.EditValue = objFunciones.Vinculo("PreClientes", "numDescuentoPP", "strNumPresupuesto", txtNumeroDoc.Text, NumTipoDato.tdString, NumTipoDato.tdNumeric)
+            txtImpDtoComercial.EditValue = objFunciones.Vinculo("FacClientes", "numDescuentoPP", "strNumFactura", txtNumeroDoc.Text, NumTipoDato.tdString, NumTipoDato.tdNumeric)
         End If
     End Sub
     ''' <summary>
@@ -448,7 +448,7 @@ Partial Public Class frmFacturasClientes
     End Sub
 
     Private Sub txtAño_TextChanged(sender As Object, e As EventArgs) Handles txtAño.TextChanged
-        If objFunciones.QuitarNulo(slueSerie.EditValue) <> "" Then
+        If objFunciones.QuitarNulo(slueSerie.EditValue) <> "" AndAlso IsNumeric(txtAño.EditValue) Then
             lblUltimoNum.Caption = "Ultimo Número: " & objFunciones.Vinculo("Contadores", slueSerie.EditValue, "NomTabla", "FACTURAVENTAS" & CInt(txtAño.EditValue), NumTipoDato.tdString, NumTipoDato.tdNumeric)
         End If
     End Sub
