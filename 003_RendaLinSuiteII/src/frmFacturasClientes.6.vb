@@ -106,7 +106,7 @@ Partial Public Class frmFacturasClientes
                     strValores = strValores + ",1"
                 Else
                     ' Calcular el Coeficiente a Aplicar
-                    txtDiasAlq.EditValue = DateAndTime.DateDiff(DateInterval.Day, CDate(dtFechaInicio.EditValue), CDate(dtFechaDevol.EditValue)) + 1
+                    If IsDate(dtFechaInicio.EditValue) And IsDate(dtFechaDevol.EditValue) Then txtDiasAlq.EditValue = DateAndTime.DateDiff(DateInterval.Day, CDate(dtFechaInicio.EditValue), CDate(dtFechaDevol.EditValue)) + 1
                     Dim nCoef As Single = objFunciones.Vinculo("Coeficientes", "numCoef", "numDia", txtDiasAlq.EditValue, NumTipoDato.Numero, NumTipoDato.Numero, "")
                     strValores = strValores + "," + objFunciones.PuntosXComas(nCoef, False)
                 End If
