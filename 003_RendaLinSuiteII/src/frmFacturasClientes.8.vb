@@ -86,7 +86,7 @@ Partial Public Class frmFacturasClientes
         Dim sTipoIVA As Single = CSng(objFunciones.QuitarNuloN(GridDetallesView.GetRowCellValue(nRow, "numPrecio")))
         Dim nNumFactu As Long = objFunciones.QuitarNulo(GridDetallesView.GetRowCellValue(nRow, "nIdConFacCliente"))
         Dim sNumAlba As String = objFunciones.QuitarNulo(GridDetallesView.GetRowCellValue(nRow, "sNumAlbaran"))
-        Dim nIdConAlb As Long = objFunciones.QuitarNulo(GridDetallesView.GetRowCellValue(nRow, "nIdConAlbCliente"))
+        Dim nIdConAlb As Long = objFunciones.QuitarNuloN(GridDetallesView.GetRowCellValue(nRow, "nIdConAlbCliente"))
         Dim numDto As Single = CSng(objFunciones.QuitarNuloN(GridDetallesView.GetRowCellValue(nRow, "numDto")))
         Dim nImporte As Single = CSng(objFunciones.QuitarNuloN(GridDetallesView.GetRowCellValue(nRow, "numImporte")))
 
@@ -151,7 +151,9 @@ Partial Public Class frmFacturasClientes
             Else
                 If CInt(GridView.GetRowCellValue(nRow, "numServidas")) > 0 Then
                     objMsgBoxVoz.Show("No se puede Eliminar una Referencia con Cantidades Facturadas.", False, False, False, "", "")
-                    Exit Sub
+                    If i = 0 Then Exit Sub
+                    DeseleccionarDesde(i)
+                    Exit For
                 Else
                     EliminarLinea(nRow)
                 End If
@@ -187,6 +189,17 @@ Partial Public Class frmFacturasClientes
 
         CalcularPartidasEstadisticas(sNumSerie)
 
+    End Sub
+
+    ''' <summary>
+    ''' Unselects the selected rows from position nDesde onwards, so only the rows already removed
+    ''' from the database stay selected.
+    ''' </summary>
+    Private Sub DeseleccionarDesde(ByVal nDesde As Integer)
+        Dim nFilas() As Integer = GridDetallesView.GetSelectedRows()
+        For nCont As Integer = nDesde To nFilas.Length - 1
+            GridDetallesView.UnselectRow(nFilas(nCont))
+        Next
     End Sub
 
     Private Sub ControlFechas(ByVal bCambioFechas As Boolean)
