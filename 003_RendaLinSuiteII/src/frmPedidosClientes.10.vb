@@ -224,6 +224,10 @@ Partial Public Class frmPedidosClientes
                 iPos = 0
                 txtNumero.EditValue = 0
                 txtNumero.EditValue = objFunciones.Contador("PEDIDOSVENTAS" & CInt(txtAño.EditValue), slueSerie.EditValue)
+                If CInt(txtNumero.EditValue) = 0 Then
+                    bNoCerrar = False
+                    Exit Sub
+                End If
                 txtNumeroDoc.Text = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, CInt(txtAño.EditValue), txtNumero.EditValue)
 
                 CambiarSerie(strNumDocAnt, txtNumeroDoc.Text, "PedClientes", "ConPedClientes", "strNumPedido", "Ped Ven")
