@@ -67,7 +67,7 @@ Partial Public Class frmPedidosClientes
                     If drFila Is Nothing Then
                         txtInfoBanco.Text = ""
                     Else
-                        txtInfoBanco.Text = drFila.Row.ItemArray(1)
+                        txtInfoBanco.Text = objFunciones.QuitarNulo(drFila.Row.ItemArray(1))
                         txtInfoBanco.Text = txtInfoBanco.Text & "   " & drFila.Row.ItemArray(2)
                     End If
 
@@ -76,7 +76,7 @@ Partial Public Class frmPedidosClientes
                         txtInfoDomicilio.Text = ""
                     Else
                         If txtInfoDomicilio.Text = "" Then
-                            txtInfoDomicilio.Text = drFila.Row.ItemArray(1)
+                            txtInfoDomicilio.Text = objFunciones.QuitarNulo(drFila.Row.ItemArray(1))
                             txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & drFila.Row.ItemArray(3)
                             txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & drFila.Row.ItemArray(4)
                             txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & drFila.Row.ItemArray(5)
@@ -199,7 +199,7 @@ Partial Public Class frmPedidosClientes
                 CtlBarraMtoGestion1.aceMoverLineas.Visible = True
             End If
 
-            If GridDetallesView.RowCount > 20 Then CerrarFrmEspere()
+            If GridDetallesView.RowCount > 30 Then CerrarFrmEspere()
         End If
 
         If Not bNoSalirModo Then bMoverLineasActivado = False
@@ -229,11 +229,11 @@ Partial Public Class frmPedidosClientes
 
         dt = objFunciones.LlenarDataTable(sSQL)
         If dt.Rows.Count > 0 Then
-            drConsulta = dt.Rows(0)
-            sSQL = "SELECT * FROM PartEstad_Docu WHERE strNumDocumento='" & sNumeroSql & "' AND sTipoDoc='Ped Ven' AND strCdPartEstad='" & Replace(objFunciones.QuitarNulo(drConsulta("strCdPartEstad")), "'", "''") & "'"
-            dtPart = objFunciones.LlenarDataTable(sSQL)
             Dim sCampos As String
             Dim sValores As String
+            For Each drConsulta In dt.Rows
+            sSQL = "SELECT * FROM PartEstad_Docu WHERE strNumDocumento='" & sNumeroSql & "' AND sTipoDoc='Ped Ven' AND strCdPartEstad='" & Replace(objFunciones.QuitarNulo(drConsulta("strCdPartEstad")), "'", "''") & "'"
+            dtPart = objFunciones.LlenarDataTable(sSQL)
             If dtPart.Rows.Count > 0 Then
                 drPartEstad = dtPart.Rows(0)
                 sCampos = "Importe = " & objFunciones.PuntosXComas(drConsulta("Importe"), False)
@@ -279,11 +279,12 @@ Partial Public Class frmPedidosClientes
             fPeso = fPeso + objFunciones.QuitarNuloN(drConsulta("PESO"))
             fVolumen = fVolumen + objFunciones.QuitarNuloN(drConsulta("Volumen"))
             fPallets = fPallets + objFunciones.QuitarNuloN(drConsulta("Pallets"))
+            Next
 
             fPeso = objFunciones.Redondear(fPeso, 2)
             fVatios = objFunciones.Redondear(fVatios, 2)
 
-            Select Case Microsoft.VisualBasic.Left(sSQL, 1)
+            Select Case If(TablaPar("SELECT * FROM PartEstad_Total WHERE strNumDocumento=@p0 AND sTipoDoc='Ped Ven'", sNumero).Rows.Count > 0, "U", "I")
                 Case "I"
                     sCampos = "strNumDocumento"
                     sValores = "'" & sNumeroSql & "'"
