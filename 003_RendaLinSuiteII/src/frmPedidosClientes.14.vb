@@ -68,9 +68,7 @@ Partial Public Class frmPedidosClientes
       sSql = sSql & ",numTarifa=" & objFunciones.QuitarNuloN(txtTarifa.EditValue)
       sSql = sSql & ",bolImpresa=" & CLng(chkImpreso.Checked)
       sSql = sSql & ",bolEnviado=" & CLng(chkEnviado.Checked)
-      If chkAlquiler.Checked = True Then
-         sSql = sSql & ",bolAlquiler=" & CLng(chkAlquiler.Checked)
-      End If
+      sSql = sSql & ",bolAlquiler=" & CLng(chkAlquiler.Checked)
 
       sSql = sSql & ",bolModificado=" & CLng(chkModificado.Checked)
       sSql = sSql & ",strNifCif='" & objFunciones.CaracterNoValido(txtCif.Text) & "'"
@@ -164,7 +162,7 @@ Partial Public Class frmPedidosClientes
          If chkAlquiler.Checked = True Then
             If IsDate(dtFechaDevol.EditValue) Then
                If CtlBarraMtoGestion1.ModoBarra = "ALTAS" Then
-                  Dim dtFechaDia As Date = dtFechaDevol.EditValue
+                  Dim dtFechaDia As Date = If(IsDate(dtFechaInicio.EditValue), dtFechaInicio.EditValue, dtFechaDevol.EditValue)
                   dtFechaDia = dtFechaDia.AddDays(objConfiguracion.struConfiGeneral.DiasDuraEvento)
                   dtFechaDevol.EditValue = dtFechaDia
                End If
