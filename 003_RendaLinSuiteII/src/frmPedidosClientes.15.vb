@@ -271,7 +271,7 @@ Partial Public Class frmPedidosClientes
         ControlModificarLineas = True
     End Function
 
-    Private Sub seTarifa_Click(sender As Object, e As EventArgs) Handles seTamaño.Click
+    Private Sub seTarifa_Click(sender As Object, e As EventArgs) Handles seTarifa.Click
         Dim sTamaño As String
         ' A non-empty result is taken to mean the typed reference exists in Articulos.
         sTamaño = objFunciones.Vinculo("Articulos", "strReferencia", "strReferencia", txtReferencia.Text,
