@@ -193,7 +193,7 @@ Partial Public Class frmPedidosClientes
         strValores = strValores & "," & objFunciones.PuntosXComas(valorDivisa, False)
 
         'Cuenta de ventas del tipo de IVA
-        CuentaVtaIva = objFunciones.Vinculo("TiposIva", "strCtaVentas", "numCodigo", CuentaVtaIva, 0, 1, "")
+        CuentaVtaIva = objFunciones.Vinculo("TiposIva", "strCtaVentas", "numCodigo", numIvas, 0, 1, "")
 
         strCampos = strCampos & ",numTipoIVA"
         strValores = strValores & "," & objFunciones.PuntosXComas(TipoIva, False)
@@ -236,11 +236,11 @@ Partial Public Class frmPedidosClientes
                         slueCoeficientes.Text = 1
                         slueCoeficientes.EditValue = 1
                     End If
-                    strValores = strValores & "," & objFunciones.PuntosXComas(slueCoeficientes.Text, False)
+                    If slueCoeficientes.EditValue <> 0 Then strValores = strValores & "," & objFunciones.PuntosXComas(slueCoeficientes.Text, False)
                 End If
                 'FIN FUNCIONES DE LO DE NO PONER EL COEFICIENTE
                 'Esto es un apaño por si se mete algun día (que creo que no) a mano el numero de días
-                If Me.slueCoeficientes.EditValue = 0 Then
+                If struControlArticulo.bCoeficientePorUno = False And struControlArticulo.bNoAplicarCoef = False And Me.slueCoeficientes.EditValue = 0 Then
                     strSQL = "SELECT MAX(numCoef) AS Coef FROM Coeficientes"
                     Dim DtCoef As DataTable
                     DtCoef = objFunciones.LlenarDataTable(strSQL)
