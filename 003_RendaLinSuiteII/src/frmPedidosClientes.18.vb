@@ -82,11 +82,10 @@ Partial Public Class frmPedidosClientes
         DTL = objFunciones.LlenarDataTable(sQuery)
         If DTL.Rows.Count > 0 Then
             RowL = DTL.Rows(0)
-            ' nStock is only updated when a row exists. With no row the label shows 0, but nStock
-            ' keeps its previous value.
             struControlArticulo.nStock = objFunciones.QuitarNuloN(RowL.Item("numStock"))
             Me.lblStock.Text = "STOCK: " & struControlArticulo.nStock
         Else
+            struControlArticulo.nStock = 0
             Me.lblStock.Text = "STOCK: 0"
         End If
 
@@ -232,7 +231,10 @@ Partial Public Class frmPedidosClientes
             If AnalizarDisponibilidadReferencia(txtReferencia.Text, dtInicio.EditValue, dtFin.EditValue, txtCantidad.EditValue, slueAlmacen.EditValue, True) = True Then
                 If objConfiguracion.struConfiGeneral.BloquearPedDispo = True Then
                     objMsgBoxVoz.Show("No se Puede Añadir al Pedido esta Referencia", False, False, False, "Consulte la Disponibilidad del Material para las Fechas Solicitadas", "")
-                    Me.btnOK.Visible = False
+                    Me.NavigationFrameDetalle.SelectedPageIndex = 0
+                    Me.btnOK.Enabled = True
+                    txtReferencia.Focus()
+                    Exit Sub
                 End If
             End If
         End If
