@@ -123,7 +123,7 @@ Partial Public Class frmPedidosClientes
         ' The table is emptied before the date check, so an invalid range leaves the grid empty
         ' and hidden.
         dtDispo.Clear()
-        If IsDate(sFechaInicio) = False Or IsDate(sFechaFin) = False Then
+        If IsDate(sFechaInicio) = False Or IsDate(sFechaFin) = False Or sFechaInicio = Date.MinValue Or sFechaFin = Date.MinValue Then
             grdDisponibilidad.Visible = False
             Return False
         End If
@@ -218,8 +218,6 @@ Partial Public Class frmPedidosClientes
                 dtDispo.Rows.Add(dPaso, nStock, My.Resources.Completado, nDisponibles, 0, 0, 0, 0, 0, nAlma)
                 If nDisponibles < 0 Then
                     bHayNoDisponibles = True
-                Else
-                    bHayNoDisponibles = False
                 End If
             End If
         Next
@@ -360,6 +358,7 @@ Partial Public Class frmPedidosClientes
                     If objFunciones.QuitarNulo(View.GetListSourceRowCellValue(e.ListSourceRowIndex, View.Columns("nDispo"))) < 0 Then
                         Dim ima As Image = My.Resources.NoDisponibles
                         e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.ToByteArray(ima, Imaging.ImageFormat.Gif)
+                        ima.Dispose()
                     End If
                     If objFunciones.QuitarNulo(View.GetListSourceRowCellValue(e.ListSourceRowIndex, View.Columns("nDispo"))) >= 0 Then
                         e.Value = My.Resources.Completado
@@ -385,6 +384,7 @@ Partial Public Class frmPedidosClientes
                 ' quantity.
                 frmD.AnalizarDisponibilidadReferencia(txtReferencia.Text, dtInicio.EditValue, dtFin.EditValue, txtCantidad.EditValue)
                 frmD.ShowDialog()
+                frmD.Dispose()
             Case Else
                 Exit Sub
         End Select
