@@ -47,7 +47,7 @@ Partial Public Class frmPedidosClientes
                     Dim nCantidad As Single = objFunciones.QuitarNuloN(.GetRowCellValue(i, "numCantidad"))
                     Dim nServidas As Single = objFunciones.QuitarNuloN(.GetRowCellValue(i, "numServidas"))
                     Dim sPresupuesto As String = objFunciones.QuitarNulo(.GetRowCellValue(i, "sNumPresupuesto"))
-                    Dim nIdLineaPTO As Long = objFunciones.QuitarNulo(.GetRowCellValue(i, "nIdConPreCliente"))
+                    Dim nIdLineaPTO As Long = objFunciones.QuitarNuloN(.GetRowCellValue(i, "nIdConPreCliente"))
                     ' Availability is only rebuilt when the general ControlDisponibilidad setting
                     ' is on and the order is a rental. Lines with reference "." are already
                     ' excluded above.
