@@ -49,12 +49,17 @@ Partial Public Class frmPedidosClientes
                 ' range comes from the focused line.
                 If GridDetallesView.GetRowCellValue(GridDetallesView.FocusedRowHandle, "strReferencia") = "." Then Exit Sub
                 If chkAlquiler.Checked = False Then Exit Sub
+                If IsDate(GridDetallesView.GetRowCellValue(GridDetallesView.FocusedRowHandle, "fecFechaInicio")) = False Or IsDate(GridDetallesView.GetRowCellValue(GridDetallesView.FocusedRowHandle, "fecFechaFin")) = False Then
+                    objMsgBoxVoz.Show("La Línea no tiene Fechas para Consultar la Disponibilidad", False, False, False, "", "")
+                    Exit Sub
+                End If
                 Dim frm As New frmDisponibilidadMultiAlmacen
                 frm.AnalizarDisponibilidadReferencia(GridDetallesView.GetRowCellValue(GridDetallesView.FocusedRowHandle, "strReferencia"),
                                                      GridDetallesView.GetRowCellValue(GridDetallesView.FocusedRowHandle, "fecFechaInicio"),
                                                      GridDetallesView.GetRowCellValue(GridDetallesView.FocusedRowHandle, "fecFechaFin"),
                                                      0)
                 frm.ShowDialog()
+                frm.Dispose()
         End Select
 
     End Sub
@@ -92,7 +97,7 @@ Partial Public Class frmPedidosClientes
             feFuenteLinea.Text = objFunciones.QuitarNulo(view.GetRowCellValue(e.RowHandle, "strFuenteDescri"))
             ' An empty font name or a zero size falls back to Segoe UI at 8.
             If feFuenteLinea.Text = "" Then feFuenteLinea.Text = "Segoe UI"
-            seTamaño.EditValue = view.GetRowCellValue(e.RowHandle, "numFuenteSize")
+            seTamaño.EditValue = objFunciones.QuitarNuloN(view.GetRowCellValue(e.RowHandle, "numFuenteSize"))
             If CInt(seTamaño.EditValue) = 0 Then seTamaño.EditValue = 8
 
             Dim nColor As Integer = objFunciones.QuitarNuloN(view.GetRowCellValue(e.RowHandle, "numColorFuente"))
@@ -289,13 +294,13 @@ Partial Public Class frmPedidosClientes
                 ' built.
                 e.Appearance.Font = New Font(CStr(view.GetRowCellValue(e.RowHandle, "strFuenteDescri")), CInt(view.GetRowCellValue(e.RowHandle, "numFuenteSize")))
             End If
-            If CInt(view.GetRowCellValue(e.RowHandle, "numColorFuente")) <> 0 Then
+            If CInt(objFunciones.QuitarNuloN(view.GetRowCellValue(e.RowHandle, "numColorFuente"))) <> 0 Then
                 Dim colorF As Long = objFunciones.QuitarNuloN(view.GetRowCellValue(e.RowHandle, "numColorFuente"))
                 ' A stored colour equal to this value leaves the fore colour chosen above
                 ' unchanged.
                 If colorF <> -16777220 Then e.Appearance.ForeColor = Color.FromArgb(colorF)
             End If
-            If CInt(view.GetRowCellValue(e.RowHandle, "numColorFondo")) <> 0 Then
+            If CInt(objFunciones.QuitarNuloN(view.GetRowCellValue(e.RowHandle, "numColorFondo"))) <> 0 Then
                 ' BackColor2 is set to the same colour so the cell shows one flat fill.
                 Dim colorF As Integer = objFunciones.QuitarNuloN(view.GetRowCellValue(e.RowHandle, "numColorFondo"))
                 e.Appearance.BackColor = Color.FromArgb(colorF)
