@@ -194,7 +194,7 @@ Partial Public Class frmPedidosClientes
         Dim drDirCli As Object
 
         ' A code of 0 means no customer is loaded, so there is nothing to attach addresses to.
-        If CInt(Me.txtCodigo.EditValue) = 0 Then
+        If Val(If(Me.txtCodigo.EditValue, "").ToString()) = 0 Then
             Exit Sub
         End If
         If CtlBarraMtoGestion1.ModoBarra = "CONSULTAS" Then
@@ -217,11 +217,11 @@ Partial Public Class frmPedidosClientes
                 ' The summary joins columns 1, 3, 4, 5 and 6 of the selected address row,
                 ' separated by three spaces. An empty summary means the current key has no
                 ' matching row.
-                txtInfoDomicilio.Text = CStr(CType(drDirCli, DataRowView).Row.ItemArray(1))
-                txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & CStr(CType(drDirCli, DataRowView).Row.ItemArray(3))
-                txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & CStr(CType(drDirCli, DataRowView).Row.ItemArray(4))
-                txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & CStr(CType(drDirCli, DataRowView).Row.ItemArray(5))
-                txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & CStr(CType(drDirCli, DataRowView).Row.ItemArray(6))
+                txtInfoDomicilio.Text = objFunciones.QuitarNulo(CType(drDirCli, DataRowView).Row.ItemArray(1))
+                txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & objFunciones.QuitarNulo(CType(drDirCli, DataRowView).Row.ItemArray(3))
+                txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & objFunciones.QuitarNulo(CType(drDirCli, DataRowView).Row.ItemArray(4))
+                txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & objFunciones.QuitarNulo(CType(drDirCli, DataRowView).Row.ItemArray(5))
+                txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & objFunciones.QuitarNulo(CType(drDirCli, DataRowView).Row.ItemArray(6))
             End If
         End If
     End Sub
@@ -247,8 +247,8 @@ Partial Public Class frmPedidosClientes
                 txtInfoBanco.Text = ""
             Else
                 ' The bank summary joins columns 1 and 2 of the selected row.
-                txtInfoBanco.Text = CStr(CType(drBancoCli, DataRowView).Row.ItemArray(1))
-                txtInfoBanco.Text = txtInfoBanco.Text & "   " & CStr(CType(drBancoCli, DataRowView).Row.ItemArray(2))
+                txtInfoBanco.Text = objFunciones.QuitarNulo(CType(drBancoCli, DataRowView).Row.ItemArray(1))
+                txtInfoBanco.Text = txtInfoBanco.Text & "   " & objFunciones.QuitarNulo(CType(drBancoCli, DataRowView).Row.ItemArray(2))
             End If
         End If
     End Sub
