@@ -47,7 +47,7 @@ Partial Public Class frmPedidosClientes
         If CtlBarraMtoGestion1.ModoBarra <> "CONSULTAS" Then
             CalcularIva()
         Else
-            txtImpDtoComercial.EditValue = objFunciones.Vinculo("PreClientes", "numDescuentoPP", "strNumPresupuesto", txtNumeroDoc.Text, NumTipoDato.Cadena, NumTipoDato.Num, "")
+            txtImpDtoComercial.EditValue = objFunciones.Vinculo("PedClientes", "numDescuentoPP", "strNumPedido", txtNumeroDoc.Text, NumTipoDato.Cadena, NumTipoDato.Num, "")
         End If
     End Sub
 
@@ -117,9 +117,9 @@ Partial Public Class frmPedidosClientes
     End Sub
 
     Private Sub txtAño_TextChanged(sender As Object, e As EventArgs) Handles txtAño.TextChanged
-        If objFunciones.QuitarNulo(slueSerie.EditValue) <> "" Then
+        If objFunciones.QuitarNulo(slueSerie.EditValue) <> "" AndAlso IsNumeric(txtAño.EditValue) Then
             ' The counter table has a column per series, and the row key is "PEDIDOSVENTAS"
-            ' followed by the year. An empty or non-numeric year makes CInt throw.
+            ' followed by the year.
             lblUltimoNum.Caption = "Ultimo Número: " & objFunciones.Vinculo("Contadores", slueSerie.EditValue, "NomTabla", "PEDIDOSVENTAS" & CInt(txtAño.EditValue), NumTipoDato.Cadena, NumTipoDato.Num, "")
         End If
     End Sub
