@@ -176,7 +176,7 @@ Partial Public Class frmPedidosClientes
         Dim sngPrecio As Single = objFunciones.QuitarNuloN(GridDetallesView.GetRowCellValue(nRow, "numPrecio"))
         Dim lngIdConCli As Long = objFunciones.QuitarNulo(GridDetallesView.GetRowCellValue(nRow, "nIdConPedCliente"))
         Dim sIdPre As String = objFunciones.QuitarNulo(GridDetallesView.GetRowCellValue(nRow, "sNumPresupuesto"))
-        Dim lngIdConPre As Long = objFunciones.QuitarNulo(GridDetallesView.GetRowCellValue(nRow, "nIdConPreCliente"))
+        Dim lngIdConPre As Long = objFunciones.QuitarNuloN(GridDetallesView.GetRowCellValue(nRow, "nIdConPreCliente"))
         Dim sngDto As Single = objFunciones.QuitarNuloN(GridDetallesView.GetRowCellValue(nRow, "numDto"))
         Dim sngImporte As Single = objFunciones.QuitarNuloN(GridDetallesView.GetRowCellValue(nRow, "numImporte"))
 
