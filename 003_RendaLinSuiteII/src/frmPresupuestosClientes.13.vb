@@ -63,7 +63,7 @@ Partial Class frmPresupuestosClientes
                     If laFilaBanco Is Nothing Then
                         txtInfoBanco.Text = ""
                     Else
-                        txtInfoBanco.Text = CType(laFilaBanco, DataRowView).Row.ItemArray(1)
+                        txtInfoBanco.Text = objFunciones.QuitarNulo(CType(laFilaBanco, DataRowView).Row.ItemArray(1))
                         txtInfoBanco.Text = txtInfoBanco.Text & "   " & CType(laFilaBanco, DataRowView).Row.ItemArray(2)
                     End If
 
@@ -77,7 +77,7 @@ Partial Class frmPresupuestosClientes
                         ' built from lookup columns 1, 3, 4, 5 and 6, joined by three spaces, and
                         ' saved to the quote. Column 2 is not used.
                         If txtInfoDomicilio.Text = "" Then
-                            txtInfoDomicilio.Text = CType(laFilaDomi, DataRowView).Row.ItemArray(1)
+                            txtInfoDomicilio.Text = objFunciones.QuitarNulo(CType(laFilaDomi, DataRowView).Row.ItemArray(1))
                             txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & CType(laFilaDomi, DataRowView).Row.ItemArray(3)
                             txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & CType(laFilaDomi, DataRowView).Row.ItemArray(4)
                             txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & CType(laFilaDomi, DataRowView).Row.ItemArray(5)
@@ -297,7 +297,7 @@ Partial Class frmPresupuestosClientes
             objFunciones.ExecuteSql(SelectSQL)
         Next
         If bNoSalirModo = False Then CtlBarraMtoGestion1.aceMoverLineas.Visible = True
-        If gridDetallesView.RowCount > 20 Then CerrarFrmEspere()
+        If gridDetallesView.RowCount > 40 Then CerrarFrmEspere()
 
         ' Unless the caller asks to stay in move mode, line moving is switched off and
         ' drag-and-drop on the grid is turned back on.
