@@ -42,7 +42,7 @@ Partial Public Class frmPresupuestosClientes
         ' With no quoted items, the totals stay at zero and only the header update at the end
         ' runs.
         If Tablas.Rows.Count > 0 Then
-            rRwPartEstad = Tablas.Rows(0)
+            For Each rRwPartEstad In Tablas.Rows
             ' Group rows are keyed by document number, type 'Pre Ven' and group code. The UPDATE
             ' below uses the same key.
             sConsulta = "SELECT * FROM PartEstad_Docu WHERE strNumDocumento='" & sNumeroSql & "' AND sTipoDoc='Pre Ven' AND strCdPartEstad='" & rRwPartEstad("strCdPartEstad") & "'"
@@ -86,15 +86,15 @@ Partial Public Class frmPresupuestosClientes
             fPeso = fPeso + objFunciones.QuitarNuloN(rRwPartEstad("PESO"))
             fVolumen = fVolumen + objFunciones.QuitarNuloN(rRwPartEstad("Volumen"))
             fPallets = fPallets + objFunciones.QuitarNuloN(rRwPartEstad("Pallets"))
+            Next
 
             ' Only weight and power are rounded here. Pallets already come rounded to whole
             ' numbers by the query.
             fPeso = objFunciones.Redondear(fPeso, 2)
             fVatios = objFunciones.Redondear(fVatios, 2)
-            ' sConsulta still holds the group statement just run. A new group row ("I...")
-            ' therefore gets a new PartEstad_Total row, and an existing one ("U...") updates it.
-            ' Building any other statement into sConsulta before this point breaks that choice.
-            Select Case Strings.Left(sConsulta, 1)
+            ' A quote without a PartEstad_Total row gets a new one ("I"), and an existing one ("U")
+            ' is updated.
+            Select Case If(TablaPar("SELECT * FROM PartEstad_Total WHERE strNumDocumento=@p0 AND sTipoDoc='Pre Ven'", sNumero).Rows.Count > 0, "U", "I")
                 Case "I"
                     sCamposInsert = "strNumDocumento"
                     sValoresInsert = "'" & sNumeroSql & "'"
