@@ -54,9 +54,7 @@ Partial Public Class frmPresupuestosClientes
         sCadena = sCadena & ",numTarifa=" & objFunciones.QuitarNuloN(txtTarifa.EditValue)
         sCadena = sCadena & ",bolImpresa=" & CLng(chkImpreso.Checked)
         sCadena = sCadena & ",bolEnviado=" & CLng(chkEnviado.Checked)
-        If chkAlquiler.Checked Then
-            sCadena = sCadena & ",bolAlquiler=" & CLng(chkAlquiler.Checked)
-        End If
+        sCadena = sCadena & ",bolAlquiler=" & CLng(chkAlquiler.Checked)
         sCadena = sCadena & ",bolModificado=" & CLng(chkModificado.Checked)
 
         sCadena = sCadena & ",strNifCif='" & objFunciones.CaracterNoValido(txtCif.Text) & "'"
@@ -160,7 +158,7 @@ Partial Public Class frmPresupuestosClientes
                 If IsDate(dtFechaDevol.EditValue) Then
                     If CtlBarraMtoGestion1.ModoBarra = "ALTAS" Then
                         Dim Fecha As Date
-                        Fecha = dtFechaDevol.EditValue
+                        Fecha = If(IsDate(dtFechaInicio.EditValue), dtFechaInicio.EditValue, dtFechaDevol.EditValue)
                         Fecha = Fecha.AddDays(objConfiguracion.struConfiGeneral.DiasDuraEvento)
                         dtFechaDevol.EditValue = Fecha
                     End If
@@ -197,7 +195,7 @@ Partial Public Class frmPresupuestosClientes
 
     End Sub
 
-    Private Sub seTarifa_Click(sender As Object, e As EventArgs) Handles seTamaño.Click
+    Private Sub seTarifa_Click(sender As Object, e As EventArgs) Handles seTarifa.Click
         Dim strSinStock As String = objFunciones.Vinculo("Articulos", "strReferencia", "strReferencia", txtReferencia.Text, Funciones.NumTipoDato.Cadena, Funciones.NumTipoDato.Cadena, "")
         If strSinStock <> "" Then
             InformacionRef(txtReferencia.Text, False)
