@@ -189,7 +189,7 @@ Partial Public Class frmPresupuestosClientes
         sSql = sSql & ",numValorDivisa"
         valores = valores & "," & objFunciones.PuntosXComas(dbValorDivisa, False)
 
-        sCtaVentas = objFunciones.Vinculo("TiposIva", "strCtaVentas", "numCodigo", sCtaVentas, 0, 1, "")
+        sCtaVentas = objFunciones.Vinculo("TiposIva", "strCtaVentas", "numCodigo", iTipoGeneral, 0, 1, "")
 
         sSql = sSql & ",numTipoIVA"
         valores = valores & "," & objFunciones.PuntosXComas(numTipoIVA, False)
@@ -237,9 +237,9 @@ Partial Public Class frmPresupuestosClientes
                         slueCoeficientes.Text = 1
                         slueCoeficientes.EditValue = 1
                     End If
-                    valores = valores & "," & objFunciones.PuntosXComas(CSng(slueCoeficientes.Text), False)
+                    If slueCoeficientes.EditValue <> 0 Then valores = valores & "," & objFunciones.PuntosXComas(CSng(slueCoeficientes.Text), False)
                 End If
-                If slueCoeficientes.EditValue = 0 Then
+                If struControlArticulo.bCoeficientePorUno = False And struControlArticulo.bNoAplicarCoef = False And slueCoeficientes.EditValue = 0 Then
                     Dim sSqlCoef As String = "SELECT MAX(numCoef) AS Coef FROM Coeficientes"
                     Dim Tab As DataTable = objFunciones.LlenarDataTable(sSqlCoef)
                     If Tab.Rows.Count > 0 Then
