@@ -17,6 +17,7 @@ Partial Public Class frmPresupuestosClientes
             struControlArticulo.nStock = objFunciones.QuitarNuloN(dReg("numStock"))
             lblStock.Text = "STOCK: " & struControlArticulo.nStock
         Else
+            struControlArticulo.nStock = 0
             lblStock.Text = "STOCK: 0"
         End If
 
