@@ -123,7 +123,7 @@ Partial Public Class frmPresupuestosClientes
             If objFunciones.QuitarNulo(View.GetRowCellValue(e.RowHandle, "strFuenteDescri")) <> "" And CInt(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numFuenteSize"))) <> 0 Then
                 e.Appearance.Font = New Font(CStr(View.GetRowCellValue(e.RowHandle, "strFuenteDescri")), CInt(View.GetRowCellValue(e.RowHandle, "numFuenteSize")))
             End If
-            If CInt(View.GetRowCellValue(e.RowHandle, "numColorFuente")) <> 0 Then
+            If CInt(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numColorFuente"))) <> 0 Then
 
                 ' Read as Long first, then cast to Integer for FromArgb. A stored value outside
                 ' the Int32 range throws OverflowException.
@@ -145,7 +145,7 @@ Partial Public Class frmPresupuestosClientes
                 End If
             End If
 
-            If CInt(View.GetRowCellValue(e.RowHandle, "numColorFondo")) <> 0 Then
+            If CInt(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numColorFondo"))) <> 0 Then
                 Dim LColorTexto As Integer = CInt(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numColorFondo")))
                 If LColorTexto = 0 Then
                     If DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
@@ -187,7 +187,7 @@ Partial Public Class frmPresupuestosClientes
 #Region "Botones"
     Private Sub btnDomicilios_Click(sender As Object, e As EventArgs) Handles btnDomicilios.Click
         ' Without a saved customer code there is nothing to attach addresses to.
-        If CInt(txtCodigo.EditValue) = 0 Then Exit Sub
+        If Val(If(txtCodigo.EditValue, "").ToString()) = 0 Then Exit Sub
 
         If CtlBarraMtoGestion1.ModoBarra = "CONSULTAS" Then
             objMsgBoxVoz.Show("Para Crear un Domicilio Nuevo debe estar en MODO ALTAS ó EDICIÓN", False, False, False, "", "")
@@ -204,7 +204,7 @@ Partial Public Class frmPresupuestosClientes
                 ' The summary joins columns 1, 3, 4, 5 and 6 of the lookup row with three spaces
                 ' between them. These positions depend on the column order of the lookup's data
                 ' source.
-                txtInfoDomicilio.Text = CType(Row, DataRowView).Row.ItemArray(1)
+                txtInfoDomicilio.Text = objFunciones.QuitarNulo(CType(Row, DataRowView).Row.ItemArray(1))
                 txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & CType(Row, DataRowView).Row.ItemArray(3)
                 txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & CType(Row, DataRowView).Row.ItemArray(4)
                 txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & CType(Row, DataRowView).Row.ItemArray(5)
@@ -230,7 +230,7 @@ Partial Public Class frmPresupuestosClientes
             Else
                 ' The summary shows columns 1 and 2 of the bank lookup row, so it depends on that
                 ' column order.
-                txtInfoBanco.Text = CType(Row, DataRowView).Row.ItemArray(1)
+                txtInfoBanco.Text = objFunciones.QuitarNulo(CType(Row, DataRowView).Row.ItemArray(1))
                 txtInfoBanco.Text = txtInfoBanco.Text & "   " & CType(Row, DataRowView).Row.ItemArray(2)
             End If
         End If
