@@ -131,7 +131,7 @@ Partial Public Class frmPresupuestosClientes
         dtDispo.Clear()
 
         ' TRATAMOS DE CONTROLAR LAS FECHAS
-        If Not IsDate(sFechaInicio) Or Not IsDate(sFechaFin) Then
+        If Not IsDate(sFechaInicio) Or Not IsDate(sFechaFin) Or sFechaInicio = Date.MinValue Or sFechaFin = Date.MinValue Then
             grdDisponibilidad.Visible = False
             Exit Function
         End If
@@ -215,8 +215,6 @@ Partial Public Class frmPresupuestosClientes
                 dtDispo.Rows.Add(Fecha, nStock, My.Resources.Completado, nDispo, 0, 0, 0, 0, 0, nAlma)
                 If nDispo < 0 Then
                     AnalizarDisponibilidadReferencia = True
-                Else
-                    AnalizarDisponibilidadReferencia = False
                 End If
 
             End If
@@ -368,6 +366,7 @@ Partial Public Class frmPresupuestosClientes
                     If objFunciones.QuitarNulo(View.GetListSourceRowCellValue(e.ListSourceRowIndex, View.Columns("nDispo"))) < 0 Then
                         Dim imgNoDispo As Image = My.Resources.NoDisponibles
                         e.Value = ByteImageConverter.ToByteArray(imgNoDispo, Imaging.ImageFormat.Gif)
+                        imgNoDispo.Dispose()
                     End If
 
                     If objFunciones.QuitarNulo(View.GetListSourceRowCellValue(e.ListSourceRowIndex, View.Columns("nDispo"))) >= 0 Then
