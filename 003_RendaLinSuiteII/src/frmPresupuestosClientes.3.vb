@@ -402,7 +402,7 @@ Partial Public Class frmPresupuestosClientes
     ''' hence the early exit.
     ''' </summary>
     Private Sub txtAño_TextChanged(sender As Object, e As EventArgs) Handles txtAño.TextChanged
-        If objFunciones.QuitarNulo(slueSerie.EditValue) = "" Then Exit Sub
+        If objFunciones.QuitarNulo(slueSerie.EditValue) = "" OrElse Not IsNumeric(txtAño.EditValue) Then Exit Sub
         lblUltimoNum.Caption = "Ultimo Número: " & objFunciones.Vinculo("Contadores", slueSerie.EditValue, "NomTabla", "PRESUPUESTOSVENTAS" & CInt(txtAño.EditValue), Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numero, "")
     End Sub
     ''' <summary>
