@@ -352,13 +352,13 @@ Partial Public Class frmPresupuestosClientes
 
                     Else
 
-                        ' A line with served quantity above 0 stops the whole operation. Lines
-                        ' already deleted earlier in this loop stay deleted, and the refresh,
-                        ' renumbering and statistics below are skipped.
+                        ' A line with served quantity above 0 stops the loop. Lines already
+                        ' deleted earlier in this loop stay deleted, and the grid is reloaded below.
                         If CInt(.GetRowCellValue(nRowHandle, "numServidas")) > 0 Then
                             objMsgBoxVoz.Show("No se puede Eliminar una Referencia con Cantidades Pedidas.", False, False, False, "", "")
 
-                            Exit Sub
+                            If nRow = 0 Then Exit Sub
+                            Exit For
                         End If
 
                         EliminarLinea(nRowHandle)
