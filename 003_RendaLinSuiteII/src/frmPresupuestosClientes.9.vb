@@ -338,6 +338,10 @@ Partial Class frmPresupuestosClientes
 
                 txtNumero.EditValue = 0
                 txtNumero.EditValue = objFunciones.Contador("PRESUPUESTOSVENTAS" & CInt(txtAño.EditValue), slueSerie.EditValue)
+                If CInt(txtNumero.EditValue) = 0 Then
+                    bNoCerrar = False
+                    Exit Sub
+                End If
 
                 txtNumeroDoc.Text = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, CInt(txtAño.EditValue), txtNumero.EditValue)
                 CambiarSerie(strNumDocAnt, txtNumeroDoc.Text, "PreClientes", "ConPreClientes", "strNumPresupuesto", "Pre Ven")
