@@ -245,9 +245,14 @@ Partial Public Class frmPresupuestosClientes
                 ' Availability is checked only on rental quotes, using the line's start and end
                 ' dates.
                 If chkAlquiler.Checked Then
+                    If IsDate(gridDetallesView.GetRowCellValue(gridDetallesView.FocusedRowHandle, "fecFechaInicio")) = False Or IsDate(gridDetallesView.GetRowCellValue(gridDetallesView.FocusedRowHandle, "fecFechaFin")) = False Then
+                        objMsgBoxVoz.Show("La Línea no tiene Fechas para Consultar la Disponibilidad", False, False, False, "", "")
+                        Exit Sub
+                    End If
                     Dim frm As New frmDisponibilidadMultiAlmacen
                     frm.AnalizarDisponibilidadReferencia(gridDetallesView.GetRowCellValue(gridDetallesView.FocusedRowHandle, "strReferencia"), gridDetallesView.GetRowCellValue(gridDetallesView.FocusedRowHandle, "fecFechaInicio"), gridDetallesView.GetRowCellValue(gridDetallesView.FocusedRowHandle, "fecFechaFin"), 0)
                     frm.ShowDialog()
+                    frm.Dispose()
 
                 End If
         End Select
@@ -297,7 +302,7 @@ Partial Public Class frmPresupuestosClientes
             If feFuenteLinea.Text = "" Then
                 feFuenteLinea.Text = "Segoe UI"
             End If
-            seTamaño.EditValue = View.GetRowCellValue(e.RowHandle, "numFuenteSize")
+            seTamaño.EditValue = objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numFuenteSize"))
             If CInt(seTamaño.EditValue) = 0 Then
                 seTamaño.EditValue = 8
             End If
