@@ -82,6 +82,11 @@ Public Class TrabajosVentasTests
     <Fact>
     Public Sub LosCuatroDocumentosSeGuardanConSusLineas()
         Datos(11001, 11001, 11002)
+        ' Each article in its own statistical group, weighing 1 and 2 kg: both groups are stored, and the weight counts both.
+        p.Sql("INSERT INTO PartEstad (strCdPartEstad, strDescripcion) VALUES ('PE11001', 'Grupo 1')")
+        p.Sql("INSERT INTO PartEstad (strCdPartEstad, strDescripcion) VALUES ('PE11002', 'Grupo 2')")
+        p.Sql("UPDATE Articulos SET strCdPartEstad='PE11001', numPeso=1 WHERE strReferencia='REF11001'")
+        p.Sql("UPDATE Articulos SET strCdPartEstad='PE11002', numPeso=2 WHERE strReferencia='REF11002'")
         For Each d In {({"btnPresupuestosV", "PreClientes", "strNumPresupuesto", "numTotalPresupuesto", "0"}), ({"btnPedidosV", "PedClientes", "strNumPedido", "numTotalPedido", "0"}),
                        ({"btnAlbaranesV", "AlbClientes", "strNumAlbaran", "numTotalAlbaran", "1"}), ({"btnFacturasV", "FacClientes", "strNumFactura", "numTotalFactura", "1"})}
             Dim nStock = CDbl(p.Sql("SELECT numStock FROM Almacen1 WHERE IdArticulo='REF11002'"))
@@ -97,6 +102,10 @@ Public Class TrabajosVentasTests
             Assert.Equal(36.3, CDbl(p.Sql($"SELECT {d(3)} FROM {d(1)} WHERE {d(2)}=@p0", sNum)), 2)
             Assert.Equal(2, CInt(p.Sql($"SELECT COUNT(*) FROM Con{d(1)} WHERE {d(2)}=@p0 AND strReferencia LIKE 'REF1100_'", sNum)))
             Assert.Equal(nStock - 2 * CInt(d(4)), CDbl(p.Sql("SELECT numStock FROM Almacen1 WHERE IdArticulo='REF11002'")))
+            Dim sTipo = Left(d(1), 3) & " Ven"
+            Assert.Equal(2, CInt(p.Sql("SELECT COUNT(*) FROM PartEstad_Docu WHERE strNumDocumento=@p0 AND sTipoDoc=@p1", sNum, sTipo)))
+            Assert.Equal(5.0, CDbl(p.Sql($"SELECT numPeso FROM {d(1)} WHERE {d(2)}=@p0", sNum)))
+            Assert.Equal(5.0, CDbl(p.Sql("SELECT SUM(Peso) FROM PartEstad_Total WHERE strNumDocumento=@p0 AND sTipoDoc=@p1", sNum, sTipo)))
         Next
         Assert.Equal(36.3, CDbl(p.Sql("SELECT SUM(numImporteVto) FROM VtosClientes WHERE numCdCliente=11001")), 2)
     End Sub
