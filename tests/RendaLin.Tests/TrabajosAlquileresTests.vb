@@ -160,6 +160,17 @@ Public Class TrabajosAlquileresTests
                               End Sub)
         Assert.Contains(p.Mensajes, Function(m) m.StartsWith("No se Puede Pasar este Pedido a Albarán"))
         Assert.Equal(0L, CLng(p.Sql("SELECT COUNT(*) FROM ConAlbClientes WHERE strReferencia IN ('R19131', 'R19132')")))
+        ' With BloquearPedDispo on, OK refuses the short line: only the other one is stored.
+        p.Ejecutar(Sub() modInicio.objConfiguracion.struConfiGeneral.BloquearPedDispo = True)
+        Try
+            Dim sNum = PedidoAlquiler(19160, False, Sub(f)
+                                                    End Sub)
+            Assert.Contains(p.Mensajes, Function(m) m.StartsWith("No se Puede Añadir al Pedido esta Referencia"))
+            Assert.Equal(0L, CLng(p.Sql("SELECT COUNT(*) FROM ConPedClientes WHERE strNumPedido=@p0 AND strReferencia='R19161'", sNum)))
+            Assert.Equal(1L, CLng(p.Sql("SELECT COUNT(*) FROM ConPedClientes WHERE strNumPedido=@p0 AND strReferencia='R19162'", sNum)))
+        Finally
+            p.Ejecutar(Sub() modInicio.objConfiguracion.struConfiGeneral.BloquearPedDispo = False)
+        End Try
     End Sub
 
     ' Eliminar el pedido: its rows in Faltas de disponibilidad go with it.
