@@ -269,9 +269,14 @@ Partial Public Class frmPedidosProve
 
                 iPos = 0
                 ' A change of series always draws a new number from the counter of the selected
-                ' series and year. Unlike ALTAS, a zero result is not checked.
+                ' series and year. As in ALTAS, a zero result stops the save.
                 txtNumero.EditValue = 0
                 txtNumero.EditValue = objFunciones.Contador("PEDIDOSCOMPRAS" & CInt(txtAño.EditValue), slueSerie.EditValue)
+                If CInt(txtNumero.EditValue) = 0 Then
+                    If chkAlquiler.Checked Then objAvisosAlquiler.SalidasPendientesProve(sDocAnterior)
+                    bNoCerrar = False
+                    Exit Sub
+                End If
                 txtNumeroDoc.Text = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, txtAño.EditValue, txtNumero.EditValue)
 
                 modCalculos.CambiarSerie(sDocAnterior, txtNumeroDoc.Text, "PedProveedores", "ConPedProveedores", "strNumPedido", "Ped Com")
