@@ -215,6 +215,10 @@ Partial Public Class frmFacturasProve
                     ' typed.
                     txtNumero.EditValue = 0
                     txtNumero.EditValue = objFunciones.Contador("FACTURACOMPRAS" & CInt(txtAño.EditValue), slueSerie.EditValue)
+                    If CInt(txtNumero.EditValue) = 0 Then
+                        bNoCerrar = False
+                        Exit Sub
+                    End If
                     txtNumeroDoc.Text = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, txtAño.EditValue, txtNumero.EditValue)
 
                     CambiarSerie(sNumAntiguo, txtNumeroDoc.Text, "FacProveedores", "ConFacProveedores", "strNumFactura", "Fac Com")
