@@ -220,7 +220,7 @@ Partial Public Class frmPedidosProve
             "WHERE ConPedProveedores.strNumPedido='" & Replace(sNumero, "'", "''") & "' GROUP BY Articulos.strCdPartEstad,PartEstad.strDescripcion"
         Dim dtDatos As DataTable = objFunciones.LlenarDataTable(sSql)
         If dtDatos.Rows.Count > 0 Then
-            Dim dr As DataRow : dr = dtDatos.Rows(0)
+            For Each dr As DataRow In dtDatos.Rows
             sSql = "SELECT * FROM PartEstad_Docu WHERE strNumDocumento='" & Replace(sNumero, "'", "''") & "' AND sTipoDoc='Ped Com' AND strCdPartEstad='" & dr("strCdPartEstad") & "'"
             Dim dtDatos2 As DataTable = objFunciones.LlenarDataTable(sSql)
             If dtDatos2.Rows.Count > 0 Then
@@ -261,12 +261,13 @@ Partial Public Class frmPedidosProve
             nPeso = nPeso + objFunciones.QuitarNuloN(dr("PESO"))
             nVolumen = nVolumen + objFunciones.QuitarNuloN(dr("Volumen"))
             nPallets = nPallets + objFunciones.QuitarNuloN(dr("Pallets"))
+            Next
 
             nPeso = objFunciones.Redondear(nPeso, 2)
 
             nVatios = objFunciones.Redondear(nVatios, 2)
 
-            Select Case Strings.Left(sSql, 1)
+            Select Case If(TablaPar("SELECT * FROM PartEstad_Total WHERE strNumDocumento=@p0 AND sTipoDoc='Ped Com'", sNumero).Rows.Count > 0, "U", "I")
                 Case "I"
                     Dim sCampos As String, sValores As String
                     sCampos = "strNumDocumento"
