@@ -49,7 +49,7 @@ Partial Public Class frmFacturasProve
 
         dt = objFunciones.LlenarDataTable(sSql)
         If dt.Rows.Count > 0 Then
-            rwPartidas = dt.Rows(0)
+            For Each rwPartidas In dt.Rows
             sCdPartEstad = Replace(objFunciones.QuitarNulo(rwPartidas.Item("strCdPartEstad")), "'", "''")
 
             sSql = "SELECT * FROM PartEstad_Docu WHERE strNumDocumento='" & sNumero & "' AND sTipoDoc='Fac Com' AND strCdPartEstad='" & sCdPartEstad & "'"
@@ -102,11 +102,12 @@ Partial Public Class frmFacturasProve
             fPeso = fPeso + objFunciones.QuitarNuloN(rwPartidas.Item("PESO"))
             fVolumen = fVolumen + objFunciones.QuitarNuloN(rwPartidas.Item("Volumen"))
             fPallets = fPallets + objFunciones.QuitarNuloN(rwPartidas.Item("Pallets"))
+            Next
 
             fPeso = objFunciones.Redondear(fPeso, 2)
             fVatios = objFunciones.Redondear(fVatios, 2)
 
-            sAccion = Strings.Left(sSql, 1)
+            sAccion = If(TablaPar("SELECT * FROM PartEstad_Total WHERE strNumDocumento=@p0 AND sTipoDoc='Fac Com'", Replace(sNumero, "''", "'")).Rows.Count > 0, "U", "I")
 
             Select Case sAccion
                 Case "I"
