@@ -172,13 +172,13 @@ Partial Public Class frmPedidosProve
 
         ' By this point row still refers to the last row the loop read, and the query returned at
         ' least one, so its image path and coefficient flags are used below.
+        If picImage.Image IsNot Nothing Then picImage.Image.Dispose()
         picImage.Image = objFunciones.Vinculo("ArticulosImagen", "imgFotoMini", "strReferencia", txtReferencia.Text, Funciones.NumTipoDato.String, Funciones.NumTipoDato.Image, "")
         If picImage.Image Is Nothing Then
             If objFunciones.QuitarNulo(row("strRutaImagen")) <> "" Then
                 Dim bExisteFichero As Boolean = System.IO.File.Exists(row("strRutaImagen"))
                 If bExisteFichero Then
-                    ' Image.FromFile keeps the file locked while the image is in use.
-                    picImage.Image = System.Drawing.Image.FromFile(objFunciones.QuitarNulo(row("strRutaImagen")))
+                    picImage.Image = System.Drawing.Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(objFunciones.QuitarNulo(row("strRutaImagen")))))
                     picImage.Visible = True
 
                     ' With no ArticulosImagen record, one is created, the path is cleared and the
