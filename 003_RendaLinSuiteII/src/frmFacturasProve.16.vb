@@ -177,6 +177,7 @@ Partial Public Class frmFacturasProve
 
         ' The thumbnail stored in ArticulosImagen takes precedence. The file path on the article
         ' is only a fallback.
+        If picImage.Image IsNot Nothing Then picImage.Image.Dispose()
         picImage.Image = objFunciones.Vinculo("ArticulosImagen", "imgFotoMini", "strReferencia",
                                               txtReferencia.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Imagen, "")
 
@@ -189,7 +190,7 @@ Partial Public Class frmFacturasProve
                 bExisteImagen = File.Exists(dr("strRutaImagen"))
 
                 If bExisteImagen = True Then
-                    picImage.Image = System.Drawing.Image.FromFile(objFunciones.QuitarNulo(dr("strRutaImagen")))
+                    picImage.Image = System.Drawing.Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(objFunciones.QuitarNulo(dr("strRutaImagen")))))
                     picImage.Visible = True
                     Dim sVinculoImagen As String = objFunciones.Vinculo("ArticulosImagen", "strReferencia",
                                                                         "strReferencia", txtReferencia.Text,
