@@ -186,7 +186,7 @@ Partial Public Class frmPedidosProve
                     End If
                     strValores += "," & objFunciones.PuntosXComas(slueCoeficientes.Text, False)
                 End If
-                If slueCoeficientes.EditValue = 0 Then
+                If slueCoeficientes.EditValue = 0 And struControlArticulo.bCoeficientePorUno = False And struControlArticulo.bNoAplicarCoef = False Then
                     'En ocasiones el coeficiente tiene un campo vacio, en este caso cogemos el mayor de la tabla de coeficientes
                     Dim sConsProv As String = "SELECT MAX(numCoef) AS Coef FROM Coeficientes", dtCoef As DataTable
                     dtCoef = objFunciones.LlenarDataTable(sConsProv)
