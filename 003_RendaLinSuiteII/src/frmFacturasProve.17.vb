@@ -205,7 +205,7 @@ Partial Public Class frmFacturasProve
                 End If
 
                 'Guardar el Coeficiente Máximo
-                If slueCoeficientes.EditValue = 0 Then
+                If slueCoeficientes.EditValue = 0 And struControlArticulo.bCoeficientePorUno = False And struControlArticulo.bNoAplicarCoef = False Then
                     SqlCad = "SELECT MAX(numCoef) AS Coef FROM Coeficientes"
                     Dim TALQCoef As DataTable = objFunciones.LlenarDataTable(SqlCad)
                     If TALQCoef.Rows.Count > 0 Then
