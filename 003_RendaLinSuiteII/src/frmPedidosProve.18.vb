@@ -134,14 +134,14 @@ Partial Public Class frmPedidosProve
 
     Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
 
+        ' The button is disabled first because DoEvents here and inside AceptarLinea could
+        ' otherwise let a second click start another line.
+        btnOK.Enabled = False
         ' Page 6 holds the progress list that AceptarLinea fills while it works.
         NavigationFrameDetalle.SelectedPageIndex = 6
         lstProcesos.Items.Clear()
         Application.DoEvents()
         GridHisto.Visible = False
-        ' The button is disabled because DoEvents inside AceptarLinea could otherwise let a second
-        ' click start another line.
-        btnOK.Enabled = False
 
         AceptarLinea(True, False)
 
@@ -186,6 +186,7 @@ Partial Public Class frmPedidosProve
             frmForm.ShowDialog()
             txtPorDto.EditValue = frmForm.txtDtoReal.EditValue
             sFormulaDto = frmForm.txtFormula.Text
+            frmForm.Dispose()
         End If
 
     End Sub
@@ -338,7 +339,7 @@ Partial Public Class frmPedidosProve
 
             strSql = "SELECT * FROM Busquedas WHERE sTabla='Articulos' AND sCampo='strRefProve'"
             dtDat1 = objFunciones.LlenarDataTable(strSql)
-            If dtDat1.Rows.Count > 0 Then
+            If dtDat1.Rows.Count > 0 AndAlso dtDat1.Rows(0)("bActivo") = True Then
                 dtRw = dtDat1.Rows(0)
 
                 ' Without sContiene, an exact match on the configured field is tried first, then
