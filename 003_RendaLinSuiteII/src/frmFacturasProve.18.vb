@@ -166,14 +166,14 @@ Partial Public Class frmFacturasProve
 
 
     Private Sub btnOK_Click(sender As System.Object, e As System.EventArgs) Handles btnOK.Click
+        ' DoEvents runs here and inside AceptarLinea, so a second click could start another
+        ' acceptance. The button is disabled first and stays disabled until it returns.
+        btnOK.Enabled = False
         ' Page 6 shows the process log that AceptarLinea writes to while it runs.
         NavigationFrameDetalle.SelectedPageIndex = 6
         lstProcesos.Items.Clear()
         Application.DoEvents()
         GridHisto.Visible = False
-        ' AceptarLinea calls DoEvents, so a second click could start another acceptance. The
-        ' button stays disabled until it returns.
-        btnOK.Enabled = False
         AceptarLinea(True, False)
         NavigationFrameDetalle.SelectedPageIndex = 0
         btnOK.Enabled = True
@@ -214,6 +214,7 @@ Partial Public Class frmFacturasProve
             ' After the dialog closes, both its computed discount and its formula text are taken.
             txtPorDto.EditValue = fFormulaDto.txtDtoReal.EditValue
             sFormulaDto = fFormulaDto.txtFormula.Text
+            fFormulaDto.Dispose()
         End If
 
     End Sub
@@ -357,7 +358,7 @@ Partial Public Class frmFacturasProve
 
             sSQL = "SELECT * FROM Busquedas WHERE sTabla='Articulos' AND sCampo='strRefProve'"
             dtBusqueda = objFunciones.LlenarDataTable(sSQL)
-            If dtBusqueda.Rows.Count > 0 Then
+            If dtBusqueda.Rows.Count > 0 AndAlso dtBusqueda.Rows(0)("bActivo") = True Then
                 rowBusqueda = dtBusqueda.Rows(0)
                 ' In exact mode, the supplier reference is tried first, then the model field. In
                 ' contains mode, a result is used only when exactly one article matches. Several
