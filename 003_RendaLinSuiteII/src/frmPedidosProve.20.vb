@@ -105,7 +105,7 @@ Partial Public Class frmPedidosProve
             Else
                 If objConfiguracion.struConfiGeneral.bNoUsarCoef = True Then
                     nCoefNew = 1
-                    SqlDet = "UPDATE ConPreClientes SET numCoeficiente=" & objFunciones.PuntosXComas(nCoefNew, False) & " WHERE strReferencia ='" & Replace(sRef, "'", "''") & "' AND nIdConPreCliente=" & nIdConPresupuesto & " AND strNumPresupuesto='" & Replace(sNumDoc, "'", "''") & "'"
+                    SqlDet = "UPDATE ConPedProveedores SET numCoeficiente=" & objFunciones.PuntosXComas(nCoefNew, False) & " WHERE strReferencia ='" & Replace(sRef, "'", "''") & "' AND nIdConPedProve=" & nIdConPresupuesto & " AND strNumPedido='" & Replace(sNumDoc, "'", "''") & "'"
                     objFunciones.ExecuteSql(SqlDet)
                     Detalle.SetRowCellValue(e.RowHandle, "numCoeficiente", nCoefNew)
                 Else
