@@ -107,10 +107,10 @@ Partial Class frmFacturasProve
             ElseIf objConfiguracion.struConfiGeneral.bNoUsarCoef Then
                 coef = 1
 
-                sConsulta = "UPDATE ConPreClientes SET numCoeficiente=" + objFunciones.PuntosXComas(
-                    coef) + " WHERE strReferencia ='" + sRefe + "'" + " AND nIdConPreCliente=" +
+                sConsulta = "UPDATE ConFacProveedores SET numCoeficiente=" + objFunciones.PuntosXComas(
+                    coef) + " WHERE strReferencia ='" + sRefe + "'" + " AND nIdConFacProve=" +
                             idConFacProve.ToString +
-                            " AND strNumPresupuesto='" + strNumDoc + "'"
+                            " AND strNumFactura='" + strNumDoc + "'"
                 objFunciones.ExecuteSql(sConsulta)
                 view.SetRowCellValue(e.RowHandle, "numCoeficiente", coef)
             Else
@@ -417,6 +417,7 @@ Partial Class frmFacturasProve
 
             GridDetallesView.SetRowCellValue(GridDetallesView.FocusedRowHandle, "strFormulaDto",
                 frmFormulaDto.txtFormula.Text)
+            frmFormulaDto.Dispose()
 
 
             GridDetallesView.FocusedRowHandle = nRowHandle
