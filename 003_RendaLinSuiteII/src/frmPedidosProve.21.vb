@@ -83,9 +83,13 @@ Partial Public Class frmPedidosProve
                i = objFunciones.Vinculo("Almacen" & nAlma, "numStock", "IdArticulo", sRef, Funciones.NumTipoDato.TextoCadena, Funciones.NumTipoDato.ValorNumerico, "")
                j = objFunciones.Vinculo("Almacen" & nAlma, "nReparaciones", "IdArticulo", sRef, Funciones.NumTipoDato.TextoCadena, Funciones.NumTipoDato.ValorNumerico, "")
                Dim nAgen As Single = objFunciones.Vinculo("Almacen" & nAlma, "nAgendaPend", "IdArticulo", sRef, Funciones.NumTipoDato.TextoCadena, Funciones.NumTipoDato.ValorNumerico, "")
-               Dim nUno As Single = i - j - nAgen - nCanti
-               dtDispo.Rows.Add(dr, i, My.Resources.Completado, nUno, 0, 0, 0, 0, 0, nAlma)
-               bRC = False
+               Dim nUno As Single = i - j - nAgen + nCanti
+               If nUno >= 0 Then
+                  If bUtilizarRejilla Then dtDispo.Rows.Add(dr, i, My.Resources.Completado, nUno, 0, 0, 0, 0, 0, nAlma)
+               Else
+                  If bUtilizarRejilla Then dtDispo.Rows.Add(dr, i, My.Resources.NoDisponibles, nUno, 0, 0, 0, 0, 0, nAlma)
+                  bRC = True
+               End If
             End If
          Next
          If bUtilizarRejilla Then
@@ -215,6 +219,7 @@ Partial Public Class frmPedidosProve
                If objFunciones.QuitarNulo(View.GetListSourceRowCellValue(e.ListSourceRowIndex, View.Columns("nDispo"))) < 0 Then
                   Dim image As Image = My.Resources.NoDisponibles
                   e.Value = ByteImageConverter.ToByteArray(image, System.Drawing.Imaging.ImageFormat.Gif)
+                  image.Dispose()
 
                End If
                If objFunciones.QuitarNulo(View.GetListSourceRowCellValue(e.ListSourceRowIndex, View.Columns("nDispo"))) >= 0 Then
@@ -351,6 +356,7 @@ Partial Public Class frmPedidosProve
       objFunciones.ExecuteSql("UPDATE ConPedProveedores SET strFormulaDto='" & Replace(frmFormu.txtFormula.Text, "'", "''") & "' WHERE nIdConPedProve=" & nIdConPro)
       GridDetallesView.SetRowCellValue(GridDetallesView.FocusedRowHandle, "numDto", frmFormu.txtDtoReal.EditValue)
       GridDetallesView.SetRowCellValue(GridDetallesView.FocusedRowHandle, "strFormulaDto", frmFormu.txtFormula.Text)
+      frmFormu.Dispose()
       GridDetallesView.FocusedRowHandle = nFila
    End Sub
 
