@@ -125,21 +125,21 @@ Partial Public Class frmPedidosProve
 
         'Aquí se cambia la negrita que se tiene en la plantilla
         If e.Column.FieldName = "strDescripcion" Then
-            If view.GetRowCellValue(irow, "bolNegrita") Then
+            If objFunciones.QuitarNuloN(view.GetRowCellValue(irow, "bolNegrita")) Then
                 ' Each flag adds its own style bit, so bold, underline, strikeout and italic can
                 ' combine.
                 e.Appearance.FontStyleDelta = e.Appearance.FontStyleDelta + FontStyle.Bold
             End If
 
-            If view.GetRowCellValue(irow, "bolSubRayado") Then
+            If objFunciones.QuitarNuloN(view.GetRowCellValue(irow, "bolSubRayado")) Then
                 e.Appearance.FontStyleDelta = e.Appearance.FontStyleDelta + FontStyle.Underline
             End If
 
-            If view.GetRowCellValue(irow, "bolTachado") Then
+            If objFunciones.QuitarNuloN(view.GetRowCellValue(irow, "bolTachado")) Then
                 e.Appearance.FontStyleDelta = e.Appearance.FontStyleDelta + FontStyle.Strikeout
             End If
 
-            If view.GetRowCellValue(irow, "bolItalica") Then
+            If objFunciones.QuitarNuloN(view.GetRowCellValue(irow, "bolItalica")) Then
                 e.Appearance.FontStyleDelta = e.Appearance.FontStyleDelta + FontStyle.Italic
             End If
 
@@ -152,7 +152,7 @@ Partial Public Class frmPedidosProve
             End If
 
             'Cambio el Color de la Letra
-            If CInt(view.GetRowCellValue(irow, "numColorFuente")) <> 0 Then
+            If CInt(objFunciones.QuitarNuloN(view.GetRowCellValue(irow, "numColorFuente"))) <> 0 Then
                 Dim lColor As Long
                 lColor = objFunciones.QuitarNuloN(view.GetRowCellValue(irow, "numColorFuente"))
 
@@ -166,7 +166,7 @@ Partial Public Class frmPedidosProve
             End If
 
             'Cambio el Color de Fondo
-            If CInt(view.GetRowCellValue(irow, "numColorFondo")) <> 0 Then
+            If CInt(objFunciones.QuitarNuloN(view.GetRowCellValue(irow, "numColorFondo"))) <> 0 Then
                 Dim iColor As Integer
                 iColor = objFunciones.QuitarNuloN(view.GetRowCellValue(irow, "numColorFondo"))
 
@@ -376,9 +376,9 @@ Partial Public Class frmPedidosProve
     Private Sub Abajo(sourceRow As Integer, targetRow As Integer)
 
         Dim NumDespla As Integer
-        ' This is one less than the handle distance. With a target handle of 5 and a dragged
-        ' handle of 2, that gives 2 swaps.
-        NumDespla = sourceRow - targetRow - 1
+        ' This is the handle distance. With a target handle of 5 and a dragged handle of 2, that
+        ' gives 3 swaps.
+        NumDespla = sourceRow - targetRow
         For i As Integer = 1 To NumDespla
             LineaAbajo()
         Next
@@ -446,7 +446,7 @@ Partial Public Class frmPedidosProve
         If sourceRow = targetRow Then Return
         If sourceRow < targetRow Then
             ' The handles are passed swapped on purpose, so Abajo and Arriba receive the drop row
-            ' first. Dragging row 2 onto row 5 calls Abajo(5, 2), which makes 5 - 2 - 1 = 2
+            ' first. Dragging row 2 onto row 5 calls Abajo(5, 2), which makes 5 - 2 = 3
             ' downward swaps. Dragging row 5 onto row 2 calls Arriba(2, 5), which makes 3 upward
             ' swaps.
             Abajo(targetRow, sourceRow)
