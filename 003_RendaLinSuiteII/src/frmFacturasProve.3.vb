@@ -54,8 +54,9 @@ Partial Public Class frmFacturasProve
             p1 = New Point(ri.Bounds.Left, ri.Bounds.Top - 1)
             p2 = New Point(ri.Bounds.Right, ri.Bounds.Top - 1)
         End If
-        Dim pen As System.Drawing.Pen = New System.Drawing.Pen(Color.Red, 2.0F)
-        e.Graphics.DrawLine(pen, p1, p2)
+        Using pen As System.Drawing.Pen = New System.Drawing.Pen(Color.Red, 2.0F)
+            e.Graphics.DrawLine(pen, p1, p2)
+        End Using
     End Sub
     Private Sub GridDetallesView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GridDetallesView.Click
         If CtlBarraMtoGestion1.ModoBarra = "CONSULTAS" Then Return
@@ -248,18 +249,18 @@ Partial Public Class frmFacturasProve
         End If
 
         If (e.Column.FieldName = "strDescripcion") Then
-            If CBool(View.GetRowCellValue(e.RowHandle, "bolNegrita")) Then   ' Esto para que si el producto de la prov es Negrita, que en la factura se presente igual
+            If CBool(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "bolNegrita"))) Then   ' Esto para que si el producto de la prov es Negrita, que en la factura se presente igual
                 ' The four style flags are separate bits, so adding them gives the same result as
                 ' combining them with Or.
                 e.Appearance.FontStyleDelta = e.Appearance.FontStyleDelta + FontStyle.Bold
             End If
-            If CBool(View.GetRowCellValue(e.RowHandle, "bolSubRayado")) Then
+            If CBool(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "bolSubRayado"))) Then
                 e.Appearance.FontStyleDelta = e.Appearance.FontStyleDelta + FontStyle.Underline
             End If
-            If CBool(View.GetRowCellValue(e.RowHandle, "bolTachado")) Then
+            If CBool(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "bolTachado"))) Then
                 e.Appearance.FontStyleDelta = e.Appearance.FontStyleDelta + FontStyle.Strikeout
             End If
-            If CBool(View.GetRowCellValue(e.RowHandle, "bolItalica")) Then
+            If CBool(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "bolItalica"))) Then
                 e.Appearance.FontStyleDelta = e.Appearance.FontStyleDelta + FontStyle.Italic
             End If
             ' The font is replaced only when both a name and a non-zero size are stored. Otherwise
@@ -267,13 +268,13 @@ Partial Public Class frmFacturasProve
             If objFunciones.QuitarNulo(View.GetRowCellValue(e.RowHandle, "strFuenteDescri")) <> "" And CInt(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numFuenteSize"))) <> 0 Then e.Appearance.Font = New System.Drawing.Font(CStr(View.GetRowCellValue(e.RowHandle, "strFuenteDescri")), CInt(View.GetRowCellValue(e.RowHandle, "numFuenteSize")))
             ' Zero means no colour was stored. The stored value -16777220 is also skipped and
             ' keeps the colour set above.
-            If CInt(View.GetRowCellValue(e.RowHandle, "numColorFuente")) <> 0 Then
+            If CInt(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numColorFuente"))) <> 0 Then
                 Dim nColor As Long = objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numColorFuente"))
                 If nColor <> -16777220 Then
                     e.Appearance.ForeColor = Color.FromArgb(nColor)
                 End If
             End If
-            If CInt(View.GetRowCellValue(e.RowHandle, "numColorFondo")) <> 0 Then
+            If CInt(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numColorFondo"))) <> 0 Then
                 Dim nColor As Integer = objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numColorFondo"))
                 e.Appearance.BackColor = Color.FromArgb(nColor)
                 e.Appearance.BackColor2 = Color.FromArgb(nColor)
