@@ -77,9 +77,9 @@ Partial Public Class frmFacturasProve
     End Sub
 
     Private Sub Abajo(ByVal sourceRow As Integer, ByVal targetRow As Integer)
-        ' Here sourceRow is the drop row and targetRow the dragged row, so the count is one short
-        ' of the gap. Example: 5 - 2 - 1 = 2 swaps.
-        Dim count As Integer = sourceRow - targetRow - 1
+        ' Here sourceRow is the drop row and targetRow the dragged row, so the count is the gap.
+        ' Example: 5 - 2 = 3 swaps.
+        Dim count As Integer = sourceRow - targetRow
         For currentCount As Integer = 1 To count
             LineaAbajo()
         Next currentCount
@@ -156,7 +156,7 @@ Partial Public Class frmFacturasProve
             Return
         End If
         ' Both helpers get the drop row first and the dragged row second. Dragging row 2 down onto
-        ' row 5 makes 2 downward swaps, leaving it just above row 5. Dragging row 5 up onto row 2
+        ' row 5 makes 3 downward swaps, so it takes row 5's place. Dragging row 5 up onto row 2
         ' makes 3 upward swaps, so it takes row 2's place.
         If sourceRow < targetRow Then
             Abajo(targetRow, sourceRow)
@@ -432,6 +432,7 @@ Partial Public Class frmFacturasProve
         Form.sIdLinea = "nIdConFacProve"
         Form.CargaGrupos()
         Form.ShowDialog()
+        Form.Dispose()
 
     End Sub
 
@@ -594,7 +595,7 @@ Partial Public Class frmFacturasProve
         If CtlBarraMtoGestion1.ModoBarra <> "CONSULTAS" Then
             CalcularIva()
         Else
-            txtImpDtoComercial.EditValue = objFunciones.Vinculo("PreClientes", "numDescuentoPP", "strNumPresupuesto", txtNumeroDoc.Text, NumTipoDato.Cadenas, NumTipoDato.Constante, "")
+            txtImpDtoComercial.EditValue = objFunciones.Vinculo("FacProveedores", "numDescuentoPP", "strNumFactura", txtNumeroDoc.Text, NumTipoDato.Cadenas, NumTipoDato.Constante, "")
         End If
 
     End Sub
