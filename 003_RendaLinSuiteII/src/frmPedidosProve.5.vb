@@ -188,6 +188,7 @@ Partial Public Class frmPedidosProve
         frmGrupos.CargaGrupos()
 
         frmGrupos.ShowDialog()
+        frmGrupos.Dispose()
     End Sub
 
     Private Sub btnActuFechas_Click(sender As Object, e As EventArgs) Handles btnActuFechas.Click
@@ -321,7 +322,7 @@ Partial Public Class frmPedidosProve
         If CtlBarraMtoGestion1.ModoBarra <> "CONSULTAS" Then
             CalcularIva()
         Else
-            txtImpDtoComercial.EditValue = objFunciones.Vinculo("PreClientes", "numDescuentoPP", "strNumPresupuesto", txtNumeroDoc.Text, NumTipoDato.Texto, NumTipoDato.Numero, "")
+            txtImpDtoComercial.EditValue = objFunciones.Vinculo("PedProveedores", "numDescuentoPP", "strNumPedido", txtNumeroDoc.Text, NumTipoDato.Texto, NumTipoDato.Numero, "")
         End If
     End Sub
 
@@ -380,7 +381,7 @@ Partial Public Class frmPedidosProve
 
     Private Sub txtAño_TextChanged(sender As Object, e As EventArgs) Handles txtAño.TextChanged
         ' Without a series there is no counter column to read, so the caption is left as it is.
-        If objFunciones.QuitarNulo(slueSerie.EditValue) <> "" Then
+        If objFunciones.QuitarNulo(slueSerie.EditValue) <> "" AndAlso IsNumeric(txtAño.EditValue) Then
             ' The counter row is named PEDIDOSCOMPRAS followed by the year, and the column read is
             ' the selected series code.
             lblUltimoNum.Caption = "Ultimo Número: " & CStr(objFunciones.Vinculo("Contadores", slueSerie.EditValue, "NomTabla", "PEDIDOSCOMPRAS" & CInt(txtAño.EditValue), NumTipoDato.Texto, NumTipoDato.Numero, ""))
