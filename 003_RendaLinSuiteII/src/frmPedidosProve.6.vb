@@ -248,6 +248,8 @@ Partial Public Class frmPedidosProve
             End With
         End If
 
+        DocDeDoc.Dispose()
+
     End Sub
 
     Private Sub CtlBarraMtoGestion1_ClickCancelar() Handles CtlBarraMtoGestion1.ClickCancelar
@@ -296,6 +298,8 @@ Partial Public Class frmPedidosProve
     End Sub
 
     Private Sub CtlBarraMtoGestion1_ClickAnularPendientes() Handles CtlBarraMtoGestion1.ClickAnularPendientes
+
+        If objConfiguracion.struConfiUsuarios.ClienteAsignado <> 0 Then Exit Sub
 
         ' Available only in consult mode with an order loaded, since it writes straight to the
         ' saved lines.
