@@ -74,10 +74,10 @@ Partial Public Class frmFacturasProve
     End Sub
 
     Private Sub txtAño_TextChanged(sender As Object, e As EventArgs) Handles txtAño.TextChanged
-        If objFunciones.QuitarNulo(slueSerie.EditValue) <> "" Then
+        If objFunciones.QuitarNulo(slueSerie.EditValue) <> "" AndAlso IsNumeric(txtAño.EditValue) Then
             ' The counter is looked up in Contadores, in the column named after the series, on the
-            ' row whose NomTabla is "FACTURACOMPRAS" followed by the year. CInt throws if the year
-            ' field is empty or not numeric.
+            ' row whose NomTabla is "FACTURACOMPRAS" followed by the year. An empty or non-numeric
+            ' year leaves the caption as it is.
             lblUltimoNum.Caption = "Ultimo Número: " & CStr(objFunciones.Vinculo("Contadores", slueSerie.EditValue, "NomTabla", "FACTURACOMPRAS" & CInt(txtAño.EditValue), Funciones.NumTipoDato.Cadena, Funciones.NumTipoDato.Numerico, ""))
         End If
     End Sub
@@ -427,6 +427,7 @@ Partial Public Class frmFacturasProve
 
             End With
         End If
+        frmCrearDocDeDoc.Dispose()
     End Sub
 
     Private Sub CtlBarraMtoGestion1_ClickCancelar() Handles CtlBarraMtoGestion1.ClickCancelar
@@ -467,6 +468,7 @@ Partial Public Class frmFacturasProve
     End Sub
 
     Private Sub CtlBarraMtoGestion1_ClickAnularPendientes() Handles CtlBarraMtoGestion1.ClickAnularPendientes
+        If objConfiguracion.struConfiUsuarios.ClienteAsignado <> 0 Then Exit Sub
         If CtlBarraMtoGestion1.ModoBarra = "CONSULTAS" And txtNumeroDoc.Text <> "" Then
             Dim vbYesNo As Microsoft.VisualBasic.MsgBoxResult
 
