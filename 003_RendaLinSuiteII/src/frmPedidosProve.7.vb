@@ -118,7 +118,9 @@ Partial Public Class frmPedidosProve
                     sCampoValor = sCampoValor + ",1"
                 Else
                     'Ponemos los días de Diferencia, Para ver si es Nuevo o Siempre
-                    txtDiasAlq.EditValue = DateDiff("d", dtFechaInicio.EditValue, dtFechaDevol.EditValue) + 1
+                    If IsDate(dtFechaInicio.EditValue) And IsDate(dtFechaDevol.EditValue) Then
+                        txtDiasAlq.EditValue = DateDiff("d", dtFechaInicio.EditValue, dtFechaDevol.EditValue) + 1
+                    End If
 
                     dDescuentoLinea = objFunciones.Vinculo("Coeficientes", "numCoef", "numDia", txtDiasAlq.EditValue, Funciones.NumTipoDato.IsNumeric, Funciones.NumTipoDato.IsNumeric, "")
                     sCampoValor = sCampoValor + "," + objFunciones.PuntosXComas(dDescuentoLinea, False)
@@ -203,6 +205,10 @@ Partial Public Class frmPedidosProve
 
         If txtNumeroDoc.Text = "" Then
             objMsgBoxVoz.Show("Seleccione una Referencia para Consultar la Disponibilidad", False, False, False, "", "")
+            Exit Sub
+        ElseIf Not IsDate(GridDetallesView.GetRowCellValue(GridDetallesView.FocusedRowHandle, "fecFechaInicio")) Or
+               Not IsDate(GridDetallesView.GetRowCellValue(GridDetallesView.FocusedRowHandle, "fecFechaFin")) Then
+            objMsgBoxVoz.Show("Esta Línea no tiene Fechas para Consultar la Disponibilidad", False, False, False, "", "")
             Exit Sub
         End If
 
