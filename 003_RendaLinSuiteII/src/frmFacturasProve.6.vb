@@ -246,7 +246,9 @@ Partial Public Class frmFacturasProve
                 If struControlArticulo.bCoeficientePorUno Then
                     strValores += ",1"
                 Else
-                    txtDiasAlq.EditValue = DateDiff(DateInterval.Day, dtFechaInicio.EditValue, dtFechaDevol.EditValue) + 1
+                    If IsDate(dtFechaInicio.EditValue) And IsDate(dtFechaDevol.EditValue) Then
+                        txtDiasAlq.EditValue = DateDiff(DateInterval.Day, dtFechaInicio.EditValue, dtFechaDevol.EditValue) + 1
+                    End If
                     Dim sngCoe As Single = objFunciones.Vinculo("Coeficientes", "numCoef", "numDia", txtDiasAlq.EditValue, 0, 0, "")
                     strValores += "," & objFunciones.PuntosXComas(sngCoe, False)
                 End If
@@ -329,6 +331,10 @@ Partial Public Class frmFacturasProve
 
         If txtNumeroDoc.Text = "" Then
             objMsgBoxVoz.Show("Seleccione una Referencia para Consultar la Disponibilidad", False, False, False, "", "")
+            Exit Sub
+        ElseIf Not IsDate(GridDetallesView.GetRowCellValue(GridDetallesView.FocusedRowHandle, "fecFechaInicio")) Or
+               Not IsDate(GridDetallesView.GetRowCellValue(GridDetallesView.FocusedRowHandle, "fecFechaFin")) Then
+            objMsgBoxVoz.Show("Esta Línea no tiene Fechas para Consultar la Disponibilidad", False, False, False, "", "")
             Exit Sub
         End If
 
