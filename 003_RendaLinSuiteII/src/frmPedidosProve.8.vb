@@ -244,6 +244,13 @@ Partial Public Class frmPedidosProve
             If MiRespuesta <> MsgBoxResult.Yes Then Exit Sub
         End If
 
+        For n = 0 To VistaGrid.SelectedRowsCount - 1
+            If VistaGrid.GetSelectedRows()(n) >= 0 AndAlso objFunciones.QuitarNulo(VistaGrid.GetRowCellValue(VistaGrid.GetSelectedRows()(n), "strReferencia")) <> "." AndAlso CDbl(VistaGrid.GetRowCellValue(VistaGrid.GetSelectedRows()(n), "numServidas")) > 0 Then
+                objMsgBoxVoz.Show("No se puede Eliminar una Referencia con Cantidades Albaranadas.", False, False, False, "", "")
+                Exit Sub
+            End If
+        Next
+
         If bMoverLineasActivado = True Then RenumerarLineas(True)
 
         For n = 0 To VistaGrid.SelectedRowsCount - 1
@@ -253,7 +260,7 @@ Partial Public Class frmPedidosProve
             If objFunciones.QuitarNulo(VistaGrid.GetRowCellValue(nSelectedRow, "strReferencia")) = "." Then
                 EliminarLinea(nSelectedRow)
             Else
-                If CInt(VistaGrid.GetRowCellValue(nSelectedRow, "numServidas")) > 0 Then
+                If CDbl(VistaGrid.GetRowCellValue(nSelectedRow, "numServidas")) > 0 Then
                     objMsgBoxVoz.Show("No se puede Eliminar una Referencia con Cantidades Albaranadas.", False, False, False, "", "")
                     Exit Sub
                 End If
