@@ -71,8 +71,13 @@ Partial Public Class frmPedidosProve
 
                                     objMsgBoxVoz.Show("No se puede Modificar las Fechas en las Líneas de Detalles que vengan de un Presupuesto", False, False, False, "", "")
 
-                                    dtFechaInicio.EditValue = CDate(objFunciones.Vinculo("PedProveedores", "fecFechaSolicitud", "strNumPedido", txtNumeroDoc.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Fecha, ""))
-                                    dtFechaDevol.EditValue = CDate(objFunciones.Vinculo("PedProveedores", "fecFechaEntrega", "strNumPedido", txtNumeroDoc.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Fecha, ""))
+                                    If txtNumeroDoc.Text = "" Then
+                                        dtFechaInicio.EditValue = dtInicio.EditValue
+                                        dtFechaDevol.EditValue = dtFin.EditValue
+                                    Else
+                                        dtFechaInicio.EditValue = CDate(objFunciones.Vinculo("PedProveedores", "fecFechaSolicitud", "strNumPedido", txtNumeroDoc.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Fecha, ""))
+                                        dtFechaDevol.EditValue = CDate(objFunciones.Vinculo("PedProveedores", "fecFechaEntrega", "strNumPedido", txtNumeroDoc.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Fecha, ""))
+                                    End If
 
                                     Exit Sub
                                 End If
