@@ -35,6 +35,13 @@ Partial Public Class frmFacturasProve
                 If InfoRef <> MsgBoxResult.Yes Then Exit Sub
             End If
 
+            For iBucle = 0 To .SelectedRowsCount - 1
+                If .GetSelectedRows()(iBucle) >= 0 AndAlso objFunciones.QuitarNulo(.GetRowCellValue(.GetSelectedRows()(iBucle), "strReferencia")) <> "." AndAlso CDbl(.GetRowCellValue(.GetSelectedRows()(iBucle), "numServidas")) > 0 Then
+                    objMsgBoxVoz.Show("No se puede Eliminar una Referencia con Cantidades Facturadas.", [Aceptar]:=False)
+                    Exit Sub
+                End If
+            Next
+
             If bMoverLineasActivado = True Then RenumerarLineas(bNoSalirModo:=True)
 
             For iBucle = 0 To .SelectedRowsCount - 1
@@ -46,11 +53,9 @@ Partial Public Class frmFacturasProve
                     If objFunciones.QuitarNulo(.GetRowCellValue(iRow, "strReferencia")) = "." Then
                         EliminarLinea(iRow)
                     Else
-                        ' The first line with a served quantity above 0 ends the whole method.
-                        ' Selected rows before it have already gone through EliminarLinea.
-                        ' DeleteSelectedRows, the totals and the statistics below are then
-                        ' skipped.
-                        If CInt(.GetRowCellValue(iRow, "numServidas")) > 0 Then
+                        ' Lines with a served quantity above 0 were refused above, before any
+                        ' line was deleted.
+                        If CDbl(.GetRowCellValue(iRow, "numServidas")) > 0 Then
                             objMsgBoxVoz.Show("No se puede Eliminar una Referencia con Cantidades Facturadas.", [Aceptar]:=False)
                             Exit Sub
                         Else
@@ -126,12 +131,17 @@ Partial Public Class frmFacturasProve
                                 ' written.
                                 If objFunciones.QuitarNulo(GridDetallesView.GetRowCellValue(i, "nIdConAlbProve")) <> 0 Then
                                     objMsgBoxVoz.Show("No se puede Modificar las Fechas en las Líneas de Detalles que vengan de un Albarán", [Aceptar]:=False)
-                                    Dim fechaInicio As New Date
-                                    fechaInicio = objFunciones.Vinculo("FacProveedores", "fecFechaSolicitud", "strNumFactura", txtNumeroDoc.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Fecha, "")
-                                    dtFechaInicio.EditValue = fechaInicio
-                                    Dim fechaFin As New Date
-                                    fechaFin = objFunciones.Vinculo("FacProveedores", "fecFechaEntrega", "strNumFactura", txtNumeroDoc.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Fecha, "")
-                                    dtFechaDevol.EditValue = fechaFin
+                                    If txtNumeroDoc.Text = "" Then
+                                        dtFechaInicio.EditValue = dtInicio.EditValue
+                                        dtFechaDevol.EditValue = dtFin.EditValue
+                                    Else
+                                        Dim fechaInicio As New Date
+                                        fechaInicio = objFunciones.Vinculo("FacProveedores", "fecFechaSolicitud", "strNumFactura", txtNumeroDoc.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Fecha, "")
+                                        dtFechaInicio.EditValue = fechaInicio
+                                        Dim fechaFin As New Date
+                                        fechaFin = objFunciones.Vinculo("FacProveedores", "fecFechaEntrega", "strNumFactura", txtNumeroDoc.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Fecha, "")
+                                        dtFechaDevol.EditValue = fechaFin
+                                    End If
                                     Exit Sub
                                 End If
 
