@@ -104,8 +104,9 @@ Partial Public Class frmPedidosProve
             finish = New Point(ri.Bounds.Right, ri.Bounds.Top - 1)
         End If
 
-        Dim p As New Pen(Color.Red, 2)
-        e.Graphics.DrawLine(p, start, finish)
+        Using p As New Pen(Color.Red, 2)
+            e.Graphics.DrawLine(p, start, finish)
+        End Using
     End Sub
 #End Region
 
