@@ -63,10 +63,15 @@ Public Class TrabajosComprasTests
     End Sub
 
     ' Albarán de proveedor: an unknown reference is refused; two lines are saved with their total and enter the
-    ' stock; "Factura" makes the supplier invoice with the same lines and total, without moving the stock again.
+    ' stock, each of its statistical category in the note's statistics and weight; "Factura" makes the supplier
+    ' invoice with the same lines and total, without moving the stock again.
     <Fact>
     Public Sub UnAlbaranDeProveedorSeGuardaYSeFactura()
         Datos(12000)
+        For Each i In {1, 2}
+            p.Sql("INSERT INTO PartEstad (strCdPartEstad, strDescripcion) VALUES (@p0, @p0)", "PE" & (12000 + i))
+            p.Sql("UPDATE Articulos SET strCdPartEstad=@p0, numPeso=@p1 WHERE strReferencia=@p2", "PE" & (12000 + i), i, "R" & (12000 + i))
+        Next
         Dim f = p.Nuevo(Of frmAlbaranesProve)("btnAlbaranesC")
         Try
             p.Ejecutar(Sub()
@@ -81,6 +86,8 @@ Public Class TrabajosComprasTests
             Dim sAlb = CStr(p.Sql("SELECT strNumAlbaran FROM AlbProveedores WHERE numCdProvedor=12000"))
             Assert.Equal(42.35, CDbl(p.Sql("SELECT numTotalAlbaran FROM AlbProveedores WHERE strNumAlbaran=@p0", sAlb)), 2)
             Assert.Equal(5.0, CDbl(p.Sql("SELECT SUM(numStock) FROM Almacen1 WHERE IdArticulo IN ('R12001', 'R12002')")))
+            Assert.Equal(2, CInt(p.Sql("SELECT COUNT(*) FROM PartEstad_Docu WHERE strNumDocumento=@p0 AND sTipoDoc='Alb Com'", sAlb)))
+            Assert.Equal(8.0, CDbl(p.Sql("SELECT numPeso FROM AlbProveedores WHERE strNumAlbaran=@p0", sAlb)))
             ' A stored rental note whose rental box is unticked and saved again is no longer a rental.
             p.Sql("UPDATE AlbProveedores SET bolAlquiler=1 WHERE strNumAlbaran=@p0", sAlb)
             p.Ejecutar(Sub()
