@@ -310,6 +310,36 @@ Public Class TrabajosControlesTests
         Assert.DoesNotContain("FC14060", lista)
     End Sub
 
+    ' Renumerar proveedores y fusionar clientes: a supplier moved to a free code keeps its sub-account under the new
+    ' account; a customer cannot be merged into itself, and merged into another its delivery address goes to the one kept.
+    <Fact>
+    Public Sub ElProveedorRenumeradoYElClienteFusionadoConservanSusDatos()
+        p.Sql("INSERT INTO Proveedores (numCdProveedor, strNombre, strCtaContable, bolAcreedor) VALUES (14096, 'Proveedor 14096', '40014096', 0)")
+        p.Sql("INSERT INTO SubCuentas (strCodigo, strTitulo) VALUES ('40014096', 'Proveedor 14096')")
+        EnDialogo("btnRenumPro", "RenumerarProveedores", Sub(f)
+                                                             C(f, "TabPane").SelectedPageIndex = 1
+                                                             Elegir(C(f, "slueDeProveedor"), "Proveedor 14096")
+                                                             C(f, "txtCodigoNuevo").EditValue = 14097
+                                                             C(f, "nbRenumerar").PerformClick()
+                                                         End Sub)
+        Assert.Equal("Proveedor 14096", p.Sql("SELECT strTitulo FROM SubCuentas WHERE strCodigo='40014097'"))
+        For Each n In {14094, 14095}
+            p.Sql("INSERT INTO Clientes (numCdCliente, strNombre) VALUES (@p0, @p1)", n, "Cliente " & n)
+        Next
+        p.Sql("INSERT INTO DomEnvioClien (numIdDomEnvio, numIdCliente, strDomici) VALUES (14094, 14094, 'Calle 14094')")
+        EnDialogo("btnCambiarCliPro", "frmCambiarCodCliPro", Sub(f)
+                                                                 C(f, "nbCliente").PerformClick()
+                                                                 Elegir(C(f, "slueNombreEliminar"), "Cliente 14094")
+                                                                 Elegir(C(f, "slueNombre"), "Cliente 14094")
+                                                                 C(f, "nbFusionar").PerformClick()
+                                                                 Elegir(C(f, "slueNombre"), "Cliente 14095")
+                                                                 C(f, "nbFusionar").PerformClick()
+                                                             End Sub)
+        Assert.True(Mensaje("Seleccione un Cliente distinto"), String.Join(" | ", p.Mensajes))
+        Assert.Equal(0L, CLng(p.Sql("SELECT COUNT(*) FROM Clientes WHERE numCdCliente=14094")))
+        Assert.Equal("Calle 14094", p.Sql("SELECT strDomici FROM DomEnvioClien WHERE numIdCliente=14095"))
+    End Sub
+
     ' Disponibilidad multialmacén: every warehouse is listed checked; with the dates crossed it refuses; the reference
     ' picked shows its stock per day.
     <Fact>
