@@ -33,9 +33,7 @@ Partial Public Class frmFacturasProve
         sWhere = sWhere & ",numCdCtaBancaria=" & objFunciones.QuitarNuloN(slueIdBanco.EditValue)
         sWhere = sWhere & ",bolImpresa=" & CLng(chkImpreso.Checked)
         sWhere = sWhere & ",bolEnviado=" & CLng(chkEnviado.Checked)
-        If chkAlquiler.Checked = True Then
-            sWhere = sWhere & ",bolAlquiler=" & CLng(chkAlquiler.Checked)
-        End If
+        sWhere = sWhere & ",bolAlquiler=" & CLng(chkAlquiler.Checked)
         sWhere = sWhere & ",bolModificado=" & CLng(chkModificado.Checked)
 
         sWhere = sWhere & ",strNifCif='" & objFunciones.CaracterNoValido(txtCif.Text) & "'"
@@ -94,6 +92,7 @@ Partial Public Class frmFacturasProve
 
     Private Sub ControlCheckAlquiler(sSerie As String)
         Dim sDato As String
+        Dim bolDevolVacia As Boolean = Not IsDate(dtFechaDevol.EditValue)
 
         chkAlquiler.Checked = False
 
@@ -114,7 +113,7 @@ Partial Public Class frmFacturasProve
         If objConfiguracion.struConfiGeneral.DiasDuraEvento > 0 Then
             If chkAlquiler.Checked = True Then
                 If IsDate(dtFechaDevol.EditValue) Then
-                    If CtlBarraMtoGestion1.ModoBarra = "ALTAS" Then
+                    If CtlBarraMtoGestion1.ModoBarra = "ALTAS" AndAlso bolDevolVacia Then
                         Dim dDateFechaS As Date = dtFechaDevol.EditValue
                         dDateFechaS = dDateFechaS.AddDays(objConfiguracion.struConfiGeneral.DiasDuraEvento)
                         dtFechaDevol.EditValue = dDateFechaS
