@@ -39,9 +39,7 @@ Partial Public Class frmPedidosProve
         strUpdate = strUpdate & ",numCdCtaBancaria=" & objFunciones.QuitarNuloN(slueIdBanco.EditValue)
         strUpdate = strUpdate & ",bolImpresa=" & CLng(chkImpreso.Checked)
         strUpdate = strUpdate & ",bolEnviado=" & CLng(chkEnviado.Checked)
-        If chkAlquiler.Checked = True Then
-            strUpdate = strUpdate & ",bolAlquiler=" & CLng(chkAlquiler.Checked)
-        End If
+        strUpdate = strUpdate & ",bolAlquiler=" & CLng(chkAlquiler.Checked)
 
         strUpdate = strUpdate & ",strNifCif='" & objFunciones.CaracterNoValido(txtCif.Text) & "'"
         strUpdate = strUpdate & ",strNomSolicita='" & objFunciones.CaracterNoValido(txtSolicitadoPor.Text) & "'"
@@ -90,6 +88,7 @@ Partial Public Class frmPedidosProve
     End Sub
 
     Private Sub ControlCheckAlquiler(sSerie As String)
+        Dim bolDevolVacia As Boolean = Not IsDate(dtFechaDevol.EditValue)
 
         chkAlquiler.Checked = False
 
@@ -109,7 +108,7 @@ Partial Public Class frmPedidosProve
         If objConfiguracion.struConfiGeneral.DiasDuraEvento > 0 Then
             If chkAlquiler.Checked = True Then
                 If IsDate(dtFechaDevol.EditValue) Then
-                    If CtlBarraMtoGestion1.ModoBarra = "ALTAS" Then
+                    If CtlBarraMtoGestion1.ModoBarra = "ALTAS" AndAlso bolDevolVacia Then
                         Dim dtf As Date
                         dtf = dtFechaDevol.EditValue
                         dtf = dtf.AddDays(objConfiguracion.struConfiGeneral.DiasDuraEvento)
