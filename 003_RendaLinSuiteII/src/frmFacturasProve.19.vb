@@ -162,6 +162,7 @@ Partial Public Class frmFacturasProve
                     If objFunciones.QuitarNulo(lView.GetListSourceRowCellValue(e.ListSourceRowIndex, lView.Columns("sDispo"))) = "NO" Then
                         Dim image As Image = My.Resources.NoDisponibles
                         e.Value = ByteImageConverter.ToByteArray(image, System.Drawing.Imaging.ImageFormat.Gif)
+                        image.Dispose()
                     End If
                     If objFunciones.QuitarNulo(lView.GetListSourceRowCellValue(e.ListSourceRowIndex, lView.Columns("sDispo"))) = "SI" Then
                         e.Value = My.Resources.Completado
