@@ -223,6 +223,7 @@ Partial Public Class frmPedidosProve
                     If objFunciones.QuitarNulo(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("sDispo"))) = "NO" Then
                         Dim ImageToSet As Image = My.Resources.NoDisponibles
                         e.Value = ByteImageConverter.ToByteArray(ImageToSet, System.Drawing.Imaging.ImageFormat.Gif)
+                        ImageToSet.Dispose()
                     End If
                     If objFunciones.QuitarNulo(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("sDispo"))) = "SI" Then
                         e.Value = My.Resources.Completado
