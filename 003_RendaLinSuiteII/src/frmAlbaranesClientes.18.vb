@@ -156,13 +156,14 @@ Partial Public Class frmAlbaranesClientes
 
         ' objRow is still the last row from the loop. Everything below (image path, coefficient
         ' flags, availability flag) comes from that row.
+        If picImage.Image IsNot Nothing Then picImage.Image.Dispose()
         picImage.Image = objFunciones.Vinculo("ArticulosImagen", "imgFotoMini", "strReferencia", txtReferencia.Text, 1, 4, "")
         If picImage.Image Is Nothing Then
             ' With no stored thumbnail, the picture falls back to the file path on the item
             ' record.
             If objFunciones.QuitarNulo(objRow("strRutaImagen")) <> "" Then
                 If File.Exists(objRow("strRutaImagen")) = True Then
-                    picImage.Image = System.Drawing.Image.FromFile(objFunciones.QuitarNulo(objRow("strRutaImagen")))
+                    picImage.Image = System.Drawing.Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(objFunciones.QuitarNulo(objRow("strRutaImagen")))))
                     picImage.Visible = True
                     'hay que comprobar si está en la tabla de imagenes del Servidor
                     Dim svarR As String = objFunciones.Vinculo("ArticulosImagen", "strReferencia", "strReferencia", txtReferencia.Text, 1, 1, "")
