@@ -158,6 +158,7 @@ Partial Public Class frmPedidosClientes
             HistoricoAlmacen(slueAlmacen.EditValue, txtReferencia.Text)
             'BUSCAMOS LA IMAGEN DE LA REFERENCIA CARGADA 
             'BUSQUEDA EN LA BASE DE DATOS PRIMERO
+            If picImage.Image IsNot Nothing Then picImage.Image.Dispose()
             picImage.Image = objFunciones.Vinculo("ArticulosImagen", "imgFotoMini", "strReferencia", txtReferencia.Text, Funciones.NumTipoDato.Si, Funciones.NumTipoDato.numImagen, "")
             ' The picture stored in the database comes first, and the file path is only a
             ' fallback. When the file loads and the reference has no ArticulosImagen row yet, the
@@ -170,7 +171,7 @@ Partial Public Class frmPedidosClientes
                     ' holds the last row the loop visited. The image path and the coefficient
                     ' flags below come from that row.
                     If System.IO.File.Exists(objRowArticulos("strRutaImagen")) Then
-                        picImage.Image = Image.FromFile(objFunciones.QuitarNulo(objRowArticulos("strRutaImagen")))
+                        picImage.Image = Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(objFunciones.QuitarNulo(objRowArticulos("strRutaImagen")))))
                         picImage.Visible = True
 
                         'rutina de grabación de imagen en la base de datos
