@@ -143,12 +143,13 @@ Partial Public Class frmFacturasClientes
 
         ' The stored thumbnail takes precedence. The file path is only used when no thumbnail
         ' exists.
+        If picImage.Image IsNot Nothing Then picImage.Image.Dispose()
         picImage.Image = objFunciones.Vinculo("ArticulosImagen", "imgFotoMini", "strReferencia", txtReferencia.Text, NumTipoDato.Text, NumTipoDato.Imagen, "")
 
         If picImage.Image Is Nothing Then
             If objFunciones.QuitarNulo(dr("strRutaImagen")) <> "" Then
                 If System.IO.File.Exists(dr("strRutaImagen")) Then
-                    picImage.Image = Image.FromFile(objFunciones.QuitarNulo(dr("strRutaImagen")))
+                    picImage.Image = Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(objFunciones.QuitarNulo(dr("strRutaImagen")))))
                     picImage.Visible = True
 
                     Dim sRefImg As String = objFunciones.Vinculo("ArticulosImagen", "strReferencia", "strReferencia", txtReferencia.Text, NumTipoDato.Text, NumTipoDato.Text, "")
