@@ -188,12 +188,12 @@ Partial Public Class frmPresupuestosClientes
 
         ' A thumbnail stored in ArticulosImagen is preferred. The strRutaImagen file is only used
         ' when no stored image comes back.
+        If picImage.Image IsNot Nothing Then picImage.Image.Dispose()
         picImage.Image = objFunciones.Vinculo("ArticulosImagen", "imgFotoMini", "strReferencia", txtReferencia.Text, NumTipoDato.tipoCadena, NumTipoDato.tipoImagen, "")
         If picImage.Image Is Nothing Then
             If objFunciones.QuitarNulo(fila("strRutaImagen")) <> "" Then
                 If File.Exists(CStr(fila("strRutaImagen"))) Then
-                    ' Image.FromFile keeps the file open for as long as the image is in use.
-                    picImage.Image = Image.FromFile(objFunciones.QuitarNulo(fila("strRutaImagen")))
+                    picImage.Image = Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(objFunciones.QuitarNulo(fila("strRutaImagen")))))
                     picImage.Visible = True
                     Dim sCodigo As String
                     sCodigo = objFunciones.Vinculo("ArticulosImagen", "strReferencia", "strReferencia", txtReferencia.Text, NumTipoDato.tipoCadena, NumTipoDato.tipoCadena, "")
