@@ -43,6 +43,7 @@ Partial Public Class frmPresupuestosClientes
                         'Establecer Imagen 
                         Dim imMiImagen As System.Drawing.Image = My.Resources.NoDisponibles
                         e.Value = ByteImageConverter.ToByteArray(imMiImagen, System.Drawing.Imaging.ImageFormat.Gif)
+                        imMiImagen.Dispose()
                     End If
 
                     If objFunciones.QuitarNulo(theView.GetListSourceRowCellValue(e.ListSourceRowIndex, theView.Columns("sDispo"))) = "SI" Then
