@@ -124,8 +124,8 @@ Partial Public Class frmSubAlquilar
         sSql = "SELECT Articulos.strCdPartEstad, PartEstad.strDescripcion, ROUND(Sum(ConPedClientes.numImporte),2) AS Importe, ROUND(Sum(Articulos.numPeso*ConPedClientes.numCantidad),2) AS Peso, ROUND(Sum(Articulos.numVatios*ConPedClientes.numCantidad),2) AS Vatios, ROUND(Sum(ConPedClientes.numCantidad*Articulos.numVolumen),2) AS Volumen, ROUND(Sum(ConPedClientes.numCantidad * Articulos.numBultosPalets / (Articulos.numBultosPalets + 0.00001) / (Articulos.numBultosPalets + 0.00001)), 0) As Pallets FROM (ConPedClientes INNER JOIN Articulos ON ConPedClientes.strReferencia = Articulos.strReferencia) INNER JOIN PartEstad ON Articulos.strCdPartEstad = PartEstad.strCdPartEstad WHERE ConPedClientes.strNumPedido='" & sNumeroSql & "' GROUP BY Articulos.strCdPartEstad,PartEstad.strDescripcion"
         dtPart = objFunciones.LlenarDataTable(sSql)
         If dtPart.Rows.Count > 0 Then
-            ' Only the first grouped row is used.
-            odrPart = dtPart.Rows(0)
+            ' Every grouped row is stored and totalled.
+            For Each odrPart In dtPart.Rows
 
             sSql = "SELECT * FROM PartEstad_Docu" & _
             " WHERE strNumDocumento='" & sNumeroSql & "'" & _
@@ -183,21 +183,20 @@ Partial Public Class frmSubAlquilar
                 objFunciones.ExecuteSql(sSql)
             End If
 
-            ' The accumulators start at 0, so after these lines they hold just that row's values.
-            ' Volume and pallets are not rounded again.
+            ' The accumulators start at 0, so after these lines they hold the sum of every row's
+            ' values. Volume and pallets are not rounded again.
             nVatios += objFunciones.QuitarNuloN(odrPart("Vatios"))
             nPeso += objFunciones.QuitarNuloN(odrPart("PESO"))
             nVolumen += objFunciones.QuitarNuloN(odrPart("Volumen"))
             nPallet += objFunciones.QuitarNuloN(odrPart("Pallets"))
+            Next
 
             nPeso = objFunciones.Redondear(nPeso)
             nVatios = objFunciones.Redondear(nVatios)
 
-            ' sSql still holds the last statement sent to PartEstad_Docu, so its first letter
-            ' decides the totals row: "I" inserts a new PartEstad_Total row and "U" updates the
-            ' existing one. Any statement assigned to sSql between that call and this line changes
-            ' which branch runs.
-            Select Case Microsoft.VisualBasic.Left(sSql, 1)
+            ' Whether the order already has a PartEstad_Total row decides the totals row: "I"
+            ' inserts a new PartEstad_Total row and "U" updates the existing one.
+            Select Case If(TablaPar("SELECT * FROM PartEstad_Total WHERE strNumDocumento=@p0 AND sTipoDoc='Ped Ven'", sNumero).Rows.Count > 0, "U", "I")
                 Case "I"
                     sCampos = "strNumDocumento"
                     sValores = "'" & sNumeroSql & "'"
