@@ -207,7 +207,7 @@ Partial Public Class frmAlbaranesClientes
             Else
                 ' The positions in ItemArray follow the column order of the lookup source loaded
                 ' by CargarBancoCli. Changing that order changes what is shown here.
-                txtInfoBanco.Text = rwView.Row.ItemArray(1)
+                txtInfoBanco.Text = objFunciones.QuitarNulo(rwView.Row.ItemArray(1))
                 txtInfoBanco.Text = txtInfoBanco.Text & "   " & rwView.Row.ItemArray(2)
             End If
 
@@ -218,7 +218,7 @@ Partial Public Class frmAlbaranesClientes
             Else
                 ' Columns 1 and 3 to 6 of the address lookup row are joined with three spaces.
                 ' Column 2 is not used.
-                txtInfoDomicilio.Text = rwView2.Row.ItemArray(1)
+                txtInfoDomicilio.Text = objFunciones.QuitarNulo(rwView2.Row.ItemArray(1))
                 txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & rwView2.Row.ItemArray(3)
                 txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & rwView2.Row.ItemArray(4)
                 txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & rwView2.Row.ItemArray(5)
