@@ -125,7 +125,7 @@ Partial Public Class frmPresupuestosClientes
             If dr1 Is Nothing Then
                 txtInfoBanco.Text = ""
             Else
-                txtInfoBanco.Text = CType(dr1, System.Data.DataRowView).Row.ItemArray(1)
+                txtInfoBanco.Text = objFunciones.QuitarNulo(CType(dr1, System.Data.DataRowView).Row.ItemArray(1))
                 txtInfoBanco.Text = txtInfoBanco.Text & "   " & CType(dr1, System.Data.DataRowView).Row.ItemArray(2)
             End If
 
@@ -134,7 +134,7 @@ Partial Public Class frmPresupuestosClientes
             If dr2 Is Nothing Then
                 txtInfoDomicilio.Text = ""
             Else
-                txtInfoDomicilio.Text = CType(dr2, System.Data.DataRowView).Row.ItemArray(1)
+                txtInfoDomicilio.Text = objFunciones.QuitarNulo(CType(dr2, System.Data.DataRowView).Row.ItemArray(1))
                 txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & CType(dr2, System.Data.DataRowView).Row.ItemArray(3)
                 txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & CType(dr2, System.Data.DataRowView).Row.ItemArray(4)
                 txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & CType(dr2, System.Data.DataRowView).Row.ItemArray(5)
