@@ -303,7 +303,7 @@ Partial Public Class frmFacturasClientes
             Else
                 ' ItemArray positions depend on the column order of the bank and address lookup
                 ' queries. Changing those queries shifts what is shown here.
-                txtInfoBanco.Text = CType(row, DataRowView).Row.ItemArray(1)
+                txtInfoBanco.Text = objFunciones.QuitarNulo(CType(row, DataRowView).Row.ItemArray(1))
                 txtInfoBanco.Text = txtInfoBanco.Text & "   " & CType(row, DataRowView).Row.ItemArray(2)
             End If
 
@@ -312,7 +312,7 @@ Partial Public Class frmFacturasClientes
             If row2 Is Nothing Then
                 txtInfoDomicilio.Text = ""
             Else
-                txtInfoDomicilio.Text = CType(row2, DataRowView).Row.ItemArray(1)
+                txtInfoDomicilio.Text = objFunciones.QuitarNulo(CType(row2, DataRowView).Row.ItemArray(1))
                 txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & CType(row2, DataRowView).Row.ItemArray(3)
                 txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & CType(row2, DataRowView).Row.ItemArray(4)
                 txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & CType(row2, DataRowView).Row.ItemArray(5)
