@@ -122,7 +122,7 @@ Partial Public Class frmFacturasClientes
                     If IsNothing(drwBanco) Then
                         txtInfoBanco.Text = ""
                     Else
-                        txtInfoBanco.Text = drwBanco.Row.ItemArray(1)
+                        txtInfoBanco.Text = objFunciones.QuitarNulo(drwBanco.Row.ItemArray(1))
                         txtInfoBanco.Text = txtInfoBanco.Text & "   " & drwBanco.Row.ItemArray(2)
                     End If
                     'Cargar Datos Domicilio de Envio
@@ -133,7 +133,7 @@ Partial Public Class frmFacturasClientes
                         ' The address is only built when the box is empty, so an address already
                         ' stored on the invoice wins over the current delivery address record.
                         If txtInfoDomicilio.Text = "" Then
-                            txtInfoDomicilio.Text = drwDirEnvio.Row.ItemArray(1)
+                            txtInfoDomicilio.Text = objFunciones.QuitarNulo(drwDirEnvio.Row.ItemArray(1))
                             txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & drwDirEnvio.Row.ItemArray(3)
                             txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & drwDirEnvio.Row.ItemArray(4)
                             txtInfoDomicilio.Text = txtInfoDomicilio.Text & "   " & drwDirEnvio.Row.ItemArray(5)
