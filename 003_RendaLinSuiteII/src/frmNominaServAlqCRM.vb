@@ -82,7 +82,7 @@ Public Class frmNominaServAlqCRM
                     sSql = "SELECT * FROM  CRM_GastosEvento WHERE bolPagado=0 AND fDiaEvento = '" & rowDias("fDiaEvento") & "' AND CRM_GastosEvento.strNumHojaRuta<>''  AND numCdOperario=" & rowDias("numCdOperario")
                     Dim dtDiaPendiente As DataTable = objFunciones.LlenarDataTable(sSql)
                     Dim rowDiaPendiente As DataRow
-                    If dtDiaPendiente.Rows.Count = 1 Then
+                    If dtDiaPendiente.Rows.Count > 0 Then
                         rowDiaPendiente = dtDiaPendiente.Rows(0)
                         Me.grdNominaView.SetRowCellValue(Me.grdNominaView.FocusedRowHandle, sColName, "parcial")
                     Else
@@ -342,7 +342,7 @@ Public Class frmNominaServAlqCRM
                         sSql = "SELECT * FROM  CRM_GastosEvento WHERE bolPagado=0 AND fDiaEvento = '" & rowHoja("fDiaEvento") & "' AND CRM_GastosEvento.strNumHojaRuta<>''  AND numCdOperario=" & rowHoja("numCdOperario")
                         Dim dtDiaPendiente As DataTable = objFunciones.LlenarDataTable(sSql)
                         Dim rowDiaPendiente As DataRow
-                        If dtDiaPendiente.Rows.Count = 1 Then
+                        If dtDiaPendiente.Rows.Count > 0 Then
                             rowDiaPendiente = dtDiaPendiente.Rows(0)
                             Me.grdNominaView.SetRowCellValue(Me.grdNominaView.FocusedRowHandle, sColName, "parcial")
                         Else
@@ -462,15 +462,16 @@ Public Class frmNominaServAlqCRM
                         Me.grdNominaView.FocusedRowHandle = Me.grdNominaView.LocateByValue("numCdOperario", CInt(rowHoja("numCdOperario")))
 
                         '---Ahora borramos el color de la celda del día anulado-------------------------------------------------------------
-                        sSql = "SELECT * FROM  CRM_GastosEvento WHERE bolPagado=0 AND fDiaEvento = '" & rowHoja("fDiaEvento") & "' AND CRM_GastosEvento.strNumHojaRuta<>''  AND numCdOperario=" & rowHoja("numCdOperario")
+                        sSql = "SELECT * FROM  CRM_GastosEvento WHERE bolPagado=1 AND fDiaEvento = '" & rowHoja("fDiaEvento") & "' AND CRM_GastosEvento.strNumHojaRuta<>''  AND numCdOperario=" & rowHoja("numCdOperario")
                         Dim dtHojaOperario As DataTable = objFunciones.LlenarDataTable(sSql)
                         If dtHojaOperario.Rows.Count > 0 Then
                             rowHojaOperario = dtHojaOperario.Rows(0)
 
+                            Me.grdNominaView.SetRowCellValue(Me.grdNominaView.FocusedRowHandle, sColName, "parcial")
+                        Else
                             Me.grdNominaView.SetRowCellValue(Me.grdNominaView.FocusedRowHandle, sColName, "sinpa")
-                            view.SetFocusedRowCellValue("bolPagado", False)
-
                         End If
+                        view.SetFocusedRowCellValue("bolPagado", False)
 
                     End If
                 Next
