@@ -276,7 +276,9 @@ Public Class TrabajosTesoreriaTests
     End Sub
 
     ' Tesorería de clientes: a tick on another customer's receipt is undone; two receipts are grouped into one;
-    ' a pending receipt is collected in the cash box it opens; a collected one is returned.
+    ' ticks on two invoices offer only the customer's grouping; an invoice's partly paid receipts are grouped into one
+    ' that keeps what is pending; a new concept leaves the receipt's calendar dates; a pending receipt is collected in
+    ' the cash box it opens; a collected one is returned.
     <Fact>
     Public Sub LaTesoreriaAgrupaCobraYDevuelveRecibos()
         p.Sql("INSERT INTO Cajas (numCodigo, strNombre, strCtaContable) VALUES (22001, 'Caja 22001', '57022001')")
@@ -284,6 +286,13 @@ Public Class TrabajosTesoreriaTests
             p.Sql("INSERT INTO VtosClientes (strNumRecibo, strNumFactura, numCdCliente, strNombre, fecFechaFactura, fecFechaVto, numImporteVto, numPendienteVto, bolPendiente, bolCobrado, numCdFormaPago, numCdCtaBancaria, strConcepto) VALUES (@p0 + '/1', @p0, @p1, @p2, @p3, @p3, @p4, @p5, @p6, @p7, 1, 0, 'Fra.Nº ' + @p0)",
                   a(0), a(1), "Cliente " & a(1), Now.Date, a(2), a(3), a(3) <> 0, a(3) = 0)
         Next
+        ' Listed by due date, latest first: the other invoice's receipt falls between the two of A022006.
+        For Each a In {({"A022006/1", "A022006", 100, 60, 3}), ({"A022007/1", "A022007", 20, 20, 2}), ({"A022006/2", "A022006", 50, 50, 1})}
+            p.Sql("INSERT INTO VtosClientes (strNumRecibo, strNumFactura, numCdCliente, strNombre, fecFechaFactura, fecFechaVto, numImporteVto, numPendienteVto, bolPendiente, bolCobrado, numCdFormaPago, numCdCtaBancaria, strConcepto) VALUES (@p0, @p1, 22003, 'Cliente 22003', @p2, @p2, @p3, @p4, 1, 0, 1, 0, 'Fra.Nº ' + @p1)",
+                  a(0), a(1), Now.Date.AddDays(a(4)), a(2), a(3))
+        Next
+        p.Sql("INSERT INTO CalendarioGeneral (numId, fFechaIni, fFechaFin, sTipoCita, nIdDocumento) VALUES (22007, @p0, @p0, 'COBRO PENDIENTE', 'A022007/1')", Now.Date.AddDays(2))
+        Dim bSoloCliente As Boolean
         p.Cuando(Function(f)
                      If f.Name <> "frmDevolRecibo" Then Return False
                      f.BeginInvoke(Sub() Programa.Clic(f, "btnAceptar", False))
@@ -302,6 +311,13 @@ Public Class TrabajosTesoreriaTests
                 Next
                 Assert.Equal(False, v.GetRowCellValue(v.LocateByValue("strNumRecibo", "A022005/1"), "bolSeleccionTMP"))
                 c.btnAgruVtosCliPro.PerformClick()
+                For Each s In {"A022006/1", "A022007/1", "A022006/2"}
+                    v.FocusedRowHandle = v.LocateByValue("strNumRecibo", s) : v.SetFocusedRowCellValue("bolSeleccionTMP", True)
+                Next
+                bSoloCliente = c.btnAgruVtosCliPro.Visible AndAlso Not c.btnAgruVtosFactura.Visible
+                v.FocusedRowHandle = v.LocateByValue("strNumRecibo", "A022007/1") : v.SetFocusedRowCellValue("bolSeleccionTMP", False)
+                c.btnAgruVtosFactura.PerformClick()
+                v.FocusedRowHandle = v.LocateByValue("strNumRecibo", "A022007/1") : v.SetFocusedRowCellValue("strConcepto", "Concepto 22007")
                 ' The receipt's icon opens the cash box, where it is chosen (clicked, then double-clicked) and collected.
                 Fila(v, "A022003")
                 Programa.DobleClic(c.GridTesoreria, False)
@@ -319,6 +335,11 @@ Public Class TrabajosTesoreriaTests
             End Sub)
         Assert.Equal(150.0, CDbl(p.Sql("SELECT numImporteVto FROM VtosClientes WHERE numCdCliente=22001 AND strNumRecibo LIKE 'AG/%'")), 2)
         Assert.Equal(2, CInt(p.Sql("SELECT COUNT(*) FROM VtosClientes WHERE numCdCliente=22001 AND bolAgrupado=1 AND strNumAgrupacion LIKE 'AG/%'")))
+        Assert.True(bSoloCliente)
+        Dim sAgrupado = "strNumFactura='A022006' AND strNumRecibo NOT LIKE 'A022006/_'"
+        Assert.Equal("Concepto 22007", CStr(p.Sql("SELECT strConcepto FROM VtosClientes WHERE strNumRecibo='A022007/1'")))
+        Assert.Equal(Now.Date.AddDays(2), CDate(p.Sql("SELECT fFechaIni FROM CalendarioGeneral WHERE numId=22007")))
+        Assert.Equal("150/110", CDbl(p.Sql("SELECT numImporteVto FROM VtosClientes WHERE " & sAgrupado)) & "/" & CDbl(p.Sql("SELECT numPendienteVto FROM VtosClientes WHERE " & sAgrupado)))
         Assert.Equal(1, CInt(p.Sql("SELECT COUNT(*) FROM VtosClientes WHERE strNumRecibo='A022003/1' AND bolCobrado=1 AND numPendienteVto=0")))
         Assert.Equal(30.0, CDbl(p.Sql("SELECT SUM(numImporte) FROM CajaMovi WHERE strNumRecibo='A022003/1'")), 2)
         Assert.Equal(40.0, CDbl(p.Sql("SELECT numPendienteVto FROM VtosClientes WHERE strNumRecibo='A022004/1' AND bolDevolucion=1")), 2)
