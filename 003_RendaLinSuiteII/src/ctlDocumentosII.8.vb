@@ -364,7 +364,7 @@ Partial Public Class ctlDocumentosII
     ''' <summary>
     ''' Puts all eight buttons back to the colors of the active palette, then marks button n in
     ''' LimeGreen. Numbers 1 to 4 are sales and 5 to 8 purchases; any other number leaves none
-    ''' marked. Under a palette other than these two the buttons are not reset here.
+    ''' marked. Under a palette other than these two the buttons go back to the skin's default colours.
     ''' </summary>
     Private Sub ControlBotones(n As Integer)
 
@@ -394,9 +394,7 @@ Partial Public Class ctlDocumentosII
             nbFacC.Appearance.BackColor = Color.WhiteSmoke
             nbFacC.Appearance.ForeColor = Color.Black
 
-        End If
-
-        If DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveSvgPaletteName = "Sharpness" Then
+        ElseIf DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveSvgPaletteName = "Sharpness" Then
 
             nbPreV.Appearance.BackColor = Color.Transparent
             nbPreV.Appearance.ForeColor = Color.White
@@ -421,6 +419,24 @@ Partial Public Class ctlDocumentosII
 
             nbFacC.Appearance.BackColor = Color.Transparent
             nbFacC.Appearance.ForeColor = Color.White
+
+        Else
+            nbPreV.Appearance.BackColor = Color.Empty
+            nbPreV.Appearance.ForeColor = Color.Empty
+            nbPedV.Appearance.BackColor = Color.Empty
+            nbPedV.Appearance.ForeColor = Color.Empty
+            nbAlbV.Appearance.BackColor = Color.Empty
+            nbAlbV.Appearance.ForeColor = Color.Empty
+            nbFacV.Appearance.BackColor = Color.Empty
+            nbFacV.Appearance.ForeColor = Color.Empty
+            nbPreC.Appearance.BackColor = Color.Empty
+            nbPreC.Appearance.ForeColor = Color.Empty
+            nbPedC.Appearance.BackColor = Color.Empty
+            nbPedC.Appearance.ForeColor = Color.Empty
+            nbAlbC.Appearance.BackColor = Color.Empty
+            nbAlbC.Appearance.ForeColor = Color.Empty
+            nbFacC.Appearance.BackColor = Color.Empty
+            nbFacC.Appearance.ForeColor = Color.Empty
 
         End If
 
