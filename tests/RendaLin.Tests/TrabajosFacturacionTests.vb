@@ -34,7 +34,8 @@ Public Class TrabajosFacturacionTests
         End Try
     End Sub
 
-    ' Two balanced lines typed in the manual entry window and validated land in the journal (XDiario).
+    ' Two balanced lines typed in the manual entry window and validated land in the journal (XDiario), and once only
+    ' when the entry is reopened and validated again.
     <Fact>
     Public Sub UnAsientoManualCuadradoPasaAlDiario()
         p.Sql("INSERT INTO SubCuentas (strCodigo, strTitulo) SELECT '57000000', 'Caja' WHERE NOT EXISTS (SELECT 1 FROM SubCuentas WHERE strCodigo='57000000')")
@@ -49,6 +50,11 @@ Public Class TrabajosFacturacionTests
                          CType(c("cmdAceptar"), SimpleButton).PerformClick()
                      Next
                      CType(c("cmdValidar"), SimpleButton).PerformClick()
+                     ' Reopened from the history by a double-click and validated again, it is posted once.
+                     Dim v = CType(CType(c("grdAsientosPas"), DevExpress.XtraGrid.GridControl).MainView, DevExpress.XtraGrid.Views.Grid.GridView)
+                     v.FocusedRowHandle = v.LocateByValue("strConcepto", "Asiento de prueba")
+                     Programa.DobleClic(v.GridControl, False)
+                     CType(c("cmdValidar"), SimpleButton).PerformClick()
                      f.Close()
                      Return True
                  End Function)
@@ -57,6 +63,7 @@ Public Class TrabajosFacturacionTests
             Assert.True(p.EsperarPasos(), "No se abrió frmAsientosManual. " & String.Join(vbLf, p.Errores))
             Assert.Equal(2, CInt(p.Sql("SELECT COUNT(*) FROM XDiario WHERE CONCEPTO='Asiento de prueba' AND TABLA='Manual'")))
             Assert.Equal(100.0, CDbl(p.Sql("SELECT SUM(EUROHABER) FROM XDiario WHERE CONCEPTO='Asiento de prueba' AND SUBCTA='70000000'")))
+            Assert.Equal(2, CInt(p.Sql("SELECT COUNT(*) FROM XsubCta WHERE ASIEN=(SELECT MAX(ASIEN) FROM XDiario WHERE CONCEPTO='Asiento de prueba')")))
         Finally
             p.Recoger()
         End Try
