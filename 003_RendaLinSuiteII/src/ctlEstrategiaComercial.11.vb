@@ -110,21 +110,21 @@ Partial Public Class ctlEstrategiaComercial
 
         ' Achieved as a percentage of target. With a target of 2000 and an achieved margin of
         ' 1500, the result is 75. With an achieved margin of 2500, it is 125.
-        PORCEN_ENE = PorcentajeConseguido(drFila("numEne"), drFila1("numEne"))
-        PORCEN_FEB = PorcentajeConseguido(drFila("numFeb"), drFila1("numFeb"))
-        PORCEN_MAR = PorcentajeConseguido(drFila("numMar"), drFila1("numMar"))
-        PORCEN_ABR = PorcentajeConseguido(drFila("numAbr"), drFila1("numAbr"))
-        PORCEN_MAY = PorcentajeConseguido(drFila("numMay"), drFila1("numMay"))
-        PORCEN_JUN = PorcentajeConseguido(drFila("numJun"), drFila1("numJun"))
-        PORCEN_JUL = PorcentajeConseguido(drFila("numJul"), drFila1("numJul"))
-        PORCEN_AGO = PorcentajeConseguido(drFila("numAgo"), drFila1("numAgo"))
-        PORCEN_SEP = PorcentajeConseguido(drFila("numSep"), drFila1("numSep"))
-        PORCEN_OCT = PorcentajeConseguido(drFila("numOct"), drFila1("numOct"))
-        PORCEN_NOV = PorcentajeConseguido(drFila("numNov"), drFila1("numNov"))
-        PORCEN_DIC = PorcentajeConseguido(drFila("numDic"), drFila1("numDic"))
+        PORCEN_ENE = CalcularPorcentaje(drFila("numEne"), drFila1("numEne"))
+        PORCEN_FEB = CalcularPorcentaje(drFila("numFeb"), drFila1("numFeb"))
+        PORCEN_MAR = CalcularPorcentaje(drFila("numMar"), drFila1("numMar"))
+        PORCEN_ABR = CalcularPorcentaje(drFila("numAbr"), drFila1("numAbr"))
+        PORCEN_MAY = CalcularPorcentaje(drFila("numMay"), drFila1("numMay"))
+        PORCEN_JUN = CalcularPorcentaje(drFila("numJun"), drFila1("numJun"))
+        PORCEN_JUL = CalcularPorcentaje(drFila("numJul"), drFila1("numJul"))
+        PORCEN_AGO = CalcularPorcentaje(drFila("numAgo"), drFila1("numAgo"))
+        PORCEN_SEP = CalcularPorcentaje(drFila("numSep"), drFila1("numSep"))
+        PORCEN_OCT = CalcularPorcentaje(drFila("numOct"), drFila1("numOct"))
+        PORCEN_NOV = CalcularPorcentaje(drFila("numNov"), drFila1("numNov"))
+        PORCEN_DIC = CalcularPorcentaje(drFila("numDic"), drFila1("numDic"))
         ' The yearly percentage uses the numTotalObjetivo columns of both rows. It is not an
         ' average of the monthly percentages.
-        PORCEN_TOT = PorcentajeConseguido(drFila("numTotalObjetivo"), drFila1("numTotalObjetivo"))
+        PORCEN_TOT = CalcularPorcentaje(drFila("numTotalObjetivo"), drFila1("numTotalObjetivo"))
 
         ' The derived rows are overwritten with values computed only from the two source rows, so
         ' running this again gives the same result.
@@ -331,10 +331,4 @@ Partial Public Class ctlEstrategiaComercial
                " WHERE numAño=" & sAñoElegido & " AND strTipo='OBJETIVOS MARGEN BRUTO SUPERADOS'"
         objFunciones.ExecuteSql(vSql)
     End Sub
-
-    Private Function PorcentajeConseguido(ByVal vObjetivo As Object, ByVal vConseguido As Object) As Single
-        If IsDBNull(vObjetivo) OrElse IsDBNull(vConseguido) Then Return 0
-        If CDbl(vObjetivo) = 0 Then Return 0
-        Return CSng(100 / CDbl(vObjetivo) * CDbl(vConseguido))
-    End Function
 End Class
