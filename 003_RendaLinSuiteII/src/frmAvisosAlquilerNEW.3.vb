@@ -255,8 +255,8 @@ Partial Public Class frmAvisosAlquilerNEW
 
                     If bPresupuesto = True Then
                         objAvisosAlquiler.PresupuestosConfirmados(sNumDoc, False)
-                        InsertarLineaControlAlquiler(sNumDoc, "Presupuesto Venta", objFunciones.Usuario, "EDITAR")
                     End If
+                    InsertarLineaControlAlquiler(sNumDoc, "Presupuesto Venta", objFunciones.Usuario, "EDITAR")
                 End If
             Case "Pedido Venta"
                 If frm.bHayCambios Then
