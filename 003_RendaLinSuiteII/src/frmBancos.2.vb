@@ -269,6 +269,7 @@ Partial Public Class frmBancos
         Funciones.clsFunciones.sItemBuscarKeyDown = Me.txtnId.EditValue
         CargarDocumento()
         Me.grdAuxiliar.Enabled = True
+        Me.txtnId.Enabled = True
 
         Me.txtNombre.Focus()
     End Sub
@@ -380,6 +381,7 @@ Partial Public Class frmBancos
 
         CargarTabla()
         Me.CtlBarraMto.ControlModo("CONSULTAS")
+        Me.nbModoBarra.Caption = "CONSULTAS"
         Me.nbModoBarra.AppearanceDisabled.BackColor = Color.LimeGreen
         Me.CtlBarraMto.aceDuplicar.Visible = True
         Me.txtnId.Enabled = True
