@@ -7,7 +7,7 @@ Partial Public Class frmBancos
         If Me.txtnId.EditValue = 0 Then Exit Sub
         ' The shared search key decides the path. An empty or zero key clears the screen and
         ' returns the bar to query mode.
-        If Funciones.clsFunciones.sItemBuscarKeyDown = 0 Then
+        If Val(Funciones.clsFunciones.sItemBuscarKeyDown) = 0 Then
             If Funciones.clsFunciones.sItemBuscarKeyDown <> "" Then objMsgBoxVoz.Show("El Código no Existe")
             Me.CtlBarraMto.ControlModo("CANCELAR")
             Me.nbModoBarra.Caption = "CONSULTAS"
