@@ -530,7 +530,7 @@ Partial Class frmBancos
         Me.txtWeb.Size = New System.Drawing.Size(198, 23)
         Me.txtWeb.TabIndex = 22
         Me.txtWeb.Tag = "strWebBan"
-        Me.txtWeb.ToolTipTitle = "E-mail"
+        Me.txtWeb.ToolTipTitle = "WEB"
         '
         'txtCodCliPro
         '
