@@ -21,6 +21,11 @@ Public Class frmBloquearDoc
             Exit Sub
         End If
 
+        If CDate(Me.fecDeFecha.EditValue) > CDate(Me.fecAFecha.EditValue) Then
+            modInicio.objMsgBoxVoz.Show("La fecha inicial no puede ser posterior a la fecha final", False, False, False, "", "")
+            Exit Sub
+        End If
+
         '------ Abrir formulario de espere ----
         modInicio.AbrirFrmEspere()
 
@@ -113,8 +118,8 @@ Public Class frmBloquearDoc
 
         '----- Comprobaciones iniciales -----
         If IsDate(Me.fecDeFecha.EditValue) And (IsDate(Me.fecAFecha.EditValue)) Then
-            ' Only the first checked type is skipped; later types in the same click see equal
-            ' dates and run for the end date alone.
+            ' btnAceptar_Click rejects a start date after the end date before calling this, so
+            ' this branch is not reached from there.
             If CDate(Me.fecDeFecha.EditValue) > CDate(Me.fecAFecha.EditValue) Then
                 Me.fecDeFecha.EditValue = Me.fecAFecha.EditValue
                 Exit Sub
