@@ -31,8 +31,6 @@ Public Class frmBloqueoAlmacen
 
             If Me.txtNombre.Text = "" Then
                 objMsgBoxVoz.Show("Introduzca un Nombre", False, False, False, "", "")
-                Me.Height = 0
-                Me.Width = 0
                 Me.txtNombre.Focus()
 
                 Exit Sub
