@@ -114,9 +114,11 @@ Public Class frmBusquedaArti
                 Dim ImgMiniBM As New Bitmap(imgMini.Width, imgMini.Height)
                 imgMini.DrawToBitmap(ImgMiniBM, New Rectangle(0, 0, imgMini.Width, imgMini.Height))
                 ImgMiniBM.Save("C:\Temp\ImagenLinea" & lngIndex & ".jpg")
+                ImgMiniBM.Dispose()
 
                 Dim img As New FileStream("C:\Temp\ImagenLinea" & lngIndex & ".jpg", FileMode.Open)
                 imgOriginal = System.Drawing.Image.FromStream(img)
+                imgOriginal.Dispose()
                 img.Close()
 
                 Dim bitImagen As System.Drawing.Image = Nothing
@@ -135,19 +137,24 @@ Public Class frmBusquedaArti
 
                 porcentaje = (9500 / Alto)
 
+                original.Dispose()
                 fsUpload.Close()
                 fsUpload = Nothing
 
+                Dim bitAnterior As System.Drawing.Image = bitImagen
                 bitImagen = Redimensionar(bitImagen, CInt(porcentaje), CInt(porcentaje))
+                bitAnterior.Dispose()
                 lngIndex = objFunciones.Contador("Ima", "A")
                 bitImagen.Save("C:\Temp\ImagenLinea" & lngIndex & ".jpg")
+                bitImagen.Dispose()
 
-                imgMini.Image = Bitmap.FromFile("C:\Temp\ImagenLinea" & lngIndex & ".jpg")
+                imgMini.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes("C:\Temp\ImagenLinea" & lngIndex & ".jpg")))
 
                 objFunciones.GuardarImagen("ArticulosImagen", "strReferencia", "imgFotoMINI",
                     1, imgMini.Image, sRef, imgMini.ToolTipTitle)
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
