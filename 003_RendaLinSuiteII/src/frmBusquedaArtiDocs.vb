@@ -145,10 +145,10 @@ Public Class frmBusquedaArtiDocs
             ' ControlDisponibilidad is on. Otherwise the availability pane is collapsed.
             If (frm.chkAlquiler.Checked = True) And modInicio.objConfiguracion.struConfiGeneral.ControlDisponibilidad Then
 
-                ' The row just appended is the last one. MoveLast makes it the focused row so its
-                ' handle can be read.
-                gridBuscarSeleccionView.MoveLast()
-                Dim RowH As Integer = gridBuscarSeleccionView.FocusedRowHandle
+                ' The row just appended is the last one in the data table. Its handle is taken from
+                ' its data-source index, and that row is focused.
+                Dim RowH As Integer = gridBuscarSeleccionView.GetRowHandle(dtDataTableSeleccion.Rows.Count - 1)
+                gridBuscarSeleccionView.FocusedRowHandle = RowH
                 bDispo = CtlDisponibilidad1.AnalizarDisponibilidadReferencia(
                     gridBuscarSeleccionView.GetRowCellValue(RowH, "strReferencia"),
                     frm.dtInicio.EditValue, frm.dtFin.EditValue,
@@ -182,7 +182,7 @@ Public Class frmBusquedaArtiDocs
 
     Private Sub gridBuscarSeleccionView_RowClick(sender As Object, e As RowClickEventArgs) Handles gridBuscarSeleccionView.RowClick
         Dim bDispo As Boolean
-        If frm.chkAlquiler.Checked = True Then
+        If (frm.chkAlquiler.Checked = True) And modInicio.objConfiguracion.struConfiGeneral.ControlDisponibilidad Then
 
             bDispo = CtlDisponibilidad1.AnalizarDisponibilidadReferencia(
                 gridBuscarSeleccionView.GetRowCellValue(e.RowHandle, "strReferencia"),
@@ -254,7 +254,7 @@ Public Class frmBusquedaArtiDocs
         If gridBuscarSeleccionView.GetRowCellValue(eRowH, "strReferencia") = "" Then
             Exit Sub
         End If
-        If frm.chkAlquiler.Checked = True Then
+        If (frm.chkAlquiler.Checked = True) And modInicio.objConfiguracion.struConfiGeneral.ControlDisponibilidad Then
             bDispo = CtlDisponibilidad1.AnalizarDisponibilidadReferencia(
                 gridBuscarSeleccionView.GetRowCellValue(eRowH, "strReferencia"),
                 frm.dtInicio.EditValue, frm.dtFin.EditValue,
@@ -318,6 +318,7 @@ Public Class frmBusquedaArtiDocs
         gridBuscarSeleccionView.SelectAll()
         gridBuscarSeleccionView.DeleteSelectedRows()
         gridBuscarSeleccionView.UpdateCurrentRow()
+        modifiedCells.Clear()
     End Sub
 
     ''' <summary>
@@ -356,6 +357,7 @@ Public Class frmBusquedaArtiDocs
         If txtBuscar.Text = "" Then
             slueFamilias = ""
             slueSubFamilias = ""
+            TileBarGroupSubFamilia.Items.Clear()
             txtBuscar.Visible = False
             scBuscarAltas.Visible = True
             scBuscarAltas.Focus()
