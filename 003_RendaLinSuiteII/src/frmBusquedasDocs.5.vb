@@ -117,7 +117,7 @@ Partial Public Class frmBusquedasDocs
         oDatosGridView.sDatosGridView(22, 2) = "100"
         oDatosGridView.sDatosGridView(22, 3) = "Importe"
         oDatosGridView.sDatosGridView(23, 0) = "Domicilio"
-        oDatosGridView.sDatosGridView(23, 1) = "numIdDomEnvio"
+        oDatosGridView.sDatosGridView(23, 1) = "numIdDomReco"
         oDatosGridView.sDatosGridView(23, 2) = "120"
         oDatosGridView.sDatosGridView(23, 3) = "Entero"
 
@@ -393,7 +393,7 @@ Partial Public Class frmBusquedasDocs
         oDatosGridView.sDatosGridView(20, 2) = "100"
         oDatosGridView.sDatosGridView(20, 3) = "Importe"
         oDatosGridView.sDatosGridView(21, 0) = "Domicilio"
-        oDatosGridView.sDatosGridView(21, 1) = "numIdDomEnvio"
+        oDatosGridView.sDatosGridView(21, 1) = "numIdDomReco"
         oDatosGridView.sDatosGridView(21, 2) = "120"
         oDatosGridView.sDatosGridView(21, 3) = "Entero"
 
