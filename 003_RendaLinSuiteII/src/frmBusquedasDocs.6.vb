@@ -38,7 +38,7 @@ Partial Public Class frmBusquedasDocs
                                     {"Forma Pago", "numCdFormaPago", "150", "Entero"},
                                     {"Usuario", "strIdOperario", "150", "Texto"},
                                     {"Imp. Pendiente", "ImpPend", "100", "Importe"},
-                                    {"Domicilio", "numIdDomEnvio", "120", "Entero"}}
+                                    {"Domicilio", "numIdDomReco", "120", "Entero"}}
 
         objDesignerGridBand.CrearColumnasBandedGridView(GridControl, BandedGridView1, "Mostrando Albaranes (Proveedores)", struGrid.sDatosGridView, "Mostrando Albaranes (Proveedores)",
                                                         "AlbProveedores")
