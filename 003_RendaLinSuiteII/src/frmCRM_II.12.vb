@@ -251,7 +251,7 @@ Partial Public Class frmCRM_II
                 ' Profit percentage over the sale total, before commission. For example, sale
                 ' 10,000, staff 3,000 and materials 2,000 give (10,000 - 3,000 - 2,000) * 100 /
                 ' 10,000 = 50.
-                nPorcentajeBeneficio = ((nPvpProductosEvento - nImporteCostePersonal - nCosteMateriales) * 100) / nPvpProductosEvento
+                If nPvpProductosEvento <> 0 Then nPorcentajeBeneficio = ((nPvpProductosEvento - nImporteCostePersonal - nCosteMateriales) * 100) / nPvpProductosEvento
                 If nPorcentajeBeneficio < nPorBeneCrm1 Then
                     lblInfoBeneficio.BackColor = Color.Red
                     lblInfoBeneficio.ForeColor = Color.White
