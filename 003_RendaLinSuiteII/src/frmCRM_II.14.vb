@@ -89,7 +89,6 @@ Partial Public Class frmCRM_II
                             objMsgBoxVoz.Alerta("Fallo en la Entrega de la cuenta de E-mail: " & sEmailAntiguo, Nothing)
                         End If
                     End If
-                    Exit Sub
                 End If
             End If
         End If
@@ -105,7 +104,9 @@ Partial Public Class frmCRM_II
                     Dim nIdEventoCRM As Int32 = objFunciones.Vinculo("CRM_Eventos", "nCdEvento", "numID", nIdEvento, NumTipoDato.Numero, NumTipoDato.Texto, "")
                     EliminarEventoGoogle(objFunciones.Vinculo("Eventos", "strCalendarioGoogle", "nCdEvento", nIdEventoCRM, NumTipoDato.Numero, NumTipoDato.Texto, ""), sIdEventoAntiguo)
                     SeleccionarInfoCalendario()
-                    objGoogleCalendario.cboCalendarioSeleccionado.Text = objFunciones.Vinculo("Eventos", "strCalendarioGoogle", "nCdEvento", e.Value, NumTipoDato.Numero, NumTipoDato.Texto, "")
+                    Dim nCdEventoNuevo As Int32 = nIdEventoCRM
+                    If e.Column.FieldName = "nCdEvento" Then nCdEventoNuevo = e.Value
+                    objGoogleCalendario.cboCalendarioSeleccionado.Text = objFunciones.Vinculo("Eventos", "strCalendarioGoogle", "nCdEvento", nCdEventoNuevo, NumTipoDato.Numero, NumTipoDato.Texto, "")
                     CrearEventoGoogle(nIdEvento)
                     CargarUltimoEvento()
                 End If
@@ -121,6 +122,16 @@ Partial Public Class frmCRM_II
             sSql = "UPDATE CRM_Eventos SET " & e.Column.FieldName & "=" & CLng(e.Value) & " WHERE numID=" & grdGruposView.GetRowCellValue(e.RowHandle, "numID")
         End If
         objFunciones.ExecuteSql(sSql)
+        If e.Column.FieldName = "nCdEvento" Then
+            If objConfiguracion.struConfiUsuarios.GoogleCalendario = True Then
+                If objConfiguracion.struConfiGeneral.CalGoogleTipoEvento = False Then
+                    objGoogleCalendario.cboCalendarioSeleccionado.Text = objFunciones.Vinculo("CRM", "strCalendarioAsociado", "ID", nIdEtapaEvento, NumTipoDato.Numero, NumTipoDato.Texto, "")
+                    SeleccionarInfoCalendario()
+                    CrearEventoGoogle(nIdEvento)
+                    CargarUltimoEvento()
+                End If
+            End If
+        End If
         If e.Column.FieldName = "IdEtapa" Then
             If objConfiguracion.struConfiUsuarios.GoogleCalendario = True Then
                 If objConfiguracion.struConfiGeneral.CalGoogleTipoEvento = False Then
