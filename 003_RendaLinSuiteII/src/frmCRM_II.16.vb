@@ -68,6 +68,7 @@ Partial Public Class frmCRM_II
             Dim containerLocation = New Point(370, -40)
             Dim containerBounds = New Rectangle(containerLocation, containerSize)
             Dim popupBounds = grdGrupos.RectangleToScreen(containerBounds)
+            RemoveHandler htmlContentPopup.ElementLoad, AddressOf htmlContentPopup_ElementLoad
             AddHandler htmlContentPopup.ElementLoad, AddressOf htmlContentPopup_ElementLoad
             htmlContentPopup.DataContext = Eventos
             htmlContentPopup.Show(Me, popupBounds)
