@@ -275,7 +275,19 @@ Partial Public Class frmCRM_II
                 objMsgBoxVoz.Show("No se Puede enviar por E-mail Documentos de Proveedores", False, False, False, "", "")
                 Exit Sub
         End Select
+        Dim nClienteDoc As Long = -1
+        For Each nFilaSel As Integer In nView.GetSelectedRows()
+            If nFilaSel >= 0 Then
+                nQueCliente = objFunciones.Vinculo(sTabla, "numCdCliente", sCampo, objFunciones.QuitarNulo(nView.GetRowCellValue(nFilaSel, sCampo)), NumTipoDato.cadena, NumTipoDato.numero, "")
+                If nClienteDoc <> -1 AndAlso nQueCliente <> nClienteDoc Then
+                    objMsgBoxVoz.Show("Los Documentos Seleccionados pertenecen a Clientes distintos", False, False, False, "", "")
+                    Exit Sub
+                End If
+                nClienteDoc = nQueCliente
+            End If
+        Next
         AbrirFrmEspere()
+        Try
         ' Negative handles are group rows and are skipped.
         For i = 0 To nView.SelectedRowsCount - 1
             If nView.GetSelectedRows()(i) >= 0 Then
@@ -299,8 +311,8 @@ Partial Public Class frmCRM_II
 
 
         Dim sEmail As String
-        ' nQueCliente holds the client of the last selected data row, so every attached PDF goes
-        ' to that one address. If no data row was processed it is still 0.
+        ' All selected data rows belong to one client, checked above, so every attached PDF goes
+        ' to that client's address. If no data row was processed it is still 0.
         sEmail = objFunciones.Vinculo("Clientes", "strEmail", "numCdCliente", nQueCliente, NumTipoDato.numero, NumTipoDato.cadena, "")
 
         Dim RTE As DevExpress.XtraRichEdit.RichEditControl
@@ -314,8 +326,10 @@ Partial Public Class frmCRM_II
             objMsgBoxVoz.Alerta("Fallo en la Entrega de la cuenta de E-mail: " & sEmail, Nothing)
         End If
 
-        ' The wait form closes only here. An exception above leaves it open.
-        CerrarFrmEspere()
+        Finally
+            ' The wait form closes here, also when an exception is raised above.
+            CerrarFrmEspere()
+        End Try
     End Sub
 
     Private Sub cmdAdjuntar_Click(sender As Object, e As EventArgs) Handles cmdAdjuntar.Click
