@@ -37,9 +37,10 @@ Partial Public Class frmCRM_II
         ' Runs before the wait screen opens and before any event value is read into the new
         ' document.
         GuardarContinuar()
-        ' Every path from here reaches CerrarFrmEspereConBloqueo. An Exit Sub added in between
-        ' would leave the wait screen up.
+        ' Every path from here reaches CerrarFrmEspereConBloqueo. An Exit Sub or an exception in
+        ' between still closes the wait screen through the Finally block.
         AbrirFrmEspereConBloqueo()
+        Try
 
         frmPresupuestosClientes.MdiParent = frmPrincipal
         frmPresupuestosClientes.Show()
@@ -78,7 +79,9 @@ Partial Public Class frmCRM_II
         ' The customer comes from the event and cannot be changed on the new document.
         frmPresupuestosClientes.slueNombre.Enabled = False
         frmPresupuestosClientes.Focus()
-        CerrarFrmEspereConBloqueo()
+        Finally
+            CerrarFrmEspereConBloqueo()
+        End Try
     End Sub
 
     ''' <summary>
