@@ -266,6 +266,10 @@ Partial Public Class frmCRM_II
         ' A SqlDependency notifies only once, so the handler is removed and dep cleared;
         ' RefrescaGrid, queued here, calls CrearDependencia to subscribe again. While dep is
         ' Nothing, further notifications are ignored.
+        'This is necessary because the event is fired only once.
+        RemoveHandler dep.OnChange, AddressOf EventoRecibeDependenciaSQL
+        dep = Nothing
+
         If Me.InvokeRequired Then
             ' BeginInvoke queues the refresh on the UI thread and returns at once, so dep is
             ' already Nothing by the time RefrescaGrid runs and builds the new subscription.
@@ -273,10 +277,6 @@ Partial Public Class frmCRM_II
 
 
         End If
-
-        'This is necessary because the event is fired only once.
-        RemoveHandler dep.OnChange, AddressOf EventoRecibeDependenciaSQL
-        dep = Nothing
     End Sub
 
     Private Sub OrdenarView(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.CustomColumnSortEventArgs)
@@ -406,9 +406,10 @@ Partial Public Class frmCRM_II
         XtraReport = objInformes.DameRpt(sFormato, sGrupo, " WHERE " & sTabla & "." & sNombreCampoDoc & "='" & Replace(sNumDoc, "'", "''") & "'", True)
 
         Try
-            Dim stream As New FileStream(sArchivoAux, FileMode.Create)
-            XtraReport.ExportToPdf(stream)
-            stream.Close()
+            Using stream As New FileStream(sArchivoAux, FileMode.Create)
+                XtraReport.ExportToPdf(stream)
+                stream.Close()
+            End Using
 
             ' With no event folder open, a folder named after the event (invalid characters
             ' replaced) is created in root, and its id is stored on the event.
