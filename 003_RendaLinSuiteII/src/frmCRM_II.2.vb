@@ -249,7 +249,7 @@ Partial Public Class frmCRM_II
                     ' The stage selector is reloaded from the stored CRM_Eventos row only when an
                     ' event is loaded and a confirmed stage is configured.
                     If Me.nIdEvento <> 0 And objConfiguracion.struConfiUsuarios.nEtpaConfirmadoCRM <> 0 Then
-                        slueGrupos.EditValue = objFunciones.Vinculo("CRM_Eventos", "IdEtapa", "numID", Me.nIdEvento, Funciones.NumTipoDato.p_int, Funciones.NumTipoDato.p_bln, "")
+                        slueGrupos.EditValue = objFunciones.Vinculo("CRM_Eventos", "IdEtapa", "numID", Me.nIdEvento, Funciones.NumTipoDato.p_int, Funciones.NumTipoDato.p_int, "")
                     End If
 
                     CerrarFrmEspere()
