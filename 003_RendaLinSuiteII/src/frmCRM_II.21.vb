@@ -138,13 +138,12 @@ Partial Public Class frmCRM_II
 
     If objFunciones.QuitarNulo(dtRow("strRutaImagen")) <> "" Then
       StrPath = objFunciones.QuitarNulo(dtRow("strRutaImagen"))
-      StrPath = "C:\Temp\pdf.pdf"
     End If
     ' UCase makes the extension match case-insensitive; extensions not listed open nothing.
     Select Case UCase(strTipo)
-      Case "MP4", "AVI"
+      Case "MP4", "AVI", "MP3"
         objSuite.ArchivoVisorVideos(StrPath, frmPrincipal)
-      Case "MP3", "PDF"
+      Case "PDF"
         objSuite.ArchivoVisorPDF(StrPath, memFichero, frmPrincipal, nCodigo)
       Case "XLS", "XLSX", "CSV"
         objSuite.ArchivoHojaCalculo(StrPath, memFichero, frmPrincipal, nCodigo)
