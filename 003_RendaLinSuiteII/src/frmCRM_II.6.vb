@@ -33,7 +33,7 @@ Partial Public Class frmCRM_II
             Application.DoEvents()
         End If
 
-        strValores = "nCdCliente=" & slueCliente.EditValue
+        strValores = "nCdCliente=" & objFunciones.QuitarNuloN(slueCliente.EditValue)
         strValores = strValores & ",numIdUsuario=" & objFunciones.QuitarNuloN(slueUsuario.EditValue)
         strValores = strValores & ",nCdEvento=" & objFunciones.QuitarNuloN(slueEvento.EditValue)
         strValores = strValores & ",numIdDomEnvio=" & objFunciones.QuitarNuloN(slueDomiEnvio.EditValue)
