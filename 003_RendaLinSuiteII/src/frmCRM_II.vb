@@ -40,7 +40,7 @@ Partial Public Class frmCRM_II
     ''' False result means nothing changed. Declare sets SetLastError, so Marshal.GetLastWin32Error
     ''' gives the reason.
     ''' </summary>
-    Public Declare Function SetDefaultPrinter Lib "winspool.drv" Alias "SetDefaultPrinterA" (ByRef pszPrinter As String) As Boolean
+    Public Declare Function SetDefaultPrinter Lib "winspool.drv" Alias "SetDefaultPrinterA" (ByVal pszPrinter As String) As Boolean
     ''' <summary>
     ''' A grid row handle is a position in the view, not an index into the data source. Handles
     ''' shift on sorting, filtering or grouping, and group rows get negative handles, so a stored
