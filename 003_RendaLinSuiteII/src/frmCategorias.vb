@@ -102,6 +102,7 @@ Public Class frmCategorias
         ValoInser = ValoInser & "," & objFunciones.PuntosXComas(txtPrecio.EditValue, False)
 
         StrCampos = StrCampos & ",numImporte"
+        txtImporte.EditValue = objFunciones.CalculaImporte(txtPrecio.EditValue, txtCantidad.EditValue, 0)
         ValoInser = ValoInser & "," & objFunciones.PuntosXComas(txtImporte.EditValue, False)
 
         If chkMediosHumanos.Checked Then
@@ -221,7 +222,7 @@ Public Class frmCategorias
             SVoucHd = " UPDATE CategoriasAyto SET numImporte = numCantidad * numPrecio WHERE numId =" & grdCategoriasView.GetRowCellValue(e.RowHandle, "numId")
             objFunciones.ExecuteSql(SVoucHd)
 
-            Dim UltImporte As Single
+            Dim UltImporte As Decimal
             UltImporte = objFunciones.Vinculo("CategoriasAyto", "numImporte", "numId", grdCategoriasView.GetRowCellValue(e.RowHandle, "numId"), Nothing, Nothing, "")
             BView.SetRowCellValue(e.RowHandle, "numImporte", UltImporte)
         End If
