@@ -440,7 +440,7 @@ Partial Class frmClientes
         Me.cboRegiIva.Size = New System.Drawing.Size(98, 23)
         Me.cboRegiIva.TabIndex = 52
         Me.cboRegiIva.Tag = "strRegiIva"
-        Me.cboRegiIva.ToolTipTitle = "Mes de no Pago"
+        Me.cboRegiIva.ToolTipTitle = "Régimen de I.V.A."
         '
         'txtPortes
         '
