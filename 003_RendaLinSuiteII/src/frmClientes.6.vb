@@ -214,7 +214,7 @@ Partial Public Class frmClientes
         lSql = "DELETE FROM SubCuentas WHERE strCodigo='" & txtCtaContable.Text & "'"
         objFunciones.ExecuteSql(lSql)
 
-        lSql = "INSERT INTO SubCuentas (strCodigo,strTitulo,bolNoEditar,strEpigrafe) VALUES ('" & txtCtaContable.Text & "','" & objFunciones.CaracterNoValido(Titulo) & "',1,'" & Microsoft.VisualBasic.Left(Codigo, 2) & "')"
+        lSql = "INSERT INTO SubCuentas (strCodigo,strTitulo,bolNoEditar,strEpigrafe) VALUES ('" & txtCtaContable.Text & "','" & objFunciones.CaracterNoValido(Titulo) & "',1,'" & Microsoft.VisualBasic.Left(txtCtaContable.Text, 2) & "')"
         objFunciones.ExecuteSql(lSql)
     End Sub
     Private Sub AltaDomicilio()
