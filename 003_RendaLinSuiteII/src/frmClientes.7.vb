@@ -316,7 +316,7 @@ Partial Public Class frmClientes
             ControlCargaMovimientos()
             NavigationUtilidades.SelectedPageIndex = 3
             nbMovimientos.Appearance.BackColor = Color.LimeGreen
-            nbMovimientos.Appearance.ForeColor = Color.Transparent
+            nbMovimientos.Appearance.ForeColor = Color.White
         Else
             ' A second click closes the panel and goes back to page 0.
             NavigationUtilidades.SelectedPageIndex = 0
