@@ -126,7 +126,7 @@ Partial Public Class frmClientes
         If e.KeyCode = Keys.Delete Then
             nus = objMsgBoxVoz.Show("¿Desea Eliminar la Referencia " & GridArtiView.GetFocusedRowCellValue("strDescripcion") & "?", False, True, False, "", "")
             If nus = DialogResult.Yes Then
-                lSql = "DELETE FROM ClientesArticulos WHERE numIdGrupo=" & GridArtiView.GetFocusedRowCellValue("numIdGrupo")
+                lSql = "DELETE FROM ClientesArticulos WHERE numID=" & GridArtiView.GetFocusedRowCellValue("numID")
                 objFunciones.ExecuteSql((lSql))
                 Dim lLog As String = "Referencia Eliminada: " & GridArtiView.GetFocusedRowCellValue("strDescripcion")
                 lLog += vbNewLine & " ( Precio: " & GridArtiView.GetFocusedRowCellValue("numPrecio")
