@@ -254,6 +254,10 @@ Public Class frmComisionesEventos
                         objFunciones.ExecuteSql(lSql)
 
                         Me.gridEventosView.SetRowCellValue(nI, "nImpComiFecha", nPorcentaje)
+                    Else
+                        EjecutarPar("UPDATE CRM_Comisiones SET nImpComiFecha=0 WHERE numID=@p0", Me.gridEventosView.GetRowCellValue(nI, "numID"))
+
+                        Me.gridEventosView.SetRowCellValue(nI, "nImpComiFecha", 0)
                     End If
 
                 End If
@@ -291,6 +295,8 @@ Public Class frmComisionesEventos
             ' band, not the 50% one.
             nPorRenta = Int(nPorRenta)
             If nPorRenta < 36 Then
+                EjecutarPar("UPDATE CRM_Comisiones SET nImpComiRenta=0 WHERE numID=@p0", Me.gridEventosView.GetRowCellValue(nI, "numID"))
+
                 Me.gridEventosView.SetRowCellValue(nI, "nImpComiRenta", 0)
                 Me.gridEventosView.SetRowCellValue(nI, "nPorRenta", 0)
             End If
