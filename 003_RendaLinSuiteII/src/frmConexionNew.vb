@@ -208,8 +208,8 @@ Public Class frmConexionNew
                     If iResp = vbNo Then Exit Sub
                     Dim sClave2 As String = InputBox("Introduzca su Contraseña", "Proceso de Desbloqueo", "", -1, -1)
                     If sClave2 = sClave Then
-                        objFunciones.ExecuteSql("UPDATE ConfiguracionUsuarios Set bolConectado=0, strOrdenador ='' WHERE numIdUsuario=" & objFunciones.UsuarioNum)
-                        users(nIndice).bConectado = False
+                        objFunciones.ExecuteSql("UPDATE ConfiguracionUsuarios Set bolConectado=0, strOrdenador ='' WHERE numIdUsuario=" & users(e.Index).idUsuario)
+                        users(e.Index).bConectado = False
                         txtClave.Text = sClave
                         Conectar()
 
@@ -436,12 +436,12 @@ Public Class frmConexionNew
                 lblInfo.Text = "ACTUALIZANDO DISPONIBILIDAD..."
                 Application.DoEvents()
 
-                objFunciones.ExecuteSql("DELETE FROM ControlDisponibles WHERE fecfecha<'" & Format(Now, "dd/MM/yyyy") & "'")
-                objFunciones.ExecuteSql("UPDATE ConPreClientes SET sDispo = '' WHERE fecFechaInicio <'" & Format(Now, "dd/MM/yyyy") & "'")
-                objFunciones.ExecuteSql("UPDATE ConPedClientes SET sDispo = '' WHERE fecFechaInicio <'" & Format(Now, "dd/MM/yyyy") & "'")
-                objFunciones.ExecuteSql("UPDATE ConAlbClientes SET sDispo = '' WHERE fecFechaInicio <'" & Format(Now, "dd/MM/yyyy") & "'")
-                objFunciones.ExecuteSql("UPDATE ConPedProveedores SET sDispo = '' WHERE fecFechaInicio <'" & Format(Now, "dd/MM/yyyy") & "'")
-                objFunciones.ExecuteSql("UPDATE ConAlbProveedores SET sDispo = '' WHERE fecFechaInicio <'" & Format(Now, "dd/MM/yyyy") & "'")
+                objFunciones.ExecuteSql("DELETE FROM ControlDisponibles WHERE fecfecha<'" & Format(Now, "yyyyMMdd") & "'")
+                objFunciones.ExecuteSql("UPDATE ConPreClientes SET sDispo = '' WHERE fecFechaInicio <'" & Format(Now, "yyyyMMdd") & "'")
+                objFunciones.ExecuteSql("UPDATE ConPedClientes SET sDispo = '' WHERE fecFechaInicio <'" & Format(Now, "yyyyMMdd") & "'")
+                objFunciones.ExecuteSql("UPDATE ConAlbClientes SET sDispo = '' WHERE fecFechaInicio <'" & Format(Now, "yyyyMMdd") & "'")
+                objFunciones.ExecuteSql("UPDATE ConPedProveedores SET sDispo = '' WHERE fecFechaInicio <'" & Format(Now, "yyyyMMdd") & "'")
+                objFunciones.ExecuteSql("UPDATE ConAlbProveedores SET sDispo = '' WHERE fecFechaInicio <'" & Format(Now, "yyyyMMdd") & "'")
 
             End If
 
@@ -712,6 +712,7 @@ Public Class frmConexionNew
 
         Catch ex As System.Data.SqlClient.SqlException
 
+            objMsgBoxVoz.Show(ex.Message, False, False, False, "", "")
 
             Select Case ex.Number
 
@@ -720,11 +721,11 @@ Public Class frmConexionNew
                 Case Else
             End Select
 
-            CargaUsuarios()
+            If Conexion.State = ConnectionState.Open Then CargaUsuarios()
             Return False
 
         End Try
-        Return False
+        Return True
 
     End Function
 
