@@ -266,7 +266,7 @@ Public Class frmConexionesNew
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error de conexión", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
-
+            cnn.Dispose()
 
         End Try
 
