@@ -96,6 +96,7 @@ Partial Public Class frmConfiGeneral
             Exit Sub
         End If
 
+        If txtAño.Text = "" Then txtAño.EditValue = 0
         If txtAño.EditValue = 0 Then
             objMsgBoxVoz.Show("Seleccione un Año", False, False, False, "", "")
             txtAño.Focus()
@@ -130,8 +131,8 @@ Partial Public Class frmConfiGeneral
                 sSql = "UPDATE Contadores SET " & sColumna & "=" & sValor & " WHERE NomTabla='" & "FACTURA" & sNombreTabla & Convert.ToString(txtAño.EditValue).Replace("'", "''") & "'"
         End Select
         objFunciones.ExecuteSql(sSql)
-        ' An empty series only reopens the series popup. The shown number is not reread.
-        SeleccionarContador("")
+        ' Rereads the shown number for the chosen series.
+        SeleccionarContador(slueSerie.Text)
     End Sub
 
     ''' <summary>
