@@ -293,7 +293,7 @@ Partial Public Class frmConfiGeneral
 
 
         strInforme = "----------------------------------------------------------------------------" & vbCrLf
-        strInforme += " INFORME DE HUECOS DE NUMERACION "
+        strInforme += " INFORME DE HUECOS DE NUMERACION " & vbCrLf
         strInforme += "----------------------------------------------------------------------------" & vbCrLf
 
         strInforme += vbCrLf
