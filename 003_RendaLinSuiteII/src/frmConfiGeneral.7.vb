@@ -116,13 +116,13 @@ Partial Public Class frmConfiGeneral
                                 "bolTagsRfid=" & CType(chkTagsRfid.Checked, Integer) & ", " &
                                 "bMultiAlmacen =" & CType(chkMultiAlmacen.Checked, Integer) & " ," &
                                 "bEanVencom =" & CType(chkEanVenCom.Checked, Integer) & ", " &
-                                "nCambioEtapaCobrado =" & slueCambioEtapaCobrado.EditValue & ", " &
+                                "nCambioEtapaCobrado =" & objFunciones.QuitarNuloN(slueCambioEtapaCobrado.EditValue) & ", " &
                                 "bCalendarioNotas =" & CType(chkCalendarioNotas.Checked, Integer) & ", " &
-                                "nEtapaCalenNotas =" & slueEtapaCalenNotas.EditValue & ", " &
-                                "nEventoCalenNotas =" & slueEventoCalenNotas.EditValue & ", " &
+                                "nEtapaCalenNotas =" & objFunciones.QuitarNuloN(slueEtapaCalenNotas.EditValue) & ", " &
+                                "nEventoCalenNotas =" & objFunciones.QuitarNuloN(slueEventoCalenNotas.EditValue) & ", " &
                                 "bNoControlFechasDispo=" & CType(chkNoControlFechasDispo.Checked, Integer) & ", " &
                                 "bAgrupacionesPararArtCant=" & CType(chkAgrupacionesPararArtCant.Checked, Integer) & ", " &
-                                "nEtapaDiaTrabajo =" & slueEtapaDiaTrabajo.EditValue & ", " &
+                                "nEtapaDiaTrabajo =" & objFunciones.QuitarNuloN(slueEtapaDiaTrabajo.EditValue) & ", " &
                                 "bUsarEspacio=" & CType(chkUsarEspacio.Checked, Integer) & ", " &
                                 "bNoUsarArtistasHR =" & CType(chkNoUsarArtistas.Checked, Integer))
 
