@@ -30,6 +30,7 @@ Partial Public Class frmConfiGeneral
         ' The whole table is cleared before anything is rebuilt. If a later step fails,
         ' availability stays only partly rebuilt until the process is run again.
         objFunciones.ExecuteSql("DELETE FROM ControlDisponibles")
+        bolConfirm = 0
 
         ' One row per load-order line. When several rows share order, reference and warehouse,
         ' each repeats the same delivery-note lookup and the same CrearDisponibilidad calls.
