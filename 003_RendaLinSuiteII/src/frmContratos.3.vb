@@ -77,15 +77,15 @@ Partial Public Class frmContratos
 
         View = TryCast(sender, GridView)
         If e.Column.FieldName = "numTot" Then
-            If CInt(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numTot"))) < CInt(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numTotal"))) Then
+            If CDec(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numTot"))) < CDec(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numTotal"))) Then
                 e.Appearance.BackColor = Color.Red
                 e.Appearance.ForeColor = Color.White
             End If
-            If CInt(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numTot"))) = CInt(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numTotal"))) Then
+            If CDec(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numTot"))) = CDec(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numTotal"))) Then
                 e.Appearance.BackColor = Color.Lime
                 e.Appearance.ForeColor = Color.Black
             End If
-            If CInt(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numTot"))) > CInt(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numTotal"))) Then
+            If CDec(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numTot"))) > CDec(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numTotal"))) Then
                 e.Appearance.BackColor = Color.Gold
                 e.Appearance.ForeColor = Color.Black
             End If
@@ -97,15 +97,15 @@ Partial Public Class frmContratos
         Dim View As GridView
         View = TryCast(sender, GridView)
         If e.Column.FieldName = "numTot" Then
-            If CInt(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numTot"))) < CInt(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numTotal"))) Then
+            If CDec(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numTot"))) < CDec(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numTotal"))) Then
                 e.Appearance.BackColor = Color.Red
                 e.Appearance.ForeColor = Color.White
             End If
-            If CInt(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numTot"))) = CInt(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numTotal"))) Then
+            If CDec(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numTot"))) = CDec(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numTotal"))) Then
                 e.Appearance.BackColor = Color.Lime
                 e.Appearance.ForeColor = Color.Black
             End If
-            If CInt(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numTot"))) > CInt(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numTotal"))) Then
+            If CDec(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numTot"))) > CDec(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numTotal"))) Then
                 e.Appearance.BackColor = Color.Gold
                 e.Appearance.ForeColor = Color.Black
             End If
@@ -116,9 +116,9 @@ Partial Public Class frmContratos
         Dim sSql As String
         Dim View As BandedGridView
         Dim sTipoDato As System.Type
-        Dim numImporteTotal As Single
-        Dim numImporteIva As Single
-        Dim numImporte As Single
+        Dim numImporteTotal As Decimal
+        Dim numImporteIva As Decimal
+        Dim numImporte As Decimal
 
         View = TryCast(sender, BandedGridView)
 
@@ -133,7 +133,7 @@ Partial Public Class frmContratos
             Case System.Type.GetType("System.String"), System.Type.GetType("System.DateTime")
                 sSql = "UPDATE Contratos SET " & e.Column.FieldName & "='" & objFunciones.CaracterNoValido(e.Value) & "' WHERE numID =" & View.GetRowCellValue(e.RowHandle, "numID")
             Case System.Type.GetType("System.Single"), System.Type.GetType("System.Decimal")
-                sSql = "UPDATE Contratos SET " & e.Column.FieldName & "=" & objFunciones.PuntosXComas(CType(e.Value, Single)) & " WHERE numID =" & View.GetRowCellValue(e.RowHandle, "numID")
+                sSql = "UPDATE Contratos SET " & e.Column.FieldName & "=" & objFunciones.PuntosXComas(CType(e.Value, Decimal)) & " WHERE numID =" & View.GetRowCellValue(e.RowHandle, "numID")
         End Select
         objFunciones.ExecuteSql(sSql)
 
@@ -152,7 +152,7 @@ Partial Public Class frmContratos
             Case "numBaseImp"
                 numImporteTotal = View.GetRowCellValue(e.RowHandle, "numBaseImp") * 21 / 100 + View.GetRowCellValue(e.RowHandle, "numBaseImp")
                 numImporteIva = View.GetRowCellValue(e.RowHandle, "numBaseImp") * 21 / 100
-                sSql = "UPDATE Contratos SET " & "numTotal=" & objFunciones.PuntosXComas(numImporteTotal) & ", " & "numIva=" & objFunciones.PuntosXComas(numImporteIva) & ", " & "numBaseImp=" & objFunciones.PuntosXComas(CType(View.GetRowCellValue(e.RowHandle, "numBaseImp"), Single)) & " WHERE numID=" & View.GetRowCellValue(e.RowHandle, "numID")
+                sSql = "UPDATE Contratos SET " & "numTotal=" & objFunciones.PuntosXComas(numImporteTotal) & ", " & "numIva=" & objFunciones.PuntosXComas(numImporteIva) & ", " & "numBaseImp=" & objFunciones.PuntosXComas(CType(View.GetRowCellValue(e.RowHandle, "numBaseImp"), Decimal)) & " WHERE numID=" & View.GetRowCellValue(e.RowHandle, "numID")
                 objFunciones.ExecuteSql(sSql)
                 View.SetRowCellValue(e.RowHandle, "numIva", numImporteIva)
                 bCanceloCambioC = True
@@ -183,9 +183,9 @@ Partial Public Class frmContratos
         Dim sSql As String
         Dim View As BandedGridView
         Dim sTipoDato As System.Type
-        Dim numImporteTotal As Single
-        Dim numImporteIva As Single
-        Dim numImporte As Single
+        Dim numImporteTotal As Decimal
+        Dim numImporteIva As Decimal
+        Dim numImporte As Decimal
 
         View = TryCast(sender, BandedGridView)
         If e.Column.FieldName = "numIva" Then Exit Sub
@@ -200,7 +200,7 @@ Partial Public Class frmContratos
             Case System.Type.GetType("System.String"), System.Type.GetType("System.DateTime")
                 sSql = "UPDATE Contratos_Partidas SET " & e.Column.FieldName & "='" & objFunciones.CaracterNoValido(e.Value) & "' WHERE numID =" & View.GetRowCellValue(e.RowHandle, "numID")
             Case System.Type.GetType("System.Single"), System.Type.GetType("System.Decimal")
-                sSql = "UPDATE Contratos_Partidas SET " & e.Column.FieldName & "=" & objFunciones.PuntosXComas(CType(e.Value, Single)) & " WHERE numID =" & View.GetRowCellValue(e.RowHandle, "numID")
+                sSql = "UPDATE Contratos_Partidas SET " & e.Column.FieldName & "=" & objFunciones.PuntosXComas(CType(e.Value, Decimal)) & " WHERE numID =" & View.GetRowCellValue(e.RowHandle, "numID")
         End Select
         objFunciones.ExecuteSql(sSql)
 
@@ -219,7 +219,7 @@ Partial Public Class frmContratos
             Case "numBaseImp"
                 numImporteTotal = View.GetRowCellValue(e.RowHandle, "numBaseImp") * 21 / 100 + View.GetRowCellValue(e.RowHandle, "numBaseImp")
                 numImporteIva = View.GetRowCellValue(e.RowHandle, "numBaseImp") * 21 / 100
-                sSql = "UPDATE Contratos_Partidas SET " & "numTotal=" & objFunciones.PuntosXComas(numImporteTotal) & ", " & "numIva=" & objFunciones.PuntosXComas(numImporteIva) & ", " & "numBaseImp=" & objFunciones.PuntosXComas(CType(View.GetRowCellValue(e.RowHandle, "numBaseImp"), Single)) & " WHERE numID=" & View.GetRowCellValue(e.RowHandle, "numID")
+                sSql = "UPDATE Contratos_Partidas SET " & "numTotal=" & objFunciones.PuntosXComas(numImporteTotal) & ", " & "numIva=" & objFunciones.PuntosXComas(numImporteIva) & ", " & "numBaseImp=" & objFunciones.PuntosXComas(CType(View.GetRowCellValue(e.RowHandle, "numBaseImp"), Decimal)) & " WHERE numID=" & View.GetRowCellValue(e.RowHandle, "numID")
                 objFunciones.ExecuteSql(sSql)
                 View.SetRowCellValue(e.RowHandle, "numIva", numImporteIva)
                 bCanceloCambioP = True
