@@ -86,8 +86,8 @@ Public Class frmControlDisponibilidad
 
                 ''Introducimos en el TMP
                 Dim fecFecha As Date
-                ' The date's year, month and day are concatenated without padding to form
-                ' strIdDia. For example, 15 March 2024 gives "2024315". The click handler rebuilds
+                ' The date's year, month and day are concatenated, month and day padded to two
+                ' digits, to form strIdDia. For example, 15 March 2024 gives "20240315". The click handler rebuilds
                 ' the key the same way, so both places must stay in step.
                 fecFecha = row("fecFecha")
 
@@ -107,7 +107,7 @@ Public Class frmControlDisponibilidad
                     sSql = "UPDATE MaterialPedido_tmp SET numDia" & fecFecha.Day.ToString & "=numDia" & fecFecha.Day.ToString _
                                                 & "+" & row("nPed") _
                                                 & ", strIdDia" & fecFecha.Day.ToString _
-                                                & "='" & fecFecha.Year.ToString & fecFecha.Month.ToString & fecFecha.Day.ToString _
+                                                & "='" & fecFecha.Year.ToString & fecFecha.Month.ToString("00") & fecFecha.Day.ToString("00") _
                                                 & "', numCdAlma=" & nCdAlmacen _
                                                 & " WHERE strReferencia='" & Replace(row("strReferencia") & "", "'", "''") _
                                                 & "' AND numAño=" & fecFecha.Year.ToString _
@@ -117,7 +117,7 @@ Public Class frmControlDisponibilidad
 
                     ' Each order row also gets its own detail record, whether it was merged or
                     ' inserted, so the per-day list can show every order behind a total.
-                    InsertarInfoPedido(row("strReferencia"), fecFecha.Year.ToString & fecFecha.Month.ToString & fecFecha.Day.ToString, row("nPed"), row("strNumPedido"), nCdAlmacen)
+                    InsertarInfoPedido(row("strReferencia"), fecFecha.Year.ToString & fecFecha.Month.ToString("00") & fecFecha.Day.ToString("00"), row("nPed"), row("strNumPedido"), nCdAlmacen)
 
                 Else
                     'Introducimos en el TMP
@@ -144,7 +144,7 @@ Public Class frmControlDisponibilidad
                     strCampos = strCampos & ",numDia" & fecFecha.Day.ToString
                     strValores = strValores & "," & row("nPed")
                     strCampos = strCampos & ",strIdDia" & fecFecha.Day.ToString
-                    strValores = strValores & ",'" & fecFecha.Year.ToString & fecFecha.Month.ToString & fecFecha.Day.ToString & "'"
+                    strValores = strValores & ",'" & fecFecha.Year.ToString & fecFecha.Month.ToString("00") & fecFecha.Day.ToString("00") & "'"
                     strCampos = strCampos & ",nIdUsuario"
                     strValores = strValores & "," & objFunciones.UsuarioNum
                     strCampos = strCampos & ",numCdAlma"
@@ -153,7 +153,7 @@ Public Class frmControlDisponibilidad
                     sSql = "INSERT INTO MaterialPedido_tmp (" & strCampos & ") VALUES (" & strValores & ")"
                     objFunciones.ExecuteSql(sSql)
 
-                    InsertarInfoPedido(row("strReferencia"), fecFecha.Year.ToString & fecFecha.Month.ToString & fecFecha.Day.ToString, row("nPed"), row("strNumPedido"), nCdAlmacen)
+                    InsertarInfoPedido(row("strReferencia"), fecFecha.Year.ToString & fecFecha.Month.ToString("00") & fecFecha.Day.ToString("00"), row("nPed"), row("strNumPedido"), nCdAlmacen)
 
 
                 End If
@@ -321,7 +321,7 @@ Public Class frmControlDisponibilidad
         Dim nPos As String = Replace(e.Column.FieldName, "numDia", "")
 
         ''Primero Averiguamos STRIDDIA
-        strIdDia = grdResumenRefView.GetRowCellValue(e.RowHandle, "numAño") & grdResumenRefView.GetRowCellValue(e.RowHandle, "numMes") & nPos
+        strIdDia = grdResumenRefView.GetRowCellValue(e.RowHandle, "numAño") & CStr(grdResumenRefView.GetRowCellValue(e.RowHandle, "numMes") & "").PadLeft(2, "0"c) & nPos.PadLeft(2, "0"c)
         Dim strRef As String = objFunciones.QuitarNulo(grdResumenRefView.GetRowCellValue(e.RowHandle, "strReferencia"))
         Dim sSql As String = "SELECT strIdDia, numCantidad, strEvento, strNomCliente, strNumPedido, fFecha, fFechaInicio, fFechaFin, numCdAlma " _
                     & "FROM MaterialPedidoDocs_tmp  WHERE strIdDia='" & Replace(strIdDia, "'", "''") & "' AND strReferencia='" & Replace(strRef, "'", "''") _
