@@ -731,6 +731,7 @@ Public Class frmControlDocumentos
     End Sub
 
     Private Sub aceAlqPendDevCli_Click(sender As Object, e As EventArgs) Handles aceAlqPendDevCli.Click
+        Me.aceDejarPresuFact.Visible = False
         sTipoDoc = "Alquileres Pendientes de Devolución"
         sNomCampo = "strNumAlbaran"
         sTabla = "AlbClientes"
