@@ -23,7 +23,7 @@ Partial Public Class frmControlEventos
 
         ' The date filter applies only when both dates are valid. Both bounds are inclusive.
         If IsDate(dtDeFecha.EditValue) And IsDate(dtAFecha.EditValue) Then
-            sFiltroFecha = " AND CRM_Eventos.fFechaEvento>='" & Format(dtDeFecha.EditValue, "dd/MM/yyyy") & "' AND CRM_Eventos.fFechaEvento<='" & Format(dtAFecha.EditValue, "dd/MM/yyyy") & "'"
+            sFiltroFecha = " AND CRM_Eventos.fFechaEvento>='" & Format(dtDeFecha.EditValue, "yyyyMMdd") & "' AND CRM_Eventos.fFechaEvento<'" & Format(CDate(dtAFecha.EditValue).AddDays(1), "yyyyMMdd") & "'"
         End If
 
         Dim sFiltroStado As String
@@ -63,7 +63,7 @@ Partial Public Class frmControlEventos
         Dim sFiltroFecha As String = ""
 
         If IsDate(dtDeFecha.EditValue) And IsDate(dtAFecha.EditValue) Then
-            sFiltroFecha = " AND CRM_Eventos.fFechaEvento>='" & Format(dtDeFecha.EditValue, "dd/MM/yyyy") & "' AND CRM_Eventos.fFechaEvento<='" & Format(dtAFecha.EditValue, "dd/MM/yyyy") & "'"
+            sFiltroFecha = " AND CRM_Eventos.fFechaEvento>='" & Format(dtDeFecha.EditValue, "yyyyMMdd") & "' AND CRM_Eventos.fFechaEvento<'" & Format(CDate(dtAFecha.EditValue).AddDays(1), "yyyyMMdd") & "'"
         End If
 
         Dim sFiltroStado As String
@@ -95,7 +95,7 @@ Partial Public Class frmControlEventos
         Dim sFiltroFecha As String = ""
 
         If IsDate(dtDeFecha.EditValue) And IsDate(dtAFecha.EditValue) Then
-            sFiltroFecha = " AND CRM_Eventos.fFechaEvento>='" & Format(dtDeFecha.EditValue, "dd/MM/yyyy") & "' AND CRM_Eventos.fFechaEvento<='" & Format(dtAFecha.EditValue, "dd/MM/yyyy") & "'"
+            sFiltroFecha = " AND CRM_Eventos.fFechaEvento>='" & Format(dtDeFecha.EditValue, "yyyyMMdd") & "' AND CRM_Eventos.fFechaEvento<'" & Format(CDate(dtAFecha.EditValue).AddDays(1), "yyyyMMdd") & "'"
         End If
 
         Dim sFiltroStado As String
@@ -256,6 +256,7 @@ Partial Public Class frmControlEventos
     Private Sub OnConversaciones(ByVal sender As Object, ByVal e As TileViewHtmlElementMouseEventArgs)
 
         Dim numIdEvento As Long
+        If IsDBNull(grdEventosView.GetFocusedRowCellValue("numID")) Then Return
         numIdEvento = grdEventosView.GetFocusedRowCellValue("numID")
 
         Dim frmSeg As New frmSeguimiento
@@ -271,6 +272,7 @@ Partial Public Class frmControlEventos
     Private Sub OnEvento(ByVal sender As Object, ByVal e As TileViewHtmlElementMouseEventArgs)
 
         Dim numIdEvento As Long
+        If IsDBNull(grdEventosView.GetFocusedRowCellValue("numID")) Then Return
         numIdEvento = grdEventosView.GetFocusedRowCellValue("numID")
 
         Dim frmEvento As New CustomAppointmentForm
@@ -338,9 +340,9 @@ Partial Public Class frmControlEventos
 
         ' Today's date is taken without the time of day, so an event dated before today colours
         ' the bar red, one dated today gold, and one dated later light green.
-        If FechaEvento < Format(Now(), "dd/MM/yyyy") Then oElementoBarra.Style.SetBackgroundColor(Color.Red)
-        If FechaEvento = Format(Now(), "dd/MM/yyyy") Then oElementoBarra.Style.SetBackgroundColor(Color.Gold)
-        If FechaEvento > Format(Now(), "dd/MM/yyyy") Then oElementoBarra.Style.SetBackgroundColor(Color.LightGreen)
+        If FechaEvento.Date < Today Then oElementoBarra.Style.SetBackgroundColor(Color.Red)
+        If FechaEvento.Date = Today Then oElementoBarra.Style.SetBackgroundColor(Color.Gold)
+        If FechaEvento.Date > Today Then oElementoBarra.Style.SetBackgroundColor(Color.LightGreen)
 
     End Sub
 
