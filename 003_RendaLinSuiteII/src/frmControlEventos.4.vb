@@ -310,8 +310,7 @@ Partial Public Class frmControlEventos
             ' nIdLineaCon still holds the id just inserted.
             If sNumAlba <> "" Then
                 sSql = "UPDATE ConPedClientes SET " _
-                & "numServidas=numServidas+(" & objFunciones.PuntosXComas(nCantidadLeida) & "), " _
-                & "numLeidas=numLeidas+(" & objFunciones.PuntosXComas(nCantidadLeida) & ") WHERE strReferencia='" & sReferenciaSql & "' AND nIdConPedCliente=" & nIdLineaCon & " AND numCdAlmacen=" & nAlma
+                & "numServidas=numServidas+(" & objFunciones.PuntosXComas(nCantidadLeida) & ") WHERE strReferencia='" & sReferenciaSql & "' AND nIdConPedCliente=" & nIdLineaCon & " AND numCdAlmacen=" & nAlma
                 objFunciones.ExecuteSql(sSql)
             End If
 
