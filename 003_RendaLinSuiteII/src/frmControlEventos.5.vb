@@ -87,7 +87,7 @@ Partial Public Class frmControlEventos
 
         'AÑADIMOS LINEA DE CONTROL DE CAMBIOS
         Dim sMotivoCambios As String = ""
-        sMotivoCambios = "ALTA EVENTO: " & UCase(txtNombre.Text) & vbCrLf & "Cliente: " & CtlEnviarMaterialAlquilado1.slueCliente.Text & vbCrLf & "Tipo Evento: " & slueEvento.Text & vbCrLf & "Lugar: " & txtLugar.Text & vbCrLf & "Espacio: " & slueEspacio.Text
+        sMotivoCambios = "ALTA EVENTO: " & UCase(CtlEnviarMaterialAlquilado1.txtNombre.Text) & vbCrLf & "Cliente: " & CtlEnviarMaterialAlquilado1.slueCliente.Text & vbCrLf & "Tipo Evento: " & CtlEnviarMaterialAlquilado1.slueEvento.Text & vbCrLf & "Lugar: " & CtlEnviarMaterialAlquilado1.txtEspacio.Text & vbCrLf & "Espacio: " & CtlEnviarMaterialAlquilado1.slueEspacio.Text
         objControlcambios.IncidenciaDirecta(objFunciones.Usuario, "EVENTO CRM", lNumId, sMotivoCambios)
         nIdEvento = lNumId
 
