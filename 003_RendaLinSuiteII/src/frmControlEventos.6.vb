@@ -340,7 +340,8 @@ Partial Public Class frmControlEventos
 
                 CrearCabeceraPresupuesto()
             Else
-                ' No reads were recorded: the order header and the event record are deleted.
+                ' No reads were recorded: the order lines, the order header and the event record are deleted.
+                EjecutarPar("DELETE FROM ConPedClientes WHERE strNumPedido=@p0", sNumPedido)
                 objFunciones.ExecuteSql("DELETE FROM PedClientes WHERE strNumPedido='" & sNumPedido & "'")
                 objFunciones.ExecuteSql("DELETE FROM CRM_Eventos WHERE numID=" & nIdEvento)
                 ' Reset so the form no longer refers to the deleted event.
