@@ -185,7 +185,7 @@ Partial Public Class frmControlEventos
 
         bPrimeraVez = True
         ctlBuscar.Visible = True
-        grdGrupos.Visible = True
+        grdGrupos.Visible = grdGruposView.RowCount > 0
         grdGrupos.BringToFront()
     End Sub
     Private Sub CargarOrden(sNumPedido As String)
@@ -297,7 +297,7 @@ Partial Public Class frmControlEventos
 
         Dim bolTieneAMSV As Boolean
 
-        For i As Integer = 0 To GridDetallesView.RowCount
+        For i As Integer = 0 To GridDetallesView.RowCount - 1
             ' Only checked rows with a reference are cancelled; rows with an empty reference are
             ' skipped.
             If GridDetallesView.GetRowCellValue(i, "bolSelected") = True Then
