@@ -138,8 +138,9 @@ Partial Public Class frmControlEventos
 
 
     Private Sub cmdMasivos_Click(sender As Object, e As EventArgs) Handles cmdMasivos.Click
-        Dim objFormu As New frmOrdenCargaEANEntrada
-        objFormu.ShowDialog()
+        Using objFormu As New frmOrdenCargaEANEntrada
+            objFormu.ShowDialog()
+        End Using
     End Sub
 
 End Class
