@@ -65,6 +65,8 @@ Public Class frmControlHorario
                     " ControlHorario.nHorasTotalDia," &
                     " ControlHorario.sHuellaEntradaMa," &
                     " ControlHorario.sHuellaSalidaMa," &
+                    " ControlHorario.sHuellaEntradaAl," &
+                    " ControlHorario.sHuellaSalidaAl," &
                     " ControlHorario.sHuellaEntradaTa," &
                     " ControlHorario.sHuellaSalidaTa," &
                     " ControlHorario.sHuellaEntradaNo," &
@@ -148,6 +150,7 @@ Public Class frmControlHorario
         GridDetallesView.Columns("sHuellaEntradaTa").Visible = False
         GridDetallesView.Columns("sHuellaSalidaNo").Visible = False
         GridDetallesView.Columns("sHuellaEntradaNo").Visible = False
+        chkHuella_CheckedChanged(chkHuella, EventArgs.Empty)
         ' The photo column follows the toggle on every reload, not only when the toggle changes.
         GridDetallesView.Columns("imgFoto").Visible = chkFoto.Checked
         GridDetallesView.OptionsView.ShowFooter = True
@@ -168,8 +171,7 @@ Public Class frmControlHorario
     End Sub
 
     Private Sub chkHuella_CheckedChanged(sender As Object, e As EventArgs) Handles chkHuella.CheckedChanged
-        ' Only the fingerprint columns change. Cargar hides them again on each reload whatever the
-        ' toggle says.
+        ' Only the fingerprint columns change. Cargar applies the toggle again on each reload.
         If chkHuella.Checked = False Then
             GridDetallesView.Columns("sHuellaSalidaMa").Visible = False
             GridDetallesView.Columns("sHuellaEntradaMa").Visible = False
@@ -415,6 +417,7 @@ Public Class frmControlHorario
                     tHa = New TimeSpan(Format(dr("sHoraEntradaNo"), "HH"), Format(dr("sHoraEntradaNo"), "mm"), 0)
                     tHb = New TimeSpan(Format(dr("sHoraSalidaNo"), "HH"), Format(dr("sHoraSalidaNo"), "mm"), 0)
                     tHNo = tHb - tHa
+                    If tHNo < TimeSpan.Zero Then tHNo = tHNo.Add(TimeSpan.FromDays(1))
                     sConsulta = "UPDATE ControlHorario SET fHorasNoche='" & tHNo.ToString() & "' WHERE numID=" & dr("numID")
                     objFunciones.ExecuteSql(sConsulta)
                 End If
