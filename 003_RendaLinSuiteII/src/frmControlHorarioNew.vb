@@ -13,6 +13,7 @@ Imports System.Data.SqlClient
 ''' </summary>
 Public Class frmControlHorarioNew
     Dim bPrimeraVez As Boolean
+    Private editHorasPrevio As RepositoryItemTimeEdit
     Private Sub frmControlHorario_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         objFunciones.InicializaForm(Me, "")
         clsColorearRejilla = New clsEventosBANDEDGRID(GridDetallesView, False)
@@ -136,7 +137,9 @@ Public Class frmControlHorarioNew
         GridDetallesView.Columns("imgFoto").Visible = chkFoto.Checked
 
         Dim editHoras = New RepositoryItemTimeEdit
+        If editHorasPrevio IsNot Nothing Then GridDetalles.RepositoryItems.Remove(editHorasPrevio)
         GridDetalles.RepositoryItems.Add(editHoras)
+        editHorasPrevio = editHoras
         editHoras.EditMask = "HH:mm"
         editHoras.TimeEditStyle = TimeEditStyle.TouchUI
         GridDetallesView.Columns("sHoraEntrada").ColumnEdit = editHoras
@@ -428,6 +431,7 @@ Public Class frmControlHorarioNew
 
     Private Sub GridDetallesView_KeyDown(sender As Object, e As KeyEventArgs) Handles GridDetallesView.KeyDown
         If e.KeyCode <> Keys.Delete Then Exit Sub
+        If GridDetallesView.IsGroupRow(GridDetallesView.FocusedRowHandle) Then Exit Sub
 
         ' Deleting uses the same permission check as editing.
         Dim idOperario As Integer = objFunciones.Vinculo("Operarios", "numCodigo", "numCdUsuario", objFunciones.UsuarioNum, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "")
