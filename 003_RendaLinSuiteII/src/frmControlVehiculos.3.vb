@@ -198,10 +198,12 @@ Partial Public Class frmControlVehiculos
                 ' of reloading the whole history.
                 lSql = "DELETE FROM ControlVehiculosRevisiones WHERE numID=" & lId
                 objFunciones.ExecuteSql(lSql)
+                Dim sCambioBorrado As Object = view.GetFocusedRowCellValue("strCambio")
+                Dim sKmsBorrado As Object = view.GetFocusedRowCellValue("numKMS")
                 view.DeleteSelectedRows()
                 view.UpdateCurrentRow()
 
-                objControlcambios.IncidenciaDirecta(objFunciones.Usuario, "ControlVehiculos", txtIdCV.EditValue, txtMarcaCV.Text & " " & txtModeloCV.Text & " " & txtMatriculaCV.Text & " --- " & "Revisión Eliminada: " & view.GetFocusedRowCellValue("strCambio") & " a los " & view.GetFocusedRowCellValue("numKMS") & " Kms.")
+                objControlcambios.IncidenciaDirecta(objFunciones.Usuario, "ControlVehiculos", txtIdCV.EditValue, txtMarcaCV.Text & " " & txtModeloCV.Text & " " & txtMatriculaCV.Text & " --- " & "Revisión Eliminada: " & sCambioBorrado & " a los " & sKmsBorrado & " Kms.")
                 NotificacionesBarra()
 
             End If
