@@ -176,7 +176,7 @@ Partial Public Class frmControlVentas
                 ' Profit is sales minus cost. The percentage is over cost, not over sales: sales
                 ' 1200 and cost 1000 give 200 and 20.
                 txtBeneficioPre.EditValue = txtTotalVentaPre.EditValue - txtTotalCostePre.EditValue
-                txtPorBenePre.EditValue = ((txtTotalVentaPre.EditValue - txtTotalCostePre.EditValue) / txtTotalCostePre.EditValue) * 100
+                txtPorBenePre.EditValue = If(txtTotalCostePre.EditValue = 0, 0, ((txtTotalVentaPre.EditValue - txtTotalCostePre.EditValue) / txtTotalCostePre.EditValue) * 100)
 
                 ' Freight is summed from the header table for the same dates only. The supplier
                 ' filter does not apply here.
@@ -188,7 +188,7 @@ Partial Public Class frmControlVentas
                 txtTotalCostePed.EditValue = grdAuxiliarView.Columns("numTotCoste").SummaryItem.SummaryValue
 
                 txtBeneficioPed.EditValue = txtTotalVentaPed.EditValue - txtTotalCostePed.EditValue
-                txtPorBenePed.EditValue = ((txtTotalVentaPed.EditValue - txtTotalCostePed.EditValue) / txtTotalCostePed.EditValue) * 100
+                txtPorBenePed.EditValue = If(txtTotalCostePed.EditValue = 0, 0, ((txtTotalVentaPed.EditValue - txtTotalCostePed.EditValue) / txtTotalCostePed.EditValue) * 100)
 
                 nPortes = ObtenerPortes("SELECT SUM(numPortes) AS nPortes FROM " & sTabla & " WHERE " & sTabla & ".fecFecha>='" & Format(dtpFechaDe.EditValue, "dd/MM/yyyy") & "' AND " & sTabla & ".fecFecha<='" & Format(dtpFechaA.EditValue, "dd/MM/yyyy") & "'")
 
@@ -198,7 +198,7 @@ Partial Public Class frmControlVentas
                 txtTotalCosteAlb.EditValue = grdAuxiliarView.Columns("numTotCoste").SummaryItem.SummaryValue
 
                 txtBeneficioAlb.EditValue = txtTotalVentaAlb.EditValue - txtTotalCosteAlb.EditValue
-                txtPorBeneAlb.EditValue = ((txtTotalVentaAlb.EditValue - txtTotalCosteAlb.EditValue) / txtTotalCosteAlb.EditValue) * 100
+                txtPorBeneAlb.EditValue = If(txtTotalCosteAlb.EditValue = 0, 0, ((txtTotalVentaAlb.EditValue - txtTotalCosteAlb.EditValue) / txtTotalCosteAlb.EditValue) * 100)
 
                 nPortes = ObtenerPortes("SELECT SUM(numPortes) AS nPortes FROM " & sTabla & " WHERE " & sTabla & ".fecFecha>='" & Format(dtpFechaDe.EditValue, "dd/MM/yyyy") & "' AND " & sTabla & ".fecFecha<='" & Format(dtpFechaA.EditValue, "dd/MM/yyyy") & "'")
 
@@ -208,7 +208,7 @@ Partial Public Class frmControlVentas
                 txtTotalCosteFac.EditValue = grdAuxiliarView.Columns("numTotCoste").SummaryItem.SummaryValue
 
                 txtBeneficioFac.EditValue = txtTotalVentaFac.EditValue - txtTotalCosteFac.EditValue
-                txtPorBeneFac.EditValue = ((txtTotalVentaFac.EditValue - txtTotalCosteFac.EditValue) / txtTotalCosteFac.EditValue) * 100
+                txtPorBeneFac.EditValue = If(txtTotalCosteFac.EditValue = 0, 0, ((txtTotalVentaFac.EditValue - txtTotalCosteFac.EditValue) / txtTotalCosteFac.EditValue) * 100)
 
                 nPortes = ObtenerPortes("SELECT SUM(numPortes) AS nPortes FROM " & sTabla & " WHERE " & sTabla & ".fecFecha>='" & Format(dtpFechaDe.EditValue, "dd/MM/yyyy") & "' AND " & sTabla & ".fecFecha<='" & Format(dtpFechaA.EditValue, "dd/MM/yyyy") & "'")
 
@@ -270,10 +270,10 @@ Partial Public Class frmControlVentas
         sTipoDoc = "Presupuestos de Ventas"
         sTipoDocInc = "PRESUPUESTO VENTA"
         nIdlinea = "nIdConPreCliente"
-        Ventas()
-        ' sInfo is assigned after Ventas, so the grid title built inside Ventas uses the value
-        ' left from the previous click.
+        ' sInfo is assigned before Ventas, so the grid title built inside Ventas uses the value
+        ' for this document type.
         sInfo = "Movimientos Presupuestos"
+        Ventas()
 
         ' The caption text picks which button is highlighted, so it must match one of the cases in
         ' SeleccionarBoton.
@@ -287,8 +287,8 @@ Partial Public Class frmControlVentas
         sTipoDoc = "Pedidos de Ventas"
         sTipoDocInc = "PEDIDO VENTA"
         nIdlinea = "nIdConPedCliente"
-        Ventas()
         sInfo = "Movimientos Pedidos"
+        Ventas()
 
         SeleccionarBoton(nbPedidosV.Caption)
     End Sub
@@ -300,8 +300,8 @@ Partial Public Class frmControlVentas
         sTipoDoc = "Albaranes de Ventas"
         sTipoDocInc = "ALBARÁN VENTA"
         nIdlinea = "nIdConAlbCliente"
-        Ventas()
         sInfo = "Movimientos Albaranes"
+        Ventas()
 
         SeleccionarBoton(nbAlbaranesV.Caption)
     End Sub
@@ -313,8 +313,8 @@ Partial Public Class frmControlVentas
         sTipoDoc = "Facturas de Ventas"
         sTipoDocInc = "FACTURA VENTA"
         nIdlinea = "nIdConFacCliente"
-        Ventas()
         sInfo = "Movimientos Facturas"
+        Ventas()
 
         SeleccionarBoton(nbFacturasV.Caption)
     End Sub
