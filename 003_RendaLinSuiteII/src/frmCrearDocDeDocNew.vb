@@ -247,7 +247,7 @@ Public Class frmCrearDocDeDocNew
                 Dim dat2 As DataTable
                 Dim f As New Integer
                 If objConfiguracion.struConfiGeneral.ControlDisponibilidad And objConfiguracion.struConfiGeneral.BloquearPedDispo Then
-                    For f = 0 To CtlDocumentosII1.BandedGridView1.RowCount
+                    For f = 0 To CtlDocumentosII1.BandedGridView1.DataRowCount - 1
                         If CtlDocumentosII1.BandedGridView1.GetRowCellValue(f, "bolSelected") = True Then
                             dat2 = objFunciones.LlenarDataTable("SELECT * FROM " & sTablaConVin & " WHERE " & sCampoDocVin & "='" & TextoSql(CtlDocumentosII1.BandedGridView1.GetRowCellValue(f, sCampoDocVin)) & "' AND sDispo='NO'")
                             If dat2.Rows.Count > 0 Then
@@ -262,7 +262,7 @@ Public Class frmCrearDocDeDocNew
                 Dim dat2 As DataTable
                 Dim f As New Integer
                 If objConfiguracion.struConfiGeneral.ControlDisponibilidad And objConfiguracion.struConfiGeneral.BloquearAlbDispo Then
-                    For f = 0 To CtlDocumentosII1.BandedGridView1.RowCount
+                    For f = 0 To CtlDocumentosII1.BandedGridView1.DataRowCount - 1
                         If CtlDocumentosII1.BandedGridView1.GetRowCellValue(f, "bolSelected") = True Then
                             dat2 = objFunciones.LlenarDataTable("Select * FROM " & sTablaConVin & " WHERE " & sCampoDocVin & "='" & TextoSql(CtlDocumentosII1.BandedGridView1.GetRowCellValue(f, sCampoDocVin)) & "' AND sDispo='NO'")
                             If dat2.Rows.Count > 0 Then
@@ -285,7 +285,7 @@ Public Class frmCrearDocDeDocNew
         End Try
 
 
-        For f As Integer = 0 To CtlDocumentosII1.BandedGridView1.RowCount
+        For f As Integer = 0 To CtlDocumentosII1.BandedGridView1.DataRowCount - 1
 
             If CtlDocumentosII1.BandedGridView1.GetRowCellValue(f, "bolSelected") = True Then
 
