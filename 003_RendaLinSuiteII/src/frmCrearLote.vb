@@ -124,7 +124,7 @@ Public Class frmCrearLote
                 strValores &= ",'" & TextoSql(_View.GetRowCellValue(lngBucle, "strReferencia")) & "'"
                 strCampos &= ",strDescripcion"
                 strValores &= ",'" & TextoSql(objFunciones.QuitarNulo(_View.GetRowCellValue(lngBucle, "strDescripcion"))) & "'"
-                Dim numCoste As Single = objFunciones.Vinculo("Articulos", "numCoste", "strReferencia", txtReferencia.Text, NumTipoDato.cadena, NumTipoDato.numerico, "")
+                Dim numCoste As Single = objFunciones.Vinculo("Articulos", "numCoste", "strReferencia", objFunciones.QuitarNulo(_View.GetRowCellValue(lngBucle, "strReferencia")), NumTipoDato.cadena, NumTipoDato.numerico, "")
                 strCampos &= ",numCoste"
                 strValores &= "," & objFunciones.PuntosXComas(numCoste, False)
                 strCampos &= ",numCdAlmacen"
@@ -149,11 +149,10 @@ Public Class frmCrearLote
             Next
             'Calcular el precio del lote
             Dim numPrecio As Single
-            ' With no matching rows SUM returns NULL, so assigning it to a Single throws and the
-            ' function returns False.
+            ' With no matching rows SUM returns NULL, so the total stays 0.
             strSqlGenerado = "SELECT SUM(numImporte) AS PrecioLote FROM Lotes WHERE strLote='" & TextoSql(txtReferencia.Text) & "'"
             Dim objDt As DataTable = objFunciones.LlenarDataTable(strSqlGenerado)
-            If objDt.Rows.Count > 0 Then
+            If objDt.Rows.Count > 0 AndAlso Not IsDBNull(objDt.Rows(0)("PrecioLote")) Then
                 Dim objDr As DataRow = objDt.Rows(0)
                 numPrecio = objDr("PrecioLote")
             End If
