@@ -400,9 +400,9 @@ Public Class frmDatosEconomicosCRM
     Private Sub GridPrevisionView_RowClick(sender As Object, e As DevExpress.XtraGrid.Views.Grid.RowClickEventArgs) Handles GridPrevisionView.RowClick
         Dim view As GridView = TryCast(sender, GridView)
         Try
-            ' Goes on only when the focused row's bolSelected reads True or reading it throws. A
-            ' False value returns with nothing toggled.
-            If CBool(view.GetFocusedRowCellValue("bolSelected")) = True Then
+            ' Goes on only when the focused row has a bolSelected value or reading it throws. A
+            ' row without one, such as a group row, returns with nothing toggled.
+            If view.GetFocusedRowCellValue("bolSelected") IsNot Nothing Then
             Else
                 Exit Sub
             End If
@@ -447,9 +447,8 @@ Public Class frmDatosEconomicosCRM
                 If dtRsql.Rows.Count > 0 Then
                     For Each drRow In dtRsql.Rows
                         If IsDate(drRow("Hora")) Then
-                            ' hh is the 12-hour clock and no AM/PM marker is added, so 15:30:00
-                            ' shows as 03:30:00.
-                            sHora = Format(drRow("Hora"), "hh:mm:ss")
+                            ' HH is the 24-hour clock, so 15:30:00 shows as 15:30:00.
+                            sHora = Format(drRow("Hora"), "HH:mm:ss")
                         Else
                             sHora = ""
                         End If
@@ -470,7 +469,7 @@ Public Class frmDatosEconomicosCRM
                 If dtRsql.Rows.Count > 0 Then
                     For Each drRow In dtRsql.Rows
                         If IsDate(drRow("Hora")) Then
-                            sHora = Format(drRow("Hora"), "hh:mm:ss")
+                            sHora = Format(drRow("Hora"), "HH:mm:ss")
                         Else
                             sHora = ""
                         End If
@@ -487,7 +486,7 @@ Public Class frmDatosEconomicosCRM
                 If dtRsql.Rows.Count > 0 Then
                     For Each drRow In dtRsql.Rows
                         If IsDate(drRow("Hora")) Then
-                            sHora = Format(drRow("Hora"), "hh:mm:ss")
+                            sHora = Format(drRow("Hora"), "HH:mm:ss")
                         Else
                             sHora = ""
                         End If
@@ -504,7 +503,7 @@ Public Class frmDatosEconomicosCRM
                 If dtRsql.Rows.Count > 0 Then
                     For Each drRow In dtRsql.Rows
                         If IsDate(drRow("Hora")) Then
-                            sHora = Format(drRow("Hora"), "hh:mm:ss")
+                            sHora = Format(drRow("Hora"), "HH:mm:ss")
                         Else
                             sHora = ""
                         End If
@@ -695,13 +694,13 @@ Public Class frmDatosEconomicosCRM
         Dim sSql As String
         Dim dtTabla As DataTable
         Dim drTabla As DataRow
-        Dim nImporteT As Single
+        Dim nImporteT As Decimal
         Dim aImportes() As String
 
         ' MIN and MAX without GROUP BY always return one row, even with no matches, so the DBNull
-        ' test below is what detects an empty result. The start year comes from the event date and
-        ' the end year from the document's fecFecha.
-        sSql = "SELECT MIN(CRM_Eventos.fFechaEvento) AS AñoMin, MAX(" & sTablaFac & ".fecFecha) AS AñoMax " &
+        ' test below is what detects an empty result. The start and end years both come from the
+        ' event date.
+        sSql = "SELECT MIN(CRM_Eventos.fFechaEvento) AS AñoMin, MAX(CRM_Eventos.fFechaEvento) AS AñoMax " &
         "FROM " & sTablaFac & " INNER JOIN CRM_Eventos ON " & sTablaFac & ".numIdEvento = CRM_Eventos.numID " & sFiltroEtapas
 
         Dim lAñoInicio, lAñoFinal As Long
@@ -789,7 +788,7 @@ Public Class frmDatosEconomicosCRM
 
         Dim series As New Series("Ventas", ViewType.Bar)
         ChartControl1.Series.Add(series)
-        Dim nImporteT As Single
+        Dim nImporteT As Decimal
         Dim sSql As String
         Dim dtTabla As DataTable
         Dim drTabla As DataRow
@@ -826,7 +825,7 @@ Public Class frmDatosEconomicosCRM
     Private Sub CargarGraficoDiario()
         Dim series As New Series("Ventas", ViewType.Bar)
         ChartControl1.Series.Add(series)
-        Dim nImporteT As Single
+        Dim nImporteT As Decimal
         Dim sSql As String
         Dim dtTabla As DataTable
         Dim drTabla As DataRow
