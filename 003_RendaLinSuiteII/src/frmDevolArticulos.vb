@@ -217,6 +217,7 @@ Public Class frmDevolArticulos
         End If
 
         chkReparacion.Checked = False
+        chkEnviaAgendaPenDev.Checked = False
         CargarInfoDevoluciones()
         txtCantidadADevolver.EditValue = 1
         txtIncidencias.Text = ""
@@ -280,7 +281,7 @@ Public Class frmDevolArticulos
                                 " VALUES (" & sValores & ")")
 
         'Actualizamos los datos del Almacen
-        objFunciones.ExecuteSql("UPDATE Almacen1" & _
+        objFunciones.ExecuteSql("UPDATE Almacen" & grdLineasView.GetFocusedRowCellValue("numCdAlmacen") & _
                                 " SET nReparaciones=nReparaciones+(" & objFunciones.PuntosXComas(nCantidad, False) & _
                                 "), nDisponibleEans=nDisponibleEans-(" & objFunciones.PuntosXComas(nCantidad, False) & _
                                 ") WHERE IdArticulo='" & sRef & "'")
@@ -396,7 +397,7 @@ Public Class frmDevolArticulos
         Dim sSql As String
         Dim nRowActual As Integer
 
-        sBody = "Albarán Nº          Cant.  Referencia      Descripción"
+        sBody = "Albarán Nº          Cant.  Referencia      Descripción" & sBody
 
         'Ahora recorremos todo el Grid hasta llegar a la ultima línea
         For nRowActual = 0 To grdLineasView.RowCount - 1
@@ -454,7 +455,7 @@ Public Class frmDevolArticulos
         If sTablaDev = "ConAlbClientes_Dev" Then
             objInformes.MuestraFormatos("Devoluciones Alquiler Clientes", "Devoluciones Clientes", " WHERE ConAlbClientes_Dev.strNumAlbaran='" & sNumAlbaran & "'", False, "")
         Else
-            objInformes.MuestraFormatos("Devoluciones Alquiler Clientes", "Devoluciones Proveedores", " WHERE ConAlbProveedores_Dev.strNumAlbaran='" & sNumAlbaran & "'", False, "")
+            objInformes.MuestraFormatos("Devoluciones Alquiler Proveedores", "Devoluciones Proveedores", " WHERE ConAlbProveedores_Dev.strNumAlbaran='" & sNumAlbaran & "'", False, "")
         End If
 
     End Sub
@@ -542,7 +543,7 @@ Public Class frmDevolArticulos
                 sValores = sValores & "," & objFunciones.PuntosXComas(nCanti, False)
 
                 sCampos = sCampos & ",numCdAlmacen"
-                sValores = sValores & "," & grdLineasView.GetRowCellValue(grdLineasView.FocusedRowHandle, "numCdAlmacen")
+                sValores = sValores & "," & nCdAlma
 
                 Dim nIdEvento As Long = objFunciones.Vinculo("AlbClientes", "numIdEvento", "strNumAlbaran", sNumAlbaran, Funciones.NumTipoDato.EsCadena, Funciones.NumTipoDato.EsNumero, "")
 
@@ -621,7 +622,7 @@ Public Class frmDevolArticulos
         sValores = sValores & ",'" & Format(dFechaDevol, "dd/MM/yyyy") & "'"
 
         sCampos = sCampos & ",strNombre"
-        sValores = sValores & ",'" & objFunciones.QuitarNulo(txtNombreDevuelve.Text) & "'"
+        sValores = sValores & ",'" & objFunciones.QuitarNulo(txtNombreDevuelve.Text).Replace("'", "''") & "'"
 
         sCampos = sCampos & ",numPendientes"
         sValores = sValores & "," & objFunciones.PuntosXComas(nCantiPend, False)
@@ -630,7 +631,7 @@ Public Class frmDevolArticulos
         sValores = sValores & ",'" & objFunciones.QuitarNulo(slueUsuarioRecepciona.Text) & "'"
 
         sCampos = sCampos & ",memIncidencias"
-        sValores = sValores & ",'" & objFunciones.QuitarNulo(txtIncidencias.Text) & "'"
+        sValores = sValores & ",'" & objFunciones.QuitarNulo(txtIncidencias.Text).Replace("'", "''") & "'"
 
         sCampos = sCampos & ",strNumOrdenRep"
         sValores = sValores & ",'" & objFunciones.QuitarNulo(lblNumOrden.Text) & "'"
@@ -659,8 +660,6 @@ Public Class frmDevolArticulos
         objFunciones.ExecuteSql(sSql)
 
         sBody = sBody & vbCrLf & sNumAlbaran & "      " & nCanti & "          " & sRef & "          " & sDescri
-
-        chkEnviaAgendaPenDev.Checked = False
 
         ' ************* CONTROL DE DISPONIBLES *******************
         If objConfiguracion.struConfiGeneral.ControlDisponibilidad And bAlquiler And sRef <> "." Then
