@@ -285,6 +285,11 @@ Public Class frmDiario
                     sSQL = "UPDATE RemCliPagare SET bolContabilizada=0 WHERE strNumRemesa='" & SqlTexto(grdAsientosView.GetFocusedRowCellValue("sDOCUMENTO")) & "'"
                     objFunciones.ExecuteSql(sSQL)
 
+                    CreaResulset(12)
+
+                Case "CajaMovi"
+                    EjecutarPar("UPDATE CajaMovi SET bolContabilizado=0 WHERE strNumRecibo=@p0", grdAsientosView.GetFocusedRowCellValue("sDOCUMENTO"))
+
                     CreaResulset(15)
 
             End Select
