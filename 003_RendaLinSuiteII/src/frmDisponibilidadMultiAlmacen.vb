@@ -23,6 +23,9 @@ Public Class frmDisponibilidadMultiAlmacen
     ''' </summary>
     Dim bPrimeraVez As Boolean
     Dim bPrimeraVezAlq As Boolean
+    Dim imgNoDisponibles As Image = My.Resources.NoDisponibles
+    Dim imgCompletado As Image = My.Resources.Completado
+    Dim imgInsertar As Image = My.Resources.Insert_16x16
 
     Private Sub frmDisponibilidadMultiAlmacen_Load(sender As Object, e As EventArgs) Handles Me.Load
         Dim dt As DataTable
@@ -285,12 +288,11 @@ Public Class frmDisponibilidadMultiAlmacen
                 For d As Integer = 1 To nCantAlma
                     If e.Column.FieldName = "imgNoDisponibles" & d Then
                         If objFunciones.QuitarNulo(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("nCtdDisAlma" & d))) < 0 Then
-                            Dim imNoCumple As Image = My.Resources.NoDisponibles
+                            Dim imNoCumple As Image = imgNoDisponibles
                             e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.ToByteArray(imNoCumple, System.Drawing.Imaging.ImageFormat.Gif)
-                            imNoCumple.Dispose()
                         End If
                         If objFunciones.QuitarNulo(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("nCtdDisAlma" & d))) >= 0 Then
-                            e.Value = My.Resources.Completado
+                            e.Value = imgCompletado
                         End If
                     End If
                 Next
@@ -388,6 +390,7 @@ Public Class frmDisponibilidadMultiAlmacen
             For Each drAlma In dtAlma.Rows
 
                 Dim dAlma As Integer = drAlma("numCdAlmacen")
+                If grdDisponibilidadView.Bands("Almacen" & dAlma) Is Nothing Then Continue For
                 grdDisponibilidadView.Bands("Almacen" & dAlma).Caption = drAlma("strNomAlmacen")
                 nIdAlmacen = dAlma
                 ' If the reference is empty, the grid is hidden and the method returns at the
@@ -471,7 +474,7 @@ Public Class frmDisponibilidadMultiAlmacen
         Dim sWhere As String = "SELECT fecFechaDia FROM  DispoMultiAlmacenes_tmp WHERE fecFechaDia='" & Format(sFechaDia, "dd/MM/yyyy") & "' AND nIdUsuario = " & objFunciones.UsuarioNum
         Dim dt As DataTable = objFunciones.LlenarDataTable(sWhere)
         If dt.Rows.Count > 0 Then
-            sWhere = "UPDATE DispoMultiAlmacenes_tmp SET nCdAlma" & nAlma & "=" & nAlma & ", sNombreAlma" & nAlma & "='" & Replace(sNombreAlma, "'", "''") & "', nStockAlma" & nAlma & "=" & nStock & ", nCtdDisAlma" & nAlma & "=" & nDisponibles & " ,nSat" & nAlma & "=" & nSat & ",nPerdidas" & nAlma & "=" & nPerdidas & ",nPresupuestadas" & nAlma & "=" & nPresupuestadas & ",nPedidas" & nAlma & "=" & nPedidas & ",nAlquiladas" & nAlma & "=" & nAlquiladas & ",nPedidasProv" & nAlma & "=" & nPedidasProv & ",nAlquiladasProv" & nAlma & "=" & nAlquiladasProv & " WHERE fecFechaDia='" & Format(sFechaDia, "dd/MM/yyyy") & "' AND nIdUsuario=" & objFunciones.UsuarioNum
+            sWhere = "UPDATE DispoMultiAlmacenes_tmp SET nCdAlma" & nAlma & "=" & nAlma & ", sNombreAlma" & nAlma & "='" & Replace(sNombreAlma, "'", "''") & "', nStockAlma" & nAlma & "=" & Str(nStock) & ", nCtdDisAlma" & nAlma & "=" & Str(nDisponibles) & " ,nSat" & nAlma & "=" & Str(nSat) & ",nPerdidas" & nAlma & "=" & Str(nPerdidas) & ",nPresupuestadas" & nAlma & "=" & Str(nPresupuestadas) & ",nPedidas" & nAlma & "=" & Str(nPedidas) & ",nAlquiladas" & nAlma & "=" & Str(nAlquiladas) & ",nPedidasProv" & nAlma & "=" & Str(nPedidasProv) & ",nAlquiladasProv" & nAlma & "=" & Str(nAlquiladasProv) & " WHERE fecFechaDia='" & Format(sFechaDia, "dd/MM/yyyy") & "' AND nIdUsuario=" & objFunciones.UsuarioNum
             objFunciones.ExecuteSql(sWhere)
         Else
             nId = objFunciones.Contador("DispoMultiAlmacenes_tmp", "A")
@@ -486,23 +489,23 @@ Public Class frmDisponibilidadMultiAlmacen
             sCampo = sCampo & ",nCdAlma" & nAlma
             sValue = sValue & "," & nAlma
             sCampo = sCampo & ",nStockAlma" & nAlma
-            sValue = sValue & "," & nStock
+            sValue = sValue & "," & Str(nStock)
             sCampo = sCampo & ",nCtdDisAlma" & nAlma
-            sValue = sValue & "," & nDisponibles
+            sValue = sValue & "," & Str(nDisponibles)
             sCampo = sCampo & ",nSat" & nAlma
-            sValue = sValue & "," & nSat
+            sValue = sValue & "," & Str(nSat)
             sCampo = sCampo & ",nPerdidas" & nAlma
-            sValue = sValue & "," & nPerdidas
+            sValue = sValue & "," & Str(nPerdidas)
             sCampo = sCampo & ",nPresupuestadas" & nAlma
-            sValue = sValue & "," & nPresupuestadas
+            sValue = sValue & "," & Str(nPresupuestadas)
             sCampo = sCampo & ",nPedidas" & nAlma
-            sValue = sValue & "," & nPedidas
+            sValue = sValue & "," & Str(nPedidas)
             sCampo = sCampo & ",nAlquiladas" & nAlma
-            sValue = sValue & "," & nAlquiladas
+            sValue = sValue & "," & Str(nAlquiladas)
             sCampo = sCampo & ",nPedidasProv" & nAlma
-            sValue = sValue & "," & nPedidasProv
+            sValue = sValue & "," & Str(nPedidasProv)
             sCampo = sCampo & ",nAlquiladasProv" & nAlma
-            sValue = sValue & "," & nAlquiladasProv
+            sValue = sValue & "," & Str(nAlquiladasProv)
             sCampo = sCampo & ",nIdUsuario"
             sValue = sValue & "," & objFunciones.UsuarioNum
             objFunciones.ExecuteSql("INSERT INTO DispoMultiAlmacenes_tmp(" & sCampo & ") VALUES (" & sValue & ")")
@@ -717,7 +720,7 @@ Public Class frmDisponibilidadMultiAlmacen
         If e.RowHandle <> DevExpress.XtraGrid.GridControl.NewItemRowHandle Then
             If e.Column.FieldName = "fecFechaDia" Then
                 e.DefaultDraw()
-                e.Cache.DrawImage(My.Resources.Insert_16x16, e.Bounds.X + 1, e.Bounds.Y + 1)
+                e.Cache.DrawImage(imgInsertar, e.Bounds.X + 1, e.Bounds.Y + 1)
             End If
         End If
     End Sub
