@@ -102,8 +102,6 @@ Public Class frmDtoPrecioEspecial
                 strTexto = strTexto & " Precio Especial: " & txtPrecio.EditValue
             End If
 
-            objControlcambios.IncidenciaDirecta(objFunciones.Usuario, "DESCUENTOS ESPECIALES" & sTipo & numCodigo, numCodigo, strTexto)
-
             If slueRef.Text = "" Then
                 ' Verificar si ya existe una subFamilia
                 strConsulta = "SELECT * FROM DtosEspeciales WHERE strSubFamilia='" & Replace(slueSubFamilias.Text, "'", "''") & "'" &
@@ -173,6 +171,8 @@ Public Class frmDtoPrecioEspecial
                 strConsulta = "INSERT INTO DtosEspeciales (" & strCampos & ") VALUES (" & strCondicion & ")"
 
                 objFunciones.ExecuteSql(strConsulta)
+
+                objControlcambios.IncidenciaDirecta(objFunciones.Usuario, "DESCUENTOS ESPECIALES" & sTipo & numCodigo, numCodigo, strTexto)
 
                 CargarRejilla(numCodigo)
 
