@@ -124,11 +124,6 @@ Public Class frmEntradaArtCompras
 
         bControlStock = objFunciones.Vinculo("Articulos", "bolConfirCantLaser", "strReferencia", Me.lblRef.Text, NumTipoDato.Texto, NumTipoDato.Booleano, "")
 
-        If bControlStock = True Then
-            Me.Close()
-            Exit Sub
-        End If
-
         sCodFamilia = objFunciones.Vinculo("Articulos", "strCodFamilia", "strReferencia", Me.lblRef.Text, NumTipoDato.Texto, NumTipoDato.Texto, "")
         sCodSubFamilia = objFunciones.Vinculo("Articulos", "strCodSubFamilia", "strReferencia", Me.lblRef.Text, NumTipoDato.Texto, NumTipoDato.Texto, "")
 
@@ -204,7 +199,7 @@ Public Class frmEntradaArtCompras
                 & " WHERE strReferencia = '" & Me.lblRef.Text _
                 & "' AND strNumSerieFabrica = '" & objFunciones.CaracterNoValido(e.Value) & "'"
                 dt = objFunciones.LlenarDataTable(sSql)
-                If dt.Rows.Count > 0 Then
+                If e.Column.FieldName = "strNumSerieFabrica" AndAlso dt.Rows.Count > 0 Then
                     dtRow = dt.Rows(0)
                     objMsgBoxVoz.Show("El Número de Serie " & e.Value & " ya existe, Introduzca otro", False, False, False, "", "")
                     Me.grdReferenciasView.SetRowCellValue(e.RowHandle, "strNumSerieFabrica", "")
