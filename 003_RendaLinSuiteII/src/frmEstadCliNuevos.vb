@@ -77,7 +77,7 @@ Public Class frmEstadCliNuevos
         objDesignerGridBand.LlenarSlueEnGrid(sSql, grdCliProView, "numCdZona", "Código", 80, "strNombre", "Zona", 150, "numCdZona", False, False, False, "", "", 0, False, Nothing)
 
         sSql = "SELECT numCdRepresentante, strNombre FROM Representantes"
-        objDesignerGridBand.LlenarSlueEnGrid(sSql, grdCliProView, "numCdRepresentante", "Código", 80, "strNombre", "Zona", 150, "numCdRepresentante", False, False, False, "", "", 0, False, Nothing)
+        objDesignerGridBand.LlenarSlueEnGrid(sSql, grdCliProView, "numCdRepresentante", "Código", 80, "strNombre", "Comercial", 150, "numCdRepresentante", False, False, False, "", "", 0, False, Nothing)
 
 
         'OJO Esta es la primera de todos los grids********************************
@@ -210,7 +210,7 @@ Public Class frmEstadCliNuevos
         End If
 
 
-        If objConfiguracion.struConfiGeneral.bEsEmpresaAlquiler Then
+        If Not objConfiguracion.struConfiGeneral.bEsEmpresaAlquiler Then
             grdDetallesView.Columns("numCoeficiente").Visible = False
             grdDetallesView.Columns("numDiasAlq").Visible = False
             grdDetallesView.Columns("fecFechaFin").Visible = False
@@ -270,7 +270,7 @@ Public Class frmEstadCliNuevos
         ds.Tables.Add(dtMov)
 
 
-        If objConfiguracion.struConfiGeneral.bEsEmpresaAlquiler Then
+        If Not objConfiguracion.struConfiGeneral.bEsEmpresaAlquiler Then
             grdMovimientosView.Columns("numCoeficiente").Visible = False
             grdMovimientosView.Columns("numDiasAlq").Visible = False
             grdMovimientosView.Columns("fecFechaFin").Visible = False
@@ -288,7 +288,7 @@ Public Class frmEstadCliNuevos
         sSql = "SELECT numCdRepresentante, strNombre FROM Representantes"
         objDesignerGridBand.LlenarSlueEnGrid(sSql, grdMovimientosView, "numCdRepresentante", "Código", 80, "strNombre", "Forma Pago", 150, "numCdRepresentante", False, False, False, "", "", 0, False, Nothing)
 
-        grdMovimientosView.Columns("numDto").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Count, "numDto", "Total: ")})
+        grdMovimientosView.Columns("numDto").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Count, "numDto", "Total: {0}")})
         grdMovimientosView.Columns("numImporte").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numImporte", "{0:c2}")})
         ' Movimientos links invoice lines straight to the customer through the header's code, so
         ' every line of every invoice of that customer shows in one flat list.
@@ -354,7 +354,7 @@ Public Class frmEstadCliNuevos
         grdAlbaranesView.Columns(sTablaCampoCdFac).Visible = False 'Para ocultar el Código de CliPro
 
 
-        If objConfiguracion.struConfiGeneral.bEsEmpresaAlquiler Then
+        If Not objConfiguracion.struConfiGeneral.bEsEmpresaAlquiler Then
             grdAlbaranesView.Columns("numCoeficiente").Visible = False
             grdAlbaranesView.Columns("numDiasAlq").Visible = False
             grdAlbaranesView.Columns("fecFechaFin").Visible = False
@@ -370,7 +370,7 @@ Public Class frmEstadCliNuevos
         sSql = "SELECT numCdRepresentante, strNombre FROM Representantes"
         objDesignerGridBand.LlenarSlueEnGrid(sSql, grdAlbaranesView, "numCdRepresentante", "Código", 80, "strNombre", "Forma Pago", 150, "numCdRepresentante", False, False, False, "", "", 0, False, Nothing)
 
-        grdAlbaranesView.Columns("numDto").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Count, "numDto", "Total: ")})
+        grdAlbaranesView.Columns("numDto").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Count, "numDto", "Total: {0}")})
         grdAlbaranesView.Columns("numImporte").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numImporte", "{0:c2}")})
         ' The Albaranes relation uses the same customer key and the same no-constraint rule as
         ' Movimientos.
@@ -406,9 +406,8 @@ Public Class frmEstadCliNuevos
         Dim lCodigo As Long
         Dim Valores As String
         Dim sNombre As String
-        ' Single holds about seven significant digits, so a sum such as 1234567.89 is held as
-        ' 1234567.875.
-        Dim dImporte As Single
+        ' Decimal holds the sum exactly, so a sum such as 1234567.89 keeps its cents.
+        Dim dImporte As Decimal
         Dim CdZona As Integer
         Dim CdRepre As Long
         Dim sTabla As String = "FacClientes"
