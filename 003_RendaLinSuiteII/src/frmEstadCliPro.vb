@@ -43,7 +43,7 @@ Public Class frmEstadCliPro
         Dim sNombreCli As String
         Dim sPoblacion As String, sProvinci As String
         Dim j As Integer
-        Dim Total(12) As Single, Suma As Single
+        Dim Total(12) As Double, Suma As Double
         Dim drDataTable As DataTable
 
         ' The stats table is emptied on every run, so it only ever holds the rows of the last mode
@@ -330,7 +330,7 @@ Public Class frmEstadCliPro
             {"Referencia", "strReferencia", "100", "Texto"},
             {"Descripción", "strDescripcion", "400", "Memo"},
             {"Cantidad", "numCantidad", "90", "Cantidad"},
-            {"Precio", "numPrecio", "95", "Precio"},
+            {"Precio", sNombrePrecio, "95", "Precio"},
             {"% Dto.", "numDto", "80", "Cantidad"},
             {"Importe", "numImporte", "95", "Importe"},
             {"Días Alquiler", "numDiasAlq", "60", "Entero"},
@@ -369,10 +369,10 @@ Public Class frmEstadCliPro
         objDesignerGridBand.LlenarSlueEnGrid(sSQL, grdMovimientosView, "numCdFormaPago", "Código", 80, "strNombre", "Forma Pago", 150, "numCdFormaPago", False, False, False, "", "", 0, False, Nothing)
         'Representantes
         sSQL = "SELECT numCdRepresentante, strNombre FROM Representantes"
-        objDesignerGridBand.LlenarSlueEnGrid(sSQL, grdMovimientosView, "numCdRepresentante", "Código", 80, "strNombre", "Forma Pago", 150, "numCdRepresentante", False, False, False, "", "", 0, False, Nothing)
+        objDesignerGridBand.LlenarSlueEnGrid(sSQL, grdMovimientosView, "numCdRepresentante", "Código", 80, "strNombre", "Comercial", 150, "numCdRepresentante", False, False, False, "", "", 0, False, Nothing)
 
 
-        grdMovimientosView.Columns("numDto").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Average, "numDto", "Total: ")})
+        grdMovimientosView.Columns("numDto").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Average, "numDto", "Total: {0:n2}")})
         grdMovimientosView.Columns("numImporte").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numImporte", "{0:c2}")})
         grdMovimientosView.OptionsView.ShowFooter = True
 
@@ -396,7 +396,7 @@ Public Class frmEstadCliPro
             {"Descripción", "strDescripcion", "400", "Memo"},
             {"Cantidad", "numCantidad", "90", "Cantidad"},
             {"Facturadas", "numServidas", "90", "Cantidad"},
-            {"Precio", "numPrecio", "95", "Precio"},
+            {"Precio", sNombrePrecio, "95", "Precio"},
             {"% Dto.", "numDto", "80", "Cantidad"},
             {"Importe", "numImporte", "95", "Importe"},
             {"Días Alquiler", "numDiasAlq", "60", "Entero"},
@@ -434,10 +434,10 @@ Public Class frmEstadCliPro
         objDesignerGridBand.LlenarSlueEnGrid(sSQL, grdAlbaranesView, "numCdFormaPago", "Código", 80, "strNombre", "Forma Pago", 150, "numCdFormaPago", False, False, False, "", "", 0, False, Nothing)
         'Representantes
         sSQL = "SELECT numCdRepresentante, strNombre FROM Representantes"
-        objDesignerGridBand.LlenarSlueEnGrid(sSQL, grdAlbaranesView, "numCdRepresentante", "Código", 80, "strNombre", "Forma Pago", 150, "numCdRepresentante", False, False, False, "", "", 0, False, Nothing)
+        objDesignerGridBand.LlenarSlueEnGrid(sSQL, grdAlbaranesView, "numCdRepresentante", "Código", 80, "strNombre", "Comercial", 150, "numCdRepresentante", False, False, False, "", "", 0, False, Nothing)
 
 
-        grdAlbaranesView.Columns("numDto").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Average, "numDto", "Total: ")})
+        grdAlbaranesView.Columns("numDto").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Average, "numDto", "Total: {0:n2}")})
         grdAlbaranesView.Columns("numImporte").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numImporte", "{0:c2}")})
         grdAlbaranesView.OptionsView.ShowFooter = True
 
@@ -531,6 +531,7 @@ Public Class frmEstadCliPro
         nbVentas.Enabled = False
         nbCompras.Enabled = False
 
+        nbCompras.Appearance.BackColor = Color.Empty
         If DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
             nbCompras.Appearance.BackColor = Color.WhiteSmoke
             nbCompras.Appearance.ForeColor = Color.Black
@@ -565,6 +566,7 @@ Public Class frmEstadCliPro
         nbVentas.Enabled = False
         nbCompras.Enabled = False
 
+        nbVentas.Appearance.BackColor = Color.Empty
         If DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
             nbVentas.Appearance.BackColor = Color.WhiteSmoke
             nbVentas.Appearance.ForeColor = Color.Black
