@@ -159,7 +159,7 @@ Partial Public Class frmEstratComerFinanciera
         sCampos &= ",strConcepto"
         sValores &= ",'" & objFunciones.CaracterNoValido(txtConcepto.Text) & "'"
         sCampos &= ",numAnual"
-        sValores = sValores & "," & txtAnual.EditValue
+        sValores = sValores & "," & objFunciones.PuntosXComas(txtAnual.EditValue, False)
         sCampos &= ",numMensual"
         sValores &= "," & objFunciones.PuntosXComas(txtAnual.EditValue / 12, False)
 
@@ -227,9 +227,9 @@ Partial Public Class frmEstratComerFinanciera
 
         Select Case e.Column.Name
             Case "colnumAnual"
-                sSql = "UPDATE CierreGastosMensuales SET " & "numMensual" & "=" & objFunciones.PuntosXComas((e.Value / 12), False) & " WHERE numID =" & grdLineasView.GetRowCellValue(e.RowHandle, "numID")
+                sSql = "UPDATE CierreGastosMensuales SET " & "numMensual" & "=" & objFunciones.PuntosXComas((objFunciones.QuitarNuloN(e.Value) / 12), False) & " WHERE numID =" & grdLineasView.GetRowCellValue(e.RowHandle, "numID")
                 objFunciones.ExecuteSql(sSql)
-                grdLineasView.SetRowCellValue(e.RowHandle, "numMensual", e.Value / 12)
+                grdLineasView.SetRowCellValue(e.RowHandle, "numMensual", objFunciones.QuitarNuloN(e.Value) / 12)
         End Select
 
     End Sub
@@ -239,6 +239,7 @@ Partial Public Class frmEstratComerFinanciera
         Dim Boton As MsgBoxResult
 
         If e.KeyCode = Keys.Delete Then
+            If grdLineasView.IsGroupRow(grdLineasView.FocusedRowHandle) Then Exit Sub
 
             Boton = objMsgBoxVoz.Show("¿Desea Eliminar el Registro?", False, True, False, "", "")
             If Boton = vbNo Then Exit Sub
