@@ -21,15 +21,17 @@ Partial Public Class frmEstratComerFinanciera
         strSQL = "SELECT DISTINCT FacClientes.strSerie, FacClientes.numPorRetencion, FacClientes.numImpRectencion, FacClientes.strNumFactura, FacClientes.fecFecha, FacClientes.numImpBruto," _
             & " FacClientes.numDtoTotal, FacClientes.numPorDtoPP, FacClientes.numDescuentoPP, FacClientes.numBIesp, FacClientes.numTotalImporte, FacClientes.numTotalIva," _
             & " FacClientes.numTotalRE, FacClientes.numTotalFactura, FacClientes.strNomCliente, FacClientes.numPortes, FacClientes.numCdFormaPago, FacClientes.numCdRepresentante, FacClientes.strObserva," _
-            & " FacClientes.memNotas, SUM(VtosClientes.numPendienteVto) AS ImpPend, VtosClientes.numPendienteVto FROM FacClientes LEFT OUTER JOIN VtosClientes ON FacClientes.strNumFactura = VtosClientes.strNumFactura WHERE SUBSTRING(FacClientes.strNumFactura, 2, 4) = '" & seAño.EditValue & "'" _
+            & " FacClientes.memNotas, SUM(VtosClientes.numPendienteVto) AS ImpPend FROM FacClientes LEFT OUTER JOIN VtosClientes ON FacClientes.strNumFactura = VtosClientes.strNumFactura WHERE SUBSTRING(FacClientes.strNumFactura, 2, 4) = '" & seAño.EditValue & "'" _
             & " GROUP BY FacClientes.strSerie, FacClientes.numPorRetencion, FacClientes.numImpRectencion, FacClientes.strNumFactura, FacClientes.fecFecha, FacClientes.numImpBruto, FacClientes.numDtoTotal, FacClientes.numPorDtoPP, FacClientes.numDescuentoPP, FacClientes.numBIesp, FacClientes.numTotalImporte, FacClientes.numTotalIva, FacClientes.numTotalRE," _
-            & " FacClientes.numTotalFactura, FacClientes.strNomCliente, FacClientes.numPortes, FacClientes.numCdFormaPago, FacClientes.numCdRepresentante, FacClientes.strObserva, FacClientes.memNotas, VtosClientes.numPendienteVto HAVING SUM(VtosClientes.numPendienteVto) > 0"
+            & " FacClientes.numTotalFactura, FacClientes.strNomCliente, FacClientes.numPortes, FacClientes.numCdFormaPago, FacClientes.numCdRepresentante, FacClientes.strObserva, FacClientes.memNotas HAVING SUM(VtosClientes.numPendienteVto) > 0"
         Select Case objConfiguracion.struConfiUsuarios.OrdenDocuRejilla
             Case "Fecha Documento"
                 sTexto = " ORDER BY FacClientes.fecFecha DESC, FacClientes.strNumFactura DESC "
             Case "Fecha Inicio"
+                strSQL = strSQL.Replace(" FROM FacClientes ", ", FacClientes.fecFechaSolicitud FROM FacClientes ").Replace(" HAVING ", ", FacClientes.fecFechaSolicitud HAVING ")
                 sTexto = " ORDER BY FacClientes.fecFechaSolicitud DESC, FacClientes.strNumFactura DESC "
             Case "Fecha Devolución"
+                strSQL = strSQL.Replace(" FROM FacClientes ", ", FacClientes.fecFechaEntrega FROM FacClientes ").Replace(" HAVING ", ", FacClientes.fecFechaEntrega HAVING ")
                 sTexto = " ORDER BY FacClientes.fecFechaEntrega DESC, FacClientes.strNumFactura DESC "
             Case "Número Documento"
                 sTexto = " ORDER BY FacClientes.strNumFactura DESC "
@@ -204,15 +206,17 @@ Partial Public Class frmEstratComerFinanciera
         strSQL = "SELECT DISTINCT FacProveedores.numPorIrpf, FacProveedores.numImporteIrpf, FacProveedores.strSerie, FacProveedores.strNumFactura, FacProveedores.fecFecha, FacProveedores.numImpBruto," _
             & " FacProveedores.numDtoTotal, FacProveedores.numPorDtoPP, FacProveedores.numDescuentoPP, FacProveedores.numBIesp, FacProveedores.numTotalImporte, FacProveedores.numTotalIva," _
             & " FacProveedores.numTotalRE, FacProveedores.numTotalFactura, FacProveedores.strNomProve, FacProveedores.numPortes, FacProveedores.numCdFormaPago, FacProveedores.numCdRepresentante, FacProveedores.strObserva," _
-            & " FacProveedores.memNotas, SUM(VtosProveedores.numPendienteVto) AS ImpPend, VtosProveedores.numPendienteVto FROM FacProveedores LEFT OUTER JOIN VtosProveedores ON FacProveedores.strNumFactura = VtosProveedores.strNumFactura WHERE SUBSTRING(FacProveedores.strNumFactura, 2, 4) = '" & seAño.EditValue & "'" _
+            & " FacProveedores.memNotas, SUM(VtosProveedores.numPendienteVto) AS ImpPend FROM FacProveedores LEFT OUTER JOIN VtosProveedores ON FacProveedores.strNumFactura = VtosProveedores.strNumFactura WHERE SUBSTRING(FacProveedores.strNumFactura, 2, 4) = '" & seAño.EditValue & "'" _
             & " GROUP BY FacProveedores.numPorIrpf, FacProveedores.numImporteIrpf, FacProveedores.strSerie, FacProveedores.strNumFactura, FacProveedores.fecFecha, FacProveedores.numImpBruto, FacProveedores.numDtoTotal, FacProveedores.numPorDtoPP, FacProveedores.numDescuentoPP, FacProveedores.numBIesp, FacProveedores.numTotalImporte, FacProveedores.numTotalIva, FacProveedores.numTotalRE," _
-            & " FacProveedores.numTotalFactura, FacProveedores.strNomProve, FacProveedores.numPortes, FacProveedores.numCdFormaPago, FacProveedores.numCdRepresentante, FacProveedores.strObserva, FacProveedores.memNotas, VtosProveedores.numPendienteVto HAVING SUM(VtosProveedores.numPendienteVto) <> 0"
+            & " FacProveedores.numTotalFactura, FacProveedores.strNomProve, FacProveedores.numPortes, FacProveedores.numCdFormaPago, FacProveedores.numCdRepresentante, FacProveedores.strObserva, FacProveedores.memNotas HAVING SUM(VtosProveedores.numPendienteVto) <> 0"
         Select Case objConfiguracion.struConfiUsuarios.OrdenDocuRejilla
             Case "Fecha Documento"
                 sTexto = " ORDER BY FacProveedores.fecFecha DESC, FacProveedores.strNumFactura DESC "
             Case "Fecha Inicio"
+                strSQL = strSQL.Replace(" FROM FacProveedores ", ", FacProveedores.fecFechaSolicitud FROM FacProveedores ").Replace(" HAVING ", ", FacProveedores.fecFechaSolicitud HAVING ")
                 sTexto = " ORDER BY FacProveedores.fecFechaSolicitud DESC, FacProveedores.strNumFactura DESC "
             Case "Fecha Devolución"
+                strSQL = strSQL.Replace(" FROM FacProveedores ", ", FacProveedores.fecFechaEntrega FROM FacProveedores ").Replace(" HAVING ", ", FacProveedores.fecFechaEntrega HAVING ")
                 sTexto = " ORDER BY FacProveedores.fecFechaEntrega DESC, FacProveedores.strNumFactura DESC "
             Case "Número Documento"
                 sTexto = " ORDER BY FacProveedores.strNumFactura DESC "
