@@ -29,7 +29,7 @@ Partial Public Class frmEstratComerFinanciera
         objFunciones.ExecuteSql(strSentenciaSQL)
 
         strSentenciaSQL = "SELECT DATEPART(mm, fFecFechaInicio) AS Mes, SUM(numImporteTotal) AS Total, nIdUsuario FROM CRM_ResumenGastosEventos 
-                WHERE nIdUsuario =" & objFunciones.UsuarioNum & " GROUP BY DATEPART(mm, fFecFechaInicio), nIdUsuario"
+                WHERE nIdUsuario =" & objFunciones.UsuarioNum & " AND DATEPART(yyyy, fFecFechaInicio) =" & seAño.EditValue & " GROUP BY DATEPART(mm, fFecFechaInicio), nIdUsuario"
         Dim Datos As DataTable
         Datos = objFunciones.LlenarDataTable(strSentenciaSQL)
 
@@ -124,7 +124,7 @@ Partial Public Class frmEstratComerFinanciera
         objFunciones.ExecuteSql(strSentenciaSQL)
 
         strSentenciaSQL = "SELECT DATEPART(mm, fFecFechaInicio) AS Mes, SUM(numBeneficio) AS Total, nIdUsuario FROM CRM_ResumenGastosEventos 
-                WHERE nIdUsuario =" & objFunciones.UsuarioNum & " GROUP BY DATEPART(mm, fFecFechaInicio), nIdUsuario"
+                WHERE nIdUsuario =" & objFunciones.UsuarioNum & " AND DATEPART(yyyy, fFecFechaInicio) =" & seAño.EditValue & " GROUP BY DATEPART(mm, fFecFechaInicio), nIdUsuario"
         Dim Datos As DataTable
         Datos = objFunciones.LlenarDataTable(strSentenciaSQL)
 
