@@ -149,7 +149,7 @@ Partial Public Class frmEstratComerFinanciera
 
         frmListado.ShowDialog()
 
-        objSlueGrid.CargarGruposCierreGastosMensuales(slueGruposView, slueGrupos)
+        objSlueGrid.CargarGruposCierreGastosMensuales(slueActivos.Properties.View, slueActivos)
 
     End Sub
 
