@@ -86,7 +86,7 @@ Public Class frmEvaluacionCli
         '51 – 70	A mejorar
         '71 – 100	Satisfecho
         'RECALCULAMOS TOTAL SAT:
-        sSql = "UPDATE Iso9001EvaluacionCliente SET numTotalSat=(numCalSer + numCalAcaIns + numCalMatEmp + numAteCom + numAteTec + numResRec + numPlaEnt + numCumCont + numProPer + numRelCalPre + numGraRec)*100/40, numSat1=((numCalSer*10)/40)*100, numSat2=((numCalAcaIns*10)/40)*100, numSat3=((numCalMatEmp*10)/40)*100, numSat4=((numAteCom*10)/40)*100, numSat5=((numAteTec*10)/40)*100, numSat6=((numResRec*10)/40)*100, numSat7=((numPlaEnt*10)/40)*100, numSat8=((numCumCont*10)/40)*100, numSat9=((numProPer*10)/40)*100, numSat10=((numRelCalPre*10)/40)*100, numSat11=((numGraRec*10)/40)*100"
+        sSql = "UPDATE Iso9001EvaluacionCliente SET numTotalSat=(numCalSer + numCalAcaIns + numCalMatEmp + numAteCom + numAteTec + numResRec + numPlaEnt + numCumCont + numProPer + numRelCalPre + numGraRec)*100/44, numSat1=((numCalSer*10)/40)*100, numSat2=((numCalAcaIns*10)/40)*100, numSat3=((numCalMatEmp*10)/40)*100, numSat4=((numAteCom*10)/40)*100, numSat5=((numAteTec*10)/40)*100, numSat6=((numResRec*10)/40)*100, numSat7=((numPlaEnt*10)/40)*100, numSat8=((numCumCont*10)/40)*100, numSat9=((numProPer*10)/40)*100, numSat10=((numRelCalPre*10)/40)*100, numSat11=((numGraRec*10)/40)*100"
         objFunciones.ExecuteSql(sSql)
         ' The boundaries match the caption on the form. Exactly 50 is INSATISFECHO and exactly 70
         ' is A MEJORAR. A non-integer total such as 50.5 also falls in A MEJORAR.
