@@ -9,15 +9,23 @@ Public Class frmEvaluacionCliAltas
             objMsgBoxVoz.Show("Seleccione un Año", False, False, False, "", "")
             seAño.ShowPopup()
         Else
-            ' bTieneEvaliacion and nId hold the result of the last CargarEvaluacion or CambioAño
-            ' call. They decide between UPDATE by nId and a new INSERT.
+            ' bTieneEvaliacion and nId are refreshed here for the spinner's current year, keeping
+            ' the values on screen. They decide between UPDATE by nId and a new INSERT.
+            Dim objData As DataTable = TablaPar("SELECT numID FROM Iso9001EvaluacionCliente WHERE numCdCliente=@p0 AND numAño=@p1", nCod, seAño.EditValue)
+            bTieneEvaliacion = objData.Rows.Count > 0
+            If bTieneEvaliacion Then nId = objData.Rows(0)("numID")
+            Dim bGuardado As Boolean
             If bTieneEvaliacion Then
-                Call ModificarEvaluacion()
+                bGuardado = ModificarEvaluacion()
             Else
-                Call AltaEvauacion()
+                bGuardado = AltaEvauacion()
             End If
 
-            Me.Close()
+            If bGuardado Then
+                Me.Close()
+            Else
+                objMsgBoxVoz.Show("No se pudo guardar la evaluación", False, False, False, "", "")
+            End If
         End If
 
     End Sub
