@@ -26,16 +26,22 @@ Public Class frmEvaluacionProAltas
             Exit Sub
         End If
 
-        ' The flag and nId come from the last lookup, which runs only on load, on a click in seAño
-        ' or on Enter in it. A year changed any other way keeps the earlier lookup's choice of
-        ' insert or update.
+        ' The flag and nId are looked up again for the year shown now, so a year changed with the
+        ' spin buttons or the wheel still chooses between insert and update correctly.
+        Dim dttAño As DataTable = TablaPar("SELECT numID FROM Iso9001EvaluacionProve " &
+                "WHERE numCdProveedor=@p0 AND numAño=@p1", nCod, seAño.EditValue)
+        bTieneEvaliacion = dttAño.Rows.Count > 0
+        If bTieneEvaliacion Then nId = dttAño.Rows(0).Item("numID")
+
+        Dim bGuardado As Boolean
         If bTieneEvaliacion = True Then
-            ModificarEvaluacion()
+            bGuardado = ModificarEvaluacion()
         Else
-            AltaEvauacion()
+            bGuardado = AltaEvauacion()
         End If
 
-        ' The form closes whether the save returned True or False.
+        ' The form closes only when the save returned True.
+        If Not bGuardado Then Exit Sub
         Me.Close()
     End Sub
 
@@ -185,6 +191,7 @@ Public Class frmEvaluacionProAltas
 
             Return True
         Catch ex As Exception
+            objMsgBoxVoz.Show(ex.Message, False, False, False, "", "")
             Return False
         End Try
     End Function
@@ -213,6 +220,7 @@ Public Class frmEvaluacionProAltas
 
             Return True
         Catch ex As Exception
+            objMsgBoxVoz.Show(ex.Message, False, False, False, "", "")
             Return False
         End Try
     End Function
