@@ -30,7 +30,7 @@ Partial Public Class frmEvolucionRef
 
         ' Single quotes are doubled so a reference containing an apostrophe keeps the SQL literal
         ' intact.
-        sSql = "UPDATE HistoRef_temp SET strReferencia='" & Replace(sReferencia, "'", "''") & "',numCdAlmacen=" & nAlma & ",strDescripcion='" & Replace(sReferencia, "'", "''") & "'"
+        sSql = "UPDATE HistoRef_temp SET strReferencia='" & Replace(sReferencia, "'", "''") & "',numCdAlmacen=" & nAlma & ",strDescripcion='" & Replace(txtDescripcion.Text, "'", "''") & "' WHERE IDusuario=" & objFunciones.UsuarioNum()
         objFunciones.ExecuteSql(sSql)
 
         ' Rows come back oldest first. MoveLast then focuses the most recent movement.
