@@ -122,9 +122,9 @@ Partial Public Class frmEvolucionRef
         dtsAlbaranesVenta = modInicio.objDesignerGridBand.CrearColumnasGrid(grdAuxiliar, BandedGridViewAlbaranV, "Listado de Referencias (SALIDAS ALMACEN)", varDatosGrid.sDatosGridView, "Albaranes de Ventas", "ConAlbClientes", sConsulta, False, bPrimeraVez, False)
 
         ' Footer totals are sums over the detail rows shown for the item.
-        BandedGridViewAlbaranV.Columns("numCantidad").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numCantidad", "{0:c2}")})
-        BandedGridViewAlbaranV.Columns("numServidas").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numServidas", "{0:c2}")})
-        BandedGridViewAlbaranV.Columns("nPend").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "nPend", "{0:c2}")})
+        BandedGridViewAlbaranV.Columns("numCantidad").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numCantidad", "{0:n2}")})
+        BandedGridViewAlbaranV.Columns("numServidas").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numServidas", "{0:n2}")})
+        BandedGridViewAlbaranV.Columns("nPend").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "nPend", "{0:n2}")})
 
         ' Without the footer, the summary items added above would not be displayed.
         BandedGridViewAlbaranV.OptionsView.ShowFooter = True
@@ -168,7 +168,7 @@ Partial Public Class frmEvolucionRef
 
         dtsFacturasVenta = modInicio.objDesignerGridBand.CrearColumnasGrid(grdAuxiliar, BandedGridViewFacturaV, "Listado de Referencias (SALIDAS ALMACEN)", varDatosGrid.sDatosGridView, "Facturas de Ventas Directas", "ConFacClientes", sConsulta, False, bPrimeraVez, False)
 
-        BandedGridViewFacturaV.Columns("numCantidad").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numCantidad", "{0:c2}")})
+        BandedGridViewFacturaV.Columns("numCantidad").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numCantidad", "{0:n2}")})
 
         BandedGridViewFacturaV.OptionsView.ShowFooter = True
         ' esta vista no debe tener titulo de vista. Debe ser la que lo tenga
@@ -207,9 +207,9 @@ Partial Public Class frmEvolucionRef
 
         dtsAlbaranesCompra = modInicio.objDesignerGridBand.CrearColumnasGrid(grdAuxiliar, BandedGridViewAlbaranC, "Listado de Referencias (ENTRADAS ALMACEN)", varDatosGrid.sDatosGridView, "Albaranes de Compras", "ConAlbProveedores", sConsulta, False, bPrimeraVez, False)
 
-        BandedGridViewAlbaranC.Columns("numCantidad").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numCantidad", "{0:c2}")})
-        BandedGridViewAlbaranC.Columns("numServidas").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numServidas", "{0:c2}")})
-        BandedGridViewAlbaranC.Columns("nPend").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "nPend", "{0:c2}")})
+        BandedGridViewAlbaranC.Columns("numCantidad").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numCantidad", "{0:n2}")})
+        BandedGridViewAlbaranC.Columns("numServidas").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numServidas", "{0:n2}")})
+        BandedGridViewAlbaranC.Columns("nPend").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "nPend", "{0:n2}")})
         BandedGridViewAlbaranC.OptionsView.ShowFooter = True
         ' esta vista no debe tener titulo de vista. Debe ser la que lo tenga
         BandedGridViewAlbaranC.OptionsView.ShowViewCaption = False
@@ -241,7 +241,7 @@ Partial Public Class frmEvolucionRef
 
         dtsFacturasCompra = modInicio.objDesignerGridBand.CrearColumnasGrid(grdAuxiliar, BandedGridViewFacturaC, "Listado de Referencias (ENTRADAS ALMACEN)", varDatosGrid.sDatosGridView, "Facturas de Compras Directas", "ConFacProveedores", sConsulta, False, bPrimeraVez, False)
 
-        BandedGridViewFacturaC.Columns("numCantidad").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numCantidad", "{0:c2}")})
+        BandedGridViewFacturaC.Columns("numCantidad").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numCantidad", "{0:n2}")})
         BandedGridViewFacturaC.OptionsView.ShowFooter = True
         ' esta vista no debe tener titulo de vista. Debe ser la que lo tenga
         BandedGridViewFacturaC.OptionsView.ShowViewCaption = False
@@ -277,9 +277,9 @@ Partial Public Class frmEvolucionRef
 
         dtsPedidosCompra = modInicio.objDesignerGridBand.CrearColumnasGrid(grdAuxiliar, BandedGridViewPedidoC, "Listado de Referencias Pendientes de Entrar", varDatosGrid.sDatosGridView, "Pedidos de Compras", "ConPedProveedores", sConsulta, False, bPrimeraVez, False)
 
-        BandedGridViewPedidoC.Columns("numCantidad").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numCantidad", "{0:c2}")})
-        BandedGridViewPedidoC.Columns("numServidas").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numServidas", "{0:c2}")})
-        BandedGridViewPedidoC.Columns("nPend").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "nPend", "{0:c2}")})
+        BandedGridViewPedidoC.Columns("numCantidad").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numCantidad", "{0:n2}")})
+        BandedGridViewPedidoC.Columns("numServidas").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numServidas", "{0:n2}")})
+        BandedGridViewPedidoC.Columns("nPend").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "nPend", "{0:n2}")})
         BandedGridViewPedidoC.OptionsView.ShowFooter = True
         ' esta vista no debe tener titulo de vista. Debe ser la que lo tenga
         BandedGridViewPedidoC.OptionsView.ShowViewCaption = False
@@ -315,9 +315,9 @@ Partial Public Class frmEvolucionRef
 
         dtsPedidosVenta = modInicio.objDesignerGridBand.CrearColumnasGrid(grdAuxiliar, BandedGridViewPedidoV, "Listado de Referencias Pendientes de Salir", varDatosGrid.sDatosGridView, "Pedidos de Ventas", "ConPedClientes", sConsulta, False, bPrimeraVez, False)
 
-        BandedGridViewPedidoV.Columns("numCantidad").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numCantidad", "{0:c2}")})
-        BandedGridViewPedidoV.Columns("numServidas").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numServidas", "{0:c2}")})
-        BandedGridViewPedidoV.Columns("nPend").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "nPend", "{0:c2}")})
+        BandedGridViewPedidoV.Columns("numCantidad").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numCantidad", "{0:n2}")})
+        BandedGridViewPedidoV.Columns("numServidas").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numServidas", "{0:n2}")})
+        BandedGridViewPedidoV.Columns("nPend").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "nPend", "{0:n2}")})
         BandedGridViewPedidoV.OptionsView.ShowFooter = True
         ' esta vista no debe tener titulo de vista. Debe ser la que lo tenga
         BandedGridViewPedidoV.OptionsView.ShowViewCaption = False
@@ -357,7 +357,7 @@ Partial Public Class frmEvolucionRef
             ' from every other table name in the DataSet, or Tables.Add throws.
             dtsAlquiladosCliente = modInicio.objDesignerGridBand.CrearColumnasGrid(grdAuxiliar, BandedGridViewAlquilados, "Listado de Referencias Alquiladas a Clientes", varDatosGrid.sDatosGridView, "Alquileres Pendientes Devolución (Clientes)", "AlbClientes", sConsulta, False, bPrimeraVez, False)
 
-            BandedGridViewAlquilados.Columns("nPend").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "nPend", "{0:c2}")})
+            BandedGridViewAlquilados.Columns("nPend").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "nPend", "{0:n2}")})
             BandedGridViewAlquilados.OptionsView.ShowFooter = True
             ' esta vista no debe tener titulo de vista. Debe ser la que lo tenga
             BandedGridViewAlquilados.OptionsView.ShowViewCaption = False
@@ -400,7 +400,7 @@ Partial Public Class frmEvolucionRef
             ' by the purchase delivery note list.
             dtsAlquiladosProveedor = modInicio.objDesignerGridBand.CrearColumnasGrid(grdAuxiliar, BandedGridViewAlquiladosPro, "Listado de Referencias Alquiladas a Proveedores", varDatosGrid.sDatosGridView, "Alquileres Pendientes Devolución (Proveedores)", "AlbProveedores", sConsulta, False, bPrimeraVez, False)
 
-            BandedGridViewAlquiladosPro.Columns("nPend").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "nPend", "{0:c2}")})
+            BandedGridViewAlquiladosPro.Columns("nPend").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "nPend", "{0:n2}")})
             BandedGridViewAlquiladosPro.OptionsView.ShowFooter = True
             ' esta vista no debe tener titulo de vista. Debe ser la que lo tenga
             BandedGridViewAlquiladosPro.OptionsView.ShowViewCaption = False
