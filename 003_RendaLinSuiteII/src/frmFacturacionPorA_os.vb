@@ -128,6 +128,7 @@ Public Class frmFacturacionPorAños
         Next
         ' Recomputes numTotal for every row from the chosen years only. The sum never meets NULL,
         ' because AñadirRegistro writes 0 into every year column it does not fill.
+        If campo = "" Then campo = "0"
         sSql = "UPDATE FacturacionPorAños SET numTotal=" & campo
         objFunciones.ExecuteSql(sSql)
 
@@ -171,6 +172,7 @@ Public Class frmFacturacionPorAños
             If i < spAaño.Value Then campo = campo & "+"
 
         Next
+        If campo = "" Then campo = "0"
         sSql = "UPDATE FacturacionPorAños SET numTotal=" & campo
         objFunciones.ExecuteSql(sSql)
 
