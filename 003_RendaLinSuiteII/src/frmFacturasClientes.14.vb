@@ -320,12 +320,12 @@ Partial Public Class frmFacturasClientes
                 If dtEAN.Rows.Count = 1 Then
                     drEan = dtEAN.Rows(0)
                     sEan = drEan("strEan")
-                End If
 
                 'Actualizar Stock
                 sSQL = "UPDATE Articulos_Ean SET numStock=numStock-(" & objFunciones.PuntosXComas(Me.GridDetallesView.GetRowCellValue(nRow, "numCantidad") - nCantidadAlm, False) & ")" &
                     " WHERE strEan='" & Replace(sEan, "'", "''") & "'  "
                 objFunciones.ExecuteSql(sSQL)
+                End If
             End If
 
         Else
