@@ -326,6 +326,7 @@ Partial Public Class frmFacturasClientes
             fFormula.ShowDialog()
             txtPorDto.EditValue = fFormula.txtDtoReal.EditValue
             sFormulaDto = fFormula.txtFormula.Text
+            fFormula.Dispose()
 
         End If
     End Sub
