@@ -85,7 +85,7 @@ Partial Public Class frmFacturasClientes
         numLote = objFunciones.QuitarNulo(view.GetRowCellValue(e.RowHandle, "strLote"))
         nCantidadAFacturar = objFunciones.Vinculo("ConFacClientes", "numCantidad", "nIdConFacCliente", numId, 0, 0, "")
 
-        If fecha > fecha2 Then
+        If fecha2 <> DateTime.MinValue AndAlso fecha > fecha2 Then
             objMsgBoxVoz.Show("La Fecha de Inicio No Puede ser Mayor que la Fecha Fin", False, False, False, "", "")
             MostrarDetalles()
             view.FocusedRowHandle = nRowMultiple
