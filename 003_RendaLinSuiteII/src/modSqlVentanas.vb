@@ -45,6 +45,12 @@ Module modSqlVentanas
         Return v
     End Function
 
+    ' Fecha para el texto de una consulta: entre comillas y en formato ISO, o NULL si no hay fecha.
+    Function FechaSql(ByVal valor As Object) As String
+        If Not IsDate(valor) Then Return "NULL"
+        Return "'" & CDate(valor).ToString("yyyy-MM-dd'T'HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "'"
+    End Function
+
     ' Añade al principio la columna de marca bolSelected con todas las filas a bMarcado.
     Function ConMarca(ByVal dt As DataTable, ByVal bMarcado As Boolean) As DataTable
         dt.Columns.Add("bolSelected", GetType(Boolean)).SetOrdinal(0)
