@@ -466,7 +466,7 @@ Partial Public Class frmFacturasProve
 
                 ' Every line of the invoice is reset to 0 first, so rows not visible in the grid
                 ' keep 0 instead of a stale number that could clash with the new sequence.
-                Sql = "UPDATE ConFacProveedores Set nNumLineaDocumento=0 WHERE strNumFactura='" & Replace(txtNumeroDoc.Text, "'", "''") & "'"
+                Sql = "UPDATE ConFacProveedores Set nNumLineaDocumento=0 WHERE strNumFactura='" & Replace(If(txtNumeroDoc.Text <> "", txtNumeroDoc.Text, CStr(objFunciones.UsuarioNum)), "'", "''") & "'"
                 objFunciones.ExecuteSql(Sql)
 
 
