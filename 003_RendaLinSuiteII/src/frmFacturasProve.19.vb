@@ -151,6 +151,8 @@ Partial Public Class frmFacturasProve
         End If
     End Sub
 
+    Private Shared bytNoDisponibles As Byte()
+
     Private Sub GridDetallesView_CustomUnboundColumnData(sender As Object, e As CustomColumnDataEventArgs) Handles GridDetallesView.CustomUnboundColumnData
         Dim lView As BandedGridView = TryCast(sender, BandedGridView)
         If e.IsGetData Then
@@ -160,9 +162,12 @@ Partial Public Class frmFacturasProve
                 ' icon.
                 If e.Column.FieldName = "imgNoDisponibles" Then
                     If objFunciones.QuitarNulo(lView.GetListSourceRowCellValue(e.ListSourceRowIndex, lView.Columns("sDispo"))) = "NO" Then
-                        Dim image As Image = My.Resources.NoDisponibles
-                        e.Value = ByteImageConverter.ToByteArray(image, System.Drawing.Imaging.ImageFormat.Gif)
-                        image.Dispose()
+                        If bytNoDisponibles Is Nothing Then
+                            Using image As Image = My.Resources.NoDisponibles
+                                bytNoDisponibles = ByteImageConverter.ToByteArray(image, System.Drawing.Imaging.ImageFormat.Gif)
+                            End Using
+                        End If
+                        e.Value = bytNoDisponibles
                     End If
                     If objFunciones.QuitarNulo(lView.GetListSourceRowCellValue(e.ListSourceRowIndex, lView.Columns("sDispo"))) = "SI" Then
                         e.Value = My.Resources.Completado
