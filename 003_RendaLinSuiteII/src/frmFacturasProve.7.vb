@@ -293,9 +293,9 @@ Partial Public Class frmFacturasProve
                         ' and from nDisponibleEans.
                         objFunciones.ExecuteSql("DELETE FROM Articulos_Ean WHERE strReferencia='" & TextoSql(objFunciones.QuitarNulo(GridDetallesView.GetRowCellValue(nRow, "strReferencia"))) & "' AND strNumSerieFabrica='" & TextoSql(sTexto(i)) & "'")
 
-                        ' The table name is Almacen followed by the warehouse code currently
-                        ' selected in slueAlmacen, e.g. code 3 updates Almacen3.
-                        sSql = "UPDATE Almacen" & CInt(slueAlmacen.EditValue).ToString & " SET numStock=numStock-(1), nDisponibleEans=nDisponibleEans-(1) WHERE IdArticulo='" &
+                        ' The table name is Almacen followed by the warehouse code stored on
+                        ' the line, e.g. code 3 updates Almacen3.
+                        sSql = "UPDATE Almacen" & CInt(CStr(objFunciones.QuitarNuloN(GridDetallesView.GetRowCellValue(nRow, "numCdAlmacen")))).ToString & " SET numStock=numStock-(1), nDisponibleEans=nDisponibleEans-(1) WHERE IdArticulo='" &
                                 TextoSql(objFunciones.QuitarNulo(GridDetallesView.GetRowCellValue(nRow, "strReferencia"))) & "'"
 
                         objFunciones.ExecuteSql(sSql)
