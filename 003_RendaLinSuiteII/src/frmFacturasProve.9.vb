@@ -152,7 +152,7 @@ Partial Public Class frmFacturasProve
             End If
         End If
         '-------------_validacion stock_-------
-        For i As Integer = 0 To GridDetallesView.RowCount
+        For i As Integer = 0 To GridDetallesView.RowCount - 1
             ' Any line with served quantity above zero blocks the deletion.
             If CInt(GridDetallesView.GetRowCellValue(i, "numServidas")) > 0 Then
                 objMsgBoxVoz.Show("No se puede Eliminar una Factura con Cantidades Facturadas.", False, False, False, "", "")
