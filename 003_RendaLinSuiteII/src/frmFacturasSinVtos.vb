@@ -74,6 +74,8 @@ Public Class frmFacturasSinVtos
         If IsDate(dtDeFecha.EditValue) And IsDate(dtAFecha.EditValue) Then
             If dtDeFecha.EditValue > dtAFecha.EditValue Then
                 objMsgBoxVoz.Show("La Fecha Inicial no puede ser Mayor a la fecha Final")
+                CtlDocumentosII1.Visible = True
+                ProgressPanel1.Visible = False
                 Exit Sub
             End If
             sfecha = (sTabla + ".fecFecha" & ">= '") + Format(dtDeFecha.EditValue, "dd/MM/yyyy") & "' AND " & sTabla + ".fecFecha" & "<='" & Format(dtAFecha.EditValue, "dd/MM/yyyy") & "' AND bolRecibos = 0 "
@@ -84,9 +86,9 @@ Public Class frmFacturasSinVtos
         'FORMA DE PAGO
         If slueformaPago.Text <> "" Then
             ' Without both dates sfecha stays Nothing, which VB compares equal to "", so the
-            ' payment method becomes the whole filter.
+            ' payment method and the bolRecibos condition become the whole filter.
             If sfecha = "" Then
-                sFiltroTotal = sTabla + ".numCdFormaPago=" & slueformaPago.EditValue
+                sFiltroTotal = sTabla + ".numCdFormaPago=" & slueformaPago.EditValue & " AND bolRecibos = 0 "
             Else
                 sFiltroTotal = sFiltroTotal & " AND " + sTabla + ".numCdFormaPago=" & slueformaPago.EditValue
             End If
@@ -156,7 +158,7 @@ Public Class frmFacturasSinVtos
         ' Only ticked rows with an invoice number are processed. Invoice fields are reread from
         ' the invoice table by number, and the payment days and no-payment month come from the
         ' customer or supplier record.
-        For i = 0 To CtlDocumentosII1.BandedGridView1.RowCount
+        For i = 0 To CtlDocumentosII1.BandedGridView1.DataRowCount - 1
             If CtlDocumentosII1.BandedGridView1.GetRowCellValue(i, "bolSelected") = True Then
                 If CtlDocumentosII1.BandedGridView1.GetRowCellValue(i, "strNumFactura") <> "" Then
                     lngCdcliPro = objFunciones.Vinculo(sTabla, sNomCampoCliProFac, "strNumFactura", CtlDocumentosII1.BandedGridView1.GetRowCellValue(i, "strNumFactura"), 1, 0, "")
