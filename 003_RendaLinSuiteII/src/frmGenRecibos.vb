@@ -4,6 +4,8 @@ Public Class frmGenRecibos
 
     Dim aIntModo As Integer
 
+    Dim bCodigoCargado As Boolean = False
+
     ''' <summary>
     ''' Checks run in order and stop at the first failure, focusing that field.
     ''' </summary>
@@ -107,9 +109,12 @@ Public Class frmGenRecibos
     End Sub
 
     Private Sub frmGenRecibos_Activated(sender As Object, e As EventArgs) Handles Me.Activated
-        ' Activated runs every time the form regains focus, so the code is reset to nCdCodigo each
-        ' time; the caller must set it before showing the form.
-        txtCodigo.EditValue = nCdCodigo
+        ' Activated runs every time the form regains focus, so the code is set from nCdCodigo only
+        ' the first time; the caller must set it before showing the form.
+        If Not bCodigoCargado Then
+            bCodigoCargado = True
+            txtCodigo.EditValue = nCdCodigo
+        End If
     End Sub
 
     Private Sub cmdSalir_ElementClick(sender As Object, e As DevExpress.XtraBars.Navigation.NavElementEventArgs) Handles cmdSalir.ElementClick
