@@ -165,9 +165,9 @@ Partial Public Class frmGestionCajas
             End Select
             ' The pending amount is written three times: in the method column, in numImporte and
             ' in numImporteCobros or numImportePagos.
-            sValores = sValores & "," & objFunciones.PuntosXComas(CSng(CtlVencimientosII1.GridVtosViewT.GetFocusedRowCellValue("numPendienteVto")), False)
+            sValores = sValores & "," & objFunciones.PuntosXComas(CDec(CtlVencimientosII1.GridVtosViewT.GetFocusedRowCellValue("numPendienteVto")), False)
             sCampos = sCampos & ",numImporte"
-            sValores = sValores & "," & objFunciones.PuntosXComas(CSng(CtlVencimientosII1.GridVtosViewT.GetFocusedRowCellValue("numPendienteVto")), False)
+            sValores = sValores & "," & objFunciones.PuntosXComas(CDec(CtlVencimientosII1.GridVtosViewT.GetFocusedRowCellValue("numPendienteVto")), False)
             sCampos = sCampos & ",strConcepto"
             sValores = sValores & ",'" & Replace(objFunciones.QuitarNulo(txtConcepto.Text), "'", "''") & "'"
             sCampos = sCampos & ",strFormaPago"
@@ -179,13 +179,13 @@ Partial Public Class frmGestionCajas
                 sValores = sValores & ",1"
                 sTabla = "VtosClientes"
                 sCampos = sCampos & ",numImporteCobros"
-                sValores = sValores & "," & objFunciones.PuntosXComas(CSng(CtlVencimientosII1.GridVtosViewT.GetFocusedRowCellValue("numPendienteVto")), False)
+                sValores = sValores & "," & objFunciones.PuntosXComas(CDec(CtlVencimientosII1.GridVtosViewT.GetFocusedRowCellValue("numPendienteVto")), False)
             Else
                 sCampos = sCampos & ",bolPago"
                 sValores = sValores & ",1"
                 sTabla = "VtosProveedores"
                 sCampos = sCampos & ",numImportePagos"
-                sValores = sValores & "," & objFunciones.PuntosXComas(CSng(CtlVencimientosII1.GridVtosViewT.GetFocusedRowCellValue("numPendienteVto")), False)
+                sValores = sValores & "," & objFunciones.PuntosXComas(CDec(CtlVencimientosII1.GridVtosViewT.GetFocusedRowCellValue("numPendienteVto")), False)
             End If
             sCampos = sCampos & ",strCuentaCaja"
             sValores = sValores & ",'" & Replace(objFunciones.QuitarNulo(lblCtaCaja.Text), "'", "''") & "'"
@@ -241,7 +241,7 @@ Partial Public Class frmGestionCajas
                         CobrarPagarConDocumento()
                         ' The WHERE uses txtNumDoc, so this must run after CobrarPagarConDocumento
                         ' and before the fields below are cleared.
-                        sSql = "UPDATE Caja_Docu Set numIdMovCaja=" & nIdMovCaja & " WHERE strNumTalon='" & Replace(txtNumDoc.Text, "'", "''") & "' AND numIdCaja=" & nNumeroCaja
+                        sSql = "UPDATE Caja_Docu Set numIdMovCaja=" & nIdMovCaja & " WHERE strNumTalon='" & Replace(txtNumDoc.Text, "'", "''") & "' AND numIdCaja=" & nNumeroCaja & " AND (numIdMovCaja IS NULL OR numIdMovCaja=0)"
                         objFunciones.ExecuteSql(sSql)
                         txtNumDoc.Text = ""
                         fecEmisionDoc.EditValue = ""
@@ -299,8 +299,8 @@ Partial Public Class frmGestionCajas
         Dim sSql As String
         Dim sCuenta As String
         Dim rowCaja As DataRow
-        Dim nDebe As Single
-        Dim nHaber As Single
+        Dim nDebe As Decimal
+        Dim nHaber As Decimal
         Dim sTitulo As String
         Dim sConcepto As String
         Dim dtsCaja As DataTable
