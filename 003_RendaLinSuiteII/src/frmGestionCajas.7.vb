@@ -36,8 +36,8 @@ Partial Public Class frmGestionCajas
         Dim rowAnti As DataRow
         Dim dr As DataTable
 
-        Dim nImporteD As Single
-        Dim nImporteH As Single
+        Dim nImporteD As Decimal
+        Dim nImporteH As Decimal
         Dim sSubCta As String
         Dim sTitulo As String
         Dim sConcepto As String
@@ -269,8 +269,8 @@ Partial Public Class frmGestionCajas
         Dim sCuenta As String
         Dim nAsiento As Long
 
-        Dim nImporteD As Single
-        Dim nImporteH As Single
+        Dim nImporteD As Decimal
+        Dim nImporteH As Decimal
 
         If slueCtaGastos.Text = "" Then
             objMsgBoxVoz.Show("Introduzca una Cuenta Contable")
@@ -319,10 +319,10 @@ Partial Public Class frmGestionCajas
         sValores = sValores & ",'" & objFunciones.CaracterNoValido(objFunciones.QuitarNulo(objFunciones.Usuario)) & "'"
 
         sCampos = sCampos & ",numEfectivo"
-        sValores = sValores & "," & objFunciones.PuntosXComas(CSng(txtImpGasto.EditValue), False)
+        sValores = sValores & "," & objFunciones.PuntosXComas(CDec(txtImpGasto.EditValue), False)
 
         sCampos = sCampos & ",numImporte"
-        sValores = sValores & "," & objFunciones.PuntosXComas(CSng(txtImpGasto.EditValue), False)
+        sValores = sValores & "," & objFunciones.PuntosXComas(CDec(txtImpGasto.EditValue), False)
 
         sCampos = sCampos & ",strConcepto"
         sValores = sValores & ",'" & objFunciones.CaracterNoValido(objFunciones.QuitarNulo(txtConcepGasto.Text)) & "'"
@@ -348,7 +348,7 @@ Partial Public Class frmGestionCajas
         sValores = sValores & ",'" & objFunciones.CaracterNoValido(objFunciones.QuitarNulo(txtNotas.Text)) & "'"
 
         sCampos = sCampos & ",numImportePagos"
-        sValores = sValores & "," & objFunciones.PuntosXComas(CSng(txtImpGasto.EditValue), False)
+        sValores = sValores & "," & objFunciones.PuntosXComas(CDec(txtImpGasto.EditValue), False)
 
         sSql = "INSERT INTO CajaMovi (" & sCampos & ") VALUES (" & sValores & ")"
         objFunciones.ExecuteSql(sSql)
@@ -357,7 +357,7 @@ Partial Public Class frmGestionCajas
 
         nAsiento = objFunciones.ContadorPorMaximo("XDiario", "ASIEN")
 
-        nImporteD = CSng(txtImpGasto.EditValue)
+        nImporteD = CDec(txtImpGasto.EditValue)
         If nImporteD <> 0 Then
             sCuenta = lblCtaCaja.Text
             sTituloOperacion = txtDescriCtaGastos.Text
@@ -370,7 +370,7 @@ Partial Public Class frmGestionCajas
         End If
 
         nImporteD = 0
-        nImporteH = CSng(txtImpGasto.EditValue)
+        nImporteH = CDec(txtImpGasto.EditValue)
         If nImporteH <> 0 Then
             sCuenta = slueCtaGastos.Text
             sTituloOperacion = txtDescriCtaGastos.Text
@@ -409,8 +409,8 @@ Partial Public Class frmGestionCajas
         Dim sCuenta As String
         Dim nAsiento As Long
 
-        Dim nImporteD As Single
-        Dim nImporteH As Single
+        Dim nImporteD As Decimal
+        Dim nImporteH As Decimal
 
         If slueCtaGastos.Text = "" Then
             objMsgBoxVoz.Show("Introduzca una Cuenta Contable")
@@ -459,10 +459,10 @@ Partial Public Class frmGestionCajas
         sValores = sValores & ",'" & objFunciones.CaracterNoValido(objFunciones.QuitarNulo(objFunciones.Usuario)) & "'"
 
         sCampos = sCampos & ",numEfectivo"
-        sValores = sValores & "," & objFunciones.PuntosXComas(CSng(txtImpGasto.EditValue), False)
+        sValores = sValores & "," & objFunciones.PuntosXComas(CDec(txtImpGasto.EditValue), False)
 
         sCampos = sCampos & ",numImporte"
-        sValores = sValores & "," & objFunciones.PuntosXComas(CSng(txtImpGasto.EditValue), False)
+        sValores = sValores & "," & objFunciones.PuntosXComas(CDec(txtImpGasto.EditValue), False)
 
         sCampos = sCampos & ",strConcepto"
         sValores = sValores & ",'" & objFunciones.CaracterNoValido(objFunciones.QuitarNulo(txtConcepGasto.Text)) & "'"
@@ -488,7 +488,7 @@ Partial Public Class frmGestionCajas
         sValores = sValores & ",'" & objFunciones.CaracterNoValido(objFunciones.QuitarNulo(txtNotas.Text)) & "'"
 
         sCampos = sCampos & ",numImporteCobros"
-        sValores = sValores & "," & objFunciones.PuntosXComas(CSng(txtImpGasto.EditValue), False)
+        sValores = sValores & "," & objFunciones.PuntosXComas(CDec(txtImpGasto.EditValue), False)
 
         sSql = "INSERT INTO CajaMovi (" & sCampos & ") VALUES (" & sValores & ")"
         objFunciones.ExecuteSql(sSql)
@@ -498,7 +498,7 @@ Partial Public Class frmGestionCajas
         nAsiento = objFunciones.ContadorPorMaximo("XDiario", "ASIEN")
 
         nImporteD = 0
-        nImporteH = CSng(txtImpGasto.EditValue)
+        nImporteH = CDec(txtImpGasto.EditValue)
         If nImporteH <> 0 Then
             sCuenta = lblCtaCaja.Text
             sTituloOperacion = txtDescriCtaGastos.Text
@@ -511,7 +511,7 @@ Partial Public Class frmGestionCajas
         End If
 
         nImporteH = 0
-        nImporteD = CSng(txtImpGasto.EditValue)
+        nImporteD = CDec(txtImpGasto.EditValue)
         If nImporteD <> 0 Then
             sCuenta = slueCtaGastos.Text
             sTituloOperacion = txtDescriCtaGastos.Text
