@@ -323,6 +323,11 @@ Public Class frmImagenesArti
                             sNombreArchivo = Replace(sNombreArchivo, "\", "-")
                             sNombreArchivo = Replace(sNombreArchivo, ":", "-")
                             sNombreArchivo = Replace(sNombreArchivo, "*", "-")
+                            sNombreArchivo = Replace(sNombreArchivo, "?", "-")
+                            sNombreArchivo = Replace(sNombreArchivo, """", "-")
+                            sNombreArchivo = Replace(sNombreArchivo, "<", "-")
+                            sNombreArchivo = Replace(sNombreArchivo, ">", "-")
+                            sNombreArchivo = Replace(sNombreArchivo, "|", "-")
 
                             objFunciones.BytesAArchivo(Me.grdBuscarView.GetRowCellValue(i, "imgFoto"), txtRuta.Text & "\" & sNombreArchivo & ".jpg")
                             objFunciones.BytesAArchivo(Me.grdBuscarView.GetRowCellValue(i, "imgFotoMini"), txtRuta.Text & "\" & sNombreArchivo & "-MINI.jpg")
@@ -336,6 +341,11 @@ Public Class frmImagenesArti
                             sNombreArchivo = Replace(sNombreArchivo, "\", "-")
                             sNombreArchivo = Replace(sNombreArchivo, ":", "-")
                             sNombreArchivo = Replace(sNombreArchivo, "*", "-")
+                            sNombreArchivo = Replace(sNombreArchivo, "?", "-")
+                            sNombreArchivo = Replace(sNombreArchivo, """", "-")
+                            sNombreArchivo = Replace(sNombreArchivo, "<", "-")
+                            sNombreArchivo = Replace(sNombreArchivo, ">", "-")
+                            sNombreArchivo = Replace(sNombreArchivo, "|", "-")
 
                             objFunciones.BytesAArchivo(Me.grdBuscarView.GetRowCellValue(i, "imgFoto"), txtRuta.Text & "\" & Me.grdBuscarView.GetRowCellValue(i, "strReferencia") & "-" & sNombreArchivo & ".jpg")
                             objFunciones.BytesAArchivo(Me.grdBuscarView.GetRowCellValue(i, "imgFotoMini"), txtRuta.Text & "\" & Me.grdBuscarView.GetRowCellValue(i, "strReferencia") & "-" & sNombreArchivo & "-MINI.jpg")
@@ -365,11 +375,14 @@ Public Class frmImagenesArti
         Dim imagen As Image
         Dim i As Integer
         Dim sRef As String
+        Dim bError As Boolean = False
         For i = 0 To Me.grdBuscarView.RowCount
             If Me.grdBuscarView.GetRowCellValue(i, "bolSelected") = True Then
                 Try
                     sRef = Me.grdBuscarView.GetRowCellValue(i, "strReferencia")
+                    Dim imgAnterior As Image = imgMini.Image
                     imgMini.Image = objFunciones.Vinculo("ArticulosImagen", "imgFoto", "strReferencia", sRef, NumTipoDato.Texto, NumTipoDato.Imagen, "")
+                    If imgAnterior IsNot Nothing Then imgAnterior.Dispose()
                     Application.DoEvents()
 
                     If imgMini.Image IsNot Nothing Then
@@ -383,12 +396,15 @@ Public Class frmImagenesArti
                         ' image and its border.
                         Dim bm As New Bitmap(imgMini.Width, imgMini.Height)
                         imgMini.DrawToBitmap(bm, New Rectangle(0, 0, imgMini.Width, imgMini.Height))
-                        ' C:\Temp must already exist. If it does not, Save throws, the empty Catch
-                        ' swallows the error and that row gets no new thumbnail, with no message.
+                        ' C:\Temp must already exist. If it does not, Save throws, the Catch
+                        ' records the error and that row gets no new thumbnail; the final message
+                        ' reports it.
                         bm.Save("C:\Temp\ImagenLinea" & nImagen & ".jpg")
+                        bm.Dispose()
                         stream = New FileStream("C:\Temp\ImagenLinea" & nImagen & ".jpg", FileMode.Open)
                         imagen = Image.FromStream(stream)
                         stream.Close()
+                        imagen.Dispose()
 
 
                         Dim SourceImage As Image = Nothing
@@ -402,6 +418,7 @@ Public Class frmImagenesArti
                         Dim source As Image = Image.FromStream(fsSource)
                         SourceWidth = source.Width
                         SourceHeight = source.Height
+                        source.Dispose()
 
                         ' The percentage is 9500 divided by the captured height, so the reduced
                         ' picture always comes out about 95 pixels high. For a 128-pixel capture:
@@ -415,11 +432,16 @@ Public Class frmImagenesArti
 
                         ' bearing is a Single, but this overload takes Integer percentages, so the
                         ' fraction is rounded away before scaling (74.2 becomes 74).
+                        Dim imgOriginal As Image = SourceImage
                         SourceImage = Redimensionar(SourceImage, bearing, bearing)
+                        imgOriginal.Dispose()
 
                         nImagen = objFunciones.Contador("Ima", "A")
                         SourceImage.Save("C:\Temp\ImagenLinea" & nImagen & ".jpg")
+                        SourceImage.Dispose()
+                        imgAnterior = imgMini.Image
                         imgMini.Image = Image.FromFile("C:\Temp\ImagenLinea" & nImagen & ".jpg")
+                        imgAnterior.Dispose()
 
                         ' The reduced image overwrites imgFotoMINI for the same reference. The
                         ' full-size imgFoto is left unchanged.
@@ -428,7 +450,7 @@ Public Class frmImagenesArti
                     End If
 
                 Catch ex As Exception
-
+                    bError = True
                 End Try
 
             End If
@@ -436,7 +458,11 @@ Public Class frmImagenesArti
         Next i
 
         CerrarFrmEspere()
-        objMsgBoxVoz.Show("Proceso realizado con éxito", False, False, False, "", "")
+        If bError Then
+            objMsgBoxVoz.Show("Proceso finalizado con errores: algunas imágenes no se pudieron procesar", False, False, False, "", "")
+        Else
+            objMsgBoxVoz.Show("Proceso realizado con éxito", False, False, False, "", "")
+        End If
     End Sub
     ''' <summary>
     ''' Converts percentages of the current size into pixels, then delegates to the pixel-size
