@@ -57,7 +57,7 @@ Partial Public Class frmImportarLineas
             AbrirFrmEspere()
             ' Row handles follow the view's current sorting and filtering, so lines are imported
             ' in the order the grid shows them.
-            For i As Integer = 0 To .RowCount
+            For i As Integer = 0 To .RowCount - 1
                 If .GetRowCellValue(i, "bolSelected") = True Then
                     ' The view and row handle are passed rather than values, so AltasLineasDetalle
                     ' reads the row's cells from the grid.
