@@ -426,7 +426,7 @@ Partial Public Class frmImportarLineas
 
         ssFacturasPdtes = ""
         If objConfiguracion.struConfiUsuarios.SoloDocusUsu Then
-            If sFiltroArchivado = "" Then
+            If sFiltro = "" And sFiltroArchivado = "" Then
                 ' Doubling single quotes keeps the user name inside the SQL string literal.
                 ssFacturasPdtes = " WHERE FacClientes.strIdOperario='" & Replace(objFunciones.Usuario, "'", "''") & "' "
             Else
