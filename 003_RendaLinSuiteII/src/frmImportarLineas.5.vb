@@ -101,10 +101,10 @@ Partial Public Class frmImportarLineas
 
         Dim sUSU As String = ""
         If objConfiguracion.struConfiUsuarios.SoloDocusUsu Then
-            ' The user filter starts with WHERE or AND depending only on whether the archived
-            ' clause was added. Single quotes in the user name are doubled so the literal stays
-            ' closed.
-            If sFiltroArchivado = "" Then
+            ' The user filter starts with WHERE or AND depending on whether an outside filter or
+            ' the archived clause was added. Single quotes in the user name are doubled so the
+            ' literal stays closed.
+            If sFiltroArchivado = "" AndAlso sFiltro = "" Then
                 sUSU = " WHERE FacProveedores.strIdOperario='" & Replace(objFunciones.Usuario, "'", "''") & "' "
             Else
                 sUSU = " AND FacProveedores.strIdOperario='" & Replace(objFunciones.Usuario, "'", "''") & "' "
