@@ -46,7 +46,7 @@ Partial Public Class frmImportarLineas
         {"Orden Avisos Alquiler", "numOrdenAvisosAlq", "120", "Entero"}, _
         {"Usuario", "strIdOperario", "150", "Texto"}, _
         {"Imp. Pendiente", "ImpPend", "100", "Importe"}, _
-        {"Domicilio", "numIdDomEnvio", "120", "Entero"}}
+        {"Domicilio", "numIdDomReco", "120", "Entero"}}
 
         objDesignerGridBand.CrearColumnasBandedGridView(GridControl, BandedGridView1, "Presupuestos (Proveedores)", objDiseñoGrid.sDatosGridView, "Presupuestos (Proveedores)", "PreProveedores")
         ' The inner join gives one row per line, and DISTINCT folds them back to one row per
@@ -177,7 +177,7 @@ Partial Public Class frmImportarLineas
         {"Orden Avisos Alquiler", "numOrdenAvisosAlq", "120", "Entero"}, _
         {"Usuario", "strIdOperario", "150", "Texto"}, _
         {"Imp. Pendiente", "ImpPend", "100", "Importe"}, _
-        {"Domicilio", "numIdDomEnvio", "120", "Entero"}}
+        {"Domicilio", "numIdDomReco", "120", "Entero"}}
 
         ' The band and table names given here must match the orders table used in the query below.
         objDesignerGridBand.CrearColumnasBandedGridView(GridControl, BandedGridView1, "Pedidos (Proveedores)", objDiseñoGrid.sDatosGridView, "Pedidos (Proveedores)", "PedProveedores")
@@ -286,7 +286,7 @@ Partial Public Class frmImportarLineas
         {"Orden Avisos Alquiler", "numOrdenAvisosAlq", "120", "Entero"}, _
         {"Usuario", "strIdOperario", "150", "Texto"}, _
         {"Imp. Pendiente", "ImpPend", "100", "Importe"}, _
-        {"Domicilio", "numIdDomEnvio", "120", "Entero"}}
+        {"Domicilio", "numIdDomReco", "120", "Entero"}}
 
         objDesignerGridBand.CrearColumnasBandedGridView(GridControl, BandedGridView1, "Albaranes (Proveedores)", objDiseñoGrid.sDatosGridView, "Albaranes (Proveedores)", "AlbProveedores")
         Dim mySOrdenBuscar As String = "SELECT DISTINCT AlbProveedores.strInfo, AlbProveedores.numIdDomReco, AlbProveedores.bolArchivado, AlbProveedores.strNumAlbaran, " &
