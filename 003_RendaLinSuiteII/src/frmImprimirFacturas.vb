@@ -27,6 +27,8 @@ Public Class frmImprimirFacturas
     ''' </summary>
     Private Asunto As String
 
+    Private bEnviadoOk As Boolean
+
     ''' <summary>
     ''' This control is never shown. Body writes the e-mail text into it and Enviar reads it.
     ''' </summary>
@@ -239,9 +241,9 @@ Public Class frmImprimirFacturas
             Exit Sub
         End If
 
-        ' The wait form stays open for the whole loop and is closed once every row has been
-        ' handled.
+        ' The wait form stays open for the whole loop and is closed when the loop ends.
         AbrirFrmEspere()
+        Try
         For i = 0 To grdFacturasView.RowCount
             If grdFacturasView.GetRowCellValue(i, "bolSelected") = True Then
                 nCodCli = grdFacturasView.GetRowCellValue(i, "numCdCliente")
@@ -256,6 +258,7 @@ Public Class frmImprimirFacturas
                 objInformes.struDatosEnvioEmail.sNumDoc = grdFacturasView.GetRowCellValue(i, sNomCampoTabla)
                 objInformes.struDatosEnvioEmail.sTablaDoc = sNomTabla
                 objInformes.struDatosEnvioEmail.bAlquiler = objFunciones.Vinculo(sNomTabla, "bolAlquiler", sNomCampoTabla, grdFacturasView.GetRowCellValue(i, sNomCampoTabla), NumTipoDato.TEXTO, NumTipoDato.BOOLEANO, "")
+                Asunto = ""
                 ' Body must run before Enviar, because it fills Asunto and richEditMensaje, which
                 ' Enviar sends.
                 Body(objInformes.struDatosEnvioEmail.sTablaDoc, objInformes.struDatosEnvioEmail.nCodigoCliPro,
@@ -266,10 +269,12 @@ Public Class frmImprimirFacturas
                 rptReport.ExportToPdf(sRuta)
                 objEnviarEmails.AdjuntarArchivo(sRuta)
                 Enviar(nCodCli)
-                objFunciones.ExecuteSql("UPDATE " & sNomTabla & " SET bolEnviado=1 WHERE " & sNomCampoTabla & "='" & sNumDoc.Replace("'", "''") & "'")
+                If bEnviadoOk Then objFunciones.ExecuteSql("UPDATE " & sNomTabla & " SET bolEnviado=1 WHERE " & sNomCampoTabla & "='" & sNumDoc.Replace("'", "''") & "'")
             End If
         Next
-        CerrarFrmEspere()
+        Finally
+            CerrarFrmEspere()
+        End Try
         objMsgBoxVoz.Show("Proceso realizado con éxito", False, False, False, "", "")
     End Sub
 
@@ -279,6 +284,7 @@ Public Class frmImprimirFacturas
     ''' </summary>
     Private Sub Enviar(nCodCli As Long)
 
+        bEnviadoOk = False
         ' For a Long, Nothing compares equal to 0, so customer code 0 skips sending.
         If nCodCli = Nothing Then
             Exit Sub
@@ -295,6 +301,7 @@ Public Class frmImprimirFacturas
             ' example "Documentos:  Nº F001 ".
             Asunto = "Documentos: " & Asunto
             bEnviado = objEnviarEmails.EnvioEmails(sDireccion, Asunto, richEditMensaje.Text, Nothing, Nothing, False, False)
+            bEnviadoOk = bEnviado
             If bEnviado = False Then
                 objMsgBoxVoz.Alerta("Fallo en la Entrega de la cuenta de E-mail: " & sDireccion, Nothing)
             End If
@@ -400,6 +407,7 @@ Public Class frmImprimirFacturas
         Dim sRutaPDF As String
         If msgRes = vbYes Then
             sRutaPDF = DameRuta()
+            If sRutaPDF = "" Then Exit Sub
         Else
             sRutaPDF = objConfiguracion.struConfiUsuarios.RutaPDF
         End If
