@@ -56,8 +56,8 @@ Public Class frmIniciarAvisosAlquiler
         ' starting another rebuild partway through.
         PanelControl1.Enabled = False
 
-        ' One step per document. Maximum is reset before each pass, so the bar restarts for every
-        ' document type.
+        ' One step per document. Maximum and position are reset before each pass, so the bar
+        ' restarts for every document type.
         pbcDocus.Properties.Minimum = 0
         pbcDocus.Properties.Step = 1
         pbcDocus.Properties.PercentView = True
@@ -87,6 +87,7 @@ Public Class frmIniciarAvisosAlquiler
             lblInfo.Text = "Analizando Presupuestos Confirmados..."
             Application.DoEvents()
             pbcDocus.Properties.Maximum = dtDatos.Rows.Count
+            pbcDocus.Position = 0
             drDatos = dtDatos.Rows(0)
             For Each drDatos In dtDatos.Rows
                 objAvisosAlquiler.PresupuestosConfirmados(drDatos("strNumPresupuesto"), False)
@@ -108,6 +109,7 @@ Public Class frmIniciarAvisosAlquiler
             lblInfo.Text = "Analizando Pedidos..."
             Application.DoEvents()
             pbcDocus.Properties.Maximum = dtDatos.Rows.Count
+            pbcDocus.Position = 0
             drDatos = dtDatos.Rows(0)
             For Each drDatos In dtDatos.Rows
                 objAvisosAlquiler.PedidosClientes(drDatos("strNumPedido"), False)
@@ -136,6 +138,7 @@ Public Class frmIniciarAvisosAlquiler
                 lblInfo.Text = "Analizando Pedidos..."
                 Application.DoEvents()
                 pbcDocus.Properties.Maximum = dtDatos.Rows.Count
+                pbcDocus.Position = 0
                 drDatos = dtDatos.Rows(0)
                 For Each drDatos In dtDatos.Rows
                     Dim cNumAlbVenta = objFunciones.Vinculo("ConAlbClientes", "strNumAlbaran", "sNumPedido", drDatos("strNumPedido"), Funciones.NumTipoDato.Cadena, Funciones.NumTipoDato.Cadena, " AND strReferencia<>'.'")
@@ -154,6 +157,7 @@ Public Class frmIniciarAvisosAlquiler
                 lblInfo.Text = "Analizando Albaranes..."
                 Application.DoEvents()
                 pbcDocus.Properties.Maximum = dtDatos.Rows.Count
+                pbcDocus.Position = 0
                 drDatos = dtDatos.Rows(0)
                 For Each drDatos In dtDatos.Rows
                     objAvisosAlquiler.DevolAlbaranVenta(drDatos("strNumAlbaran"), False)
@@ -171,6 +175,7 @@ Public Class frmIniciarAvisosAlquiler
             lblInfo.Text = "Analizando Pedidos de Proveedores..."
             Application.DoEvents()
             pbcDocus.Properties.Maximum = dtDatos.Rows.Count
+            pbcDocus.Position = 0
             drDatos = dtDatos.Rows(0)
             For Each drDatos In dtDatos.Rows
                 objAvisosAlquiler.SalidasPendientesProve(drDatos("strNumPedido"), False)
@@ -187,6 +192,7 @@ Public Class frmIniciarAvisosAlquiler
             lblInfo.Text = "Analizando Albaranes de Proveedores..."
             Application.DoEvents()
             pbcDocus.Properties.Maximum = dtDatos.Rows.Count
+            pbcDocus.Position = 0
             drDatos = dtDatos.Rows(0)
             For Each drDatos In dtDatos.Rows
                 objAvisosAlquiler.DevolPendientesProve(drDatos("strNumAlbaran"), False)
@@ -202,6 +208,7 @@ Public Class frmIniciarAvisosAlquiler
             lblInfo.Text = "Analizando Fechas de Recogida de Pedidos de Compra..."
             Application.DoEvents()
             pbcDocus.Properties.Maximum = dtDatos.Rows.Count
+            pbcDocus.Position = 0
             drDatos = dtDatos.Rows(0)
             For Each drDatos In dtDatos.Rows
                 objAvisosAlquiler.InfoDevolPendientesPedProve(drDatos("strNumPedido"), False)
@@ -217,6 +224,7 @@ Public Class frmIniciarAvisosAlquiler
             lblInfo.Text = "Analizando Fechas de Recogida de Pedidos de Compra..."
             Application.DoEvents()
             pbcDocus.Properties.Maximum = dtDatos.Rows.Count
+            pbcDocus.Position = 0
             drDatos = dtDatos.Rows(0)
             For Each drDatos In dtDatos.Rows
                 objAvisosAlquiler.Avisos(drDatos("fecfecha"), drDatos("numId"), False)
