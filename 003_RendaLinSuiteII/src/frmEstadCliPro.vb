@@ -304,7 +304,7 @@ Public Class frmEstadCliPro
             'Relaciona la Tabla Detalles con el Documento
             myDataSet.Relations.Add("Detalles", myDataSet.Tables(drDocumentos.TableName).Columns("strNumFactura"), myDataSet.Tables(drDetalles.TableName).Columns("strNumFactura"), False)
 
-            If objConfiguracion.struConfiGeneral.bEsEmpresaAlquiler Then
+            If Not objConfiguracion.struConfiGeneral.bEsEmpresaAlquiler Then
                 grdDetallesView.Columns("numCoeficiente").Visible = False
                 grdDetallesView.Columns("numDiasAlq").Visible = False
                 grdDetallesView.Columns("fecFechaFin").Visible = False
@@ -350,7 +350,7 @@ Public Class frmEstadCliPro
         'Agrega Grid de Detalles
         myDataSet.Tables.Add(drDetalles)
 
-        If objConfiguracion.struConfiGeneral.bEsEmpresaAlquiler Then
+        If Not objConfiguracion.struConfiGeneral.bEsEmpresaAlquiler Then
             grdMovimientosView.Columns("numCoeficiente").Visible = False
             grdMovimientosView.Columns("numDiasAlq").Visible = False
             grdMovimientosView.Columns("fecFechaFin").Visible = False
@@ -419,7 +419,7 @@ Public Class frmEstadCliPro
         ' Hidden as in the movements view; the Albaranes relation still needs the column.
         grdAlbaranesView.Columns(sTablaCampoCdFac).Visible = False
 
-        If objConfiguracion.struConfiGeneral.bEsEmpresaAlquiler Then
+        If Not objConfiguracion.struConfiGeneral.bEsEmpresaAlquiler Then
             grdAlbaranesView.Columns("numCoeficiente").Visible = False
             grdAlbaranesView.Columns("numDiasAlq").Visible = False
             grdAlbaranesView.Columns("fecFechaFin").Visible = False
