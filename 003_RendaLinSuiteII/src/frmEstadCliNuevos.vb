@@ -286,7 +286,7 @@ Public Class frmEstadCliNuevos
         objDesignerGridBand.LlenarSlueEnGrid(sSql, grdMovimientosView, "numCdFormaPago", "Código", 80, "strNombre", "Forma Pago", 150, "numCdFormaPago", False, False, False, "", "", 0, False, Nothing)
 
         sSql = "SELECT numCdRepresentante, strNombre FROM Representantes"
-        objDesignerGridBand.LlenarSlueEnGrid(sSql, grdMovimientosView, "numCdRepresentante", "Código", 80, "strNombre", "Forma Pago", 150, "numCdRepresentante", False, False, False, "", "", 0, False, Nothing)
+        objDesignerGridBand.LlenarSlueEnGrid(sSql, grdMovimientosView, "numCdRepresentante", "Código", 80, "strNombre", "Comercial", 150, "numCdRepresentante", False, False, False, "", "", 0, False, Nothing)
 
         grdMovimientosView.Columns("numDto").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Count, "numDto", "Total: {0}")})
         grdMovimientosView.Columns("numImporte").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numImporte", "{0:c2}")})
@@ -368,7 +368,7 @@ Public Class frmEstadCliNuevos
         objDesignerGridBand.LlenarSlueEnGrid(sSql, grdAlbaranesView, "numCdFormaPago", "Código", 80, "strNombre", "Forma Pago", 150, "numCdFormaPago", False, False, False, "", "", 0, False, Nothing)
 
         sSql = "SELECT numCdRepresentante, strNombre FROM Representantes"
-        objDesignerGridBand.LlenarSlueEnGrid(sSql, grdAlbaranesView, "numCdRepresentante", "Código", 80, "strNombre", "Forma Pago", 150, "numCdRepresentante", False, False, False, "", "", 0, False, Nothing)
+        objDesignerGridBand.LlenarSlueEnGrid(sSql, grdAlbaranesView, "numCdRepresentante", "Código", 80, "strNombre", "Comercial", 150, "numCdRepresentante", False, False, False, "", "", 0, False, Nothing)
 
         grdAlbaranesView.Columns("numDto").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Count, "numDto", "Total: {0}")})
         grdAlbaranesView.Columns("numImporte").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "numImporte", "{0:c2}")})
