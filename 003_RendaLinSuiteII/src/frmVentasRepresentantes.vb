@@ -132,7 +132,7 @@ Public Class frmVentasRepresentantes
         ' RepositoryItemGridView para la FormPago y Nombre Artículo *********************************************
         sCampos = "SELECT numCdRepresentante, strNombre FROM Representantes"
         objDesignerGridBand.LlenarSlueEnGrid(sCampos, BandedGridView1, "numCdRepresentante", "Código", 80, "strNombre",
-                                             "Forma Pago", 150, "numCdRepresentante", False, False, False, "", "", 0, False, Nothing)
+                                             "Comercial", 150, "numCdRepresentante", False, False, False, "", "", 0, False, Nothing)
         '*********************************************************************************************************
 
         ' RepositoryItemGridView para la FormPago y Nombre Artículo *********************************************
