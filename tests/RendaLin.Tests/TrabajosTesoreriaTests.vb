@@ -56,7 +56,8 @@ Public Class TrabajosTesoreriaTests
     End Sub
 
     ' Diario: all entries (an invoice's and a manual one) are listed; the invoices' option lists the invoice's
-    ' alone; a title changed in the grid is saved.
+    ' alone; a title changed in the grid is saved; a posted cash entry deleted with the Delete key is un-posted
+    ' with its cash movement.
     <Fact>
     Public Sub ElDiarioMuestraLosAsientosDeFacturasYManuales()
         For Each a In {({13020, "FacClientes", "43013020", "121", "0"}), ({13020, "FacClientes", "70000000", "0", "121"}), ({13021, "Manual", "57000000", "50", "0"}), ({13021, "Manual", "70000000", "0", "50"})}
@@ -75,8 +76,16 @@ Public Class TrabajosTesoreriaTests
                 Assert.Equal(2, dt.Select("CONCEPTO='Diario 13020'").Length)
                 Dim v = f.grdAsientosView
                 v.SetRowCellValue(v.LocateByValue("SUBCTA", "43013020"), "TITULO", "Cliente 13020")
+                p.Sql("INSERT INTO XDiario (ASIEN, FECHA, sDOCUMENTO, SUBCTA, TITULO, CONCEPTO, EURODEBE, EUROHABER, BOLTRAS, sCLAVE, TABLA) VALUES (13022, @p0, 'R13022', '57000000', 'Caja', 'Caja 13022', 30, 0, 1, 'A', 'CajaMovi')", New Date(2013, 7, 2))
+                p.Sql("INSERT INTO CajaMovi (numID, numCodigo, strCuentaConta, strNumRecibo, numImporte, bolContabilizado) VALUES (13022, 13022, '57000000', 'R13022', 30, 1)")
+                Programa.Buscar(Of RadioGroup)(f, "rgOpciones").SelectedIndex = 1
+                f.aceCaja.PerformClick()
+                v.FocusedRowHandle = v.LocateByValue("sDOCUMENTO", "R13022")
+                GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.grdAsientos.Controls.OfType(Of DataGridView)().First(), {New KeyEventArgs(Keys.Delete)})
             End Sub)
         Assert.Equal("Cliente 13020", CStr(p.Sql("SELECT TITULO FROM XDiario WHERE ASIEN=13020 AND SUBCTA='43013020'")))
+        Assert.Equal(0, CInt(p.Sql("SELECT BOLTRAS FROM XDiario WHERE ASIEN=13022")))
+        Assert.Equal(0, CInt(p.Sql("SELECT bolContabilizado FROM CajaMovi WHERE strNumRecibo='R13022'")))
     End Sub
 
     ' Modelo 111: the withholdings of the year's supplier invoices by quarter; a year before 2000 goes back to this year.
