@@ -92,25 +92,25 @@ Partial Public Class frmFacturasClientes
 
             ' Adding works like Or here only because each style bit is added at most once on this
             ' column.
-            If vist.GetRowCellValue(e.RowHandle, "bolNegrita") Then
+            If objFunciones.QuitarNuloN(vist.GetRowCellValue(e.RowHandle, "bolNegrita")) Then
                 e.Appearance.FontStyleDelta += FontStyle.Bold
             End If
 
-            If vist.GetRowCellValue(e.RowHandle, "bolSubRayado") Then
+            If objFunciones.QuitarNuloN(vist.GetRowCellValue(e.RowHandle, "bolSubRayado")) Then
                 e.Appearance.FontStyleDelta += FontStyle.Underline
             End If
 
-            If vist.GetRowCellValue(e.RowHandle, "bolTachado") Then
+            If objFunciones.QuitarNuloN(vist.GetRowCellValue(e.RowHandle, "bolTachado")) Then
                 e.Appearance.FontStyleDelta += FontStyle.Strikeout
             End If
 
-            If vist.GetRowCellValue(e.RowHandle, "bolItalica") Then
+            If objFunciones.QuitarNuloN(vist.GetRowCellValue(e.RowHandle, "bolItalica")) Then
                 e.Appearance.FontStyleDelta += FontStyle.Italic
             End If
 
             If objFunciones.QuitarNulo(vist.GetRowCellValue(e.RowHandle, "strFuenteDescri")) <> "" And CInt(objFunciones.QuitarNuloN(vist.GetRowCellValue(e.RowHandle, "numFuenteSize"))) <> 0 Then
                 ' CInt drops any fraction, so a stored size of 9.5 gives a 9-point font.
-                e.Appearance.Font = New Font(CStr(vist.GetRowCellValue(e.RowHandle, "strFuenteDescri")), CInt(vist.GetRowCellValue(e.RowHandle, "numFuenteSize")))
+                e.Appearance.Font = FuenteDescri(CStr(vist.GetRowCellValue(e.RowHandle, "strFuenteDescri")), CInt(vist.GetRowCellValue(e.RowHandle, "numFuenteSize")))
             End If
 
             If CInt(objFunciones.QuitarNuloN(vist.GetRowCellValue(e.RowHandle, "numColorFuente"))) <> 0 Then
@@ -297,7 +297,7 @@ Partial Public Class frmFacturasClientes
             LineaAbajo()
         Next
         RenumerarLineas(True)
-        GridDetallesView.FocusedRowHandle = sourceRow
+        GridDetallesView.FocusedRowHandle = sourceRow - 1
     End Sub
 
     ''' <summary>

@@ -51,6 +51,15 @@ Module modSqlVentanas
         Return "'" & CDate(valor).ToString("yyyy-MM-dd'T'HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "'"
     End Function
 
+    ' Fuente de las celdas de una línea por nombre y tamaño: se crea una vez y sirve en cada pintado.
+    Private ReadOnly dicFuentesDescri As New Dictionary(Of String, System.Drawing.Font)
+
+    Function FuenteDescri(ByVal sNombre As String, ByVal nSize As Integer) As System.Drawing.Font
+        Dim sClave As String = sNombre & "|" & nSize
+        If Not dicFuentesDescri.ContainsKey(sClave) Then dicFuentesDescri(sClave) = New System.Drawing.Font(sNombre, nSize)
+        Return dicFuentesDescri(sClave)
+    End Function
+
     ' Añade al principio la columna de marca bolSelected con todas las filas a bMarcado.
     Function ConMarca(ByVal dt As DataTable, ByVal bMarcado As Boolean) As DataTable
         dt.Columns.Add("bolSelected", GetType(Boolean)).SetOrdinal(0)
