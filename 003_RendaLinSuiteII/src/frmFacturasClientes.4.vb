@@ -320,7 +320,7 @@ Partial Public Class frmFacturasClientes
             CalcularIva()
             CalcularPreciosEspeciales()
         Else
-            cboRegiIva.Text = objFunciones.Vinculo("PreClientes", "strRegiIva", "strNumPresupuesto", txtNumeroDoc.Text, NumTipoDato.tdString, NumTipoDato.tdString)
+            cboRegiIva.Text = objFunciones.Vinculo("FacClientes", "strRegiIva", "strNumFactura", txtNumeroDoc.Text, NumTipoDato.tdString, NumTipoDato.tdString)
             objMsgBoxVoz.Show("Para Cambiar el Regimen de I.V.A. No Puede estar en MODO Consultas")
         End If
     End Sub
