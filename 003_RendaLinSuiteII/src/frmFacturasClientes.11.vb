@@ -318,6 +318,7 @@ Partial Public Class frmFacturasClientes
                     If CInt(txtNumero.EditValue) = 0 Then
                         txtNumero.EditValue = objFunciones.Contador("FACTURAVENTAS" & CInt(txtAño.EditValue), slueSerie.EditValue)
                         If CInt(txtNumero.EditValue) = 0 Then
+                            bNoCerrar = False
                             Exit Sub
                         End If
                     End If
