@@ -19,13 +19,13 @@ Partial Public Class frmFacturasClientes
         sSql = sSql & ",numCdCliente=" & txtCodigo.EditValue
         sSql = sSql & ",strNomCliente='" & objFunciones.CaracterNoValido(slueNombre.Text) & "'"
         If IsDate(dtFecha.EditValue) Then sSql = sSql & ",fecFecha='" & Format(dtFecha.EditValue, "dd/MM/yyyy") & "'"
-        If IsDate(dtFechaInicio.EditValue) Then sSql = sSql & ",fecFechaSolicitud='" & Format(dtFechaInicio.EditValue, "dd/MM/yyyy") & "'"
-        If IsDate(dtFechaDevol.EditValue) Then sSql = sSql & ",fecFechaEntrega='" & Format(dtFechaDevol.EditValue, "dd/MM/yyyy") & "'"
+        If IsDate(dtFechaInicio.EditValue) Then sSql = sSql & ",fecFechaSolicitud='" & Format(dtFechaInicio.EditValue, "dd/MM/yyyy") & "'" Else sSql = sSql & ",fecFechaSolicitud=NULL"
+        If IsDate(dtFechaDevol.EditValue) Then sSql = sSql & ",fecFechaEntrega='" & Format(dtFechaDevol.EditValue, "dd/MM/yyyy") & "'" Else sSql = sSql & ",fecFechaEntrega=NULL"
         If chkAlquiler.Checked Then
-            If IsDate(dtFechaMontaje.EditValue) Then sSql = sSql & ",fecFechaMontaje='" & Format(dtFechaMontaje.EditValue, "dd/MM/yyyy") & "'"
-            If IsDate(dtFechaDesmontaje.EditValue) Then sSql = sSql & ",fecFechaDesMontaje='" & Format(dtFechaDesmontaje.EditValue, "dd/MM/yyyy") & "'"
-            If IsDate(deFRecogida.EditValue) Then sSql = sSql & ",fecFechaRecogida='" & Format(deFRecogida.EditValue, "dd/MM/yyyy") & "'"
-            If IsDate(deFDevolucion.EditValue) Then sSql = sSql & ",fecFechaDevolucion='" & Format(deFDevolucion.EditValue, "dd/MM/yyyy") & "'"
+            If IsDate(dtFechaMontaje.EditValue) Then sSql = sSql & ",fecFechaMontaje='" & Format(dtFechaMontaje.EditValue, "dd/MM/yyyy") & "'" Else sSql = sSql & ",fecFechaMontaje=NULL"
+            If IsDate(dtFechaDesmontaje.EditValue) Then sSql = sSql & ",fecFechaDesMontaje='" & Format(dtFechaDesmontaje.EditValue, "dd/MM/yyyy") & "'" Else sSql = sSql & ",fecFechaDesMontaje=NULL"
+            If IsDate(deFRecogida.EditValue) Then sSql = sSql & ",fecFechaRecogida='" & Format(deFRecogida.EditValue, "dd/MM/yyyy") & "'" Else sSql = sSql & ",fecFechaRecogida=NULL"
+            If IsDate(deFDevolucion.EditValue) Then sSql = sSql & ",fecFechaDevolucion='" & Format(deFDevolucion.EditValue, "dd/MM/yyyy") & "'" Else sSql = sSql & ",fecFechaDevolucion=NULL"
         End If
         sSql = sSql & ",strDomicilio='" & objFunciones.CaracterNoValido(txtInfoDomicilio.Text) & "'"
         sSql = sSql & ",strEnvio='" & objFunciones.CaracterNoValido(txtEnvio.Text) & "'"
