@@ -71,6 +71,9 @@ Partial Public Class frmFacturasClientes
         Dim nPendente As Single
         Dim nIdFacClientesLote As Integer
 
+        ' Without a stored parent quantity there is no proportion to keep, so the lots stay as they are.
+        If nCantiActual = 0 Then Exit Sub
+
         SqlStr = "SELECT nIdConFacCliente, numServidas, strReferencia, strDescripcion, numCantidad, fecFechaFin, fecFechaInicio, nIdLoteCon, numCdAlmacen, strLote, sNumPedido, nIdConAlbCliente FROM ConFacClientes WHERE " & "strNumFactura='" & Replace(sNumeroFactura, "'", "''") & "' AND " & "strLote='" & Replace(sLote, "'", "''") & "' AND " & "nIdLoteCon=" & numIdLoteConPed
         Dim Dt As DataTable = objFunciones.LlenarDataTable(SqlStr)
 
