@@ -44,13 +44,14 @@ Partial Public Class frmFacturasClientes
                     Exit Sub
                 End If
 
-                Dim frmVenta As New frmSalidaArtVentas
-                frmVenta.lblRef.Text = txtReferencia.Text
-                frmVenta.txtCantidad.EditValue = txtCantidad.EditValue
-                frmVenta.slueAlmacen.EditValue = slueAlmacen.EditValue
-                frmVenta.ShowDialog()
-                strSerieNueva = frmVenta.sSeries
-                If frmVenta.bSinStock = True Then Exit Sub
+                Using frmVenta As New frmSalidaArtVentas
+                    frmVenta.lblRef.Text = txtReferencia.Text
+                    frmVenta.txtCantidad.EditValue = txtCantidad.EditValue
+                    frmVenta.slueAlmacen.EditValue = slueAlmacen.EditValue
+                    frmVenta.ShowDialog()
+                    strSerieNueva = frmVenta.sSeries
+                    If frmVenta.bSinStock = True Then Exit Sub
+                End Using
             End If
         End If
 
