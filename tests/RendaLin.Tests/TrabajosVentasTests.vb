@@ -462,4 +462,17 @@ Public Class TrabajosVentasTests
             Assert.Equal({False, False}, marcas(sNums(1)))
         Next
     End Sub
+    ' Duplicar Líneas (aceCopiarLineas) of an invoice line with no start or end date: the copy has no dates either.
+    <Fact>
+    Public Sub LaLineaDuplicadaDeUnaFacturaQuedaSinFechas()
+        Datos(11090, 11090)
+        Nuevo(Of frmFacturasClientes)("btnFacturasV", Sub(f)
+                                                          Cliente(f, 11090)
+                                                          Lineas(f, {"REF11090", 1, 10})
+                                                          Barra(f, "aceCopiarLineas")
+                                                          Barra(f, "aceValidar")
+                                                      End Sub)
+        Assert.Equal(2, CInt(p.Sql("SELECT COUNT(*) FROM ConFacClientes WHERE strReferencia='REF11090'")))
+        Assert.Equal(2, CInt(p.Sql("SELECT COUNT(*) FROM ConFacClientes WHERE strReferencia='REF11090' AND fecFechaInicio IS NULL AND fecFechaFin IS NULL")))
+    End Sub
 End Class
