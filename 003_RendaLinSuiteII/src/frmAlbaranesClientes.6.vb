@@ -57,8 +57,8 @@ Partial Public Class frmAlbaranesClientes
                     ' pass reloads the entry controls. It copies the dates and the font and colour
                     ' settings of the source row onto the new line.
                     StrSql = "UPDATE ConAlbClientes SET " &
-"fecFechaInicio='" & Replace("" & .GetRowCellValue(bIndice, "fecFechaInicio"), "'", "''") & "', " &
-"fecFechaFin='" & Replace("" & .GetRowCellValue(bIndice, "fecFechaFin"), "'", "''") & "', " &
+"fecFechaInicio=" & FechaSql(.GetRowCellValue(bIndice, "fecFechaInicio")) & ", " &
+"fecFechaFin=" & FechaSql(.GetRowCellValue(bIndice, "fecFechaFin")) & ", " &
 "bolNegrita=" & CLng(.GetRowCellValue(bIndice, "bolNegrita")) & ", " &
 "bolItalica=" & CLng(.GetRowCellValue(bIndice, "bolItalica")) & ", " &
 "bolTachado=" & CLng(.GetRowCellValue(bIndice, "bolTachado")) & ", " &
