@@ -101,8 +101,8 @@ Partial Public Class frmPedidosClientes
                     ' so that field must hold the id of the line AltasLineasDetalle just added.
                     ' Otherwise another line is overwritten.
                     sSql = "UPDATE ConPedClientes SET " &
-                                "fecFechaInicio='" & Replace(.GetRowCellValue(nFila, "fecFechaInicio") & "", "'", "''") & "', " &
-                                "fecFechaFin='" & Replace(.GetRowCellValue(nFila, "fecFechaFin") & "", "'", "''") & "', " &
+                                "fecFechaInicio=" & FechaSql(.GetRowCellValue(nFila, "fecFechaInicio")) & ", " &
+                                "fecFechaFin=" & FechaSql(.GetRowCellValue(nFila, "fecFechaFin")) & ", " &
                                 "bolNegrita=" & CLng(.GetRowCellValue(nFila, "bolNegrita")) & ", " &
                                 "bolItalica=" & CLng(.GetRowCellValue(nFila, "bolItalica")) & ", " &
                                 "bolTachado=" & CLng(.GetRowCellValue(nFila, "bolTachado")) & ", " &
