@@ -219,8 +219,8 @@ Partial Public Class frmPresupuestosClientes
           ' This update targets the line whose id is in nIdLineaUpdate, which this method never
           ' assigns, so AltasLineasDetalle must leave it pointing at the line it just added. The
           ' update then copies the source row's dates and font formatting onto that new line.
-          SqlUpdate = "UPDATE ConPreClientes SET fecFechaInicio='" & .GetRowCellValue(Filas, "fecFechaInicio") & "', fecFechaFin='" &
-            .GetRowCellValue(Filas, "fecFechaFin") & "', bolNegrita=" & CLng(.GetRowCellValue(Filas, "bolNegrita")) &
+          SqlUpdate = "UPDATE ConPreClientes SET fecFechaInicio=" & FechaSql(.GetRowCellValue(Filas, "fecFechaInicio")) & ", fecFechaFin=" &
+            FechaSql(.GetRowCellValue(Filas, "fecFechaFin")) & ", bolNegrita=" & CLng(.GetRowCellValue(Filas, "bolNegrita")) &
             ", bolItalica=" & CLng(.GetRowCellValue(Filas, "bolItalica")) & ", bolTachado=" & CLng(.GetRowCellValue(Filas, "bolTachado")) &
             ", bolSubRayado=" & CLng(.GetRowCellValue(Filas, "bolSubRayado")) & ", strFuenteDescri='" & Replace(objFunciones.QuitarNulo(.GetRowCellValue(Filas, "strFuenteDescri")), "'", "''") &
             "', numFuenteSize=" & objFunciones.PuntosXComas(.GetRowCellValue(Filas, "numFuenteSize"), False) & ", numColorFuente=" & objFunciones.PuntosXComas(.GetRowCellValue(Filas, "numColorFuente"), False) &
