@@ -253,4 +253,17 @@ Public Class TrabajosCRMTests
         Next
         Assert.Equal(1, CInt(p.Sql("SELECT COUNT(*) FROM CRM_HojasRuta WHERE nIdEvento=26020")))
     End Sub
+
+    ' An expense of the event whose amount is cleared in its grid is stored as 0.
+    <Fact>
+    Public Sub ElImporteBorradoDeUnGastoDelEventoQuedaACero()
+        EventoCRM(26030, "Evento 26030")
+        p.Sql("INSERT INTO CRM_GastosEvento (numID, numIdEvento, numCdOperario, numGastos, fDiaEvento, strConcepto) VALUES (26030, 26030, 0, 100, @p0, 'Flores')", New Date(2031, 4, 12))
+        AbrirEventoCRM(26030, Sub(f)
+                                  ' A cleared cell holds a null value.
+                                  f.GridGastosView.SetRowCellValue(f.GridGastosView.LocateByValue("numID", 26030), "numGastos", DBNull.Value)
+                              End Sub)
+        p.Pulsar("btnCRM")
+        Assert.Equal(0D, CDec(p.Sql("SELECT numGastos FROM CRM_GastosEvento WHERE numID=26030")))
+    End Sub
 End Class
