@@ -696,14 +696,14 @@ Public Class frmSelectorEventos
             Exit Sub
         End If
 
+        RemoveHandler dep.OnChange, AddressOf EventoRecibeDependenciaSQL
+
+        dep = Nothing
+
         ' Si es en otro hilo hay que usar Invoke
         If Me.InvokeRequired Then
             grdGrupos.BeginInvoke(New MethodInvoker(AddressOf Me.RefrescaGrid))
         End If
-
-        RemoveHandler dep.OnChange, AddressOf EventoRecibeDependenciaSQL
-
-        dep = Nothing
     End Sub
 
     Private Sub grdGruposView_RowClick(sender As Object, e As RowClickEventArgs) Handles grdGruposView.RowClick
