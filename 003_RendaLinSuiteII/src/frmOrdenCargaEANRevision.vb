@@ -543,14 +543,14 @@ Public Class frmOrdenCargaEANRevision
         ' If dep is already cleared, a late notification is dropped here.
         If dep Is Nothing Then Exit Sub
 
+        RemoveHandler dep.OnChange, AddressOf EventoRecibeDependenciaSQL
+        dep = Nothing
+
         If Me.InvokeRequired Then
             ' Notifications arrive off the UI thread. BeginInvoke queues RefrescaGrid on the
             ' grid's thread, and RefrescaGrid subscribes again from there.
             GridAlquilado.BeginInvoke(New MethodInvoker(AddressOf RefrescaGrid))
         End If
-
-        RemoveHandler dep.OnChange, AddressOf EventoRecibeDependenciaSQL
-        dep = Nothing
 
     End Sub
 
