@@ -135,11 +135,11 @@ Partial Public Class frmOrdenCargaEANEntrada
     ''' </summary>
     Private Sub EventoRecibeDependenciaSQL(sender As Object, e As SqlNotificationEventArgs)
         If dep Is Nothing Then Exit Sub
+        RemoveHandler dep.OnChange, AddressOf EventoRecibeDependenciaSQL
+        dep = Nothing
         If InvokeRequired Then
             GridAlquilado.BeginInvoke(New MethodInvoker(AddressOf RefrescaGrid))
         End If
-        RemoveHandler dep.OnChange, AddressOf EventoRecibeDependenciaSQL
-        dep = Nothing
     End Sub
 
 
