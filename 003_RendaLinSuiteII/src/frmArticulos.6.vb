@@ -368,6 +368,7 @@ Partial Public Class frmArticulos
                 AlmacenaImagen = System.Drawing.Image.FromStream(myFileStream)
                 ANCHO = AlmacenaImagen.Width
                 ALTO = AlmacenaImagen.Height
+                AlmacenaImagen.Dispose()
                 ' This percentage brings the thumbnail to about 95 pixels high whatever the
                 ' captured height: 190 pixels gives 50, and 190 * 50 / 100 = 95. Width is scaled
                 ' by the same percentage, so the proportions stay.
@@ -381,7 +382,8 @@ Partial Public Class frmArticulos
                 ' and the first file is left as it is.
                 nCont = objFunciones.Contador("Ima", "A")
                 Bmp.Save("C:\Temp\ImagenLinea" & nCont & ".jpg")
-                imgMini.Image = System.Drawing.Bitmap.FromFile("C:\Temp\ImagenLinea" & nCont & ".jpg")
+                Bmp.Dispose()
+                imgMini.Image = System.Drawing.Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes("C:\Temp\ImagenLinea" & nCont & ".jpg")))
                 objFunciones.GuardarImagen("ArticulosImagen", "strReferencia", "imgFotoMINI", 1, imgMini.Image, txtReferencia.Text, imgMini.ToolTipTitle)
             End If
         Catch ex As Exception
