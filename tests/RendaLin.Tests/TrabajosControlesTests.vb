@@ -170,6 +170,25 @@ Public Class TrabajosControlesTests
         Assert.Equal({4, 5}, File.ReadAllBytes(Path.Combine(sDir, "R14010-Artículo 14010-MINI.jpg")).Select(Function(b) CInt(b)))
     End Sub
 
+    ' Categorías: a customer's line with its quantity and price typed (no Enter in them) and OK is saved with their
+    ' amount.
+    <Fact>
+    Public Sub LaLineaDeCategoriaSeGuardaConSuImporte()
+        p.Sql("INSERT INTO Clientes (numCdCliente, strNombre) VALUES (14120, 'Cliente 14120')")
+        p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES ('R14120', 'Artículo 14120')")
+        p.Sql("INSERT INTO CategoriasAyto_Detall (numId, numCdCliente, strCategoria) VALUES (14120, 14120, 'Categoría 14120')")
+        p.EnVentana(Of frmCategorias)("btnCategori", Sub(f)
+                                                         Elegir(f.slueNombre, 14120)
+                                                         Elegir(f.slueRef, "R14120")
+                                                         f.cboCategoria.Text = "Categoría 14120"
+                                                         C(f, "txtCantidad").EditValue = 3
+                                                         C(f, "txtPrecio").EditValue = 12.5
+                                                         f.cmdOK.PerformClick()
+                                                     End Sub)
+        Assert.Empty(p.Mensajes)
+        Assert.Equal(37.5, CDbl(p.Sql("SELECT numImporte FROM CategoriasAyto WHERE numCdCliente=14120 AND strReferencia='R14120'")))
+    End Sub
+
     ' Reclamaciones de material alquilado: answering No sends nothing; Yes mails the ticked rental note's customer.
     <Fact>
     Public Sub LaReclamacionSeEnviaAlClienteMarcado()
