@@ -23,13 +23,14 @@ Public Class TrabajosComprasTests
         Next
     End Sub
 
-    ' A saved document from the ribbon, double-clicked in the search window.
-    Private Function Abrir(Of T As Form)(sBoton As String, sCampo As String, sNum As String) As T
+    ' A saved document from the ribbon, double-clicked in the search window (ver: what its row shows there).
+    Private Function Abrir(Of T As Form)(sBoton As String, sCampo As String, sNum As String, Optional ver As Action(Of DevExpress.XtraGrid.Views.Grid.GridView) = Nothing) As T
         p.Cuando(Function(f)
                      If f.GetType().Name <> "frmBusquedasDocs" Then Return False
                      Dim g = Programa.Buscar(Of DevExpress.XtraGrid.GridControl)(f, "GridControl")
                      Dim v = CType(g.MainView, DevExpress.XtraGrid.Views.Grid.GridView)
                      v.FocusedRowHandle = v.LocateByValue(sCampo, sNum)
+                     If ver IsNot Nothing Then ver(v)
                      Programa.DobleClic(g)
                      Return True
                  End Function)
@@ -192,8 +193,8 @@ Public Class TrabajosComprasTests
         End Try
     End Sub
     ' Pedido a proveedor: two lines saved; a delivery note made of it ("Albarán") with its lines, total and the stock
-    ' they bring; found again from the search, "Albarán" while editing is refused, its remarks changed and saved;
-    ' then deleted (declining first keeps it).
+    ' they bring; found again from the search (its pickup address named in the Domicilio column), "Albarán" while
+    ' editing is refused, its remarks changed and saved; then deleted (declining first keeps it).
     <Fact>
     Public Sub UnPedidoDeProveedorPasaAAlbaranSeCambiaYSeElimina()
         Datos(12030)
@@ -214,7 +215,16 @@ Public Class TrabajosComprasTests
             Assert.Equal(35.0, CDbl(p.Sql("SELECT SUM(numImporte) FROM ConAlbProveedores WHERE strNumAlbaran=@p0 AND sNumPedido=@p1", sAlb, sPed)))
             Assert.Equal(5.0, CDbl(p.Sql("SELECT SUM(numStock) FROM Almacen1 WHERE IdArticulo IN ('R12031', 'R12032')")))
             p.Recoger()
-            f = Abrir(Of frmPedidosProve)("btnPedidosC", "strNumPedido", sPed)
+            ' The order's pickup address is in the search's Domicilio column, named by its list.
+            p.Sql("INSERT INTO DomRecoProv (numIdDomReco, numIdProve, strNombre) VALUES (12030, 12030, 'Recogida 12030')")
+            p.Sql("UPDATE PedProveedores SET numIdDomReco=12030 WHERE strNumPedido=@p0", sPed)
+            Dim sDomicilio As String = Nothing
+            f = Abrir(Of frmPedidosProve)("btnPedidosC", "strNumPedido", sPed,
+                                          Sub(v)
+                                              Dim col = v.Columns.Cast(Of DevExpress.XtraGrid.Columns.GridColumn)().First(Function(c) c.Caption = "Domicilio")
+                                              sDomicilio = col.RealColumnEdit.GetDisplayText(v.GetRowCellValue(v.FocusedRowHandle, col))
+                                          End Sub)
+            Assert.Equal("Recogida 12030", sDomicilio)
             p.Mensajes.Clear()
             p.Ejecutar(Sub()
                            Barra(f, "aceEditar")
