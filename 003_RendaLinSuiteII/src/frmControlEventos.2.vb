@@ -92,7 +92,7 @@ Partial Public Class frmControlEventos
         Dim sSQL As String
         Dim sFecha As String = ""
         If IsDate(dtDeFecha.EditValue) And IsDate(dtAFecha.EditValue) Then
-            sFecha = " AND CRM_Eventos.fFechaEvento>='" & Format(dtDeFecha.EditValue, "dd/MM/yyyy") & "' AND CRM_Eventos.fFechaEvento<='" & Format(dtAFecha.EditValue, "dd/MM/yyyy") & "'"
+            sFecha = " AND CRM_Eventos.fFechaEvento>='" & Format(dtDeFecha.EditValue, "yyyyMMdd") & "' AND CRM_Eventos.fFechaEvento<'" & Format(CDate(dtAFecha.EditValue).AddDays(1), "yyyyMMdd") & "'"
         End If
 
         Dim sEvento As String
@@ -128,7 +128,7 @@ Partial Public Class frmControlEventos
         ' The date filter applies only when both bounds are valid dates, and both bounds are
         ' inclusive. A single filled date is ignored.
         If IsDate(dtDeFecha.EditValue) And IsDate(dtAFecha.EditValue) Then
-            sFecha = " AND CRM_Eventos.fFechaEvento>='" & Format(dtDeFecha.EditValue, "dd/MM/yyyy") & "' AND CRM_Eventos.fFechaEvento<='" & Format(dtAFecha.EditValue, "dd/MM/yyyy") & "'"
+            sFecha = " AND CRM_Eventos.fFechaEvento>='" & Format(dtDeFecha.EditValue, "yyyyMMdd") & "' AND CRM_Eventos.fFechaEvento<'" & Format(CDate(dtAFecha.EditValue).AddDays(1), "yyyyMMdd") & "'"
         End If
 
         Dim sEvento As String
