@@ -129,7 +129,7 @@ Partial Public Class frmControlEventos
                 objMsgBoxVoz.Show("La Fecha de Inicio no puede ser Mayor a la Fecha Devolución", False, False, False, "", "")
                 Exit Sub
             End If
-            strCondicion = " AND CRM_Eventos.fFechaEvento>='" & Format(dtFecha.EditValue, "dd/MM/yyyy") & "' AND CRM_Eventos.fFechaEvento<='" & Format(dtFechaFin.EditValue, "dd/MM/yyyy") & "' "
+            strCondicion = " AND CRM_Eventos.fFechaEvento>='" & Format(dtFecha.EditValue, "yyyyMMdd") & "' AND CRM_Eventos.fFechaEvento<'" & Format(CDate(dtFechaFin.EditValue).AddDays(1), "yyyyMMdd") & "' "
         End If
 
         ' The stage filter is added only when a stage is chosen; with neither filter, strCondicion
