@@ -113,7 +113,7 @@ Public Class frmDarAltaCliente
         Dim strSql As String
         strSql = "DELETE FROM SubCuentas WHERE strCodigo='" & txtCtaContable.Text & "'"
         objFunciones.ExecuteSql(strSql)
-        strSql = "INSERT INTO SubCuentas (strCodigo,strTitulo,bolNoEditar,strEpigrafe) VALUES ('" & txtCtaContable.Text & "','" & objFunciones.CaracterNoValido(Titulo) & "',1,'" & Strings.Left(Codigo, 2) & "')"
+        strSql = "INSERT INTO SubCuentas (strCodigo,strTitulo,bolNoEditar,strEpigrafe) VALUES ('" & txtCtaContable.Text & "','" & objFunciones.CaracterNoValido(Titulo) & "',1,'" & Strings.Left(txtCtaContable.Text, 2) & "')"
         objFunciones.ExecuteSql(strSql)
     End Sub
 
