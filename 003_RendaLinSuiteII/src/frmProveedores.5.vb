@@ -209,7 +209,7 @@ Partial Public Class frmProveedores
         objFunciones.ExecuteSql(lSql)
 
         lSql = "INSERT INTO SubCuentas (strCodigo,strTitulo,bolNoEditar,strEpigrafe) VALUES (" +
-               "'" & txtCtaContable.Text & "','" & objFunciones.CaracterNoValido(Titulo) & "',1,'" & Microsoft.VisualBasic.Left(Codigo, 2) & "')"
+               "'" & txtCtaContable.Text & "','" & objFunciones.CaracterNoValido(Titulo) & "',1,'" & Microsoft.VisualBasic.Left(txtCtaContable.Text, 2) & "')"
         objFunciones.ExecuteSql(lSql)
 
     End Sub
