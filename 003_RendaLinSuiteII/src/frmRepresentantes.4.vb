@@ -105,7 +105,7 @@ Partial Public Class frmRepresentantes
         objFunciones.ExecuteSql(sSql)
 
         sSql = "INSERT INTO SubCuentas (strCodigo,strTitulo,bolNoEditar,strEpigrafe) " & _
-            "VALUES ('" & txtCtaContable.Text & "','" & objFunciones.CaracterNoValido(Titulo) & "',1,'" & Microsoft.VisualBasic.Left(Codigo, 2) & "')"
+            "VALUES ('" & txtCtaContable.Text & "','" & objFunciones.CaracterNoValido(Titulo) & "',1,'" & Microsoft.VisualBasic.Left(txtCtaContable.Text, 2) & "')"
 
         objFunciones.ExecuteSql(sSql)
     End Sub
