@@ -153,9 +153,8 @@ Partial Public Class frmTransportistas
         objFunciones.ExecuteSql(sSql)
 
 
-        ' The epigraph is the first two characters of Codigo, or the whole of Codigo when it is
-        ' shorter.
-        sSql = "INSERT INTO SubCuentas (strCodigo,strTitulo,bolNoEditar,strEpigrafe) VALUES ('" & Replace(txtCtaContable.Text, "'", "''") & "','" & objFunciones.CaracterNoValido(Titulo) & "',1,'" & Replace(Microsoft.VisualBasic.Left(Codigo, 2), "'", "''") & "')"
+        ' The epigraph is the first two characters of the account.
+        sSql = "INSERT INTO SubCuentas (strCodigo,strTitulo,bolNoEditar,strEpigrafe) VALUES ('" & Replace(txtCtaContable.Text, "'", "''") & "','" & objFunciones.CaracterNoValido(Titulo) & "',1,'" & Replace(Microsoft.VisualBasic.Left(txtCtaContable.Text, 2), "'", "''") & "')"
         objFunciones.ExecuteSql(sSql)
 
     End Sub
