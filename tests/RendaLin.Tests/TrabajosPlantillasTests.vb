@@ -290,20 +290,29 @@ Public Class TrabajosPlantillasTests
         Assert.Equal("P21003,A21003,F21003,Evento 21003,Evento 21003", String.Join(",", abiertos))
     End Sub
 
-    ' The event control's boxes list the orders of their state (with no event type chosen, all types).
+    ' The event control's boxes list the orders of their state (with no event type chosen, all types), and an event
+    ' with a time of day on the last day of the dates chosen too.
     <Fact>
     Public Sub LosRecuadrosDelControlDeEventosListanSusPedidos()
         p.Sql("INSERT INTO CRM_Eventos (numID, IdEtapa, nCdEvento, numIdUsuario, strNombreCliente, fFechaEvento, bolArchivado) VALUES (21004, 0, 21004, 1, 'Evento 21004', @p0, 0)", Today)
         p.Sql("INSERT INTO PedClientes (strNumPedido, fecFecha, numCdCliente, strNomCliente, numIdEvento, strTieneOrden) VALUES ('A21004', @p0, 1, 'Cliente', 21004, 'NO')", Today)
         p.Sql("INSERT INTO OrdenesCargaEAN (numID, strNumPedido, strReferencia, numCantidad, numSalidas) VALUES (21004, 'A21004', 'R21004', 2, 1)")
-        Dim s As String = ""
+        Dim s As String = "", sHora As String = ""
         p.EnVentana(Of RendaLin.Suite.II.frmControlEventos)("btnEventosActivos", Sub(f)
                                                                                       For Each n In {"OnClick1", "OnClick2", "OnClick3", "OnClick4", "OnClick5"}
                                                                                           PulsarElemento(f, n, False)
                                                                                           s &= Programa.Buscar(Of Control)(f, "lblInfo").Text & ":" & Programa.Tabla(f, "grdEventos").Select("strNumPedido='A21004'").Length & ";"
                                                                                       Next
+                                                                                      p.Sql("UPDATE CRM_Eventos SET fFechaEvento=@p0 WHERE numID=21004", Today.AddHours(10))
+                                                                                      Programa.Buscar(Of DevExpress.XtraEditors.BaseEdit)(f, "dtDeFecha").EditValue = Today.AddDays(-1)
+                                                                                      Programa.Buscar(Of DevExpress.XtraEditors.BaseEdit)(f, "dtAFecha").EditValue = Today
+                                                                                      For Each n In {"OnClick1", "OnClick2", "OnClick3", "OnClick4", "OnClick5"}
+                                                                                          PulsarElemento(f, n, False)
+                                                                                          sHora &= Programa.Tabla(f, "grdEventos").Select("strNumPedido='A21004'").Length
+                                                                                      Next
                                                                                   End Sub)
         Assert.Equal("SALIDA DE MATERIAL:1;DEVOLUCIÓN DE MATERIAL:1;AÑADIR MATERIAL A EVENTO ACTIVO:1;ENVIAR MATERIAL DE UN EVENTO A OTRO:1;EVENTOS SIN ORDEN DE CARGA:1;", s)
+        Assert.Equal("11111", sHora)
         Assert.Empty(p.Mensajes)
     End Sub
 
