@@ -405,13 +405,15 @@ Public Class TrabajosOperariosTests
         Assert.Equal("Ana 9875|600009875", CStr(p.Sql("SELECT strTitulo + '|' + strTel FROM CRM_Eventos_Contactos WHERE numIdEvento=9875 AND numIdProyecto=1")))
     End Sub
 
-    ' Movimientos del cliente (ficha de clientes): las líneas de sus facturas, no las de otro cliente.
+    ' Movimientos del cliente (ficha de clientes): las líneas de sus facturas, no las de otro cliente. Sus artículos:
+    ' Supr (confirmado) borra solo la línea elegida, no las de otro cliente.
     <Fact>
     Public Sub LosMovimientosDelClienteListanSusFacturas()
         p.Sql("INSERT INTO Clientes (numCdCliente, strNombre) VALUES (9880, 'Cliente 9880')")
         For n = 9880 To 9881
             p.Sql("INSERT INTO FacClientes (strNumFactura, numCdCliente, strNomCliente, fecFecha) VALUES (@p0, @p1, 'Cliente', @p2)", "F" & n, n, New Date(2020, 1, 10))
             p.Sql("INSERT INTO ConFacClientes (nIdConFacCliente, strNumFactura, strReferencia, numCantidad, numPrecio) VALUES (@p0, @p1, @p2, 1, 5)", n, "F" & n, "REF" & n)
+            p.Sql("INSERT INTO ClientesArticulos (numID, numIdGrupo, numCdCliente, numCdAlmacen, strReferencia, strDescripcion) VALUES (@p0, 0, @p0, 1, @p1, 'Artículo')", n, "REF" & n)
         Next
         Dim sVisto = ""
         p.EnVentana(Of frmClientes)("btnClientes",
@@ -421,8 +423,12 @@ Public Class TrabajosOperariosTests
                 f.nbMovimientos.PerformClick()
                 f.CtlMovimientos1.nbFacV.PerformClick()
                 sVisto = String.Join(",", CType(f.CtlMovimientos1.GridControl.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) r("strReferencia")))
+                f.nbArticulos.PerformClick()
+                f.GridArtiView.FocusedRowHandle = 0
+                GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.GridArti.Controls.OfType(Of DataGridView)().First(), {New KeyEventArgs(Keys.Delete)})
             End Sub)
         Assert.Equal("REF9880", sVisto)
+        Assert.Equal("9881", CStr(p.Sql("SELECT numID FROM ClientesArticulos WHERE numID IN (9880, 9881)")))
     End Sub
 
     ' Selector de eventos (desde el CRM): lista las hojas de ruta de la semana, no las de la siguiente hasta pasar
