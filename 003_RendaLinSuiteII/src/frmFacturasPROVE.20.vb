@@ -89,7 +89,7 @@ Partial Class frmFacturasProve
         Dim nCantidadAntes As Single = objFunciones.Vinculo("ConFacProveedores", "numCantidad",
             "nIdConFacProve", idConFacProve, 0, 0)
 
-        If dFechaInicio > dFechaFin Then
+        If dFechaFin <> Date.MinValue AndAlso dFechaInicio > dFechaFin Then
             modInicio.objMsgBoxVoz.Show("La Fecha de Inicio No Puede ser Mayor que la Fecha Fin", False, False, False)
 
             MostrarDetalles()
@@ -108,9 +108,9 @@ Partial Class frmFacturasProve
                 coef = 1
 
                 sConsulta = "UPDATE ConFacProveedores SET numCoeficiente=" + objFunciones.PuntosXComas(
-                    coef) + " WHERE strReferencia ='" + sRefe + "'" + " AND nIdConFacProve=" +
+                    coef) + " WHERE strReferencia ='" + TextoSql(sRefe) + "'" + " AND nIdConFacProve=" +
                             idConFacProve.ToString +
-                            " AND strNumFactura='" + strNumDoc + "'"
+                            " AND strNumFactura='" + TextoSql(strNumDoc) + "'"
                 objFunciones.ExecuteSql(sConsulta)
                 view.SetRowCellValue(e.RowHandle, "numCoeficiente", coef)
             Else
@@ -149,9 +149,9 @@ Partial Class frmFacturasProve
 
                         sConsulta = "UPDATE ConFacProveedores SET numCoeficiente=" +
                                     objFunciones.PuntosXComas(numDiasAlq) +
-                                    " WHERE strReferencia ='" + sRefe + "'" +
+                                    " WHERE strReferencia ='" + TextoSql(sRefe) + "'" +
                                     " AND nIdConFacProve=" + idConFacProve.ToString +
-                                    " AND strNumFactura='" + strNumDoc + "'"
+                                    " AND strNumFactura='" + TextoSql(strNumDoc) + "'"
                         objFunciones.ExecuteSql(sConsulta)
 
                     Else
@@ -161,9 +161,9 @@ Partial Class frmFacturasProve
 
                         sConsulta = "UPDATE ConFacProveedores SET numCoeficiente=" +
                                     objFunciones.PuntosXComas(coef) +
-                                    " WHERE strReferencia ='" + sRefe + "'" +
+                                    " WHERE strReferencia ='" + TextoSql(sRefe) + "'" +
                                     " AND nIdConFacProve=" + idConFacProve.ToString +
-                                    " AND strNumFactura='" + strNumDoc + "'"
+                                    " AND strNumFactura='" + TextoSql(strNumDoc) + "'"
 
                         objFunciones.ExecuteSql(sConsulta)
                         view.SetRowCellValue(e.RowHandle, "numCoeficiente", coef)
@@ -189,7 +189,7 @@ Partial Class frmFacturasProve
 
             If ControlModificarLineas(e.RowHandle) = False Then
                 bNoPasar = True
-                view.SetRowCellValue(e.RowHandle, "numCantidad", sAntiguoValor)
+                view.SetRowCellValue(e.RowHandle, e.Column.FieldName, sAntiguoValor)
                 Exit Sub
 
             End If
@@ -202,23 +202,23 @@ Partial Class frmFacturasProve
         If sTipoCampo = GetType(String) Or sTipoCampo = GetType(Date) Then
             sConsulta = "UPDATE ConFacProveedores SET " + e.Column.FieldName + "='" +
                         objFunciones.CaracterNoValido(
-                            e.Value) + "' WHERE strReferencia ='" + sRefe + "'" +
+                            e.Value) + "' WHERE strReferencia ='" + TextoSql(sRefe) + "'" +
                         " AND nIdConFacProve=" + idConFacProve.ToString +
-                        " AND strNumFactura='" + strNumDoc + "'"
+                        " AND strNumFactura='" + TextoSql(strNumDoc) + "'"
         ElseIf sTipoCampo = GetType(Single) Or sTipoCampo = GetType(Decimal) Or sTipoCampo = GetType(Double) Then
             sConsulta = "UPDATE ConFacProveedores SET " + e.Column.FieldName + "=" +
                         objFunciones.PuntosXComas(
-                            objFunciones.QuitarNuloN(e.Value)) + " WHERE strReferencia ='" + sRefe +
+                            objFunciones.QuitarNuloN(e.Value)) + " WHERE strReferencia ='" + TextoSql(sRefe) +
                         "'" +
                         " AND nIdConFacProve=" + idConFacProve.ToString + " AND strNumFactura='" +
-                        strNumDoc +
+                        TextoSql(strNumDoc) +
                         "'"
         ElseIf sTipoCampo = GetType(Boolean) Then
             sConsulta = "UPDATE ConFacProveedores SET " + e.Column.FieldName + "=" +
                         CLng(e.Value).ToString +
-                        " WHERE strReferencia ='" + sRefe + "'" + " AND nIdConFacProve=" +
+                        " WHERE strReferencia ='" + TextoSql(sRefe) + "'" + " AND nIdConFacProve=" +
                         idConFacProve.ToString +
-                        " AND strNumFactura='" + strNumDoc + "'"
+                        " AND strNumFactura='" + TextoSql(strNumDoc) + "'"
         End If
 
         objFunciones.ExecuteSql(sConsulta)
@@ -248,7 +248,7 @@ Partial Class frmFacturasProve
                  "numPorBene", "numPorDtoGasto1", "numPorDtoGasto2"
                 sConsulta =
                     "SELECT strReferencia, strDescripcion, numCdAlmacen, numImporte, numCantidad, numCoste, numDto, numCoeficiente, numDiasAlq FROM ConFacProveedores WHERE strNumFactura='" +
-                    strNumDoc + "'"
+                    TextoSql(strNumDoc) + "'"
                 RecalcularPrecios(sConsulta, "strNumFactura", "nIdConFacProve", txtNumeroDoc.Text,
                     "ConFacProveedores", chkAlquiler.Checked, "numCoste")
 
@@ -374,6 +374,7 @@ Partial Class frmFacturasProve
 
 
         objImportarLineas.ShowDialog()
+        objImportarLineas.Dispose()
 
 
         MostrarDetalles()
