@@ -62,7 +62,7 @@ Partial Public Class frmFacturasProve
         If CtlBarraMtoGestion1.ModoBarra = "CONSULTAS" Then Return
         ' The cancel-pending and copy-lines actions only appear while the focused row has a
         ' reference. In CONSULTAS mode they are left as they were.
-        If IsNothing(GridDetallesView.GetFocusedRowCellValue("strReferencia")) = True Then
+        If IsNothing(GridDetallesView.GetFocusedRowCellValue("strReferencia")) = True OrElse IsDBNull(GridDetallesView.GetFocusedRowCellValue("strReferencia")) = True Then
             CtlBarraMtoGestion1.aceAnularPend.Visible = False
             CtlBarraMtoGestion1.aceCopiarLineas.Visible = False
         Else
@@ -84,6 +84,7 @@ Partial Public Class frmFacturasProve
                 frm.nCodigo = txtCodigo.EditValue
                 frm.bAlquiler = chkAlquiler.Checked
                 frm.ShowDialog()
+                frm.Dispose()
 
                 ' The returns dialog can change the lines, so the details are reloaded once it
                 ' closes.
@@ -103,6 +104,7 @@ Partial Public Class frmFacturasProve
                     frm.frmQueLLama = Me
                     frm.CargaGrupos()
                     frm.ShowDialog()
+                    frm.Dispose()
                 End If
             Case "imgNoDisponibles"
                 ' Lines referenced "." are skipped, and availability is only checked for rental
@@ -113,6 +115,7 @@ Partial Public Class frmFacturasProve
 
                     frm.AnalizarDisponibilidadReferencia(GridDetallesView.GetRowCellValue(GridDetallesView.FocusedRowHandle, "strReferencia"), GridDetallesView.GetRowCellValue(GridDetallesView.FocusedRowHandle, "fecFechaInicio"), GridDetallesView.GetRowCellValue(GridDetallesView.FocusedRowHandle, "fecFechaFin"), 0)
                     frm.ShowDialog()
+                    frm.Dispose()
                 End If
         End Select
 
@@ -265,7 +268,7 @@ Partial Public Class frmFacturasProve
             End If
             ' The font is replaced only when both a name and a non-zero size are stored. Otherwise
             ' the grid font is kept.
-            If objFunciones.QuitarNulo(View.GetRowCellValue(e.RowHandle, "strFuenteDescri")) <> "" And CInt(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numFuenteSize"))) <> 0 Then e.Appearance.Font = New System.Drawing.Font(CStr(View.GetRowCellValue(e.RowHandle, "strFuenteDescri")), CInt(View.GetRowCellValue(e.RowHandle, "numFuenteSize")))
+            If objFunciones.QuitarNulo(View.GetRowCellValue(e.RowHandle, "strFuenteDescri")) <> "" And CInt(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numFuenteSize"))) <> 0 Then e.Appearance.Font = FuenteDescri(CStr(View.GetRowCellValue(e.RowHandle, "strFuenteDescri")), CInt(View.GetRowCellValue(e.RowHandle, "numFuenteSize")))
             ' Zero means no colour was stored. The stored value -16777220 is also skipped and
             ' keeps the colour set above.
             If CInt(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numColorFuente"))) <> 0 Then
