@@ -36,7 +36,7 @@ Partial Public Class frmFacturasProve
         Dim dragData As DevExpress.XtraGrid.Views.BandedGrid.ViewInfo.BandedGridHitInfo = TryCast(e.Data.GetData(GetType(DevExpress.XtraGrid.Views.BandedGrid.ViewInfo.BandedGridHitInfo)), DevExpress.XtraGrid.Views.BandedGrid.ViewInfo.BandedGridHitInfo)
         Dim dropData As DevExpress.XtraGrid.Views.BandedGrid.ViewInfo.BandedGridHitInfo = view.CalcHitInfo(control.PointToClient(New Point(e.X, e.Y)))
         Dim sourceRow As Integer = dragData.RowHandle
-        Dim targetRow As Integer = dropData.RowHandle
+        Dim targetRow As Integer = If(dropData.RowHandle = DevExpress.XtraGrid.GridControl.InvalidRowHandle, view.DataRowCount - 1, dropData.RowHandle)
 
         MoveRow(sourceRow, targetRow)
         ' Sorting is held off while the order field is rewritten, so rows don't reshuffle under
@@ -453,6 +453,7 @@ Partial Public Class frmFacturasProve
         Form = New Auxiliares.frmAuxiliar
         Form.sTabla = "FormasPago"
         Form.ShowDialog()
+        Form.Dispose()
 
         ' Payment methods are reloaded after the dialog closes so its changes appear here.
         objSlueGrid.CargarFormasPago(slueViewFormaPago, slueFormaPago)
