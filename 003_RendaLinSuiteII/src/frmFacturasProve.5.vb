@@ -323,6 +323,7 @@ Partial Public Class frmFacturasProve
                 txtNumero.Enabled = True
                 txtNumero.EditValue = 0
                 txtNumero.Focus()
+                frmCrearDocDeDoc.Dispose()
                 Exit Sub
             End If
         End If
