@@ -251,7 +251,11 @@ Partial Public Class frmFacturasProve
         dt = objFunciones.LlenarDataTable(Sql)
 
         For Each Rs In dt.Rows
-            nCantiLote = ((Rs("numCantidad") / nCantiActual) * nCanti)
+            If nCantiActual <> 0 Then
+                nCantiLote = ((Rs("numCantidad") / nCantiActual) * nCanti)
+            Else
+                nCantiLote = Rs("numCantidad")
+            End If
             nCantiLote = CInt(nCantiLote)
 
             If Rs("numServidas") > nCantiLote Then nCantiLote = Rs("numServidas")
