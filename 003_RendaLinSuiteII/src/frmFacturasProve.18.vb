@@ -343,6 +343,7 @@ Partial Public Class frmFacturasProve
                             frmBusArti.CtlDisponibilidad1.Visible = False
                             frmBusArti.SplitContainerControl1.PanelVisibility = DevExpress.XtraEditors.SplitPanelVisibility.Panel1
                             frmBusArti.ShowDialog()
+                            frmBusArti.Dispose()
                             ' The search form is given this form, so the grid and totals are
                             ' reloaded after it closes.
                             MostrarDetalles()
@@ -413,6 +414,7 @@ Partial Public Class frmFacturasProve
                             frmBusArti.CtlDisponibilidad1.Visible = False
                             frmBusArti.SplitContainerControl1.PanelVisibility = DevExpress.XtraEditors.SplitPanelVisibility.Panel1
                             frmBusArti.ShowDialog()
+                            frmBusArti.Dispose()
                             MostrarDetalles()
                             MostrarTotales()
                             txtCantidad.Focus()
@@ -456,6 +458,7 @@ Partial Public Class frmFacturasProve
         frmBusArti.CtlDisponibilidad1.Visible = False
         frmBusArti.SplitContainerControl1.PanelVisibility = DevExpress.XtraEditors.SplitPanelVisibility.Panel1
         frmBusArti.ShowDialog()
+        frmBusArti.Dispose()
         MostrarDetalles()
         MostrarTotales()
         txtCantidad.Focus()
