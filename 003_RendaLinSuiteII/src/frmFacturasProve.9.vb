@@ -60,9 +60,8 @@ Partial Public Class frmFacturasProve
                                 For Cont As Integer = 0 To MisSeries.Count - 1
                                     objFunciones.ExecuteSql("DELETE FROM Articulos_Ean WHERE strReferencia='" & TextoSql(GridDetallesView.GetRowCellValue(i, "strReferencia")) & "' AND strNumSerieFabrica='" & TextoSql(MisSeries(Cont)) & "'")
 
-                                    ' The table name is "Almacen" plus the warehouse chosen in the
-                                    ' header, not the line's numCdAlmacen.
-                                    Sql = "UPDATE Almacen" & slueAlmacen.EditValue & " SET numStock=numStock-(1), nDisponibleEans=nDisponibleEans-(1)" _
+                                    ' The table name is "Almacen" plus the line's numCdAlmacen.
+                                    Sql = "UPDATE Almacen" & CInt(CStr(objFunciones.QuitarNuloN(GridDetallesView.GetRowCellValue(i, "numCdAlmacen")))).ToString & " SET numStock=numStock-(1), nDisponibleEans=nDisponibleEans-(1)" _
                                            & " WHERE IdArticulo='" & TextoSql(GridDetallesView.GetRowCellValue(i, "strReferencia")) & "'"
                                     objFunciones.ExecuteSql(Sql)
                                 Next
@@ -226,7 +225,7 @@ Partial Public Class frmFacturasProve
 
                                 For Cont As Integer = 0 To MisSeries.Count - 1
                                     objFunciones.ExecuteSql("DELETE FROM Articulos_Ean WHERE strReferencia='" & TextoSql(GridDetallesView.GetRowCellValue(i, "strReferencia")) & "' AND strNumSerieFabrica='" & TextoSql(MisSeries(Cont)) & "'")
-                                    Sql = "UPDATE Almacen" & slueAlmacen.EditValue & " SET numStock=numStock-(1), nDisponibleEans=nDisponibleEans-(1)" _
+                                    Sql = "UPDATE Almacen" & CInt(CStr(objFunciones.QuitarNuloN(GridDetallesView.GetRowCellValue(i, "numCdAlmacen")))).ToString & " SET numStock=numStock-(1), nDisponibleEans=nDisponibleEans-(1)" _
                                            & " WHERE IdArticulo='" & TextoSql(GridDetallesView.GetRowCellValue(i, "strReferencia")) & "'"
                                     objFunciones.ExecuteSql(Sql)
 
