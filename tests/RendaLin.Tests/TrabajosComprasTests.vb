@@ -134,6 +134,19 @@ Public Class TrabajosComprasTests
         Assert.Equal(2, CInt(p.Sql("SELECT COUNT(*) FROM ConFacProveedores WHERE strNumFactura=@p0 AND strReferencia LIKE 'R1201%'", sFac)))
         Assert.Equal(5.0, CDbl(p.Sql("SELECT SUM(numStock) FROM Almacen1 WHERE IdArticulo IN ('R12011', 'R12012')")))
         Assert.Equal(42.35, CDbl(p.Sql("SELECT SUM(numPendienteVto) FROM VtosProveedores WHERE strNumFactura=@p0 AND bolPendiente=1", sFac)), 2)
+        ' Edited again: a line with a start date and no end date takes the discount given in its grid cell.
+        p.Sql("UPDATE ConFacProveedores SET fecFechaInicio=@p1 WHERE strNumFactura=@p0 AND strReferencia='R12012'", sFac, New Date(2026, 1, 10))
+        f = Abrir(Of frmFacturasProve)("btnFacturasC", "strNumFactura", sFac)
+        Try
+            p.Ejecutar(Sub()
+                           Barra(f, "aceEditar")
+                           f.GridDetallesView.SetRowCellValue(f.GridDetallesView.LocateByValue("strReferencia", "R12012"), "numDto", 50)
+                           Barra(f, "aceValidar")
+                       End Sub)
+        Finally
+            p.Recoger()
+        End Try
+        Assert.Equal(50.0, CDbl(p.Sql("SELECT numDto FROM ConFacProveedores WHERE strNumFactura=@p0 AND strReferencia='R12012'", sFac)))
     End Sub
     ' Presupuesto de proveedor: two lines saved; found again from the search, a line changed and saved again; an
     ' order made of it in the order window ("Crear Documento" without a supplier asks for one first); then deleted.
