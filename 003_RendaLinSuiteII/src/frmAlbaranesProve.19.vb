@@ -86,7 +86,7 @@ Partial Public Class frmAlbaranesProve
         nIdConPedProve = objFunciones.QuitarNuloN(gridViewLineasDetalle.GetRowCellValue(e.RowHandle, "nIdConPedProve"))
         sLote = objFunciones.QuitarNulo(gridViewLineasDetalle.GetRowCellValue(e.RowHandle, "strLote"))
         nCantidadActualizar = objFunciones.Vinculo("ConAlbProveedores", "numCantidad", "nIdConAlbProve", nIdConAlbProveedor, Funciones.NumTipoDato.Numero, Funciones.NumTipoDato.Numero, "")
-        If dFechaInicio > dFechaFin Then
+        If dFechaFin <> Date.MinValue AndAlso dFechaInicio > dFechaFin Then
             objMsgBoxVoz.Show("La Fecha de Inicio No Puede ser Mayor que la Fecha Fin", False, False, False, "", "")
             MostrarDetalles()
             gridViewLineasDetalle.FocusedRowHandle = nRowMultiple
