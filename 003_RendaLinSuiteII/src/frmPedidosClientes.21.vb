@@ -93,7 +93,7 @@ Partial Public Class frmPedidosClientes
         Dim nCantidadAntigua As Single = objFunciones.Vinculo("ConPedClientes", "numCantidad", "nIdConPedCliente", idLinea)
 
         'COMPROBAR QUE LA FECHA DE INICIO NO SEA SUPERIOR A FECHA FIN
-        If dFechaInicio > dFechaFin Then
+        If dFechaFin <> Date.MinValue AndAlso dFechaInicio > dFechaFin Then
             objMsgBoxVoz.Show("La Fecha de Inicio No Puede ser Mayor que la Fecha Fin")
             MostrarDetalles()
             view.FocusedRowHandle = nRowMultiple
