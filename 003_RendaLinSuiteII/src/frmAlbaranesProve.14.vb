@@ -103,7 +103,11 @@ Partial Public Class frmAlbaranesProve
         Dim nIdConPedProve As Integer
 
         For Each dr1 In dcresult11.Rows
-            numCantidad = (dr1("numCantidad") / nCantiActual) * nCanti
+            If nCantiActual <> 0 Then
+                numCantidad = (dr1("numCantidad") / nCantiActual) * nCanti
+            Else
+                numCantidad = dr1("numCantidad")
+            End If
             numCantidad = CInt(numCantidad)
             If dr1("numServidas") > numCantidad Then
                 numCantidad = dr1("numServidas")
