@@ -215,7 +215,11 @@ Partial Public Class frmPedidosProve
         For Each drNumserie In dtNumserie.Rows
 
             'se va calculando la parte que corresponde a cada documento de entrada
-            nCantidadCorregida = (drNumserie("numCantidad") / nCantiActual) * nCanti
+            If nCantiActual <> 0 Then
+                nCantidadCorregida = (drNumserie("numCantidad") / nCantiActual) * nCanti
+            Else
+                nCantidadCorregida = drNumserie("numCantidad")
+            End If
             nCantidadCorregida = CInt(nCantidadCorregida)
             If drNumserie("numServidas") > nCantidadCorregida Then nCantidadCorregida = drNumserie("numServidas")
 
