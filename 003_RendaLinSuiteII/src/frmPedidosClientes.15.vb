@@ -119,7 +119,11 @@ Partial Public Class frmPedidosClientes
         For Each dr In dtDatos.Rows
             '…calculamos la proporcion que le toca según la cantidad que lee
             '…primero, el nuevo total a repartir
-            numCantiRepartir = (dr("numCantidad") / nCantiActual) * nCanti
+            If nCantiActual <> 0 Then
+                numCantiRepartir = (dr("numCantidad") / nCantiActual) * nCanti
+            Else
+                numCantiRepartir = dr("numCantidad")
+            End If
             '…aproximamos al entero para que no genere lineas demasiado esotericas
             numCantiRepartir = CInt(numCantiRepartir)
             '…no puede haber una cantidad inferior al que ya se ha albaranado...
