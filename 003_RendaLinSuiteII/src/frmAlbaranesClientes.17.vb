@@ -75,7 +75,11 @@ Partial Public Class frmAlbaranesClientes
         ' Reassigning dtConAlbCliente inside the loop does not change the loop, which keeps
         ' enumerating the table it started with.
         For Each drConAlbClientes In dtConAlbCliente.Rows
-            nCantiNueva = (drConAlbClientes("numCantidad") / nCantiActual) * nCanti
+            If nCantiActual <> 0 Then
+                nCantiNueva = (drConAlbClientes("numCantidad") / nCantiActual) * nCanti
+            Else
+                nCantiNueva = drConAlbClientes("numCantidad")
+            End If
             ' CInt rounds to the nearest integer, with .5 going to the even value, so 2.5 becomes
             ' 2.
             nCantiNueva = CInt(nCantiNueva)
