@@ -252,7 +252,11 @@ Partial Class frmPresupuestosClientes
         For Each oRow In dtDatos.Rows
             ' Each component is scaled by the ratio of new to old lot quantity. With a lot going
             ' from 2 to 5, a component of 4 becomes 4 / 2 * 5 = 10.
-            nCantidadCalculada = (oRow.Item("numCantidad") / nCantiOld) * nCanti
+            If nCantiOld <> 0 Then
+                nCantidadCalculada = (oRow.Item("numCantidad") / nCantiOld) * nCanti
+            Else
+                nCantidadCalculada = oRow.Item("numCantidad")
+            End If
             ' CInt rounds half to even, so 2.5 becomes 2 and 3.5 becomes 4.
             nCantidadCalculada = CInt(nCantidadCalculada)
 
@@ -280,7 +284,7 @@ Partial Class frmPresupuestosClientes
 
         ' All line numbers for the quote are first set to zero, and then 1 to n is assigned in the
         ' grid's current display order.
-        Dim SelectSQL As String = "UPDATE ConPreClientes Set nNumLineaDocumento=0 WHERE strNumPresupuesto='" & Replace(txtNumeroDoc.Text, "'", "''") & "'"
+        Dim SelectSQL As String = "UPDATE ConPreClientes Set nNumLineaDocumento=0 WHERE strNumPresupuesto='" & Replace(If(txtNumeroDoc.Text <> "", txtNumeroDoc.Text, CStr(objFunciones.UsuarioNum)), "'", "''") & "'"
         objFunciones.ExecuteSql(SelectSQL)
 
 
