@@ -228,6 +228,7 @@ Partial Public Class frmAlbaranesProve
                         If objFunciones.QuitarNulo(View.GetListSourceRowCellValue(e.ListSourceRowIndex, View.Columns("nDispo"))) < 0 Then
                             imagen = My.Resources.Resources.NoDisponibles
                             e.Value = ByteImageConverter.ToByteArray(imagen, System.Drawing.Imaging.ImageFormat.Gif)
+                            imagen.Dispose()
                         End If
                         If objFunciones.QuitarNulo(View.GetListSourceRowCellValue(e.ListSourceRowIndex, View.Columns("nDispo"))) >= 0 Then
                             e.Value = My.Resources.Resources.Completado
