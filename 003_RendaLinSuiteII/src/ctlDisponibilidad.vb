@@ -288,6 +288,7 @@ Public Class ctlDisponibilidad
                         Dim image As Image
                         image = My.Resources.NoDisponibles
                         e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.ToByteArray(image, System.Drawing.Imaging.ImageFormat.Gif)
+                        image.Dispose()
                     End If
                     If objFunciones.QuitarNulo(gridView.GetListSourceRowCellValue(e.ListSourceRowIndex, gridView.Columns("nDispo"))) >= 0 Then
                         e.Value = My.Resources.Completado
