@@ -131,7 +131,7 @@ Partial Public Class frmAlbaranesProve
 
             ' Clearing every line number first means no line keeps a stale number from before the
             ' reorder.
-            strSQL = "UPDATE ConAlbProveedores Set nNumLineaDocumento=0 WHERE strNumAlbaran='" & Replace(txtNumeroDoc.Text, "'", "''") & "'"
+            strSQL = "UPDATE ConAlbProveedores Set nNumLineaDocumento=0 WHERE strNumAlbaran='" & Replace(If(txtNumeroDoc.Text <> "", txtNumeroDoc.Text, CStr(objFunciones.UsuarioNum)), "'", "''") & "'"
             objFunciones.ExecuteSql(strSQL)
 
             ' Numbers follow the current grid order, starting at 1.
