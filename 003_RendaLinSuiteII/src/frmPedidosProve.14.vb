@@ -180,7 +180,7 @@ Partial Public Class frmPedidosProve
                 AbrirFrmEspere()
             End If
 
-            sSql = "UPDATE ConPedProveedores Set nNumLineaDocumento=0 WHERE strNumPedido='" & Replace(txtNumeroDoc.Text, "'", "''") & "'"
+            sSql = "UPDATE ConPedProveedores Set nNumLineaDocumento=0 WHERE strNumPedido='" & Replace(If(txtNumeroDoc.Text <> "", txtNumeroDoc.Text, CStr(objFunciones.UsuarioNum)), "'", "''") & "'"
             objFunciones.ExecuteSql(sSql)
 
             For n = 0 To GridDetallesView.RowCount - 1
