@@ -344,7 +344,7 @@ Partial Public Class frmAlbaranesClientes
 
                 ' Every line number on the note is set to 0 first and then rewritten as 1 to n in
                 ' the grid's current order. Lines in the table that are not in the grid keep 0.
-                sSql = "UPDATE ConAlbClientes Set nNumLineaDocumento=0 WHERE strNumAlbaran='" & Replace(txtNumeroDoc.Text, "'", "''") & "'"
+                sSql = "UPDATE ConAlbClientes Set nNumLineaDocumento=0 WHERE strNumAlbaran='" & Replace(If(txtNumeroDoc.Text <> "", txtNumeroDoc.Text, CStr(objFunciones.UsuarioNum)), "'", "''") & "'"
                 objFunciones.ExecuteSql(sSql)
 
                 For nRow = 0 To GridDetallesView.RowCount - 1
