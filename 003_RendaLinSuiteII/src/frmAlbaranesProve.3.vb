@@ -134,7 +134,7 @@ Partial Public Class frmAlbaranesProve
             ' The stored font is applied only when both a font name and a non-zero size are
             ' present.
             If objFunciones.QuitarNulo(View.GetRowCellValue(e.RowHandle, "strFuenteDescri")) <> "" And CInt(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numFuenteSize"))) <> 0 Then
-                e.Appearance.Font = New Font(CStr(View.GetRowCellValue(e.RowHandle, "strFuenteDescri")),
+                e.Appearance.Font = FuenteDescri(CStr(View.GetRowCellValue(e.RowHandle, "strFuenteDescri")),
                                                                               CInt(View.GetRowCellValue(e.RowHandle, "numFuenteSize")))
             End If
 
