@@ -147,7 +147,7 @@ Partial Public Class frmPedidosProve
             If objFunciones.QuitarNulo(view.GetRowCellValue(irow, "strFuenteDescri")) <> "" _
                 And CInt(objFunciones.QuitarNuloN(view.GetRowCellValue(irow, "numFuenteSize"))) <> 0 Then
 
-                e.Appearance.Font = New Font(CStr(view.GetRowCellValue(irow, "strFuenteDescri")),
+                e.Appearance.Font = FuenteDescri(CStr(view.GetRowCellValue(irow, "strFuenteDescri")),
                                              CInt(view.GetRowCellValue(irow, "numFuenteSize")))
             End If
 
