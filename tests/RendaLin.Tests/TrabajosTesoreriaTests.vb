@@ -277,11 +277,18 @@ Public Class TrabajosTesoreriaTests
                     Programa.Clic(f, "cmdAcepGasto", False)
                 Next
                 nSaldo = CDbl(c("txtSaldo").EditValue)
+                ' An exit of a large amount keeps its cents.
+                CType(f.GetType().GetProperty("aceSalidas", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), DevExpress.XtraBars.Navigation.NavElement).PerformClick()
+                Elegir(CType(c("slueCtaGastos"), SearchLookUpEdit), "62913080")
+                c("txtImpGasto").EditValue = 123456.78 : c("txtNumDocGasto").Text = "H13080"
+                Programa.Clic(f, "cmdAcepGasto", False)
             End Sub)
         Assert.Equal(2, p.Mensajes.Where(Function(m) m = "Introduzca una Cuenta Contable").Count())
         Assert.Equal(20.0, nSaldo, 2)
         Assert.Equal(1, CInt(p.Sql("SELECT COUNT(*) FROM CajaMovi WHERE strCdCaja='13080' AND bolPago=1 AND numImporte=30")))
         Assert.Equal(80.0, CDbl(p.Sql("SELECT SUM(EURODEBE) FROM XDiario WHERE sDOCUMENTO LIKE 'G13080%'")), 2)
+        Assert.Equal(123456.78, CDbl(p.Sql("SELECT numImporte FROM CajaMovi WHERE strNumRecibo='H13080'")), 2)
+        Assert.Equal(123456.78, CDbl(p.Sql("SELECT SUM(EURODEBE) FROM XDiario WHERE sDOCUMENTO='H13080'")), 2)
     End Sub
 
     ' Tesorería de clientes: a tick on another customer's receipt is undone; two receipts are grouped into one;
