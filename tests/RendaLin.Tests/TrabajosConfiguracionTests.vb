@@ -71,17 +71,21 @@ Public Class TrabajosConfiguracionTests
         p.Pulsar("bbiCambioConexion")
     End Sub
 
+    ' A stage lookup left with no choice saves as 0 with the rest.
     <Fact>
     Public Sub GuardaLaConfiguracionGeneral()
+        p.Sql("UPDATE ConfiguracionGeneral SET nCambioEtapaCobrado=7 WHERE Id=1")
         Abrir("btnConfigGral", "frmConfiGeneral", Sub(f)
                                                       Programa.Teclear(Programa.Buscar(Of Control)(f, "txtClaveAdmin"), "1")
                                                       f.BeginInvoke(Sub()
                                                                         Programa.Buscar(Of Control)(f, "txtPoblacionEmp").Text = "Villanueva"
+                                                                        CType(Miembro(f, "slueCambioEtapaCobrado"), DevExpress.XtraEditors.SearchLookUpEdit).EditValue = Nothing
                                                                         CType(Miembro(f, "nbGuardar"), DevExpress.XtraBars.Navigation.NavElement).PerformClick()
                                                                     End Sub)
                                                   End Sub)
         Assert.Equal("Villanueva", p.Sql("SELECT sPoblacionEmp FROM ConfiguracionGeneral WHERE Id=1"))
         Assert.Equal("RendaLin", p.Sql("SELECT sNombreEmpresa FROM ConfiguracionGeneral WHERE Id=1"))
+        Assert.Equal(0, CInt(p.Sql("SELECT nCambioEtapaCobrado FROM ConfiguracionGeneral WHERE Id=1")))
     End Sub
 
     <Fact>
