@@ -91,7 +91,7 @@ Partial Public Class frmPedidosProve
         nCantPresupuestadaOld = CType(objFunciones.Vinculo("ConPedProveedores", "numCantidad", "nIdConPedProve", nIdConPresupuesto, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, ""), Single)
 
 
-        If dFechaInicioOld > dFechaFinOld Then
+        If dFechaFinOld <> Date.MinValue AndAlso dFechaInicioOld > dFechaFinOld Then
             objMsgBoxVoz.Show("La Fecha de Inicio No Puede ser Mayor que la Fecha Fin", False, False, False, "", "")
             MostrarDetalles()
             Detalle.FocusedRowHandle = nRowMultiple
