@@ -281,6 +281,7 @@ Partial Public Class frmPedidosProve
          frmImportar.nCoef = DateDiff(DateInterval.Day, dtFechaInicio.EditValue, dtFechaDevol.EditValue) + 1
       End If
       frmImportar.ShowDialog()
+      frmImportar.Dispose()
       ' After the import dialog closes, prices of every line in the order are recomputed, then
       ' details and totals are redrawn.
       strSql = "SELECT strReferencia, strDescripcion, numCdAlmacen, numImporte, numCantidad, numCoste, numDto, numCoeficiente, numDiasAlq FROM ConPedProveedores WHERE strNumPedido='" & Replace(strNumDoc, "'", "''") & "'"
