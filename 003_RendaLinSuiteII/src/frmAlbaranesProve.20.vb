@@ -297,6 +297,7 @@ Partial Public Class frmAlbaranesProve
         End If
 
         frmImportar.ShowDialog()
+        frmImportar.Dispose()
         sSql = "SELECT strReferencia, strDescripcion, numCdAlmacen, numImporte, numCantidad, numCoste, numDto, numCoeficiente, numDiasAlq" &
             " FROM ConAlbProveedores WHERE strNumAlbaran='" & Replace(sNumero, "'", "''") & "'"
         ' The prices and the detail grid are rebuilt only after the import dialog has closed, so
