@@ -398,13 +398,13 @@ Partial Public Class frmFacturasProve
                     Dim drEan As DataRow
                     drEan = dtEan.Rows(0)
                     sEan = drEan.Item("strEan")
-                End If
 
                 ' The EAN stock changes by the same difference. For example, a stored 5 edited to
-                ' 8 adds 3. sEan is only assigned when the reference has exactly one EAN in the
+                ' 8 adds 3. This is done only when the reference has exactly one EAN in the
                 ' warehouse.
                 sqlSql = "UPDATE Articulos_Ean SET numStock=numStock+(" & objFunciones.PuntosXComas(CSng(GridDetallesView.GetRowCellValue(nRow, "numCantidad") - nCantidaOri), False) & ") WHERE strEan='" & Replace(sEan, "'", "''") & "'  "
                 objFunciones.ExecuteSql(sqlSql)
+                End If
             End If
 
         Else
