@@ -63,9 +63,9 @@ Partial Public Class frmFacturasProve
                 ' line nIdLineaUpdate points to, so it must run right after the add and before the
                 ' next row is loaded.
                 Me.AltasLineasDetalle("", True)
-                Dim Sql As String = "UPDATE ConFacProveedores SET fecFechaInicio='" &
-                                    Replace("" & View.GetRowCellValue(intIndex, "fecFechaInicio"), "'", "''") & "', fecFechaFin='" &
-                                    Replace("" & View.GetRowCellValue(intIndex, "fecFechaFin"), "'", "''") & "', bolNegrita=" &
+                Dim Sql As String = "UPDATE ConFacProveedores SET fecFechaInicio=" &
+                                    FechaSql(View.GetRowCellValue(intIndex, "fecFechaInicio")) & ", fecFechaFin=" &
+                                    FechaSql(View.GetRowCellValue(intIndex, "fecFechaFin")) & ", bolNegrita=" &
                                     CLng(View.GetRowCellValue(intIndex, "bolNegrita")) & ", bolItalica=" &
                                     CLng(View.GetRowCellValue(intIndex, "bolItalica")) & ", bolTachado=" &
                                     CLng(View.GetRowCellValue(intIndex, "bolTachado")) & ", bolSubRayado=" &
