@@ -207,7 +207,8 @@ Public Class TrabajosComprasTests
     End Sub
     ' Pedido a proveedor: two lines saved; a delivery note made of it ("Albarán") with its lines, total and the stock
     ' they bring; found again from the search (its pickup address named in the Domicilio column), "Albarán" while
-    ' editing is refused, its remarks changed and saved; then deleted (declining first keeps it).
+    ' editing is refused, its remarks changed and a discount given in the grid cell of a line with a start date and no
+    ' end date, saved; then deleted (declining first keeps it).
     <Fact>
     Public Sub UnPedidoDeProveedorPasaAAlbaranSeCambiaYSeElimina()
         Datos(12030)
@@ -231,6 +232,8 @@ Public Class TrabajosComprasTests
             ' The order's pickup address is in the search's Domicilio column, named by its list.
             p.Sql("INSERT INTO DomRecoProv (numIdDomReco, numIdProve, strNombre) VALUES (12030, 12030, 'Recogida 12030')")
             p.Sql("UPDATE PedProveedores SET numIdDomReco=12030 WHERE strNumPedido=@p0", sPed)
+            ' A line with a start date and no end date.
+            p.Sql("UPDATE ConPedProveedores SET fecFechaInicio=@p1 WHERE strNumPedido=@p0 AND strReferencia='R12032'", sPed, New Date(2026, 1, 10))
             Dim sDomicilio As String = Nothing
             f = Abrir(Of frmPedidosProve)("btnPedidosC", "strNumPedido", sPed,
                                           Sub(v)
@@ -244,9 +247,11 @@ Public Class TrabajosComprasTests
                            f.cmdFacturarDoc.PerformClick()
                            Assert.Contains("Debe estar en MODO CONSULTAS", p.Mensajes)
                            f.memObservaciones.Text = "Cambiado 12030"
+                           f.GridDetallesView.SetRowCellValue(f.GridDetallesView.LocateByValue("strReferencia", "R12032"), "numDto", 50)
                            Barra(f, "aceValidar")
                        End Sub)
             Assert.Equal("Cambiado 12030", CStr(p.Sql("SELECT strObserva FROM PedProveedores WHERE strNumPedido=@p0", sPed)))
+            Assert.Equal(50.0, CDbl(p.Sql("SELECT numDto FROM ConPedProveedores WHERE strNumPedido=@p0 AND strReferencia='R12032'", sPed)))
             For Each r In {DialogResult.No, DialogResult.Yes}
                 p.Respuesta = r
                 p.Ejecutar(Sub() Barra(f, "aceEliminar"))
