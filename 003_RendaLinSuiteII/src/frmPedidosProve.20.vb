@@ -160,7 +160,7 @@ Partial Public Class frmPedidosProve
         If e.Column.FieldName = "numCantidad" Or e.Column.FieldName = "fecFechaInicio" Or e.Column.FieldName = "fecFechaFin" Then
             If ControlModificarLineas(e.RowHandle) = False Then
                 bNoPasar = True
-                Detalle.SetRowCellValue(e.RowHandle, "numCantidad", sAntiguoValor)
+                Detalle.SetRowCellValue(e.RowHandle, e.Column.FieldName, sAntiguoValor)
                 Exit Sub
             End If
         End If
