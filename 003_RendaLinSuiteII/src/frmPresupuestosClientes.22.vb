@@ -95,7 +95,7 @@ Partial Public Class frmPresupuestosClientes
         NoUsarCoef = objFunciones.Vinculo("ConfiguracionGeneral", "bNoControlFechasDispo", "Id", 1, 0, 3, "")
 
         If Not NoUsarCoef Then
-            If FechaInicio > FechaFin Then
+            If FechaFin <> DateTime.MinValue AndAlso FechaInicio > FechaFin Then
                 objMsgBoxVoz.Show("La Fecha de Inicio No Puede ser Mayor que la Fecha Fin", False, False, False, "", "")
                 MostrarDetalles()
                 LaView.FocusedRowHandle = nRow
