@@ -117,7 +117,7 @@ Partial Public Class frmAlbaranesClientes
 		'Guardamos el valor de la Cantidad Anterior para poder calcular el Ajuste de la Disponibilidad Restando el Anterior a la Cantidad Nueva
 		sngCantidadAntes = objFunciones.Vinculo("ConAlbClientes", "numCantidad", "nIdConAlbCliente", lngIdConAlbCliente, NumTipoDato.Numerico, NumTipoDato.Numerico, "")
 
-		If datFechaInicio > datFechaFin Then
+		If datFechaFin <> Date.MinValue AndAlso datFechaInicio > datFechaFin Then
 			objMsgBoxVoz.Show("La Fecha de Inicio No Puede ser Mayor que la Fecha Fin", False, False, False, "", "")
 			MostrarDetalles()
 			objView.FocusedRowHandle = nRowMultiple
