@@ -385,6 +385,7 @@ Partial Public Class frmFacturasClientes
                     Dim image As Image
                     image = My.Resources.NoDisponibles
                     e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.ToByteArray(image, Imaging.ImageFormat.Gif)
+                    image.Dispose()
                 End If
                 If objFunciones.QuitarNulo(View.GetListSourceRowCellValue(e.ListSourceRowIndex, View.Columns("sDispo"))) = "SI" Then
                     e.Value = My.Resources.Completado ' Imagen
