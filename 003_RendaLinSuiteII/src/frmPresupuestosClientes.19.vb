@@ -195,6 +195,7 @@ Partial Public Class frmPresupuestosClientes
             FormFormula.ShowDialog()
             txtPorDto.EditValue = FormFormula.txtDtoReal.EditValue
             sFormulaDto = FormFormula.txtFormula.Text
+            FormFormula.Dispose()
         End If
     End Sub
     Private Sub txtPrecio_KeyDown(sender As Object, e As KeyEventArgs) Handles txtPrecio.KeyDown
