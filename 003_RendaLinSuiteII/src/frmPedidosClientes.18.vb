@@ -283,6 +283,7 @@ Partial Public Class frmPedidosClientes
             objForm.ShowDialog()
             txtPorDto.EditValue = objForm.txtDtoReal.EditValue
             sFormulaDto = objForm.txtFormula.Text
+            objForm.Dispose()
         End If
 
     End Sub
