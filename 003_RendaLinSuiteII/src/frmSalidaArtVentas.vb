@@ -64,10 +64,10 @@ Public Class frmSalidaArtVentas
                 If dt.Rows.Count = 1 Then
                     dr = dt.Rows.Item(0)
                     EAN = dr("strEan")
-                End If
                 sql = "UPDATE Articulos_Ean SET numStock=numStock-(" & objFunciones.PuntosXComas(CSng(txtCantidad.EditValue), False) & ") " &
                       "WHERE strEan='" & TextoSql(EAN) & "'  "
                 objFunciones.ExecuteSql(sql)
+                End If
                 Me.Close()
                 Exit Sub
             End If
