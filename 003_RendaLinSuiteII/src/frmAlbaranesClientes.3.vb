@@ -196,23 +196,23 @@ Partial Public Class frmAlbaranesClientes
         End If
 
         If e.Column.FieldName = "strDescripcion" Then
-            If CBool(View.GetRowCellValue(e.RowHandle, "bolNegrita")) Then
+            If CBool(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "bolNegrita"))) Then
                 ' The deltas add FontStyle flags: Bold 1, Italic 2, Underline 4, Strikeout 8, so a
                 ' line with all four ends at 15. Adding acts like Or only because no earlier step
                 ' in this handler sets a delta on strDescripcion.
                 e.Appearance.FontStyleDelta = e.Appearance.FontStyleDelta + 1
             End If
-            If CBool(View.GetRowCellValue(e.RowHandle, "bolSubRayado")) Then
+            If CBool(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "bolSubRayado"))) Then
                 e.Appearance.FontStyleDelta = e.Appearance.FontStyleDelta + 4
             End If
-            If CBool(View.GetRowCellValue(e.RowHandle, "bolTachado")) Then
+            If CBool(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "bolTachado"))) Then
                 e.Appearance.FontStyleDelta = e.Appearance.FontStyleDelta + 8
             End If
-            If CBool(View.GetRowCellValue(e.RowHandle, "bolItalica")) Then
+            If CBool(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "bolItalica"))) Then
                 e.Appearance.FontStyleDelta = e.Appearance.FontStyleDelta + 2
             End If
             If objFunciones.QuitarNulo(View.GetRowCellValue(e.RowHandle, "strFuenteDescri")) <> "" And CInt(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numFuenteSize"))) <> 0 Then
-                e.Appearance.Font = New Font(CStr(View.GetRowCellValue(e.RowHandle, "strFuenteDescri")), CInt(View.GetRowCellValue(e.RowHandle, "numFuenteSize")))
+                e.Appearance.Font = FuenteDescri(CStr(View.GetRowCellValue(e.RowHandle, "strFuenteDescri")), CInt(View.GetRowCellValue(e.RowHandle, "numFuenteSize")))
             End If
 
             If CInt(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numColorFuente"))) <> 0 Then
@@ -363,7 +363,7 @@ Partial Public Class frmAlbaranesClientes
             LineaAbajo()
         Next
         RenumerarLineas(True)
-        GridDetallesView.FocusedRowHandle = sourceRow
+        GridDetallesView.FocusedRowHandle = sourceRow - 1
     End Sub
 
     Private Sub LineaArriba()
