@@ -276,23 +276,23 @@ Partial Public Class frmPedidosClientes
 
         'SI PINCHO EARA DE DETALLES CARGAMOS PROPIEDADES DE FUENTE LINEA
         If e.Column.FieldName = "strDescripcion" Then
-            If CBool(view.GetRowCellValue(e.RowHandle, "bolNegrita")) Then
+            If CBool(objFunciones.QuitarNuloN(view.GetRowCellValue(e.RowHandle, "bolNegrita"))) Then
                 e.Appearance.FontStyleDelta = e.Appearance.FontStyleDelta + FontStyle.Bold
             End If
-            If CBool(view.GetRowCellValue(e.RowHandle, "bolSubRayado")) Then
+            If CBool(objFunciones.QuitarNuloN(view.GetRowCellValue(e.RowHandle, "bolSubRayado"))) Then
                 e.Appearance.FontStyleDelta += FontStyle.Underline
             End If
-            If CBool(view.GetRowCellValue(e.RowHandle, "bolTachado")) Then
+            If CBool(objFunciones.QuitarNuloN(view.GetRowCellValue(e.RowHandle, "bolTachado"))) Then
                 e.Appearance.FontStyleDelta += FontStyle.Strikeout
             End If
-            If CBool(view.GetRowCellValue(e.RowHandle, "bolItalica")) Then
+            If CBool(objFunciones.QuitarNuloN(view.GetRowCellValue(e.RowHandle, "bolItalica"))) Then
                 e.Appearance.FontStyleDelta += FontStyle.Italic
             End If
 
             If objFunciones.QuitarNulo(view.GetRowCellValue(e.RowHandle, "strFuenteDescri")) <> "" And CInt(objFunciones.QuitarNuloN(view.GetRowCellValue(e.RowHandle, "numFuenteSize"))) <> 0 Then
                 ' The stored size is turned into a whole number of points before the font is
                 ' built.
-                e.Appearance.Font = New Font(CStr(view.GetRowCellValue(e.RowHandle, "strFuenteDescri")), CInt(view.GetRowCellValue(e.RowHandle, "numFuenteSize")))
+                e.Appearance.Font = FuenteDescri(CStr(view.GetRowCellValue(e.RowHandle, "strFuenteDescri")), CInt(view.GetRowCellValue(e.RowHandle, "numFuenteSize")))
             End If
             If CInt(objFunciones.QuitarNuloN(view.GetRowCellValue(e.RowHandle, "numColorFuente"))) <> 0 Then
                 Dim colorF As Long = objFunciones.QuitarNuloN(view.GetRowCellValue(e.RowHandle, "numColorFuente"))
