@@ -111,7 +111,7 @@ Partial Public Class frmPedidosClientes
 
         RenumerarLineas(True)
 
-        GridDetallesView.FocusedRowHandle = sourceRow
+        GridDetallesView.FocusedRowHandle = sourceRow - 1
     End Sub
     Private Sub LineaArriba()
         Dim grid As GridView = GridDetallesView
