@@ -114,14 +114,14 @@ Partial Public Class frmPresupuestosClientes
         If e.Column.FieldName = "strDescripcion" Then
             ' The four styles are separate flag bits, so each one adds its own bit. For example,
             ' bold plus underline gives 1 + 4 = 5.
-            If CBool(View.GetRowCellValue(e.RowHandle, "bolNegrita")) Then e.Appearance.FontStyleDelta = e.Appearance.FontStyleDelta + FontStyle.Bold
-            If CBool(View.GetRowCellValue(e.RowHandle, "bolSubRayado")) Then e.Appearance.FontStyleDelta = e.Appearance.FontStyleDelta + FontStyle.Underline
-            If CBool(View.GetRowCellValue(e.RowHandle, "bolTachado")) Then e.Appearance.FontStyleDelta = e.Appearance.FontStyleDelta + FontStyle.Strikeout
-            If CBool(View.GetRowCellValue(e.RowHandle, "bolItalica")) Then e.Appearance.FontStyleDelta = e.Appearance.FontStyleDelta + FontStyle.Italic
+            If CBool(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "bolNegrita"))) Then e.Appearance.FontStyleDelta = e.Appearance.FontStyleDelta + FontStyle.Bold
+            If CBool(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "bolSubRayado"))) Then e.Appearance.FontStyleDelta = e.Appearance.FontStyleDelta + FontStyle.Underline
+            If CBool(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "bolTachado"))) Then e.Appearance.FontStyleDelta = e.Appearance.FontStyleDelta + FontStyle.Strikeout
+            If CBool(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "bolItalica"))) Then e.Appearance.FontStyleDelta = e.Appearance.FontStyleDelta + FontStyle.Italic
             ' The font is replaced only when both a name and a non-zero size are stored. CInt
             ' rounds the size to a whole point.
             If objFunciones.QuitarNulo(View.GetRowCellValue(e.RowHandle, "strFuenteDescri")) <> "" And CInt(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numFuenteSize"))) <> 0 Then
-                e.Appearance.Font = New Font(CStr(View.GetRowCellValue(e.RowHandle, "strFuenteDescri")), CInt(View.GetRowCellValue(e.RowHandle, "numFuenteSize")))
+                e.Appearance.Font = FuenteDescri(CStr(View.GetRowCellValue(e.RowHandle, "strFuenteDescri")), CInt(View.GetRowCellValue(e.RowHandle, "numFuenteSize")))
             End If
             If CInt(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numColorFuente"))) <> 0 Then
 
