@@ -194,14 +194,14 @@ Partial Public Class frmLotes
         Dim nColorFondo As Integer
 
         If e.Column.FieldName = "strDescripcion" Then
-            If gridView.GetRowCellValue(e.RowHandle, "bolNegrita") Then e.Appearance.FontStyleDelta = e.Appearance.FontStyleDelta + FontStyle.Bold
-            If gridView.GetRowCellValue(e.RowHandle, "bolSubRayado") Then e.Appearance.FontStyleDelta = e.Appearance.FontStyleDelta + FontStyle.Underline
-            If gridView.GetRowCellValue(e.RowHandle, "bolTachado") Then e.Appearance.FontStyleDelta = e.Appearance.FontStyleDelta + FontStyle.Strikeout
-            If gridView.GetRowCellValue(e.RowHandle, "bolItalica") Then e.Appearance.FontStyleDelta = e.Appearance.FontStyleDelta + FontStyle.Italic
+            If objFunciones.QuitarNuloN(gridView.GetRowCellValue(e.RowHandle, "bolNegrita")) Then e.Appearance.FontStyleDelta = e.Appearance.FontStyleDelta + FontStyle.Bold
+            If objFunciones.QuitarNuloN(gridView.GetRowCellValue(e.RowHandle, "bolSubRayado")) Then e.Appearance.FontStyleDelta = e.Appearance.FontStyleDelta + FontStyle.Underline
+            If objFunciones.QuitarNuloN(gridView.GetRowCellValue(e.RowHandle, "bolTachado")) Then e.Appearance.FontStyleDelta = e.Appearance.FontStyleDelta + FontStyle.Strikeout
+            If objFunciones.QuitarNuloN(gridView.GetRowCellValue(e.RowHandle, "bolItalica")) Then e.Appearance.FontStyleDelta = e.Appearance.FontStyleDelta + FontStyle.Italic
 
 
             If objFunciones.QuitarNulo(gridView.GetRowCellValue(e.RowHandle, "strFuenteDescri")) <> "" And CInt(objFunciones.QuitarNuloN(gridView.GetRowCellValue(e.RowHandle, "numFuenteSize"))) <> 0 Then
-                e.Appearance.Font = New Font(CStr(gridView.GetRowCellValue(e.RowHandle, "strFuenteDescri")), CInt(gridView.GetRowCellValue(e.RowHandle, "numFuenteSize")))
+                e.Appearance.Font = FuenteDescri(CStr(gridView.GetRowCellValue(e.RowHandle, "strFuenteDescri")), CInt(gridView.GetRowCellValue(e.RowHandle, "numFuenteSize")))
             End If
 
             If CInt(gridView.GetRowCellValue(e.RowHandle, "numColorFuente")) <> 0 Then
