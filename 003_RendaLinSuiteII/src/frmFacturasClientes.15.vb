@@ -27,7 +27,7 @@ Partial Public Class frmFacturasClientes
             End If
             ' Every line of the invoice is first set to 0, so no old number is left once the loop
             ' numbers the visible rows 1..n in grid order.
-            SQL = "UPDATE ConFacClientes Set nNumLineaDocumento=0 WHERE strNumFactura='" & Replace(txtNumeroDoc.Text, "'", "''") & "'"
+            SQL = "UPDATE ConFacClientes Set nNumLineaDocumento=0 WHERE strNumFactura='" & Replace(If(txtNumeroDoc.Text <> "", txtNumeroDoc.Text, CStr(objFunciones.UsuarioNum)), "'", "''") & "'"
             objFunciones.ExecuteSql(SQL)
             For i = 0 To (GridDetallesView.RowCount - 1)
                 ' The row is focused before its id is read, because the id comes from
