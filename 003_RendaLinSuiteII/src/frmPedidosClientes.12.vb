@@ -179,7 +179,7 @@ Partial Public Class frmPedidosClientes
         If bMoverLineasActivado Then
             If GridDetallesView.RowCount > 30 Then AbrirFrmEspere()
 
-            sSQL = "UPDATE ConPedClientes SET nNumLineaDocumento=0 WHERE strNumPedido='" & Replace(txtNumeroDoc.Text, "'", "''") & "'"
+            sSQL = "UPDATE ConPedClientes SET nNumLineaDocumento=0 WHERE strNumPedido='" & Replace(If(txtNumeroDoc.Text <> "", txtNumeroDoc.Text, CStr(objFunciones.UsuarioNum)), "'", "''") & "'"
             objFunciones.ExecuteSql(sSQL)
 
             For i As Integer = 0 To GridDetallesView.RowCount - 1
