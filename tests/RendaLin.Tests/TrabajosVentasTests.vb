@@ -401,7 +401,8 @@ Public Class TrabajosVentasTests
     End Sub
 
     ' A saved document's line edited in its grid (Editar): its quantity 2 -> 3 and its discount 0 -> 10 % are saved with
-    ' the line's amount and the document's total, in the four windows; a discount on an article that takes none is refused.
+    ' the line's amount and the document's total, in the four windows, also with a start date and no end date on the
+    ' line; a discount on an article that takes none is refused.
     <Fact>
     Public Sub UnaLineaEditadaEnLaRejillaSeGuarda()
         For Each d In {({"btnPresupuestosV", "PreClientes", "strNumPresupuesto", "numTotalPresupuesto", "36000"}), ({"btnPedidosV", "PedClientes", "strNumPedido", "numTotalPedido", "36010"}),
@@ -418,6 +419,7 @@ Public Class TrabajosVentasTests
                                      Dim v = CType(Campo(f, "GridDetallesView"), GridView)
                                      For Each c In {({n + 1, "numDto", 10}), ({n + 2, "numCantidad", 3}), ({n + 2, "numDto", 10})}
                                          v.FocusedRowHandle = v.LocateByValue("strReferencia", "REF" & c(0))
+                                         v.GetDataRow(v.FocusedRowHandle)("fecFechaInicio") = New Date(2026, 1, 10)
                                          v.SetRowCellValue(v.FocusedRowHandle, CStr(c(1)), c(2))
                                      Next
                                      Barra(f, "aceValidar")
