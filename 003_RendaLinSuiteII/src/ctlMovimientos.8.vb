@@ -274,22 +274,10 @@ Partial Class ctlMovimientos
             nbFacC.Appearance.BackColor = Color.Transparent
             nbFacC.Appearance.ForeColor = Color.White
         Else
-            nbPreV.Appearance.BackColor = Color.Empty
-            nbPreV.Appearance.ForeColor = Color.Empty
-            nbPedV.Appearance.BackColor = Color.Empty
-            nbPedV.Appearance.ForeColor = Color.Empty
-            nbAlbV.Appearance.BackColor = Color.Empty
-            nbAlbV.Appearance.ForeColor = Color.Empty
-            nbFacV.Appearance.BackColor = Color.Empty
-            nbFacV.Appearance.ForeColor = Color.Empty
-            nbPreC.Appearance.BackColor = Color.Empty
-            nbPreC.Appearance.ForeColor = Color.Empty
-            nbPedC.Appearance.BackColor = Color.Empty
-            nbPedC.Appearance.ForeColor = Color.Empty
-            nbAlbC.Appearance.BackColor = Color.Empty
-            nbAlbC.Appearance.ForeColor = Color.Empty
-            nbFacC.Appearance.BackColor = Color.Empty
-            nbFacC.Appearance.ForeColor = Color.Empty
+            For Each nb In {nbPreV, nbPedV, nbAlbV, nbFacV, nbPreC, nbPedC, nbAlbC, nbFacC}
+                nb.Appearance.BackColor = Color.Empty
+                nb.Appearance.ForeColor = Color.Empty
+            Next
         End If
 
         ' LimeGreen is the selection marker that CargarMovimientos tests. Changing this colour
