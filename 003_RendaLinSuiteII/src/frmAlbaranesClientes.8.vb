@@ -179,7 +179,7 @@ Partial Public Class frmAlbaranesClientes
                                 If Not bNoControlDispo Then
                                     objMsgBoxVoz.Show("No se puede Eliminar una Referencia con Cantidades Alquiladas.", False, False, False, "", "")
                                     If nContLineas = 0 Then Return
-                                    DeseleccionarDesde(nContLineas)
+                                    DeseleccionarDesde(GridDetallesView, nContLineas)
                                     Exit For
                                 End If
                             End If
@@ -187,7 +187,7 @@ Partial Public Class frmAlbaranesClientes
                         If CInt(CType(GridDetallesView, GridView).GetRowCellValue(nIndexRowGrid, "numServidas")) > 0 Then
                             objMsgBoxVoz.Show("No se puede Eliminar una Referencia con Cantidades Facturadas.", False, False, False, "", "")
                             If nContLineas = 0 Then Return
-                            DeseleccionarDesde(nContLineas)
+                            DeseleccionarDesde(GridDetallesView, nContLineas)
                             Exit For
                         End If
                         EliminarLinea(nIndexRowGrid)
@@ -214,17 +214,6 @@ Partial Public Class frmAlbaranesClientes
             End If
             CalcularPartidasEstadisticas(strNumeroDoc)
         End With
-    End Sub
-
-    ''' <summary>
-    ''' Unselects the selected rows from position nDesde onwards, so only the rows already removed
-    ''' from the database stay selected.
-    ''' </summary>
-    Private Sub DeseleccionarDesde(ByVal nDesde As Integer)
-        Dim nFilas() As Integer = CType(GridDetallesView, GridView).GetSelectedRows()
-        For nCont As Integer = nDesde To nFilas.Length - 1
-            CType(GridDetallesView, GridView).UnselectRow(nFilas(nCont))
-        Next
     End Sub
 
     ''' <summary>

@@ -152,7 +152,7 @@ Partial Public Class frmFacturasClientes
                 If CInt(GridView.GetRowCellValue(nRow, "numServidas")) > 0 Then
                     objMsgBoxVoz.Show("No se puede Eliminar una Referencia con Cantidades Facturadas.", False, False, False, "", "")
                     If i = 0 Then Exit Sub
-                    DeseleccionarDesde(i)
+                    DeseleccionarDesde(GridDetallesView, i)
                     Exit For
                 Else
                     EliminarLinea(nRow)
@@ -189,17 +189,6 @@ Partial Public Class frmFacturasClientes
 
         CalcularPartidasEstadisticas(sNumSerie)
 
-    End Sub
-
-    ''' <summary>
-    ''' Unselects the selected rows from position nDesde onwards, so only the rows already removed
-    ''' from the database stay selected.
-    ''' </summary>
-    Private Sub DeseleccionarDesde(ByVal nDesde As Integer)
-        Dim nFilas() As Integer = GridDetallesView.GetSelectedRows()
-        For nCont As Integer = nDesde To nFilas.Length - 1
-            GridDetallesView.UnselectRow(nFilas(nCont))
-        Next
     End Sub
 
     Private Sub ControlFechas(ByVal bCambioFechas As Boolean)

@@ -80,7 +80,7 @@ Partial Class frmPedidosClientes
                         If Me.GridDetallesView.GetRowCellValue(Fila, "numLeidas") > 0 Then
                             objMsgBoxVoz.Show("No se Puede Eliminar una Referencia con Códigos de Barras Reservados/Alquilados", False, False, False, "Consulte la Orden de Carga", "")
                             If cont = 0 Then Exit Sub
-                            DeseleccionarDesde(cont)
+                            DeseleccionarDesde(GridDetallesView, cont)
                             Exit For
                         End If
                     End If
@@ -89,7 +89,7 @@ Partial Class frmPedidosClientes
                     If CInt(Me.GridDetallesView.GetRowCellValue(Fila, "numServidas")) > 0 Then
                         objMsgBoxVoz.Show("No se puede Eliminar una Referencia con Cantidades Albaranadas.", False, False, False, "", "")
                         If cont = 0 Then Exit Sub
-                        DeseleccionarDesde(cont)
+                        DeseleccionarDesde(GridDetallesView, cont)
                         Exit For
                     End If
 
@@ -127,17 +127,6 @@ Partial Class frmPedidosClientes
 
         CalcularPartidasEstadisticas(strNum)
 
-    End Sub
-
-    ''' <summary>
-    ''' Unselects the selected rows from position nDesde onwards, so only the rows already removed
-    ''' from the database stay selected.
-    ''' </summary>
-    Private Sub DeseleccionarDesde(ByVal nDesde As Integer)
-        Dim nFilas() As Integer = GridDetallesView.GetSelectedRows()
-        For nCont As Integer = nDesde To nFilas.Length - 1
-            GridDetallesView.UnselectRow(nFilas(nCont))
-        Next
     End Sub
 
     Private Sub ControlFechas(bCambioFechas As Boolean)

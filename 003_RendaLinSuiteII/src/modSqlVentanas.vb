@@ -69,6 +69,15 @@ Module modSqlVentanas
         Return dt
     End Function
 
+    ' Quita la selección de las filas seleccionadas de la vista a partir de la posición nDesde, para que
+    ' sólo queden seleccionadas las ya borradas.
+    Sub DeseleccionarDesde(ByVal view As DevExpress.XtraGrid.Views.Grid.GridView, ByVal nDesde As Integer)
+        Dim nFilas() As Integer = view.GetSelectedRows()
+        For nCont As Integer = nDesde To nFilas.Length - 1
+            view.UnselectRow(nFilas(nCont))
+        Next
+    End Sub
+
     ' Crea las columnas de la vista y deja editables sólo las que bEditable acepta.
     Sub ColumnasEditables(ByVal view As DevExpress.XtraGrid.Views.Grid.GridView, ByVal bEditable As Func(Of String, Boolean))
         view.PopulateColumns()
