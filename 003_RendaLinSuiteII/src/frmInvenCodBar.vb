@@ -263,6 +263,7 @@ Public Class frmInvenCodBar
                             Else
                                 objInformes.MuestraFormatos(slueFormatos.Text, "Etiquetas", " WHERE Articulos_Ean.strEan='" & TextoSql(dr("strEan")) & "'", True, "")
                             End If
+                            Exit For
                         Next
                     End If
                 End If
@@ -324,8 +325,8 @@ Public Class frmInvenCodBar
 
     Private Sub GridListadoView_CellValueChanged(sender As Object, e As CellValueChangedEventArgs) Handles GridListadoView.CellValueChanged
         ' Notes are saved against this EAN in the current warehouse only.
-        If e.Column.FieldName = "strNotas" Then
-            Dim sql = "UPDATE InventarioCodBar SET strNotas='" & objFunciones.CaracterNoValido(GridListadoView.GetRowCellValue(e.RowHandle, "strNotas")) & "' WHERE strEan='" & TextoSql(GridListadoView.GetRowCellValue(e.RowHandle, "strEan")) & "' AND numCdAlmacen=" & nAlma
+        If e.Column.FieldName = "strObservaciones" Then
+            Dim sql = "UPDATE Articulos_Ean SET strObservaciones='" & objFunciones.CaracterNoValido(GridListadoView.GetRowCellValue(e.RowHandle, "strObservaciones")) & "' WHERE strEan='" & TextoSql(GridListadoView.GetRowCellValue(e.RowHandle, "strEan")) & "' AND numCdAlmacen=" & nAlma
             objFunciones.ExecuteSql(sql)
         End If
 
@@ -335,11 +336,13 @@ Public Class frmInvenCodBar
             If GridListadoView.GetRowCellValue(e.RowHandle, "numStock") = 0 Then Exit Sub
             objMsgBoxVoz.Show("No se puede Modificar el Stock de un Código Añadido", False, False, False, "", "")
             GridListadoView.SetRowCellValue(e.RowHandle, "numStock", 0)
+            Exit Sub
         End If
 
-        ' After the revert above, numStock is 0, so this block exits at once.
+        ' A zero is saved only on rows with bolConfirCantLaser set; on the other rows it is the
+        ' reset value and nothing is written.
         If e.Column.FieldName = "numStock" Then
-            If GridListadoView.GetRowCellValue(e.RowHandle, "numStock") = 0 Then Exit Sub
+            If GridListadoView.GetRowCellValue(e.RowHandle, "numStock") = 0 AndAlso Not (GridListadoView.GetRowCellValue(e.RowHandle, "bolConfirCantLaser") = True) Then Exit Sub
             ' Stock can be overwritten only on rows with bolConfirCantLaser set. The table name is
             ' built from the warehouse number, e.g. nAlma 2 writes to Almacen2.
             If GridListadoView.GetRowCellValue(e.RowHandle, "bolConfirCantLaser") = True Then
