@@ -191,7 +191,7 @@ Public Class frmIvaCaja
         ' The loop writes nIVA back through the view into dtListado, so the footer and group sums
         ' add the zeroed values. An invoice is zeroed if it is marked Exento or its numTotalIva is
         ' 0.
-        For i = 0 To grdMovimientosView.RowCount
+        For i = 0 To grdMovimientosView.RowCount - 1
             If grdMovimientosView.GetRowCellValue(i, "strRegiIva") = "Exento" Then grdMovimientosView.SetRowCellValue(i, "nIVA", 0)
             If grdMovimientosView.GetRowCellValue(i, "numTotalIva") = 0 Then grdMovimientosView.SetRowCellValue(i, "nIVA", 0)
         Next
@@ -376,6 +376,7 @@ Public Class frmIvaCaja
             myRow = dtDatos.Rows(0)
             For Each myRow In dtDatos.Rows
                 '                                                                  ' Calculamos el IVA SI NO es EXENTO DE IVA 
+                nIVA = 0
                 Select Case myRow("Iva1")
                     ' The supplier VAT share depends on the rate in ResumenIva.Iva1. For example,
                     ' 110.00 paid at 10% gives 110.00 - 110.00/1.1 = 10.00. If the invoice has an
