@@ -205,7 +205,7 @@ Public Class frmListadoDocumentos
         ' The RadioGroup handler does not check code order before calling here, so this check can
         ' still stop a load on that path. The bounds come from the focused row of each popup view,
         ' not from EditValue.
-        If slueDeClienteView.GetFocusedRowCellValue("numCdCliente") > slueAClienteView.GetFocusedRowCellValue("numCdCliente") Then
+        If slueDeClienteView.GetFocusedRowCellValue(If(bCliente, "numCdCliente", "numCdProveedor")) > slueAClienteView.GetFocusedRowCellValue(If(bCliente, "numCdCliente", "numCdProveedor")) Then
             objMsgBoxVoz.Show("El Código Final no puede ser Menor que el Inicial", False, False, False, "", "")
             slueDeCliente.ShowPopup()
             Exit Sub
@@ -289,7 +289,7 @@ Public Class frmListadoDocumentos
             Exit Sub
         End If
 
-        If slueDeClienteView.GetFocusedRowCellValue("numCdCliente") > slueAClienteView.GetFocusedRowCellValue("numCdCliente") Then
+        If slueDeClienteView.GetFocusedRowCellValue(If(bCliente, "numCdCliente", "numCdProveedor")) > slueAClienteView.GetFocusedRowCellValue(If(bCliente, "numCdCliente", "numCdProveedor")) Then
             objMsgBoxVoz.Show("El Código Final no puede ser Menor que el Inicial", False, False, False, "", "")
             slueDeCliente.ShowPopup()
             Exit Sub
@@ -309,15 +309,15 @@ Public Class frmListadoDocumentos
                 ' sFiltro starts with " AND " because CargarCobros and CargarPagos append it after
                 ' their own fixed WHERE clause. It must be set before those calls. Both date and
                 ' code bounds are inclusive.
-                sFiltro = " AND CajaMovi.fecFechaCaja>= '" & Format(dtDeFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.fecFechaCaja<='" & Format(dtAFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.numCodigo>=" & slueDeClienteView.GetFocusedRowCellValue("numCdCliente") &
-                " AND CajaMovi.fecFechaCaja>= '" & Format(dtDeFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.fecFechaCaja<='" & Format(dtAFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.numCodigo<=" & slueAClienteView.GetFocusedRowCellValue("numCdCliente")
+                sFiltro = " AND CajaMovi.fecFechaCaja>= '" & Format(dtDeFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.fecFechaCaja<='" & Format(dtAFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.numCodigo>=" & slueDeClienteView.GetFocusedRowCellValue(If(bCliente, "numCdCliente", "numCdProveedor")) &
+                " AND CajaMovi.fecFechaCaja>= '" & Format(dtDeFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.fecFechaCaja<='" & Format(dtAFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.numCodigo<=" & slueAClienteView.GetFocusedRowCellValue(If(bCliente, "numCdCliente", "numCdProveedor"))
 
                 CargarCobros()
                 NavigationFrame1.SelectedPageIndex = 1
 
             Case 5
-                sFiltro = " AND CajaMovi.fecFechaCaja>= '" & Format(dtDeFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.fecFechaCaja<='" & Format(dtAFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.numCodigo>=" & slueDeClienteView.GetFocusedRowCellValue("numCdCliente") &
-                " AND CajaMovi.fecFechaCaja>= '" & Format(dtDeFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.fecFechaCaja<='" & Format(dtAFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.numCodigo<=" & slueAClienteView.GetFocusedRowCellValue("numCdCliente")
+                sFiltro = " AND CajaMovi.fecFechaCaja>= '" & Format(dtDeFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.fecFechaCaja<='" & Format(dtAFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.numCodigo>=" & slueDeClienteView.GetFocusedRowCellValue(If(bCliente, "numCdCliente", "numCdProveedor")) &
+                " AND CajaMovi.fecFechaCaja>= '" & Format(dtDeFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.fecFechaCaja<='" & Format(dtAFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.numCodigo<=" & slueAClienteView.GetFocusedRowCellValue(If(bCliente, "numCdCliente", "numCdProveedor"))
 
                 CargarPagos()
                 NavigationFrame1.SelectedPageIndex = 1
@@ -486,15 +486,15 @@ Public Class frmListadoDocumentos
                 NavigationFrame1.SelectedPageIndex = 0
 
             Case 4
-                sFiltro = " AND CajaMovi.fecFechaCaja>= '" & Format(dtDeFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.fecFechaCaja<='" & Format(dtAFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.numCodigo>=" & slueDeClienteView.GetFocusedRowCellValue("numCdCliente") &
-                " AND CajaMovi.fecFechaCaja>= '" & Format(dtDeFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.fecFechaCaja<='" & Format(dtAFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.numCodigo<=" & slueAClienteView.GetFocusedRowCellValue("numCdCliente")
+                sFiltro = " AND CajaMovi.fecFechaCaja>= '" & Format(dtDeFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.fecFechaCaja<='" & Format(dtAFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.numCodigo>=" & slueDeClienteView.GetFocusedRowCellValue(If(bCliente, "numCdCliente", "numCdProveedor")) &
+                " AND CajaMovi.fecFechaCaja>= '" & Format(dtDeFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.fecFechaCaja<='" & Format(dtAFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.numCodigo<=" & slueAClienteView.GetFocusedRowCellValue(If(bCliente, "numCdCliente", "numCdProveedor"))
 
                 CargarCobros()
                 NavigationFrame1.SelectedPageIndex = 1
 
             Case 5
-                sFiltro = " AND CajaMovi.fecFechaCaja>= '" & Format(dtDeFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.fecFechaCaja<='" & Format(dtAFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.numCodigo>=" & slueDeClienteView.GetFocusedRowCellValue("numCdCliente") &
-                " AND CajaMovi.fecFechaCaja>= '" & Format(dtDeFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.fecFechaCaja<='" & Format(dtAFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.numCodigo<=" & slueAClienteView.GetFocusedRowCellValue("numCdCliente")
+                sFiltro = " AND CajaMovi.fecFechaCaja>= '" & Format(dtDeFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.fecFechaCaja<='" & Format(dtAFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.numCodigo>=" & slueDeClienteView.GetFocusedRowCellValue(If(bCliente, "numCdCliente", "numCdProveedor")) &
+                " AND CajaMovi.fecFechaCaja>= '" & Format(dtDeFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.fecFechaCaja<='" & Format(dtAFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.numCodigo<=" & slueAClienteView.GetFocusedRowCellValue(If(bCliente, "numCdCliente", "numCdProveedor"))
 
                 CargarPagos()
                 NavigationFrame1.SelectedPageIndex = 1
