@@ -103,7 +103,7 @@ Partial Public Class frmLotes
         grdDetallesView.Columns.Item("numColorFondo").Visible = False
 
         txtDescriLote.Text = objFunciones.Vinculo("Articulos", "strDescripcion", "strReferencia", sLote, NumTipoDato.cblString, 0, "")
-        txtEan.Text = objFunciones.Vinculo("Articulos_Ean", "strEan", "strReferencia", txtLote.Text, NumTipoDato.cblString, 1, "")
+        txtEan.Text = objFunciones.Vinculo("Articulos_Ean", "strEan", "strReferencia", sLote, NumTipoDato.cblString, 1, "")
         txtLote.Text = sLote
 
         ' Coste multiplies unit cost by quantity, while Precio sums numImporte, which already
@@ -151,7 +151,7 @@ Partial Public Class frmLotes
         If GridLotesView.RowCount > 0 Then
             Me.GridLotes.Visible = True
             Me.PanelBuscar.Visible = True
-            If txtEan.Text = "" Then
+            If txtEan.Text <> "" Then
                 If txtEan.Text <> "" Then objFunciones.ExecuteSql("UPDATE Lotes SET strEan='" & Replace(txtEan.Text, "'", "''") & "' WHERE strLote='" & Replace(txtLote.Text, "'", "''") & "'")
             End If
         Else
