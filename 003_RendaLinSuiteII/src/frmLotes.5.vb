@@ -9,7 +9,7 @@ Partial Public Class frmLotes
     Private Sub cmdDesasociar_Click(sender As Object, e As EventArgs) Handles cmdDesasociar.Click
         Dim sSql As String
         With grdEanAsociadosView
-            For nRow = 0 To .RowCount
+            For nRow = 0 To .RowCount - 1
                 If .GetRowCellValue(nRow, "bolSelected") = True Then
                     'Elimnamos el EAN de la Lista:
                     sSql = "DELETE FROM Lotes_Eans_Relacion WHERE numID=" & .GetRowCellValue(nRow, "numID")
