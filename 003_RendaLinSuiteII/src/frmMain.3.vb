@@ -72,20 +72,22 @@ Partial Public Class frmMain
 
         End Try
 
-        Dim sStr As String
-        Using ASTR As New StreamReader("C:\Temp\VersionGPSII.ini")
-            sStr = ASTR.ReadLine
-            ASTR.Close()
-        End Using
+        If File.Exists("C:\Temp\VersionGPSII.ini") Then
+            Dim sStr As String
+            Using ASTR As New StreamReader("C:\Temp\VersionGPSII.ini")
+                sStr = ASTR.ReadLine
+                ASTR.Close()
+            End Using
 
-        Dim myFSO = CreateObject("Scripting.FileSystemObject")
+            Dim myFSO = CreateObject("Scripting.FileSystemObject")
 
-        Dim sTextoRefencia As String = myFSO.GetFileVersion(Application.StartupPath & "\RendaLin.Suite.II.exe")
+            Dim sTextoRefencia As String = myFSO.GetFileVersion(Application.StartupPath & "\RendaLin.Suite.II.exe")
 
-        If sStr <> sTextoRefencia Then
-            Dim frmDesca As New frmDescargarActu
-            frmDesca.DescargarActu()
-            If bRibonNoVisible Then Exit Sub
+            If sStr <> sTextoRefencia Then
+                Dim frmDesca As New frmDescargarActu
+                frmDesca.DescargarActu()
+                If bRibonNoVisible Then Exit Sub
+            End If
         End If
 
         Dim frmNew As New frmConexionNew
@@ -196,24 +198,26 @@ Partial Public Class frmMain
             If Application.OpenForms(i).Name = "frmCalendarioCRM" Then bControlCalendCRM = True
         Next
 
-        If bControlAvisos Then
-            frmAvisosAlquilerNEW.Close()
-        End If
+        If iNum < 1 Then
+            If bControlAvisos Then
+                frmAvisosAlquilerNEW.Close()
+            End If
 
-        If bControlCalendarioCRM Then
-            frmCRM_II.Close()
-        End If
+            If bControlCalendarioCRM Then
+                frmCRM_II.Close()
+            End If
 
-        If bControlEventos Then
-            frmControlEventos.Close()
-        End If
+            If bControlEventos Then
+                frmControlEventos.Close()
+            End If
 
-        If bControlGGs Then
-            frmSAT.Close()
-        End If
+            If bControlGGs Then
+                frmSAT.Close()
+            End If
 
-        If bControlCalendCRM Then
-            frmCalendarioCRM.Close()
+            If bControlCalendCRM Then
+                frmCalendarioCRM.Close()
+            End If
         End If
 
         If iNum >= 1 Then
