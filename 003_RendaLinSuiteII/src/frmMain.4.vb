@@ -392,6 +392,7 @@ Partial Public Class frmMain
         ' PedidoV sets up the shared search dialog for orders before it is shown.
         objPed.PedidoV()
         objPed.ShowDialog()
+        objPed.Dispose()
 
         If bNuevoDocumento = True Then
             If frmPedidosClientes.CtlBarraMtoGestion1.ModoBarra <> "" Then
@@ -459,6 +460,7 @@ Partial Public Class frmMain
         ' AlbaranV sets up the shared search dialog for delivery notes before it is shown.
         objAlb.AlbaranV()
         objAlb.ShowDialog()
+        objAlb.Dispose()
 
         If bNuevoDocumento = True Then
             If frmAlbaranesClientes.CtlBarraMtoGestion1.ModoBarra <> "" Then
