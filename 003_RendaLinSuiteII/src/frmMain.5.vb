@@ -29,6 +29,7 @@ Partial Public Class frmMain
         frmSelTp.FacturaV()
         ' ShowDialog blocks, so everything below runs only after the search dialog has closed.
         frmSelTp.ShowDialog()
+        frmSelTp.Dispose()
 
         If bNuevoDocumento = True Then
             ' The same frmFacturasClientes object is reused on every click. When its bar mode is
@@ -114,6 +115,7 @@ Partial Public Class frmMain
         frmSelTp.nbNuevo.Caption = "PRESUPUESTOS PROVEEDORES"
         frmSelTp.PresupuestoC()
         frmSelTp.ShowDialog()
+        frmSelTp.Dispose()
 
         If bNuevoDocumento = True Then
             If frmPresupuestosProve.CtlBarraMtoGestion1.ModoBarra <> "" Then
@@ -179,6 +181,7 @@ Partial Public Class frmMain
         frmSelTp.nbNuevo.Caption = "PEDIDOS COMPRAS"
         frmSelTp.PedidoC()
         frmSelTp.ShowDialog()
+        frmSelTp.Dispose()
 
         If bNuevoDocumento = True Then
             If frmPedidosProve.CtlBarraMtoGestion1.ModoBarra <> "" Then
@@ -244,6 +247,7 @@ Partial Public Class frmMain
         frmSelTp.nbNuevo.Caption = "ALBARANES COMPRAS"
         frmSelTp.AlbaranC()
         frmSelTp.ShowDialog()
+        frmSelTp.Dispose()
 
         If bNuevoDocumento = True Then
             If frmAlbaranesProve.CtlBarraMtoGestion1.ModoBarra <> "" Then
@@ -309,6 +313,7 @@ Partial Public Class frmMain
         frmSelTp.nbNuevo.Caption = "FACTURAS COMPRAS"
         frmSelTp.FacturaC()
         frmSelTp.ShowDialog()
+        frmSelTp.Dispose()
 
         If bNuevoDocumento = True Then
             If frmFacturasProve.CtlBarraMtoGestion1.ModoBarra <> "" Then
