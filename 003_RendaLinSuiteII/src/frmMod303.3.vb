@@ -89,7 +89,11 @@ Partial Public Class frmMod303
         nYear = Year(Now)
         If txtAño.EditValue < 2000 Then txtAño.EditValue = Year(Now)
         If txtAño.EditValue > nYear Then txtAño.EditValue = Year(Now)
-        Ventas()
+        If nbCompras.Appearance.BackColor = Color.LimeGreen Then
+            Compras()
+        Else
+            Ventas()
+        End If
     End Sub
 
     Private Sub nbVentas_ElementClick(sender As Object, e As DevExpress.XtraBars.Navigation.NavElementEventArgs) Handles nbVentas.ElementClick
