@@ -37,8 +37,11 @@ Partial Public Class frmMod303
         nb2tr.Appearance.ForeColor = Color.White
 
         AbrirFrmEspere()
-        Trimestre2()
-        CerrarFrmEspere()
+        Try
+            Trimestre2()
+        Finally
+            CerrarFrmEspere()
+        End Try
     End Sub
 
     Private Sub Trimestre3()
@@ -46,7 +49,7 @@ Partial Public Class frmMod303
         If txtAño.EditValue = 0 Then txtAño.Text = Year(Now)
         Dim sAño As String = AñoConsulta()
 
-        sInfo = sCliPro & ":   " & "3º TRIMESTRE DE IVA     DEL 1 DE JULIO AL 31 DE SEPTIEMBRE"
+        sInfo = sCliPro & ":   " & "3º TRIMESTRE DE IVA     DEL 1 DE JULIO AL 30 DE SEPTIEMBRE"
 
         ' Sales versus purchases is read from the highlight colour of nbVentas: LimeGreen means
         ' sales. If the highlight colour for that button changes, this test must change with it,
@@ -95,8 +98,11 @@ Partial Public Class frmMod303
         nb3tr.Appearance.ForeColor = Color.White
 
         AbrirFrmEspere()
-        Trimestre3()
-        CerrarFrmEspere()
+        Try
+            Trimestre3()
+        Finally
+            CerrarFrmEspere()
+        End Try
     End Sub
 
     Private Sub Trimestre4()
@@ -135,8 +141,11 @@ Partial Public Class frmMod303
         nb4tr.Appearance.ForeColor = Color.White
 
         AbrirFrmEspere()
-        Trimestre4()
-        CerrarFrmEspere()
+        Try
+            Trimestre4()
+        Finally
+            CerrarFrmEspere()
+        End Try
     End Sub
 
     ''' <summary>
