@@ -15,7 +15,7 @@ Partial Public Class frmMod347
         Dim tsTrimesCob As DataTable
         Dim drTrimesCob As DataRow
         Dim sFechaD(4), sFechaA(4), sYear As String
-        Dim st As Single         'Salve el Total de cada Trimestre
+        Dim st As Decimal         'Salve el Total de cada Trimestre
         Dim nn As Integer
 
         Dim TRIMESTRES As Integer
@@ -144,7 +144,7 @@ Partial Public Class frmMod347
         objFunciones.ExecuteSql(sSql)
         Dim sCampos, sValores As String
         Dim nCodigo As Long
-        Dim st As Single         'Salvará el Total Nº de Operaciones
+        Dim st As Decimal         'Salvará el Total Nº de Operaciones
         Dim sYear As String = txtAño.EditValue
         Dim sFecha1, sFecha2 As String
 
@@ -270,7 +270,7 @@ Partial Public Class frmMod347
         objFunciones.ExecuteSql(sSql)
         Dim sCampos, sValores As String
         Dim nCodigo As Long
-        Dim st As Single         'Salvará el Total Nº de Operaciones
+        Dim st As Decimal         'Salvará el Total Nº de Operaciones
         Dim sYear As String = txtAño.EditValue
         Dim sFecha1, sFecha2 As String
 
@@ -432,8 +432,10 @@ Partial Public Class frmMod347
         sCliPro = "PROVEEDORES"
         Compras()
 
-        ' Under the Calmness and Sharpness palettes the other button is put back to its plain
-        ' look. The LimeGreen set below then marks the active mode for printing.
+        ' The other button is put back to its plain look, or to the Calmness or Sharpness one.
+        ' The LimeGreen set below then marks the active mode for printing.
+        nbVentas.Appearance.BackColor = Color.Empty
+        nbVentas.Appearance.ForeColor = Color.Empty
         If DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
             nbVentas.Appearance.BackColor = Color.WhiteSmoke
             nbVentas.Appearance.ForeColor = Color.Black
