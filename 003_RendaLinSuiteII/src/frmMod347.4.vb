@@ -27,7 +27,7 @@ Partial Public Class frmMod347
         resp = objMsgBoxVoz.Show("¿Desea Enviar por E-mail el Modelo 347?", False, True, False, "", "")
         If resp = vbYes Then
             AbrirFrmEspere()
-            For i As Integer = 0 To BandedGridView347.RowCount Step 1
+            For i As Integer = 0 To BandedGridView347.RowCount - 1 Step 1
                 If BandedGridView347.GetRowCellValue(i, "bolSelected") = True Then
                     If BandedGridView347.GetRowCellValue(i, "strEmail") <> "" Then
                         'Genero el Documento
@@ -280,7 +280,7 @@ Partial Public Class frmMod347
         resp = objMsgBoxVoz.Show("¿Desea imprimir los Documentos Seleccionados?", False, True, False, "", "")
 
         If resp = vbYes Then
-            For i As Integer = 0 To BandedGridView2.RowCount Step 1
+            For i As Integer = 0 To BandedGridView2.RowCount - 1 Step 1
                 If BandedGridView2.GetRowCellValue(i, "bolSelected") = True Then
                     objInformes.MuestraFormatos(strCadRpt, sGrupoDoc, " WHERE FacClientes.strNumFactura='" & Convert.ToString(BandedGridView2.GetRowCellValue(i, "strNumFactura")).Replace("'", "''") & "'", True, "")
                 End If
