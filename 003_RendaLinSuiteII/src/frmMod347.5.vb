@@ -23,7 +23,7 @@ Partial Public Class frmMod347
         Select Case e.Column.ColumnType
             Case Type.GetType("System.Decimal")
                 sSql = "UPDATE Modelo347 SET " + e.Column.FieldName _
-                    + "=" + objFunciones.PuntosXComas(CSng(e.Value), False) _
+                    + "=" + objFunciones.PuntosXComas(CDec(e.Value), False) _
                     + " WHERE numId =" & sender1.GetFocusedRowCellValue("numId")
                 objFunciones.ExecuteSql(sSql)
         End Select
@@ -229,6 +229,7 @@ Partial Public Class frmMod347
         Dim sFicheroTotal As String = "C:\Temp\" + sFichero + ".txt"
         Dim fs As FileStream
         fs = File.Create(sFicheroTotal)
+        Try
 
         Dim sLinea As String
 
@@ -272,8 +273,8 @@ Partial Public Class frmMod347
                 ' "D" is followed by the first two characters of the postal code.
                 sLinea = sLinea + "D" + Strings.Left(CStr(Me.BandedGridView347.GetRowCellValue(i, "strCodPos")), 2)
                 sLinea = sLinea + "   "
-                ' A strTipo of "Compras" gives "B". Any other value, including empty, gives "A".
-                If Me.BandedGridView347.GetRowCellValue(i, "strTipo") = "Compras" Then sLinea = sLinea + "B" Else sLinea = sLinea + "A"
+                ' A strTipo of "Compras" gives "A". Any other value, including empty, gives "B".
+                If Me.BandedGridView347.GetRowCellValue(i, "strTipo") = "Compras" Then sLinea = sLinea + "A" Else sLinea = sLinea + "B"
                 sLinea = sLinea + " "
                 ' The amount is rounded to two decimals before it is formatted into a 15-character
                 ' field.
@@ -307,7 +308,9 @@ Partial Public Class frmMod347
                 fs.Write(data1, 0, data1.Length)
             End If
         Next
-        fs.Close()
+        Finally
+            fs.Close()
+        End Try
 
         objMsgBoxVoz.Show("Fichero Crreado con Éxito en el Directorio C:\Temp\" + sFichero, False, False, False, "", "")
     End Sub
