@@ -67,6 +67,9 @@ Public Class frmNuevoUsuario
             Exit Sub
         End If
 
+        'Volvemos a buscar el siguiente número id justo antes de guardar
+        txtCodigo.Text = objFunciones.ContadorPorMaximo("ConfiguracionUsuarios", "numIdUsuario")
+
         'Preparamos el sql de INSERT
         Dim Campos = "numIdUsuario" : Dim Valores = txtCodigo.Text
         Campos &= ",strUsuario" : Valores &= ",'" & Replace(objFunciones.QuitarNulo(txtUsuario.Text), "'", "''") & "'"
