@@ -42,6 +42,7 @@ Public Class frmOpcionesBd
         AddHandler form.HtmlElementMouseClick, AddressOf Form_HtmlElementMouseClick
         AddHandler form.Load, AddressOf frmConexionNew_Load
         AddHandler form.Activated, AddressOf frmConexionNew_Activated
+        AddHandler Me.Disposed, Sub(s, ev) form.Dispose()
 
     End Sub
     Public Sub DoShow() ' Muestra el formulario
