@@ -115,8 +115,8 @@ Partial Public Class frmOperarios
             Case System.Type.GetType("System.String"), System.Type.GetType("System.DateTime")
                 lSql = "UPDATE CRM_GastosEvento SET " & e.Column.FieldName & "='" & objFunciones.CaracterNoValido(e.Value) & "' WHERE numID =" & grdNominasView.GetRowCellValue(e.RowHandle, "numID")
             Case System.Type.GetType("System.Single"), System.Type.GetType("System.Decimal"), System.Type.GetType("System.Int32")
-                ' Decimal and Int32 values are converted to Single before formatting.
-                lSql = "UPDATE CRM_GastosEvento SET " & e.Column.FieldName & "=" & objFunciones.PuntosXComas(CType(e.Value, Single), False) & " WHERE numID =" & grdNominasView.GetRowCellValue(e.RowHandle, "numID")
+                ' Numeric values are converted to Decimal and written with a dot as decimal separator.
+                lSql = "UPDATE CRM_GastosEvento SET " & e.Column.FieldName & "=" & Convert.ToDecimal(e.Value).ToString(System.Globalization.CultureInfo.InvariantCulture) & " WHERE numID =" & grdNominasView.GetRowCellValue(e.RowHandle, "numID")
             Case System.Type.GetType("System.Boolean")
                 Dim lValor As String = "0"
                 If e.Value = True Then
@@ -293,6 +293,7 @@ Partial Public Class frmOperarios
 
     Private Sub grdLlamamientosView_DoubleClick(sender As Object, e As EventArgs) Handles grdLlamamientosView.DoubleClick
         ' Only rows flagged as having an attached file are opened.
+        If grdLlamamientosView.GetFocusedDataRow() Is Nothing Then Exit Sub
         If grdLlamamientosView.GetFocusedDataRow()("bAceptado") = False Then Exit Sub
         Dim lSql As String
 
@@ -304,6 +305,7 @@ Partial Public Class frmOperarios
         Dim nIdLinea As Long
         If dtEvento.Rows.Count > 0 Then
             row = dtEvento.Rows(0)
+            If IsDBNull(row("memFichero")) Then Exit Sub
             Fichero = CType(row("memFichero"), Byte())
         End If
         nIdLinea = grdLlamamientosView.GetFocusedDataRow()("numID")
@@ -369,7 +371,7 @@ Partial Public Class frmOperarios
             If lResu = MsgBoxResult.Yes Then
                 ' The record is deleted in the database first, then removed from the grid without
                 ' reloading the list.
-                objFunciones.ExecuteSql("DELETE FROM CRM_HojasRuta_Operarios WHERE numId=" & grdCitasView.GetFocusedRowCellValue("numId"))
+                objFunciones.ExecuteSql("DELETE FROM CalendarioGeneral WHERE numId=" & grdCitasView.GetFocusedRowCellValue("numId"))
                 grdCitasView.DeleteSelectedRows()
                 grdCitasView.UpdateCurrentRow()
             End If
