@@ -229,8 +229,8 @@ Partial Public Class frmOperarios
         cmdBanco.Visible = True
 
         nbModoBarra.Appearance.BackColor = System.Drawing.Color.Red
-        ' The code is the key used by Modificar_Registro, so it is locked during editing and only
-        ' re-enabled after a successful Validar.
+        ' The code is the key used by Modificar_Registro, so it is locked during editing and
+        ' re-enabled after Validar or Cancelar.
         Me.txtCodigo.Enabled = False
     End Sub
 
@@ -282,6 +282,7 @@ Partial Public Class frmOperarios
             ' visible.
             Case = "EDITAR"
                 CtlBarraMto.ControlModo("CONSULTAS")
+                txtCodigo.Enabled = True
                 'CONTROLES a TRUE cuando se borran los datos de los textbox (SI PROCEDE)
             Case = "CONSULTAS"
                 objFunciones.BorrarPantalla(Me)
