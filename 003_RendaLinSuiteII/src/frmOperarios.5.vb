@@ -146,6 +146,8 @@ Partial Public Class frmOperarios
     Private Sub grdMuestrasView_KeyDown(sender As Object, e As KeyEventArgs) Handles grdMuestrasView.KeyDown
         Dim lResp As MsgBoxResult
 
+        If grdMuestrasView.RowCount = 0 Then Exit Sub
+
         If e.KeyCode = Keys.Delete Then
             ' Si se pulsó la tecla suprimir
             lResp = objMsgBoxVoz.Show("¿Desea Eliminar la Muestra Entregada al Comercial?", False, True, False, "", "")
