@@ -239,9 +239,9 @@ Partial Public Class frmOperarios
                     If CDbl(strValor) = 1 Then
                         strConsulta = "UPDATE CRM_GastosEvento SET fecFechaPago='" & Format(Now(), "dd/MM/yyyy") & "' WHERE numID =" & GridEventosView.GetRowCellValue(e.RowHandle, "numID")
                         objFunciones.ExecuteSql(strConsulta)
+                        bCanceloCambio = True
+                        GridEventosView.SetFocusedRowCellValue("fecFechaPago", Format(Now(), "dd/MM/yyyy"))
                     End If
-                    bCanceloCambio = True
-                    GridEventosView.SetFocusedRowCellValue("fecFechaPago", Format(Now(), "dd/MM/yyyy"))
                 End If
                 If e.Column.FieldName = "bolPagadoDietas" Then
                     If GridEventosView.GetRowCellValue(e.RowHandle, "numDietas") > 0 Then
@@ -254,9 +254,9 @@ Partial Public Class frmOperarios
                         If CDbl(strValor) = 1 Then
                             strConsulta = "UPDATE CRM_GastosEvento SET fecFechaPagoDietas='" & Format(Now(), "dd/MM/yyyy") & "' WHERE numID =" & GridEventosView.GetRowCellValue(e.RowHandle, "numID")
                             objFunciones.ExecuteSql(strConsulta)
+                            bCanceloCambio = True
+                            GridEventosView.SetFocusedRowCellValue("fecFechaPagoDietas", Format(Now(), "dd/MM/yyyy"))
                         End If
-                        bCanceloCambio = True
-                        GridEventosView.SetFocusedRowCellValue("fecFechaPagoDietas", Format(Now(), "dd/MM/yyyy"))
                     Else
                         bCanceloCambio = True
                         GridEventosView.SetFocusedRowCellValue("bolPagadoDietas", 0)
