@@ -297,8 +297,7 @@ Partial Public Class frmOperarios
         dtDatos = objFunciones.LlenarDataTable(lSql)
 
         If dtDatos.Rows.Count > 0 Then
-            drDatos = dtDatos.Rows(0)
-            For Each ROW In dtDatos.Rows
+            For Each drDatos In dtDatos.Rows
                 dtNominaPago.Rows.Add(drDatos("numId"), drDatos("numCdOperario"), drDatos("numAño"),
                                       drDatos("nEnero"), drDatos("bPagadoEne"), drDatos("fFechaPagoEne"),
                                       drDatos("nFebrero"), drDatos("bPagadoFeb"), drDatos("fFechaPagoFeb"),
