@@ -28,73 +28,73 @@ Partial Public Class frmOperarios
 
         Dim viewNomina As DevExpress.XtraGrid.Views.Grid.GridView = TryCast(sender, DevExpress.XtraGrid.Views.Grid.GridView)
         Try
-            If viewNomina.GetRowCellValue(e.RowHandle, "bPagadoEne") = True Then
+            If BloquearCeldaPagado(viewNomina, e.RowHandle, "bPagadoEne") Then
                 If e.Column.Name = "colbPagadoEne" Or e.Column.Name = "colfFechaPagoEne" Then
                     e.Appearance.ForeColor = Color.White
                     e.Appearance.BackColor = Color.MediumSeaGreen
                 End If
             End If
-            If viewNomina.GetRowCellValue(e.RowHandle, "bPagadoFeb") = True Then
+            If BloquearCeldaPagado(viewNomina, e.RowHandle, "bPagadoFeb") Then
                 If e.Column.Name = "colbPagadoFeb" Or e.Column.Name = "colfFechaPagoFeb" Then
                     e.Appearance.ForeColor = Color.White
                     e.Appearance.BackColor = Color.MediumSeaGreen
                 End If
             End If
-            If viewNomina.GetRowCellValue(e.RowHandle, "bPagadoMar") = True Then
+            If BloquearCeldaPagado(viewNomina, e.RowHandle, "bPagadoMar") Then
                 If e.Column.Name = "colbPagadoMar" Or e.Column.Name = "colfFechaPagoMar" Then
                     e.Appearance.ForeColor = Color.White
                     e.Appearance.BackColor = Color.MediumSeaGreen
                 End If
             End If
-            If viewNomina.GetRowCellValue(e.RowHandle, "bPagadoAbr") = True Then
+            If BloquearCeldaPagado(viewNomina, e.RowHandle, "bPagadoAbr") Then
                 If e.Column.Name = "colbPagadoAbr" Or e.Column.Name = "colfFechaPagoAbr" Then
                     e.Appearance.ForeColor = Color.White
                     e.Appearance.BackColor = Color.MediumSeaGreen
                 End If
             End If
-            If viewNomina.GetRowCellValue(e.RowHandle, "bPagadoMay") = True Then
+            If BloquearCeldaPagado(viewNomina, e.RowHandle, "bPagadoMay") Then
                 If e.Column.Name = "colbPagadoMay" Or e.Column.Name = "colfFechaPagoMay" Then
                     e.Appearance.ForeColor = Color.White
                     e.Appearance.BackColor = Color.MediumSeaGreen
                 End If
             End If
-            If viewNomina.GetRowCellValue(e.RowHandle, "bPagadoJun") = True Then
+            If BloquearCeldaPagado(viewNomina, e.RowHandle, "bPagadoJun") Then
                 If e.Column.Name = "colbPagadoJun" Or e.Column.Name = "colfFechaPagoJun" Then
                     e.Appearance.ForeColor = Color.White
                     e.Appearance.BackColor = Color.MediumSeaGreen
                 End If
             End If
-            If viewNomina.GetRowCellValue(e.RowHandle, "bPagadoJul") = True Then
+            If BloquearCeldaPagado(viewNomina, e.RowHandle, "bPagadoJul") Then
                 If e.Column.Name = "colbPagadoJul" Or e.Column.Name = "colfFechaPagoJul" Then
                     e.Appearance.ForeColor = Color.White
                     e.Appearance.BackColor = Color.MediumSeaGreen
                 End If
             End If
-            If viewNomina.GetRowCellValue(e.RowHandle, "bPagadoAgo") = True Then
+            If BloquearCeldaPagado(viewNomina, e.RowHandle, "bPagadoAgo") Then
                 If e.Column.Name = "colbPagadoAgo" Or e.Column.Name = "colfFechaPagoAgo" Then
                     e.Appearance.ForeColor = Color.White
                     e.Appearance.BackColor = Color.MediumSeaGreen
                 End If
             End If
-            If viewNomina.GetRowCellValue(e.RowHandle, "bPagadoSep") = True Then
+            If BloquearCeldaPagado(viewNomina, e.RowHandle, "bPagadoSep") Then
                 If e.Column.Name = "colbPagadoSep" Or e.Column.Name = "colfFechaPagoSep" Then
                     e.Appearance.ForeColor = Color.White
                     e.Appearance.BackColor = Color.MediumSeaGreen
                 End If
             End If
-            If viewNomina.GetRowCellValue(e.RowHandle, "bPagadoOct") = True Then
+            If BloquearCeldaPagado(viewNomina, e.RowHandle, "bPagadoOct") Then
                 If e.Column.Name = "colbPagadoOct" Or e.Column.Name = "colfFechaPagoOct" Then
                     e.Appearance.ForeColor = Color.White
                     e.Appearance.BackColor = Color.MediumSeaGreen
                 End If
             End If
-            If viewNomina.GetRowCellValue(e.RowHandle, "bPagadoNov") = True Then
+            If BloquearCeldaPagado(viewNomina, e.RowHandle, "bPagadoNov") Then
                 If e.Column.Name = "colbPagadoNov" Or e.Column.Name = "colfFechaPagoNov" Then
                     e.Appearance.ForeColor = Color.White
                     e.Appearance.BackColor = Color.MediumSeaGreen
                 End If
             End If
-            If viewNomina.GetRowCellValue(e.RowHandle, "bPagadoDic") = True Then
+            If BloquearCeldaPagado(viewNomina, e.RowHandle, "bPagadoDic") Then
                 If e.Column.Name = "colbPagadoDic" Or e.Column.Name = "colfFechaPagoDic" Then
                     e.Appearance.ForeColor = Color.White
                     e.Appearance.BackColor = Color.MediumSeaGreen
@@ -264,7 +264,7 @@ Partial Public Class frmOperarios
         If coltype = Type.GetType("System.String") OrElse coltype = Type.GetType("System.DateTime") Then
             sSQL = "UPDATE CRM_Nomina_Operarios SET " & e.Column.FieldName & "='" & objFunciones.CaracterNoValido(e.Value) & "'" & " WHERE " & "numId =" & viewNomina.GetRowCellValue(e.RowHandle, "numId")
         ElseIf coltype = Type.GetType("System.Single") OrElse coltype = Type.GetType("System.Decimal") OrElse coltype = Type.GetType("System.Int32") Then
-            sSQL = "UPDATE CRM_Nomina_Operarios SET " & e.Column.FieldName & "=" & objFunciones.PuntosXComas(CSng(e.Value), False) & " WHERE " & "numId =" & viewNomina.GetRowCellValue(e.RowHandle, "numId")
+            sSQL = "UPDATE CRM_Nomina_Operarios SET " & e.Column.FieldName & "=" & Convert.ToDecimal(e.Value).ToString(System.Globalization.CultureInfo.InvariantCulture) & " WHERE " & "numId =" & viewNomina.GetRowCellValue(e.RowHandle, "numId")
         ElseIf coltype = Type.GetType("System.Boolean") Then
             Dim bValor As String = "0"
             If e.Value = True Then
