@@ -72,6 +72,7 @@ Partial Public Class frmOrdenCargaEANEntrada
                         txtCantidad.EditValue = 1
                         txtCodBarras.Text = ""
                         txtCodBarras.Focus()
+                        Exit Sub
                     End If
                 End If
             End If
@@ -167,6 +168,7 @@ Partial Public Class frmOrdenCargaEANEntrada
                             objMsgBoxVoz.AlertaSonoraOK("")
                         Case Is > 1
                             Dim iCantidadDev As Integer = txtCantidad.EditValue
+                            If iCantidadDev = 0 Then iCantidadDev = 1
                             Dim iDevueltas As Integer = 0
                             ' Each unit is handled separately, and the query is run again on every
                             ' pass because the previous pass lowered numSalidas. Rows that reach
@@ -199,7 +201,7 @@ Partial Public Class frmOrdenCargaEANEntrada
                                     End If
                                     '------------------------
 
-                                    ActualizarControlDisponibilidad(drwFila.Item("strReferencia"), iCantidad)
+                                    ActualizarControlDisponibilidad(drwFila.Item("strReferencia"), 1)
                                     CargarOrdenAlquilada()
                                     FaltanPorleer()
                                     iDevueltas += 1
