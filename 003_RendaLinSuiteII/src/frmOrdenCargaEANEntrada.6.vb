@@ -30,11 +30,11 @@ Partial Public Class frmOrdenCargaEANEntrada
                 Dim result As MsgBoxResult
                 result = objMsgBoxVoz.Show("ATENCION" & vbCrLf & vbCrLf & "¿Desea Realizar la Devolución del Artículo: " & vbCrLf & GridView.GetRowCellValue(fila, "strDescripcion") & "?" & vbCrLf & vbCrLf & "Artículo de SUBALQUILER", False, True, False, "", "")
                 If result <> MsgBoxResult.Yes Then Exit Sub
-                Sql = "UPDATE OrdenesCargaEAN SET numDevueltas=numDevueltas+(1), numSalidas=numSalidas-(1), strIdOperarioDev='" & ValorTextoSql(slueUsuario.Text) & "', fecFechaDev='" & Format(Date.Now, "dd/MM/yyyy") & "', HoraDev='" & Format(Date.Now, "HH:mm") & "',numCdAlmacen=" & slueAlmaDelegacion.EditValue & " WHERE numID=" & GridView.GetRowCellValue(fila, "numID")
-                objFunciones.ExecuteSql(Sql)
-                Sql = "SELECT * FROM OrdenesCargaEAN WHERE strEan='" & ValorTextoSql(GridView.GetRowCellValue(fila, "strEan")) & "' AND numSalidas>0 " & sWhere
+                Sql = "SELECT * FROM OrdenesCargaEAN WHERE numID=" & GridView.GetRowCellValue(fila, "numID") & " AND numSalidas>0"
                 dtsAgendaPend = objFunciones.LlenarDataTable(Sql)
                 If dtsAgendaPend.Rows.Count = 1 Then
+                    Sql = "UPDATE OrdenesCargaEAN SET numDevueltas=numDevueltas+(1), numSalidas=numSalidas-(1), strIdOperarioDev='" & ValorTextoSql(slueUsuario.Text) & "', fecFechaDev='" & Format(Date.Now, "dd/MM/yyyy") & "', HoraDev='" & Format(Date.Now, "HH:mm") & "',numCdAlmacen=" & slueAlmaDelegacion.EditValue & " WHERE numID=" & GridView.GetRowCellValue(fila, "numID")
+                    objFunciones.ExecuteSql(Sql)
                     rowAgendaPend = dtsAgendaPend.Rows(0)
                     iLei = 1
                     If rowAgendaPend("numSalidas") < iLei Then iLei = rowAgendaPend("numSalidas")
@@ -145,6 +145,11 @@ Partial Public Class frmOrdenCargaEANEntrada
                         End If
                     End If
 
+                    Dim diagnostico As String = InputBox("Introduzca el Diagnóstico", "Orden de Reparación")
+                    If diagnostico = "" Then
+                        objMsgBoxVoz.Show("PROCESO CANCELADO", False, False, False, "", "")
+                        Exit Sub
+                    End If
                     Dim strNumOrden As String = objFunciones.Contador("ORDENREPARACION" & Year(Date.Now), "A")
                     strNumOrden = objFunciones.ComponerNumeroDoc("A", Year(Date.Now), strNumOrden)
                     Dim strCampos As String = "strNumOrden"
@@ -157,13 +162,7 @@ Partial Public Class frmOrdenCargaEANEntrada
                     strCampos &= ",strReferencia" : strValues &= ",'" & ValorTextoSql(objFunciones.QuitarNulo(GridView.GetRowCellValue(fila, "strReferencia"))) & "'"
                     strCampos &= ",strDescripcion" : strValues &= ",'" & Replace(objFunciones.QuitarNulo(GridView.GetRowCellValue(fila, "strDescripcion")), "'", "''") & "'"
                     strCampos &= ",strDiagnostico"
-                    Dim diagnostico As String = InputBox("Introduzca el Diagnóstico", "Orden de Reparación")
-                    If diagnostico = "" Then
-                        objMsgBoxVoz.Show("PROCESO CANCELADO", False, False, False, "", "")
-                        Exit Sub
-                    Else
-                        strValues &= ",'" & Replace(objFunciones.QuitarNulo(diagnostico), "'", "''") & "'"
-                    End If
+                    strValues &= ",'" & Replace(objFunciones.QuitarNulo(diagnostico), "'", "''") & "'"
                     strCampos &= ",strNumSerie" : strValues &= ",'" & ValorTextoSql(objFunciones.QuitarNulo(GridView.GetRowCellValue(fila, "strNumSerie"))) & "'"
                     strCampos &= ",strEan" : strValues &= ",'" & ValorTextoSql(objFunciones.QuitarNulo(GridView.GetRowCellValue(fila, "strEan"))) & "'"
                     strCampos &= ",strEstado" : strValues &= ",'Pendiente'"
