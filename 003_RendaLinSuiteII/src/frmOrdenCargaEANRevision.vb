@@ -55,13 +55,12 @@ Public Class frmOrdenCargaEANRevision
         txtCodBarras.Focus()
 
     End Sub
-    Private Sub CargarOrdenAlquilada()
-
-        Dim Rg As DiseñoGrid
-        Dim dtsGrid As New DataSet
-        Dim dc As DataColumn
-        Dim dr As DataRow
-        Dim sSql, sSqlPed As String
+    ''' <summary>
+    ''' The lines still in review, with the order's client and notes, for the grid's first load and its
+    ''' live refresh.
+    ''' </summary>
+    Private Function SqlOrdenEnRevision() As String
+        Dim sSqlPed As String = ""
 
         ' An empty sNumPedido means all orders. Single quotes are doubled so the value stays
         ' inside the SQL literal.
@@ -69,7 +68,7 @@ Public Class frmOrdenCargaEANRevision
             sSqlPed = " AND OrdenesCargaEAN.strNumPedido='" & Replace(sNumPedido, "'", "''") & "' "
         End If
 
-        sSql = "SELECT OrdenesCargaEAN.numID, OrdenesCargaEAN.strNumPedido, OrdenesCargaEAN.numCdAlmacen, OrdenesCargaEAN.strReferencia, " &
+        Return "SELECT OrdenesCargaEAN.numID, OrdenesCargaEAN.strNumPedido, OrdenesCargaEAN.numCdAlmacen, OrdenesCargaEAN.strReferencia, " &
                "OrdenesCargaEAN.strDescripcion, OrdenesCargaEAN.numCantidad, OrdenesCargaEAN.strEan, OrdenesCargaEAN.strLote, " &
                "OrdenesCargaEAN.bolConfirCantLaser, OrdenesCargaEAN.numLeidos, OrdenesCargaEAN.bAñadido, OrdenesCargaEAN.numEnRevision, " &
                "OrdenesCargaEAN.bolRevision, OrdenesCargaEAN.fecFechaCarga, OrdenesCargaEAN.Hora, OrdenesCargaEAN.strIdOperario, " &
@@ -77,6 +76,17 @@ Public Class frmOrdenCargaEANRevision
                "FROM OrdenesCargaEAN LEFT OUTER JOIN PedClientes ON OrdenesCargaEAN.strNumPedido = PedClientes.strNumPedido " &
                "WHERE OrdenesCargaEAN.numEnRevision>0 " & sSqlPed & " " &
                "ORDER BY OrdenesCargaEAN.strNumPedido, OrdenesCargaEAN.strEan DESC"
+    End Function
+
+    Private Sub CargarOrdenAlquilada()
+
+        Dim Rg As DiseñoGrid
+        Dim dtsGrid As New DataSet
+        Dim dc As DataColumn
+        Dim dr As DataRow
+        Dim sSql As String
+
+        sSql = SqlOrdenEnRevision()
 
         ' The array is 16 rows by 4 columns, holding caption, field, width and editor type for
         ' each grid column.
@@ -148,6 +158,7 @@ Public Class frmOrdenCargaEANRevision
         Dim sStrEan As String
         Dim sSqlPed As String
         Dim sObserva As String
+        Dim bError As Boolean
 
         If txtCodBarras.Text = "" Then
             txtCodBarras.Focus()
@@ -262,10 +273,12 @@ Public Class frmOrdenCargaEANRevision
                         If dt.Rows.Count > 0 Then
 
                             dr = dt.Rows(0)
+                            bError = True
 
                             For Each dr In dt.Rows
 
                                 If dr.Item("numEnRevision") >= nCant Then
+                                    bError = False
 
                                     sSql = "UPDATE Almacen" & dr.Item("numCdAlmacen") & " SET numEnRevision=numEnRevision-(" & objFunciones.PuntosXComas(nCant, False) & "), nDisponibleEans=nDisponibleEans+(" & objFunciones.PuntosXComas(nCant, False) &
                                         ")  WHERE IdArticulo='" & TextoSql(dr.Item("strReferencia")) & "'"
@@ -292,15 +305,21 @@ Public Class frmOrdenCargaEANRevision
 
                         End If
 
+                        If bError Then
+                            objMsgBoxVoz.Alerta("La cantidad supera la pendiente de revisión", Nothing)
+                            objMsgBoxVoz.AlertaSonoraError("")
+                        End If
+
                         sObserva = objFunciones.Vinculo("PedClientes", "strObserva", "strNumPedido", dr.Item("strNumPedido"), NumTipoDato.tstr, NumTipoDato.tstr, "")
 
                     Case Else
                         objMsgBoxVoz.Alerta("Este Código de Barras No está en Revisión", Nothing)
                         objMsgBoxVoz.AlertaSonoraError("")
+                        bError = True
 
                 End Select
 
-                objMsgBoxVoz.AlertaSonoraOK("")
+                If Not bError Then objMsgBoxVoz.AlertaSonoraOK("")
 
             End If
 
@@ -497,9 +516,7 @@ Public Class frmOrdenCargaEANRevision
         ' raises a notification.
         CrearDependencia()
 
-        sSql = "SELECT numID, strNumPedido, numCdAlmacen, strReferencia, strDescripcion, numCantidad, bolConfirCantLaser, " &
-            "strEan, strLote, fecFechaCarga, Hora, bAñadido, strIdOperario " &
-            "FROM OrdenesCargaEAN "
+        sSql = SqlOrdenEnRevision()
 
         dt = objFunciones.LlenarDataTable(sSql)
 
@@ -530,21 +547,22 @@ Public Class frmOrdenCargaEANRevision
         'Es OBLIGATORIO seleccionar la clave del Alias en el Select, si no, no se actualiza cuando hay cambios!!!! 
         sSql = "SELECT dbo.[OrdenesCargaEAN].numEnRevision  FROM dbo.[OrdenesCargaEAN] "
 
+        If dep IsNot Nothing Then RemoveHandler dep.OnChange, AddressOf EventoRecibeDependenciaSQL
         dep = ExecuteSqlConSqlDependency(sSql)
         AddHandler dep.OnChange, AddressOf EventoRecibeDependenciaSQL
 
     End Sub
     ''' <summary>
-    ''' SqlDependency fires only once. This handler unhooks and clears dep, so no further change is
-    ''' seen until CrearDependencia runs again.
+    ''' SqlDependency fires only once. This handler unhooks the dependency that fired and clears dep
+    ''' when it is that one, so no further change is seen until CrearDependencia runs again.
     ''' </summary>
     Private Sub EventoRecibeDependenciaSQL(sender As Object, e As SqlClient.SqlNotificationEventArgs)
 
         ' If dep is already cleared, a late notification is dropped here.
         If dep Is Nothing Then Exit Sub
 
-        RemoveHandler dep.OnChange, AddressOf EventoRecibeDependenciaSQL
-        dep = Nothing
+        RemoveHandler DirectCast(sender, SqlClient.SqlDependency).OnChange, AddressOf EventoRecibeDependenciaSQL
+        If dep Is sender Then dep = Nothing
 
         If Me.InvokeRequired Then
             ' Notifications arrive off the UI thread. BeginInvoke queues RefrescaGrid on the
