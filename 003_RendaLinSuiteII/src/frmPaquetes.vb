@@ -177,6 +177,7 @@ Public Class frmPaquetes
         Else
             slueOperarios.Visible = True
             slueRefPermanece.Visible = False
+            txtCantidad.EditValue = 1
             txtCantidad.Enabled = False
 
             slueOperarios.ShowPopup()
