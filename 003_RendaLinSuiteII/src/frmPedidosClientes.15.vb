@@ -88,7 +88,7 @@ Partial Public Class frmPedidosClientes
                 Replace(Convert.ToString(GridDetallesView.GetRowCellValue(nRow, "strReferencia")), "'", "''") & "' AND strNumPresupuesto='" &
                 Replace(objFunciones.QuitarNulo(GridDetallesView.GetRowCellValue(nRow, "sNumPresupuesto")), "'", "''") & "' AND " &
                 "nIdConPreCliente" & "=" &
-                objFunciones.QuitarNulo(GridDetallesView.GetRowCellValue(nRow, "nIdConPreCliente"))
+                objFunciones.QuitarNuloN(GridDetallesView.GetRowCellValue(nRow, "nIdConPreCliente"))
             ' This runs only after the pending check has passed. Adding the change to numServidas
             ' makes the quote's pending amount track what this order now takes.
             objFunciones.ExecuteSql(strSQL)
