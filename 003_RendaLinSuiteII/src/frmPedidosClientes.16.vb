@@ -205,11 +205,11 @@ Partial Public Class frmPedidosClientes
             'si no tiene activo el uso de coeficientes, chequeamos check de aplicar coeficientes
             chkAplicarCoef.Checked = True
             ' Coefficients default to on for every article. Only bolNoAplicarCoef turns them off,
-            ' and it also makes lblInfoNoControlDisp visible.
+            ' and bNoControlDispo makes lblInfoNoControlDisp visible.
             If objRowArticulos("bolNoAplicarCoef") = True Then chkAplicarCoef.Checked = False : struControlArticulo.bNoAplicarCoef = True
             struControlArticulo.bCoeficientePorUno = objRowArticulos("bolCoeficientePorUno")
             struControlArticulo.bolNoAplicarCoef = objRowArticulos("bolNoAplicarCoef")
-            If struControlArticulo.bolNoAplicarCoef Then lblInfoNoControlDisp.Visible = True
+            If objFunciones.QuitarNuloN(objRowArticulos("bNoControlDispo")) <> 0 Then lblInfoNoControlDisp.Visible = True
             'INFORMACIÓN DEL ULTIMO PRECIO Y DTO PARA EL CLIENTE
             InfoUltimoPrecioDto()
 
