@@ -219,7 +219,7 @@ Partial Public Class frmPedidosClientes
     ''' </summary>
     Private Sub CalcularPreciosEspeciales()
         txtBIesp.EditValue = txtImpoMATesp.EditValue + txtImpoPEResp.EditValue + txtImpoTRANSesp.EditValue
-        ' A zero base leaves VAT, surcharge and total at their previous values.
+        ' A zero base sets VAT, surcharge and total to zero.
         If txtBIesp.EditValue <> 0 Then
             txtIVAesp.EditValue = (txtBIesp.EditValue * 21) / 100
             txtIVAesp.EditValue = (txtBIesp.EditValue * 21) / 100
@@ -229,6 +229,10 @@ Partial Public Class frmPedidosClientes
                 txtREesp.EditValue = 0
             End If
             txtImpTotalesp.EditValue = txtBIesp.EditValue + txtIVAesp.EditValue + txtREesp.EditValue
+        Else
+            txtIVAesp.EditValue = 0
+            txtREesp.EditValue = 0
+            txtImpTotalesp.EditValue = 0
         End If
     End Sub
 
@@ -305,6 +309,7 @@ Partial Public Class frmPedidosClientes
             objAvisosAlquiler.PedidosClientes(txtNumeroDoc.Text, True)
 
             If numNuevoAlbaran = "" Then 'Hubo algún bloqueo o incidencia
+                CerrarFrmEspere()
                 Exit Sub
             Else
                 ' The new number is placed in the shared sItemBuscarKeyDown, where any code that
