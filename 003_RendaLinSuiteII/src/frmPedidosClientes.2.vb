@@ -231,8 +231,9 @@ Partial Public Class frmPedidosClientes
             p2 = New Point(ri.Bounds.Right, ri.Bounds.Top - 1)
         End If
 
-        Dim myPen As System.Drawing.Pen = New System.Drawing.Pen(System.Drawing.Color.Red, 2.0F)
-        e.Graphics.DrawLine(myPen, p1, p2)
+        Using myPen As System.Drawing.Pen = New System.Drawing.Pen(System.Drawing.Color.Red, 2.0F)
+            e.Graphics.DrawLine(myPen, p1, p2)
+        End Using
     End Sub
 
 
