@@ -112,10 +112,10 @@ Partial Public Class frmPedidosClientes
             Else
                 If objConfiguracion.struConfiGeneral.bNoUsarCoef Then
                     nCoeficiente = 1
-                    wQuery = "UPDATE ConPreClientes SET " & _
+                    wQuery = "UPDATE ConPedClientes SET " & _
                     "numCoeficiente=" & objFunciones.PuntosXComas(nCoeficiente) & _
-                    " WHERE strReferencia ='" & objFunciones.CaracterNoValido(Ref) & "' AND nIdConPreCliente=" & idLinea & _
-                    " AND strNumPresupuesto='" & objFunciones.CaracterNoValido(strNumero) & "'"
+                    " WHERE strReferencia ='" & objFunciones.CaracterNoValido(Ref) & "' AND nIdConPedCliente=" & idLinea & _
+                    " AND strNumPedido='" & objFunciones.CaracterNoValido(strNumero) & "'"
                     objFunciones.ExecuteSql(wQuery)
 
                     view.SetRowCellValue(e.RowHandle, "numCoeficiente", nCoeficiente)
@@ -273,7 +273,7 @@ Partial Public Class frmPedidosClientes
 
                 ' The order line reserves its pending units, for example 10 ordered with 3 served
                 ' gives 7. The grid's new quantity is used here, before it is saved.
-                objDisponibilidad.CrearDisponibilidad("Pedido", txtNumeroDoc.Text, Ref, idLinea, nAlmacen, dFechaInicio, dFechaFin, (numCantidad - numFacturadas), "MODIFICAR", lstProcesos)
+                objDisponibilidad.CrearDisponibilidad("Pedido", strNumero, Ref, idLinea, nAlmacen, dFechaInicio, dFechaFin, (numCantidad - numFacturadas), "MODIFICAR", lstProcesos)
 
                 wQueryPres = "SELECT  strReferencia, numCantidad, numServidas, numCdAlmacen, fecFechaInicio, fecFechaFin, strNumPresupuesto, nIdConPreCliente FROM ConPreClientes " & _
                     "WHERE strNumPresupuesto = '" & objFunciones.CaracterNoValido(sNumPres) & "' AND nIdConPreCliente=" & nidConpreCliente
