@@ -249,6 +249,7 @@ Partial Public Class frmPedidosClientes
         frmAP.fecFechaFin = dtFechaDevol.EditValue
         frmAP.sModo = CtlBarraMtoGestion1.ModoBarra
         frmAP.ShowDialog()
+        frmAP.Dispose()
 
 
 
@@ -285,6 +286,7 @@ Partial Public Class frmPedidosClientes
             objFunciones.ExecuteSql("UPDATE ConPedClientes SET strFormulaDto='" & Replace(frmFdto.txtFormula.Text, "'", "''") & "' WHERE nIdConPedCliente=" & nId)
             GridDetallesView.SetRowCellValue(GridDetallesView.FocusedRowHandle, "numDto", frmFdto.txtDtoReal.EditValue)
             GridDetallesView.SetRowCellValue(GridDetallesView.FocusedRowHandle, "strFormulaDto", frmFdto.txtFormula.Text)
+            frmFdto.Dispose()
             GridDetallesView.FocusedRowHandle = nIdLinea
 
         End If
