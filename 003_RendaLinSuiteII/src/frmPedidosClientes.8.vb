@@ -165,8 +165,13 @@ Partial Class frmPedidosClientes
                             If objFunciones.QuitarNulo(Me.GridDetallesView.GetRowCellValue(i, "strReferencia")) <> "." Then
                                 If objFunciones.QuitarNulo(Me.GridDetallesView.GetRowCellValue(i, "nIdConPreCliente")) <> 0 Then
                                     objMsgBoxVoz.Show("No se puede Modificar las Fechas en las Líneas de Detalles que vengan de un Presupuesto", False, False, False, "", "")
-                                    dtFechaInicio.EditValue = CDate(objFunciones.Vinculo("PedClientes", "fecFechaSolicitud", "strNumPedido", txtNumeroDoc.Text, NumTipoDato.Fecha, NumTipoDato.Texto, ""))
-                                    dtFechaDevol.EditValue = CDate(objFunciones.Vinculo("PedClientes", "fecFechaEntrega", "strNumPedido", txtNumeroDoc.Text, NumTipoDato.Fecha, NumTipoDato.Texto, ""))
+                                    If txtNumeroDoc.Text = "" Then
+                                        dtFechaInicio.EditValue = CDate(objFunciones.Vinculo("ConPedClientes", "fecFechaInicio", "strNumPedido", strNum, NumTipoDato.Fecha, NumTipoDato.Texto, ""))
+                                        dtFechaDevol.EditValue = CDate(objFunciones.Vinculo("ConPedClientes", "fecFechaFin", "strNumPedido", strNum, NumTipoDato.Fecha, NumTipoDato.Texto, ""))
+                                    Else
+                                        dtFechaInicio.EditValue = CDate(objFunciones.Vinculo("PedClientes", "fecFechaSolicitud", "strNumPedido", txtNumeroDoc.Text, NumTipoDato.Fecha, NumTipoDato.Texto, ""))
+                                        dtFechaDevol.EditValue = CDate(objFunciones.Vinculo("PedClientes", "fecFechaEntrega", "strNumPedido", txtNumeroDoc.Text, NumTipoDato.Fecha, NumTipoDato.Texto, ""))
+                                    End If
                                     Exit Sub
                                 End If
                             End If
