@@ -365,9 +365,9 @@ Partial Public Class frmPedidosProve
         Dim intNumRows As Integer
         intNumRows = GridDetallesView.RowCount
         For i = 0 To intNumRows
-            ' CSng turns an empty cell into 0. The first line whose served quantity differs from
+            ' QuitarNuloN turns an empty cell into 0. The first line whose served quantity differs from
             ' the ordered quantity shows cmdFacturarDoc and stops the scan.
-            If CSng(GridDetallesView.GetRowCellValue(i, "numServidas")) <> CSng(GridDetallesView.GetRowCellValue(i, "numCantidad")) Then
+            If CSng(objFunciones.QuitarNuloN(GridDetallesView.GetRowCellValue(i, "numServidas"))) <> CSng(objFunciones.QuitarNuloN(GridDetallesView.GetRowCellValue(i, "numCantidad"))) Then
                 cmdFacturarDoc.Visible = True
                 Exit For
             Else
