@@ -139,7 +139,7 @@ Partial Public Class frmPedidosProve
             End If
             'Chequear si el campo vienen en blanco
             If slueSerie.Text = "" Then slueSerie.Text = "A"
-            If objConfiguracion.struConfiUsuarios.SerieVentas <> "" Then slueSerie.Text = objConfiguracion.struConfiUsuarios.SerieVentas
+            If CtlBarraMtoGestion1.ModoBarra = "ALTAS" AndAlso objConfiguracion.struConfiUsuarios.SerieVentas <> "" Then slueSerie.Text = objConfiguracion.struConfiUsuarios.SerieVentas
             'Chequear si es el Alquiler
             ControlCheckAlquiler(slueSerie.Text)
 
