@@ -142,7 +142,7 @@ Partial Public Class frmPedidosProve
     End Sub
 
     '18/12/2024 INFORMACION DE LAS REFERENCIAS
-    Private Sub seTarifa_Click(sender As Object, e As EventArgs) Handles seTamaño.Click
+    Private Sub seTarifa_Click(sender As Object, e As EventArgs) Handles seTarifa.Click
         Dim sRef As String
 
         sRef = objFunciones.Vinculo("Articulos", "strReferencia", "strReferencia", txtReferencia.Text, 1, 1, "")
