@@ -253,7 +253,7 @@ Partial Public Class frmPresupuestosClientes
         gridDetallesView.MoveLast()
         ' After MoveLast, the focused row is the last row, so the next line number is its handle
         ' plus one. With five lines the handles run from 0 to 4, so this gives 5.
-        nNumLineaDocumento = gridDetallesView.FocusedRowHandle + 1
+        nNumLineaDocumento = If(gridDetallesView.RowCount = 0, 0, gridDetallesView.FocusedRowHandle + 1)
 
 
     End Sub
