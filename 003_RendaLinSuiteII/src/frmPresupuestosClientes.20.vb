@@ -132,7 +132,7 @@ Partial Public Class frmPresupuestosClientes
                 End Select
                 Application.DoEvents()
                 ' An empty number means no invoice was created, so the quote is left unlinked.
-                If sFactura = "" Then Exit Sub
+                If sFactura = "" Then CerrarFrmEspere() : Exit Sub
 
                 ' The quote is linked to the new invoice before the invoice form's mode is
                 ' checked, so the link is stored even when the check below stops here.
@@ -220,6 +220,7 @@ Partial Public Class frmPresupuestosClientes
         ' Without an order number, the quote status, follow-up notes and CRM stage are left
         ' unchanged.
         If strNumDocNew = "" Then
+            CerrarFrmEspere()
             Exit Sub
         End If
 
