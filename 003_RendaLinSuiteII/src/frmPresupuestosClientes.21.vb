@@ -21,6 +21,8 @@ Imports DevExpress.XtraRichEdit
 Partial Public Class frmPresupuestosClientes
     Inherits DevExpress.XtraEditors.XtraForm
 
+    Private bDispoDesplegado As Boolean = False
+
     ''' <summary>
     ''' Runs whenever the grid needs an unbound cell value, so this can run many times per row
     ''' during painting and scrolling. Only the imgNoDisponibles column is filled here.
@@ -35,9 +37,12 @@ Partial Public Class frmPresupuestosClientes
                     ' cell without one.
                     If objFunciones.QuitarNulo(theView.GetListSourceRowCellValue(e.ListSourceRowIndex, theView.Columns("sDispo"))) = "NO" Then
                         'Desplegar el menú lateral
-                        Me.CtlBarraMtoGestion1.aceDisponibilidad.Expanded = True
-                        ' This runs on every fetch of a "NO" row, so the panel opens again even
-                        ' after the user has closed it.
+                        If Not bDispoDesplegado Then
+                            Me.CtlBarraMtoGestion1.aceDisponibilidad.Expanded = True
+                            bDispoDesplegado = True
+                        End If
+                        ' The panel is opened once each time the lines are loaded, so it stays closed if the user
+                        ' closes it.
                         Me.CtlBarraMtoGestion1.cmdComprobarDispo.Visible = True
 
                         'Establecer Imagen 
