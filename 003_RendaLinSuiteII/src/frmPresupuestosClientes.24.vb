@@ -31,7 +31,7 @@ Partial Public Class frmPresupuestosClientes
             sNumDoc = CStr(objFunciones.UsuarioNum)
         End If
 
-        For fila As Integer = 0 To vista.RowCount
+        For fila As Integer = 0 To vista.RowCount - 1
 
             If objFunciones.QuitarNulo(vista.GetRowCellValue(fila, "strReferencia")) <> "." Then
 
@@ -88,6 +88,7 @@ Partial Public Class frmPresupuestosClientes
             objFunciones.ExecuteSql("UPDATE ConPreClientes SET strFormulaDto='" & Replace(frm.txtFormula.Text, "'", "''") & "' WHERE nIdConPreCliente=" & nIdLineaDoc)
             gridDetallesView.SetRowCellValue(gridDetallesView.FocusedRowHandle, "numDto", frm.txtDtoReal.EditValue)
             gridDetallesView.SetRowCellValue(gridDetallesView.FocusedRowHandle, "strFormulaDto", frm.txtFormula.Text)
+            frm.Dispose()
 
             gridDetallesView.FocusedRowHandle = numFila
 
@@ -157,7 +158,7 @@ Partial Public Class frmPresupuestosClientes
         For fila As Integer = 0 To gridDetallesView.RowCount
 
             ' A quote that has any served quantity cannot change version.
-            If CInt(gridDetallesView.GetRowCellValue(fila, "numServidas")) > 0 Then
+            If CDbl(gridDetallesView.GetRowCellValue(fila, "numServidas")) > 0 Then
 
                 objMsgBoxVoz.Show("No se puede Cambiar de Versión un Presupuesto con Cantidades Pedidas.", False, False, False, "", "")
                 Exit Sub
