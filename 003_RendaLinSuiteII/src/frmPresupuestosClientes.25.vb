@@ -76,6 +76,7 @@ Partial Public Class frmPresupuestosClientes
         frmATemp.PanelBuscar.Visible = False
         frmATemp.Width = 500 : frmATemp.Height = 600
         frmATemp.ShowDialog()
+        If frmATemp.sDescriTecnico = "" Then frmATemp.Dispose() : Exit Sub
 
         If txtNumeroDoc.Text <> "" Then sVer = txtNumeroDoc.Text Else sVer = objFunciones.UsuarioNum
         If IsDate(dtFechaInicio.EditValue) And IsDate(dtFechaDevol.EditValue) Then
@@ -114,6 +115,7 @@ Partial Public Class frmPresupuestosClientes
         sCampos = sCampos + ",numCdAlmacen" : sValores = sValores & "," & slueAlmacen.EditValue
         sCampos = sCampos + ",numCantidad" : sValores = sValores + ",1"
         sCampos = sCampos + ",numPrecio" : sValores = sValores + "," + objFunciones.PuntosXComas(frmATemp.nPrecioTecnico, False)
+        frmATemp.Dispose()
         sCampos = sCampos + ",numTipoIVA" : sValores = sValores + "," + objFunciones.PuntosXComas(nIva, False)
         sCampos = sCampos + ",numTipoRE" : sValores = sValores + "," + objFunciones.PuntosXComas(nRe, False)
         sCampos = sCampos + ",strLote" : sValores = sValores + ",''"
@@ -214,6 +216,7 @@ Partial Public Class frmPresupuestosClientes
 
             frmAñadirVehiculos.sNombre = ""
         End If
+        frmAñadirVehiculos.Dispose()
     End Sub
 
     Private Sub cmdAddPack_ElementClick(sender As Object, e As DevExpress.XtraBars.Navigation.NavElementEventArgs) Handles cmdAddPack.ElementClick
@@ -229,12 +232,18 @@ Partial Public Class frmPresupuestosClientes
         frmAñadirPacks.sRegimen = cboRegiIva.Text
         frmAñadirPacks.nAlma = slueAlmacen.EditValue
         frmAñadirPacks.bAlquiler = chkAlquiler.Checked
-        frmAñadirPacks.numDiasAlq = DateDiff(DateInterval.Day, CDate(dtFechaInicio.EditValue), CDate(dtFechaDevol.EditValue)) + 1
-        slueCoeficientes.EditValue = DateDiff(DateInterval.Day, CDate(dtFechaInicio.EditValue), CDate(dtFechaDevol.EditValue)) + 1
+        If IsDate(dtFechaInicio.EditValue) And IsDate(dtFechaDevol.EditValue) Then
+            frmAñadirPacks.numDiasAlq = DateDiff(DateInterval.Day, CDate(dtFechaInicio.EditValue), CDate(dtFechaDevol.EditValue)) + 1
+            slueCoeficientes.EditValue = DateDiff(DateInterval.Day, CDate(dtFechaInicio.EditValue), CDate(dtFechaDevol.EditValue)) + 1
+        Else
+            frmAñadirPacks.numDiasAlq = 1
+            slueCoeficientes.EditValue = 1
+        End If
         frmAñadirPacks.numCoeficiente = slueCoeficientes.EditValue
         frmAñadirPacks.fecFechaInicio = dtFechaInicio.EditValue
         frmAñadirPacks.fecFechaFin = dtFechaDevol.EditValue
         frmAñadirPacks.ShowDialog()
+        frmAñadirPacks.Dispose()
 
 
         If txtNumeroDoc.Text <> "" Then sVer = txtNumeroDoc.Text Else sVer = objFunciones.UsuarioNum
@@ -263,6 +272,7 @@ Partial Public Class frmPresupuestosClientes
         memEspeciales.Text = frmCP.memEspeciales.Text
         memAdicionales.Text = frmCP.memAdicionales.Text
         memGenerales.Text = frmCP.memGenerales.Text
+        frmCP.Dispose()
     End Sub
 
     Private Sub cboEstadoContrato_TextChanged(sender As Object, e As EventArgs) Handles cboEstadoContrato.TextChanged
@@ -299,6 +309,7 @@ Partial Public Class frmPresupuestosClientes
         frmHRA.dtFin.EditValue = Format(dtFechaDevol.EditValue, "dd/MM/yyyy")
 
         frmHRA.ShowDialog()
+        frmHRA.Dispose()
         MostrarDetalles()
     End Sub
 
