@@ -124,11 +124,12 @@ Partial Public Class frmPresupuestosClientes
         dtConPed = objFunciones.LlenarDataTable(sSql)
         If dtConPed.Rows.Count > 0 Then
             dr = dtConPed.Rows(0)
-            frm.nArtiConDto = dr("bi")
+            Dim nBi As Object = If(IsDBNull(dr("bi")), 0, dr("bi"))
+            frm.nArtiConDto = nBi
             ' The rest of the base comes from articles without discount, e.g. base 1000 with 800
             ' discountable gives 200.
-            frm.nArtiSinDto = txtBaseImponible.EditValue - dr("bi")
-            frm.txtBI.EditValue = dr("bi")
+            frm.nArtiSinDto = txtBaseImponible.EditValue - nBi
+            frm.txtBI.EditValue = nBi
             frm.nBaseImpoReal = txtBaseImponible.EditValue
         End If
         frm.ShowDialog()
