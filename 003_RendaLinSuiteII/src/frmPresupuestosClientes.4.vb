@@ -144,6 +144,7 @@ Partial Public Class frmPresupuestosClientes
   End Sub
 
   Private Sub CtlBarraMtoGestion1_ClickAnularPendientes() Handles CtlBarraMtoGestion1.ClickAnularPendientes
+    If objConfiguracion.struConfiUsuarios.ClienteAsignado <> 0 Then Exit Sub
     ' This runs only in CONSULTAS mode with a quote loaded, so it never touches a document that is
     ' still being edited.
     If CtlBarraMtoGestion1.ModoBarra = "CONSULTAS" And txtNumeroDoc.Text <> "" Then
