@@ -233,7 +233,7 @@ Public Class frmProveVincuArti
                     sCam += ",memAdicionales" : sVal = sVal & ",'" & objFunciones.CaracterNoValido(memAdicionales.Text) & "'"
                     sCam += ",memExtraordiarias" : sVal = sVal & ",'" & objFunciones.CaracterNoValido(memExtraordiarias.Text) & "'"
 
-                    sCam += ",strEstadoContrato" : sVal = sVal & ",'" & cboEstadoContrato.Text & "'"
+                    sCam += ",strEstadoContrato" : sVal = sVal & ",'" & Replace(cboEstadoContrato.Text, "'", "''") & "'"
 
                     If IsDate(dtFContratoFirmado.EditValue) Then
                         sCam += ",FContratoFirmado" : sVal = sVal & ",'" & Format(dtFContratoFirmado.EditValue, "dd/MM/yyyy") & "'"
