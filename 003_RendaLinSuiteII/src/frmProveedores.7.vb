@@ -131,7 +131,7 @@ Partial Public Class frmProveedores
         sSQL = "SELECT numCdFormaPago, strNombre FROM FormasPago ORDER BY numCdFormaPago "
         objDesignerGridBand.LlenarSlueEnGrid(sSQL, CtlBusquedas1.grdBuscarView, "numCdFormaPago", "Código", 80, "strNombre", "Forma de Pago", 150, "numCdFormaPago")
         sSQL = "SELECT numID, strNomBan, strIBAN  FROM BancosRemesas "
-        objDesignerGridBand.LlenarSlueEnGrid(sSQL, CtlBusquedas1.grdBuscarView, "strIBAN", "IBAN", 80, "strNomBan", "Banco", 150, "strBancoCobro")
+        objDesignerGridBand.LlenarSlueEnGrid(sSQL, CtlBusquedas1.grdBuscarView, "strIBAN", "IBAN", 80, "strNomBan", "Banco", 150, "strBancoPago")
 
     End Sub
 
