@@ -236,7 +236,7 @@ Public Class frmReclamacionesAlquiler
         ' leaves one row per note and address pair.
         strSql = "SELECT DISTINCT AlbClientes.strNumAlbaran, AlbClientes.strNomCliente, AlbClientes.fecFechaSolicitud, " &
                  "AlbClientes.fecFechaEntrega, CRM_Eventos.sLugar, " &
-                 "CRM_Eventos.fFechaEvento, Clientes.strEmail, CRM_Eventos.sEmail FROM AlbClientes INNER JOIN ConAlbClientes ON " &
+                 "CRM_Eventos.fFechaEvento, CRM_Eventos.strNombreCliente, Clientes.strEmail, CRM_Eventos.sEmail FROM AlbClientes INNER JOIN ConAlbClientes ON " &
                  "AlbClientes.strNumAlbaran = ConAlbClientes.strNumAlbaran INNER JOIN Clientes ON " &
                  "AlbClientes.numCdCliente = Clientes.numCdCliente " &
                  "LEFT OUTER JOIN CRM_Eventos ON AlbClientes.numIdEvento = CRM_Eventos.numID WHERE        ConAlbClientes.numDevAlq < " &
@@ -245,7 +245,7 @@ Public Class frmReclamacionesAlquiler
 
         xDis.sDatosGridView = {{" ", "imgEmail", "25", "Object"},
                                {"Nº Albarán", "strNumAlbaran", "90", "Texto"},
-                               {"Evento", "strObserva", "400", "Memo"},
+                               {"Evento", "strNombreCliente", "400", "Memo"},
                                {"Lugar", "sLugar", "200", "Memo"},
                                {"Día Evento", "fFechaEvento", "100", "Fecha"},
                                {"Empieza", "fecFechaSolicitud", "95", "Fecha"},
