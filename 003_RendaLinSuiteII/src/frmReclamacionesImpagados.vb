@@ -277,6 +277,7 @@ Public Class frmReclamacionesImpagados
         ' each other in row order. The grouped send depends on that, because a customer whose rows
         ' were split up would get one e-mail per run of rows.
         GridVtosViewT.ClearGrouping()
+        GridVtosViewT.ClearSorting()
         ' Lo ordenamos por la Clave de Ordenación
         GridVtosViewT.Columns("numCdCliente").SortOrder = ColumnSortOrder.Ascending
 
