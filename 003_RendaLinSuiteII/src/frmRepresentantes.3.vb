@@ -292,7 +292,7 @@ Partial Public Class frmRepresentantes
         obRegistros = objFunciones.ConsultarRegistroNew("Representantes", txtCodigo.Tag, txtCodigo.EditValue, 0)
         CargarDatosVinculados()
     End Sub
-    Private Sub CtlBarraMto_ClickIncidencias() Handles CtlBarraMto.ClickSeguimiento
+    Private Sub CtlBarraMto_ClickIncidencias() Handles CtlBarraMto.ClickIncidencias
         Incidencias()
     End Sub
 
