@@ -283,7 +283,7 @@ Partial Public Class frmRepresentantes
         CtlBusquedas1.sTabla = "Representantes"
         CtlBusquedas1.sCampoCodigo = "numCdRepresentante"
 
-        strSQL = "SELECT numCdRepresentante, strNombre, strContacto, strNif, strDomici, strCodPos, strPoblaci, strProvinc, strPais, strTelefo, strEmail" &
+        strSQL = "SELECT numCdRepresentante, strNombre, strContacto, strNif, strDomici, strCodPos, strPoblaci, strProvinc, strPais, strTelefo, strMovil, strEmail" &
         " FROM " & "Representantes " & sFiltro & " ORDER BY numCdRepresentante"
 
         ' Each row holds a caption, a field name, a width and a data type.
