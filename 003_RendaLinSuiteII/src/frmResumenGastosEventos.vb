@@ -233,7 +233,7 @@ Public Class frmResumenGastosEventos
             .sDatosGridView = New String(,) {{"Evento", "strEvento", "225", "Texto"},
                                     {"Comercial / Usuario Encargado", "nIdUsuarioEvento", "150", "Entero"},
                                     {"F. Inicio", "fFecFechaInicio", "90", "Fecha"},
-                                    {"F. Inicio", "fFecFechaFin", "90", "Fecha"},
+                                    {"F. Fin", "fFecFechaFin", "90", "Fecha"},
                                     {"Lugar", "strLugar", "150", "Texto"},
                                     {"Espacio", "strEspacio", "150", "Texto"},
                                     {"Tipo Evento", "strTipoEvento", "130", "Texto"},
