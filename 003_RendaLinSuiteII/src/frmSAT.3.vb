@@ -322,10 +322,10 @@ Partial Public Class frmSAT
                 End If
 
                 If objConfiguracion.struConfiGeneral.UtilEan Then
-                    If slueEan.Text <> "" Then objFunciones.ExecuteSql("UPDATE Articulos_Ean SET nReparaciones=nReparaciones-1 WHERE strReferencia='" & Replace(slueRef.Text, "'", "''") & "' AND strEan='" & Replace(slueEan.Text, "'", "''") & "' AND numCdAlmacen=" & slueAlmacen.EditValue)
-                    objFunciones.ExecuteSql("UPDATE Almacen" & slueAlmacen.EditValue & " SET nDisponibleEans=nDisponibleEans+1, nReparaciones=nReparaciones-1 WHERE IdArticulo='" & Replace(slueRef.Text, "'", "''") & "'")
+                    If slueEan.Text <> "" Then objFunciones.ExecuteSql("UPDATE Articulos_Ean SET nReparaciones=nReparaciones+1 WHERE strReferencia='" & Replace(slueRef.Text, "'", "''") & "' AND strEan='" & Replace(slueEan.Text, "'", "''") & "' AND numCdAlmacen=" & slueAlmacen.EditValue)
+                    objFunciones.ExecuteSql("UPDATE Almacen" & slueAlmacen.EditValue & " SET nDisponibleEans=nDisponibleEans-1, nReparaciones=nReparaciones+1 WHERE IdArticulo='" & Replace(slueRef.Text, "'", "''") & "'")
                 Else
-                    objFunciones.ExecuteSql("UPDATE Almacen" & slueAlmacen.EditValue & " SET nReparaciones=nReparaciones-1, nDisponibleEans=nDisponibleEans+1 WHERE IdArticulo='" & Replace(slueRef.Text, "'", "''") & "'")
+                    objFunciones.ExecuteSql("UPDATE Almacen" & slueAlmacen.EditValue & " SET nReparaciones=nReparaciones+1 WHERE IdArticulo='" & Replace(slueRef.Text, "'", "''") & "'")
                 End If
 
                 sCadena = "ALTA" & vbCrLf & sTipoDoc & " Nº: " & txtNumeroDoc.Text & "     Fecha: " & objFunciones.QuitarNulo(dtFecha.EditValue)
