@@ -348,6 +348,10 @@ Partial Public Class frmSAT
         sSql = "SELECT * FROM Clientes WHERE numCdCliente=" & nCdCliente
         dt = objFunciones.LlenarDataTable(sSql)
         If dt.Rows.Count > 0 Then dr = dt.Rows(0)
+        If dr Is Nothing Then
+            objMsgBoxVoz.Show("El Cliente no Existe", False, False, False, "", "")
+            Exit Sub
+        End If
 
 
         Dim sAño As String
@@ -368,7 +372,7 @@ Partial Public Class frmSAT
         sValores = sValores & ",'" & Format(Now, "dd/MM/yyyy") & "'"
 
         sCampos = sCampos & ",strSerie"
-        sValores = sValores & ",'" & Replace(slueSerie.text, "'", "''") & "'"
+        sValores = sValores & ",'" & Replace(slueSerieFac.Text, "'", "''") & "'"
 
         sCampos = sCampos & ",strObserva"
         sValores = sValores & ",'" & objFunciones.CaracterNoValido(memDiagnostico.Text) & "'"
@@ -411,7 +415,7 @@ Partial Public Class frmSAT
         sValores = sValores & ",'" & objFunciones.QuitarNulo(dr.Item("strNif")) & "'"
 
         sCampos = sCampos & ",numIdDomEnvio"
-        sValores = sValores & "," & dr.Item("numCdDomiEnvio")
+        sValores = sValores & "," & objFunciones.QuitarNuloN(dr.Item("numCdDomiEnvio"))
 
         sCampos = sCampos & ",strIdOperario"
         sValores = sValores & ",'" & objFunciones.QuitarNulo(objFunciones.Usuario) & "'"
