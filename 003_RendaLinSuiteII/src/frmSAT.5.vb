@@ -277,10 +277,10 @@ Partial Public Class frmSAT
 
                     If sReferencia <> "" Then
 
-                        slueAlmacen.EditValue = objFunciones.Vinculo("Articulos_Ean", "numCdAlmacen", "strEan", txtBuscar.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "")
+                        slueAlmacen.EditValue = objFunciones.Vinculo("Articulos_Ean", "numCdAlmacen", If(objConfiguracion.struConfiGeneral.UtilEan, "strEan", "strReferencia"), txtBuscar.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Numerico, "")
 
                         slueRef.Text = sReferencia
-                        txtDescripcion.Text = objFunciones.Vinculo("Articulos_Ean", "strDescripcion", "strEan", txtBuscar.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "")
+                        txtDescripcion.Text = objFunciones.Vinculo("Articulos_Ean", "strDescripcion", If(objConfiguracion.struConfiGeneral.UtilEan, "strEan", "strReferencia"), txtBuscar.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "")
 
                         ' The EAN list is loaded for the reference and warehouse before the
                         ' scanned code is put into slueEan.
@@ -288,7 +288,7 @@ Partial Public Class frmSAT
                         picFoto.Image = objFunciones.Vinculo("ArticulosImagen", "imgFoto", "strReferencia", sReferencia, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Imagen, "")
 
                         slueEan.Text = txtBuscar.Text
-                        txtNumSerie.Text = objFunciones.Vinculo("Articulos_Ean", "strNumSerie", "strEan", txtBuscar.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "")
+                        txtNumSerie.Text = objFunciones.Vinculo("Articulos_Ean", "strNumSerie", If(objConfiguracion.struConfiGeneral.UtilEan, "strEan", "strReferencia"), txtBuscar.Text, Funciones.NumTipoDato.Texto, Funciones.NumTipoDato.Texto, "")
 
                     Else
                         objMsgBoxVoz.Show("No se ha Encontrado ninguna Orden de Reparación con este Código de Barras", False, False, False, "", "")
