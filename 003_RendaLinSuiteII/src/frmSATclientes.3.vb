@@ -165,9 +165,10 @@ Partial Public Class frmSATclientes
 #End Region
     Private Sub CtlBarraMto_ClickSeguimiento() Handles CtlBarraMto.ClickSeguimiento
         Dim frm As New frmSeguimiento
-        frm.Text = "Traspaso Almacen Nº: " & txtNumeroDoc.Text
+        frm.Text = "Orden de Reparación Nº: " & txtNumeroDoc.Text
         frm.MostrarSeguimiento(txtNumeroDoc.Text, "SAT Clientes")
         frm.ShowDialog()
+        frm.Dispose()
         ' Notifications are refreshed only after the modal follow-up dialog closes, so they
         ' include any changes made there.
         NotificacionesBarra()
@@ -209,7 +210,7 @@ Partial Public Class frmSATclientes
         txtNumSerie.Enabled = True
         cboEstado.Enabled = True
         cboEstado.Text = "Pendiente"
-        CargaReparacionesRef("SELECT * FROM SAT_Clientes WHERE strNumSerie='" & Replace(txtNumSerie.Text, "'", "''") & "' AND numCdCliente= " & txtCodigo.EditValue)
+        CargaReparacionesRef("SELECT * FROM SAT_Clientes WHERE strNumSerie='" & Replace(txtNumSerie.Text, "'", "''") & "' AND numCdCliente= " & CodigoClienteSql())
         ComprobarControlesObligados(False)
         CtlBarraMto.aceImprimir.Visible = False
         TabFactura.PageVisible = False
@@ -264,7 +265,7 @@ Partial Public Class frmSATclientes
         End Select
         ' This runs before BorrarPantalla so the query uses the serial number and customer still
         ' on screen.
-        CargaReparacionesRef("SELECT * FROM SAT_Clientes WHERE strNumSerie='" & Replace(txtNumSerie.Text, "'", "''") & "' AND numCdCliente= " & txtCodigo.EditValue)
+        CargaReparacionesRef("SELECT * FROM SAT_Clientes WHERE strNumSerie='" & Replace(txtNumSerie.Text, "'", "''") & "' AND numCdCliente= " & CodigoClienteSql())
         nbModoBarra.Caption = "BÚSQUEDAS"
         nbModoBarra.AppearanceDisabled.BackColor = Color.Red
         cmdRegAnterior.Visible = True
