@@ -279,8 +279,8 @@ Partial Public Class frmSATclientes
                     txtNumSerie.Enabled = False
 
                     'Cargamos los Datos del Cliente
-                    If txtCdPro.EditValue = 0 Then
-                        slueProveedor.EditValue = txtCdPro.EditValue
+                    slueProveedor.EditValue = txtCdPro.EditValue
+                    If IsNumeric(txtCdPro.EditValue) AndAlso CInt(txtCdPro.EditValue) <> 0 Then
                         lSql = "UPDATE SAT_Clientes SET numCdProveedor=" & txtCdPro.EditValue & ", strNombrePro='" & Replace(slueProveedor.Text, "'", "''") & "' WHERE strNumOrdenCli='" & Replace(txtNumeroDoc.Text, "'", "''") & "'"
                         objFunciones.ExecuteSql(lSql)
                     End If
