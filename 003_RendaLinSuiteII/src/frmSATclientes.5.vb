@@ -61,7 +61,7 @@ Partial Public Class frmSATclientes
         sDatos = sDatos & ",'" & Format(Now, ("dd/MM/yyyy")) & "'"
 
         sCampos = sCampos & ",strSerie"
-        sDatos = sDatos & ",'" & TextoSql(slueSerie.Text) & "'"
+        sDatos = sDatos & ",'" & TextoSql(slueSerieFac.Text) & "'"
 
         sCampos = sCampos & ",strObserva"
         sDatos = sDatos & ",'" & objFunciones.CaracterNoValido(memDiagnostico.Text) & "'"
@@ -106,7 +106,7 @@ Partial Public Class frmSATclientes
         sDatos = sDatos & ",'" & TextoSql(objFunciones.QuitarNulo(DrDatos("strNif"))) & "'"
 
         sCampos = sCampos & ",numIdDomEnvio"
-        sDatos = sDatos & "," & DrDatos("numCdDomiEnvio")
+        sDatos = sDatos & "," & objFunciones.QuitarNuloN(DrDatos("numCdDomiEnvio"))
 
         sCampos = sCampos & ",strIdOperario"
         sDatos = sDatos & ",'" & objFunciones.QuitarNulo(objFunciones.Usuario) & "'"
@@ -372,6 +372,7 @@ Partial Public Class frmSATclientes
         Dim sFrmDarAlta As frmDarAltaCliente = New frmDarAltaCliente()
 
         sFrmDarAlta.ShowDialog()
+        sFrmDarAlta.Dispose()
 
         objSlueGrid.CargarCliPro(slueViewNombre, slueNombre, "Clientes", "numCdCliente", True)
         slueNombre.ShowPopup()
