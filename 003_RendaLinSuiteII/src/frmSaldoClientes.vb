@@ -148,7 +148,7 @@ Public Class frmSaldoClientes
     Private Sub grdApuntesView_KeyDown(sender As Object, e As KeyEventArgs) Handles grdApuntesView.KeyDown
         Dim cSQL As String, nResp As Integer
 
-        If e.KeyCode = Keys.Delete Then
+        If e.KeyCode = Keys.Delete AndAlso grdApuntesView.GetFocusedRowCellValue("numId") IsNot Nothing Then
             nResp = objMsgBoxVoz.Show("¿Desea Eliminar el Apunte?", False, True, False, "", "")
             If nResp = 6 Then
                 cSQL = "DELETE FROM SaldoClientes WHERE numId=" & grdApuntesView.GetFocusedRowCellValue("numId")
