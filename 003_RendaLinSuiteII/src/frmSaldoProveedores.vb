@@ -116,7 +116,7 @@ Public Class frmSaldoProveedores
         sCampos = sCampos & ",fecFecha"
         sValores = sValores & ",'" & Format(dtFecha.EditValue, "dd/MM/yyyy") & "'"
         sCampos = sCampos & ",numImporte"
-        sValores = sValores & "," & objFunciones.PuntosXComas(CSng(txtImporte.EditValue), False)
+        sValores = sValores & "," & objFunciones.PuntosXComas(CDbl(txtImporte.EditValue), False)
         sCampos = sCampos & ",strFactura"
         sValores = sValores & ",'" & objFunciones.CaracterNoValido(txtNumFactura.Text) & "'"
         sCampos = sCampos & ",strNotas"
@@ -134,7 +134,7 @@ Public Class frmSaldoProveedores
         If nTipo = Type.GetType("System.String") OrElse nTipo = Type.GetType("System.DateTime") Then
             sSql = "UPDATE SaldoProveedores SET " & e.Column.FieldName & "='" & objFunciones.CaracterNoValido(e.Value) & "' WHERE numId=" & grdApuntesView.GetRowCellValue(e.RowHandle, "numId")
         ElseIf nTipo = Type.GetType("System.Single") OrElse nTipo = Type.GetType("System.Decimal") OrElse nTipo = Type.GetType("System.Int32") Then
-            sSql = "UPDATE SaldoProveedores SET " & e.Column.FieldName & "=" & objFunciones.PuntosXComas(CSng(objFunciones.QuitarNuloN(e.Value)), False) & " WHERE numId=" & grdApuntesView.GetRowCellValue(e.RowHandle, "numId")
+            sSql = "UPDATE SaldoProveedores SET " & e.Column.FieldName & "=" & objFunciones.PuntosXComas(CDbl(objFunciones.QuitarNuloN(e.Value)), False) & " WHERE numId=" & grdApuntesView.GetRowCellValue(e.RowHandle, "numId")
         End If
         objFunciones.ExecuteSql(sSql)
     End Sub
@@ -143,7 +143,7 @@ Public Class frmSaldoProveedores
         Dim sSql As String, nResp As Integer
         If e.KeyCode = Keys.Delete Then
             nResp = CInt(objMsgBoxVoz.Show("¿Desea Eliminar el Apunte?", False, True, False, "", ""))
-            If nResp = 6 Then
+            If nResp = 6 AndAlso Me.grdApuntesView.GetFocusedRowCellValue("numId") IsNot Nothing Then
                 sSql = "DELETE FROM SaldoProveedores WHERE numId=" & Me.grdApuntesView.GetFocusedRowCellValue("numId")
                 objFunciones.ExecuteSql(sSql)
                 CargarSaldosProve()
