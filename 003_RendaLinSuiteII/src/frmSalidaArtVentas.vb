@@ -117,7 +117,7 @@ Public Class frmSalidaArtVentas
             For I As Integer = 0 To grdReferenciasView.RowCount - 1
                 If grdReferenciasView.GetRowCellValue(I, "bolSelected") = True Then
                     sSeries = sSeries & SepDecimal & objFunciones.QuitarNulo(grdReferenciasView.GetRowCellValue(I, "strNumSerieFabrica"))
-                    objFunciones.ExecuteSql("DELETE FROM Articulos_Ean WHERE strReferencia='" & TextoSql(lblRef.Text) & "' AND strNumSerieFabrica='" & TextoSql(grdReferenciasView.GetRowCellValue(I, "strNumSerieFabrica")) & "'")
+                    objFunciones.ExecuteSql("DELETE FROM Articulos_Ean WHERE numID=" & grdReferenciasView.GetRowCellValue(I, "numID"))
                     objFunciones.ExecuteSql("UPDATE Almacen" & slueAlmacen.EditValue & " SET numStock=numStock-(1), nDisponibleEans=nDisponibleEans-(1) WHERE IdArticulo='" & TextoSql(lblRef.Text) & "'")
                     SepDecimal = "#"
                 End If
