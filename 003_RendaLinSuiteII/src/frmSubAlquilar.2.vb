@@ -191,7 +191,10 @@ Partial Public Class frmSubAlquilar
 
     Private Sub DDArticulo_DragDrop(sender As Object, e As DragDropEventArgs) Handles DDArticulo.DragDrop
 
-        If nCdProve = 0 Then MsgBox(nCdProve)
+        If nCdProve = 0 Then
+            MsgBox(nCdProve)
+            Exit Sub
+        End If
 
         ' The drop location is converted to grid client coordinates to find the article row under
         ' the pointer.
@@ -247,7 +250,7 @@ Partial Public Class frmSubAlquilar
         ' Every selected row is checked before anything is written, so a missing supplier stops
         ' the process with no order headers created.
         For i As Integer = 0 To grdArticulosView.RowCount
-            If grdArticulosView.GetRowCellValue(i, "bolSelected") = True And grdArticulosView.GetRowCellValue(i, "nCdProveTmp") = 0 Then
+            If grdArticulosView.GetRowCellValue(i, "bolSelected") = True And objFunciones.QuitarNuloN(grdArticulosView.GetRowCellValue(i, "nCdProveTmp")) = 0 Then
                 objMsgBoxVoz.Show("Debe Asignar un Proveedor a la Referencia:" & vbCrLf & grdArticulosView.GetRowCellValue(i, "strReferencia") & " " & grdArticulosView.GetRowCellValue(i, "strDescripcion"), False, False, False, "", "")
                 Exit Sub
             End If
@@ -337,7 +340,7 @@ Partial Public Class frmSubAlquilar
             sCampos = sCampos & ",strNomProve"
             sValores = sValores & ",'" & Replace(objFunciones.QuitarNulo(row("strNombre")), "'", "''") & "'"
             sCampos = sCampos & ",numIdDomReco"
-            sValores = sValores & "," & objFunciones.QuitarNulo(row("numCdDomiReco"))
+            sValores = sValores & "," & objFunciones.QuitarNuloN(row("numCdDomiReco"))
             sCampos = sCampos & ",Hora"
             sValores = sValores & ",'" & Format(Now, "HH:mm") & "'"
             sCampos = sCampos & ",strNifCif"
