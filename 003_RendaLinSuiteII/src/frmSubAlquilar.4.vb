@@ -10,8 +10,8 @@ Partial Class frmSubAlquilar
         ' Rows come from ControlDisponibles for one day and one reference, but only when the
         ' ordered quantity is above zero. The outer joins keep a row even when no matching order
         ' or event exists, and those columns are then null. Quotes in sRef are doubled so the
-        ' reference stays inside its literal. CStr formats the date by the current culture, so the
-        ' date text sent depends on the machine's regional settings.
+        ' reference stays inside its literal. The date is sent as dd/MM/yyyy text, so it does not
+        ' depend on the machine's regional settings.
         strSQL = "SELECT " &
             "PedClientes.fecFechaSolicitud, " &
             "PedClientes.fecFechaEntrega, " &
@@ -29,7 +29,7 @@ Partial Class frmSubAlquilar
             "FROM ControlDisponibles " &
             "LEFT OUTER JOIN PedClientes ON ControlDisponibles.strNumPedido = PedClientes.strNumPedido " &
             "LEFT OUTER JOIN CRM_Eventos ON PedClientes.numIdEvento = CRM_Eventos.numID " &
-            "WHERE ControlDisponibles.fecFecha = '" & CStr(sDia) & "' " &
+            "WHERE ControlDisponibles.fecFecha = '" & sDia.ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "' " &
             " AND ControlDisponibles.numPedidas > 0 AND ControlDisponibles.strReferencia = '" & Replace(sRef, "'", "''") & "' " &
             "ORDER BY ControlDisponibles.fecFecha"
 
@@ -133,7 +133,7 @@ Partial Class frmSubAlquilar
             "FROM ControlDisponibles " &
             "LEFT OUTER JOIN AlbClientes ON ControlDisponibles.strNumAlbaran = AlbClientes.strNumAlbaran " &
             "LEFT OUTER JOIN CRM_Eventos ON AlbClientes.numIdEvento = CRM_Eventos.numID " &
-            "WHERE ControlDisponibles.fecFecha = '" & CStr(sDia) & "' " &
+            "WHERE ControlDisponibles.fecFecha = '" & sDia.ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "' " &
             " AND ControlDisponibles.numAlquiladas > 0 AND ControlDisponibles.strReferencia = '" & Replace(sRef, "'", "''") & "' " &
             "ORDER BY ControlDisponibles.fecFecha"
 
@@ -218,7 +218,7 @@ Partial Class frmSubAlquilar
             "FROM ControlDisponibles " &
             "LEFT OUTER JOIN PedProveedores ON ControlDisponibles.strNumPedidoProve = PedProveedores.strNumPedido " &
             "LEFT OUTER JOIN CRM_Eventos ON PedProveedores.numIdEvento = CRM_Eventos.numID " &
-            "WHERE ControlDisponibles.fecFecha = '" & CStr(sDia) & "' " &
+            "WHERE ControlDisponibles.fecFecha = '" & sDia.ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "' " &
             " AND ControlDisponibles.numPedidasProve > 0 AND ControlDisponibles.strReferencia = '" & Replace(sRef, "'", "''") & "' " &
             "ORDER BY ControlDisponibles.fecFecha"
 
@@ -303,7 +303,7 @@ Partial Class frmSubAlquilar
             "FROM ControlDisponibles " &
             "LEFT OUTER JOIN AlbProveedores ON ControlDisponibles.strNumAlbaranProve = AlbProveedores.strNumAlbaran " &
             "LEFT OUTER JOIN CRM_Eventos ON AlbProveedores.numIdEvento = CRM_Eventos.numID " &
-            "WHERE ControlDisponibles.fecFecha = '" & CStr(sDia) & "' " &
+            "WHERE ControlDisponibles.fecFecha = '" & sDia.ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "' " &
             " AND ControlDisponibles.numAlquiladasProve > 0 AND ControlDisponibles.strReferencia = '" & Replace(sRef, "'", "''") & "' " &
             "ORDER BY ControlDisponibles.fecFecha"
 
