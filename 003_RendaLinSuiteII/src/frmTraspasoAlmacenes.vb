@@ -135,7 +135,7 @@ Public Class frmTraspasoAlmacenes
             ' Runs once for the destination store and reference, before any per-row stock update
             ' against that store.
             objFunciones.AltaAlmacen(slueAlmacenDestino.EditValue, slueViewReferencia.GetFocusedRowCellValue("strReferencia"))
-            For fila As Integer = 0 To .RowCount
+            For fila As Integer = 0 To .RowCount - 1
                 If .GetRowCellValue(fila, "bolSelected") = True Then
                     ' bHayProb is reset for every ticked row. sMens keeps only the last failing
                     ' check, because later checks overwrite it. An EAN that is both rented and
