@@ -242,19 +242,23 @@ Partial Public Class frmTraspasoAsientos
                                 strInsertar &= "'" & objFunciones.QuitarNulo(ReplaceEscape(dataRow(strNombres(f).ToString()).ToString())) & "',"
                             End If
                         Case "logical"
-                            ' Only the text "True" or "False" adds a value. dBASE logical true is
-                            ' written as -1.
+                            ' The text "True" or "False" adds -1 or 0, and anything else, such as a
+                            ' DBNull, is written as NULL. dBASE logical true is written as -1.
                             If dataRow(strNombres(f).ToString()).ToString() = "False" Then
                                 strInsertar &= "0,"
-                            End If
-                            If dataRow(strNombres(f).ToString()).ToString() = "True" Then
+                            ElseIf dataRow(strNombres(f).ToString()).ToString() = "True" Then
                                 strInsertar &= "-1,"
+                            Else
+                                strInsertar &= "NULL,"
                             End If
                         Case "Double", "int"
-                            ' Every numeric value, whether int or Double, passes through CSng and
-                            ' carries only Single precision. A DBNull gives "", and CSng throws on
-                            ' it.
-                            strInsertar &= objFunciones.PuntosXComas(CSng(ReplaceEscape(dataRow(strNombres(f).ToString()).ToString())), True) & ","
+                            ' Every numeric value, whether int or Double, passes through CDbl and
+                            ' keeps Double precision. A DBNull gives "" and is written as NULL.
+                            If dataRow(strNombres(f).ToString()).ToString() = "" Then
+                                strInsertar &= "NULL,"
+                            Else
+                                strInsertar &= objFunciones.PuntosXComas(CDbl(ReplaceEscape(dataRow(strNombres(f).ToString()).ToString())), True) & ","
+                            End If
                         Case Else
                             strInsertar &= "'" & objFunciones.QuitarNulo(ReplaceEscape(dataRow(strNombres(f).ToString()).ToString())) & "',"
                     End Select
@@ -262,10 +266,6 @@ Partial Public Class frmTraspasoAsientos
                 ' Removes the trailing comma left by the last value before closing the values
                 ' list.
                 strInsertar = strInsertar.Substring(0, strInsertar.Length - 1) + ")"
-                ' This replace runs over the whole statement, quoted text included, so a text
-                ' value containing True or False is changed as well.
-                strInsertar = strInsertar.Replace("True", "-1")
-                strInsertar = strInsertar.Replace("False", "0")
                 cmd.CommandText = strInsertar
                 cmd.ExecuteNonQuery()
 
