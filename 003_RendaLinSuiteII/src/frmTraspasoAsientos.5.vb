@@ -264,6 +264,15 @@ Partial Public Class frmTraspasoAsientos
             Exit Sub
         End If
 
+        ' This check comes before any old link file is deleted. With no code, the export stops
+        ' and the previous file is kept.
+        sCodigoEmpresa = modInicio.objFunciones.Vinculo("ConfiguracionGeneral", "strCodEmpA3", "Id", 1, 0, 1, "")
+
+        If sCodigoEmpresa = "" Then
+            objMsgBoxVoz.Show("Debe Introducir el Código de Empresa A3 en la configuración General.", 0)
+            Exit Sub
+        End If
+
         ' A previous SUENLACE.DAT is deleted only after confirmation. Declining cancels the whole
         ' export.
         If Dir(modInicio.objConfiguracion.struConfiGeneral.RutaContabilidad & "\SUENLACE.DAT") <> "" Then
@@ -277,19 +286,11 @@ Partial Public Class frmTraspasoAsientos
             End If
         End If
 
-        ' This check comes after any old link file was deleted. With no code, the export stops
-        ' before a new file is created.
-        sCodigoEmpresa = modInicio.objFunciones.Vinculo("ConfiguracionGeneral", "strCodEmpA3", "Id", 1, 0, 1, "")
-
-        If sCodigoEmpresa = "" Then
-            objMsgBoxVoz.Show("Debe Introducir el Código de Empresa A3 en la configuración General.", 0)
-            Exit Sub
-        End If
-
         strSql = "SELECT DISTINCT ASIEN, TABLA FROM XDiario WHERE bolSeleccionTMP=1 AND BOLTRAS=0 ORDER BY ASIEN ASC"
 
         ' File.Create truncates an existing file. Encoding.Default writes in the system ANSI code
         ' page.
+        Try
         fsArchEnlace = File.Create(modInicio.objConfiguracion.struConfiGeneral.RutaContabilidad & "\SUENLACE.DAT")
         oSWArchivoEnlace = New StreamWriter(fsArchEnlace, System.Text.Encoding.Default)
 
@@ -317,7 +318,13 @@ Partial Public Class frmTraspasoAsientos
         Next
 
         ' Closing flushes the writer. Without it, the end of the link file can be lost.
-        oSWArchivoEnlace.Close()
+        Finally
+            If oSWArchivoEnlace IsNot Nothing Then
+                oSWArchivoEnlace.Close()
+            ElseIf fsArchEnlace IsNot Nothing Then
+                fsArchEnlace.Close()
+            End If
+        End Try
 
 
         ' The selection is rerun so the grid drops the entries just marked as transferred.
