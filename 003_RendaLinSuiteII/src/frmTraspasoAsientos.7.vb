@@ -180,9 +180,11 @@ Partial Public Class frmTraspasoAsientos
         ' File.Create overwrites any existing file. "XsubCta.txt" and "Xsubcta.txt" are the same
         ' file because Windows file names are not case-sensitive.
         Dim FsFich As FileStream = File.Create(sFichero)
+        Dim FsCta As FileStream = Nothing
 
+        Try
         Dim sFicheroCtas As String = objConfiguracion.struConfiGeneral.RutaContabilidad & "\XsubCta.txt"
-        Dim FsCta As FileStream = File.Create(sFicheroCtas)
+        FsCta = File.Create(sFicheroCtas)
 
         ' An asiento stored with two different TABLA values appears once per value.
         sSql = "SELECT DISTINCT ASIEN, TABLA FROM XDiario WHERE bolSeleccionTMP=1 AND BOLTRAS=0 ORDER BY ASIEN ASC"
@@ -205,9 +207,10 @@ Partial Public Class frmTraspasoAsientos
             ' write nothing.
             objFunciones.ExecuteSql("UPDATE XDiario SET BOLTRAS=1 WHERE ASIEN=" & drReg("ASIEN"))
         Next
-
+        Finally
         FsFich.Close()
-        FsCta.Close()
+        If FsCta IsNot Nothing Then FsCta.Close()
+        End Try
 
         Seleccionar()
     End Sub
@@ -238,29 +241,33 @@ Partial Public Class frmTraspasoAsientos
             sLinea = sLinea & objFunciones.AsignarLongitudCadena("", 6, False, False)                                                             'Col 143 a 148
             sLinea = sLinea & objFunciones.AsignarLongitudCadena("", 90, False, False)                                                            'Col 149 a 238
             If bCliente Then
-                ' A row whose SUBCTA starts with none of the tested prefixes gets neither
-                ' 16-character amount field, so its line is 32 characters shorter.
+                ' A row whose SUBCTA starts with none of the tested prefixes gets its debit and
+                ' credit amounts in the two 16-character amount fields.
                 If Strings.Left(drReg("SUBCTA"), 2) = "70" Or Strings.Left(drReg("SUBCTA"), 2) = "47" Then                                          'En el caso del Cliente en Haber como Ingreso o Cuentas Pendientes de Cobro
                     sLinea = sLinea & "0000000000000000"                                                                                'Col 239 a 254
                     sLinea = sLinea & objFunciones.AsignarLongitudCadena(objFunciones.PuntosXComas(drReg("EUROHABER"), False), 16, False, False)             'Col 255 a 270 Importe Total sin Iva
-                End If
-                If Strings.Left(drReg("SUBCTA"), 2) = "43" Then                                                                             'En el caso del Cliente COBROS
+                ElseIf Strings.Left(drReg("SUBCTA"), 2) = "43" Then                                                                             'En el caso del Cliente COBROS
                     sLinea = sLinea & objFunciones.AsignarLongitudCadena(objFunciones.PuntosXComas(drReg("EURODEBE"), False), 16, False, False)              'Col 239 a 254 Importe de Cobro  
                     sLinea = sLinea & "0000000000000000"                                                                                'Col 255 a 270
                     ' Only rows starting with 43 (clients) or 40 (suppliers) set sCuenta. With the
                     ' SUBCTA DESC order these rows come after the 70/60/47 rows of the same
                     ' asiento.
                     sCuenta = drReg("SUBCTA")
+                Else
+                    sLinea = sLinea & objFunciones.AsignarLongitudCadena(objFunciones.PuntosXComas(drReg("EURODEBE"), False), 16, False, False)              'Col 239 a 254
+                    sLinea = sLinea & objFunciones.AsignarLongitudCadena(objFunciones.PuntosXComas(drReg("EUROHABER"), False), 16, False, False)             'Col 255 a 270
                 End If
             Else
                 If Strings.Left(drReg("SUBCTA"), 2) = "60" Or Strings.Left(drReg("SUBCTA"), 2) = "47" Then                                           'En el caso del Proveedor DEBE Compra
                     sLinea = sLinea & objFunciones.AsignarLongitudCadena(objFunciones.PuntosXComas(drReg("EURODEBE"), False), 16, False, False)              'Col 239 a 254
                     sLinea = sLinea & "0000000000000000"                                                                                'Col 255 a 270
-                End If
-                If Strings.Left(drReg("SUBCTA"), 2) = "40" Then                                                                             'En el caso del Proveedor Haber Cta Proveedor
+                ElseIf Strings.Left(drReg("SUBCTA"), 2) = "40" Then                                                                             'En el caso del Proveedor Haber Cta Proveedor
                     sLinea = sLinea & "0000000000000000"                                                                                'Col 239 a 254
                     sLinea = sLinea & objFunciones.AsignarLongitudCadena(objFunciones.PuntosXComas(drReg("EUROHABER"), False), 16, False, False)             'Col 255 a 270
                     sCuenta = drReg("SUBCTA")
+                Else
+                    sLinea = sLinea & objFunciones.AsignarLongitudCadena(objFunciones.PuntosXComas(drReg("EURODEBE"), False), 16, False, False)              'Col 239 a 254
+                    sLinea = sLinea & objFunciones.AsignarLongitudCadena(objFunciones.PuntosXComas(drReg("EUROHABER"), False), 16, False, False)             'Col 255 a 270
                 End If
             End If
             sLinea = sLinea & objFunciones.AsignarLongitudCadena("", 68, False, False)                                                            'Col 271 a 338
