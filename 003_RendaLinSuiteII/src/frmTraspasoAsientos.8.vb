@@ -91,7 +91,7 @@ Partial Public Class frmTraspasoAsientos
             sLin = "CAPTE" & "#"                                    'TIPO REGISTRO"
             sLin = sLin & Format$(drwAsientos("FECHA"), "ddMMyy") & "#"      'Fecha Factura
             sLin = sLin & drwAsientos("SUBCTA") & "#"     'Cuenta Contable
-            ' The fourth field is 1 on the entry's first row and 0 on the rest.
+            ' The fourth field is 1 on the entry's first written row and 0 on the rest.
             If iLin = 0 Then
                 'ES PRIMERO (DEBE HABER)
                 sLin = sLin & "1#"
@@ -116,12 +116,16 @@ Partial Public Class frmTraspasoAsientos
                 If Strings.Left(drwAsientos("SUBCTA"), 2) = "43" Then
                     sLin = sLin & drwAsientos("EURODEBE") & "#"
                     sDHCL = "D"
-                End If
-                If Strings.Left(drwAsientos("SUBCTA"), 3) = "477" Then
+                ElseIf Strings.Left(drwAsientos("SUBCTA"), 3) = "477" Then
                     sLin = sLin & drwAsientos("EUROHABER") & "#"
                     sDHCL = "H"
-                End If
-                If Strings.Left(drwAsientos("SUBCTA"), 2) = "70" Then
+                ElseIf Strings.Left(drwAsientos("SUBCTA"), 2) = "70" Then
+                    sLin = sLin & drwAsientos("EUROHABER") & "#"
+                    sDHCL = "H"
+                ElseIf drwAsientos("EURODEBE") <> 0 Then
+                    sLin = sLin & drwAsientos("EURODEBE") & "#"
+                    sDHCL = "D"
+                Else
                     sLin = sLin & drwAsientos("EUROHABER") & "#"
                     sDHCL = "H"
                 End If
@@ -133,16 +137,19 @@ Partial Public Class frmTraspasoAsientos
                 If Strings.Left(drwAsientos("SUBCTA"), 2) = "40" Or Strings.Left(drwAsientos("SUBCTA"), 2) = "41" Then
                     sLin = sLin & drwAsientos("EUROHABER") & "#"
                     sDHCL = "H"
-                End If
-                If Strings.Left(drwAsientos("SUBCTA"), 3) = "472" Then
+                ElseIf Strings.Left(drwAsientos("SUBCTA"), 3) = "472" Then
                     sLin = sLin & drwAsientos("EURODEBE") & "#"
                     sDHCL = "D"
-                End If
-                If Strings.Left(drwAsientos("SUBCTA"), 1) = "6" Then
+                ElseIf Strings.Left(drwAsientos("SUBCTA"), 1) = "6" Then
                     sLin = sLin & drwAsientos("EURODEBE") & "#"
                     sDHCL = "D"
-                End If
-                If Strings.Left(drwAsientos("SUBCTA"), 3) = "475" Then
+                ElseIf Strings.Left(drwAsientos("SUBCTA"), 3) = "475" Then
+                    sLin = sLin & drwAsientos("EUROHABER") & "#"
+                    sDHCL = "H"
+                ElseIf drwAsientos("EURODEBE") <> 0 Then
+                    sLin = sLin & drwAsientos("EURODEBE") & "#"
+                    sDHCL = "D"
+                Else
                     sLin = sLin & drwAsientos("EUROHABER") & "#"
                     sDHCL = "H"
                 End If
@@ -172,8 +179,7 @@ Partial Public Class frmTraspasoAsientos
                 End If
             End If
 
-            ' sDHCL is declared outside the loop, so a row that matches no prefix reuses the flag
-            ' from the previous row.
+            ' sDHCL is declared outside the loop; each branch above sets it for the current row.
             sLin = sLin & sDHCL & "#"                    'DEBE HABER
             sLin = sLin & "0#"                                  'Indicador de extorno
             sLin = sLin & objFunciones.AsignarLongitudCadena(drwAsientos("sDOCUMENTO"), 11, False, False) & "#"   'Numero de Documento
@@ -190,11 +196,9 @@ Partial Public Class frmTraspasoAsientos
             If drwAsientos("EURODEBE") = 0 And drwAsientos("EUROHABER") = 0 Then
             Else
                 sw.WriteLine(sLin)
+                ' iLin counts only written rows, so the first row written gets the "1" marker.
+                iLin = iLin + 1
             End If
-
-            ' iLin counts every row read, including zero-amount rows that are not written. Only
-            ' the first row read gets the "1" marker.
-            iLin = iLin + 1
 
         Next
     End Sub
@@ -284,7 +288,7 @@ Partial Public Class frmTraspasoAsientos
     Private Sub DIMONIFTERC(ByVal sAsiento As Long, ByVal sw As StreamWriter, ByVal bFacVenta As Boolean)
         Dim sLin As String
         Dim drwAsientos As DataRow = Nothing
-        Dim strSql As String = "SELECT * FROM XSUBCTA WHERE COD='" & drwAsientos("SUBCTA") & "'"
+        Dim strSql As String = "SELECT * FROM XSUBCTA WHERE COD IN (SELECT SUBCTA FROM XDiario WHERE ASIEN=" & sAsiento & ")"
         Dim dwdDatos As DataTable = objFunciones.LlenarDataTable(strSql)
 
         For Each drwAsientos In dwdDatos.Rows
