@@ -87,9 +87,9 @@ Partial Public Class frmTraspasoAsientos
                 'Documento "                "
                 sCadena += objFunciones.AsignarLongitudCadena(CStr(drdr("sDOCUMENTO")), 16, False, False)
                 'Debe                 "0,00          "
-                sCadena += objFunciones.AsignarLongitudCadena(objFunciones.PuntosXComas(CSng(drdr("EURODEBE")), False), 16, True, False)
+                sCadena += objFunciones.AsignarLongitudCadena(objFunciones.PuntosXComas(CDec(drdr("EURODEBE")), False), 16, True, False)
                 'Haber                "0,00          "
-                sCadena += objFunciones.AsignarLongitudCadena(objFunciones.PuntosXComas(CSng(drdr("EUROHABER")), False), 16, True, False)
+                sCadena += objFunciones.AsignarLongitudCadena(objFunciones.PuntosXComas(CDec(drdr("EUROHABER")), False), 16, True, False)
 
                 Dim nPorcIva As Single
                 If sTabla = "FacClientes" Then
