@@ -101,7 +101,8 @@ Public Class frmVistaEventos
                                                     .fFechaEventoFin = objFunciones.QuitarNulo(drRegistro("fFechaEventoFin")),
                                                     .fUltContacto = objFunciones.QuitarNulo(drRegistro("fUltContacto")),
                                                     .fProxContacto = objFunciones.QuitarNulo(drRegistro("fProxContacto")),
-                                                    .strTienePedido = objFunciones.QuitarNulo(drRegistro("strTienePedido"))
+                                                    .strTienePedido = objFunciones.QuitarNulo(drRegistro("strTienePedido")),
+                                                    .imgFoto = ObtenerImagen(drRegistro("imgFoto"))
                                                   })
             Next
         End If
@@ -114,6 +115,13 @@ Public Class frmVistaEventos
         grdEventos.DataSource = Eventos
 
     End Sub
+
+    Private Function ObtenerImagen(ByVal oValor As Object) As Image
+        If Not TypeOf oValor Is Byte() OrElse CType(oValor, Byte()).Length = 0 Then
+            Return Nothing
+        End If
+        Return Image.FromStream(New IO.MemoryStream(CType(oValor, Byte())))
+    End Function
 
     Private Sub frmVistaEventos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
@@ -253,7 +261,7 @@ Public Class frmVistaEventos
         frm.ShowDialog()
 
         If frm.bCargar Then
-            CargaEventos(1)
+            CargaEventos(If(chkFfinPasada.Checked, 1, 0))
         End If
     End Sub
 
@@ -447,7 +455,7 @@ Public Class frmVistaEventos
             .ShowDialog()
 
             If .bCargar Then
-                CargaEventos(1)
+                CargaEventos(If(chkFfinPasada.Checked, 1, 0))
             End If
         End With
     End Sub
