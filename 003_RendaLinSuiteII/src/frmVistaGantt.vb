@@ -45,10 +45,11 @@ Public Class frmVistaGantt
             GanttControl1.Columns("Evento").Caption = "Eventos"
             GanttControl1.OptionsBehavior.Editable = False
         Catch ex As Exception
+            objMsgBoxVoz.Show(ex.Message, False, False, False, "", "")
         End Try
     End Sub
 
-    Private Sub GanttControl1_CustomDrawTask(sender As Object, e As DevExpress.XtraGantt.CustomDrawTaskEventArgs)
+    Private Sub GanttControl1_CustomDrawTask(sender As Object, e As DevExpress.XtraGantt.CustomDrawTaskEventArgs) Handles GanttControl1.CustomDrawTask
         ' nColor1 is the stage colour as an ARGB integer. Using it for both gradient colours and
         ' for progress gives one solid bar.
         Dim backColor As Integer = CInt(GanttControl1.GetRowCellValue(e.Node, GanttControl1.Columns("nColor1")))
@@ -63,7 +64,7 @@ Public Class frmVistaGantt
     ''' <summary>
     ''' Tree cells take the stage's back colour and its text colour.
     ''' </summary>
-    Private Sub GanttControl1_CustomDrawNodeCell(sender As Object, e As DevExpress.XtraTreeList.CustomDrawNodeCellEventArgs)
+    Private Sub GanttControl1_CustomDrawNodeCell(sender As Object, e As DevExpress.XtraTreeList.CustomDrawNodeCellEventArgs) Handles GanttControl1.CustomDrawNodeCell
         Dim backColorC As Integer = CInt(GanttControl1.GetRowCellValue(e.Node, GanttControl1.Columns("nColor1")))
         Dim ForeColorC As Integer = CInt(GanttControl1.GetRowCellValue(e.Node, GanttControl1.Columns("nColorTexto")))
         e.Appearance.BackColor = Color.FromArgb(backColorC)

@@ -1,5 +1,6 @@
 ' Stand-in for DevExpress (area Office): DevExpress.XtraGantt. GanttControl lists its DataSource's rows (visible columns)
-' beside a chart that draws each row as a bar from its start to its finish date, coloured through CustomDrawTask.
+' beside a chart that draws each row as a bar from its start to its finish date, coloured through CustomDrawTask;
+' the list's cells take the colours that CustomDrawNodeCell gives them.
 Imports System.ComponentModel
 Imports DevExpress.Utils
 
@@ -78,12 +79,14 @@ Namespace DevExpress.XtraGantt
         Public Property MinWidth As Integer
         Public Property ShowButtonMode As Object
         Public Event CustomDrawTask As CustomDrawTaskEventHandler
+        Public Event CustomDrawNodeCell As Global.DevExpress.XtraTreeList.CustomDrawNodeCellEventHandler
         Public Sub New()
             division.Panel1.Controls.Add(tabla) : division.Panel2.Controls.Add(grafico)
             Controls.Add(division)
             AddHandler grafico.Paint, AddressOf Grafico_Paint
             AddHandler tabla.Scroll, Sub() grafico.Invalidate()
             AddHandler tabla.DoubleClick, Sub(s, e) OnDoubleClick(e)
+            AddHandler tabla.CellFormatting, AddressOf Tabla_CellFormatting
             Size = New Size(600, 300)
         End Sub
         Public Property DataSource As Object
@@ -122,6 +125,14 @@ Namespace DevExpress.XtraGantt
                 tabla.Columns.Add(New DataGridViewTextBoxColumn With {.DataPropertyName = c.FieldName, .HeaderText = c.Caption})
             Next
             grafico.Invalidate()
+        End Sub
+        ' Celdas de la lista: CustomDrawNodeCell da sus colores
+        Private Sub Tabla_CellFormatting(ByVal sender As Object, ByVal e As DataGridViewCellFormattingEventArgs)
+            If e.RowIndex < 0 Then Return
+            Dim a As New Global.DevExpress.XtraTreeList.CustomDrawNodeCellEventArgs(New GanttNode(e.RowIndex), Columns(tabla.Columns(e.ColumnIndex).DataPropertyName), e.Value, tabla.GetCellDisplayRectangle(e.ColumnIndex, e.RowIndex, False))
+            RaiseEvent CustomDrawNodeCell(Me, a)
+            If a.Appearance.Options.UseBackColor Then e.CellStyle.BackColor = Color.FromArgb(255, a.Appearance.BackColor)
+            If a.Appearance.Options.UseForeColor Then e.CellStyle.ForeColor = Color.FromArgb(255, a.Appearance.ForeColor)
         End Sub
         ' Barras: el eje va de la primera fecha de inicio a la última de fin
         Private Sub Grafico_Paint(ByVal sender As Object, ByVal e As PaintEventArgs)
