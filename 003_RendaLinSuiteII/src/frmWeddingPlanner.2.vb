@@ -350,6 +350,7 @@ Partial Public Class frmWeddingPlanner
         fSeguimiento.Text = "WeddingPlanners: " & txtCodigo.EditValue & " - " & txtWeddingPlanner.Text
         fSeguimiento.MostrarSeguimiento(txtCodigo.EditValue, "WeddingPlanners")
         fSeguimiento.ShowDialog()
+        fSeguimiento.Dispose()
     End Sub
 
     ''' <summary>
