@@ -82,7 +82,8 @@ Partial Public Class frmWeddingPlanner
 
         CtlBusquedas1.grdBuscarView.OptionsBehavior.Editable = bEditar
 
-        CtlBusquedas1.grdBuscarView.Columns("numCdTecnico").OptionsColumn.AllowEdit = bEditar
+        Dim colTecnico As DevExpress.XtraGrid.Columns.GridColumn = CtlBusquedas1.grdBuscarView.Columns("numCdTecnico")
+        If colTecnico IsNot Nothing Then colTecnico.OptionsColumn.AllowEdit = bEditar
 
     End Sub
     Private Sub CtlBusquedas1_EventoEditarRejilla() Handles CtlBusquedas1.EventoEditarRejilla
