@@ -87,7 +87,7 @@ Partial Module modActuBD
             ' value. A duplicate raises an error because IGNORE_DUP_KEY is OFF.
             sSql = "CREATE TABLE [dbo].[CRM_HojasRuta_Operarios](
 	                [numId] [int] NOT NULL,
-	                [strNumHojaRuta] [nvarchar](11) NULL,
+	                [strNumHojaRuta] [nvarchar](15) NULL,
 	                [numCdOperario] [int] NULL,
 	                [numCdCalidad] [int] NULL,
 	                [strNomOperario] [nvarchar](50) NULL,
