@@ -254,14 +254,14 @@ Partial Module modActuBD
 
 
         '----------------------------------------------ACTUALIZA EL CAMPO BOLITALICA
-        objFunciones.ExecuteSql("UPDATE ConPreClientes SET bolItalica=0, bolTachado=0")
-        objFunciones.ExecuteSql("UPDATE ConPedClientes SET bolItalica=0, bolTachado=0")
-        objFunciones.ExecuteSql("UPDATE ConAlbClientes SET bolItalica=0, bolTachado=0")
-        objFunciones.ExecuteSql("UPDATE ConFacClientes SET bolItalica=0, bolTachado=0")
-        objFunciones.ExecuteSql("UPDATE ConPreProveedores SET bolItalica=0, bolTachado=0")
-        objFunciones.ExecuteSql("UPDATE ConPedProveedores SET bolItalica=0, bolTachado=0")
-        objFunciones.ExecuteSql("UPDATE ConAlbProveedores SET bolItalica=0, bolTachado=0")
-        objFunciones.ExecuteSql("UPDATE ConFacProveedores SET bolItalica=0, bolTachado=0")
+        objFunciones.ExecuteSql("UPDATE ConPreClientes SET bolItalica=ISNULL(bolItalica,0), bolTachado=ISNULL(bolTachado,0)")
+        objFunciones.ExecuteSql("UPDATE ConPedClientes SET bolItalica=ISNULL(bolItalica,0), bolTachado=ISNULL(bolTachado,0)")
+        objFunciones.ExecuteSql("UPDATE ConAlbClientes SET bolItalica=ISNULL(bolItalica,0), bolTachado=ISNULL(bolTachado,0)")
+        objFunciones.ExecuteSql("UPDATE ConFacClientes SET bolItalica=ISNULL(bolItalica,0), bolTachado=ISNULL(bolTachado,0)")
+        objFunciones.ExecuteSql("UPDATE ConPreProveedores SET bolItalica=ISNULL(bolItalica,0), bolTachado=ISNULL(bolTachado,0)")
+        objFunciones.ExecuteSql("UPDATE ConPedProveedores SET bolItalica=ISNULL(bolItalica,0), bolTachado=ISNULL(bolTachado,0)")
+        objFunciones.ExecuteSql("UPDATE ConAlbProveedores SET bolItalica=ISNULL(bolItalica,0), bolTachado=ISNULL(bolTachado,0)")
+        objFunciones.ExecuteSql("UPDATE ConFacProveedores SET bolItalica=ISNULL(bolItalica,0), bolTachado=ISNULL(bolTachado,0)")
 
         AñadirCampoNumero("CRM_HojasRuta_Operarios", "numIdEvento", True, "0", "int")
 
@@ -1096,13 +1096,12 @@ Partial Module modActuBD
                 ' time with the same date.
                 dtFecha = objFunciones.Vinculo("FacClientes", "fecFecha", "strNumFactura", Fila("strNumFactura"), Funciones.NumTipoDato.str1, Funciones.NumTipoDato.dt2, "")
 
-                ' The date goes in as a dd/MM/yyyy text literal, so SQL Server reads it correctly
-                ' only when the session date order is day-month-year. Under month-day order, a day
-                ' of 13 or more makes the literal invalid, and a lower day swaps day and month. An
+                ' The date goes in as a yyyyMMdd text literal, which SQL Server reads the same
+                ' under any session date order. An
                 ' apostrophe in the invoice number is doubled so the literal stays closed: A'1 is
                 ' sent as 'A''1'. A NULL invoice number becomes an empty string and matches no
                 ' row, because NULL never equals ''.
-                objFunciones.ExecuteSql("UPDATE CategoriasAyto_Hucha SET fecFechaFactura='" & Format(dtFecha, "dd/MM/yyyy") & "' WHERE strNumFactura='" & Replace(Fila("strNumFactura").ToString(), "'", "''") & "'")
+                objFunciones.ExecuteSql("UPDATE CategoriasAyto_Hucha SET fecFechaFactura='" & Format(dtFecha, "yyyyMMdd") & "' WHERE strNumFactura='" & Replace(Fila("strNumFactura").ToString(), "'", "''") & "'")
 
             Next
 
@@ -1244,9 +1243,9 @@ Partial Module modActuBD
         objFunciones.ExecuteSql("ALTER TABLE dbo.ConfiguracionUsuarios DROP CONSTRAINT DF_ConfiguracionUsuarios_bSkinGris")
         objFunciones.ExecuteSql("ALTER TABLE dbo.ConfiguracionUsuarios DROP COLUMN bSkinGris ")
 
-        ' Overwrites the grid font, font size and icon flag for every user on each run. The Tahoma
-        ' and 8 defaults given above therefore do not last past this point.
-        objFunciones.ExecuteSql("UPDATE ConfiguracionUsuarios SET strFuenteRejilla='Segoe UI',numFuenteSizeRejilla=9, bIconosColor=1")
+        ' Moves users with no grid font, or still on the Tahoma and 8 defaults given above, to
+        ' Segoe UI 9 with the icon flag set. Users who chose other settings keep them.
+        objFunciones.ExecuteSql("UPDATE ConfiguracionUsuarios SET strFuenteRejilla='Segoe UI',numFuenteSizeRejilla=9, bIconosColor=1 WHERE strFuenteRejilla IS NULL OR (strFuenteRejilla='Tahoma' AND numFuenteSizeRejilla=8)")
 
         CrearContratosPresupuestos()
 
@@ -1323,10 +1322,10 @@ Partial Module modActuBD
         objFunciones.ExecuteSql("ALTER TABLE dbo.ConfiguracionUsuarios DROP CONSTRAINT DF_ConfiguracionUsuarios_strOpcion20")
         objFunciones.ExecuteSql("ALTER TABLE dbo.ConfiguracionUsuarios DROP COLUMN strOpcion20 ")
 
-        ' On each run, numAlmaPredetV is set to 1 for every user and numCdAlmacen is set to 1 for
-        ' every load order. This happens whatever value bMultiAlmacen holds.
-        objFunciones.ExecuteSql("UPDATE ConfiguracionUsuarios SET numAlmaPredetV=1 ")
-        objFunciones.ExecuteSql("UPDATE OrdenesCargaEAN SET numCdAlmacen=1 ")
+        ' On each run, numAlmaPredetV is set to 1 for users with no warehouse and numCdAlmacen is
+        ' set to 1 for load orders with no warehouse. Warehouses already chosen are kept.
+        objFunciones.ExecuteSql("UPDATE ConfiguracionUsuarios SET numAlmaPredetV=1 WHERE numAlmaPredetV IS NULL OR numAlmaPredetV=0 ")
+        objFunciones.ExecuteSql("UPDATE OrdenesCargaEAN SET numCdAlmacen=1 WHERE numCdAlmacen IS NULL OR numCdAlmacen=0 ")
 
         AñadirCampoNumero("ConfiguracionGeneral", "bMultiAlmacen", True, "0", "bit")
         AñadirCampoNumero("ConfiguracionUsuarios", "bIniciarChat", True, "0", "bit")
@@ -1379,7 +1378,7 @@ Partial Module modActuBD
 
         AñadirCampoNumero("FacClientes", "bNoCambiaCliDesdeCRM", True, "0", "bit")
 
-        objFunciones.ExecuteSql("ALTER TABLE dbo.ConfiguracionUsuarios DROP CONSTRAINT DF_Articulos_bIconosColor")
+        objFunciones.ExecuteSql("ALTER TABLE dbo.ConfiguracionUsuarios DROP CONSTRAINT DF_ConfiguracionUsuarios_bIconosColor")
         objFunciones.ExecuteSql("ALTER TABLE dbo.ConfiguracionUsuarios DROP COLUMN bIconosColor ")
 
         AñadirCampoFecha("PreClientes", "FContratoFirmado", "smalldatetime")
@@ -1686,12 +1685,12 @@ Partial Module modActuBD
         objFunciones.ExecuteSql("ALTER TABLE dbo.CRM_HojasRuta DROP CONSTRAINT DF_CRM_HojasRuta_strPruebas5")
         objFunciones.ExecuteSql("ALTER TABLE dbo.CRM_HojasRuta DROP COLUMN strPruebas5 ")
 
-        ' The nColor and nColorF columns are dropped, constraint first, and added back as int with
-        ' default 0. Every colour value held so far in Asistencias is discarded with them.
-        objFunciones.ExecuteSql("ALTER TABLE dbo.Asistencias DROP CONSTRAINT DF_Asistencias_nColor")
-        objFunciones.ExecuteSql("ALTER TABLE dbo.Asistencias DROP COLUMN nColor ")
-        objFunciones.ExecuteSql("ALTER TABLE dbo.Asistencias DROP CONSTRAINT DF_Asistencias_nColorF")
-        objFunciones.ExecuteSql("ALTER TABLE dbo.Asistencias DROP COLUMN nColorF ")
+        ' Where nColor or nColorF is not yet int, it is dropped, constraint first, and added back
+        ' as int with default 0. Colour values held in such a column are discarded with it.
+        objFunciones.ExecuteSql("IF EXISTS (SELECT 1 FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME='Asistencias' AND COLUMN_NAME='nColor' AND DATA_TYPE<>'int') ALTER TABLE dbo.Asistencias DROP CONSTRAINT DF_Asistencias_nColor")
+        objFunciones.ExecuteSql("IF EXISTS (SELECT 1 FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME='Asistencias' AND COLUMN_NAME='nColor' AND DATA_TYPE<>'int') ALTER TABLE dbo.Asistencias DROP COLUMN nColor ")
+        objFunciones.ExecuteSql("IF EXISTS (SELECT 1 FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME='Asistencias' AND COLUMN_NAME='nColorF' AND DATA_TYPE<>'int') ALTER TABLE dbo.Asistencias DROP CONSTRAINT DF_Asistencias_nColorF")
+        objFunciones.ExecuteSql("IF EXISTS (SELECT 1 FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME='Asistencias' AND COLUMN_NAME='nColorF' AND DATA_TYPE<>'int') ALTER TABLE dbo.Asistencias DROP COLUMN nColorF ")
 
         AñadirCampoNumero("Asistencias", "nColor", True, "0", "int")
         AñadirCampoNumero("Asistencias", "nColorF", True, "0", "int")
@@ -1741,7 +1740,7 @@ Partial Module modActuBD
 
         AñadirCampoNumero("ControlHorario", "nCdEventoEntradaDe", True, "0", "int")
         AñadirCampoNumero("ControlHorario", "nCdEventoSalidaDe", True, "0", "int")
-        objFunciones.ExecuteSql("UPDATE CRM_HojasRuta SET bDiaCompletado=0")
+        objFunciones.ExecuteSql("UPDATE CRM_HojasRuta SET bDiaCompletado=0 WHERE bDiaCompletado IS NULL")
 
         CreaCRM_Eventos_Alojamiento()
         CreaCRM_Eventos_Aparcamientos()
@@ -1795,10 +1794,10 @@ Partial Module modActuBD
 
         AñadirCampoNumero("ConfiguracionUsuarios", "bMostrarPreciosHR", True, "1", "bit")
 
-        ' Dropping bCopiarEan and adding it back discards every user's value on each run. The
+        ' Where bCopiarEan is not yet bit, it is dropped and added back, discarding its values. The
         ' column returns with default 0.
-        objFunciones.ExecuteSql("ALTER TABLE ConfiguracionUsuarios DROP CONSTRAINT DF_ConfiguracionUsuarios_bCopiarEan")
-        objFunciones.ExecuteSql("ALTER TABLE ConfiguracionUsuarios DROP COLUMN bCopiarEan ")
+        objFunciones.ExecuteSql("IF EXISTS (SELECT 1 FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME='ConfiguracionUsuarios' AND COLUMN_NAME='bCopiarEan' AND DATA_TYPE<>'bit') ALTER TABLE ConfiguracionUsuarios DROP CONSTRAINT DF_ConfiguracionUsuarios_bCopiarEan")
+        objFunciones.ExecuteSql("IF EXISTS (SELECT 1 FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME='ConfiguracionUsuarios' AND COLUMN_NAME='bCopiarEan' AND DATA_TYPE<>'bit') ALTER TABLE ConfiguracionUsuarios DROP COLUMN bCopiarEan ")
         AñadirCampoNumero("ConfiguracionUsuarios", "bCopiarEan", True, "0", "bit")
         AñadirCampoNumero("HorarioLaboral", "nHorasReales", True, "0", "real")
         AñadirCampoTexto("CRM_Espacios", "strUbicacion", "", False, "", "nText")
