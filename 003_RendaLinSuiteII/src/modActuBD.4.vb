@@ -502,7 +502,7 @@ Partial Module modActuBD
                         ) ON [PRIMARY] TEXTIMAGE_ON [PRIMARY]"
             objFunciones.ExecuteSql(Sql)
 
-            Sql = "ALTER TABLE [dbo].[OrdenesCargaEAN_Histo] ADD  CONSTRAINT [DF_OrdenesCargaEAN_Histo_numID]  DEFAULT ((0)) FOR [numID]"
+            Sql = "ALTER TABLE [dbo].[ContratosPresupuestos] ADD  CONSTRAINT [DF_ContratosPresupuestos_numID]  DEFAULT ((0)) FOR [numID]"
             objFunciones.ExecuteSql(Sql)
 
         End If
