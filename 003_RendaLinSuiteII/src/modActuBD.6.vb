@@ -183,7 +183,7 @@ Partial Module modActuBD
     Private Sub CrearAvisosAlquiler_tmp()
         Dim sSql As String
         
-        Dim existeTabla As Boolean = objFunciones.existeTabla("[]")
+        Dim existeTabla As Boolean = objFunciones.existeTabla("[AvisosAlquiler_tmp]")
         If Not existeTabla  Then
             ' strNumDocumento holds at most 12 characters and sTexto at most 300, and a longer
             ' value makes the insert fail with a truncation error. fFecha is smalldatetime, so it
