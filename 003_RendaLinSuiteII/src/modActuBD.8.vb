@@ -484,10 +484,10 @@ Partial Module modActuBD
                 )WITH (PAD_INDEX = OFF, STATISTICS_NORECOMPUTE = OFF, IGNORE_DUP_KEY = OFF, ALLOW_ROW_LOCKS = ON, ALLOW_PAGE_LOCKS = ON) ON [PRIMARY]
                 ) ON [PRIMARY]"
             objFunciones.ExecuteSql(strSQL)
-        End If
 
-        strSQL = "ALTER TABLE [dbo].[VehiculosDocu] ADD  CONSTRAINT [DF_VehiculosDocu_numID]  DEFAULT ((0)) FOR [numID]"
-        objFunciones.ExecuteSql(strSQL)
+            strSQL = "ALTER TABLE [dbo].[VehiculosDocu] ADD  CONSTRAINT [DF_VehiculosDocu_numID]  DEFAULT ((0)) FOR [numID]"
+            objFunciones.ExecuteSql(strSQL)
+        End If
     End Sub
 
 End Module
