@@ -67,9 +67,9 @@ Module modCalculos
         sCampos = sCampos & ",fecFechadocumento" : sVAlores = sVAlores & ",'" & fFechaDoc & "'"
         sCampos = sCampos & ",strTipoDocu" : sVAlores = sVAlores & ",'" & objFunciones.QuitarNulo(sTipoDoc) & "'"
         sCampos = sCampos & ",numCodCliPro" : sVAlores = sVAlores & "," & objFunciones.QuitarNuloN(nCdCliPro)
-        sCampos = sCampos & ",strNombreCliPro" : sVAlores = sVAlores & ",'" & objFunciones.QuitarNulo(sNomCliPro) & "'"
+        sCampos = sCampos & ",strNombreCliPro" : sVAlores = sVAlores & ",'" & objFunciones.CaracterNoValido(objFunciones.QuitarNulo(sNomCliPro)) & "'"
         sCampos = sCampos & ",strReferencia" : sVAlores = sVAlores & ",'" & objFunciones.QuitarNulo(sRefe) & "'"
-        sCampos = sCampos & ",strDescripcion" : sVAlores = sVAlores & ",'" & objFunciones.QuitarNulo(sDescri) & "'"
+        sCampos = sCampos & ",strDescripcion" : sVAlores = sVAlores & ",'" & objFunciones.CaracterNoValido(objFunciones.QuitarNulo(sDescri)) & "'"
         sCampos = sCampos & ",numCantiAnulada" : sVAlores = sVAlores & "," & objFunciones.PuntosXComas(numCantPedida - numCantServida, False)
         sCampos = sCampos & ",numCantPedida" : sVAlores = sVAlores & "," & objFunciones.PuntosXComas(numCantPedida, False)
         sCampos = sCampos & ",numCantServida" : sVAlores = sVAlores & "," & objFunciones.PuntosXComas(numCantServida, False)
@@ -366,7 +366,7 @@ Module modCalculos
             AnotarAnulaciones(sNumDoc, dFecha, sTipoClaveDoc, nCodigo, sNombre, rRecorre("strReferencia"), objFunciones.QuitarNulo(rRecorre("strDescripcion")),
                               objFunciones.QuitarNuloN(rRecorre("numCantidad")),
                               objFunciones.QuitarNuloN(rRecorre("numServidas")),
-                              objFunciones.QuitarNuloN(rRecorre("numPrecio")),
+                              objFunciones.QuitarNuloN(rRecorre(sNombreCampoPrecio)),
                               objFunciones.QuitarNuloN(rRecorre("numCdAlmacen")), sRealizadoPor)
 
         Next
@@ -374,7 +374,7 @@ Module modCalculos
                    ", strDescripcion" &
                    ", numCantidad" &
                    ", numServidas" &
-                   ", numPrecio" &
+                   ", " & sNombreCampoPrecio &
                    ", numCdAlmacen" &
                    ", " & sNombreIdLinea &
                    " FROM " & sNombreTablaCon &
