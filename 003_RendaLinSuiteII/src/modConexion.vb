@@ -1,5 +1,6 @@
 Imports System.IO
 Imports System.Data.SqlClient
+Imports System.Security
 Imports Funciones
 
 Module modConexion
@@ -14,11 +15,11 @@ Module modConexion
         Try
             Dim strTema As String = ""
             strTema = objFunciones.Vinculo("ConfiguracionUsuarios", "sSkinGPM", "numIdUsuario", objFunciones.UsuarioNum, NumTipoDato.Numerico, NumTipoDato.Texto, "")
-            DevExpress.LookAndFeel.UserLookAndFeel.Default.SetSkinStyle(DevExpress.LookAndFeel.SkinStyle.WXI, CStr(strTema))
             If strTema <> "Calmness" AndAlso strTema <> "Sharpness" Then
                 strTema = "Calmness"
                 objFunciones.ExecuteSql("UPDATE ConfiguracionUsuarios SET sSkinGPM='Calmness' WHERE numIdUsuario=" & objFunciones.UsuarioNum)
             End If
+            DevExpress.LookAndFeel.UserLookAndFeel.Default.SetSkinStyle(DevExpress.LookAndFeel.SkinStyle.WXI, CStr(strTema))
             If strTema = "Calmness" Then
                 frmPrincipal.documentManager.View.Appearance.BackColor = Color.WhiteSmoke
             Else
@@ -45,21 +46,21 @@ Module modConexion
         strSWriter.WriteLine("<?xml version=""1.0"" encoding=""ISO-8859-1""?>")
         strSWriter.WriteLine("<UltimaConexion>")
 
-        strSWriter.WriteLine("<IdUsuario>" & sqlIni.IdUsuario & "</IdUsuario>")
-        strSWriter.WriteLine("<NombreUsuario>" & sqlIni.NombreUsuario & "</NombreUsuario>")
-        strSWriter.WriteLine("<NombreEmpresa>" & sqlIni.NombreEmpresa & "</NombreEmpresa>")
-        strSWriter.WriteLine("<Idioma>" & sqlIni.Idioma & "</Idioma>")
-        strSWriter.WriteLine("<ImagenFondo>" & sqlIni.ImagenFondo & "</ImagenFondo>")
-        strSWriter.WriteLine("<NombreDepartamento>" & sqlIni.NombreDepartamento & "</NombreDepartamento>")
-        strSWriter.WriteLine("<Categoria>" & sqlIni.Categoria & "</Categoria>")
-        strSWriter.WriteLine("<RutaExeRendaLin>" & sqlIni.RutaExeRendaLin & "</RutaExeRendaLin>")
-        strSWriter.WriteLine("<UConexion>" & sqlIni.UltimaConexion & "</UConexion>")
-        strSWriter.WriteLine("<NombrePC>" & sqlIni.NombrePC & "</NombrePC>")
-        strSWriter.WriteLine("<Server>" & sqlIni.Server & "</Server>")
-        strSWriter.WriteLine("<UseWinAuth>" & sqlIni.UseWinAuth & "</UseWinAuth>")
-        strSWriter.WriteLine("<Login>" & sqlIni.Login & "</Login>")
-        strSWriter.WriteLine("<Password>" & sqlIni.Password & "</Password>")
-        strSWriter.WriteLine("<nAlmacen>" & sqlIni.nAlmacen & "</nAlmacen>")
+        strSWriter.WriteLine("<IdUsuario>" & SecurityElement.Escape(CStr(sqlIni.IdUsuario)) & "</IdUsuario>")
+        strSWriter.WriteLine("<NombreUsuario>" & SecurityElement.Escape(CStr(sqlIni.NombreUsuario)) & "</NombreUsuario>")
+        strSWriter.WriteLine("<NombreEmpresa>" & SecurityElement.Escape(CStr(sqlIni.NombreEmpresa)) & "</NombreEmpresa>")
+        strSWriter.WriteLine("<Idioma>" & SecurityElement.Escape(CStr(sqlIni.Idioma)) & "</Idioma>")
+        strSWriter.WriteLine("<ImagenFondo>" & SecurityElement.Escape(CStr(sqlIni.ImagenFondo)) & "</ImagenFondo>")
+        strSWriter.WriteLine("<NombreDepartamento>" & SecurityElement.Escape(CStr(sqlIni.NombreDepartamento)) & "</NombreDepartamento>")
+        strSWriter.WriteLine("<Categoria>" & SecurityElement.Escape(CStr(sqlIni.Categoria)) & "</Categoria>")
+        strSWriter.WriteLine("<RutaExeRendaLin>" & SecurityElement.Escape(CStr(sqlIni.RutaExeRendaLin)) & "</RutaExeRendaLin>")
+        strSWriter.WriteLine("<UConexion>" & SecurityElement.Escape(CStr(sqlIni.UltimaConexion)) & "</UConexion>")
+        strSWriter.WriteLine("<NombrePC>" & SecurityElement.Escape(CStr(sqlIni.NombrePC)) & "</NombrePC>")
+        strSWriter.WriteLine("<Server>" & SecurityElement.Escape(CStr(sqlIni.Server)) & "</Server>")
+        strSWriter.WriteLine("<UseWinAuth>" & SecurityElement.Escape(CStr(sqlIni.UseWinAuth)) & "</UseWinAuth>")
+        strSWriter.WriteLine("<Login>" & SecurityElement.Escape(CStr(sqlIni.Login)) & "</Login>")
+        strSWriter.WriteLine("<Password>" & SecurityElement.Escape(CStr(sqlIni.Password)) & "</Password>")
+        strSWriter.WriteLine("<nAlmacen>" & SecurityElement.Escape(CStr(sqlIni.nAlmacen)) & "</nAlmacen>")
         strSWriter.WriteLine("</UltimaConexion>")
         strSWriter.Close()
 
