@@ -31,13 +31,13 @@ Module modContabilidad
         If TablaRec = "VtosProveedores" Then
             sTitulo = "PAGO"
             ' Calendar ids are written below as invoice number, "·", instalment number, "/" and
-            ' count. Only their first 11 characters are compared with the whole invoice number
-            ' here, so this clears the reminders of invoice numbers that are 11 characters long.
-            sSql = "DELETE FROM CalendarioGeneral WHERE sTipoCita='PAGO PENDIENTE' AND LEFT(nIdDocumento, 11)='" & TextoSql(sNumFactura) & "'"
+            ' count. Their prefix up to and including the "·" is compared with the invoice number
+            ' here, so this clears every reminder of this invoice.
+            sSql = "DELETE FROM CalendarioGeneral WHERE sTipoCita='PAGO PENDIENTE' AND LEFT(nIdDocumento, " & Len(sNumFactura) + 1 & ")='" & TextoSql(sNumFactura) & "·'"
             objFunciones.ExecuteSql(sSql)
         Else
             sTitulo = "COBRO"
-            sSql = "DELETE FROM CalendarioGeneral WHERE sTipoCita='COBRO PENDIENTE' AND LEFT(nIdDocumento, 11)='" & TextoSql(sNumFactura) & "'"
+            sSql = "DELETE FROM CalendarioGeneral WHERE sTipoCita='COBRO PENDIENTE' AND LEFT(nIdDocumento, " & Len(sNumFactura) + 1 & ")='" & TextoSql(sNumFactura) & "·'"
             objFunciones.ExecuteSql(sSql)
         End If
 
@@ -235,8 +235,8 @@ Module modContabilidad
                     sValores += ",-1"
                 End If
                 sCampos += ",nIdDocumento"
-                ' The id matches the receipt number. The LEFT(nIdDocumento, 11) delete at the top
-                ' of this routine relies on it starting with the invoice number.
+                ' The id matches the receipt number. The LEFT(nIdDocumento, ...) delete at the top
+                ' of this routine relies on it starting with the invoice number and "·".
                 sValores += ",'" & TextoSql(sNumFactura) & "·" & i + 1 & "/" & nNumVtos & "'"
 
                 sSql = "INSERT INTO CalendarioGeneral (" & sCampos & ") VALUES (" & sValores & ")"
@@ -320,10 +320,10 @@ Module modContabilidad
                 If nInterVtos > 0 Then
                     nMesVto = Month(FechaVenci)
                     ' When the previous due date is in January, an interval of 29 to 31 days is
-                    ' cut to 28, or to 29 if the current year (from Now) is a leap year. For
+                    ' cut to 28, or to 29 if that date's year is a leap year. For
                     ' example, 31 Jan + 30 days would give 2 Mar; with the cut it gives 28 Feb.
                     If nMesVto = 1 And nInterVtos > 28 And nInterVtos <= 31 Then
-                        bTemp = objFunciones.Es_Bisiesto(Year(Now))
+                        bTemp = objFunciones.Es_Bisiesto(Year(FechaVenci))
                         If bTemp Then
                             nInterVtos = 29
                         Else
@@ -773,7 +773,7 @@ Module modContabilidad
         If Fila("Base1") <> 0 And Fila("Re1") <> 0 Then
             If nTipoIva = 0 Then nTipoIva = objFunciones.Vinculo("TiposIva", "numCodigo", "numTpcRe",
                                                                  objFunciones.PuntosXComas(Fila("Re1"), False), 0, 0)
-            CtaRE = objFunciones.Vinculo("TiposIva", "strCtaReCompras", "numTpcRe", nIvaCli2, 0, 1)
+            CtaRE = objFunciones.Vinculo("TiposIva", "strCtaReCompras", "numCodigo", nTipoIva, 0, 1)
             sTitulo = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", CtaRE, 1, 1)
             InsertarLineaAsientoPro(nIdDoc, fFechaFactura, sNumDoc, CtaRE, CtaProveedor, sTitulo, nImpo1, nBase2,
                                     nIvaCli2, nReCli2, nImpo2, "FacProveedores", nCodigo, SuDocumento & " - " & sNombre)
@@ -795,7 +795,7 @@ Module modContabilidad
         If Fila("Base2") <> 0 And Fila("Re2") <> 0 Then
             If nTipoIva = 0 Then nTipoIva = objFunciones.Vinculo("TiposIva", "numCodigo", "numTpcRe",
                                                                  objFunciones.PuntosXComas(Fila("Re2"), False), 0, 0)
-            CtaRE = objFunciones.Vinculo("TiposIva", "strCtaReCompras", "numTpcRe", nIvaCli2, 0, 1)
+            CtaRE = objFunciones.Vinculo("TiposIva", "strCtaReCompras", "numCodigo", nTipoIva, 0, 1)
             sTitulo = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", CtaRE, 1, 1)
             InsertarLineaAsientoPro(nIdDoc, fFechaFactura, sNumDoc, CtaRE, CtaProveedor, sTitulo, nImpo1, nBase2,
                                     nIvaCli2, nReCli2, nImpo2, "FacProveedores", nCodigo, SuDocumento & " - " & sNombre)
@@ -817,7 +817,7 @@ Module modContabilidad
         If Fila("Base3") <> 0 And Fila("Re3") <> 0 Then
             If nTipoIva = 0 Then nTipoIva = objFunciones.Vinculo("TiposIva", "numCodigo", "numTpcRe",
                                                                  objFunciones.PuntosXComas(Fila("Re3"), False), 0, 0)
-            CtaRE = objFunciones.Vinculo("TiposIva", "strCtaReCompras", "numTpcRe", nIvaCli2, 0, 1)
+            CtaRE = objFunciones.Vinculo("TiposIva", "strCtaReCompras", "numCodigo", nTipoIva, 0, 1)
             sTitulo = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", CtaRE, 1, 1)
             InsertarLineaAsientoPro(nIdDoc, fFechaFactura, sNumDoc, CtaRE, CtaProveedor, sTitulo, nImpo1, nBase2,
                                     nIvaCli2, nReCli2, nImpo2, "FacProveedores", nCodigo, SuDocumento & " - " & sNombre)
@@ -839,7 +839,7 @@ Module modContabilidad
         If Fila("Base4") <> 0 And Fila("Re4") <> 0 Then
             If nTipoIva = 0 Then nTipoIva = objFunciones.Vinculo("TiposIva", "numCodigo", "numTpcRe",
                                                                  objFunciones.PuntosXComas(Fila("Re4"), False), 0, 0)
-            CtaRE = objFunciones.Vinculo("TiposIva", "strCtaReCompras", "numTpcRe", nIvaCli2, 0, 1)
+            CtaRE = objFunciones.Vinculo("TiposIva", "strCtaReCompras", "numCodigo", nTipoIva, 0, 1)
             sTitulo = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", CtaRE, 1, 1)
             InsertarLineaAsientoPro(nIdDoc, fFechaFactura, sNumDoc, CtaRE, CtaProveedor, sTitulo, nImpo1, nBase2,
                                     nIvaCli2, nReCli2, nImpo2, "FacProveedores", nCodigo, SuDocumento & " - " & sNombre)
@@ -942,8 +942,9 @@ Module modContabilidad
         nImpo1 = Fila("numIVAesp")
         If Fila("numBIesp") <> 0 Then
             nReCli2 = Fila("numPorReP")
-            ' nIvaCli2 is always 0 at this point, so the column read is sCuentaIvaVentas0. The
-            ' line records a fixed 21 as its VAT percentage.
+            nIvaCli2 = 21
+            ' The line records a fixed 21 as its VAT percentage, and the account is read from the
+            ' matching sCuentaIvaVentas21 column.
             CtaIVA = objFunciones.Vinculo("ConfiguracionGeneral", "sCuentaIvaVentas" & nIvaCli2, "Id", 1, 0, 1)
             sTitulo = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", CtaIVA, 1, 1)
             InsertarLineaAsiento(nIdDoc, Fila("fecFecha"), sNumDoc, CtaIVA, CtaCliente, sTitulo, nBase2, nImpo1, 21,
@@ -1015,7 +1016,7 @@ Module modContabilidad
             CtaProveedor = objFunciones.Vinculo("Proveedores", "strCtaContable", "numCdProveedor",
                                                 Fila("numCdProvedor"), 0, 1)
             sTitulo = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", CtaProveedor, 1, 1)
-            InsertarLineaAsiento(nIdDoc, Fila("fecFecha"), sNumDoc, CtaProveedor, CtaProveedor, Fila("strNomProve"),
+            InsertarLineaAsientoPro(nIdDoc, Fila("fecFecha"), sNumDoc, CtaProveedor, CtaProveedor, Fila("strNomProve"),
                                  0, nTotalFactura, 0, 0, 0, "FacProveedores", Fila("numCdProvedor"), Fila("strNomProve"))
             nBase2 = 0 : nImpo2 = 0 : nIvaCli2 = 0 : nReCli2 = 0 : nImpo1 = 0
         End If
@@ -1028,7 +1029,7 @@ Module modContabilidad
             ' there is no configured override as on the sales side.
             sSubCta = objFunciones.Vinculo("TiposIva", "strCtaCompras", "numCodigo", nTipoIva, 0, 1)
             sTitulo = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", sSubCta, 1, 1)
-            InsertarLineaAsiento(nIdDoc, Fila("fecFecha"), sNumDoc, sSubCta, CtaProveedor, Fila("strNomProve"), nImpo1,
+            InsertarLineaAsientoPro(nIdDoc, Fila("fecFecha"), sNumDoc, sSubCta, CtaProveedor, Fila("strNomProve"), nImpo1,
                                  0, 0, 0, 0, "FacProveedores", Fila("numCdProvedor"), Fila("strNomProve"))
             nBase2 = 0 : nImpo2 = 0 : nIvaCli2 = 0 : nReCli2 = 0 : nImpo1 = 0
         End If
@@ -1040,7 +1041,7 @@ Module modContabilidad
             nReCli2 = Fila("numPorReP")
             CtaIVA = objFunciones.Vinculo("TiposIva", "strCtaIvaCompras", "numCodigo", nTipoIva, 0, 1)
             sTitulo = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", CtaIVA, 1, 1)
-            InsertarLineaAsiento(nIdDoc, Fila("fecFecha"), sNumDoc, CtaIVA, CtaProveedor, sTitulo, nImpo1, nBase2, 21,
+            InsertarLineaAsientoPro(nIdDoc, Fila("fecFecha"), sNumDoc, CtaIVA, CtaProveedor, sTitulo, nImpo1, nBase2, 21,
                                  nReCli2, nImpo2, "FacProveedores", Fila("numCdProvedor"), sTitulo)
             nBase2 = 0 : nImpo2 = 0 : nIvaCli2 = 0 : nReCli2 = 0 : nImpo1 = 0
         End If
@@ -1049,7 +1050,7 @@ Module modContabilidad
         If Fila("numBIesp") <> 0 And Fila("numREesp") <> 0 Then
             CtaRE = objFunciones.Vinculo("TiposIva", "strCtaReCompras", "numCodigo", nTipoIva, 0, 1)
             sTitulo = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", CtaRE, 1, 1)
-            InsertarLineaAsiento(nIdDoc, Fila("fecFecha"), sNumDoc, CtaRE, CtaProveedor, Fila("strNomProve"), nImpo1,
+            InsertarLineaAsientoPro(nIdDoc, Fila("fecFecha"), sNumDoc, CtaRE, CtaProveedor, Fila("strNomProve"), nImpo1,
                                  nBase2, nIvaCli2, nReCli2, nImpo2, "FacProveedores", Fila("numCdProvedor"), Fila("strNomProve"))
             nBase2 = 0 : nImpo2 = 0 : nIvaCli2 = 0 : nReCli2 = 0 : nImpo1 = 0
         End If
