@@ -245,7 +245,7 @@ Module modCrearDocumentoAuto
                             objFunciones.ExecuteSql(sLinea)
                         End If
 
-                        If struCmposDocu.sNomTablaConVin <> "ConFacClientes" Then       'Si vengo de un Albarán Vinculado a una Factura, no le pongo Desvinculado el albarán, para poder hacer abonos contra él.
+                        If struCmposDocu.sNomTablaConVin <> "ConAlbClientes" Then       'Si vengo de un Albarán Vinculado a una Factura, no le pongo Desvinculado el albarán, para poder hacer abonos contra él.
                             If struCmposDocu.sNomTablaConVin <> "ConFacClientes" Then       'Si vengo de un Albarán Vinculado a una Factura, no le pongo Desvinculado el albarán, para poder hacer abonos contra él.
                                 sLinea = "UPDATE " & struCmposDocu.sNomTablaConVin & " SET bolSeleccionLinea=0 WHERE " & struCmposDocu.sNombreCampoDocVin & "='" & sNumDocEnviado & "' AND " &
                                     struCmposDocu.sNombreIdLinVin & "=" & drDoc.Item(struCmposDocu.sNombreIdLinVin) & sFiltroFecha
@@ -303,7 +303,7 @@ Module modCrearDocumentoAuto
     End Function
 
     '********** Subrutina que Inserta una Linea de Detalle en el Documento. Se le pasa el DataRow del documento de donde tiene que obtener la información, el Documento que se envia par cargar y la cantidad leida.
-    Sub InsertarLineaDetalle(ByVal drDoc As DataRow, ByVal sNumDocEnviado As String, Optional nCantidadLeida As Integer = 0)
+    Sub InsertarLineaDetalle(ByVal drDoc As DataRow, ByVal sNumDocEnviado As String, Optional nCantidadLeida As Single = 0)
 
         Dim sAñoActual As String = Year(Now)
         Dim sCabecera As String
@@ -356,7 +356,7 @@ Module modCrearDocumentoAuto
 
         sCabecera = sCabecera & ",numCantidad"                                                      'Cantidad
         If nCantidadLeida <> 0 Then
-            nCantidad = drDoc.Item("numLeidas")
+            nCantidad = nCantidadLeida
         Else
             nCantidad = drDoc.Item("numCantidad") - drDoc.Item("numServidas")
         End If
@@ -763,7 +763,7 @@ Module modCrearDocumentoAuto
         sLinea = sLinea & ",'" & objFunciones.QuitarNulo(drDoc.Item("strGrupoMat")) & "'"  'Valor de Grupo de Materiales
 
         sCabecera = sCabecera & ",strDomicilio"                                                  'Campo de Dirección
-        sLinea = sLinea & ",'" & objFunciones.QuitarNulo(drDoc.Item("strDomicilio")) & "'"       'Valor de Domicilio
+        sLinea = sLinea & ",'" & objFunciones.CaracterNoValido(drDoc.Item("strDomicilio")) & "'"       'Valor de Domicilio
 
         sCabecera = sCabecera & ",numCdCtaBancaria"                                               'Campo de Cuenta bancaria
         sLinea = sLinea & "," & objFunciones.QuitarNuloN(drDoc.Item("numCdCtaBancaria"))          'Valor de Cuenta Bancaria
@@ -772,7 +772,7 @@ Module modCrearDocumentoAuto
         Select Case struCmposDocu.sTabla
             Case "PedClientes", "AlbClientes", "FacClientes"
                 sCabecera = sCabecera & ",strNomCliente"            'Campo de Nombre del Cliente
-                sLinea = sLinea & ",'" & objFunciones.QuitarNulo(drDoc.Item("strNomCliente")) & "'"     'Valor de Nombre del Cliente
+                sLinea = sLinea & ",'" & objFunciones.CaracterNoValido(drDoc.Item("strNomCliente")) & "'"     'Valor de Nombre del Cliente
                 sCabecera = sCabecera & "," & struCmposDocu.sIdLineaDomicilio
                 sLinea = sLinea & "," & objFunciones.QuitarNuloN(drDoc.Item(struCmposDocu.sIdLineaDomicilio))
                 sCabecera = sCabecera & ",bolAsisTecnica"            'Campo de Asistencia Técnica
