@@ -66,10 +66,10 @@ Module modElimiCrearAptGoogleCalen
                 drowHRTrans = dtblHRTrans.Rows(0)
 
                 For Each drowHRTrans In dtblHRTrans.Rows
-                    sDescripcion = sDescripcion & "Día: " & drowHRTrans("fDia") & " " & drowHRTrans("strHorario") & " " & drowHRTrans("strHoraIni") & " - " & drowHRTrans("strHoraFin") & " " & drowHRTrans("strTipo") & " " & drowHRTrans("strMarca") & " Matrícula: " & drowHRTrans("strMatricula")
+                    sDescripcion = sDescripcion & "Día: " & drowHRTrans("fDia") & " " & drowHRTrans("strHorario") & " " & drowHRTrans("strHoraIni") & " - " & drowHRTrans("strHoraFin") & " " & drowHRTrans("strTipo") & " " & drowHRTrans("strMarca") & " Matrícula: " & drowHRTrans("strMatricula") & vbCrLf
 
                     If objFunciones.QuitarNulo(drowHRTrans("strNotas")) <> "" Then
-                        sDescripcion = sDescripcion & vbCrLf & "Notas: " & objFunciones.QuitarNulo(drowHRTrans("strNotas")) & vbCrLf
+                        sDescripcion = sDescripcion & "Notas: " & objFunciones.QuitarNulo(drowHRTrans("strNotas")) & vbCrLf
                     End If
                 Next
             End If
