@@ -103,9 +103,9 @@ Module modEmailCRM
             ' Company users get a blank line after the addressee and their own user name above the
             ' department. Other users get three blank lines instead.
             If objConfiguracion.struConfiUsuarios.UsuarioEmpresa = True Then
-                oRichEditControl.Text = sAlAtencion & vbNewLine & sNombre & vbNewLine & vbNewLine & sLeAdjuntamos & vbNewLine & vbNewLine & sJustificacion & vbNewLine & objFunciones.Usuario & vbNewLine & sDepartamentoComercial & vbNewLine & objConfiguracion.struConfiGeneral.NombreEmpresa
+                oRichEditControl.Text = sAlAtencion & vbNewLine & sNombre & vbNewLine & vbNewLine & sLeAdjuntamos & " " & sTexto & vbNewLine & vbNewLine & sJustificacion & vbNewLine & objFunciones.Usuario & vbNewLine & sDepartamentoComercial & vbNewLine & objConfiguracion.struConfiGeneral.NombreEmpresa
             Else
-                oRichEditControl.Text = sAlAtencion & vbNewLine & sNombre & vbNewLine & sLeAdjuntamos & vbNewLine & vbNewLine & vbNewLine & sJustificacion & vbNewLine & sDepartamentoComercial & vbNewLine & objConfiguracion.struConfiGeneral.NombreEmpresa
+                oRichEditControl.Text = sAlAtencion & vbNewLine & sNombre & vbNewLine & sLeAdjuntamos & " " & sTexto & vbNewLine & vbNewLine & vbNewLine & sJustificacion & vbNewLine & sDepartamentoComercial & vbNewLine & objConfiguracion.struConfiGeneral.NombreEmpresa
             End If
 
 
