@@ -127,15 +127,19 @@ Module modFTP
         ftpWebRq.Credentials = credencial
         ftpWebRq.Method = System.Net.WebRequestMethods.Ftp.DownloadFile
 
-        Dim reader As System.IO.StreamReader = New System.IO.StreamReader(ftpWebRq.GetResponse().GetResponseStream())
-        Dim content As String = reader.ReadToEnd()
+        Using response As System.Net.WebResponse = ftpWebRq.GetResponse()
+            Using reader As System.IO.StreamReader = New System.IO.StreamReader(response.GetResponseStream())
+                Dim content As String = reader.ReadToEnd()
 
-        Dim writePath = System.IO.Path.Combine(dirLocal, System.IO.Path.GetFileName(ficFTP))
+                Dim writePath = System.IO.Path.Combine(dirLocal, System.IO.Path.GetFileName(ficFTP))
 
-        Dim writer As System.IO.StreamWriter = New System.IO.StreamWriter(writePath, False, System.Text.Encoding.Default)
-        writer.Write(content)
-        writer.Close()
-        reader.Close()
+                Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(writePath, False, System.Text.Encoding.Default)
+                    writer.Write(content)
+                    writer.Close()
+                End Using
+                reader.Close()
+            End Using
+        End Using
 
     End Sub
 
