@@ -163,6 +163,8 @@ Module modInicio
 
         Dim sTelefono As String
         sTelefono = sMovil
+        Dim sPrefijo As String = "34"
+        If sTelefono.Trim.StartsWith("+") Then sPrefijo = ""
 
         sTelefono = Replace(sTelefono, " ", "")
         sTelefono = Replace(sTelefono, "-", "")
@@ -187,9 +189,9 @@ Module modInicio
             sTelefono = Replace(sTelefono, Chr(i), "")
         Next
 
-        ' Country code 34 is always prepended. Example: "(600) 11-22-33" becomes "600112233", and
+        ' Country code 34 is prepended unless the number began with a plus sign. Example: "(600) 11-22-33" becomes "600112233", and
         ' the URL ends in phone=34600112233.
-        sTelefono = "https://api.whatsapp.com/send?phone=34" & sTelefono
+        sTelefono = "https://api.whatsapp.com/send?phone=" & sPrefijo & sTelefono
         ' Process.Start with a URL opens it in the system's default handler, normally the browser.
         Call Process.Start(sTelefono)
 
@@ -220,7 +222,17 @@ Module modInicio
         ' Overlay holds a single handle. Opening a second overlay before closing the first
         ' replaces the stored handle, and the first can then no longer be closed through these
         ' routines.
-        Overlay = AbrirFrmWait()
+        Try
+            Overlay = AbrirFrmWait()
+        Catch
+            For i = 0 To Application.OpenForms.Count - 1
+                If Application.OpenForms(i).Name <> "frmMain" Then
+                    Application.OpenForms(i).Enabled = True
+                End If
+            Next
+            bNoActivatedForm = False
+            Throw
+        End Try
     End Sub
 
     Public Sub CerrarFrmEspereConBloqueo()
@@ -243,10 +255,12 @@ Module modInicio
             Dim Origen As String = objConfiguracion.struConfiUsuarios.RutaImagenEspera
             ' FileMode.Open throws when the file does not exist, so a path that no longer exists
             ' makes every call that opens the overlay fail.
-            Dim imFOto As New IO.FileStream(Origen, IO.FileMode.Open)
-            Dim imagFoto As Image = Image.FromStream(imFOto)
-
-            imFOto.Close()
+            Dim imagFoto As Image
+            Using imFOto As New IO.FileStream(Origen, IO.FileMode.Open)
+                Using imgLeida As Image = Image.FromStream(imFOto)
+                    imagFoto = New Bitmap(imgLeida)
+                End Using
+            End Using
 
             ' Both branches use the same 0.7 opacity and differ only in the image.
             Dim Options As New OverlayWindowOptions(opacity:=0.7R, image:=imagFoto)
@@ -282,6 +296,7 @@ Module modInicio
         frmBan.sEl_La = sArticulo
         frmBan.frmQueMeLlama = frmQueLlama
         Call frmBan.ShowDialog()
+        frmBan.Dispose()
     End Sub
 
     Public Sub CargarDomicilios(ByVal sTabla As String, ByVal Id As String, ByVal nId As Long, ByVal sTipoInciden As String, ByVal sNomRegistro As String,
@@ -302,6 +317,7 @@ Module modInicio
         frmDomi.txtCodCliPro.Tag = sIdCodigo
         frmDomi.frmQueMeLlama = frmQueLlama
         Call frmDomi.ShowDialog()
+        frmDomi.Dispose()
 
     End Sub
 
