@@ -38,7 +38,7 @@ Partial Module modActuBD
 
     ''' <summary>
     ''' Creates CRM_HojasRuta_Vehiculos if it is missing, then sets zero defaults on numID and
-    ''' nIdEvento. strNumHojaRuta holds at most 11 characters, so a longer value is rejected on
+    ''' nIdEvento. strNumHojaRuta holds at most 15 characters, so a longer value is rejected on
     ''' insert.
     ''' </summary>
     Private Sub CrearCRM_HojasRuta_Vehiculos()
@@ -50,7 +50,7 @@ Partial Module modActuBD
         If bExiste = False Then
             sSQL = "CREATE TABLE [dbo].[CRM_HojasRuta_Vehiculos](
 	                    [numID] [int] NOT NULL,
-	                    [strNumHojaRuta] [nvarchar](11) NULL,
+	                    [strNumHojaRuta] [nvarchar](15) NULL,
 	                    [fDia] [smalldatetime] NULL,
 	                    [strMatricula] [nvarchar](50) NULL,
 	                    [strTipo] [nvarchar](50) NULL,
