@@ -169,4 +169,23 @@ Public Class TrabajosConfiguracionTests
         End Try
         Assert.Equal({"frmTransportistas"}, abiertas)
     End Sub
+
+    ' Leaving the program while a window is open is refused, and the rental notices stay open.
+    <Fact>
+    Public Sub NoSaleConVentanasAbiertasYDejaLosAvisos()
+        Dim bAvisos As Boolean
+        Try
+            p.Mensajes.Clear()
+            p.Ejecutar(Sub()
+                           p.Principal.RibbonControl1.Items("btnAvisosAlquileres").PerformClick()
+                           p.Principal.RibbonControl1.Items("btnFactuPorAños").PerformClick()
+                           p.Principal.Close()
+                           bAvisos = Application.OpenForms.OfType(Of RendaLin.Suite.II.frmAvisosAlquilerNEW)().Any()
+                       End Sub)
+        Finally
+            p.Recoger()
+        End Try
+        Assert.Contains(p.Mensajes, Function(m) m.Contains("Imposible Finalizar"))
+        Assert.True(bAvisos)
+    End Sub
 End Class
