@@ -48,6 +48,7 @@ Partial Public Class frmPresupuestosClientes
         gridDetalles.DataSource = objDesignerGridBand.CrearColumnasGrid(gridDetalles, gridDetallesView, "", datosGrid.sDatosGridView, "", "ConPreClientes", lSql, False, bPrimeraVez, False, False, False, Nothing)
 
         CtlBarraMtoGestion1.aceDisponibilidad.Expanded = False
+        bDispoDesplegado = False
         CtlBarraMtoGestion1.cmdComprobarDispo.Visible = False
 
         'RELLENO COMBO GRUPOS DE REFERENCIAS
@@ -354,7 +355,7 @@ Partial Public Class frmPresupuestosClientes
 
                         ' A line with served quantity above 0 stops the loop. Lines already
                         ' deleted earlier in this loop stay deleted, and the grid is reloaded below.
-                        If CInt(.GetRowCellValue(nRowHandle, "numServidas")) > 0 Then
+                        If CDbl(.GetRowCellValue(nRowHandle, "numServidas")) > 0 Then
                             objMsgBoxVoz.Show("No se puede Eliminar una Referencia con Cantidades Pedidas.", False, False, False, "", "")
 
                             If nRow = 0 Then Exit Sub
