@@ -261,7 +261,7 @@ Partial Public Class frmPresupuestosClientes
 
         lngTotalFilas = Me.gridDetallesView.RowCount
         For Contador As Integer = 0 To lngTotalFilas
-            If CInt(gridDetallesView.GetRowCellValue(Contador, "numServidas")) > 0 Then
+            If CDbl(gridDetallesView.GetRowCellValue(Contador, "numServidas")) > 0 Then
                 objMsgBoxVoz.Show("No se puede Cambiar la Serie a un Presupuesto con Cantidades Pedidas.", False, False, False, "", "")
                 Exit Sub
             End If
@@ -320,7 +320,7 @@ Partial Public Class frmPresupuestosClientes
 
         lngTotalFilas = Me.gridDetallesView.RowCount
         For Contador As Integer = 0 To lngTotalFilas
-            If CInt(gridDetallesView.GetRowCellValue(Contador, "numServidas")) > 0 Then
+            If CDbl(gridDetallesView.GetRowCellValue(Contador, "numServidas")) > 0 Then
                 objMsgBoxVoz.Show("No se puede Cambiar de Nombre si tiene Cantidades Pedidas.", False, False, False, "", "")
                 Exit Sub
             End If
