@@ -89,9 +89,9 @@ Partial Public Class frmPresupuestosClientes
         valores = valores & ",'" & Replace(sNumDoc, "'", "''") & "'"
 
         sSql = sSql & ",nNumLineaDocumento"
-        ' When the first row is focused, nNumLineaDocumento keeps the value it had before this
-        ' call.
-        If gridDetallesView.FocusedRowHandle <> 0 Then
+        ' When the first row is focused, or the grid has no rows, nNumLineaDocumento keeps the
+        ' value it had before this call.
+        If gridDetallesView.FocusedRowHandle > 0 Then
             nNumLineaDocumento = gridDetallesView.FocusedRowHandle + 1
         End If
         If bIntrRefPosicion Then
@@ -325,7 +325,7 @@ Partial Public Class frmPresupuestosClientes
 
         'Si es Alquiler crear disponibilidad 
         If objConfiguracion.struConfiGeneral.ControlDisponibilidad And chkAlquiler.Checked = True And txtReferencia.Text <> "." Then
-            objDisponibilidad.CrearDisponibilidad("Presupuesto", txtNumeroDoc.Text, txtReferencia.Text, _
+            objDisponibilidad.CrearDisponibilidad("Presupuesto", sNumDoc, txtReferencia.Text, _
                                                   nIdConPreCliente, CInt(slueAlmacen.EditValue), CDate(dtInicio.EditValue), CDate(dtFin.EditValue), _
                                                   CSng(txtCantidad.EditValue), "CREAR", lstProcesos)
         End If
