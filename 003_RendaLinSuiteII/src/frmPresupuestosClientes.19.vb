@@ -139,14 +139,17 @@ Partial Public Class frmPresupuestosClientes
         btnOK.Enabled = False
 
 
-        ' Only rental lines are checked, and "." is skipped. A True result hides btnOK only when
-        ' BloquearPreDispo is set.
+        ' Only rental lines are checked, and "." is skipped. A True result refuses the line and
+        ' hides btnOK only when BloquearPreDispo is set.
         If objConfiguracion.struConfiGeneral.ControlDisponibilidad = True And chkAlquiler.Checked = True Then
             If txtReferencia.Text <> "." Then
                 If AnalizarDisponibilidadReferencia(txtReferencia.Text, dtInicio.EditValue, dtFin.EditValue, txtCantidad.EditValue, slueAlmacen.EditValue, True) = True Then
                     If objConfiguracion.struConfiGeneral.BloquearPreDispo = True Then
                         objMsgBoxVoz.Show("No se Puede Añadir al Presupuesto esta Referencia", False, False, False, "Consulte la Disponibilidad del Material para las Fechas Solicitadas", "")
                         btnOK.Visible = False
+                        NavigationFrameDetalle.SelectedPageIndex = 0
+                        btnOK.Enabled = True
+                        Exit Sub
                     End If
                 End If
             End If
