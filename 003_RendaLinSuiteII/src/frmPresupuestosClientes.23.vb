@@ -398,6 +398,7 @@ Partial Public Class frmPresupuestosClientes
                     oControlesDispo = New frmDisponibilidadMultiAlmacen
                     oControlesDispo.AnalizarDisponibilidadReferencia(txtReferencia.Text, dtInicio.EditValue, dtFin.EditValue, txtCantidad.EditValue)
                     oControlesDispo.ShowDialog()
+                    oControlesDispo.Dispose()
 
             End Select
         End If
