@@ -219,6 +219,7 @@ Partial Public Class frmPresupuestosClientes
                 frm.nCodigo = txtCodigo.EditValue
                 frm.bAlquiler = chkAlquiler.Checked
                 frm.ShowDialog()
+                frm.Dispose()
                 ' Lines are reloaded after the returns dialog closes so that changes made there
                 ' show in the grid.
                 MostrarDetalles()
@@ -238,6 +239,7 @@ Partial Public Class frmPresupuestosClientes
                     frm.frmQueLLama = Me
                     frm.CargaGrupos()
                     frm.ShowDialog()
+                    frm.Dispose()
                 End If
             Case "imgNoDisponibles"
                 If gridDetallesView.GetRowCellValue(gridDetallesView.FocusedRowHandle, "strReferencia") = "." Then Exit Sub
@@ -341,10 +343,10 @@ Partial Public Class frmPresupuestosClientes
                 View.SetRowCellValue(e.RowHandle, "bolSeleccionLinea", False)
             Else
 
-                ' Quantity and served units are compared after CInt rounding, so 2.4 ordered
-                ' against 2 served counts as fully invoiced and the line cannot be selected.
+                ' Quantity and served units are compared without rounding, so a line with any
+                ' pending fraction can still be selected.
                 ' Unselecting is always allowed, in any mode.
-                If CInt(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numCantidad"))) <> CInt(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numServidas"))) Then
+                If CDbl(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numCantidad"))) <> CDbl(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numServidas"))) Then
                     View.SetRowCellValue(e.RowHandle, "bolSeleccionLinea", True)
                 Else
                     objMsgBoxVoz.Show("Esta Referencia ya ha sido Facturada", False, False, False, "", "")
