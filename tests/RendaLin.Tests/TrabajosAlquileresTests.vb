@@ -335,4 +335,42 @@ Public Class TrabajosAlquileresTests
         Assert.Equal(1L, CLng(p.Sql("SELECT COUNT(*) FROM ConAlbClientes_Dev WHERE strNumAlbaran='A2026019200' AND nIdConAlbCliente=19201 AND numCantidad=1 AND numPendientes=2")))
         Assert.Equal(2.0, CDbl(p.Sql("SELECT numAlquiladasVen FROM Almacen1 WHERE IdArticulo='R19201'")))
     End Sub
+
+    ' Presupuesto de alquiler with BloquearPreDispo on: OK refuses the short line (3 units of an article with stock 1)
+    ' and only the other line is stored (coefficients off).
+    <Fact>
+    Public Sub ElPresupuestoNoGuardaLaLineaQueNoSePuedeServir()
+        DatosDispo(19170)
+        p.Sql("UPDATE SeriesCli SET bolAlquiler=1 WHERE sIdSerie='A'")
+        p.Ejecutar(Sub()
+                       modInicio.objConfiguracion.struConfiGeneral.ControlDisponibilidad = True
+                       modInicio.objConfiguracion.struConfiGeneral.BloquearPreDispo = True
+                       modInicio.objConfiguracion.struConfiGeneral.bNoUsarCoef = True
+                   End Sub)
+        Dim sNum As String = Nothing
+        Try
+            Dim f = p.Nuevo(Of frmPresupuestosClientes)("btnPresupuestosV")
+            p.Ejecutar(Sub()
+                           Programa.Elegir(f, "slueNombre", "numCdCliente", 19170)
+                           Programa.Elegir(f, "slueSerie", "sIdSerie", "A")
+                           Programa.Buscar(Of DevExpress.XtraEditors.BaseEdit)(f, "dtFechaInicio").EditValue = Today.AddDays(1)
+                           Programa.Buscar(Of DevExpress.XtraEditors.BaseEdit)(f, "dtFechaDevol").EditValue = Today.AddDays(2)
+                           Programa.Linea(f, "R19171", 3, 10)
+                           Programa.Linea(f, "R19172", 1, 10)
+                           f.CtlBarraMtoGestion1.aceValidar.PerformClick()
+                           sNum = Programa.Buscar(Of Control)(f, "txtNumeroDoc").Text
+                       End Sub)
+        Finally
+            p.Recoger()
+            p.Ejecutar(Sub()
+                           modInicio.objConfiguracion.struConfiGeneral.ControlDisponibilidad = False
+                           modInicio.objConfiguracion.struConfiGeneral.BloquearPreDispo = False
+                           modInicio.objConfiguracion.struConfiGeneral.bNoUsarCoef = False
+                       End Sub)
+            p.Sql("UPDATE SeriesCli SET bolAlquiler=0 WHERE sIdSerie='A'")
+        End Try
+        Assert.Contains(p.Mensajes, Function(m) m.StartsWith("No se Puede Añadir al Presupuesto esta Referencia"))
+        Assert.Equal(0L, CLng(p.Sql("SELECT COUNT(*) FROM ConPreClientes WHERE strNumPresupuesto=@p0 AND strReferencia='R19171'", sNum)))
+        Assert.Equal(1L, CLng(p.Sql("SELECT COUNT(*) FROM ConPreClientes WHERE strNumPresupuesto=@p0 AND strReferencia='R19172'", sNum)))
+    End Sub
 End Class
