@@ -62,8 +62,8 @@ Partial Public Class frmPedidosProve
                 If dt.Rows.Count > 0 Then
                     Dim row As DataRow = dt.Rows(0)
                     ' Only the first matching row is examined, and a match on this same order is
-                    ' not a duplicate.
-                    If row("strNumPedido") <> txtNumeroDoc.Text Then
+                    ' not a duplicate, except when duplicating it.
+                    If row("strNumPedido") <> txtNumeroDoc.Text OrElse CtlBarraMtoGestion1.ModoBarra = "DUPLICAR" Then
                         If row("strSuDocumento") = txtSuDocumento.Text Then
                             objMsgBoxVoz.Show("El Número de Pedido ya existe")
                             txtSuDocumento.Focus()
