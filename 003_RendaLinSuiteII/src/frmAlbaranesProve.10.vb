@@ -54,8 +54,8 @@ Partial Public Class frmAlbaranesProve
                 Dim RecAlb As DataTable = objFunciones.LlenarDataTable("SELECT strNumAlbaran, strSuDocumento FROM AlbProveedores WHERE strSuDocumento='" & txtSuDocumento.Text.Replace("'", "''") & "' AND numCdProvedor=" & numCliProve & " AND SUBSTRING(strNumAlbaran, 2, 4) = '" & TextoSql(txtAño.EditValue) & "'")
                 If RecAlb.Rows.Count > 0 Then
                     Dim DrRec As DataRow = RecAlb.Rows(0)
-                    ' A match on the note being edited is not a duplicate.
-                    If DrRec("strNumAlbaran") <> txtNumeroDoc.Text Then
+                    ' A match on the note being edited is not a duplicate, except when duplicating it.
+                    If DrRec("strNumAlbaran") <> txtNumeroDoc.Text OrElse CtlBarraMtoGestion1.ModoBarra = "DUPLICAR" Then
                         If DrRec("strSuDocumento") = txtSuDocumento.Text Then
                             objMsgBoxVoz.Show("El Número de Albarán ya existe")
                             txtSuDocumento.Focus()
