@@ -64,8 +64,8 @@ Partial Public Class frmFacturasProve
                     If dtResul.Rows.Count > 0 Then
                         drResul = dtResul.Rows(0)
                         ' A match on the invoice being saved is not a duplicate, so editing an
-                        ' invoice keeps its own supplier number.
-                        If drResul("strNumFactura") <> txtNumeroDoc.Text Then
+                        ' invoice keeps its own supplier number. A duplicate needs its own.
+                        If drResul("strNumFactura") <> txtNumeroDoc.Text OrElse CtlBarraMtoGestion1.ModoBarra = "DUPLICAR" Then
                             If drResul("strSuDocumento") = txtSuDocumento.Text Then
                                 objMsgBoxVoz.Show("El Número de la Factura ya existe")
                                 txtSuDocumento.Focus()
