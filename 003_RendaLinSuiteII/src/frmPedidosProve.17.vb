@@ -184,7 +184,7 @@ Partial Public Class frmPedidosProve
                         slueCoeficientes.Text = 1
                         slueCoeficientes.EditValue = 1
                     End If
-                    strValores += "," & objFunciones.PuntosXComas(slueCoeficientes.Text, False)
+                    If slueCoeficientes.EditValue <> 0 Then strValores += "," & objFunciones.PuntosXComas(slueCoeficientes.Text, False)
                 End If
                 If slueCoeficientes.EditValue = 0 And struControlArticulo.bCoeficientePorUno = False And struControlArticulo.bNoAplicarCoef = False Then
                     'En ocasiones el coeficiente tiene un campo vacio, en este caso cogemos el mayor de la tabla de coeficientes
