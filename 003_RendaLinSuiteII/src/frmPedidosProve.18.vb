@@ -528,13 +528,17 @@ Partial Public Class frmPedidosProve
         Dim sClaveCarga As String = CrearDocumento("Pedido Compra", txtNumeroDoc.Text, Nothing, "", False, False)
         objAvisosAlquiler.SalidasPendientesProve(txtNumeroDoc.Text, True)
 
+        ' Without a key, the note is not opened and the button stays visible.
+        If sClaveCarga = "" Then
+            CerrarFrmEspere()
+            Exit Sub
+        End If
+
         If chkAlquiler.EditValue = True Then
             InsertarLineaControlAlquiler(txtNumeroDoc.Text, "Pedido Compra", objFunciones.Usuario, "PRESUPUESTO PEDIDO")
             InsertarLineaControlAlquiler(sClaveCarga, "Albarán Compra", objFunciones.Usuario, "NUEVO PEDIDO")
         End If
 
-        ' Without a key, the note is not opened and the button stays visible.
-        If sClaveCarga = "" Then Exit Sub
         Funciones.clsFunciones.sItemBuscarKeyDown = sClaveCarga
         objAvisosAlquiler.DevolPendientesProve(sClaveCarga, False)
         ' Follow-up comments are copied from the order to the new delivery note.
