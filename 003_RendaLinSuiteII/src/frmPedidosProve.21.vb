@@ -246,6 +246,7 @@ Partial Public Class frmPedidosProve
                Dim frmMultiDispo As New frmDisponibilidadMultiAlmacen
                frmMultiDispo.AnalizarDisponibilidadReferencia(txtReferencia.Text, dtInicio.EditValue, dtFin.EditValue, txtCantidad.EditValue)
                frmMultiDispo.ShowDialog()
+               frmMultiDispo.Dispose()
 
          End Select
       End If
