@@ -493,11 +493,11 @@ Partial Public Class frmPedidosProve
         Else
             ' Columns 1, 3, 4, 5 and 6 of the lookup source are joined by position, and column 2
             ' is skipped. Reordering the lookup's columns changes this text.
-            txtInfoDomicilio.Text = CStr(CType(rowView, DataRowView).Row.ItemArray(1))
-            txtInfoDomicilio.Text = txtInfoDomicilio.Text + "   " + CStr(CType(rowView, DataRowView).Row.ItemArray(3))
-            txtInfoDomicilio.Text = txtInfoDomicilio.Text + "   " + CStr(CType(rowView, DataRowView).Row.ItemArray(4))
-            txtInfoDomicilio.Text = txtInfoDomicilio.Text + "   " + CStr(CType(rowView, DataRowView).Row.ItemArray(5))
-            txtInfoDomicilio.Text = txtInfoDomicilio.Text + "   " + CStr(CType(rowView, DataRowView).Row.ItemArray(6))
+            txtInfoDomicilio.Text = objFunciones.QuitarNulo(CType(rowView, DataRowView).Row.ItemArray(1))
+            txtInfoDomicilio.Text = txtInfoDomicilio.Text + "   " + objFunciones.QuitarNulo(CType(rowView, DataRowView).Row.ItemArray(3))
+            txtInfoDomicilio.Text = txtInfoDomicilio.Text + "   " + objFunciones.QuitarNulo(CType(rowView, DataRowView).Row.ItemArray(4))
+            txtInfoDomicilio.Text = txtInfoDomicilio.Text + "   " + objFunciones.QuitarNulo(CType(rowView, DataRowView).Row.ItemArray(5))
+            txtInfoDomicilio.Text = txtInfoDomicilio.Text + "   " + objFunciones.QuitarNulo(CType(rowView, DataRowView).Row.ItemArray(6))
         End If
 
     End Sub
