@@ -475,7 +475,7 @@ Partial Public Class frmPedidosProve
             End If
 
             ' Quantities are always rounded up to the next multiple of the minimum, never down.
-            If struControlArticulo.bMinVenta = True Then 'Utilizar minimos de venta
+            If struControlArticulo.bMinVenta = True AndAlso struControlArticulo.nMinimoVenta <> 0 Then 'Utilizar minimos de venta
                 Dim nValor As Double = txtCantidad.EditValue / struControlArticulo.nMinimoVenta
 
                 Dim Result As Long = Int(nValor)
