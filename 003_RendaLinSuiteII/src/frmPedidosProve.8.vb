@@ -171,24 +171,24 @@ Partial Public Class frmPedidosProve
 
         If objFunciones.QuitarNuloN(GridDetallesView.GetRowCellValue(nRow, "nIdConPreProve")) > 0 Then
             lSql = "UPDATE ConPreProveedores SET numServidas=numServidas-(" & objFunciones.PuntosXComas(GridDetallesView.GetRowCellValue(nRow, "numCantidad"), False) &
-                   ") WHERE strReferencia='" & objFunciones.QuitarNulo(GridDetallesView.GetRowCellValue(nRow, "strReferencia")) &
+                   ") WHERE strReferencia='" & TextoSql(objFunciones.QuitarNulo(GridDetallesView.GetRowCellValue(nRow, "strReferencia"))) &
                    "' AND nIdConPreProve=" & GridDetallesView.GetRowCellValue(nRow, "nIdConPreProve") &
-                   " AND strNumPresupuesto='" & objFunciones.QuitarNulo(GridDetallesView.GetRowCellValue(nRow, "sNumPresupuesto")) & "'"
+                   " AND strNumPresupuesto='" & TextoSql(objFunciones.QuitarNulo(GridDetallesView.GetRowCellValue(nRow, "sNumPresupuesto"))) & "'"
 
             objFunciones.ExecuteSql(lSql)
         End If
 
         If CBool(GridDetallesView.GetRowCellValue(nRow, "bolLote")) Then
-            lSql = "SELECT nIdConPreProve, strNumPedido, strReferencia, numCantidad, fecFechaFin, fecFechaInicio, nIdLoteCon " &
-                   "FROM ConPreProveedores WHERE strNumPedido='" & objFunciones.QuitarNulo(GridDetallesView.GetRowCellValue(nRow, "sNumPresupuesto")) &
-                   "' AND strLote='" & objFunciones.QuitarNulo(GridDetallesView.GetRowCellValue(nRow, "strReferencia")) &
+            lSql = "SELECT nIdConPreProve, strNumPresupuesto, strReferencia, numCantidad, fecFechaFin, fecFechaInicio, nIdLoteCon " &
+                   "FROM ConPreProveedores WHERE strNumPresupuesto='" & TextoSql(objFunciones.QuitarNulo(GridDetallesView.GetRowCellValue(nRow, "sNumPresupuesto"))) &
+                   "' AND strLote='" & TextoSql(objFunciones.QuitarNulo(GridDetallesView.GetRowCellValue(nRow, "strReferencia"))) &
                    "' AND nIdLoteCon=" & CInt(GridDetallesView.GetRowCellValue(nRow, "nIdLoteCon"))
             rTb = objFunciones.LlenarDataTable(lSql)
             For Each Rw In rTb.Rows
                 lSql = "UPDATE ConPreProveedores SET numServidas=numServidas-(" & objFunciones.PuntosXComas(CSng(Rw("numCantidad")), False) &
-                        ") WHERE strReferencia='" & objFunciones.QuitarNulo(Rw("strReferencia")) &
+                        ") WHERE strReferencia='" & TextoSql(objFunciones.QuitarNulo(Rw("strReferencia"))) &
                         "' AND nIdConPreProve=" & objFunciones.QuitarNulo(Rw("nIdConPreProve")) &
-                        " AND strNumPedido='" & objFunciones.QuitarNulo(Rw("strNumPedido")) & "'"
+                        " AND strNumPresupuesto='" & TextoSql(objFunciones.QuitarNulo(Rw("strNumPresupuesto"))) & "'"
                 objFunciones.ExecuteSql(lSql)
             Next
         End If
@@ -207,7 +207,7 @@ Partial Public Class frmPedidosProve
         nImporte = objFunciones.QuitarNuloN(GridDetallesView.GetRowCellValue(nRow, "numImporte"))
 
         lSql = "DELETE FROM ConPedProveedores WHERE nIdConPedProve=" & CInt(GridDetallesView.GetRowCellValue(nRow, "nIdConPedProve")) &
-               " AND strReferencia='" & objFunciones.QuitarNulo(GridDetallesView.GetRowCellValue(nRow, "strReferencia")) & "'"
+               " AND strReferencia='" & TextoSql(objFunciones.QuitarNulo(GridDetallesView.GetRowCellValue(nRow, "strReferencia"))) & "'"
         objFunciones.ExecuteSql(lSql)
 
         If objConfiguracion.struConfiGeneral.ControlDisponibilidad And chkAlquiler.Checked Then
