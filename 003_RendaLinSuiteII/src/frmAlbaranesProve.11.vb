@@ -390,7 +390,7 @@ Partial Public Class frmAlbaranesProve
             ' The invoicing button stays visible as soon as one row has numServidas different from
             ' numCantidad. For example, rows 10/10 and 5/3 show it; if every row matches, it ends
             ' hidden.
-            If CSng(GridDetallesView.GetRowCellValue(i, "numServidas")) <> CSng(GridDetallesView.GetRowCellValue(i, "numCantidad")) Then
+            If CSng(objFunciones.QuitarNuloN(GridDetallesView.GetRowCellValue(i, "numServidas"))) <> CSng(objFunciones.QuitarNuloN(GridDetallesView.GetRowCellValue(i, "numCantidad"))) Then
                 cmdFacturarDoc.Visible = True
                 Exit For
             Else
