@@ -136,13 +136,13 @@ Partial Public Class frmAlbaranesProve
                     Me.slueSerie.EditValue = objFunciones.QuitarNulo(drFila("strSerieAlb"))
                 End If
 
-                ' The series falls back to "A" when empty. A non-empty SerieVentas in the user
-                ' configuration then overrides both the supplier series and that default.
+                ' The series falls back to "A" when empty. On a new note, a non-empty SerieVentas in
+                ' the user configuration then overrides both the supplier series and that default.
                 If Me.slueSerie.Text = "" Then
                     Me.slueSerie.Text = "A"
                 End If
 
-                If objConfiguracion.struConfiUsuarios.SerieVentas <> "" Then
+                If Me.CtlBarraMtoGestion1.ModoBarra = "ALTAS" AndAlso objConfiguracion.struConfiUsuarios.SerieVentas <> "" Then
                     Me.slueSerie.Text = objConfiguracion.struConfiUsuarios.SerieVentas
                 End If
 
