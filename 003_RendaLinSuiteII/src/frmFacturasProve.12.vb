@@ -245,13 +245,13 @@ Partial Public Class frmFacturasProve
         slueSerie.EditValue = objFunciones.QuitarNulo(dr.Item("strSerieFac"))
       End If
 
-      ' An empty series falls back to "A". A user-configured series then overrides both the
-      ' supplier's series and this fallback.
+      ' An empty series falls back to "A". On a new invoice, a user-configured series then
+      ' overrides both the supplier's series and this fallback.
       If slueSerie.Text = "" Then
         slueSerie.Text = "A"
       End If
 
-      If objConfiguracion.struConfiUsuarios.SerieVentas <> "" Then
+      If CtlBarraMtoGestion1.ModoBarra = "ALTAS" AndAlso objConfiguracion.struConfiUsuarios.SerieVentas <> "" Then
         slueSerie.Text = objConfiguracion.struConfiUsuarios.SerieVentas
       End If
 
