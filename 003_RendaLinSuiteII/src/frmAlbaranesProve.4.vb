@@ -426,7 +426,7 @@ Partial Public Class frmAlbaranesProve
                     txtCantidad.EditValue = struControlArticulo.nMinimoVenta
                 End If
             End If
-            If struControlArticulo.bMinVenta = True Then
+            If struControlArticulo.bMinVenta = True AndAlso struControlArticulo.nMinimoVenta <> 0 Then
                 TotalMin = (txtCantidad.EditValue / struControlArticulo.nMinimoVenta)
                 RedondearMin = Int(TotalMin)
                 RestoMin = TotalMin - RedondearMin
