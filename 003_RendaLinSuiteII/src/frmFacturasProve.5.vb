@@ -167,7 +167,7 @@ Partial Public Class frmFacturasProve
                 txtCantidad.EditValue = struControlArticulo.nMinimoVenta
             End If
         End If
-        If struControlArticulo.bMinVenta Then
+        If struControlArticulo.bMinVenta AndAlso struControlArticulo.nMinimoVenta <> 0 Then
             ' When bMinVenta is set, the quantity is rounded up to the next whole multiple of the
             ' minimum. For example, with a minimum of 6, a quantity of 14 gives 14 / 6 = 2.33, so
             ' part = 2 and the result is 6 * 3 = 18. A quantity of 12 stays 12.
