@@ -268,7 +268,7 @@ Partial Public Class frmFacturasProve
 
     End Sub
 
-    Private Sub seTarifa_Click(sender As Object, e As EventArgs) Handles seTamaño.Click
+    Private Sub seTarifa_Click(sender As Object, e As EventArgs) Handles seTarifa.Click
 
         Dim sDato As String
         sDato = objFunciones.Vinculo("Articulos", "strReferencia", "strReferencia", txtReferencia.Text, NumTipoDato.Cadena, NumTipoDato.Cadena, "")
