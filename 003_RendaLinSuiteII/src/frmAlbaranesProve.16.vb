@@ -193,7 +193,7 @@ Partial Public Class frmAlbaranesProve
                         slueCoeficientes.Text = 1
                         slueCoeficientes.EditValue = 1
                     End If
-                    strCodigo = strCodigo & "," & objFunciones.PuntosXComas(slueCoeficientes.Text)
+                    If slueCoeficientes.EditValue <> 0 Then strCodigo = strCodigo & "," & objFunciones.PuntosXComas(slueCoeficientes.Text)
                 End If
                 If slueCoeficientes.EditValue = 0 And struControlArticulo.bCoeficientePorUno = False And struControlArticulo.bNoAplicarCoef = False Then
                     SqlV = "SELECT MAX(numCoef) AS Coef FROM Coeficientes"
