@@ -201,7 +201,7 @@ Partial Public Class frmFacturasProve
                         slueCoeficientes.EditValue = 1
                     End If
 
-                    Valores = Valores & "," & objFunciones.PuntosXComas(slueCoeficientes.Text, False)
+                    If slueCoeficientes.EditValue <> 0 Then Valores = Valores & "," & objFunciones.PuntosXComas(slueCoeficientes.Text, False)
                 End If
 
                 'Guardar el Coeficiente Máximo
