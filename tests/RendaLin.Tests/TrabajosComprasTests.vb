@@ -370,4 +370,25 @@ Public Class TrabajosComprasTests
             p.Recoger()
         End Try
     End Sub
+    ' Duplicar (nbDuplicarDoc) a pedido a proveedor keeping the supplier's document number: refused at Validar, as the
+    ' source order of the year has that number; no second order is saved.
+    <Fact>
+    Public Sub ElDuplicadoDeUnPedidoDeProveedorNoRepiteSuDocumento()
+        Datos(12060)
+        Dim f = p.Nuevo(Of frmPedidosProve)("btnPedidosC")
+        Try
+            p.Ejecutar(Sub()
+                           Elegir(f, "Proveedor 12060")
+                           f.txtSuDocumento.Text = "SD12060"
+                           Programa.Linea(f, "R12061", 2, 10)
+                           Barra(f, "aceValidar")
+                           f.nbDuplicarDoc.PerformClick()
+                           Barra(f, "aceValidar")
+                       End Sub)
+            Assert.Contains("El Número de Pedido ya existe", p.Mensajes)
+            Assert.Equal(1, CInt(p.Sql("SELECT COUNT(*) FROM PedProveedores WHERE numCdProvedor=12060")))
+        Finally
+            p.Recoger()
+        End Try
+    End Sub
 End Class
