@@ -15,6 +15,15 @@ Partial Public Class frmPedidosClientes
     ''' </summary>
     Private Sub Validar(ByVal bContinuar As Boolean)
 
+        ' Igualar orden de carga al pedido
+        If objConfiguracion.struConfiGeneral.UtilEan = True And chkAlquiler.Checked = True Then
+            If objConfiguracion.struConfiUsuarios.OCIgualarAlPedido = True Then
+                cboOrdenCarga.Text = "Igualar al Pedido"
+            Else
+                cboOrdenCarga.Text = "Independiente"
+            End If
+        End If
+
         ' Verificar si hay al menos una línea de detalles y si el campo cboOrdenCarga es diferente de "Independiente"
         If GridDetallesView.RowCount = 0 And cboOrdenCarga.Text <> "Independiente" Then
             objMsgBoxVoz.Show("No se puede Validar un Pedido sin líneas de Detalles", False, False, False, "Introduzca al menos una Anotación", "")
@@ -25,15 +34,6 @@ Partial Public Class frmPedidosClientes
         If slueNombre.Text = "" Then
             slueNombre.ShowPopup()
             Exit Sub
-        End If
-
-        ' Igualar orden de carga al pedido
-        If objConfiguracion.struConfiGeneral.UtilEan = True And chkAlquiler.Checked = True Then
-            If objConfiguracion.struConfiUsuarios.OCIgualarAlPedido = True Then
-                cboOrdenCarga.Text = "Igualar al Pedido"
-            Else
-                cboOrdenCarga.Text = "Independiente"
-            End If
         End If
 
         ' Verificar fechas de inicio y devolución
