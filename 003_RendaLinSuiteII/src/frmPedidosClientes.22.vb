@@ -438,6 +438,7 @@ Partial Public Class frmPedidosClientes
             frmImportarLineas.nCoef = DateDiff(DateInterval.Day, dtFechaInicio.EditValue, dtFechaDevol.EditValue) + 1
         End If
         frmImportarLineas.ShowDialog()
+        frmImportarLineas.Dispose()
         'Recalcular Importes
         sSqlLineas = "SELECT strReferencia, strDescripcion, numCdAlmacen, numImporte, numCantidad, numPrecio, numDto, numCoeficiente, numDiasAlq, numPrecioCoste, numPorBene FROM ConPedClientes WHERE strNumPedido='" & Replace(strNumeroDoc, "'", "''") & "'"
         ' Runs after the dialog closes, whether or not any line was imported, so every line of the
