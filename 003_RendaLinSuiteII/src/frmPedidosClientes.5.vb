@@ -336,6 +336,7 @@ Partial Public Class frmPedidosClientes
                 txtNumero.Enabled = True
                 txtNumero.EditValue = 0
                 txtNumero.Focus()
+                objPed.Dispose()
                 Exit Sub
             End If
         End If
@@ -344,6 +345,7 @@ Partial Public Class frmPedidosClientes
         If CInt(txtCodigo.EditValue) = 0 Then
             objMsgBoxVoz.Show("Seleccione un Cliente antes.", False, False, False, "", "")
             slueNombre.Focus()
+            objPed.Dispose()
             Exit Sub
         End If
 
@@ -421,6 +423,7 @@ Partial Public Class frmPedidosClientes
                 MostrarTotales()
             End If
         End With
+        objPed.Dispose()
     End Sub
 
     Private Sub CtlBarraMtoGestion1_ClickCancelar() Handles CtlBarraMtoGestion1.ClickCancelar
