@@ -125,7 +125,7 @@ Partial Public Class frmPedidosClientes
 
         If objConfiguracion.struConfiUsuarios.IgualarPresu Then
             strcad = "SELECT numServidas FROM ConPreClientes WHERE strReferencia='" & objFunciones.CaracterNoValido(objFunciones.QuitarNulo(GridDetallesView.GetRowCellValue(nRow, "strReferencia"))) _
-                       & "' AND nIdConPreCliente=" & objFunciones.QuitarNulo(GridDetallesView.GetRowCellValue(nRow, "nIdConPreCliente")) _
+                       & "' AND nIdConPreCliente=" & objFunciones.QuitarNuloN(GridDetallesView.GetRowCellValue(nRow, "nIdConPreCliente")) _
                        & " AND strNumPresupuesto='" & objFunciones.CaracterNoValido(objFunciones.QuitarNulo(GridDetallesView.GetRowCellValue(nRow, "sNumPresupuesto"))) & "'"
             dtgNew = objFunciones.LlenarDataTable(strcad)
             If dtgNew.Rows.Count > 0 Then
