@@ -252,7 +252,7 @@ Partial Public Class frmAlbaranesClientes
     Private Sub CalcularPreciosEspeciales()
         'Base Imponible
         txtBIesp.EditValue = txtImpoMATesp.EditValue + txtImpoPEResp.EditValue + txtImpoTRANSesp.EditValue
-        ' With a zero base, the VAT, surcharge and total keep whatever values they held before.
+        ' A zero base sets VAT, surcharge and total to zero.
         If txtBIesp.EditValue <> 0 Then
             'IVA
             txtIVAesp.EditValue = (txtBIesp.EditValue * 21) / 100
@@ -266,6 +266,10 @@ Partial Public Class frmAlbaranesClientes
 
             'Importe Total
             txtImpTotalesp.EditValue = txtBIesp.EditValue + txtIVAesp.EditValue + txtREesp.EditValue
+        Else
+            txtIVAesp.EditValue = 0
+            txtREesp.EditValue = 0
+            txtImpTotalesp.EditValue = 0
         End If
     End Sub
 
