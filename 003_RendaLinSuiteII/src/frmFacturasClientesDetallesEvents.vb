@@ -198,7 +198,7 @@ Partial Public Class frmFacturasClientes
     ''' </summary>
     Private Sub CalcularPreciosEspeciales()
         txtBIesp.EditValue = txtImpoMATesp.EditValue + txtImpoPEResp.EditValue + txtImpoTRANSesp.EditValue
-        ' With a zero base, the VAT, surcharge and total fields keep whatever they held before.
+        ' A zero base sets VAT, surcharge and total to zero.
         If txtBIesp.EditValue <> 0 Then
             txtIVAesp.EditValue = (txtBIesp.EditValue * 21) / 100
             txtIVAesp.EditValue = (txtBIesp.EditValue * 21) / 100
@@ -208,6 +208,10 @@ Partial Public Class frmFacturasClientes
                 txtREesp.EditValue = 0
             End If
             txtImpTotalesp.EditValue = txtBIesp.EditValue + txtIVAesp.EditValue + txtREesp.EditValue
+        Else
+            txtIVAesp.EditValue = 0
+            txtREesp.EditValue = 0
+            txtImpTotalesp.EditValue = 0
         End If
     End Sub
 
