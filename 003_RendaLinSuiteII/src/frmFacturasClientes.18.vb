@@ -59,7 +59,7 @@ Partial Public Class frmFacturasClientes
 
             ' The parentheses keep a negative difference valid SQL, since a reduced line yields
             ' numServidas+(-3) and hands those units back to the delivery note.
-            SqlStr = "UPDATE ConAlbClientes SET numServidas=numServidas+(" & objFunciones.PuntosXComas(nDifer, False) & ")" & " WHERE " & "strReferencia='" & Replace(Convert.ToString(GridDetallesView.GetRowCellValue(nRow, "strReferencia")), "'", "''") & "' AND " & "strNumAlbaran='" & Replace(objFunciones.QuitarNulo(GridDetallesView.GetRowCellValue(nRow, "sNumAlbaran")), "'", "''") & "' AND " & "nIdConAlbCliente" & "=" & objFunciones.QuitarNulo(GridDetallesView.GetRowCellValue(nRow, "nIdConAlbCliente"))
+            SqlStr = "UPDATE ConAlbClientes SET numServidas=numServidas+(" & objFunciones.PuntosXComas(nDifer, False) & ")" & " WHERE " & "strReferencia='" & Replace(Convert.ToString(GridDetallesView.GetRowCellValue(nRow, "strReferencia")), "'", "''") & "' AND " & "strNumAlbaran='" & Replace(objFunciones.QuitarNulo(GridDetallesView.GetRowCellValue(nRow, "sNumAlbaran")), "'", "''") & "' AND " & "nIdConAlbCliente" & "=" & objFunciones.QuitarNuloN(GridDetallesView.GetRowCellValue(nRow, "nIdConAlbCliente"))
             objFunciones.ExecuteSql(SqlStr)
             Return True
         End If
