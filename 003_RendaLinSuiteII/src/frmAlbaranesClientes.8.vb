@@ -254,6 +254,11 @@ Partial Public Class frmAlbaranesClientes
                                 ' header dates are then reloaded from the saved note.
                                 If CDbl(objFunciones.QuitarNulo(CType(GridDetallesView, GridView).GetRowCellValue(nContLineas, "nIdConPedCliente"))) <> 0 Then
                                     objMsgBoxVoz.Show("No se puede Modificar las Fechas en las Líneas de Detalles que vengan de un Pedido", False, False, False, "", "")
+                                    If txtNumeroDoc.Text = "" Then
+                                        dtFechaInicio.EditValue = CDate(objFunciones.Vinculo("ConAlbClientes", "fecFechaInicio", "strNumAlbaran", strNumeroDoc, NumTipoDato.CadenaCondicion, NumTipoDato.FechaInsercion, ""))
+                                        dtFechaDevol.EditValue = CDate(objFunciones.Vinculo("ConAlbClientes", "fecFechaFin", "strNumAlbaran", strNumeroDoc, NumTipoDato.CadenaCondicion, NumTipoDato.FechaInsercion, ""))
+                                        Exit Sub
+                                    End If
                                     Dim fecFechaInicio As Date = objFunciones.Vinculo("AlbClientes", "fecFechaSolicitud", "strNumAlbaran", txtNumeroDoc.Text, NumTipoDato.CadenaCondicion, NumTipoDato.FechaInsercion, "")
                                     dtFechaInicio.EditValue = fecFechaInicio
                                     Dim fecFechaFin As Date = objFunciones.Vinculo("AlbClientes", "fecFechaEntrega", "strNumAlbaran", txtNumeroDoc.Text, NumTipoDato.CadenaCondicion, NumTipoDato.FechaInsercion, "")
