@@ -224,6 +224,11 @@ Partial Public Class frmFacturasClientes
                             If objFunciones.QuitarNulo(GridDetallesView.GetRowCellValue(i, "strReferencia")) <> "." Then
                                 If Not (objFunciones.QuitarNulo(GridDetallesView.GetRowCellValue(i, "nIdConAlbCliente")) = 0) Then
                                     objMsgBoxVoz.Show("No se puede Modificar las Fechas en las Líneas de Detalles que vengan de un Albarán", False, False, False, "", "")
+                                    If txtNumeroDoc.Text = "" Then
+                                        dtFechaInicio.EditValue = CDate(objFunciones.Vinculo("ConFacClientes", "fecFechaInicio", "strNumFactura", sNumSerie, 1, 2, ""))
+                                        dtFechaDevol.EditValue = CDate(objFunciones.Vinculo("ConFacClientes", "fecFechaFin", "strNumFactura", sNumSerie, 1, 2, ""))
+                                        Exit Sub
+                                    End If
                                     Dim dFecha As Date = objFunciones.Vinculo("FacClientes", "fecFechaSolicitud", "strNumFactura", txtNumeroDoc.Text, 1, 2, "")
                                     dtFechaInicio.EditValue = dFecha
                                     dFecha = objFunciones.Vinculo("FacClientes", "fecFechaEntrega", "strNumFactura", txtNumeroDoc.Text, 1, 2, "")
