@@ -223,6 +223,7 @@ Partial Public Class frmAlbaranesClientes
         pnom.fecFechaFin = dtFechaDevol.EditValue
         pnom.sModo = CtlBarraMtoGestion1.ModoBarra
         pnom.ShowDialog()
+        pnom.Dispose()
         ' The note number is resolved again after the dialog. Then every line of that note gets
         ' its prices recalculated and the grid is reloaded.
         If txtNumeroDoc.Text <> "" Then
