@@ -271,6 +271,7 @@ Partial Public Class frmFacturasClientes
         frm.sTablaCon = "ConFacClientes"
         frm.numPrecioDoc = "numPrecio"
         frm.ShowDialog()
+        frm.Dispose()
         MostrarDetalles()
     End Sub
 
