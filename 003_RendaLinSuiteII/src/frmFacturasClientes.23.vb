@@ -263,6 +263,7 @@ Partial Class frmFacturasClientes
         frm.sModo = CtlBarraMtoGestion1.ModoBarra
 
         frm.ShowDialog()
+        frm.Dispose()
 
         ' The number is read again after the dialog. An invoice with no document number yet keeps
         ' its lines under UsuarioNum, and the reload must use the same key the pack form wrote to.
@@ -311,6 +312,7 @@ Partial Class frmFacturasClientes
 
         Me.GridDetallesView.SetRowCellValue(Me.GridDetallesView.FocusedRowHandle, "numDto", frm.txtDtoReal.EditValue)
         Me.GridDetallesView.SetRowCellValue(Me.GridDetallesView.FocusedRowHandle, "strFormulaDto", frm.txtFormula.Text)
+        frm.Dispose()
 
         Me.GridDetallesView.FocusedRowHandle = nFila
 
