@@ -186,6 +186,7 @@ Partial Public Class frmFacturasClientes
         frmDisponib.AnalizarDisponibilidadReferencia(GridDetallesView.GetRowCellValue(GridDetallesView.FocusedRowHandle, "strReferencia"), GridDetallesView.GetRowCellValue(GridDetallesView.FocusedRowHandle, "fecFechaInicio"), GridDetallesView.GetRowCellValue(GridDetallesView.FocusedRowHandle, "fecFechaFin"), 0F)
 
         frmDisponib.ShowDialog()
+        frmDisponib.Dispose()
 
         CtlBarraMtoGestion1.aceDisponibilidad.Expanded = True
 
