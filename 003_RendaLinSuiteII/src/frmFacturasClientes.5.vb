@@ -141,6 +141,7 @@ Partial Public Class frmFacturasClientes
                 txtNumero.Enabled = True
                 txtNumero.EditValue = 0
                 txtNumero.Focus()
+                frmDocDeDoc.Dispose()
                 Exit Sub
             End If
         End If
@@ -150,6 +151,7 @@ Partial Public Class frmFacturasClientes
         If CInt(txtCodigo.EditValue) = 0 Then
             objMsgBoxVoz.Show("Seleccione un Cliente antes.", False, False, False, "", "")
             slueNombre.Focus()
+            frmDocDeDoc.Dispose()
             Exit Sub
         Else
 
@@ -241,6 +243,7 @@ Partial Public Class frmFacturasClientes
 
             End If
         End If
+        frmDocDeDoc.Dispose()
     End Sub
 
     Private Sub CtlBarraMtoGestion1_ClickCancelar() Handles CtlBarraMtoGestion1.ClickCancelar
