@@ -477,4 +477,21 @@ Public Class TrabajosVentasTests
         Assert.Equal(2, CInt(p.Sql("SELECT COUNT(*) FROM ConFacClientes WHERE strReferencia='REF11090'")))
         Assert.Equal(2, CInt(p.Sql("SELECT COUNT(*) FROM ConFacClientes WHERE strReferencia='REF11090' AND fecFechaInicio IS NULL AND fecFechaFin IS NULL")))
     End Sub
+
+    ' Importes especiales del pedido: the materials amount typed as 100 and then put back to 0 leaves the order saved
+    ' with its special total at 0.
+    <Fact>
+    Public Sub ElTotalEspecialVueltoACeroSeGuardaACero()
+        Documento(Of frmPedidosClientes)("btnPedidosV", 11100, Sub(f)
+                                                               End Sub,
+                                          Sub(f)
+                                              For Each n In {100, 0}
+                                                  f.txtImpoMATesp.EditValue = n
+                                                  f.txtImpoPEResp.EditValue = 0
+                                                  f.txtImpoTRANSesp.EditValue = 0
+                                                  GetType(Control).GetMethod("OnLostFocus", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.txtImpoMATesp, {EventArgs.Empty})
+                                              Next
+                                          End Sub)
+        Assert.Equal(0.0, CDbl(p.Sql("SELECT numIMPTOTALesp FROM PedClientes WHERE numCdCliente=11100")))
+    End Sub
 End Class
