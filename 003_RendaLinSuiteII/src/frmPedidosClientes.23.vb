@@ -240,10 +240,15 @@ Partial Public Class frmPedidosClientes
         frmAP.bAlquiler = chkAlquiler.Checked
         ' Inclusive day count, e.g. a start on the 1st and a return on the 3rd gives 2 + 1 = 3
         ' days.
-        frmAP.numDiasAlq = DateDiff(DateInterval.Day, dtFechaInicio.EditValue, dtFechaDevol.EditValue) + 1 'Fecha Inicio / Fecha Fin.
-        ' The coefficient lookup is set to the same day count first, and numCoeficiente is then
-        ' read back from it.
-        slueCoeficientes.EditValue = DateDiff(DateInterval.Day, dtFechaInicio.EditValue, dtFechaDevol.EditValue) + 1 'Fecha Inicio / Fecha Fin.
+        If IsDate(dtFechaInicio.EditValue) And IsDate(dtFechaDevol.EditValue) Then
+            frmAP.numDiasAlq = DateDiff(DateInterval.Day, dtFechaInicio.EditValue, dtFechaDevol.EditValue) + 1 'Fecha Inicio / Fecha Fin.
+            ' The coefficient lookup is set to the same day count first, and numCoeficiente is then
+            ' read back from it.
+            slueCoeficientes.EditValue = DateDiff(DateInterval.Day, dtFechaInicio.EditValue, dtFechaDevol.EditValue) + 1 'Fecha Inicio / Fecha Fin.
+        Else
+            frmAP.numDiasAlq = 1
+            slueCoeficientes.EditValue = 1
+        End If
         frmAP.numCoeficiente = slueCoeficientes.EditValue
         frmAP.fecFechaInicio = dtFechaInicio.EditValue
         frmAP.fecFechaFin = dtFechaDevol.EditValue
