@@ -216,8 +216,13 @@ Partial Public Class frmAlbaranesClientes
         pnom.bAlquiler = chkAlquiler.Checked
         ' Rental days count both ends: start on the 1st and return on the 3rd gives 3 days. The
         ' coefficient lookup is set to the same count and passed on.
-        pnom.numDiasAlq = DateDiff(DateInterval.Day, dtFechaInicio.EditValue, dtFechaDevol.EditValue) + 1
-        slueCoeficientes.EditValue = DateDiff(DateInterval.Day, dtFechaInicio.EditValue, dtFechaDevol.EditValue) + 1
+        If IsDate(dtFechaInicio.EditValue) And IsDate(dtFechaDevol.EditValue) Then
+            pnom.numDiasAlq = DateDiff(DateInterval.Day, dtFechaInicio.EditValue, dtFechaDevol.EditValue) + 1
+            slueCoeficientes.EditValue = DateDiff(DateInterval.Day, dtFechaInicio.EditValue, dtFechaDevol.EditValue) + 1
+        Else
+            pnom.numDiasAlq = 1
+            slueCoeficientes.EditValue = 1
+        End If
         pnom.numCoeficiente = slueCoeficientes.EditValue
         pnom.fecFechaInicio = dtFechaInicio.EditValue
         pnom.fecFechaFin = dtFechaDevol.EditValue
