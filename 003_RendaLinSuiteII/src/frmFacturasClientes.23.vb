@@ -251,10 +251,15 @@ Partial Class frmFacturasClientes
         frm.bAlquiler = chkAlquiler.Checked
         ' 19/03/2018
         ' Calculamos los coeficientes de Días de Alquiler
-        frm.numDiasAlq = DateDiff(DateInterval.Day, dtFechaInicio.EditValue, dtFechaDevol.EditValue) + 1
-        ' The coefficient lookup is set to that same day count, and the pack form then reads its
-        ' coefficient back from this editor.
-        slueCoeficientes.EditValue = DateDiff(DateInterval.Day, dtFechaInicio.EditValue, dtFechaDevol.EditValue) + 1
+        If IsDate(dtFechaInicio.EditValue) And IsDate(dtFechaDevol.EditValue) Then
+            frm.numDiasAlq = DateDiff(DateInterval.Day, dtFechaInicio.EditValue, dtFechaDevol.EditValue) + 1
+            ' The coefficient lookup is set to that same day count, and the pack form then reads its
+            ' coefficient back from this editor.
+            slueCoeficientes.EditValue = DateDiff(DateInterval.Day, dtFechaInicio.EditValue, dtFechaDevol.EditValue) + 1
+        Else
+            frm.numDiasAlq = 1
+            slueCoeficientes.EditValue = 1
+        End If
         frm.numCoeficiente = slueCoeficientes.EditValue
 
         frm.fecFechaInicio = dtFechaInicio.EditValue
