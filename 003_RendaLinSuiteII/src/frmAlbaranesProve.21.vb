@@ -162,11 +162,16 @@ Partial Public Class frmAlbaranesProve
         frmAddPack.bAlquiler = chkAlquiler.Checked
         ' The rental day count includes both ends. For example, a start of 1 June and a return of
         ' 3 June gives DateDiff 2 + 1 = 3 days.
-        frmAddPack.numDiasAlq = DateDiff(DateInterval.Day, dtFechaInicio.EditValue, dtFechaDevol.EditValue) + 1
+        If IsDate(dtFechaInicio.EditValue) And IsDate(dtFechaDevol.EditValue) Then
+            frmAddPack.numDiasAlq = DateDiff(DateInterval.Day, dtFechaInicio.EditValue, dtFechaDevol.EditValue) + 1
 
-        ' The coefficient lookup is set to the same day count, and the pack form receives whatever
-        ' value the lookup holds.
-        slueCoeficientes.EditValue = DateDiff(DateInterval.Day, dtFechaInicio.EditValue, dtFechaDevol.EditValue) + 1
+            ' The coefficient lookup is set to the same day count, and the pack form receives whatever
+            ' value the lookup holds.
+            slueCoeficientes.EditValue = DateDiff(DateInterval.Day, dtFechaInicio.EditValue, dtFechaDevol.EditValue) + 1
+        Else
+            frmAddPack.numDiasAlq = 1
+            slueCoeficientes.EditValue = 1
+        End If
         frmAddPack.numCoeficiente = slueCoeficientes.EditValue
 
         frmAddPack.fecFechaInicio = dtFechaInicio.EditValue
