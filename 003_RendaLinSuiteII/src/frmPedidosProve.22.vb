@@ -104,10 +104,15 @@ Partial Public Class frmPedidosProve
         frm.bAlquiler = chkAlquiler.Checked
         ' Inclusive day count: a start on the 1st and a return on the 3rd gives DateDiff 2, plus
         ' 1, so 3 days. The same day gives 1.
-        frm.numDiasAlq = (DateDiff(DateInterval.Day, CDate(dtFechaInicio.EditValue), CDate(dtFechaDevol.EditValue)) + 1)
-        ' The coefficient lookup is set to that same day count, and its value is passed to the
-        ' dialog.
-        slueCoeficientes.EditValue = (DateDiff(DateInterval.Day, CDate(dtFechaInicio.EditValue), CDate(dtFechaDevol.EditValue)) + 1)
+        If IsDate(dtFechaInicio.EditValue) And IsDate(dtFechaDevol.EditValue) Then
+            frm.numDiasAlq = (DateDiff(DateInterval.Day, CDate(dtFechaInicio.EditValue), CDate(dtFechaDevol.EditValue)) + 1)
+            ' The coefficient lookup is set to that same day count, and its value is passed to the
+            ' dialog.
+            slueCoeficientes.EditValue = (DateDiff(DateInterval.Day, CDate(dtFechaInicio.EditValue), CDate(dtFechaDevol.EditValue)) + 1)
+        Else
+            frm.numDiasAlq = 1
+            slueCoeficientes.EditValue = 1
+        End If
         frm.numCoeficiente = slueCoeficientes.EditValue
         frm.fecFechaInicio = dtFechaInicio.EditValue
         frm.fecFechaFin = dtFechaDevol.EditValue
