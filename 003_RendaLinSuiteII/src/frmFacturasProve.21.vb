@@ -127,9 +127,14 @@ Partial Public Class frmFacturasProve
         fCon.bAlquiler = chkAlquiler.Checked
         ' Inclusive day count: a start and return on the same day give 1, and the 1st to the 3rd
         ' give 3.
-        fCon.numDiasAlq = DateDiff(DateInterval.Day, CDate(dtFechaInicio.EditValue), CDate(dtFechaDevol.EditValue)) + 1
+        If IsDate(dtFechaInicio.EditValue) And IsDate(dtFechaDevol.EditValue) Then
+            fCon.numDiasAlq = DateDiff(DateInterval.Day, CDate(dtFechaInicio.EditValue), CDate(dtFechaDevol.EditValue)) + 1
 
-        slueCoeficientes.EditValue = DateDiff(DateInterval.Day, CDate(dtFechaInicio.EditValue), CDate(dtFechaDevol.EditValue)) + 1
+            slueCoeficientes.EditValue = DateDiff(DateInterval.Day, CDate(dtFechaInicio.EditValue), CDate(dtFechaDevol.EditValue)) + 1
+        Else
+            fCon.numDiasAlq = 1
+            slueCoeficientes.EditValue = 1
+        End If
 
 
         fCon.numCoeficiente = slueCoeficientes.EditValue
