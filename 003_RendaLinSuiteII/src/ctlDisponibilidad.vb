@@ -320,6 +320,7 @@ Public Class ctlDisponibilidad
 
                     myChildForm.AnalizarDisponibilidadReferencia(sReferencia, dtInicio.EditValue, dtFin.EditValue, Nothing)
                     myChildForm.ShowDialog()
+                    myChildForm.Dispose()
 
             End Select
 
