@@ -170,6 +170,7 @@ Partial Public Class frmAlbaranesProve
                     Dim BusquedaDisp As New frmDisponibilidadMultiAlmacen
                     BusquedaDisp.AnalizarDisponibilidadReferencia(Me.GridDetallesView.GetRowCellValue(Me.GridDetallesView.FocusedRowHandle, "strReferencia"), Me.GridDetallesView.GetRowCellValue(Me.GridDetallesView.FocusedRowHandle, "fecFechaInicio"), Me.GridDetallesView.GetRowCellValue(Me.GridDetallesView.FocusedRowHandle, "fecFechaFin"), 0)
                     BusquedaDisp.ShowDialog()
+                    BusquedaDisp.Dispose()
                 End If
 
         End Select
