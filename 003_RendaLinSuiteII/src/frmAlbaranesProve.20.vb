@@ -258,6 +258,7 @@ Partial Public Class frmAlbaranesProve
                     ' header dates.
                     objDisponibilidadMultiAlmacen.AnalizarDisponibilidadReferencia(txtReferencia.Text, dtInicio.EditValue, dtFin.EditValue, txtCantidad.EditValue)
                     objDisponibilidadMultiAlmacen.ShowDialog()
+                    objDisponibilidadMultiAlmacen.Dispose()
             End Select
         End If
     End Sub
