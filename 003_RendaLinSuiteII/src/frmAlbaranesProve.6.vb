@@ -227,6 +227,7 @@ Partial Public Class frmAlbaranesProve
                                                     CDate(GridDetallesView.GetRowCellValue(GridDetallesView.FocusedRowHandle, "fecFechaFin")),
                                                     0)
             frmDis.ShowDialog()
+            frmDis.Dispose()
 
             ' The availability panel is left expanded once the dialog closes.
             CtlBarraMtoGestion1.aceDisponibilidad.Expanded = True
