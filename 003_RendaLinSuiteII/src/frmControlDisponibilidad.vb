@@ -363,6 +363,7 @@ Public Class frmControlDisponibilidad
     Private Sub SimpleButton1_Click(sender As Object, e As EventArgs)
         Dim frm As New frmDisponibilidadMultiAlmacen
         frm.ShowDialog()
+        frm.Dispose()
 
     End Sub
 End Class
