@@ -341,6 +341,7 @@ Partial Public Class frmFacturasProve
         Dim frmDisponibilidadMultiAlmacen As New frmDisponibilidadMultiAlmacen
         frmDisponibilidadMultiAlmacen.AnalizarDisponibilidadReferencia(GridDetallesView.GetRowCellValue(GridDetallesView.FocusedRowHandle, "strReferencia"), GridDetallesView.GetRowCellValue(GridDetallesView.FocusedRowHandle, "fecFechaInicio"), GridDetallesView.GetRowCellValue(GridDetallesView.FocusedRowHandle, "fecFechaFin"), 0)
         frmDisponibilidadMultiAlmacen.ShowDialog()
+        frmDisponibilidadMultiAlmacen.Dispose()
 
         CtlBarraMtoGestion1.aceDisponibilidad.Expanded = True
     End Sub
