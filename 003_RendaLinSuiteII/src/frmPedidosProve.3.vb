@@ -167,6 +167,7 @@ Partial Public Class frmPedidosProve
                 Dim FrmDisponibilidad = New frmDisponibilidadMultiAlmacen
                 FrmDisponibilidad.AnalizarDisponibilidadReferencia(GridDetallesView.GetRowCellValue(GridDetallesView.FocusedRowHandle, "strReferencia"), GridDetallesView.GetRowCellValue(GridDetallesView.FocusedRowHandle, "fecFechaInicio"), GridDetallesView.GetRowCellValue(GridDetallesView.FocusedRowHandle, "fecFechaFin"), 0)
                 FrmDisponibilidad.ShowDialog()
+                FrmDisponibilidad.Dispose()
         End Select
     End Sub
 
