@@ -215,6 +215,7 @@ Partial Public Class frmPedidosProve
         Dim frmPasoParametros As New frmDisponibilidadMultiAlmacen
         frmPasoParametros.AnalizarDisponibilidadReferencia(GridDetallesView.GetRowCellValue(GridDetallesView.FocusedRowHandle, "strReferencia"), GridDetallesView.GetRowCellValue(GridDetallesView.FocusedRowHandle, "fecFechaInicio"), GridDetallesView.GetRowCellValue(GridDetallesView.FocusedRowHandle, "fecFechaFin"), 0)
         frmPasoParametros.ShowDialog()
+        frmPasoParametros.Dispose()
 
         CtlBarraMtoGestion1.aceDisponibilidad.Expanded = True
     End Sub
