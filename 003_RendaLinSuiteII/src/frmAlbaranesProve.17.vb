@@ -503,7 +503,7 @@ Partial Public Class frmAlbaranesProve
     ''' Works out the special price block. The base is the sum of the three amount fields, VAT is
     ''' fixed at 21% of the base, and the surcharge is 5.2% only when the VAT regime reads
     ''' "Recargo". Example: base 100 gives VAT 21, surcharge 5.2 and total 126.2. With a base of 0,
-    ''' the VAT, surcharge and total keep their previous values.
+    ''' the VAT, surcharge and total are 0.
     ''' </summary>
     Private Sub CalcularPreciosEspeciales()
         txtBIesp.EditValue = txtImpoMATesp.EditValue + txtImpoPEResp.EditValue + txtImpoTRANSesp.EditValue
@@ -516,6 +516,10 @@ Partial Public Class frmAlbaranesProve
                 Me.txtREesp.EditValue = 0
             End If
             Me.txtImpTotalesp.EditValue = (Me.txtBIesp.EditValue + Me.txtIVAesp.EditValue) + Me.txtREesp.EditValue
+        Else
+            Me.txtIVAesp.EditValue = 0
+            Me.txtREesp.EditValue = 0
+            Me.txtImpTotalesp.EditValue = 0
         End If
 
     End Sub
