@@ -488,7 +488,7 @@ Partial Public Class frmFacturasProve
         ' The special-price base is the sum of the three amounts.
         txtBIesp.EditValue = txtImpoMATesp.EditValue + txtImpoPEResp.EditValue + txtImpoTRANSesp.EditValue
 
-        ' With a zero base, tax, surcharge and total keep their previous values.
+        ' With a zero base, tax, surcharge and total are zero.
         If txtBIesp.EditValue <> 0 Then
 
             ' VAT is fixed at 21%. The surcharge is 5.2% only when the regime text is exactly
@@ -503,6 +503,10 @@ Partial Public Class frmFacturasProve
 
             txtImpTotalesp.EditValue = txtBIesp.EditValue + txtIVAesp.EditValue + txtREesp.EditValue
 
+        Else
+            txtIVAesp.EditValue = 0
+            txtREesp.EditValue = 0
+            txtImpTotalesp.EditValue = 0
         End If
 
     End Sub
