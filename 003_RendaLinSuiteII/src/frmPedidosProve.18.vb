@@ -475,8 +475,8 @@ Partial Public Class frmPedidosProve
 
     Private Sub CalcularPreciosEspeciales()
 
-        ' The special base is materials plus labour plus transport. A base of zero leaves VAT,
-        ' surcharge and total unchanged.
+        ' The special base is materials plus labour plus transport. A base of zero sets VAT,
+        ' surcharge and total to zero.
         txtBIesp.EditValue = txtImpoMATesp.EditValue + txtImpoPEResp.EditValue + txtImpoTRANSesp.EditValue
 
         If txtBIesp.EditValue <> 0 Then
@@ -491,6 +491,10 @@ Partial Public Class frmPedidosProve
                 txtREesp.EditValue = 0
             End If
             txtImpTotalesp.EditValue = txtBIesp.EditValue + txtIVAesp.EditValue + txtREesp.EditValue
+        Else
+            txtIVAesp.EditValue = 0
+            txtREesp.EditValue = 0
+            txtImpTotalesp.EditValue = 0
         End If
 
     End Sub
