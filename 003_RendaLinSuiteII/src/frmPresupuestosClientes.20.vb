@@ -37,8 +37,7 @@ Partial Public Class frmPresupuestosClientes
     ''' </summary>
     Private Sub CalcularPreciosEspeciales()
         txtBIesp.EditValue = txtImpoMATesp.EditValue + txtImpoPEResp.EditValue + txtImpoTRANSesp.EditValue
-        ' When the base is zero nothing below runs, so the VAT, surcharge and total fields keep
-        ' whatever values they already held.
+        ' When the base is zero, the VAT, surcharge and total fields are zero.
         If txtBIesp.EditValue <> 0 Then
             txtIVAesp.EditValue = (txtBIesp.EditValue * 21) / 100
             txtIVAesp.EditValue = (txtBIesp.EditValue * 21) / 100
@@ -48,6 +47,10 @@ Partial Public Class frmPresupuestosClientes
                 txtREesp.EditValue = 0
             End If
             txtImpTotalesp.EditValue = txtBIesp.EditValue + txtIVAesp.EditValue + txtREesp.EditValue
+        Else
+            txtIVAesp.EditValue = 0
+            txtREesp.EditValue = 0
+            txtImpTotalesp.EditValue = 0
         End If
     End Sub
 
