@@ -372,6 +372,7 @@ Partial Public Class frmAlbaranesClientes
     ''' works in query mode with a loaded note.
     ''' </summary>
     Private Sub CtlBarraMtoGestion1_ClickAnularPendientes() Handles CtlBarraMtoGestion1.ClickAnularPendientes
+        If objConfiguracion.struConfiUsuarios.ClienteAsignado <> 0 Then Exit Sub
         If CtlBarraMtoGestion1.ModoBarra = "CONSULTAS" And txtNumeroDoc.Text <> "" Then
             ' For rentals without EAN control, this is refused while any line still has a quantity
             ' different from its returned quantity.
