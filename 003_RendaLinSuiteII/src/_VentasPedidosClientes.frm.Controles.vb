@@ -25,6 +25,7 @@ Partial Public Class frmPedidosClientes
 
 #Region "EVENTOS BARRA NAVEGACION"
     Private Sub CtlBarraMtoGestion1_ClickAnularPendientes() Handles CtlBarraMtoGestion1.ClickAnularPendientes
+        If objConfiguracion.struConfiUsuarios.ClienteAsignado <> 0 Then Exit Sub
         Dim resp As MsgBoxResult
         If _
             CtlBarraMtoGestion1.ModoBarra = "CONSULTAS" And
