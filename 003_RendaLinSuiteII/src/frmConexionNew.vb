@@ -144,6 +144,7 @@ Public Class frmConexionNew
             Case "infobutton"
                 Dim objFrm As New frmOpcionesBd
                 objFrm.DoShow()
+                objFrm.Dispose()
                 CargaDatosConexiones()
         End Select
     End Sub
