@@ -159,7 +159,7 @@ Partial Public Class frmSubAlquilar
                 sValores &= ",'" & objFunciones.QuitarNulo(odrPart("strCdPartEstad")) & "'"
 
                 sCampos &= ",strDescripcion"
-                sValores &= ",'" & objFunciones.QuitarNulo(odrPart("strDescripcion")) & "'"
+                sValores &= ",'" & Replace(objFunciones.QuitarNulo(odrPart("strDescripcion")), "'", "''") & "'"
 
 
                 sCampos &= ",Importe"
@@ -401,7 +401,7 @@ Partial Public Class frmSubAlquilar
 
                 iCanti = (nTotal - nReparalciones - nAgendaPend) - nCanti
 
-                Call dtDispo.Rows.Add(sRef, sDescri, dFSelct, nTotal, My.Resources.Resources.Completado, iCanti, _
+                Call dtDispo.Rows.Add(sRef, sDescri, dFSelct, nTotal, If(iCanti < 0, My.Resources.Resources.NoDisponibles, My.Resources.Resources.Completado), iCanti, _
                                   0, 0, 0, 0, 0, nAlma)
 
                 If iCanti < 0 Then
