@@ -442,7 +442,7 @@ Partial Public Class frmSubAlquilar
              " PreClientes.strIdOperario, PreClientes.strNomCliente " & _
                       "FROM ControlDisponibles LEFT OUTER JOIN PreClientes ON ControlDisponibles.strNumPresupuesto = PreClientes.strNumPresupuesto " & _
                       "LEFT OUTER JOIN CRM_Eventos ON PreClientes.numIdEvento = CRM_Eventos.numID " & _
-                      "WHERE ControlDisponibles.fecFecha = '" & sDia & "' AND ControlDisponibles.numPresupuestadas > 0 AND ControlDisponibles.strReferencia = '" & sRefSql & "'" &
+                      "WHERE ControlDisponibles.fecFecha = '" & sDia.ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "' AND ControlDisponibles.numPresupuestadas > 0 AND ControlDisponibles.strReferencia = '" & sRefSql & "'" &
                       " ORDER BY ControlDisponibles.fecFecha"
 
         With struDiseGrid
