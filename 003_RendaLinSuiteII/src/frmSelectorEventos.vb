@@ -374,9 +374,9 @@ Public Class frmSelectorEventos
         ' stage picked in slueGrupos is listed.
         If bTodos = False Then
             If objConfiguracion.struConfiUsuarios.MultiUsuarioCRM Then
-                strWhere = " WHERE CRM_Eventos.numIdUsuario<>0 AND CRM_Eventos.IdEtapa=" & slueGrupos.EditValue
+                strWhere = " WHERE CRM_Eventos.numIdUsuario<>0 AND CRM_Eventos.IdEtapa=" & objFunciones.QuitarNuloN(slueGrupos.EditValue)
             Else
-                strWhere = " WHERE CRM_Eventos.numIdUsuario=" & objFunciones.UsuarioNum & " AND CRM_Eventos.IdEtapa=" & slueGrupos.EditValue
+                strWhere = " WHERE CRM_Eventos.numIdUsuario=" & objFunciones.UsuarioNum & " AND CRM_Eventos.IdEtapa=" & objFunciones.QuitarNuloN(slueGrupos.EditValue)
             End If
         Else
             If objConfiguracion.struConfiUsuarios.MultiUsuarioCRM Then
@@ -680,6 +680,7 @@ Public Class frmSelectorEventos
                 "FROM dbo.[CRM_Eventos]"
 
         ' Stored in dep so the change handler can tell whether a subscription is still active.
+        If dep IsNot Nothing Then RemoveHandler dep.OnChange, AddressOf EventoRecibeDependenciaSQL
         dep = ExecuteSqlConSqlDependency(query)
 
         AddHandler dep.OnChange, AddressOf EventoRecibeDependenciaSQL
@@ -688,7 +689,8 @@ Public Class frmSelectorEventos
     ''' <summary>
     ''' Query notifications arrive on a thread-pool thread, so the refresh is marshalled to the UI
     ''' thread with BeginInvoke. A SqlDependency fires only once, so the handler is then detached
-    ''' and dep cleared. Any later call with dep already Nothing is ignored.
+    ''' from the one that fired, and dep is cleared when it is that one. Any later call with dep
+    ''' already Nothing is ignored.
     ''' </summary>
     Private Sub EventoRecibeDependenciaSQL(ByVal sender As Object, ByVal e As System.Data.SqlClient.SqlNotificationEventArgs)
         ' Si el form se ha cerrado no hacer nada
@@ -696,9 +698,9 @@ Public Class frmSelectorEventos
             Exit Sub
         End If
 
-        RemoveHandler dep.OnChange, AddressOf EventoRecibeDependenciaSQL
+        RemoveHandler DirectCast(sender, SqlDependency).OnChange, AddressOf EventoRecibeDependenciaSQL
 
-        dep = Nothing
+        If dep Is sender Then dep = Nothing
 
         ' Si es en otro hilo hay que usar Invoke
         If Me.InvokeRequired Then
