@@ -455,9 +455,7 @@ Partial Public Class frmEspaciosCRM
         ' alphabetically, because this column's sort mode is Custom. The handler must be attached
         ' for that order to take effect.
         grdGruposView.Columns("sNombreEtapa").SortMode = DevExpress.XtraGrid.ColumnSortMode.Custom
-        ' AddHandler does not check for an existing subscription. Each call of this method adds
-        ' one more, so after n fills grdGruposView_CustomColumnSort runs n times for every
-        ' comparison the view asks for.
+        RemoveHandler grdGruposView.CustomColumnSort, AddressOf grdGruposView_CustomColumnSort
         AddHandler grdGruposView.CustomColumnSort, AddressOf grdGruposView_CustomColumnSort
 
         grdGruposView.Columns("sNombreEtapa").SortOrder = DevExpress.Data.ColumnSortOrder.Ascending
