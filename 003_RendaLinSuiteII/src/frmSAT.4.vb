@@ -20,6 +20,8 @@ Partial Public Class frmSAT
             CtlBarraMto.aceAdjuntos.Appearance.Normal.ForeColor = Color.White
             CtlBarraMto.aceAdjuntos.Text = "Adjuntos (" & dt.rows.count & ")"
         Else
+            CtlBarraMto.aceAdjuntos.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMto.aceAdjuntos.Appearance.Normal.ForeColor = Color.Empty
             If DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMto.aceAdjuntos.Appearance.Normal.BackColor = Color.Transparent
                 CtlBarraMto.aceAdjuntos.Appearance.Normal.ForeColor = Color.Black
@@ -40,6 +42,8 @@ Partial Public Class frmSAT
             CtlBarraMto.aceConversaciones.Appearance.Normal.ForeColor = Color.White
             CtlBarraMto.aceConversaciones.Text = "Conversaciones (" & dt.rows.count & ")"
         Else
+            CtlBarraMto.aceConversaciones.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMto.aceConversaciones.Appearance.Normal.ForeColor = Color.Empty
             If DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMto.aceConversaciones.Appearance.Normal.BackColor = Color.Transparent
                 CtlBarraMto.aceConversaciones.Appearance.Normal.ForeColor = Color.Black
@@ -58,6 +62,8 @@ Partial Public Class frmSAT
             CtlBarraMto.aceIncidencias.Appearance.Normal.ForeColor = Color.White
             CtlBarraMto.aceIncidencias.Text = "Incidencias (" & dt.rows.count & ")"
         Else
+            CtlBarraMto.aceIncidencias.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMto.aceIncidencias.Appearance.Normal.ForeColor = Color.Empty
             If DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMto.aceIncidencias.Appearance.Normal.BackColor = Color.Transparent
                 CtlBarraMto.aceIncidencias.Appearance.Normal.ForeColor = Color.Black
