@@ -189,6 +189,8 @@ Partial Public Class frmSATclientes
             CtlBarraMto.aceAdjuntos.Appearance.Normal.ForeColor = Color.White
             CtlBarraMto.aceAdjuntos.Text = "Adjuntos (" & dttFotos.Rows.Count & ")"
         Else
+            CtlBarraMto.aceAdjuntos.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMto.aceAdjuntos.Appearance.Normal.ForeColor = Color.Empty
             If UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMto.aceAdjuntos.Appearance.Normal.BackColor = Color.Transparent
                 CtlBarraMto.aceAdjuntos.Appearance.Normal.ForeColor = Color.Black
@@ -211,6 +213,8 @@ Partial Public Class frmSATclientes
             CtlBarraMto.aceConversaciones.Appearance.Normal.ForeColor = Color.White
             CtlBarraMto.aceConversaciones.Text = "Conversaciones (" & dttCoversaciones.Rows.Count & ")"
         Else
+            CtlBarraMto.aceConversaciones.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMto.aceConversaciones.Appearance.Normal.ForeColor = Color.Empty
             If UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMto.aceConversaciones.Appearance.Normal.BackColor = Color.Transparent
                 CtlBarraMto.aceConversaciones.Appearance.Normal.ForeColor = Color.Black
@@ -233,6 +237,8 @@ Partial Public Class frmSATclientes
             CtlBarraMto.aceIncidencias.Appearance.Normal.ForeColor = Color.White
             CtlBarraMto.aceIncidencias.Text = "Incidencias (" & dttInciden.Rows.Count & ")"
         Else
+            CtlBarraMto.aceIncidencias.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMto.aceIncidencias.Appearance.Normal.ForeColor = Color.Empty
             If UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMto.aceIncidencias.Appearance.Normal.BackColor = Color.Transparent
                 CtlBarraMto.aceIncidencias.Appearance.Normal.ForeColor = Color.Black
