@@ -45,6 +45,10 @@ Partial Public Class frmSATclientes
         If DtDatosTer.Rows.Count > 0 Then
             DrDatos = DtDatosTer.Rows(0)
         End If
+        If DrDatos Is Nothing Then
+            objMsgBoxVoz.Show("El Cliente no Existe", False, False, False, "", "")
+            Exit Sub
+        End If
 
         Dim sFecha, sCampos, sDatos, sAño As String
 
