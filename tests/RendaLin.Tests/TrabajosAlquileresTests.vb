@@ -373,4 +373,20 @@ Public Class TrabajosAlquileresTests
         Assert.Equal(0L, CLng(p.Sql("SELECT COUNT(*) FROM ConPreClientes WHERE strNumPresupuesto=@p0 AND strReferencia='R19171'", sNum)))
         Assert.Equal(1L, CLng(p.Sql("SELECT COUNT(*) FROM ConPreClientes WHERE strNumPresupuesto=@p0 AND strReferencia='R19172'", sNum)))
     End Sub
+
+    ' Orden de reparación (S.A.T.) without barcodes: a new order of an article counts one more unit in repair in its
+    ' warehouse.
+    <Fact>
+    Public Sub LaOrdenDeReparacionNuevaCuentaLaUnidadEnReparacion()
+        p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES ('R19300', 'Foco')")
+        p.Sql("INSERT INTO Almacen1 (IdArticulo, numIdAlmacen, numStock, nDisponibleEans) VALUES ('R19300', 1, 2, 2)")
+        p.EnVentana(Of frmSAT)("btnOrdenRepar", Sub(f)
+                                                    f.CtlBarraMto.aceAltas.PerformClick()
+                                                    f.slueRef.Text = "R19300"
+                                                    f.memDiagnostico.Text = "No enciende"
+                                                    f.CtlBarraMto.aceValidar.PerformClick()
+                                                End Sub)
+        Assert.Equal(1L, CLng(p.Sql("SELECT COUNT(*) FROM OrdenReparacion WHERE strReferencia='R19300' AND strEstado='Pendiente'")))
+        Assert.Equal(1.0, CDbl(p.Sql("SELECT nReparaciones FROM Almacen1 WHERE IdArticulo='R19300'")))
+    End Sub
 End Class
