@@ -143,7 +143,7 @@ Public Class frmVentasRepresentantes
 
         BandedGridView1.Columns("numDto").Summary.AddRange({
             New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Average, "numDto",
-                                                          "Total: ")
+                                                          "Total: {0:n2}")
         })
 
         ' The footer shows the grand total of numImporte for all loaded lines.
