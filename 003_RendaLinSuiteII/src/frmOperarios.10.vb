@@ -318,6 +318,7 @@ Partial Public Class frmOperarios
 
     Private Sub grdLlamamientosView_KeyDown(sender As Object, e As KeyEventArgs) Handles grdLlamamientosView.KeyDown
         Dim lResu As MsgBoxResult
+        If grdLlamamientosView.RowCount = 0 Then Exit Sub
         If e.KeyCode = Keys.Delete Then
             lResu = objMsgBoxVoz.Show("¿Desea Eliminar el PDF adjunto?", False, True, False, "", "")
             If lResu <> MsgBoxResult.Yes Then
