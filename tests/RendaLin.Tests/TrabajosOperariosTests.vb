@@ -722,4 +722,21 @@ Public Class TrabajosOperariosTests
         Assert.Equal(1, CInt(p.Sql("SELECT COUNT(*) FROM ImagenesLineasDoc WHERE nIdConLinea=39055 AND imgFoto IS NOT NULL")))
     End Sub
 
+    ' Citas del operario (filas de prueba 49800-49819): Supr, confirmado, borra la cita del calendario y no la línea de
+    ' hoja de ruta que lleva el mismo número.
+    <Fact>
+    Public Sub LaCitaBorradaSaleDelCalendario()
+        Operario(49800, "Nuria")
+        p.Sql("INSERT INTO CalendarioGeneral (numId, fFechaIni, fFechaFin, numCdOperario, strTitulo, strDescripcion, sTipoCita) VALUES (49800, @p0, @p0, 49800, 'Cita 49800', 'Revisión', 'CITA')", New Date(2027, 4, 6))
+        p.Sql("INSERT INTO CRM_HojasRuta_Operarios (numID, strNumHojaRuta, numCdOperario, fecFechaDia) VALUES (49800, 'HR49800', 49801, @p0)", New Date(2027, 4, 6))
+        p.EnVentana(Of frmOperarios)("btnOperarios", Sub(f)
+                                                         AbrirOperario(f, 49800)
+                                                         f.nbCitas.PerformClick()
+                                                         f.grdCitasView.FocusedRowHandle = f.grdCitasView.LocateByValue("numId", 49800)
+                                                         GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.grdCitas.Controls.OfType(Of DataGridView)().First(), {New KeyEventArgs(Keys.Delete)})
+                                                     End Sub)
+        Assert.Equal(0, CInt(p.Sql("SELECT COUNT(*) FROM CalendarioGeneral WHERE numId=49800")))
+        Assert.Equal(1, CInt(p.Sql("SELECT COUNT(*) FROM CRM_HojasRuta_Operarios WHERE numID=49800")))
+    End Sub
+
 End Class
