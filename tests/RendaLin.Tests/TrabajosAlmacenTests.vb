@@ -614,4 +614,40 @@ Public Class TrabajosAlmacenTests
         Assert.Equal(3.0, CDbl(p.Sql("SELECT numStock FROM Almacen1 WHERE IdArticulo='R36170'")))
         Assert.Equal(3.0, CDbl(p.Sql("SELECT nDisponibleEans FROM Almacen1 WHERE IdArticulo='R36170'")))
     End Sub
+
+    ' Entrada de material (laser button of a delivery note): 2 units of a quantity article whose EAN is out in two load
+    ' order lines of the order come back one by one, and the note's availability record drops by 2, not 2 per unit.
+    <Fact>
+    Public Sub LaDevolucionPorUnidadesBajaLaDisponibilidadUnaVez()
+        p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion, bolConfirCantLaser) VALUES ('R49820', 'Artículo 49820', 1)")
+        p.Sql("INSERT INTO Articulos_Ean (numID, strReferencia, strDescripcion, strEan, numCdAlmacen) VALUES (49820, 'R49820', 'Artículo 49820', '4982000000001', 1)")
+        p.Sql("INSERT INTO Almacen1 (IdArticulo, numIdAlmacen, numAlquiladasVen, nDisponibleEans) VALUES ('R49820', 1, 5, 0)")
+        p.Sql("INSERT INTO PedClientes (strNumPedido, fecFecha, numCdCliente, strNomCliente, strObserva) VALUES ('A2026049820', @p0, 1, 'Cliente 49820', 'Boda 49820')", Today)
+        p.Sql("INSERT INTO AlbClientes (strNumAlbaran, fecFecha, numCdCliente, strNomCliente) VALUES ('A2026049820', @p0, 1, 'Cliente 49820')", Today)
+        p.Sql("INSERT INTO ConAlbClientes (nIdConAlbCliente, strNumAlbaran, strReferencia, strDescripcion, numCdAlmacen, numCantidad, sNumPedido) VALUES (49820, 'A2026049820', 'R49820', 'Artículo 49820', 1, 5, 'A2026049820')")
+        p.Sql("INSERT INTO ControlDisponibles (numID, fecFecha, strReferencia, strDescripcion, nIdAlmacen, strNumPedido, strNumAlbaran, numAlquiladas, nIdLinAlbaran) VALUES (49820, @p0, 'R49820', 'Artículo 49820', 1, 'A2026049820', 'A2026049820', 5, 49820)", Today)
+        For Each n In {49820, 49821}
+            p.Sql("INSERT INTO OrdenesCargaEAN (numID, strNumPedido, numCdAlmacen, strReferencia, strDescripcion, bolConfirCantLaser, strEan, fecFechaCarga, numCantidad, numLeidos, numSalidas) VALUES (@p0, 'A2026049820', 1, 'R49820', 'Artículo 49820', 1, '4982000000001', @p1, @p2, @p2, @p2)", n, Today, n - 49818)
+        Next
+        p.Cuando(Function(f)
+                     If f.GetType().Name <> "frmOrdenCargaEANEntrada" Then Return False
+                     Dim fe = CType(f, frmOrdenCargaEANEntrada)
+                     Dim Intro = Sub(c As Control) GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {New KeyEventArgs(Keys.Enter)})
+                     f.BeginInvoke(Sub()
+                                       fe.txtCodBarras.Text = "4982000000001" : Intro(fe.txtCodBarras)
+                                       fe.txtCantidad.EditValue = 2 : Intro(fe.txtCantidad)
+                                       f.Close()
+                                   End Sub)
+                     Return True
+                 End Function)
+        Try
+            p.Ejecutar(Sub() AbrirDocumento("Albarán Cliente", "A2026049820"))
+            p.Ejecutar(Sub() Application.OpenForms.OfType(Of frmAlbaranesClientes)().First().nbLaser.PerformClick())
+            Assert.True(p.EsperarPasos())
+        Finally
+            p.Recoger()
+        End Try
+        Assert.Equal(2, CInt(p.Sql("SELECT SUM(numDevueltas) FROM OrdenesCargaEAN WHERE strNumPedido='A2026049820'")))
+        Assert.Equal(3.0, CDbl(p.Sql("SELECT numAlquiladas FROM ControlDisponibles WHERE numID=49820")))
+    End Sub
 End Class
