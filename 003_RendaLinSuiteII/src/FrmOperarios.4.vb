@@ -168,8 +168,9 @@ Partial Public Class frmOperarios
             CtlBarraMto.aceAdjuntos.Appearance.Normal.ForeColor = Color.White
             CtlBarraMto.aceAdjuntos.Text = "Adjuntos (" & dt.Rows.Count & ")"
         Else
-            ' Only the Calmness and Sharpness palettes reset the colours; under any other palette
-            ' the current appearance is kept.
+            CtlBarraMto.aceAdjuntos.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMto.aceAdjuntos.Appearance.Normal.ForeColor = Color.Empty
+            ' Colours go back to the skin's defaults; the Calmness and Sharpness palettes then set their own.
             If UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMto.aceAdjuntos.Appearance.Normal.BackColor = Color.Transparent
                 CtlBarraMto.aceAdjuntos.Appearance.Normal.ForeColor = Color.Black
@@ -190,6 +191,8 @@ Partial Public Class frmOperarios
             CtlBarraMto.aceConversaciones.Appearance.Normal.ForeColor = Color.White
             CtlBarraMto.aceConversaciones.Text = "Conversaciones (" & dt.Rows.Count & ")"
         Else
+            CtlBarraMto.aceConversaciones.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMto.aceConversaciones.Appearance.Normal.ForeColor = Color.Empty
             If UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMto.aceConversaciones.Appearance.Normal.BackColor = Color.Transparent
                 CtlBarraMto.aceConversaciones.Appearance.Normal.ForeColor = Color.Black
@@ -210,6 +213,8 @@ Partial Public Class frmOperarios
             CtlBarraMto.aceIncidencias.Appearance.Normal.ForeColor = Color.White
             CtlBarraMto.aceIncidencias.Text = "Incidencias (" & dt.Rows.Count & ")"
         Else
+            CtlBarraMto.aceIncidencias.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMto.aceIncidencias.Appearance.Normal.ForeColor = Color.Empty
 
             If UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMto.aceIncidencias.Appearance.Normal.BackColor = Color.Transparent
