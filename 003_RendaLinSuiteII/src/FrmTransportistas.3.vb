@@ -81,8 +81,9 @@ Partial Public Class frmTransportistas
             CtlBarraMto.aceAdjuntos.Appearance.Normal.ForeColor = System.Drawing.Color.White
             CtlBarraMto.aceAdjuntos.Text = "Adjuntos (" & data.Rows.Count & ")"
         Else
-            ' With no rows, colours are reset only for the Calmness and Sharpness palettes. Under
-            ' any other palette the button keeps whatever colours it last had.
+            CtlBarraMto.aceAdjuntos.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMto.aceAdjuntos.Appearance.Normal.ForeColor = Color.Empty
+            ' Colours go back to the skin's defaults; the Calmness and Sharpness palettes then set their own.
             If UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMto.aceAdjuntos.Appearance.Normal.BackColor = System.Drawing.Color.Transparent
                 CtlBarraMto.aceAdjuntos.Appearance.Normal.ForeColor = System.Drawing.Color.Black
@@ -103,6 +104,8 @@ Partial Public Class frmTransportistas
             CtlBarraMto.aceConversaciones.Appearance.Normal.ForeColor = System.Drawing.Color.White
             CtlBarraMto.aceConversaciones.Text = "Conversaciones (" & data.Rows.Count & ")"
         Else
+            CtlBarraMto.aceConversaciones.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMto.aceConversaciones.Appearance.Normal.ForeColor = Color.Empty
             If UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMto.aceConversaciones.Appearance.Normal.BackColor = System.Drawing.Color.Transparent
                 CtlBarraMto.aceConversaciones.Appearance.Normal.ForeColor = System.Drawing.Color.Black
@@ -124,6 +127,8 @@ Partial Public Class frmTransportistas
             CtlBarraMto.aceIncidencias.Appearance.Normal.ForeColor = System.Drawing.Color.White
             CtlBarraMto.aceIncidencias.Text = "Incidencias (" & data.Rows.Count & ")"
         Else
+            CtlBarraMto.aceIncidencias.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMto.aceIncidencias.Appearance.Normal.ForeColor = Color.Empty
             If UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMto.aceIncidencias.Appearance.Normal.BackColor = System.Drawing.Color.Transparent
                 CtlBarraMto.aceIncidencias.Appearance.Normal.ForeColor = System.Drawing.Color.Black
