@@ -221,12 +221,14 @@ Partial Public Class frmAlbaranesClientes
 
 
         ' Notes flagged for special prices open footer page 1 and highlight the button. Otherwise
-        ' page 0 is shown, and colours are reset only under the Calmness and Sharpness palettes.
+        ' page 0 is shown, and colours go back to the skin's defaults before the palette's own.
         If chkUtilPREesp.Checked = True Then
             NavigationFramePie.SelectedPageIndex = 1
             CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.BackColor = Color.LimeGreen
             CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.ForeColor = Color.White
         Else
+            CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.ForeColor = Color.Empty
             NavigationFramePie.SelectedPageIndex = 0
             If UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.BackColor = Color.Transparent
@@ -273,8 +275,10 @@ Partial Public Class frmAlbaranesClientes
             ' The button shows the row count, for example 3 rows give "Adjuntos (3)".
             CtlBarraMtoGestion1.aceAdjuntos.Text = "Adjuntos (" & dtFotosM.Rows.Count & ")"
         Else
-            ' Only the Calmness and Sharpness palettes get reset colours. The caption is reset
-            ' under any palette.
+            CtlBarraMtoGestion1.aceAdjuntos.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMtoGestion1.aceAdjuntos.Appearance.Normal.ForeColor = Color.Empty
+            ' Colours go back to the skin's defaults; the Calmness and Sharpness palettes then set
+            ' their own. The caption is reset under any palette.
             If UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMtoGestion1.aceAdjuntos.Appearance.Normal.BackColor = Color.Transparent
                 CtlBarraMtoGestion1.aceAdjuntos.Appearance.Normal.ForeColor = Color.Black
@@ -294,6 +298,8 @@ Partial Public Class frmAlbaranesClientes
             CtlBarraMtoGestion1.aceConversaciones.Text = "Conversaciones (" & dtSeg.Rows.Count & ")"
 
         Else
+            CtlBarraMtoGestion1.aceConversaciones.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMtoGestion1.aceConversaciones.Appearance.Normal.ForeColor = Color.Empty
             If UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMtoGestion1.aceConversaciones.Appearance.Normal.BackColor = Color.Transparent
                 CtlBarraMtoGestion1.aceConversaciones.Appearance.Normal.ForeColor = Color.Black
@@ -312,6 +318,8 @@ Partial Public Class frmAlbaranesClientes
             CtlBarraMtoGestion1.aceIncidencias.Appearance.Normal.ForeColor = Color.White
             CtlBarraMtoGestion1.aceIncidencias.Text = "Incidencias (" & dtINC.Rows.Count & ")"
         Else
+            CtlBarraMtoGestion1.aceIncidencias.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMtoGestion1.aceIncidencias.Appearance.Normal.ForeColor = Color.Empty
             If UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMtoGestion1.aceIncidencias.Appearance.Normal.BackColor = Color.Transparent
                 CtlBarraMtoGestion1.aceIncidencias.Appearance.Normal.ForeColor = Color.Black
