@@ -218,6 +218,8 @@ Partial Public Class frmAlbaranesProve
             CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.BackColor = Color.LimeGreen
             CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.ForeColor = Color.White
         Else
+            CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.ForeColor = Color.Empty
             NavigationFramePie.SelectedPageIndex = 0
             '18-04-2024
             If UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
@@ -320,6 +322,8 @@ Partial Public Class frmAlbaranesProve
             CtlBarraMtoGestion1.aceAdjuntos.Appearance.Normal.ForeColor = Color.White
             CtlBarraMtoGestion1.aceAdjuntos.Text = "Adjuntos (" & dtResultadoExis.Rows.Count & ")"
         Else
+            CtlBarraMtoGestion1.aceAdjuntos.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMtoGestion1.aceAdjuntos.Appearance.Normal.ForeColor = Color.Empty
             '18-04-2024
             If UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMtoGestion1.aceAdjuntos.Appearance.Normal.BackColor = Color.Transparent
@@ -344,6 +348,8 @@ Partial Public Class frmAlbaranesProve
             CtlBarraMtoGestion1.aceConversaciones.Appearance.Normal.ForeColor = Color.White
             CtlBarraMtoGestion1.aceConversaciones.Text = "Conversaciones (" & dtResultadoExis.Rows.Count & ")"
         Else
+            CtlBarraMtoGestion1.aceConversaciones.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMtoGestion1.aceConversaciones.Appearance.Normal.ForeColor = Color.Empty
             '18-04-2024
             If UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMtoGestion1.aceConversaciones.Appearance.Normal.BackColor = Color.Transparent
@@ -365,6 +371,8 @@ Partial Public Class frmAlbaranesProve
             CtlBarraMtoGestion1.aceIncidencias.Appearance.Normal.ForeColor = Color.White
             CtlBarraMtoGestion1.aceIncidencias.Text = "Incidencias (" & dtResultadoExis.Rows.Count & ")"
         Else
+            CtlBarraMtoGestion1.aceIncidencias.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMtoGestion1.aceIncidencias.Appearance.Normal.ForeColor = Color.Empty
             '18-04-2024
             If UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMtoGestion1.aceIncidencias.Appearance.Normal.BackColor = Color.Transparent
