@@ -201,10 +201,11 @@ Partial Public Class frmAlbaranesProve
             Me.CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.BackColor = Color.LimeGreen
             Me.CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.ForeColor = Color.White
         Else
+            Me.CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.BackColor = Color.Empty
+            Me.CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.ForeColor = Color.Empty
             Me.NavigationFramePie.SelectedPageIndex = 0
 
-            ' Button colours are reset only for the Calmness and Sharpness palettes. Other
-            ' palettes keep their current colours.
+            ' Colours go back to the skin's defaults; the Calmness and Sharpness palettes then set their own.
             If DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 Me.CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.BackColor = Color.Transparent
                 Me.CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.ForeColor = Color.Black
