@@ -33,6 +33,8 @@ Partial Public Class frmArticulos
       CtlBarraMtoArticulos1.aceAdjuntos.Appearance.Normal.ForeColor = Color.White
       CtlBarraMtoArticulos1.aceAdjuntos.Text = "Adjuntos (" & dsNotifica.Rows.Count & ")"
     Else
+        CtlBarraMtoArticulos1.aceAdjuntos.Appearance.Normal.BackColor = Color.Empty
+        CtlBarraMtoArticulos1.aceAdjuntos.Appearance.Normal.ForeColor = Color.Empty
       If UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
         CtlBarraMtoArticulos1.aceAdjuntos.Appearance.Normal.BackColor = Color.Transparent
         CtlBarraMtoArticulos1.aceAdjuntos.Appearance.Normal.ForeColor = Color.Black
@@ -54,6 +56,8 @@ Partial Public Class frmArticulos
       CtlBarraMtoArticulos1.aceConversaciones.Appearance.Normal.ForeColor = Color.White
       CtlBarraMtoArticulos1.aceConversaciones.Text = "Conversaciones (" & dsNotifica.Rows.Count & ")"
     Else
+        CtlBarraMtoArticulos1.aceConversaciones.Appearance.Normal.BackColor = Color.Empty
+        CtlBarraMtoArticulos1.aceConversaciones.Appearance.Normal.ForeColor = Color.Empty
       If UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
         CtlBarraMtoArticulos1.aceConversaciones.Appearance.Normal.BackColor = Color.Transparent
         CtlBarraMtoArticulos1.aceConversaciones.Appearance.Normal.ForeColor = Color.Black
@@ -75,6 +79,8 @@ Partial Public Class frmArticulos
       CtlBarraMtoArticulos1.aceIncidencias.Appearance.Normal.ForeColor = Color.White
       CtlBarraMtoArticulos1.aceIncidencias.Text = "Incidencias (" & dsNotifica.Rows.Count & ")"
     Else
+        CtlBarraMtoArticulos1.aceIncidencias.Appearance.Normal.BackColor = Color.Empty
+        CtlBarraMtoArticulos1.aceIncidencias.Appearance.Normal.ForeColor = Color.Empty
       If UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
         CtlBarraMtoArticulos1.aceIncidencias.Appearance.Normal.BackColor = Color.Transparent
         CtlBarraMtoArticulos1.aceIncidencias.Appearance.Normal.ForeColor = Color.Black
