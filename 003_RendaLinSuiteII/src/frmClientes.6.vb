@@ -87,6 +87,8 @@ Partial Public Class frmClientes
             CtlBarraMto.aceAdjuntos.Appearance.Normal.ForeColor = Color.White
             CtlBarraMto.aceAdjuntos.Text = "Adjuntos (" & dt.Rows.Count & ")"
         Else
+            CtlBarraMto.aceAdjuntos.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMto.aceAdjuntos.Appearance.Normal.ForeColor = Color.Empty
             If UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMto.aceAdjuntos.Appearance.Normal.BackColor = Color.Transparent
                 CtlBarraMto.aceAdjuntos.Appearance.Normal.ForeColor = Color.Black
@@ -109,6 +111,8 @@ Partial Public Class frmClientes
             CtlBarraMto.aceConversaciones.Appearance.Normal.ForeColor = Color.White
             CtlBarraMto.aceConversaciones.Text = "Conversaciones (" & dt.Rows.Count & ")"
         Else
+            CtlBarraMto.aceConversaciones.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMto.aceConversaciones.Appearance.Normal.ForeColor = Color.Empty
             If UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMto.aceConversaciones.Appearance.Normal.BackColor = Color.Transparent
                 CtlBarraMto.aceConversaciones.Appearance.Normal.ForeColor = Color.Black
@@ -128,6 +132,8 @@ Partial Public Class frmClientes
             CtlBarraMto.aceIncidencias.Appearance.Normal.ForeColor = Color.White
             CtlBarraMto.aceIncidencias.Text = "Incidencias (" & dt.Rows.Count & ")"
         Else
+            CtlBarraMto.aceIncidencias.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMto.aceIncidencias.Appearance.Normal.ForeColor = Color.Empty
             If UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMto.aceIncidencias.Appearance.Normal.BackColor = Color.Transparent
                 CtlBarraMto.aceIncidencias.Appearance.Normal.ForeColor = Color.Black
