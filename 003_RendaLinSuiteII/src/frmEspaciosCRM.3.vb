@@ -29,8 +29,9 @@ Partial Public Class frmEspaciosCRM
             ' (3)".
             Me.CtlBarraMto.aceAdjuntos.Text = "Adjuntos (" & dt.Rows.Count & ")"
         Else
-            ' Colours are reset only under the Calmness and Sharpness palettes. Under any other
-            ' palette the button keeps whatever colours it last had.
+            Me.CtlBarraMto.aceAdjuntos.Appearance.Normal.BackColor = Color.Empty
+            Me.CtlBarraMto.aceAdjuntos.Appearance.Normal.ForeColor = Color.Empty
+            ' Colours go back to the skin's defaults; the Calmness and Sharpness palettes then set their own.
             If DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 Me.CtlBarraMto.aceAdjuntos.Appearance.Normal.BackColor = Color.Transparent
                 Me.CtlBarraMto.aceAdjuntos.Appearance.Normal.ForeColor = Color.Black
@@ -50,6 +51,8 @@ Partial Public Class frmEspaciosCRM
             Me.CtlBarraMto.aceConversaciones.Appearance.Normal.ForeColor = Color.White
             Me.CtlBarraMto.aceConversaciones.Text = "Conversaciones (" & dt.Rows.Count & ")"
         Else
+            Me.CtlBarraMto.aceConversaciones.Appearance.Normal.BackColor = Color.Empty
+            Me.CtlBarraMto.aceConversaciones.Appearance.Normal.ForeColor = Color.Empty
             If DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 Me.CtlBarraMto.aceConversaciones.Appearance.Normal.BackColor = Color.Transparent
                 Me.CtlBarraMto.aceConversaciones.Appearance.Normal.ForeColor = Color.Black
@@ -69,6 +72,8 @@ Partial Public Class frmEspaciosCRM
             Me.CtlBarraMto.aceIncidencias.Appearance.Normal.ForeColor = Color.White
             Me.CtlBarraMto.aceIncidencias.Text = "Incidencias (" & dt.Rows.Count & ")"
         Else
+            Me.CtlBarraMto.aceIncidencias.Appearance.Normal.BackColor = Color.Empty
+            Me.CtlBarraMto.aceIncidencias.Appearance.Normal.ForeColor = Color.Empty
             If DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 Me.CtlBarraMto.aceIncidencias.Appearance.Normal.BackColor = Color.Transparent
                 Me.CtlBarraMto.aceIncidencias.Appearance.Normal.ForeColor = Color.Black
