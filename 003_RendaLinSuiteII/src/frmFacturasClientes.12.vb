@@ -378,10 +378,11 @@ Partial Public Class frmFacturasClientes
             CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.BackColor = Color.LimeGreen
             CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.ForeColor = Color.White
         Else
+            CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.ForeColor = Color.Empty
             NavigationFramePie.SelectedPageIndex = 0
 
-            ' Colours are reset only for the Calmness and Sharpness palettes. With any other
-            ' palette the previous colours remain.
+            ' Colours go back to the skin's defaults; the Calmness and Sharpness palettes then set their own.
             If UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.BackColor = Color.Transparent
                 CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.ForeColor = Color.Black
@@ -444,6 +445,8 @@ Partial Public Class frmFacturasClientes
 
             CtlBarraMtoGestion1.aceAdjuntos.Text = "Adjuntos" & " (" & TblNOTA.Rows.Count & ")"
         Else
+            CtlBarraMtoGestion1.aceAdjuntos.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMtoGestion1.aceAdjuntos.Appearance.Normal.ForeColor = Color.Empty
             ' With no rows, the caption loses its count and the colours go back to the active
             ' palette's plain look.
             If UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
@@ -472,6 +475,8 @@ Partial Public Class frmFacturasClientes
 
             CtlBarraMtoGestion1.aceConversaciones.Text = "Conversaciones" & " (" & TblNOTA.Rows.Count & ")"
         Else
+            CtlBarraMtoGestion1.aceConversaciones.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMtoGestion1.aceConversaciones.Appearance.Normal.ForeColor = Color.Empty
             If UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMtoGestion1.aceConversaciones.Appearance.Normal.BackColor = Color.Transparent
                 CtlBarraMtoGestion1.aceConversaciones.Appearance.Normal.ForeColor = Color.Black
@@ -499,6 +504,8 @@ Partial Public Class frmFacturasClientes
 
             CtlBarraMtoGestion1.aceIncidencias.Text = "Incidencias" & " (" & TblNOTA.Rows.Count & ")"
         Else
+            CtlBarraMtoGestion1.aceIncidencias.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMtoGestion1.aceIncidencias.Appearance.Normal.ForeColor = Color.Empty
             If UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMtoGestion1.aceIncidencias.Appearance.Normal.BackColor = Color.Transparent
                 CtlBarraMtoGestion1.aceIncidencias.Appearance.Normal.ForeColor = Color.Black
