@@ -274,9 +274,10 @@ Partial Public Class frmFacturasClientes
             CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.BackColor = Color.LimeGreen
             CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.ForeColor = Color.White
         Else
+            CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.ForeColor = Color.Empty
             NavigationFramePie.SelectedPageIndex = 0
-            ' Only the Calmness and Sharpness palettes change the button colours. Any other
-            ' palette keeps the current ones.
+            ' Colours go back to the skin's defaults; the Calmness and Sharpness palettes then set their own.
             If UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.BackColor = Color.Transparent
                 CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.ForeColor = Color.Black
