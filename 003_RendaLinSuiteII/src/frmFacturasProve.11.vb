@@ -313,10 +313,11 @@ Partial Public Class frmFacturasProve
             CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.BackColor = Color.LimeGreen
             CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.ForeColor = Color.White
         Else
+            CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.ForeColor = Color.Empty
             NavigationFramePie.SelectedPageIndex = 0
 
-            ' Only these two palettes get an explicit reset colour; any other palette keeps the
-            ' previous appearance.
+            ' Colours go back to the skin's defaults; the Calmness and Sharpness palettes then set their own.
             If DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.BackColor = Color.Transparent
                 CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.ForeColor = Color.Black
@@ -398,9 +399,8 @@ Partial Public Class frmFacturasProve
     End Sub
 
     ''' <summary>
-    ''' Each button turns red with its row count when matching rows exist. Otherwise colours are
-    ''' reset only for the Calmness and Sharpness palettes; other palettes keep whatever colour was
-    ''' set before.
+    ''' Each button turns red with its row count when matching rows exist. Otherwise colours go
+    ''' back to the skin's defaults, and the Calmness and Sharpness palettes then set their own.
     ''' </summary>
     Private Sub NotificacionesBarra()
 
@@ -415,6 +415,8 @@ Partial Public Class frmFacturasProve
             CtlBarraMtoGestion1.aceAdjuntos.Appearance.Normal.ForeColor = Color.White
             CtlBarraMtoGestion1.aceAdjuntos.Text = "Adjuntos (" & CStr(dTable.Rows.Count) & ")"
         Else
+            CtlBarraMtoGestion1.aceAdjuntos.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMtoGestion1.aceAdjuntos.Appearance.Normal.ForeColor = Color.Empty
             If DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMtoGestion1.aceAdjuntos.Appearance.Normal.BackColor = Color.Transparent
                 CtlBarraMtoGestion1.aceAdjuntos.Appearance.Normal.ForeColor = Color.Black
@@ -435,6 +437,8 @@ Partial Public Class frmFacturasProve
             CtlBarraMtoGestion1.aceConversaciones.Appearance.Normal.ForeColor = Color.White
             CtlBarraMtoGestion1.aceConversaciones.Text = "Conversaciones (" & CStr(dTable.Rows.Count) & ")"
         Else
+            CtlBarraMtoGestion1.aceConversaciones.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMtoGestion1.aceConversaciones.Appearance.Normal.ForeColor = Color.Empty
             If DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMtoGestion1.aceConversaciones.Appearance.Normal.BackColor = Color.Transparent
                 CtlBarraMtoGestion1.aceConversaciones.Appearance.Normal.ForeColor = Color.Black
@@ -455,6 +459,8 @@ Partial Public Class frmFacturasProve
             CtlBarraMtoGestion1.aceIncidencias.Appearance.Normal.ForeColor = Color.White
             CtlBarraMtoGestion1.aceIncidencias.Text = "Incidencias (" & CStr(dTable.Rows.Count) & ")"
         Else
+            CtlBarraMtoGestion1.aceIncidencias.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMtoGestion1.aceIncidencias.Appearance.Normal.ForeColor = Color.Empty
             If DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMtoGestion1.aceIncidencias.Appearance.Normal.BackColor = Color.Transparent
                 CtlBarraMtoGestion1.aceIncidencias.Appearance.Normal.ForeColor = Color.Black
