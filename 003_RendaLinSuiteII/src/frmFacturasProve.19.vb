@@ -61,9 +61,10 @@ Partial Public Class frmFacturasProve
             CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.BackColor = System.Drawing.Color.LimeGreen
             CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.ForeColor = System.Drawing.Color.White
         Else
+            CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.ForeColor = Color.Empty
             NavigationFramePie.SelectedPageIndex = 0
-            ' Only the Calmness and Sharpness palettes reset the button colours. Under any other
-            ' palette the button keeps whatever colours it had.
+            ' Colours go back to the skin's defaults; the Calmness and Sharpness palettes then set their own.
             If UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.BackColor = System.Drawing.Color.Transparent
                 CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.ForeColor = System.Drawing.Color.Black
