@@ -238,6 +238,8 @@ Partial Public Class frmPedidosClientes
             CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.BackColor = Color.LimeGreen
             CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.ForeColor = Color.White
         Else
+            CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.ForeColor = Color.Empty
             NavigationFramePie.SelectedPageIndex = 0
             If DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.BackColor = Color.Transparent
@@ -291,8 +293,9 @@ Partial Public Class frmPedidosClientes
             CtlBarraMtoGestion1.aceAdjuntos.Appearance.Normal.ForeColor = Color.White
             CtlBarraMtoGestion1.aceAdjuntos.Text = "Adjuntos (" & dtTable.Rows.Count & ")"
         Else
-            ' Colours are reset only for the Calmness and Sharpness palettes. Under any other
-            ' palette the button keeps the colours from the previous document.
+            CtlBarraMtoGestion1.aceAdjuntos.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMtoGestion1.aceAdjuntos.Appearance.Normal.ForeColor = Color.Empty
+            ' Colours go back to the skin's defaults; the Calmness and Sharpness palettes then set their own.
             If DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMtoGestion1.aceAdjuntos.Appearance.Normal.BackColor = Color.Transparent
                 CtlBarraMtoGestion1.aceAdjuntos.Appearance.Normal.ForeColor = Color.Black
@@ -312,6 +315,8 @@ Partial Public Class frmPedidosClientes
             CtlBarraMtoGestion1.aceConversaciones.Appearance.Normal.ForeColor = Color.White
             CtlBarraMtoGestion1.aceConversaciones.Text = "Conversaciones (" & dtTable.Rows.Count & ")"
         Else
+            CtlBarraMtoGestion1.aceConversaciones.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMtoGestion1.aceConversaciones.Appearance.Normal.ForeColor = Color.Empty
             If DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMtoGestion1.aceConversaciones.Appearance.Normal.BackColor = Color.Transparent
                 CtlBarraMtoGestion1.aceConversaciones.Appearance.Normal.ForeColor = Color.Black
@@ -331,6 +336,8 @@ Partial Public Class frmPedidosClientes
             CtlBarraMtoGestion1.aceIncidencias.Appearance.Normal.ForeColor = Color.White
             CtlBarraMtoGestion1.aceIncidencias.Text = "Incidencias (" & dtTable.Rows.Count & ")"
         Else
+            CtlBarraMtoGestion1.aceIncidencias.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMtoGestion1.aceIncidencias.Appearance.Normal.ForeColor = Color.Empty
             If DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMtoGestion1.aceIncidencias.Appearance.Normal.BackColor = Color.Transparent
                 CtlBarraMtoGestion1.aceIncidencias.Appearance.Normal.ForeColor = Color.Black
