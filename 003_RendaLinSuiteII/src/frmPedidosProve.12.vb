@@ -228,6 +228,8 @@ Partial Public Class frmPedidosProve
             CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.BackColor = Color.LimeGreen
             CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.ForeColor = Color.White
         Else
+            CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.ForeColor = Color.Empty
             NavigationFramePie.SelectedPageIndex = 0
 
             If DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
@@ -304,8 +306,9 @@ Partial Public Class frmPedidosProve
             CtlBarraMtoGestion1.aceAdjuntos.Appearance.Normal.ForeColor = Color.White
             CtlBarraMtoGestion1.aceAdjuntos.Text = "Adjuntos (" & (rsNotificacion.Rows.Count) & ")"
         Else
-            ' Colours are reset only for the Calmness and Sharpness palettes; under any other
-            ' palette the previous colours stay.
+            CtlBarraMtoGestion1.aceAdjuntos.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMtoGestion1.aceAdjuntos.Appearance.Normal.ForeColor = Color.Empty
+            ' Colours go back to the skin's defaults; the Calmness and Sharpness palettes then set their own.
             If DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMtoGestion1.aceAdjuntos.Appearance.Normal.BackColor = Color.Transparent
                 CtlBarraMtoGestion1.aceAdjuntos.Appearance.Normal.ForeColor = Color.Black
@@ -327,6 +330,8 @@ Partial Public Class frmPedidosProve
             CtlBarraMtoGestion1.aceConversaciones.Appearance.Normal.ForeColor = Color.White
             CtlBarraMtoGestion1.aceConversaciones.Text = "Conversaciones (" & (rsNotificacion.Rows.Count) & ")"
         Else
+            CtlBarraMtoGestion1.aceConversaciones.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMtoGestion1.aceConversaciones.Appearance.Normal.ForeColor = Color.Empty
             If DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMtoGestion1.aceConversaciones.Appearance.Normal.BackColor = Color.Transparent
                 CtlBarraMtoGestion1.aceConversaciones.Appearance.Normal.ForeColor = Color.Black
@@ -347,6 +352,8 @@ Partial Public Class frmPedidosProve
             CtlBarraMtoGestion1.aceIncidencias.Appearance.Normal.ForeColor = Color.White
             CtlBarraMtoGestion1.aceIncidencias.Text = "Incidencias (" & (rsNotificacion.Rows.Count) & ")"
         Else
+            CtlBarraMtoGestion1.aceIncidencias.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMtoGestion1.aceIncidencias.Appearance.Normal.ForeColor = Color.Empty
             If DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMtoGestion1.aceIncidencias.Appearance.Normal.BackColor = Color.Transparent
                 CtlBarraMtoGestion1.aceIncidencias.Appearance.Normal.ForeColor = Color.Black
