@@ -96,9 +96,10 @@ Partial Public Class frmPedidosProve
                 CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.BackColor = Color.LimeGreen
                 CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.ForeColor = Color.White
             Else
+                CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.BackColor = Color.Empty
+                CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.ForeColor = Color.Empty
                 NavigationFramePie.SelectedPageIndex = 0
-                ' Colours are reset only for the Calmness and Sharpness palettes; any other
-                ' palette keeps the colours already set.
+                ' Colours go back to the skin's defaults; the Calmness and Sharpness palettes then set their own.
                 If UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                     CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.BackColor = Color.Transparent
                     CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.ForeColor = Color.Black
