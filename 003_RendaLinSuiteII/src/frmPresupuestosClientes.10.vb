@@ -274,9 +274,10 @@ Partial Public Class frmPresupuestosClientes
 
 
         Else
+            CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.ForeColor = Color.Empty
             NavigationFramePie.SelectedPageIndex = 0
-            ' Colours are reset only for the Calmness and Sharpness palettes. With any other
-            ' palette the button keeps whatever colour it last had.
+            ' Colours go back to the skin's defaults; the Calmness and Sharpness palettes then set their own.
             If UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.BackColor = Color.Transparent
                 CtlBarraMtoGestion1.acePreciosEspeciales.Appearance.Normal.ForeColor = Color.Black
@@ -337,6 +338,8 @@ Partial Public Class frmPresupuestosClientes
             ' The row count goes into the caption, so 3 attachments read "Adjuntos (3)".
             CtlBarraMtoGestion1.aceAdjuntos.Text = "Adjuntos (" & CStr(dtDatos.Rows.Count) & ")"
         Else
+            CtlBarraMtoGestion1.aceAdjuntos.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMtoGestion1.aceAdjuntos.Appearance.Normal.ForeColor = Color.Empty
             'SVG Paletas color icono
             If UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMtoGestion1.aceAdjuntos.Appearance.Normal.BackColor = Color.Transparent
@@ -357,6 +360,8 @@ Partial Public Class frmPresupuestosClientes
             CtlBarraMtoGestion1.aceConversaciones.Appearance.Normal.ForeColor = Color.White
             CtlBarraMtoGestion1.aceConversaciones.Text = "Conversaciones (" & CStr(dtDatos.Rows.Count) & ")"
         Else
+            CtlBarraMtoGestion1.aceConversaciones.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMtoGestion1.aceConversaciones.Appearance.Normal.ForeColor = Color.Empty
             'SVG Paletas color icono
             If UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMtoGestion1.aceConversaciones.Appearance.Normal.BackColor = Color.Transparent
@@ -376,6 +381,8 @@ Partial Public Class frmPresupuestosClientes
             CtlBarraMtoGestion1.aceIncidencias.Appearance.Normal.ForeColor = Color.White
             CtlBarraMtoGestion1.aceIncidencias.Text = "Incidencias (" & CStr(dtDatos.Rows.Count) & ")"
         Else
+            CtlBarraMtoGestion1.aceIncidencias.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMtoGestion1.aceIncidencias.Appearance.Normal.ForeColor = Color.Empty
             'SVG Paletas color icono
             If UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMtoGestion1.aceIncidencias.Appearance.Normal.BackColor = Color.Transparent
