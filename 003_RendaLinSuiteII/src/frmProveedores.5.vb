@@ -104,6 +104,8 @@ Partial Public Class frmProveedores
 
             CtlBarraMto.aceAdjuntos.Text = "Adjuntos (" & DtRegExi.Rows.Count & ")"
         Else
+            CtlBarraMto.aceAdjuntos.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMto.aceAdjuntos.Appearance.Normal.ForeColor = Color.Empty
             If DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMto.aceAdjuntos.Appearance.Normal.BackColor = Color.Transparent
                 CtlBarraMto.aceAdjuntos.Appearance.Normal.ForeColor = Color.Black
@@ -124,6 +126,8 @@ Partial Public Class frmProveedores
 
             CtlBarraMto.aceConversaciones.Text = "Conversaciones (" & DtRegExi.Rows.Count & ")"
         Else
+            CtlBarraMto.aceConversaciones.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMto.aceConversaciones.Appearance.Normal.ForeColor = Color.Empty
             If DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMto.aceConversaciones.Appearance.Normal.BackColor = Color.Transparent
                 CtlBarraMto.aceConversaciones.Appearance.Normal.ForeColor = Color.Black
@@ -144,6 +148,8 @@ Partial Public Class frmProveedores
 
             CtlBarraMto.aceIncidencias.Text = "Incidencias (" & DtRegExi.Rows.Count & ")"
         Else
+            CtlBarraMto.aceIncidencias.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMto.aceIncidencias.Appearance.Normal.ForeColor = Color.Empty
             If DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMto.aceIncidencias.Appearance.Normal.BackColor = Color.Transparent
                 CtlBarraMto.aceIncidencias.Appearance.Normal.ForeColor = Color.Black
