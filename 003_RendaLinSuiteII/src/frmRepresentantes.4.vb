@@ -66,6 +66,8 @@ Partial Public Class frmRepresentantes
             CtlBarraMto.aceAdjuntos.Appearance.Normal.ForeColor = Color.White
             CtlBarraMto.aceAdjuntos.Text = "Adjuntos (" & dt.Rows.Count & ")"
         Else
+            CtlBarraMto.aceAdjuntos.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMto.aceAdjuntos.Appearance.Normal.ForeColor = Color.Empty
             If DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMto.aceAdjuntos.Appearance.Normal.BackColor = Color.Transparent
                 CtlBarraMto.aceAdjuntos.Appearance.Normal.ForeColor = Color.Black
@@ -84,6 +86,8 @@ Partial Public Class frmRepresentantes
             CtlBarraMto.aceConversaciones.Appearance.Normal.ForeColor = Color.White
             CtlBarraMto.aceConversaciones.Text = "Conversaciones (" & dt.Rows.Count & ")"
         Else
+            CtlBarraMto.aceConversaciones.Appearance.Normal.BackColor = Color.Empty
+            CtlBarraMto.aceConversaciones.Appearance.Normal.ForeColor = Color.Empty
             If DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 CtlBarraMto.aceConversaciones.Appearance.Normal.BackColor = Color.Transparent
                 CtlBarraMto.aceConversaciones.Appearance.Normal.ForeColor = Color.Black
