@@ -232,6 +232,7 @@ Partial Public Class frmLotes
         Dim sValores As String
         Dim nId As Long
         Dim bAsociado As Boolean
+        Dim nRow As Integer
 
         sSql = "SELECT numID, strLote, strReferencia, strDescripcion, strEan, strNumSerie, strNumSerieFabrica " &
                 "FROM Lotes_Eans_Relacion " &
@@ -251,8 +252,8 @@ Partial Public Class frmLotes
             Return
         End If
 
-        For nRow = 0 To grdLibresView.RowCount
-            If grdLibresView.GetRowCellValue(nRow, "bolSelected") = True Then
+        For nRow = 0 To grdLibresView.RowCount - 1
+            If grdLibresView.GetRowCellValue(nRow, "bolSelected") = True AndAlso bAsociado Then
                 sCampos = "strLote"
                 sValores = "'" & TextoSql(txtLote.Text) & "'"
 
