@@ -8,6 +8,7 @@ Partial Public Class frmLotes
 #Region "Funciones EAN Lote"
     Private Sub cmdDesasociar_Click(sender As Object, e As EventArgs) Handles cmdDesasociar.Click
         Dim sSql As String
+        Dim nRow As Integer
         With grdEanAsociadosView
             For nRow = 0 To .RowCount - 1
                 If .GetRowCellValue(nRow, "bolSelected") = True Then
