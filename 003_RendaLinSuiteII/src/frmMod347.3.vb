@@ -465,7 +465,7 @@ Partial Public Class frmMod347
         ' report prints. Sales go straight to print (bDirectoImp True); purchases do not.
         If nbVentas.Appearance.BackColor = Color.LimeGreen Then
             nCuantos = BandedGridView347.RowCount
-            For n = 0 To nCuantos
+            For n = 0 To nCuantos - 1
                 If BandedGridView347.GetRowCellValue(n, "bolSelected") = True Then
                     sNombreInf = "Modelo 347 Ventas"
                     sDescripInf = "Modelo 347 Ventas"
@@ -478,7 +478,7 @@ Partial Public Class frmMod347
             Next n
         Else
             nCuantos = BandedGridView347.RowCount
-            For n = 0 To nCuantos
+            For n = 0 To nCuantos - 1
                 If BandedGridView347.GetRowCellValue(n, "bolSelected") = True Then
                     sNombreInf = "Modelo 347 Compras"
                     sDescripInf = "Modelo 347 Compras"
