@@ -260,7 +260,7 @@ Partial Public Class frmMod347
         fs.Write(data, 0, data.Length)
 
         Dim i As Integer
-        For i = 0 To Me.BandedGridView347.RowCount
+        For i = 0 To Me.BandedGridView347.RowCount - 1
             ' Only rows with bolSelected set to True produce a line.
             If Me.BandedGridView347.GetRowCellValue(i, "bolSelected") = True Then
                 sLinea = "2"
