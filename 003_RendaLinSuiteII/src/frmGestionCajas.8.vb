@@ -67,7 +67,7 @@ Partial Public Class frmGestionCajas
 
         Dim numSeleccionadosTMP As Integer
 
-        For Fila As Integer = 0 To CtlVencimientosII1.GridVtosViewT.RowCount
+        For Fila As Integer = 0 To CtlVencimientosII1.GridVtosViewT.RowCount - 1
             If CtlVencimientosII1.GridVtosViewT.GetRowCellValue(Fila, "bolSeleccionTMP") = True Then
 
                 numSeleccionadosTMP += 1
