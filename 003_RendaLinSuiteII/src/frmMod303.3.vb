@@ -101,6 +101,8 @@ Partial Public Class frmMod303
         Ventas()
         sCliPro = "CLIENTES"
         PanelDatos.Visible = True
+        nbCompras.Appearance.BackColor = Color.Empty
+        nbCompras.Appearance.ForeColor = Color.Empty
         If UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
             nbCompras.Appearance.BackColor = Color.WhiteSmoke
             nbCompras.Appearance.ForeColor = Color.Black
@@ -119,6 +121,8 @@ Partial Public Class frmMod303
         Compras()
         sCliPro = "PROVEEDORES"
         PanelDatos.Visible = True
+        nbVentas.Appearance.BackColor = Color.Empty
+        nbVentas.Appearance.ForeColor = Color.Empty
         If UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
             nbVentas.Appearance.BackColor = Color.WhiteSmoke
             nbVentas.Appearance.ForeColor = Color.Black
@@ -182,8 +186,11 @@ Partial Public Class frmMod303
         nb1tr.Appearance.BackColor = Color.LimeGreen
         nb1tr.Appearance.ForeColor = Color.White
         AbrirFrmEspere()
-        Trimestre1()
-        CerrarFrmEspere()
+        Try
+            Trimestre1()
+        Finally
+            CerrarFrmEspere()
+        End Try
     End Sub
 
     Private Sub Trimestre2()
