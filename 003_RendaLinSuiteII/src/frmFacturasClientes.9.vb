@@ -343,7 +343,7 @@ Partial Public Class frmFacturasClientes
             ' Journal entries are matched by document and by TABLA = 'FacClientes', so other
             ' documents with the same number are kept.
             objFunciones.ExecuteSql("DELETE FROM XDiario WHERE sDOCUMENTO='" & Replace(txtNumeroDoc.Text, "'", "''") & "' AND TABLA='FacClientes'")
-            objFunciones.ExecuteSql("DELETE FROM CalendarioGeneral WHERE sTipoCita='COBRO PENDIENTE' AND LEFT(nIdDocumento, 11)='" & Replace(txtNumeroDoc.Text, "'", "''") & "'")
+            objFunciones.ExecuteSql("DELETE FROM CalendarioGeneral WHERE sTipoCita='COBRO PENDIENTE' AND LEFT(nIdDocumento, " & Len(txtNumeroDoc.Text) + 1 & ")='" & Replace(txtNumeroDoc.Text, "'", "''") & "·'")
 
             Dim strCifEmp As String = objConfiguracion.struConfiGeneral.CifEmp
             ' The extra table is cleared only for the two company tax IDs listed.
