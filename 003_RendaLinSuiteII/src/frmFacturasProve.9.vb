@@ -249,9 +249,9 @@ Partial Public Class frmFacturasProve
                 objFunciones.ExecuteSql("DELETE FROM VtosProveedores WHERE strNumFactura='" & TextoSql(txtNumeroDoc.Text) & "'")
                 objFunciones.ExecuteSql("DELETE FROM XDiario WHERE sDOCUMENTO='" & TextoSql(txtNumeroDoc.Text) & "' AND TABLA='FacProveedores'")
 
-                ' Agenda payment reminders are matched on the first 11 characters of their
-                ' document id against the invoice number.
-                objFunciones.ExecuteSql("DELETE FROM CalendarioGeneral WHERE sTipoCita='PAGO PENDIENTE' AND LEFT(nIdDocumento, 11)='" & TextoSql(txtNumeroDoc.Text) & "'")
+                ' Agenda payment reminders are matched on their document id's prefix up to and
+                ' including the "·", against the invoice number.
+                objFunciones.ExecuteSql("DELETE FROM CalendarioGeneral WHERE sTipoCita='PAGO PENDIENTE' AND LEFT(nIdDocumento, " & Len(txtNumeroDoc.Text) + 1 & ")='" & TextoSql(txtNumeroDoc.Text) & "·'")
 
                 Select Case objConfiguracion.struConfiGeneral.CifEmp
                     ' This extra table is cleared only when the company tax id is one of these
