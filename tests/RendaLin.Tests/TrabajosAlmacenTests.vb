@@ -523,10 +523,10 @@ Public Class TrabajosAlmacenTests
     End Function
 
     ' Inventory by bar code (frmInvenCodBar): the stock of two EANs counted by quantity is typed in the list and saved
-    ' in the EAN and in the warehouse; a unit EAN's stock typed is refused and stays.
+    ' in the EAN and in the warehouse, and so is a third one's typed as zero; a unit EAN's stock typed is refused and stays.
     <Fact>
     Public Sub ElStockDeDosEanSeTecleaEnElInventario()
-        For Each n In {26050, 26051, 26052}
+        For Each n In {26050, 26051, 26052, 26053}
             p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES (@p0, @p1)", "R" & n, "Artículo " & n)
             p.Sql("INSERT INTO Almacen1 (IdArticulo, numIdAlmacen, numStock) VALUES (@p0, 1, 1)", "R" & n)
             p.Sql("INSERT INTO Articulos_Ean (numID, strReferencia, strDescripcion, strEan, numCdAlmacen, numStock, bolConfirCantLaser) VALUES (@p0, @p1, @p2, @p3, 1, 1, @p4)", n, "R" & n, "Artículo " & n, "E" & n, n <> 26052)
@@ -535,14 +535,14 @@ Public Class TrabajosAlmacenTests
         p.Mensajes.Clear()
         p.EnVentana(Of frmInvenCodBar)("btnInventario", Sub(f)
                                                             Dim v = f.GridListadoView
-                                                            For Each n In {26050, 26051, 26052}
-                                                                aTecleado.Add(TeclearCelda(f.GridListado, v.LocateByValue("strEan", "E" & n), "numStock", CStr(n - 26040)))
+                                                            For Each n In {26050, 26051, 26052, 26053}
+                                                                aTecleado.Add(TeclearCelda(f.GridListado, v.LocateByValue("strEan", "E" & n), "numStock", CStr(If(n = 26053, 0, n - 26040))))
                                                             Next
                                                         End Sub)
-        Assert.Equal({True, True, True}, aTecleado)
+        Assert.Equal({True, True, True, True}, aTecleado)
         Assert.Equal({"No se puede Modificar el Stock de un Código de Barras Unitario"}, p.Mensajes)
-        For Each n In {26050, 26051, 26052}
-            Dim nStock As Integer = If(n = 26052, 1, n - 26040)
+        For Each n In {26050, 26051, 26052, 26053}
+            Dim nStock As Integer = If(n = 26052, 1, If(n = 26053, 0, n - 26040))
             Assert.Equal(nStock, CInt(p.Sql("SELECT numStock FROM Articulos_Ean WHERE numID=@p0", n)))
             Assert.Equal(nStock, CInt(p.Sql("SELECT numStock FROM Almacen1 WHERE IdArticulo=@p0", "R" & n)))
         Next
