@@ -130,12 +130,17 @@ Public Class TrabajosTesoreriaTests
                 End Sub)
         Next
     End Sub
-    ' Modelo 347: the year's customers over 3.005,06 with their quarters (the one under it is not listed); the
-    ' marked customer is mailed the model.
+    ' Modelo 347: the year's customers over 3.005,06 with their quarters (the one under it and the one at it are not
+    ' listed, a large total keeps its cents); the marked customer is mailed the model and written to the tax file as a
+    ' sale (key B).
     <Fact>
     Public Sub ElModelo347ListaLosClientesYLesEnviaElModelo()
         Facturas("FacClientes", 13050, "A013050", New Date(2013, 2, 1), 2000, "A013051", New Date(2013, 8, 1), 1000)
         Facturas("FacClientes", 13051, "A013052", New Date(2013, 2, 1), 1000, "A013053", New Date(2013, 8, 1), 1000)
+        Facturas("FacClientes", 13052, "A013054", New Date(2013, 2, 1), 2483.52)
+        Facturas("FacClientes", 13053, "A013055", New Date(2013, 2, 1), 102030.4)
+        p.Sql("UPDATE FacClientes SET numTotalFactura=3005.06 WHERE strNumFactura='A013054'")
+        p.Sql("UPDATE FacClientes SET numTotalFactura=123456.78 WHERE strNumFactura='A013055'")
         p.Sql("INSERT INTO InformesNew (sNombreReport, sDescripcion, sGrupo, bFormato, sSql) VALUES ('Modelo 347 Ventas', 'Modelo 347 Ventas', 'Modelo 347 Ventas', 1, 'SELECT strNombre, strNif, numTotal FROM Modelo347')")
         Dim aCorreos = p.Correos(Sub() p.EnVentana(Of frmMod347)("btn347",
             Sub(f)
@@ -143,14 +148,20 @@ Public Class TrabajosTesoreriaTests
                 f.nbVentas.PerformClick()
                 Dim dt = Programa.Tabla(f, "GridControl347")
                 Assert.Empty(dt.Select("numCodigo=13051"))
+                Assert.Empty(dt.Select("numCodigo=13052"))
                 Dim r = dt.Select("numCodigo=13050")(0)
                 Assert.Equal(2420.0, CDbl(r("num1Tr")), 2)
                 Assert.Equal(1210.0, CDbl(r("num3Tr")), 2)
                 Assert.Equal(3630.0, CDbl(r("numTotal")), 2)
+                Dim r2 = dt.Select("numCodigo=13053")(0)
+                Assert.Equal(123456.78, CDbl(r2("num1Tr")), 2)
+                Assert.Equal(123456.78, CDbl(r2("numTotal")), 2)
                 r("bolSelected") = True
                 f.nbEmail.PerformClick()
+                f.cmdFichero.PerformClick()
             End Sub))
         Assert.Contains(aCorreos, Function(c) c.Contains("c13050@ejemplo.local") AndAlso c.Contains("Modelo 347"))
+        Assert.Matches("Nombre 13050 +D {3}B ", IO.File.ReadAllText("C:/Temp/Hacienda 347 Ventas.txt"))
     End Sub
 
     ' Modelo 347: the invoices behind a customer's amount are listed; with no format chosen none is printed; with one,
