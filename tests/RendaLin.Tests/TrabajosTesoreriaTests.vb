@@ -107,7 +107,7 @@ Public Class TrabajosTesoreriaTests
     End Sub
 
     ' Listado de documentos (IVA repercutido y soportado): a start date after the end is refused; the period's
-    ' invoices of the chosen customers or suppliers are listed with their VAT.
+    ' invoices of the chosen customers or suppliers are listed with their VAT, and the suppliers' payments too.
     <Fact>
     Public Sub ElListadoDeIvaMuestraLasFacturasDelPeriodo()
         Facturas("FacClientes", 13040, "A013040", New Date(2013, 8, 1), 100, "A013041", New Date(2013, 8, 2), 300)
@@ -127,6 +127,13 @@ Public Class TrabajosTesoreriaTests
                     Dim dt = Programa.Tabla(f, "gridDatos")
                     Assert.Equal(2, dt.Rows.Count)
                     Assert.Equal(If(sBoton = "btnIvaRepercutido", 84.0, 42.0), CDbl(dt.Compute("SUM(Iva)", "")), 2)
+                    If sBoton = "btnIvaSoportado" Then
+                        p.Sql("INSERT INTO VtosProveedores (strNumRecibo, strNumFactura, numCdProveedor, strNombre, fecFechaVto, numImporteVto) VALUES ('P013040/1', 'P013040', 13040, 'Nombre 13040', @p0, 60.5)", New Date(2013, 8, 5))
+                        p.Sql("INSERT INTO CajaMovi (numID, numIdCaja, strCdCaja, numCodigo, strNombre, strCuentaConta, fecFechaCaja, fecFechaDoc, strNumRecibo, numImporte, bolPago, bolCobro, bolDirecto, strFormaPago) VALUES (13040, 1, '1', 13040, 'Nombre 13040', '40013040', @p0, @p0, 'P013040/1', 60.5, 1, 0, 0, 'Efectivo')", New Date(2013, 8, 5))
+                        f.RadioGroup1.SelectedIndex = 5
+                        Programa.Clic(f, "btnFiltrar", False)
+                        Assert.Equal(60.5, CDbl(Programa.Tabla(f, "grdCobrosPagos").Compute("SUM(numImporte)", "")), 2)
+                    End If
                 End Sub)
         Next
     End Sub
