@@ -225,18 +225,17 @@ Module modInicio
         Try
             Overlay = AbrirFrmWait()
         Catch
-            For i = 0 To Application.OpenForms.Count - 1
-                If Application.OpenForms(i).Name <> "frmMain" Then
-                    Application.OpenForms(i).Enabled = True
-                End If
-            Next
-            bNoActivatedForm = False
+            DesbloquearFormularios()
             Throw
         End Try
     End Sub
 
     Public Sub CerrarFrmEspereConBloqueo()
         CerrarFrmWait(Overlay)
+        DesbloquearFormularios()
+    End Sub
+
+    Private Sub DesbloquearFormularios()
         Dim i As Integer
         For i = 0 To Application.OpenForms.Count - 1
             ' Every form other than frmMain is re-enabled, including any that were already
