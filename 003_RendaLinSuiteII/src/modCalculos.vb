@@ -67,9 +67,9 @@ Module modCalculos
         sCampos = sCampos & ",fecFechadocumento" : sVAlores = sVAlores & ",'" & fFechaDoc & "'"
         sCampos = sCampos & ",strTipoDocu" : sVAlores = sVAlores & ",'" & objFunciones.QuitarNulo(sTipoDoc) & "'"
         sCampos = sCampos & ",numCodCliPro" : sVAlores = sVAlores & "," & objFunciones.QuitarNuloN(nCdCliPro)
-        sCampos = sCampos & ",strNombreCliPro" : sVAlores = sVAlores & ",'" & objFunciones.CaracterNoValido(objFunciones.QuitarNulo(sNomCliPro)) & "'"
+        sCampos = sCampos & ",strNombreCliPro" : sVAlores = sVAlores & ",'" & objFunciones.CaracterNoValido(sNomCliPro) & "'"
         sCampos = sCampos & ",strReferencia" : sVAlores = sVAlores & ",'" & objFunciones.QuitarNulo(sRefe) & "'"
-        sCampos = sCampos & ",strDescripcion" : sVAlores = sVAlores & ",'" & objFunciones.CaracterNoValido(objFunciones.QuitarNulo(sDescri)) & "'"
+        sCampos = sCampos & ",strDescripcion" : sVAlores = sVAlores & ",'" & objFunciones.CaracterNoValido(sDescri) & "'"
         sCampos = sCampos & ",numCantiAnulada" : sVAlores = sVAlores & "," & objFunciones.PuntosXComas(numCantPedida - numCantServida, False)
         sCampos = sCampos & ",numCantPedida" : sVAlores = sVAlores & "," & objFunciones.PuntosXComas(numCantPedida, False)
         sCampos = sCampos & ",numCantServida" : sVAlores = sVAlores & "," & objFunciones.PuntosXComas(numCantServida, False)
