@@ -245,12 +245,10 @@ Module modCrearDocumentoAuto
                             objFunciones.ExecuteSql(sLinea)
                         End If
 
-                        If struCmposDocu.sNomTablaConVin <> "ConAlbClientes" Then       'Si vengo de un Albarán Vinculado a una Factura, no le pongo Desvinculado el albarán, para poder hacer abonos contra él.
-                            If struCmposDocu.sNomTablaConVin <> "ConFacClientes" Then       'Si vengo de un Albarán Vinculado a una Factura, no le pongo Desvinculado el albarán, para poder hacer abonos contra él.
-                                sLinea = "UPDATE " & struCmposDocu.sNomTablaConVin & " SET bolSeleccionLinea=0 WHERE " & struCmposDocu.sNombreCampoDocVin & "='" & sNumDocEnviado & "' AND " &
-                                    struCmposDocu.sNombreIdLinVin & "=" & drDoc.Item(struCmposDocu.sNombreIdLinVin) & sFiltroFecha
-                                objFunciones.ExecuteSql(sLinea)
-                            End If
+                        If struCmposDocu.sNomTablaConVin <> "ConAlbClientes" AndAlso struCmposDocu.sNomTablaConVin <> "ConFacClientes" Then       'Si vengo de un Albarán Vinculado a una Factura, no le pongo Desvinculado el albarán, para poder hacer abonos contra él.
+                            sLinea = "UPDATE " & struCmposDocu.sNomTablaConVin & " SET bolSeleccionLinea=0 WHERE " & struCmposDocu.sNombreCampoDocVin & "='" & sNumDocEnviado & "' AND " &
+                                struCmposDocu.sNombreIdLinVin & "=" & drDoc.Item(struCmposDocu.sNombreIdLinVin) & sFiltroFecha
+                            objFunciones.ExecuteSql(sLinea)
                         End If
                     Next
                     If Not bSeleccionLineas Then
