@@ -452,11 +452,9 @@ Partial Public Class frmEspaciosCRM
 
 
         ' The stage groups are ordered by grdGruposView_CustomColumnSort rather than
-        ' alphabetically, because this column's sort mode is Custom. The handler must be attached
-        ' for that order to take effect.
+        ' alphabetically, because this column's sort mode is Custom. The handler is attached by its
+        ' Handles clause.
         grdGruposView.Columns("sNombreEtapa").SortMode = DevExpress.XtraGrid.ColumnSortMode.Custom
-        RemoveHandler grdGruposView.CustomColumnSort, AddressOf grdGruposView_CustomColumnSort
-        AddHandler grdGruposView.CustomColumnSort, AddressOf grdGruposView_CustomColumnSort
 
         grdGruposView.Columns("sNombreEtapa").SortOrder = DevExpress.Data.ColumnSortOrder.Ascending
 

@@ -467,8 +467,6 @@ Partial Public Class frmWeddingPlanner
         ' With a custom sort mode, the order of the stage groups comes from
         ' grdGruposView_CustomColumnSort rather than from the alphabetical order of sNombreEtapa.
         grdGruposView.Columns("sNombreEtapa").SortMode = DevExpress.XtraGrid.ColumnSortMode.Custom
-        RemoveHandler grdGruposView.CustomColumnSort, AddressOf grdGruposView_CustomColumnSort
-        AddHandler grdGruposView.CustomColumnSort, AddressOf grdGruposView_CustomColumnSort
         grdGruposView.Columns("sNombreEtapa").SortOrder = DevExpress.Data.ColumnSortOrder.Ascending
         grdGruposView.SortInfo.Add(New DevExpress.XtraGrid.Columns.GridColumnSortInfo(grdGruposView.Columns("sNombreEtapa"), DevExpress.Data.ColumnSortOrder.Ascending))
 
