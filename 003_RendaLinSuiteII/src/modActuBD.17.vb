@@ -254,14 +254,14 @@ Partial Module modActuBD
 
 
         '----------------------------------------------ACTUALIZA EL CAMPO BOLITALICA
-        objFunciones.ExecuteSql("UPDATE ConPreClientes SET bolItalica=ISNULL(bolItalica,0), bolTachado=ISNULL(bolTachado,0)")
-        objFunciones.ExecuteSql("UPDATE ConPedClientes SET bolItalica=ISNULL(bolItalica,0), bolTachado=ISNULL(bolTachado,0)")
-        objFunciones.ExecuteSql("UPDATE ConAlbClientes SET bolItalica=ISNULL(bolItalica,0), bolTachado=ISNULL(bolTachado,0)")
-        objFunciones.ExecuteSql("UPDATE ConFacClientes SET bolItalica=ISNULL(bolItalica,0), bolTachado=ISNULL(bolTachado,0)")
-        objFunciones.ExecuteSql("UPDATE ConPreProveedores SET bolItalica=ISNULL(bolItalica,0), bolTachado=ISNULL(bolTachado,0)")
-        objFunciones.ExecuteSql("UPDATE ConPedProveedores SET bolItalica=ISNULL(bolItalica,0), bolTachado=ISNULL(bolTachado,0)")
-        objFunciones.ExecuteSql("UPDATE ConAlbProveedores SET bolItalica=ISNULL(bolItalica,0), bolTachado=ISNULL(bolTachado,0)")
-        objFunciones.ExecuteSql("UPDATE ConFacProveedores SET bolItalica=ISNULL(bolItalica,0), bolTachado=ISNULL(bolTachado,0)")
+        objFunciones.ExecuteSql("UPDATE ConPreClientes SET bolItalica=ISNULL(bolItalica,0), bolTachado=ISNULL(bolTachado,0) WHERE bolItalica IS NULL OR bolTachado IS NULL")
+        objFunciones.ExecuteSql("UPDATE ConPedClientes SET bolItalica=ISNULL(bolItalica,0), bolTachado=ISNULL(bolTachado,0) WHERE bolItalica IS NULL OR bolTachado IS NULL")
+        objFunciones.ExecuteSql("UPDATE ConAlbClientes SET bolItalica=ISNULL(bolItalica,0), bolTachado=ISNULL(bolTachado,0) WHERE bolItalica IS NULL OR bolTachado IS NULL")
+        objFunciones.ExecuteSql("UPDATE ConFacClientes SET bolItalica=ISNULL(bolItalica,0), bolTachado=ISNULL(bolTachado,0) WHERE bolItalica IS NULL OR bolTachado IS NULL")
+        objFunciones.ExecuteSql("UPDATE ConPreProveedores SET bolItalica=ISNULL(bolItalica,0), bolTachado=ISNULL(bolTachado,0) WHERE bolItalica IS NULL OR bolTachado IS NULL")
+        objFunciones.ExecuteSql("UPDATE ConPedProveedores SET bolItalica=ISNULL(bolItalica,0), bolTachado=ISNULL(bolTachado,0) WHERE bolItalica IS NULL OR bolTachado IS NULL")
+        objFunciones.ExecuteSql("UPDATE ConAlbProveedores SET bolItalica=ISNULL(bolItalica,0), bolTachado=ISNULL(bolTachado,0) WHERE bolItalica IS NULL OR bolTachado IS NULL")
+        objFunciones.ExecuteSql("UPDATE ConFacProveedores SET bolItalica=ISNULL(bolItalica,0), bolTachado=ISNULL(bolTachado,0) WHERE bolItalica IS NULL OR bolTachado IS NULL")
 
         AñadirCampoNumero("CRM_HojasRuta_Operarios", "numIdEvento", True, "0", "int")
 
