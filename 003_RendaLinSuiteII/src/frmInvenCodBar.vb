@@ -253,18 +253,16 @@ Public Class frmInvenCodBar
 
                     Dim dt As DataTable = objFunciones.LlenarDataTable(sql)
 
-                    ' The label query is not filtered by warehouse, so one label is printed per
+                    ' The label query is not filtered by warehouse, so it is run once, for the first
                     ' Articulos_Ean row with this EAN.
                     If dt.Rows.Count > 0 Then
-                        For Each dr As DataRow In dt.Rows
-                            ' The fourth argument always equals chkVistaPrevia.Checked.
-                            If Not chkVistaPrevia.Checked Then
-                                objInformes.MuestraFormatos(slueFormatos.Text, "Etiquetas", " WHERE Articulos_Ean.strEan='" & TextoSql(dr("strEan")) & "'", False, "")
-                            Else
-                                objInformes.MuestraFormatos(slueFormatos.Text, "Etiquetas", " WHERE Articulos_Ean.strEan='" & TextoSql(dr("strEan")) & "'", True, "")
-                            End If
-                            Exit For
-                        Next
+                        Dim dr As DataRow = dt.Rows(0)
+                        ' The fourth argument always equals chkVistaPrevia.Checked.
+                        If Not chkVistaPrevia.Checked Then
+                            objInformes.MuestraFormatos(slueFormatos.Text, "Etiquetas", " WHERE Articulos_Ean.strEan='" & TextoSql(dr("strEan")) & "'", False, "")
+                        Else
+                            objInformes.MuestraFormatos(slueFormatos.Text, "Etiquetas", " WHERE Articulos_Ean.strEan='" & TextoSql(dr("strEan")) & "'", True, "")
+                        End If
                     End If
                 End If
 
