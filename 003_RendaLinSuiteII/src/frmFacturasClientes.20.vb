@@ -246,14 +246,15 @@ Partial Public Class frmFacturasClientes
                         slueCoeficientes.Text = 1
                         slueCoeficientes.EditValue = 1
                     End If
-                    If slueCoeficientes.EditValue <> 0 Then strValores += "," + modInicio.objFunciones.PuntosXComas(slueCoeficientes.Text, False)
-                End If
-                If struControlArticulo.bCoeficientePorUno = False And struControlArticulo.bNoAplicarCoef = False And slueCoeficientes.EditValue = 0 Then
-                    strSql = "SELECT MAX(numCoef) AS Coef FROM Coeficientes"
-                    dtConsulta = modInicio.objFunciones.LlenarDataTable(strSql)
-                    If dtConsulta.Rows.Count > 0 Then
-                        Dim drRow As DataRow = dtConsulta.Rows(0)
-                        strValores += "," + modInicio.objFunciones.PuntosXComas(drRow("Coef"), False)
+                    If slueCoeficientes.EditValue <> 0 Then
+                        strValores += "," + modInicio.objFunciones.PuntosXComas(slueCoeficientes.Text, False)
+                    Else
+                        strSql = "SELECT MAX(numCoef) AS Coef FROM Coeficientes"
+                        dtConsulta = modInicio.objFunciones.LlenarDataTable(strSql)
+                        If dtConsulta.Rows.Count > 0 Then
+                            Dim drRow As DataRow = dtConsulta.Rows(0)
+                            strValores += "," + modInicio.objFunciones.PuntosXComas(drRow("Coef"), False)
+                        End If
                     End If
                 End If
             End If

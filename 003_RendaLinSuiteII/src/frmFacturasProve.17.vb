@@ -201,16 +201,16 @@ Partial Public Class frmFacturasProve
                         slueCoeficientes.EditValue = 1
                     End If
 
-                    If slueCoeficientes.EditValue <> 0 Then Valores = Valores & "," & objFunciones.PuntosXComas(slueCoeficientes.Text, False)
-                End If
-
-                'Guardar el Coeficiente Máximo
-                If slueCoeficientes.EditValue = 0 And struControlArticulo.bCoeficientePorUno = False And struControlArticulo.bNoAplicarCoef = False Then
-                    SqlCad = "SELECT MAX(numCoef) AS Coef FROM Coeficientes"
-                    Dim TALQCoef As DataTable = objFunciones.LlenarDataTable(SqlCad)
-                    If TALQCoef.Rows.Count > 0 Then
-                        Dim ROWALQCoef As DataRow = TALQCoef.Rows(0)
-                        Valores = Valores & "," & objFunciones.PuntosXComas(ROWALQCoef("Coef"), False)
+                    If slueCoeficientes.EditValue <> 0 Then
+                        Valores = Valores & "," & objFunciones.PuntosXComas(slueCoeficientes.Text, False)
+                    Else
+                        'Guardar el Coeficiente Máximo
+                        SqlCad = "SELECT MAX(numCoef) AS Coef FROM Coeficientes"
+                        Dim TALQCoef As DataTable = objFunciones.LlenarDataTable(SqlCad)
+                        If TALQCoef.Rows.Count > 0 Then
+                            Dim ROWALQCoef As DataRow = TALQCoef.Rows(0)
+                            Valores = Valores & "," & objFunciones.PuntosXComas(ROWALQCoef("Coef"), False)
+                        End If
                     End If
                 End If
             End If

@@ -236,22 +236,23 @@ Partial Public Class frmPedidosClientes
                         slueCoeficientes.Text = 1
                         slueCoeficientes.EditValue = 1
                     End If
-                    If slueCoeficientes.EditValue <> 0 Then strValores = strValores & "," & objFunciones.PuntosXComas(slueCoeficientes.Text, False)
-                End If
-                'FIN FUNCIONES DE LO DE NO PONER EL COEFICIENTE
-                'Esto es un apaño por si se mete algun día (que creo que no) a mano el numero de días
-                If struControlArticulo.bCoeficientePorUno = False And struControlArticulo.bNoAplicarCoef = False And Me.slueCoeficientes.EditValue = 0 Then
-                    strSQL = "SELECT MAX(numCoef) AS Coef FROM Coeficientes"
-                    Dim DtCoef As DataTable
-                    DtCoef = objFunciones.LlenarDataTable(strSQL)
-                    If DtCoef.Rows.Count > 0 Then
-                        Dim drCoef As DataRow
-                        drCoef = DtCoef.Rows(0)
+                    If slueCoeficientes.EditValue <> 0 Then
+                        strValores = strValores & "," & objFunciones.PuntosXComas(slueCoeficientes.Text, False)
+                    Else
+                        'Esto es un apaño por si se mete algun día (que creo que no) a mano el numero de días
+                        strSQL = "SELECT MAX(numCoef) AS Coef FROM Coeficientes"
+                        Dim DtCoef As DataTable
+                        DtCoef = objFunciones.LlenarDataTable(strSQL)
+                        If DtCoef.Rows.Count > 0 Then
+                            Dim drCoef As DataRow
+                            drCoef = DtCoef.Rows(0)
 
-                        'coeficiente
-                        strValores = strValores & "," & objFunciones.PuntosXComas(drCoef("Coef"), False)
+                            'coeficiente
+                            strValores = strValores & "," & objFunciones.PuntosXComas(drCoef("Coef"), False)
+                        End If
                     End If
                 End If
+                'FIN FUNCIONES DE LO DE NO PONER EL COEFICIENTE
             End If
             'FECHAS DE INICIO Y FIN DEL ALQUILER
             If IsDate(dtInicio.EditValue) Then

@@ -184,16 +184,17 @@ Partial Public Class frmPedidosProve
                         slueCoeficientes.Text = 1
                         slueCoeficientes.EditValue = 1
                     End If
-                    If slueCoeficientes.EditValue <> 0 Then strValores += "," & objFunciones.PuntosXComas(slueCoeficientes.Text, False)
-                End If
-                If slueCoeficientes.EditValue = 0 And struControlArticulo.bCoeficientePorUno = False And struControlArticulo.bNoAplicarCoef = False Then
-                    'En ocasiones el coeficiente tiene un campo vacio, en este caso cogemos el mayor de la tabla de coeficientes
-                    Dim sConsProv As String = "SELECT MAX(numCoef) AS Coef FROM Coeficientes", dtCoef As DataTable
-                    dtCoef = objFunciones.LlenarDataTable(sConsProv)
-                    If dtCoef.Rows.Count > 0 Then
-                        With dtCoef.Rows(0)
-                            strValores += "," & objFunciones.PuntosXComas(.Item("Coef"), False)
-                        End With
+                    If slueCoeficientes.EditValue <> 0 Then
+                        strValores += "," & objFunciones.PuntosXComas(slueCoeficientes.Text, False)
+                    Else
+                        'En ocasiones el coeficiente tiene un campo vacio, en este caso cogemos el mayor de la tabla de coeficientes
+                        Dim sConsProv As String = "SELECT MAX(numCoef) AS Coef FROM Coeficientes", dtCoef As DataTable
+                        dtCoef = objFunciones.LlenarDataTable(sConsProv)
+                        If dtCoef.Rows.Count > 0 Then
+                            With dtCoef.Rows(0)
+                                strValores += "," & objFunciones.PuntosXComas(.Item("Coef"), False)
+                            End With
+                        End If
                     End If
                 End If
 

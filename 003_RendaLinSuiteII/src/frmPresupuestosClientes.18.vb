@@ -237,14 +237,15 @@ Partial Public Class frmPresupuestosClientes
                         slueCoeficientes.Text = 1
                         slueCoeficientes.EditValue = 1
                     End If
-                    If slueCoeficientes.EditValue <> 0 Then valores = valores & "," & objFunciones.PuntosXComas(CSng(slueCoeficientes.Text), False)
-                End If
-                If struControlArticulo.bCoeficientePorUno = False And struControlArticulo.bNoAplicarCoef = False And slueCoeficientes.EditValue = 0 Then
-                    Dim sSqlCoef As String = "SELECT MAX(numCoef) AS Coef FROM Coeficientes"
-                    Dim Tab As DataTable = objFunciones.LlenarDataTable(sSqlCoef)
-                    If Tab.Rows.Count > 0 Then
-                        Dim row1 As DataRow = Tab.Rows(0)
-                        valores = valores & "," & objFunciones.PuntosXComas(CSng(row1("Coef")), False)
+                    If slueCoeficientes.EditValue <> 0 Then
+                        valores = valores & "," & objFunciones.PuntosXComas(CSng(slueCoeficientes.Text), False)
+                    Else
+                        Dim sSqlCoef As String = "SELECT MAX(numCoef) AS Coef FROM Coeficientes"
+                        Dim Tab As DataTable = objFunciones.LlenarDataTable(sSqlCoef)
+                        If Tab.Rows.Count > 0 Then
+                            Dim row1 As DataRow = Tab.Rows(0)
+                            valores = valores & "," & objFunciones.PuntosXComas(CSng(row1("Coef")), False)
+                        End If
                     End If
                 End If
             End If
