@@ -116,16 +116,6 @@ Public Class frmBloquearDoc
         Dim sFiltroFechas As String
         Dim bolPendiente As Boolean = False
 
-        '----- Comprobaciones iniciales -----
-        If IsDate(Me.fecDeFecha.EditValue) And (IsDate(Me.fecAFecha.EditValue)) Then
-            ' btnAceptar_Click rejects a start date after the end date before calling this, so
-            ' this branch is not reached from there.
-            If CDate(Me.fecDeFecha.EditValue) > CDate(Me.fecAFecha.EditValue) Then
-                Me.fecDeFecha.EditValue = Me.fecAFecha.EditValue
-                Exit Sub
-            End If
-        End If
-
         '----- Ayudas de filtrado -----
         If IsDate(Me.fecDeFecha.EditValue) And (IsDate(Me.fecAFecha.EditValue)) Then
             ' BETWEEN includes both days, and the day-first text must be read as day-first by the
