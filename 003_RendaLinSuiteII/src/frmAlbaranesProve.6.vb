@@ -121,12 +121,7 @@ Partial Public Class frmAlbaranesProve
                 If struControlArticulo.bCoeficientePorUno = True Then
                     strDatos = strDatos & ",1"
                 Else
-                    ' Like the calculation above, this runs only when both dates are valid,
-                    ' because CDate fails on an empty or invalid date.
-                    If IsDate(dtFechaInicio.EditValue) And IsDate(dtFechaDevol.EditValue) Then
-                        txtDiasAlq.EditValue = DateDiff(DateInterval.Day, CDate(dtFechaInicio.EditValue), CDate(dtFechaDevol.EditValue)) + 1
-                    End If
-
+                    ' txtDiasAlq already holds the rental days worked out at the top of this routine.
                     Dim numCoeficiente As Single = objFunciones.Vinculo("Coeficientes", "numCoef", "numDia", txtDiasAlq.EditValue, Funciones.NumTipoDato.Numerico, Funciones.NumTipoDato.Numerico, "")
                     strDatos = strDatos & "," & objFunciones.PuntosXComas(numCoeficiente, False)
                 End If
