@@ -61,9 +61,8 @@ Partial Public Class frmControlVentas
             grdAuxiliarView.SetRowCellValue(e.RowHandle, e.Column.FieldName, nValorAntiguo)
             Exit Sub
         End If
-        ' Markup over cost, e.g. net 120 and cost 100 give (120-100)/100*100 = 20. If the cost
-        ' is zero, it stays 0.
-        If grdAuxiliarView.GetFocusedRowCellValue("numPrecioCoste") <> 0 Then nTpcCoste = (grdAuxiliarView.GetFocusedRowCellValue("numPrecioNeto") - grdAuxiliarView.GetFocusedRowCellValue("numPrecioCoste")) / grdAuxiliarView.GetFocusedRowCellValue("numPrecioCoste") * 100
+        ' Markup over cost, e.g. net 120 and cost 100 give (120-100)/100*100 = 20.
+        nTpcCoste = (grdAuxiliarView.GetFocusedRowCellValue("numPrecioNeto") - grdAuxiliarView.GetFocusedRowCellValue("numPrecioCoste")) / grdAuxiliarView.GetFocusedRowCellValue("numPrecioCoste") * 100
         ' Margin over sale, e.g. net 120 and cost 100 give (120-100)/120*100 = 16.67. A net price
         ' of zero or less leaves it 0.
         If grdAuxiliarView.GetFocusedRowCellValue("numPrecioNeto") > 0 Then nTpcVenta = (grdAuxiliarView.GetFocusedRowCellValue("numPrecioNeto") - grdAuxiliarView.GetFocusedRowCellValue("numPrecioCoste")) / grdAuxiliarView.GetFocusedRowCellValue("numPrecioNeto") * 100
