@@ -198,7 +198,14 @@ Partial Public Class frmMain
             If Application.OpenForms(i).Name = "frmCalendarioCRM" Then bControlCalendCRM = True
         Next
 
-        If iNum < 1 Then
+        If iNum >= 1 Then
+            objMsgBoxVoz.Show("Imposible Finalizar la Aplicación" & vbCrLf & _
+                   "Debe Cerrar las Ventanas Abiertas", False, False, False, "", "")
+            bCancelar = True
+            e.Cancel = True
+
+            Exit Sub
+        Else
             If bControlAvisos Then
                 frmAvisosAlquilerNEW.Close()
             End If
@@ -218,16 +225,7 @@ Partial Public Class frmMain
             If bControlCalendCRM Then
                 frmCalendarioCRM.Close()
             End If
-        End If
 
-        If iNum >= 1 Then
-            objMsgBoxVoz.Show("Imposible Finalizar la Aplicación" & vbCrLf & _
-                   "Debe Cerrar las Ventanas Abiertas", False, False, False, "", "")
-            bCancelar = True
-            e.Cancel = True
-
-            Exit Sub
-        Else
             If Not bCerrarSinPregunta Then
 
                 Dim ResBox As MsgBoxResult
