@@ -236,7 +236,7 @@ Public Class frmSelectorEventos
         Dim fecDiaEvento As Date
         Dim bAvisado As Boolean
         Dim HasOperario As Boolean
-        Dim HasConfirmado As Boolean
+        Dim HasSinConfirmar As Boolean
 
         vistaTile = TryCast(sender, DevExpress.XtraGrid.Views.Tile.TileView)
         Evento = TryCast(vistaTile.GetRow(e.RowHandle), cEventos)
@@ -259,7 +259,7 @@ Public Class frmSelectorEventos
         Dim dtOperarios As DataTable
         Dim dr As DataRow
         Dim strSQL As String
-        HasOperario = False : HasConfirmado = False
+        HasOperario = False : HasSinConfirmar = False
         strSQL = "SELECT numCdOperario, bConfirmado, numIdProyecto FROM CRM_HojasRuta_Operarios " &
             "WHERE strNumHojaRuta='" & Replace(Evento.strNumHojaRuta, "'", "''") & "' "
         dtOperarios = objFunciones.LlenarDataTable(strSQL)
@@ -270,12 +270,12 @@ Public Class frmSelectorEventos
                 ' stripeAvisados bar red. Any unconfirmed row turns the stripe bar yellow. A sheet
                 ' with no operator rows changes neither bar.
                 If dr("numCdOperario") = 0 Then HasOperario = True
-                If dr("bConfirmado") = False Then HasConfirmado = True
+                If dr("bConfirmado") = False Then HasSinConfirmar = True
             Next
             If HasOperario Then
                 element3.Style.SetBackgroundColor("@Red")
             End If
-            If HasConfirmado Then
+            If HasSinConfirmar Then
                 element2.Style.SetBackgroundColor("@Yellow")
             End If
         End If
