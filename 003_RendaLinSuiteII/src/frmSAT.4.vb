@@ -353,11 +353,11 @@ Partial Public Class frmSAT
 
         sSql = "SELECT * FROM Clientes WHERE numCdCliente=" & nCdCliente
         dt = objFunciones.LlenarDataTable(sSql)
-        If dt.Rows.Count > 0 Then dr = dt.Rows(0)
-        If dr Is Nothing Then
+        If dt.Rows.Count = 0 Then
             objMsgBoxVoz.Show("El Cliente no Existe", False, False, False, "", "")
             Exit Sub
         End If
+        dr = dt.Rows(0)
 
 
         Dim sAño As String

@@ -42,13 +42,11 @@ Partial Public Class frmSATclientes
         Dim DrDatos As DataRow
         lSql = "SELECT * FROM Clientes WHERE numCdCliente=" & nCdCliente
         DtDatosTer = objFunciones.LlenarDataTable(lSql)
-        If DtDatosTer.Rows.Count > 0 Then
-            DrDatos = DtDatosTer.Rows(0)
-        End If
-        If DrDatos Is Nothing Then
+        If DtDatosTer.Rows.Count = 0 Then
             objMsgBoxVoz.Show("El Cliente no Existe", False, False, False, "", "")
             Exit Sub
         End If
+        DrDatos = DtDatosTer.Rows(0)
 
         Dim sFecha, sCampos, sDatos, sAño As String
 
