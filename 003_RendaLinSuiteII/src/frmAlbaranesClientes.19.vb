@@ -148,15 +148,16 @@ Partial Public Class frmAlbaranesClientes
                                           False, False, False, "", "")
                         slueCoeficientes.Text = 1 : slueCoeficientes.EditValue = 1
                     End If
-                    If slueCoeficientes.EditValue <> 0 Then sValores &= "," & objFunciones.PuntosXComas(CSng(slueCoeficientes.Text), False)
-                End If
-                'Coeficiente
-                If Not struControlArticulo.bCoeficientePorUno And Not struControlArticulo.bNoAplicarCoef And slueCoeficientes.EditValue = 0 Then
-                    sConsulta = "SELECT MAX(numCoef) AS Coef FROM Coeficientes"
-                    dttfRec = objFunciones.LlenarDataTable(sConsulta)
-                    If dttfRec.Rows.Count > 0 Then
-                        oRecord = dttfRec.Rows(0)
-                        sValores &= "," & objFunciones.PuntosXComas(CSng(oRecord("Coef")), False)
+                    If slueCoeficientes.EditValue <> 0 Then
+                        sValores &= "," & objFunciones.PuntosXComas(CSng(slueCoeficientes.Text), False)
+                    Else
+                        'Coeficiente
+                        sConsulta = "SELECT MAX(numCoef) AS Coef FROM Coeficientes"
+                        dttfRec = objFunciones.LlenarDataTable(sConsulta)
+                        If dttfRec.Rows.Count > 0 Then
+                            oRecord = dttfRec.Rows(0)
+                            sValores &= "," & objFunciones.PuntosXComas(CSng(oRecord("Coef")), False)
+                        End If
                     End If
                 End If
             End If

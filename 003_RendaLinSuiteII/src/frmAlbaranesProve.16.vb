@@ -193,15 +193,16 @@ Partial Public Class frmAlbaranesProve
                         slueCoeficientes.Text = 1
                         slueCoeficientes.EditValue = 1
                     End If
-                    If slueCoeficientes.EditValue <> 0 Then strCodigo = strCodigo & "," & objFunciones.PuntosXComas(slueCoeficientes.Text)
-                End If
-                If slueCoeficientes.EditValue = 0 And struControlArticulo.bCoeficientePorUno = False And struControlArticulo.bNoAplicarCoef = False Then
-                    SqlV = "SELECT MAX(numCoef) AS Coef FROM Coeficientes"
-                    RsTemp = objFunciones.LlenarDataTable(SqlV)
-                    If RsTemp.Rows.Count > 0 Then
-                        With RsTemp.Rows(0)
-                            strCodigo = strCodigo & "," & objFunciones.PuntosXComas(.Item("Coef"))
-                        End With
+                    If slueCoeficientes.EditValue <> 0 Then
+                        strCodigo = strCodigo & "," & objFunciones.PuntosXComas(slueCoeficientes.Text)
+                    Else
+                        SqlV = "SELECT MAX(numCoef) AS Coef FROM Coeficientes"
+                        RsTemp = objFunciones.LlenarDataTable(SqlV)
+                        If RsTemp.Rows.Count > 0 Then
+                            With RsTemp.Rows(0)
+                                strCodigo = strCodigo & "," & objFunciones.PuntosXComas(.Item("Coef"))
+                            End With
+                        End If
                     End If
                 End If
             End If
