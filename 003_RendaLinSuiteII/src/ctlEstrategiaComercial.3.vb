@@ -208,19 +208,20 @@ Partial Public Class ctlEstrategiaComercial
             dTablaCuenta = objFunciones.LlenarDataTable(SQL)
 
             If dTablaCuenta.Rows.Count > 0 Then
+                Dim sMes As String = objFunciones.PuntosXComas(objFunciones.QuitarNuloN(oRow("Venta")) / 12, False)
                 SQL = "UPDATE EstrategiaComercial_Anual SET " &
-                       "numEne=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(oRow("Venta")) / 12, False) & ", " &
-                       "numFeb=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(oRow("Venta")) / 12, False) & ", " &
-                       "numMar=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(oRow("Venta")) / 12, False) & ", " &
-                       "numAbr=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(oRow("Venta")) / 12, False) & ", " &
-                       "numMay=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(oRow("Venta")) / 12, False) & ", " &
-                       "numJun=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(oRow("Venta")) / 12, False) & ", " &
-                       "numJul=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(oRow("Venta")) / 12, False) & ", " &
-                       "numAgo=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(oRow("Venta")) / 12, False) & ", " &
-                       "numSep=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(oRow("Venta")) / 12, False) & ", " &
-                       "numOct=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(oRow("Venta")) / 12, False) & ", " &
-                       "numNov=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(oRow("Venta")) / 12, False) & ", " &
-                       "numDic=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(oRow("Venta")) / 12, False) & ", " &
+                       "numEne=" & sMes & ", " &
+                       "numFeb=" & sMes & ", " &
+                       "numMar=" & sMes & ", " &
+                       "numAbr=" & sMes & ", " &
+                       "numMay=" & sMes & ", " &
+                       "numJun=" & sMes & ", " &
+                       "numJul=" & sMes & ", " &
+                       "numAgo=" & sMes & ", " &
+                       "numSep=" & sMes & ", " &
+                       "numOct=" & sMes & ", " &
+                       "numNov=" & sMes & ", " &
+                       "numDic=" & sMes & ", " &
                        "numTotalObjetivo=" & objFunciones.PuntosXComas(objFunciones.QuitarNuloN(oRow("Venta")), False) &
                        " WHERE numAño=" & sAñoElegido & " AND strTipo='" & sTipo & "'"
                 objFunciones.ExecuteSql(SQL)

@@ -44,10 +44,8 @@ Partial Public Class ctlVencimientosII
                 End If
                 ' Once any ticked row's invoice differs from the first, the flag stays set for the
                 ' rest of the loop.
-                If bBolDistintoCliPro OrElse sPrimerNumFactura <> GridVtosViewT.GetRowCellValue(nFila, "strNumFactura") Then
+                If sPrimerNumFactura <> GridVtosViewT.GetRowCellValue(nFila, "strNumFactura") Then
                     bBolDistintoCliPro = True
-                Else
-                    bBolDistintoCliPro = False
                 End If
 
                 ' The caption total uses the pending amount. Both grouping routines sum
