@@ -453,10 +453,7 @@ Public Class ctlDispoInfoDocus
                     ' grid.
                     If (objFunciones.QuitarNulo(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("sDispo"))) = "NO") Then
 
-                        Using marca As Image = My.Resources.NoDisponibles
-                            e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.
-                              ToByteArray(marca, System.Drawing.Imaging.ImageFormat.Gif)
-                        End Using
+                        e.Value = MarcaNoDisponible()
 
                     End If
                     If (objFunciones.QuitarNulo(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("sDispo"))) = "SI") Then
@@ -481,10 +478,7 @@ Public Class ctlDispoInfoDocus
                 If e.Column.FieldName = "imgNoDisponibles" Then
                     If (objFunciones.QuitarNulo(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("sDispo"))) = "NO") Then
 
-                        Using marca As Image = My.Resources.NoDisponibles
-                            e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.
-                              ToByteArray(marca, System.Drawing.Imaging.ImageFormat.Gif)
-                        End Using
+                        e.Value = MarcaNoDisponible()
 
                     End If
                     If (objFunciones.QuitarNulo(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("sDispo"))) = "SI") Then
@@ -509,10 +503,7 @@ Public Class ctlDispoInfoDocus
                 If e.Column.FieldName = "imgNoDisponibles" Then
                     If (objFunciones.QuitarNulo(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("sDispo"))) = "NO") Then
 
-                        Using marca As Image = My.Resources.NoDisponibles
-                            e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.
-                              ToByteArray(marca, System.Drawing.Imaging.ImageFormat.Gif)
-                        End Using
+                        e.Value = MarcaNoDisponible()
 
                     End If
                     If (objFunciones.QuitarNulo(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("sDispo"))) = "SI") Then
@@ -537,10 +528,7 @@ Public Class ctlDispoInfoDocus
                 If e.Column.FieldName = "imgNoDisponibles" Then
                     If (objFunciones.QuitarNulo(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("sDispo"))) = "NO") Then
 
-                        Using marca As Image = My.Resources.NoDisponibles
-                            e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.
-                              ToByteArray(marca, System.Drawing.Imaging.ImageFormat.Gif)
-                        End Using
+                        e.Value = MarcaNoDisponible()
 
                     End If
                     If (objFunciones.QuitarNulo(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("sDispo"))) = "SI") Then
@@ -565,10 +553,7 @@ Public Class ctlDispoInfoDocus
                 If e.Column.FieldName = "imgNoDisponibles" Then
                     If (objFunciones.QuitarNulo(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("sDispo"))) = "NO") Then
 
-                        Using marca As Image = My.Resources.NoDisponibles
-                            e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.
-                              ToByteArray(marca, System.Drawing.Imaging.ImageFormat.Gif)
-                        End Using
+                        e.Value = MarcaNoDisponible()
 
                     End If
                     If (objFunciones.QuitarNulo(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("sDispo"))) = "SI") Then

@@ -285,10 +285,7 @@ Public Class ctlDisponibilidad
                     ' A negative value yields the NoDisponibles image as GIF bytes. Zero or more
                     ' yields the Completado resource itself.
                     If objFunciones.QuitarNulo(gridView.GetListSourceRowCellValue(e.ListSourceRowIndex, gridView.Columns("nDispo"))) < 0 Then
-                        Dim image As Image
-                        image = My.Resources.NoDisponibles
-                        e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.ToByteArray(image, System.Drawing.Imaging.ImageFormat.Gif)
-                        image.Dispose()
+                        e.Value = MarcaNoDisponible()
                     End If
                     If objFunciones.QuitarNulo(gridView.GetListSourceRowCellValue(e.ListSourceRowIndex, gridView.Columns("nDispo"))) >= 0 Then
                         e.Value = My.Resources.Completado

@@ -12,10 +12,7 @@ Partial Public Class frmAlbaranesClientes
 				Select Case e.Column.FieldName
 					Case "imgNoDisponibles"
 						If objFunciones.QuitarNulo(objView.GetListSourceRowCellValue(e.ListSourceRowIndex, objView.Columns("sDispo"))) = "NO" Then
-							Dim img As Image = My.Resources.NoDisponibles
-							Dim bytes() As Byte = ByteImageConverter.ToByteArray(img, Imaging.ImageFormat.Gif)
-							img.Dispose()
-							e.Value = bytes
+							e.Value = MarcaNoDisponible()
 							CtlBarraMtoGestion1.aceDisponibilidad.Expanded = True
 							CtlBarraMtoGestion1.cmdComprobarDispo.Visible = True
 						End If

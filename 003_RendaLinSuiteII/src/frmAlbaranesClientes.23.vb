@@ -409,9 +409,7 @@ Partial Public Class frmAlbaranesClientes
                     ' The icon is derived from nDispo: negative shows the not-available image as
                     ' GIF bytes, zero or more shows the completed image.
                     If CDbl(objFunciones.QuitarNulo(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("nDispo")))) < 0 Then
-                        Dim imgNoDispo As Image = My.Resources.NoDisponibles
-                        e.Value = ByteImageConverter.ToByteArray(imgNoDispo, ImageFormat.Gif)
-                        imgNoDispo.Dispose()
+                        e.Value = MarcaNoDisponible()
                     End If
 
                     If CDbl(objFunciones.QuitarNulo(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("nDispo")))) >= 0 Then

@@ -337,9 +337,7 @@ Partial Public Class frmAlbaranesProve
             Try
                 If (e.Column.FieldName = "imgNoDisponibles") Then
                     If (objFunciones.QuitarNulo(View.GetListSourceRowCellValue(e.ListSourceRowIndex, View.Columns("sDispo"))) = "NO") Then
-                        Dim image = My.Resources.NoDisponibles
-                        e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.ToByteArray(image, System.Drawing.Imaging.ImageFormat.Gif)
-                        image.Dispose()
+                        e.Value = MarcaNoDisponible()
                     End If
                     If (objFunciones.QuitarNulo(View.GetListSourceRowCellValue(e.ListSourceRowIndex, View.Columns("sDispo"))) = "SI") Then
                         e.Value = My.Resources.Completado

@@ -387,10 +387,7 @@ Partial Public Class frmFacturasClientes
                 ' "NO" gets the image as GIF bytes, "SI" gets the resource image, and any other
                 ' value leaves the cell empty.
                 If objFunciones.QuitarNulo(View.GetListSourceRowCellValue(e.ListSourceRowIndex, View.Columns("sDispo"))) = "NO" Then
-                    Dim image As Image
-                    image = My.Resources.NoDisponibles
-                    e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.ToByteArray(image, Imaging.ImageFormat.Gif)
-                    image.Dispose()
+                    e.Value = MarcaNoDisponible()
                 End If
                 If objFunciones.QuitarNulo(View.GetListSourceRowCellValue(e.ListSourceRowIndex, View.Columns("sDispo"))) = "SI" Then
                     e.Value = My.Resources.Completado ' Imagen

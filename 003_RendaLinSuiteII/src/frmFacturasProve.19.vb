@@ -152,8 +152,6 @@ Partial Public Class frmFacturasProve
         End If
     End Sub
 
-    Private Shared bytNoDisponibles As Byte()
-
     Private Sub GridDetallesView_CustomUnboundColumnData(sender As Object, e As CustomColumnDataEventArgs) Handles GridDetallesView.CustomUnboundColumnData
         Dim lView As BandedGridView = TryCast(sender, BandedGridView)
         If e.IsGetData Then
@@ -163,12 +161,7 @@ Partial Public Class frmFacturasProve
                 ' icon.
                 If e.Column.FieldName = "imgNoDisponibles" Then
                     If objFunciones.QuitarNulo(lView.GetListSourceRowCellValue(e.ListSourceRowIndex, lView.Columns("sDispo"))) = "NO" Then
-                        If bytNoDisponibles Is Nothing Then
-                            Using image As Image = My.Resources.NoDisponibles
-                                bytNoDisponibles = ByteImageConverter.ToByteArray(image, System.Drawing.Imaging.ImageFormat.Gif)
-                            End Using
-                        End If
-                        e.Value = bytNoDisponibles
+                        e.Value = MarcaNoDisponible()
                     End If
                     If objFunciones.QuitarNulo(lView.GetListSourceRowCellValue(e.ListSourceRowIndex, lView.Columns("sDispo"))) = "SI" Then
                         e.Value = My.Resources.Completado

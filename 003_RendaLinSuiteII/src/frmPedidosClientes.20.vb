@@ -31,9 +31,7 @@ Partial Public Class frmPedidosClientes
             Try
                 If (e.Column.FieldName = "imgNoDisponibles") Then
                     If objFunciones.QuitarNulo(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("sDispo"))) = "NO" Then
-                        Dim image As System.Drawing.Image = My.Resources.NoDisponibles
-                        e.Value = ByteImageConverter.ToByteArray(image, System.Drawing.Imaging.ImageFormat.Gif)
-                        image.Dispose()
+                        e.Value = MarcaNoDisponible()
                         'Expandimos el botón.
                         CtlBarraMtoGestion1.aceDisponibilidad.Expanded = True
                         CtlBarraMtoGestion1.cmdComprobarDispo.Visible = True

@@ -356,9 +356,7 @@ Partial Public Class frmPedidosClientes
                     ' The icon comes from the row's nDispo, not from the image stored in dtDispo.
                     ' Any error leaves the cell empty.
                     If objFunciones.QuitarNulo(View.GetListSourceRowCellValue(e.ListSourceRowIndex, View.Columns("nDispo"))) < 0 Then
-                        Dim ima As Image = My.Resources.NoDisponibles
-                        e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.ToByteArray(ima, Imaging.ImageFormat.Gif)
-                        ima.Dispose()
+                        e.Value = MarcaNoDisponible()
                     End If
                     If objFunciones.QuitarNulo(View.GetListSourceRowCellValue(e.ListSourceRowIndex, View.Columns("nDispo"))) >= 0 Then
                         e.Value = My.Resources.Completado

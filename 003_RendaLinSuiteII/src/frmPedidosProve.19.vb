@@ -222,9 +222,7 @@ Partial Public Class frmPedidosProve
                     ' "NO" gets the image as GIF bytes and "SI" the resource image itself; any
                     ' other value leaves the cell empty.
                     If objFunciones.QuitarNulo(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("sDispo"))) = "NO" Then
-                        Dim ImageToSet As Image = My.Resources.NoDisponibles
-                        e.Value = ByteImageConverter.ToByteArray(ImageToSet, System.Drawing.Imaging.ImageFormat.Gif)
-                        ImageToSet.Dispose()
+                        e.Value = MarcaNoDisponible()
                     End If
                     If objFunciones.QuitarNulo(view.GetListSourceRowCellValue(e.ListSourceRowIndex, view.Columns("sDispo"))) = "SI" Then
                         e.Value = My.Resources.Completado

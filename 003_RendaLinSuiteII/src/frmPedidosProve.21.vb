@@ -217,9 +217,7 @@ Partial Public Class frmPedidosProve
                ' Negative availability gets the NoDisponibles picture as GIF bytes, while zero or
                ' more gets the Completado image.
                If objFunciones.QuitarNulo(View.GetListSourceRowCellValue(e.ListSourceRowIndex, View.Columns("nDispo"))) < 0 Then
-                  Dim image As Image = My.Resources.NoDisponibles
-                  e.Value = ByteImageConverter.ToByteArray(image, System.Drawing.Imaging.ImageFormat.Gif)
-                  image.Dispose()
+                  e.Value = MarcaNoDisponible()
 
                End If
                If objFunciones.QuitarNulo(View.GetListSourceRowCellValue(e.ListSourceRowIndex, View.Columns("nDispo"))) >= 0 Then

@@ -46,9 +46,7 @@ Partial Public Class frmPresupuestosClientes
                         Me.CtlBarraMtoGestion1.cmdComprobarDispo.Visible = True
 
                         'Establecer Imagen 
-                        Dim imMiImagen As System.Drawing.Image = My.Resources.NoDisponibles
-                        e.Value = ByteImageConverter.ToByteArray(imMiImagen, System.Drawing.Imaging.ImageFormat.Gif)
-                        imMiImagen.Dispose()
+                        e.Value = MarcaNoDisponible()
                     End If
 
                     If objFunciones.QuitarNulo(theView.GetListSourceRowCellValue(e.ListSourceRowIndex, theView.Columns("sDispo"))) = "SI" Then

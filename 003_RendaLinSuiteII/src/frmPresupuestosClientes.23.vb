@@ -364,9 +364,7 @@ Partial Public Class frmPresupuestosClientes
             Try
                 If e.Column.FieldName = "imgNoDisponibles" Then
                     If objFunciones.QuitarNulo(View.GetListSourceRowCellValue(e.ListSourceRowIndex, View.Columns("nDispo"))) < 0 Then
-                        Dim imgNoDispo As Image = My.Resources.NoDisponibles
-                        e.Value = ByteImageConverter.ToByteArray(imgNoDispo, Imaging.ImageFormat.Gif)
-                        imgNoDispo.Dispose()
+                        e.Value = MarcaNoDisponible()
                     End If
 
                     If objFunciones.QuitarNulo(View.GetListSourceRowCellValue(e.ListSourceRowIndex, View.Columns("nDispo"))) >= 0 Then

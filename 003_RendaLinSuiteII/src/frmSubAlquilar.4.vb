@@ -377,9 +377,7 @@ Partial Class frmSubAlquilar
                     ' Only "NO" and "SI" produce an icon; any other sDispo value leaves the cell
                     ' empty.
                     If objFunciones.QuitarNulo(View.GetListSourceRowCellValue(e.ListSourceRowIndex, View.Columns("sDispo"))) = "NO" Then
-                        Dim ig As Image = My.Resources.NoDisponibles
-                        e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.ToByteArray(ig, Imaging.ImageFormat.Gif)
-                        ig.Dispose()
+                        e.Value = MarcaNoDisponible()
                     End If
                     If objFunciones.QuitarNulo(View.GetListSourceRowCellValue(e.ListSourceRowIndex, View.Columns("sDispo"))) = "SI" Then
                         e.Value = My.Resources.Completado
@@ -414,11 +412,9 @@ Partial Class frmSubAlquilar
                     ' Only the exact values "NO" and "SI" set an image. Any other sDispo value,
                     ' including an empty one, leaves e.Value unset and the cell blank.
                     If objFunciones.QuitarNulo(View.GetListSourceRowCellValue(e.ListSourceRowIndex, View.Columns("sDispo"))) = "NO" Then
-                        Dim ig As Image = My.Resources.NoDisponibles
                         ' The two branches hand the column different value types: a byte array
                         ' here and an Image object below.
-                        e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.ToByteArray(ig, Imaging.ImageFormat.Gif)
-                        ig.Dispose()
+                        e.Value = MarcaNoDisponible()
                     End If
                     If objFunciones.QuitarNulo(View.GetListSourceRowCellValue(e.ListSourceRowIndex, View.Columns("sDispo"))) = "SI" Then
                         e.Value = My.Resources.Completado
@@ -445,9 +441,7 @@ Partial Class frmSubAlquilar
                     ' As in the other handlers, a value other than "NO" or "SI" leaves e.Value
                     ' unset and the cell blank.
                     If objFunciones.QuitarNulo(View.GetListSourceRowCellValue(e.ListSourceRowIndex, View.Columns("sDispo"))) = "NO" Then
-                        Dim ig As Image = My.Resources.NoDisponibles
-                        e.Value = DevExpress.XtraEditors.Controls.ByteImageConverter.ToByteArray(ig, Imaging.ImageFormat.Gif)
-                        ig.Dispose()
+                        e.Value = MarcaNoDisponible()
                     End If
                     If objFunciones.QuitarNulo(View.GetListSourceRowCellValue(e.ListSourceRowIndex, View.Columns("sDispo"))) = "SI" Then
                         e.Value = My.Resources.Completado

@@ -47,8 +47,7 @@ Partial Public Class frmSubAlquilar
             Try
                 If e.Column.FieldName = "imgNoDisponibles" Then
                     If objFunciones.QuitarNulo(View.GetListSourceRowCellValue(e.ListSourceRowIndex, View.Columns("sDispo"))) = "NO" Then
-                        Dim sbj = My.Resources.NoDisponibles
-                        CType(e, DevExpress.Data.UnboundColumnDataEventArgs).Value = ByteImageConverter.ToByteArray(sbj, ImageFormat.Gif)
+                        CType(e, DevExpress.Data.UnboundColumnDataEventArgs).Value = MarcaNoDisponible()
                     End If
                     If objFunciones.QuitarNulo(View.GetListSourceRowCellValue(e.ListSourceRowIndex, View.Columns("sDispo"))) = "SI" Then
                         CType(e, DevExpress.Data.UnboundColumnDataEventArgs).Value = My.Resources.Completado
@@ -71,8 +70,7 @@ Partial Public Class frmSubAlquilar
             Try
                 If e.Column.FieldName = "imgNoDisponibles" Then
                     If objFunciones.QuitarNulo(View.GetListSourceRowCellValue(e.ListSourceRowIndex, View.Columns("sDispo"))) = "NO" Then
-                        Dim sbj = My.Resources.NoDisponibles
-                        CType(e, DevExpress.Data.UnboundColumnDataEventArgs).Value = ByteImageConverter.ToByteArray(sbj, ImageFormat.Gif)
+                        CType(e, DevExpress.Data.UnboundColumnDataEventArgs).Value = MarcaNoDisponible()
                     End If
                     If objFunciones.QuitarNulo(View.GetListSourceRowCellValue(e.ListSourceRowIndex, View.Columns("sDispo"))) = "SI" Then
                         CType(e, DevExpress.Data.UnboundColumnDataEventArgs).Value = My.Resources.Completado

@@ -60,6 +60,18 @@ Module modSqlVentanas
         Return dicFuentesDescri(sClave)
     End Function
 
+    ' Marca de "no disponible" en GIF para las columnas de imagen de las rejillas: se hace una vez.
+    Private bytMarcaNoDisponible As Byte()
+
+    Function MarcaNoDisponible() As Byte()
+        If bytMarcaNoDisponible Is Nothing Then
+            Using marca As System.Drawing.Image = My.Resources.NoDisponibles
+                bytMarcaNoDisponible = DevExpress.XtraEditors.Controls.ByteImageConverter.ToByteArray(marca, System.Drawing.Imaging.ImageFormat.Gif)
+            End Using
+        End If
+        Return bytMarcaNoDisponible
+    End Function
+
     ' Añade al principio la columna de marca bolSelected con todas las filas a bMarcado.
     Function ConMarca(ByVal dt As DataTable, ByVal bMarcado As Boolean) As DataTable
         dt.Columns.Add("bolSelected", GetType(Boolean)).SetOrdinal(0)
