@@ -15,6 +15,13 @@ Public Class frmListadoDocumentos
     ''' every load.
     ''' </summary>
     Public bCliente As Boolean
+
+    ' Columna del código en los buscadores: la del cliente o la del proveedor.
+    Private ReadOnly Property CampoCodigo As String
+        Get
+            Return If(bCliente, "numCdCliente", "numCdProveedor")
+        End Get
+    End Property
     ''' <summary>
     ''' Only feeds CrearColumnas. LLenarRejilla declares its own local sTabla, which hides this
     ''' field.
@@ -205,7 +212,7 @@ Public Class frmListadoDocumentos
         ' The RadioGroup handler does not check code order before calling here, so this check can
         ' still stop a load on that path. The bounds come from the focused row of each popup view,
         ' not from EditValue.
-        If slueDeClienteView.GetFocusedRowCellValue(If(bCliente, "numCdCliente", "numCdProveedor")) > slueAClienteView.GetFocusedRowCellValue(If(bCliente, "numCdCliente", "numCdProveedor")) Then
+        If slueDeClienteView.GetFocusedRowCellValue(CampoCodigo) > slueAClienteView.GetFocusedRowCellValue(CampoCodigo) Then
             objMsgBoxVoz.Show("El Código Final no puede ser Menor que el Inicial", False, False, False, "", "")
             slueDeCliente.ShowPopup()
             Exit Sub
@@ -289,7 +296,7 @@ Public Class frmListadoDocumentos
             Exit Sub
         End If
 
-        If slueDeClienteView.GetFocusedRowCellValue(If(bCliente, "numCdCliente", "numCdProveedor")) > slueAClienteView.GetFocusedRowCellValue(If(bCliente, "numCdCliente", "numCdProveedor")) Then
+        If slueDeClienteView.GetFocusedRowCellValue(CampoCodigo) > slueAClienteView.GetFocusedRowCellValue(CampoCodigo) Then
             objMsgBoxVoz.Show("El Código Final no puede ser Menor que el Inicial", False, False, False, "", "")
             slueDeCliente.ShowPopup()
             Exit Sub
@@ -309,15 +316,15 @@ Public Class frmListadoDocumentos
                 ' sFiltro starts with " AND " because CargarCobros and CargarPagos append it after
                 ' their own fixed WHERE clause. It must be set before those calls. Both date and
                 ' code bounds are inclusive.
-                sFiltro = " AND CajaMovi.fecFechaCaja>= '" & Format(dtDeFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.fecFechaCaja<='" & Format(dtAFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.numCodigo>=" & slueDeClienteView.GetFocusedRowCellValue(If(bCliente, "numCdCliente", "numCdProveedor")) &
-                " AND CajaMovi.fecFechaCaja>= '" & Format(dtDeFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.fecFechaCaja<='" & Format(dtAFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.numCodigo<=" & slueAClienteView.GetFocusedRowCellValue(If(bCliente, "numCdCliente", "numCdProveedor"))
+                sFiltro = " AND CajaMovi.fecFechaCaja>= '" & Format(dtDeFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.fecFechaCaja<='" & Format(dtAFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.numCodigo>=" & slueDeClienteView.GetFocusedRowCellValue(CampoCodigo) &
+                " AND CajaMovi.fecFechaCaja>= '" & Format(dtDeFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.fecFechaCaja<='" & Format(dtAFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.numCodigo<=" & slueAClienteView.GetFocusedRowCellValue(CampoCodigo)
 
                 CargarCobros()
                 NavigationFrame1.SelectedPageIndex = 1
 
             Case 5
-                sFiltro = " AND CajaMovi.fecFechaCaja>= '" & Format(dtDeFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.fecFechaCaja<='" & Format(dtAFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.numCodigo>=" & slueDeClienteView.GetFocusedRowCellValue(If(bCliente, "numCdCliente", "numCdProveedor")) &
-                " AND CajaMovi.fecFechaCaja>= '" & Format(dtDeFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.fecFechaCaja<='" & Format(dtAFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.numCodigo<=" & slueAClienteView.GetFocusedRowCellValue(If(bCliente, "numCdCliente", "numCdProveedor"))
+                sFiltro = " AND CajaMovi.fecFechaCaja>= '" & Format(dtDeFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.fecFechaCaja<='" & Format(dtAFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.numCodigo>=" & slueDeClienteView.GetFocusedRowCellValue(CampoCodigo) &
+                " AND CajaMovi.fecFechaCaja>= '" & Format(dtDeFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.fecFechaCaja<='" & Format(dtAFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.numCodigo<=" & slueAClienteView.GetFocusedRowCellValue(CampoCodigo)
 
                 CargarPagos()
                 NavigationFrame1.SelectedPageIndex = 1
@@ -486,15 +493,15 @@ Public Class frmListadoDocumentos
                 NavigationFrame1.SelectedPageIndex = 0
 
             Case 4
-                sFiltro = " AND CajaMovi.fecFechaCaja>= '" & Format(dtDeFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.fecFechaCaja<='" & Format(dtAFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.numCodigo>=" & slueDeClienteView.GetFocusedRowCellValue(If(bCliente, "numCdCliente", "numCdProveedor")) &
-                " AND CajaMovi.fecFechaCaja>= '" & Format(dtDeFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.fecFechaCaja<='" & Format(dtAFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.numCodigo<=" & slueAClienteView.GetFocusedRowCellValue(If(bCliente, "numCdCliente", "numCdProveedor"))
+                sFiltro = " AND CajaMovi.fecFechaCaja>= '" & Format(dtDeFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.fecFechaCaja<='" & Format(dtAFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.numCodigo>=" & slueDeClienteView.GetFocusedRowCellValue(CampoCodigo) &
+                " AND CajaMovi.fecFechaCaja>= '" & Format(dtDeFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.fecFechaCaja<='" & Format(dtAFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.numCodigo<=" & slueAClienteView.GetFocusedRowCellValue(CampoCodigo)
 
                 CargarCobros()
                 NavigationFrame1.SelectedPageIndex = 1
 
             Case 5
-                sFiltro = " AND CajaMovi.fecFechaCaja>= '" & Format(dtDeFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.fecFechaCaja<='" & Format(dtAFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.numCodigo>=" & slueDeClienteView.GetFocusedRowCellValue(If(bCliente, "numCdCliente", "numCdProveedor")) &
-                " AND CajaMovi.fecFechaCaja>= '" & Format(dtDeFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.fecFechaCaja<='" & Format(dtAFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.numCodigo<=" & slueAClienteView.GetFocusedRowCellValue(If(bCliente, "numCdCliente", "numCdProveedor"))
+                sFiltro = " AND CajaMovi.fecFechaCaja>= '" & Format(dtDeFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.fecFechaCaja<='" & Format(dtAFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.numCodigo>=" & slueDeClienteView.GetFocusedRowCellValue(CampoCodigo) &
+                " AND CajaMovi.fecFechaCaja>= '" & Format(dtDeFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.fecFechaCaja<='" & Format(dtAFecha.EditValue, "dd/MM/yyyy") & "' AND CajaMovi.numCodigo<=" & slueAClienteView.GetFocusedRowCellValue(CampoCodigo)
 
                 CargarPagos()
                 NavigationFrame1.SelectedPageIndex = 1
