@@ -90,10 +90,10 @@ Partial Public Class frmEstratComerFinanciera
     Private Sub grdTasasView_KeyDown(sender As Object, e As KeyEventArgs) Handles grdTasasView.KeyDown
         If e.KeyCode = Keys.Delete Then
             Dim oIDTasa As Object = grdTasasView.GetFocusedRowCellValue("numID")
-            If oIDTasa Is Nothing OrElse IsDBNull(oIDTasa) OrElse CStr(oIDTasa) = "" Then Exit Sub
+            If objFunciones.QuitarNulo(oIDTasa) = "" Then Exit Sub
             Dim result As MsgBoxResult = objMsgBoxVoz.Show("¿Desea Eliminar el Registro?", False, True, False, "", "")
             If result = MsgBoxResult.No Then Exit Sub
-            Dim sCriterio As String = "DELETE FROM Estrategia_Tasas WHERE numID =" & grdTasasView.GetFocusedRowCellValue("numID")
+            Dim sCriterio As String = "DELETE FROM Estrategia_Tasas WHERE numID =" & oIDTasa
             objFunciones.ExecuteSql(sCriterio)
             grdTasasView.DeleteSelectedRows()
             grdTasasView.UpdateCurrentRow()
