@@ -79,7 +79,7 @@ Public Class ctlOperariosCRM
                 Case Type.GetType("System.String"), Type.GetType("System.DateTime")
                     sUPDATE = "UPDATE CRM_GastosEvento SET " & e.Column.FieldName & "='" & objFunciones.CaracterNoValido(e.Value) & "' WHERE numID =" & CRMGridView.GetRowCellValue(e.RowHandle, "numID")
                 Case Type.GetType("System.Single"), Type.GetType("System.Decimal"), Type.GetType("System.Int32")
-                    sUPDATE = "UPDATE CRM_GastosEvento SET " & e.Column.FieldName & "=" & CDec(objFunciones.QuitarNuloN(e.Value)).ToString(System.Globalization.CultureInfo.InvariantCulture) & " WHERE numID =" & CRMGridView.GetRowCellValue(e.RowHandle, "numID")
+                    sUPDATE = "UPDATE CRM_GastosEvento SET " & e.Column.FieldName & "=" & objFunciones.PuntosXComas(CDec(objFunciones.QuitarNuloN(e.Value)), False) & " WHERE numID =" & CRMGridView.GetRowCellValue(e.RowHandle, "numID")
                 Case Type.GetType("System.Boolean")
                     Dim sPositivo As String = "0"
                     If e.Value = True Then sPositivo = "1"

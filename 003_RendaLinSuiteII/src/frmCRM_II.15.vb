@@ -139,7 +139,7 @@ Partial Public Class frmCRM_II
                 strOrden = "UPDATE CRM_GastosEvento SET " & e.Column.FieldName & "='" & objFunciones.CaracterNoValido(e.Value) & "' WHERE numID =" & view.GetRowCellValue(e.RowHandle, "numID")
                 objFunciones.ExecuteSql(strOrden)
             Case Type.GetType("System.Single"), Type.GetType("System.Decimal"), Type.GetType("System.Int32")
-                strOrden = "UPDATE CRM_GastosEvento SET " & e.Column.FieldName & "=" & CDec(objFunciones.QuitarNuloN(e.Value)).ToString(System.Globalization.CultureInfo.InvariantCulture) & " WHERE numID =" & view.GetRowCellValue(e.RowHandle, "numID")
+                strOrden = "UPDATE CRM_GastosEvento SET " & e.Column.FieldName & "=" & objFunciones.PuntosXComas(CDec(objFunciones.QuitarNuloN(e.Value)), False) & " WHERE numID =" & view.GetRowCellValue(e.RowHandle, "numID")
                 objFunciones.ExecuteSql(strOrden)
                 CargarControlGastos(True)
             Case Type.GetType("System.Boolean")

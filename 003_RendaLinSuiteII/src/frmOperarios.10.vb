@@ -116,7 +116,7 @@ Partial Public Class frmOperarios
                 lSql = "UPDATE CRM_GastosEvento SET " & e.Column.FieldName & "='" & objFunciones.CaracterNoValido(e.Value) & "' WHERE numID =" & grdNominasView.GetRowCellValue(e.RowHandle, "numID")
             Case System.Type.GetType("System.Single"), System.Type.GetType("System.Decimal"), System.Type.GetType("System.Int32")
                 ' Numeric values are converted to Decimal and written with a dot as decimal separator.
-                lSql = "UPDATE CRM_GastosEvento SET " & e.Column.FieldName & "=" & Convert.ToDecimal(e.Value).ToString(System.Globalization.CultureInfo.InvariantCulture) & " WHERE numID =" & grdNominasView.GetRowCellValue(e.RowHandle, "numID")
+                lSql = "UPDATE CRM_GastosEvento SET " & e.Column.FieldName & "=" & objFunciones.PuntosXComas(CDec(e.Value), False) & " WHERE numID =" & grdNominasView.GetRowCellValue(e.RowHandle, "numID")
             Case System.Type.GetType("System.Boolean")
                 Dim lValor As String = "0"
                 If e.Value = True Then

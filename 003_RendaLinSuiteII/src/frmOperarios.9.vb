@@ -264,7 +264,7 @@ Partial Public Class frmOperarios
         If coltype = Type.GetType("System.String") OrElse coltype = Type.GetType("System.DateTime") Then
             sSQL = "UPDATE CRM_Nomina_Operarios SET " & e.Column.FieldName & "='" & objFunciones.CaracterNoValido(e.Value) & "'" & " WHERE " & "numId =" & viewNomina.GetRowCellValue(e.RowHandle, "numId")
         ElseIf coltype = Type.GetType("System.Single") OrElse coltype = Type.GetType("System.Decimal") OrElse coltype = Type.GetType("System.Int32") Then
-            sSQL = "UPDATE CRM_Nomina_Operarios SET " & e.Column.FieldName & "=" & Convert.ToDecimal(e.Value).ToString(System.Globalization.CultureInfo.InvariantCulture) & " WHERE " & "numId =" & viewNomina.GetRowCellValue(e.RowHandle, "numId")
+            sSQL = "UPDATE CRM_Nomina_Operarios SET " & e.Column.FieldName & "=" & objFunciones.PuntosXComas(CDec(e.Value), False) & " WHERE " & "numId =" & viewNomina.GetRowCellValue(e.RowHandle, "numId")
         ElseIf coltype = Type.GetType("System.Boolean") Then
             Dim bValor As String = "0"
             If e.Value = True Then
