@@ -286,6 +286,8 @@ Partial Public Class frmCRM_II
                 nClienteDoc = nQueCliente
             End If
         Next
+        ' Every selected document is the customer nQueCliente's, so his format serves them all.
+        Dim sFormato As String = objFunciones.Vinculo("Clientes", sCampoForm, "numCdCliente", nQueCliente, NumTipoDato.numero, NumTipoDato.cadena, "")
         AbrirFrmEspere()
         Try
         ' Negative handles are group rows and are skipped.
@@ -294,9 +296,6 @@ Partial Public Class frmCRM_II
                 Dim nFila As Integer
                 nFila = nView.GetSelectedRows()(i)
 
-                nQueCliente = objFunciones.Vinculo(sTabla, "numCdCliente", sCampo, objFunciones.QuitarNulo(nView.GetRowCellValue(nFila, sCampo)), NumTipoDato.cadena, NumTipoDato.numero, "")
-                Dim sFormato As String
-                sFormato = objFunciones.Vinculo("Clientes", sCampoForm, "numCdCliente", nQueCliente, NumTipoDato.numero, NumTipoDato.cadena, "")
                 rpt = objInformes.DameRpt(sFormato, sNombreInforme, " WHERE " & sTabla & "." & sCampo & "='" & Replace(objFunciones.QuitarNulo(nView.GetRowCellValue(nFila, sCampo)), "'", "''") & "'", True)
                 ' The file name is the report name plus the document number, so the same document
                 ' overwrites its earlier PDF. The folder c:\Temp must already exist.
