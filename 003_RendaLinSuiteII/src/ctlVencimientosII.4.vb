@@ -80,14 +80,10 @@ Partial Public Class ctlVencimientosII
                 bCanceloCambio = True
                 GridVtosViewT.SetFocusedRowCellValue(e.Column.FieldName, nValorOculto)
                 Exit Sub
-            ElseIf GridVtosViewT.GetFocusedRowCellValue("numPendienteVto") < 0 And nValorOculto < 0 Then
-                If Strings.Left(GridVtosViewT.GetFocusedRowCellValue("strNumRecibo"), 2) = "AG" Then
-                    objMsgBoxVoz.Show("No se Puede Partir un Recibo Agrupado.", False, False, False, "", "")
-                    bCanceloCambio = True
-                    GridVtosViewT.SetFocusedRowCellValue(e.Column.FieldName, nValorOculto)
-                    Exit Sub
-                End If
-            ElseIf GridVtosViewT.GetFocusedRowCellValue("numPendienteVto") >= nValorOculto Then
+            ElseIf Not (GridVtosViewT.GetFocusedRowCellValue("numPendienteVto") < 0 And nValorOculto < 0) AndAlso
+                GridVtosViewT.GetFocusedRowCellValue("numPendienteVto") >= nValorOculto Then
+                ' A negative amount on a negative receipt is not held to this bound; it still
+                ' meets the grouped-receipt check below.
                 objMsgBoxVoz.Show("El Importe no puede ser mayor o igual al del recibo seleccionado.", False, False, False, "", "")
                 bCanceloCambio = True
                 GridVtosViewT.SetFocusedRowCellValue(e.Column.FieldName, nValorOculto)
