@@ -111,7 +111,7 @@ Partial Public Class frmAlbaranesClientes
             ' This branches on whether the note already has a row in PartEstad_Total. "I"
             ' means there is none, so the total row is inserted. "U" means it already
             ' exists, so the total row is updated.
-            Select Case If(TablaPar("SELECT * FROM PartEstad_Total WHERE strNumDocumento=@p0 AND sTipoDoc='Alb Ven'", Replace(sNumero, "''", "'")).Rows.Count > 0, "U", "I")
+            Select Case AccionPartEstadTotal(Replace(sNumero, "''", "'"), "Alb Ven")
 
                 Case "I"
 

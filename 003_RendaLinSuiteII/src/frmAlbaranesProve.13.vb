@@ -231,7 +231,7 @@ Partial Public Class frmAlbaranesProve
             nVatios = objFunciones.Redondear(nVatios, 2)
 
             ' If the note already has a row in PartEstad_Total it gets an update; otherwise a new row.
-            Select Case If(TablaPar("SELECT * FROM PartEstad_Total WHERE strNumDocumento=@p0 AND sTipoDoc='Alb Com'", sNumero).Rows.Count > 0, "U", "I")
+            Select Case AccionPartEstadTotal(sNumero, "Alb Com")
                 Case "I"
                     sCampos = "strNumDocumento"
                     sVal = "'" & Replace(sNumero, "'", "''") & "'"

@@ -131,7 +131,7 @@ Partial Public Class frmFacturasClientes
             nPeso = objFunciones.Redondear(nPeso, 2)
             nVatios = objFunciones.Redondear(nVatios, 2)
             ' "I" when the invoice has no PartEstad_Total row yet, "U" when it has one.
-            Accion = If(TablaPar("SELECT * FROM PartEstad_Total WHERE strNumDocumento=@p0 AND sTipoDoc='Fac Ven'", sNumero).Rows.Count > 0, "U", "I")
+            Accion = AccionPartEstadTotal(sNumero, "Fac Ven")
             Select Case Accion
                 Case "I" 'Hay que insertar el registro
                     SQL2 = "strNumDocumento"

@@ -107,7 +107,7 @@ Partial Public Class frmFacturasProve
             fPeso = objFunciones.Redondear(fPeso, 2)
             fVatios = objFunciones.Redondear(fVatios, 2)
 
-            sAccion = If(TablaPar("SELECT * FROM PartEstad_Total WHERE strNumDocumento=@p0 AND sTipoDoc='Fac Com'", Replace(sNumero, "''", "'")).Rows.Count > 0, "U", "I")
+            sAccion = AccionPartEstadTotal(Replace(sNumero, "''", "'"), "Fac Com")
 
             Select Case sAccion
                 Case "I"

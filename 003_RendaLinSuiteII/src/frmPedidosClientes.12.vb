@@ -284,7 +284,7 @@ Partial Public Class frmPedidosClientes
             fPeso = objFunciones.Redondear(fPeso, 2)
             fVatios = objFunciones.Redondear(fVatios, 2)
 
-            Select Case If(TablaPar("SELECT * FROM PartEstad_Total WHERE strNumDocumento=@p0 AND sTipoDoc='Ped Ven'", sNumero).Rows.Count > 0, "U", "I")
+            Select Case AccionPartEstadTotal(sNumero, "Ped Ven")
                 Case "I"
                     sCampos = "strNumDocumento"
                     sValores = "'" & sNumeroSql & "'"

@@ -267,7 +267,7 @@ Partial Public Class frmPedidosProve
 
             nVatios = objFunciones.Redondear(nVatios, 2)
 
-            Select Case If(TablaPar("SELECT * FROM PartEstad_Total WHERE strNumDocumento=@p0 AND sTipoDoc='Ped Com'", sNumero).Rows.Count > 0, "U", "I")
+            Select Case AccionPartEstadTotal(sNumero, "Ped Com")
                 Case "I"
                     Dim sCampos As String, sValores As String
                     sCampos = "strNumDocumento"

@@ -94,7 +94,7 @@ Partial Public Class frmPresupuestosClientes
             fVatios = objFunciones.Redondear(fVatios, 2)
             ' A quote without a PartEstad_Total row gets a new one ("I"), and an existing one ("U")
             ' is updated.
-            Select Case If(TablaPar("SELECT * FROM PartEstad_Total WHERE strNumDocumento=@p0 AND sTipoDoc='Pre Ven'", sNumero).Rows.Count > 0, "U", "I")
+            Select Case AccionPartEstadTotal(sNumero, "Pre Ven")
                 Case "I"
                     sCamposInsert = "strNumDocumento"
                     sValoresInsert = "'" & sNumeroSql & "'"

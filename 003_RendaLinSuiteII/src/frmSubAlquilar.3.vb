@@ -196,7 +196,7 @@ Partial Public Class frmSubAlquilar
 
             ' Whether the order already has a PartEstad_Total row decides the totals row: "I"
             ' inserts a new PartEstad_Total row and "U" updates the existing one.
-            Select Case If(TablaPar("SELECT * FROM PartEstad_Total WHERE strNumDocumento=@p0 AND sTipoDoc='Ped Ven'", sNumero).Rows.Count > 0, "U", "I")
+            Select Case AccionPartEstadTotal(sNumero, "Ped Ven")
                 Case "I"
                     sCampos = "strNumDocumento"
                     sValores = "'" & sNumeroSql & "'"

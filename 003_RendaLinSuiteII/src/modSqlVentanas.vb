@@ -39,6 +39,11 @@ Module modSqlVentanas
         End Using
     End Function
 
+    ' "U" si el documento ya tiene su fila de totales por grupo estadístico (PartEstad_Total), "I" si no.
+    Function AccionPartEstadTotal(ByVal sNumero As String, ByVal sTipoDoc As String) As String
+        Return If(CInt(ValorPar("SELECT COUNT(*) FROM PartEstad_Total WHERE strNumDocumento=@p0 AND sTipoDoc=@p1", sNumero, sTipoDoc)) > 0, "U", "I")
+    End Function
+
     ' Valor de un editor para un parámetro: vacío o sin fecha pasa como NULL.
     Function ValorEditor(ByVal v As Object) As Object
         If v Is Nothing OrElse IsDBNull(v) OrElse (TypeOf v Is String AndAlso CStr(v) = "") Then Return Nothing
