@@ -33,8 +33,6 @@ Public Class frmAñadirPacks
             Exit Sub
         End If
 
-        If sLote = "" Then Exit Sub
-
         AbrirFrmEspere()
         Call InsertarPack()
         Me.Close()
@@ -116,12 +114,6 @@ Public Class frmAñadirPacks
         objDesignerGridBand.LlenarSlueEnGrid(sSelect, GridRefeView, "numCdAlmacen", "Almacen", 80, "strNomAlmacen", "Almacen", 150, "numCdAlmacen", False, False, False, "", "", 0, False, Nothing)
 
         objBuscarGrid.CargaConfiguracionPosicionColGrid(GridLotes, GridLotesView)
-
-    End Sub
-
-    Private Sub GridLotesView_RowCellClick(sender As Object, e As RowCellClickEventArgs) Handles GridLotesView.RowCellClick
-
-        sLote = GridLotesView.GetFocusedRowCellValue("strReferencia")
 
     End Sub
 
