@@ -11,6 +11,21 @@ Partial Public Class ctlEstrategiaComercial
 
     Private mEstadosRepo As RepositoryItemComboBox
 
+    ' The status combo box of the quotes grid is built and added to RepositoryItems once, then
+    ' reused on later loads.
+    Private Function EstadosRepo() As RepositoryItemComboBox
+        If mEstadosRepo Is Nothing Then
+            mEstadosRepo = New RepositoryItemComboBox()
+            mEstadosRepo.Items.AddRange({"Confirmado", "Pendiente", "Rechazado", "Finalizado", "Proceso"})
+            ' With the text editor disabled, a status can only be picked from the five listed values,
+            ' never typed.
+            mEstadosRepo.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+            ' The item is registered with the grid before it is assigned as ColumnEdit.
+            Me.grdPresupuestos.RepositoryItems.Add(mEstadosRepo)
+        End If
+        Return mEstadosRepo
+    End Function
+
     ''' <summary>
     ''' Rebuilds the quotes grid for the sales rep on the focused row. Month cells narrow it to one
     ''' month, and any other cell lists the whole chosen year.
@@ -118,19 +133,7 @@ Partial Public Class ctlEstrategiaComercial
         ' the bare number.
         objDesignerGridBand.LlenarSlueEnGrid(tsSQL, grdPresupuestosView, "numCdRepresentante", "Código", 80, "strNombre", "Representantes", 150, "numCdRepresentante")
 
-        ' The combo box is built and added to RepositoryItems once, then reused on later clicks.
-        Dim sestados As RepositoryItemComboBox = mEstadosRepo
-        If sestados Is Nothing Then
-            sestados = New RepositoryItemComboBox()
-            sestados.Items.AddRange({"Confirmado", "Pendiente", "Rechazado", "Finalizado", "Proceso"})
-            ' With the text editor disabled, a status can only be picked from the five listed values,
-            ' never typed.
-            sestados.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
-            ' The item is registered with the grid before it is assigned as ColumnEdit.
-            Me.grdPresupuestos.RepositoryItems.Add(sestados)
-            mEstadosRepo = sestados
-        End If
-        CType(Me.grdPresupuestosView.Columns.Item("strEstado"), GridColumn).ColumnEdit = sestados
+        CType(Me.grdPresupuestosView.Columns.Item("strEstado"), GridColumn).ColumnEdit = EstadosRepo()
 
         ' From here on, CrearColumnasGrid receives True on later clicks.
         bPrima = True

@@ -266,19 +266,9 @@ Partial Public Class ctlEstrategiaComercial
         ' Representantes, and numCdRepresentante is the stored value.
         objDesignerGridBand.LlenarSlueEnGrid(sSelect, grdPresupuestosView, "numCdRepresentante", "Código", 80, "strNombre", "Representantes", 150, "numCdRepresentante", False, False, False, "", "", 0, False, Nothing)
 
-        Dim riEstado As RepositoryItemComboBox = mEstadosRepo
-        If riEstado Is Nothing Then
-            riEstado = New RepositoryItemComboBox()
-            riEstado.Items.AddRange(New String() {"Confirmado", "Pendiente", "Rechazado", "Finalizado", "Proceso"})
-            ' The user can only pick one of the five states listed above and cannot type any other
-            ' text into strEstado.
-            riEstado.TextEditStyle = TextEditStyles.DisableTextEditor
-            grdPresupuestos.RepositoryItems.Add(riEstado)
-            mEstadosRepo = riEstado
-        End If
         ' Columns() returns Nothing for an unknown field name. strEstado and the other columns
         ' named below must therefore be present in the design array, or these lines throw.
-        grdPresupuestosView.Columns("strEstado").ColumnEdit = riEstado
+        grdPresupuestosView.Columns("strEstado").ColumnEdit = EstadosRepo()
         bPrima = True
 
         ' The view is made editable so that margin, confirmation date, salesperson and state can
