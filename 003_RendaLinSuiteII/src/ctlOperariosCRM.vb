@@ -81,13 +81,11 @@ Public Class ctlOperariosCRM
                 Case Type.GetType("System.Single"), Type.GetType("System.Decimal"), Type.GetType("System.Int32")
                     sUPDATE = "UPDATE CRM_GastosEvento SET " & e.Column.FieldName & "=" & objFunciones.PuntosXComas(CDec(objFunciones.QuitarNuloN(e.Value)), False) & " WHERE numID =" & CRMGridView.GetRowCellValue(e.RowHandle, "numID")
                 Case Type.GetType("System.Boolean")
-                    Dim sPositivo As String = "0"
-                    If e.Value = True Then sPositivo = "1"
                     If e.Value = True Then
-                        sUPDATE = "UPDATE CRM_GastosEvento SET " & e.Column.FieldName & "=" & sPositivo & ", fecFechaPago='" & Format(Now, "dd/MM/yyyy") & "' WHERE numID =" & CRMGridView.GetRowCellValue(e.RowHandle, "numID")
+                        sUPDATE = "UPDATE CRM_GastosEvento SET " & e.Column.FieldName & "=1, fecFechaPago='" & Format(Now, "dd/MM/yyyy") & "' WHERE numID =" & CRMGridView.GetRowCellValue(e.RowHandle, "numID")
                         objView.SetFocusedRowCellValue("fecFechaPago", Format(Now, "dd/MM/yyyy"))
                     Else
-                        sUPDATE = "UPDATE CRM_GastosEvento SET " & e.Column.FieldName & "=" & sPositivo & " WHERE numID =" & CRMGridView.GetRowCellValue(e.RowHandle, "numID")
+                        sUPDATE = "UPDATE CRM_GastosEvento SET " & e.Column.FieldName & "=0 WHERE numID =" & CRMGridView.GetRowCellValue(e.RowHandle, "numID")
                     End If
             End Select
             objFunciones.ExecuteSql(sUPDATE)
