@@ -220,7 +220,7 @@ Partial Public Class ctlInfoEvento
             Case Type.GetType("System.String"), Type.GetType("System.DateTime")
 
                 If TypeOf e.Value Is Date Then
-                    sSql = "UPDATE CRM_Eventos_Info SET " & e.Column.FieldName & "='" & CDate(e.Value).ToString("yyyyMMdd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "' WHERE numID=" & grdProyectosView.GetRowCellValue(e.RowHandle, "numID")
+                    sSql = "UPDATE CRM_Eventos_Info SET " & e.Column.FieldName & "=" & FechaSql(e.Value) & " WHERE numID=" & grdProyectosView.GetRowCellValue(e.RowHandle, "numID")
                 Else
                     sSql = "UPDATE CRM_Eventos_Info SET " & e.Column.FieldName & "='" & Replace(UCase(e.Value), "'", "''") & "' WHERE numID=" & grdProyectosView.GetRowCellValue(e.RowHandle, "numID")
                 End If
