@@ -27,8 +27,6 @@ Public Class frmImprimirFacturas
     ''' </summary>
     Private Asunto As String
 
-    Private bEnviadoOk As Boolean
-
     ''' <summary>
     ''' This control is never shown. Body writes the e-mail text into it and Enviar reads it.
     ''' </summary>
@@ -268,8 +266,7 @@ Public Class frmImprimirFacturas
                 Dim sRuta As String = objConfiguracion.struConfiUsuarios.RutaPDF & "\" & sNumDoc & ".pdf"
                 rptReport.ExportToPdf(sRuta)
                 objEnviarEmails.AdjuntarArchivo(sRuta)
-                Enviar(nCodCli)
-                If bEnviadoOk Then objFunciones.ExecuteSql("UPDATE " & sNomTabla & " SET bolEnviado=1 WHERE " & sNomCampoTabla & "='" & sNumDoc.Replace("'", "''") & "'")
+                If Enviar(nCodCli) Then objFunciones.ExecuteSql("UPDATE " & sNomTabla & " SET bolEnviado=1 WHERE " & sNomCampoTabla & "='" & sNumDoc.Replace("'", "''") & "'")
             End If
         Next
         Finally
@@ -280,14 +277,13 @@ Public Class frmImprimirFacturas
 
     ''' <summary>
     ''' The customer's strEmail is read for each document. An empty address shows a message and
-    ''' nothing is sent.
+    ''' nothing is sent. True when the mail went out.
     ''' </summary>
-    Private Sub Enviar(nCodCli As Long)
+    Private Function Enviar(nCodCli As Long) As Boolean
 
-        bEnviadoOk = False
         ' For a Long, Nothing compares equal to 0, so customer code 0 skips sending.
         If nCodCli = Nothing Then
-            Exit Sub
+            Return False
         End If
 
         Try
@@ -295,23 +291,24 @@ Public Class frmImprimirFacturas
             Dim sDireccion As String = objFunciones.Vinculo("Clientes", "strEmail", "numCdCliente", nCodCli, NumTipoDato.NUMERO, NumTipoDato.TEXTO, "")
             If sDireccion = "" Then
                 objMsgBoxVoz.Show("No se Puede Enviar por E-mail, debido a que la cuenta de correo no existe en la ficha", False, False, False, "", "")
-                Exit Sub
+                Return False
             End If
             ' The subject becomes "Documentos: " followed by the numbers Body appended, for
             ' example "Documentos:  Nº F001 ".
             Asunto = "Documentos: " & Asunto
             bEnviado = objEnviarEmails.EnvioEmails(sDireccion, Asunto, richEditMensaje.Text, Nothing, Nothing, False, False)
-            bEnviadoOk = bEnviado
             If bEnviado = False Then
                 objMsgBoxVoz.Alerta("Fallo en la Entrega de la cuenta de E-mail: " & sDireccion, Nothing)
             End If
             Asunto = ""
+            Return bEnviado
         Catch ex As Exception
             ' The exception is shown and the caller's loop goes on with the next document.
             MessageBox.Show(ex.Message)
+            Return False
         End Try
 
-    End Sub
+    End Function
 
     ''' <summary>
     ''' Builds the document label and message text from the current user's ConfiguracionUsuarios
