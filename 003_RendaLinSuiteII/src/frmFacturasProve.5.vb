@@ -309,7 +309,6 @@ Partial Public Class frmFacturasProve
         If objConfiguracion.struConfiUsuarios.ClienteAsignado <> 0 Then
             Exit Sub
         End If
-        Dim frmCrearDocDeDoc As New frmCrearDocDeDocNew
         Dim sNumDoc As String
 
         ' When creating a new invoice, the composed number must not already exist in
@@ -323,7 +322,6 @@ Partial Public Class frmFacturasProve
                 txtNumero.Enabled = True
                 txtNumero.EditValue = 0
                 txtNumero.Focus()
-                frmCrearDocDeDoc.Dispose()
                 Exit Sub
             End If
         End If
@@ -334,6 +332,7 @@ Partial Public Class frmFacturasProve
             objMsgBoxVoz.Show("Seleccione un Proveedor.", False, False, False, "", "")
             slueNombre.Focus()
         Else
+            Dim frmCrearDocDeDoc As New frmCrearDocDeDocNew
             With frmCrearDocDeDoc
                 .sTablaVin = "AlbProveedores"
                 .sTablaConVin = "ConAlbProveedores"
@@ -427,8 +426,8 @@ Partial Public Class frmFacturasProve
                 End If
 
             End With
+            frmCrearDocDeDoc.Dispose()
         End If
-        frmCrearDocDeDoc.Dispose()
     End Sub
 
     Private Sub CtlBarraMtoGestion1_ClickCancelar() Handles CtlBarraMtoGestion1.ClickCancelar

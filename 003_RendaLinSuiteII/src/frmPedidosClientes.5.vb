@@ -324,7 +324,6 @@ Partial Public Class frmPedidosClientes
         'Control de acceso a usuario a cliente concreto.
         If objConfiguracion.struConfiUsuarios.ClienteAsignado Then Exit Sub
 
-        Dim objPed As New frmCrearDocDeDocNew
         Dim sNumDoc As String
 
         If CtlBarraMtoGestion1.ModoBarra = "ALTAS" Then
@@ -336,7 +335,6 @@ Partial Public Class frmPedidosClientes
                 txtNumero.Enabled = True
                 txtNumero.EditValue = 0
                 txtNumero.Focus()
-                objPed.Dispose()
                 Exit Sub
             End If
         End If
@@ -345,12 +343,12 @@ Partial Public Class frmPedidosClientes
         If CInt(txtCodigo.EditValue) = 0 Then
             objMsgBoxVoz.Show("Seleccione un Cliente antes.", False, False, False, "", "")
             slueNombre.Focus()
-            objPed.Dispose()
             Exit Sub
         End If
 
         '-----------------------------------------------------------------------------------
         ' Carga los datos necesarios para poder Crear un Pedido desde otro Documento de Venta.
+        Dim objPed As New frmCrearDocDeDocNew
         With objPed
             .sTablaVin = "PreClientes"
             .sTablaConVin = "ConPreClientes"

@@ -144,7 +144,6 @@ Partial Public Class frmPedidosProve
 
         If objConfiguracion.struConfiUsuarios.ClienteAsignado <> 0 Then Exit Sub
 
-        Dim DocDeDoc As New frmCrearDocDeDocNew
 
         ' While creating, the number is not saved yet. It is checked here before quotes are pulled
         ' into it, and if taken it is reset to 0 for the user to type another.
@@ -165,6 +164,7 @@ Partial Public Class frmPedidosProve
             slueNombre.Focus()
             Exit Sub
         Else
+            Dim DocDeDoc As New frmCrearDocDeDocNew
             With DocDeDoc
                 .sTablaVin = "PreProveedores"           'Tabla de vinculación
                 .sTablaConVin = "ConPreProveedores"     'Tabla de consulta de vinculación
@@ -246,9 +246,9 @@ Partial Public Class frmPedidosProve
                 End If
 
             End With
+            DocDeDoc.Dispose()
         End If
 
-        DocDeDoc.Dispose()
 
     End Sub
 
