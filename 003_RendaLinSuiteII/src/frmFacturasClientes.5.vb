@@ -129,7 +129,6 @@ Partial Public Class frmFacturasClientes
             Exit Sub
         End If
 
-        Dim frmDocDeDoc As New frmCrearDocDeDocNew
 
         If CtlBarraMtoGestion1.ModoBarra = "ALTAS" Then
             ' In ALTAS, series, year and number must form an invoice number that is not already in
@@ -141,7 +140,6 @@ Partial Public Class frmFacturasClientes
                 txtNumero.Enabled = True
                 txtNumero.EditValue = 0
                 txtNumero.Focus()
-                frmDocDeDoc.Dispose()
                 Exit Sub
             End If
         End If
@@ -151,9 +149,9 @@ Partial Public Class frmFacturasClientes
         If CInt(txtCodigo.EditValue) = 0 Then
             objMsgBoxVoz.Show("Seleccione un Cliente antes.", False, False, False, "", "")
             slueNombre.Focus()
-            frmDocDeDoc.Dispose()
             Exit Sub
         Else
+            Dim frmDocDeDoc As New frmCrearDocDeDocNew
 
             'MANDO LOS SIGUIENTES DATOS POR PARAMETROS:
             frmDocDeDoc.sTablaVin = "AlbClientes"
@@ -242,8 +240,8 @@ Partial Public Class frmFacturasClientes
                 MostrarTotales()
 
             End If
+            frmDocDeDoc.Dispose()
         End If
-        frmDocDeDoc.Dispose()
     End Sub
 
     Private Sub CtlBarraMtoGestion1_ClickCancelar() Handles CtlBarraMtoGestion1.ClickCancelar
