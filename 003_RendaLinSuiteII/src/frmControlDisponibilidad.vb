@@ -90,6 +90,7 @@ Public Class frmControlDisponibilidad
                 ' digits, to form strIdDia. For example, 15 March 2024 gives "20240315". The click handler rebuilds
                 ' the key the same way, so both places must stay in step.
                 fecFecha = row("fecFecha")
+                Dim sIdDia As String = fecFecha.Year.ToString & fecFecha.Month.ToString("00") & fecFecha.Day.ToString("00")
 
                 ' The summary keeps one row per reference, year and month for this user. The
                 ' warehouse is not part of the lookup, so quantities from different warehouses for
@@ -107,7 +108,7 @@ Public Class frmControlDisponibilidad
                     sSql = "UPDATE MaterialPedido_tmp SET numDia" & fecFecha.Day.ToString & "=numDia" & fecFecha.Day.ToString _
                                                 & "+" & row("nPed") _
                                                 & ", strIdDia" & fecFecha.Day.ToString _
-                                                & "='" & fecFecha.Year.ToString & fecFecha.Month.ToString("00") & fecFecha.Day.ToString("00") _
+                                                & "='" & sIdDia _
                                                 & "', numCdAlma=" & nCdAlmacen _
                                                 & " WHERE strReferencia='" & Replace(row("strReferencia") & "", "'", "''") _
                                                 & "' AND numAño=" & fecFecha.Year.ToString _
@@ -117,7 +118,7 @@ Public Class frmControlDisponibilidad
 
                     ' Each order row also gets its own detail record, whether it was merged or
                     ' inserted, so the per-day list can show every order behind a total.
-                    InsertarInfoPedido(row("strReferencia"), fecFecha.Year.ToString & fecFecha.Month.ToString("00") & fecFecha.Day.ToString("00"), row("nPed"), row("strNumPedido"), nCdAlmacen)
+                    InsertarInfoPedido(row("strReferencia"), sIdDia, row("nPed"), row("strNumPedido"), nCdAlmacen)
 
                 Else
                     'Introducimos en el TMP
@@ -144,7 +145,7 @@ Public Class frmControlDisponibilidad
                     strCampos = strCampos & ",numDia" & fecFecha.Day.ToString
                     strValores = strValores & "," & row("nPed")
                     strCampos = strCampos & ",strIdDia" & fecFecha.Day.ToString
-                    strValores = strValores & ",'" & fecFecha.Year.ToString & fecFecha.Month.ToString("00") & fecFecha.Day.ToString("00") & "'"
+                    strValores = strValores & ",'" & sIdDia & "'"
                     strCampos = strCampos & ",nIdUsuario"
                     strValores = strValores & "," & objFunciones.UsuarioNum
                     strCampos = strCampos & ",numCdAlma"
@@ -153,7 +154,7 @@ Public Class frmControlDisponibilidad
                     sSql = "INSERT INTO MaterialPedido_tmp (" & strCampos & ") VALUES (" & strValores & ")"
                     objFunciones.ExecuteSql(sSql)
 
-                    InsertarInfoPedido(row("strReferencia"), fecFecha.Year.ToString & fecFecha.Month.ToString("00") & fecFecha.Day.ToString("00"), row("nPed"), row("strNumPedido"), nCdAlmacen)
+                    InsertarInfoPedido(row("strReferencia"), sIdDia, row("nPed"), row("strNumPedido"), nCdAlmacen)
 
 
                 End If
