@@ -32,52 +32,73 @@ Module modPDF
         'Create the pdf reader and read the input file
         Dim numPageIndex As Integer
         Dim pdfReader As New iTextSharp.text.pdf.PdfReader(sInFilePath)
+        Try
+            'Determine how many pages are in the source document
+            numReaderPageCount = pdfReader.NumberOfPages
 
-        'Determine how many pages are in the source document
-        numReaderPageCount = pdfReader.NumberOfPages
+            Do While numPageIndex < numReaderPageCount
+                ' The index is raised before use because PdfReader page numbers start at 1.
+                numPageIndex = numPageIndex + 1
 
-        Do While numPageIndex < numReaderPageCount
-            ' The index is raised before use because PdfReader page numbers start at 1.
-            numPageIndex = numPageIndex + 1
-
-            'Find the rotation of the page
-            intRotation = pdfReader.GetPageRotation(numPageIndex)
+                'Find the rotation of the page
+                intRotation = pdfReader.GetPageRotation(numPageIndex)
 
 
-            'Import and retrieve the page from the source document
-            pdfImportedPage = oPdfWriter.GetImportedPage(pdfReader, numPageIndex)
+                'Import and retrieve the page from the source document
+                pdfImportedPage = oPdfWriter.GetImportedPage(pdfReader, numPageIndex)
 
-            'Determine orientation of the page
-            If pdfImportedPage.Width <= pdfImportedPage.Height Then
-                'portrait
-                oPdfDoc.SetPageSize(iTextSharp.text.PageSize.LETTER)
-            Else
-                'landscape. Note: Must not set the rotation but rotate the page instead
-                oPdfDoc.SetPageSize(iTextSharp.text.PageSize.LETTER.Rotate)
-            End If
+                'Size of the page as it is displayed, after its rotation
+                Dim pageWidth As Single = pdfImportedPage.Width
+                Dim pageHeight As Single = pdfImportedPage.Height
+                If intRotation = 90 OrElse intRotation = 270 Then
+                    pageWidth = pdfImportedPage.Height
+                    pageHeight = pdfImportedPage.Width
+                End If
 
-            'Start a new page in the output document
-            oPdfDoc.NewPage()
+                'Determine orientation of the page
+                If pageWidth <= pageHeight Then
+                    'portrait
+                    oPdfDoc.SetPageSize(iTextSharp.text.PageSize.LETTER)
+                Else
+                    'landscape. Note: Must not set the rotation but rotate the page instead
+                    oPdfDoc.SetPageSize(iTextSharp.text.PageSize.LETTER.Rotate)
+                End If
 
-            'Get the scaling percentage needed for the source file to auto-fit the output page.
-            Dim scalePercentage As Single
-            Dim scalePercentageWidth As Single
-            Dim scalePercentageHeight As Single
-            Dim adjustWidth As Single
-            Dim adjustHeight As Single
+                'Start a new page in the output document
+                oPdfDoc.NewPage()
 
-            scalePercentageWidth = oPdfDoc.PageSize.Width / pdfReader.GetPageSize(numPageIndex).Width
-            scalePercentageHeight = oPdfDoc.PageSize.Height / pdfReader.GetPageSize(numPageIndex).Height
-            ' The smaller ratio keeps the aspect and fits both sides. For example, a 595 by 842
-            ' point page placed on a 612 by 792 Letter page scales by about 0.94, leaving about 26
-            ' points on each side and none above or below.
-            scalePercentage = Math.Min(scalePercentageWidth, scalePercentageHeight)
-            adjustWidth = (oPdfDoc.PageSize.Width - pdfImportedPage.Width * scalePercentage) / 2
-            adjustHeight = (oPdfDoc.PageSize.Height - pdfImportedPage.Height * scalePercentage) / 2
+                'Get the scaling percentage needed for the source file to auto-fit the output page.
+                Dim scalePercentage As Single
+                Dim scalePercentageWidth As Single
+                Dim scalePercentageHeight As Single
+                Dim adjustWidth As Single
+                Dim adjustHeight As Single
 
-            pdfContentByte.AddTemplate(pdfImportedPage, scalePercentage, 0, 0, scalePercentage, adjustWidth, adjustHeight)
-        Loop
+                scalePercentageWidth = oPdfDoc.PageSize.Width / pdfReader.GetPageSizeWithRotation(numPageIndex).Width
+                scalePercentageHeight = oPdfDoc.PageSize.Height / pdfReader.GetPageSizeWithRotation(numPageIndex).Height
+                ' The smaller ratio keeps the aspect and fits both sides. For example, a 595 by 842
+                ' point page placed on a 612 by 792 Letter page scales by about 0.94, leaving about 26
+                ' points on each side and none above or below.
+                scalePercentage = Math.Min(scalePercentageWidth, scalePercentageHeight)
+                adjustWidth = (oPdfDoc.PageSize.Width - pageWidth * scalePercentage) / 2
+                adjustHeight = (oPdfDoc.PageSize.Height - pageHeight * scalePercentage) / 2
 
+                Select Case intRotation
+                    Case 90
+                        pdfContentByte.AddTemplate(pdfImportedPage, 0, -scalePercentage, scalePercentage, 0, adjustWidth, adjustHeight + pdfImportedPage.Width * scalePercentage)
+                    Case 180
+                        pdfContentByte.AddTemplate(pdfImportedPage, -scalePercentage, 0, 0, -scalePercentage, adjustWidth + pdfImportedPage.Width * scalePercentage, adjustHeight + pdfImportedPage.Height * scalePercentage)
+                    Case 270
+                        pdfContentByte.AddTemplate(pdfImportedPage, 0, scalePercentage, -scalePercentage, 0, adjustWidth + pdfImportedPage.Height * scalePercentage, adjustHeight)
+                    Case Else
+                        pdfContentByte.AddTemplate(pdfImportedPage, scalePercentage, 0, 0, scalePercentage, adjustWidth, adjustHeight)
+                End Select
+            Loop
+
+            oPdfWriter.FreeReader(pdfReader)
+        Finally
+            pdfReader.Close()
+        End Try
 
     End Sub
 End Module
