@@ -23,6 +23,10 @@ Module modPDF
         Dim pdfContentByte As PdfContentByte
         Dim pdfImportedPage As PdfImportedPage
 
+        ' The reader checks that the file exists before it opens it; its "\" become the system's separator, as in
+        ' the news sheet's check, so that the check finds the files left in C:\Temp.
+        sInFilePath = Replace(sInFilePath, "\", IO.Path.DirectorySeparatorChar)
+
         'Add the will get a bookmark
         AddBookmark(oPdfDoc, sInFilePath)
 
