@@ -405,6 +405,37 @@ Public Class TrabajosOperariosTests
         Assert.Equal("Ana 9875|600009875", CStr(p.Sql("SELECT strTitulo + '|' + strTel FROM CRM_Eventos_Contactos WHERE numIdEvento=9875 AND numIdProyecto=1")))
     End Sub
 
+    ' Hoja de ruta del evento impresa con un PDF adjunto de dos páginas: la segunda, girada un cuarto, sale apaisada como se ve.
+    <Fact>
+    Public Sub LaHojaDeRutaUneElPdfAdjuntoConSuGiro()
+        EventoCRM(9876, "Cena 9876")
+        p.Sql("INSERT INTO CRM_Eventos_Info (numID, numIdEvento, numIdProyecto, sDescriProyecto) VALUES (9876, 9876, 1, 'PROYECTO Nº 1')")
+        p.Sql("INSERT INTO InformesNew (sNombreReport, sGrupo, bFormato, sSql) VALUES ('Hoja 9876', 'Hojas de Ruta', 1, 'SELECT numIdEvento FROM CRM_Eventos_Info')")
+        Dim ms As New IO.MemoryStream, d As New iTextSharp.text.Document(iTextSharp.text.PageSize.LETTER)
+        iTextSharp.text.pdf.PdfWriter.GetInstance(d, ms)
+        d.Open() : d.Add(New iTextSharp.text.Paragraph("1"))
+        d.SetPageSize(iTextSharp.text.PageSize.LETTER.Rotate()) : d.NewPage() : d.Add(New iTextSharp.text.Paragraph("2"))
+        d.Close()
+        p.Sql("INSERT INTO CRM_Eventos_Adjuntos (numID, numIdEvento, numIdProyecto, strNombreArchivo, strExt, memFichero) VALUES (9876, 9876, 1, 'Plano', '.pdf', @p0)", ms.ToArray())
+        AbrirEventoCRM(9876)
+        p.Cuando(Function(f)
+                   If f.Name <> "frmCRM_II" OrElse Pagina(f) <> 1 Then Return False
+                   Programa.Clic(f, "cmdInfoEvento")
+                   Return True
+               End Function)
+        p.Cuando(Function(f)
+                   If f.Name <> "frmCRM_II" OrElse Pagina(f) <> 2 Then Return False
+                   Dim c = CType(f, frmCRM_II).CtlInfoEvento1
+                   CType(c.grdAdjuntos.DataSource, DataTable).Rows(0)("bolSelected") = True
+                   c.slueFormatos.EditValue = "Hoja 9876"
+                   c.cmdImprimir.PerformClick()
+                   Return True
+               End Function)
+        p.Pulsar("btnCRM")
+        Dim r As New iTextSharp.text.pdf.PdfReader("C:/Temp/Hoja 9876.pdf")
+        Assert.Equal("612x792 792x612", String.Join(" ", {2, 3}.Select(Function(n) r.GetPageSizeWithRotation(n).Width & "x" & r.GetPageSizeWithRotation(n).Height)))
+    End Sub
+
     ' Movimientos del cliente (ficha de clientes): las líneas de sus facturas, no las de otro cliente. Sus artículos:
     ' Supr (confirmado) borra solo la línea elegida, no las de otro cliente.
     <Fact>
