@@ -78,8 +78,8 @@ Module modPDF
                 Dim adjustWidth As Single
                 Dim adjustHeight As Single
 
-                scalePercentageWidth = oPdfDoc.PageSize.Width / pdfReader.GetPageSizeWithRotation(numPageIndex).Width
-                scalePercentageHeight = oPdfDoc.PageSize.Height / pdfReader.GetPageSizeWithRotation(numPageIndex).Height
+                scalePercentageWidth = oPdfDoc.PageSize.Width / pageWidth
+                scalePercentageHeight = oPdfDoc.PageSize.Height / pageHeight
                 ' The smaller ratio keeps the aspect and fits both sides. For example, a 595 by 842
                 ' point page placed on a 612 by 792 Letter page scales by about 0.94, leaving about 26
                 ' points on each side and none above or below.
