@@ -1,6 +1,6 @@
 #!/usr/bin/env bash
 # Starts the program: the SQL Server stand-in (it creates the database RendaLin from
-# 003_RendaLinSuiteII/src/BD/EsquemaBD.sql on a first start), the mail stand-in, then
+# RendaLin.Suite.II/BD/EsquemaBD.sql on a first start), the mail stand-in, then
 # RendaLin.Suite.II.exe under Mono, on $DISPLAY when one is set, else under Xvfb.
 # Everything the program writes (database, mails, C:\Temp) stays in ./run.
 set -euo pipefail
@@ -8,10 +8,10 @@ cd "$(dirname "$0")"
 export MONO_IOMAP=all DOTNET_CLI_TELEMETRY_OPTOUT=1 DOTNET_NOLOGO=1
 # Without a sound card Mono never ends a message box's sound, which keeps a pool thread (see README).
 export MONO_THREADS_PER_CPU=50
-dotnet build 003_RendaLinSuiteII/src/RendaLinSuiteII.vbproj -v q -nologo
+dotnet build RendaLin.Suite.II/RendaLinSuiteII.vbproj -v q -nologo
 dotnet build stubs/SqlServer/SqlServer.vbproj -v q -nologo
 dotnet build stubs/SmtpServer/SmtpServer.vbproj -v q -nologo
-BIN=$PWD/003_RendaLinSuiteII/src/bin/Debug/net48
+BIN=$PWD/RendaLin.Suite.II/bin/Debug/net48
 mkdir -p run/C:/Temp run/c:/temp run/correo
 cd run
 dotnet ../stubs/SqlServer/bin/Debug/net10.0/SqlServer.dll --port 1433 --data bd --user sa --password RendaLin.1 \

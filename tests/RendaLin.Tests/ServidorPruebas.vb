@@ -4,7 +4,7 @@ Imports System.Net
 Imports System.Net.Sockets
 
 ' Starts the SQL Server stand-in on a free port of 127.0.0.1, with a new database made from the
-' program's schema (003_RendaLinSuiteII/src/BD/EsquemaBD.sql), for the tests that need the database.
+' program's schema (RendaLin.Suite.II/BD/EsquemaBD.sql), for the tests that need the database.
 Public Class ServidorPruebas
     Implements IDisposable
 
@@ -23,7 +23,7 @@ Public Class ServidorPruebas
         ' Built beside the tests (dotnet test --artifacts-path) or in its own folder.
         Dim sDll = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../SqlServer/debug/SqlServer.dll")
         If Not File.Exists(sDll) Then sDll = Path.Combine(Raiz, "stubs/SqlServer/bin/Debug/net10.0/SqlServer.dll")
-        Dim sEsquema = Path.Combine(Raiz, "003_RendaLinSuiteII/src/BD/EsquemaBD.sql")
+        Dim sEsquema = Path.Combine(Raiz, "RendaLin.Suite.II/BD/EsquemaBD.sql")
         Dim psi As New ProcessStartInfo("dotnet", $"""{sDll}"" --port {Puerto} --data ""{strDirDatos}"" --user sa --password {Clave} --create RendaLin=""{sEsquema}""") With {
             .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
         proceso = Process.Start(psi)
