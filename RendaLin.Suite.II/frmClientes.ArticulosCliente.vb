@@ -67,9 +67,9 @@ Partial Public Class frmClientes
         sCol.sDatosGridView = {{"ID", "numID", "150", "Entero"}, {"Almacen", "numCdAlmacen", "150", "Entero"},
                                {"Referencia", "strReferencia", "120", "Texto"}, {"Descripción", "strDescripcion", "400", "Texto"},
                                {"Precio", "numPrecio", "95", "Precio"}, {"Notas", "strNotas", "700", "Memo"}}
-        myDtt = objDesignerGridBand.CrearColumnasGrid(GridArti, GridArtiView, "Listado de Articulos del Cliente", sCol.sDatosGridView, "Listado de Articulos del Cliente" & txtNombre.Text, "ClientesArticulos", lSql, False, BpRIMvEZ, False, False, False, Nothing)
+        myDtt = objDesignerGridBand.CrearColumnasGrid(GridArti, GridArtiView, "Listado de Articulos del Cliente", sCol.sDatosGridView, "Listado de Articulos del Cliente" & txtNombre.Text, "ClientesArticulos", lSql, False, bPrimeraVez, False, False, False, Nothing)
         GridArti.DataSource = myDtt
-        BpRIMvEZ = True
+        bPrimeraVez = True
 
         lSql = "SELECT numCdAlmacen, strNomAlmacen FROM Almacenes"
         objDesignerGridBand.LlenarSlueEnGrid(lSql, GridArtiView, "numCdAlmacen", "Almacen", 80, "strNomAlmacen", "Almacen", 150, "numCdAlmacen", False, False, False, "", "", 0, False, Nothing)

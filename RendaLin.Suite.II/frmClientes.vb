@@ -131,6 +131,6 @@ Partial Public Class frmClientes
     ''' Both Boolean flags start as False until code sets them.
     ''' </summary>
     Dim bGridSoloconsulta As Boolean
-    Dim BpRIMvEZ As Boolean
+    Dim bPrimeraVez As Boolean
 
 End Class
