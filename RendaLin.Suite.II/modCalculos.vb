@@ -88,8 +88,8 @@ Module modCalculos
 
 
         If dtsConsulta.Rows.Count > 0 Then
-            Dim toads As DataRow
-            toads = dtsConsulta.Rows.Item(0)
+            Dim drLinea As DataRow
+            drLinea = dtsConsulta.Rows.Item(0)
 
             'Recalculamos el total
             lSql = " UPDATE " & sNombreTabla &
@@ -200,12 +200,12 @@ Module modCalculos
         Dim nTpciva, nTpcRe As Single
         Dim nTipoIva As Integer
 
-        For Each toads As DataRow In dtsConsulta.Rows
+        For Each drLinea As DataRow In dtsConsulta.Rows
 
             Select Case sRegimen
                 Case "General"
                     If Not bMonoIva Then
-                        nTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", toads("strReferencia"), NumTipoDato.CaracteresBD, NumTipoDato.Entero, "")
+                        nTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", drLinea("strReferencia"), NumTipoDato.CaracteresBD, NumTipoDato.Entero, "")
                     Else
                         nTipoIva = objFunciones.Vinculo(sTablaCliPro, "numTipoIva", sNombreCampoTablaCliPro, nCodigo, NumTipoDato.Entero, NumTipoDato.Entero, "")
                     End If
@@ -213,7 +213,7 @@ Module modCalculos
 
                 Case "Recargo"
                     If Not bMonoIva Then
-                        nTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", toads("strReferencia"), NumTipoDato.CaracteresBD, NumTipoDato.Entero, "")
+                        nTipoIva = objFunciones.Vinculo("Articulos", "numCdTipoIva", "strReferencia", drLinea("strReferencia"), NumTipoDato.CaracteresBD, NumTipoDato.Entero, "")
                     Else
                         nTipoIva = nCodTipoIva
                     End If
@@ -226,7 +226,7 @@ Module modCalculos
             lSql = "UPDATE " & sTablaCon & " SET numTipoIva=" & objFunciones.PuntosXComas(nTpciva, False) &
                                             ", numTipoRe=" & objFunciones.PuntosXComas(nTpcRe, False) &
                                             ", numIva=0" &
-                                            ", numRe=0 WHERE " & sNombreCampoTabla & "='" & sNumDoc & "' AND " & sNombreCampoId & "=" & toads(sNombreCampoId)
+                                            ", numRe=0 WHERE " & sNombreCampoTabla & "='" & sNumDoc & "' AND " & sNombreCampoId & "=" & drLinea(sNombreCampoId)
             objFunciones.ExecuteSql(lSql)
 
         Next
@@ -392,47 +392,47 @@ Module modCalculos
         Dim lSql As String
         lSql = "SELECT * FROM " & sTablaCon & " WHERE " & sNombreCampo & "='" & sNumDoc & "' AND strReferencia<>'.'"
 
-        Dim toads As DataRow
+        Dim drLinea As DataRow
         Dim dtsConsulta As DataTable = objFunciones.LlenarDataTable(lSql)
-        For Each toads In dtsConsulta.Rows
+        For Each drLinea In dtsConsulta.Rows
 
-            lSql = "SELECT * FROM DtosEspeciales WHERE strReferencia='" & toads("strReferencia") & "' AND numCodigo=" & nCodigo & " AND sTipo='" & sTipoCliPro & "'"
+            lSql = "SELECT * FROM DtosEspeciales WHERE strReferencia='" & drLinea("strReferencia") & "' AND numCodigo=" & nCodigo & " AND sTipo='" & sTipoCliPro & "'"
 
             Dim dtsConsulta2 As DataTable = objFunciones.LlenarDataTable(lSql)
 
             'Si ya existe el articulo y el cliente modificamos el precio
             If dtsConsulta2.Rows.Count = 1 Then
-                If toads("strReferencia") <> "." Then
-                    lSql = "UPDATE DtosEspeciales SET numPrecio=" & objFunciones.PuntosXComas(toads(If(sTipoCliPro = "Cliente", "numPrecio", "numCoste")), False) &
-                                    ", numDtoReal=" & objFunciones.PuntosXComas(toads("numDto"), False) &
-                                    " WHERE strReferencia='" & toads("strReferencia") & "' AND numCodigo=" & nCodigo & " AND sTipo='" & sTipoCliPro & "'"
+                If drLinea("strReferencia") <> "." Then
+                    lSql = "UPDATE DtosEspeciales SET numPrecio=" & objFunciones.PuntosXComas(drLinea(If(sTipoCliPro = "Cliente", "numPrecio", "numCoste")), False) &
+                                    ", numDtoReal=" & objFunciones.PuntosXComas(drLinea("numDto"), False) &
+                                    " WHERE strReferencia='" & drLinea("strReferencia") & "' AND numCodigo=" & nCodigo & " AND sTipo='" & sTipoCliPro & "'"
                     objFunciones.ExecuteSql(lSql)
                 End If
             Else
-                If toads("strReferencia") <> "." Then
+                If drLinea("strReferencia") <> "." Then
                     'Buscamos el nuevo id 
                     Dim nId As Long = objFunciones.ContadorPorMaximo("DtosEspeciales", "numID")
 
                     Dim sCampos As String = "numID"
                     Dim sValores As String = nId
                     sCampos = sCampos & ",numCodigo" : sValores = sValores & "," & nCodigo
-                    sCampos = sCampos & ",strCondicion" : sValores = sValores & ",'" & objFunciones.CaracterNoValido(toads("strFormulaDto")) & "'"
+                    sCampos = sCampos & ",strCondicion" : sValores = sValores & ",'" & objFunciones.CaracterNoValido(drLinea("strFormulaDto")) & "'"
                     sCampos = sCampos & ",strSubFamilia"
-                    Dim sSubFamilia As String = objFunciones.Vinculo("Articulos", "strCodSubFamilia", "strReferencia", toads("strReferencia"), NumTipoDato.CaracteresBD, NumTipoDato.CaracteresBD, "")
+                    Dim sSubFamilia As String = objFunciones.Vinculo("Articulos", "strCodSubFamilia", "strReferencia", drLinea("strReferencia"), NumTipoDato.CaracteresBD, NumTipoDato.CaracteresBD, "")
                     sValores = sValores & ",'" & objFunciones.QuitarNulo(sSubFamilia) & "'"
-                    sCampos = sCampos & ",strReferencia" : sValores = sValores & ",'" & toads("strReferencia") & "'"
-                    sCampos = sCampos & ",numDtoReal" : sValores = sValores & "," & objFunciones.PuntosXComas(toads("numDto"), False)
+                    sCampos = sCampos & ",strReferencia" : sValores = sValores & ",'" & drLinea("strReferencia") & "'"
+                    sCampos = sCampos & ",numDtoReal" : sValores = sValores & "," & objFunciones.PuntosXComas(drLinea("numDto"), False)
                     sCampos = sCampos & ",numPrecio"
                     If sTipoCliPro = "Cliente" Then
-                        sValores = sValores & "," & objFunciones.PuntosXComas(toads("numPrecio"), False)
+                        sValores = sValores & "," & objFunciones.PuntosXComas(drLinea("numPrecio"), False)
                     Else
-                        sValores = sValores & "," & objFunciones.PuntosXComas(toads("numCoste"), False)
+                        sValores = sValores & "," & objFunciones.PuntosXComas(drLinea("numCoste"), False)
                     End If
                     sCampos = sCampos & ",sTipo" : sValores = sValores & ",'" & sTipoCliPro & "'"
                     sCampos = sCampos & ",strUdesMedida"
-                    Dim sUdesMedida As String = objFunciones.Vinculo("Articulos", "strUdesMedida", "strReferencia", toads("strReferencia"), NumTipoDato.CaracteresBD, NumTipoDato.CaracteresBD, "")
+                    Dim sUdesMedida As String = objFunciones.Vinculo("Articulos", "strUdesMedida", "strReferencia", drLinea("strReferencia"), NumTipoDato.CaracteresBD, NumTipoDato.CaracteresBD, "")
                     sValores = sValores & ",'" & sUdesMedida & "'"
-                    sCampos = sCampos & ",strDescripcion" : sValores = sValores & ",'" & objFunciones.CaracterNoValido(toads("strDescripcion")) & "'"
+                    sCampos = sCampos & ",strDescripcion" : sValores = sValores & ",'" & objFunciones.CaracterNoValido(drLinea("strDescripcion")) & "'"
                     lSql = "INSERT INTO DtosEspeciales (" & sCampos & ") VALUES (" & sValores & ")"
                     objFunciones.ExecuteSql(lSql)
                 End If
