@@ -196,7 +196,7 @@ Partial Public Class frmControlVehiculos
 
         ' sCampo goes into the statement unescaped, so it must be a column of ControlVehiculos and
         ' never user text. The event id has its quotes doubled.
-        objFunciones.ExecuteSql("UPDATE ControlVehiculos SET " & sCampo & "='" & Replace(CStr(strIdNuevoEvento), "'", "''") & "' WHERE numId=" & CLng(txtIdCV.EditValue))
+        objFunciones.ExecuteSql("UPDATE ControlVehiculos SET " & sCampo & "='" & Replace(strIdNuevoEvento, "'", "''") & "' WHERE numId=" & CLng(txtIdCV.EditValue))
     End Sub
 
 

@@ -317,14 +317,14 @@ Partial Class frmPresupuestosClientes
                 ' Rental copies take the header start and return dates. Sale copies use the
                 ' document date for both.
                 If chkAlquiler.Checked Then
-                    DuplicarLineasDocumentoVenta("Presupuesto Venta", "SELECT * FROM ConPreClientes WHERE strNumPresupuesto='" & Replace(CStr(strNumDoc), "'", "''") & "' ORDER BY nNumLineaDocumento ", "nIdConPreCliente", txtAño.EditValue, slueSerie.EditValue, "strNumPresupuesto", txtNumeroDoc.Text, chkAlquiler.Checked, "ConPreClientes", dtFechaInicio.EditValue, dtFechaDevol.EditValue, "numPrecio", chkAlquiler.Checked, False, lstProcesos)
+                    DuplicarLineasDocumentoVenta("Presupuesto Venta", "SELECT * FROM ConPreClientes WHERE strNumPresupuesto='" & Replace(strNumDoc, "'", "''") & "' ORDER BY nNumLineaDocumento ", "nIdConPreCliente", txtAño.EditValue, slueSerie.EditValue, "strNumPresupuesto", txtNumeroDoc.Text, chkAlquiler.Checked, "ConPreClientes", dtFechaInicio.EditValue, dtFechaDevol.EditValue, "numPrecio", chkAlquiler.Checked, False, lstProcesos)
                 Else
-                    DuplicarLineasDocumentoVenta("Presupuesto Venta", "SELECT * FROM ConPreClientes WHERE strNumPresupuesto='" & Replace(CStr(strNumDoc), "'", "''") & "' ORDER BY nNumLineaDocumento ", "nIdConPreCliente", txtAño.EditValue, slueSerie.EditValue, "strNumPresupuesto", txtNumeroDoc.Text, False, "ConPreClientes", dtFecha.EditValue, dtFecha.EditValue, "numPrecio", chkAlquiler.Checked, False, lstProcesos)
+                    DuplicarLineasDocumentoVenta("Presupuesto Venta", "SELECT * FROM ConPreClientes WHERE strNumPresupuesto='" & Replace(strNumDoc, "'", "''") & "' ORDER BY nNumLineaDocumento ", "nIdConPreCliente", txtAño.EditValue, slueSerie.EditValue, "strNumPresupuesto", txtNumeroDoc.Text, False, "ConPreClientes", dtFecha.EditValue, dtFecha.EditValue, "numPrecio", chkAlquiler.Checked, False, lstProcesos)
                 End If
 
                 MostrarDetalles()
 
-                strIncidencia = "DUPLICADO de Presupuesto Venta Nº: " & CStr(sCambiosAntiguos) & vbCrLf & "NUEVA ALTA:" & vbCrLf & "Presupuesto Venta Nº: " & txtNumeroDoc.Text & "     Fecha: " & objFunciones.QuitarNulo(dtFecha.EditValue) & vbCrLf & slueNombre.Text
+                strIncidencia = "DUPLICADO de Presupuesto Venta Nº: " & sCambiosAntiguos & vbCrLf & "NUEVA ALTA:" & vbCrLf & "Presupuesto Venta Nº: " & txtNumeroDoc.Text & "     Fecha: " & objFunciones.QuitarNulo(dtFecha.EditValue) & vbCrLf & slueNombre.Text
                 objControlcambios.IncidenciaDirecta(objFunciones.Usuario, "PRESUPUESTOS VENTAS", txtNumeroDoc.Text, strIncidencia)
                 AltaCabecera()
                 objAvisosAlquiler.PresupuestosConfirmados(txtNumeroDoc.Text, False)
@@ -346,7 +346,7 @@ Partial Class frmPresupuestosClientes
                 txtNumeroDoc.Text = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, CInt(txtAño.EditValue), txtNumero.EditValue)
                 CambiarSerie(strNumDocAnt, txtNumeroDoc.Text, "PreClientes", "ConPreClientes", "strNumPresupuesto", "Pre Ven")
 
-                strIncidencia = "CAMBIO SERIE" & vbCrLf & "Presupuesto Venta Nº: " & CStr(strNumDocAnt) & " por: " & txtNumeroDoc.Text
+                strIncidencia = "CAMBIO SERIE" & vbCrLf & "Presupuesto Venta Nº: " & strNumDocAnt & " por: " & txtNumeroDoc.Text
                 objControlcambios.IncidenciaDirecta(objFunciones.Usuario, "PRESUPUESTOS VENTAS", txtNumeroDoc.Text, strIncidencia)
                 ' Releases the lock held under the old number. Notices are cleared for the old
                 ' number (True) and rebuilt for the new one (False).

@@ -19,7 +19,7 @@ Module modConexion
                 strTema = "Calmness"
                 objFunciones.ExecuteSql("UPDATE ConfiguracionUsuarios SET sSkinGPM='Calmness' WHERE numIdUsuario=" & objFunciones.UsuarioNum)
             End If
-            DevExpress.LookAndFeel.UserLookAndFeel.Default.SetSkinStyle(DevExpress.LookAndFeel.SkinStyle.WXI, CStr(strTema))
+            DevExpress.LookAndFeel.UserLookAndFeel.Default.SetSkinStyle(DevExpress.LookAndFeel.SkinStyle.WXI, strTema)
             If strTema = "Calmness" Then
                 frmPrincipal.documentManager.View.Appearance.BackColor = Color.WhiteSmoke
             Else
