@@ -432,10 +432,10 @@ Public Class frmAgendaDev
             Dim numPorRe As Single = objFunciones.Vinculo("TiposIva", "numTpcRe", "numCodigo", numTipoIva, NumTipoDato.fgEntero, NumTipoDato.fgEntero, "")
 
             strCampos = strCampos & ",numTipoIVA"
-            strValores = strValores & "," & objFunciones.PuntosXComas(CSng(numPorIva), False)
+            strValores = strValores & "," & objFunciones.PuntosXComas(numPorIva, False)
 
             strCampos = strCampos & ",numTipoRE"
-            strValores = strValores & "," & objFunciones.PuntosXComas(CSng(numPorRe), False)
+            strValores = strValores & "," & objFunciones.PuntosXComas(numPorRe, False)
 
             strCampos = strCampos & ",numTotal"
             strValores = strValores & "," & objFunciones.PuntosXComas(CSng(drArticulo("numTarifa1")), False)

@@ -55,7 +55,7 @@ Partial Public Class frmAlbaranesClientes
                             ' exactly one order line matches; no match or duplicates skip it.
                             modInicio.objDisponibilidad.CrearDisponibilidad("Pedido", dRowP("strNumPedido"), dRowP("strReferencia"), dRowP("nIdConPedCliente"), dRowP("numCdAlmacen"), dRowP("fecFechaInicio"), dRowP("fecFechaFin"), dRowP("numCantidad") - dRowP("numServidas"), "CREAR", lstProcesos)
                         End If
-                        modInicio.objDisponibilidad.CrearDisponibilidad("Albarán", sNumAlbaran, sReferencia, lIdConAlbCliente, numCdAlmacen, CDate(fecFecha), CDate(fecFechaFin), CSng(NumCantidad) - CSng(numServida), "MODIFICAR", lstProcesos)
+                        modInicio.objDisponibilidad.CrearDisponibilidad("Albarán", sNumAlbaran, sReferencia, lIdConAlbCliente, numCdAlmacen, fecFecha, fecFechaFin, NumCantidad - numServida, "MODIFICAR", lstProcesos)
                         ' The order line is queried again after the note line has been processed,
                         ' so this second CREAR uses values read after that step and not the
                         ' earlier copy.

@@ -219,14 +219,14 @@ Partial Public Class frmAlbaranesProve
             If nColorFuente = 0 Then
                 Me.ColorFuente.Color = Color.Black
             Else
-                Me.ColorFuente.Color = Color.FromArgb(CInt(nColorFuente))
+                Me.ColorFuente.Color = Color.FromArgb(nColorFuente)
             End If
             Dim nColorFondo As Integer = CInt(objFunciones.QuitarNuloN(View.GetRowCellValue(e.RowHandle, "numColorFondo")))
             ' The same rule applies to the background: 0 means unset and shows white.
             If nColorFondo = 0 Then
                 Me.ColorFondo.Color = Color.White
             Else
-                Me.ColorFondo.Color = Color.FromArgb(CInt(nColorFondo))
+                Me.ColorFondo.Color = Color.FromArgb(nColorFondo)
             End If
         Else
             ' For any other column the footer shows page 1 when special prices are in use,

@@ -626,7 +626,7 @@ Module modContabilidad
         ' Freight, financial surcharge and withholding each post only when non-zero, to accounts
         ' taken from the general configuration.
         nImpo1 = nPortes
-        If CSng(nImpo1) <> 0 Then
+        If nImpo1 <> 0 Then
             CtaIVA = objFunciones.QuitarNulo(objConfiguracion.struConfiGeneral.sCtaVentaPortes)
             sTitulo = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", CtaIVA, 1, 1)
             InsertarLineaAsiento(nCtaAsiento, fFechaFactura, sNumDoc, CtaIVA, CtaCliente, sTitulo, nBase2, nImpo1,
@@ -635,7 +635,7 @@ Module modContabilidad
         End If
 
         nImpo1 = nImpRecFin
-        If CSng(nImpo1) <> 0 Then
+        If nImpo1 <> 0 Then
             CtaIVA = objFunciones.QuitarNulo(objConfiguracion.struConfiGeneral.sCtaRecFinan)
             sTitulo = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", CtaIVA, 1, 1)
             InsertarLineaAsiento(nCtaAsiento, fFechaFactura, sNumDoc, CtaIVA, CtaCliente, sTitulo, nBase2, nImpo1,
@@ -847,7 +847,7 @@ Module modContabilidad
         End If
 
         nImpo1 = nPortes
-        If CSng(nImpo1) <> 0 Then
+        If nImpo1 <> 0 Then
             CtaIVA = objFunciones.QuitarNulo(objConfiguracion.struConfiGeneral.sCtaCompraPortes)
             sTitulo = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", CtaIVA, 1, 1)
             InsertarLineaAsientoPro(nIdDoc, fFechaFactura, sNumDoc, CtaIVA, CtaProveedor, sTitulo, nImpo1, nBase2,
@@ -856,7 +856,7 @@ Module modContabilidad
         End If
 
         nImpo1 = nImpRecFin
-        If CSng(nImpo1) <> 0 Then
+        If nImpo1 <> 0 Then
             CtaIVA = objFunciones.QuitarNulo(objConfiguracion.struConfiGeneral.sCtaRecFinan)
             sTitulo = objFunciones.Vinculo("SubCuentas", "strTitulo", "strCodigo", CtaIVA, 1, 1)
             InsertarLineaAsientoPro(nIdDoc, fFechaFactura, sNumDoc, CtaIVA, CtaProveedor, sTitulo, nImpo1, nBase2,
@@ -1024,7 +1024,7 @@ Module modContabilidad
         '--- Insertamos importe pre-especial:
         '   de compras sin IVA en el Debe:
         nImpo1 = Fila("numBIesp")
-        If CSng(nImpo1) <> 0 Then
+        If nImpo1 <> 0 Then
             ' Pre-special purchases always use the purchases account of the supplier's VAT type;
             ' there is no configured override as on the sales side.
             sSubCta = objFunciones.Vinculo("TiposIva", "strCtaCompras", "numCodigo", nTipoIva, 0, 1)
