@@ -340,7 +340,7 @@ Public Class frmBusquedaArtiDocs
     ''' so both filters do not combine.
     ''' </summary>
     Private Sub txtBuscar_KeyDown(sender As Object, e As KeyEventArgs) Handles txtBuscar.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             If Strings.Left(txtBuscar.Text, 1) = "#" Then
                 scBuscarAltas.Text = ""
                 GridBuscarView.ClearFindFilter()

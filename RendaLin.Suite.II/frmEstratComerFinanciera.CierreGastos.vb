@@ -198,7 +198,7 @@ Partial Public Class frmEstratComerFinanciera
 
     Private Sub txtConcepto_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles txtConcepto.KeyDown
 
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             txtAnual.Focus()
         End If
 
@@ -206,7 +206,7 @@ Partial Public Class frmEstratComerFinanciera
 
     Private Sub txtCoste_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
 
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             cmdOKConcepto.Focus()
         End If
 

@@ -96,7 +96,7 @@ Partial Public Class frmSATclientes
     Private Sub txtNumero_KeyDown(sender As Object, e As KeyEventArgs) Handles txtNumero.KeyDown
         ' Enter works only in CONSULTAS mode. The composed number is stored in sItemBuscarKeyDown
         ' so a later activation reloads the same order.
-        If CtlBarraMto.ModoBarra = "CONSULTAS" And e.KeyCode = 13 Then
+        If CtlBarraMto.ModoBarra = "CONSULTAS" And e.KeyCode = Keys.Enter Then
             Dim sNumdoc As String = objFunciones.ComponerNumeroDoc(slueSerie.EditValue, txtAño.EditValue, txtNumero.EditValue)
             sItemBuscarKeyDown = sNumdoc
             CargarDocumento()
