@@ -27,7 +27,7 @@ Partial Public Class frmFacturasProve
                                         & CtlBarraMtoGestion1.ModoBarra _
                             & ", si Cancela se Perderán Todos los Registros del mismo." & vbCrLf _
                             & "¿Desea Continuar?", False, True, False, "", "")
-                    If Respuesta = 7 Then
+                    If Respuesta = MsgBoxResult.No Then
                         Cancelar = True
                         Exit Function
                     End If
@@ -190,7 +190,7 @@ Partial Public Class frmFacturasProve
             CtlBarraMtoGestion1.ControlModo("ELIMINAR")
             nbModoBarra.Caption = "ELIMINAR"
             ' 6 is the Yes answer.
-            If objMsgBoxVoz.Show("Desea Eliminar la Factura?", False, True, False, "", "") = 6 Then
+            If objMsgBoxVoz.Show("Desea Eliminar la Factura?", False, True, False, "", "") = MsgBoxResult.Yes Then
                 If chkAlquiler.Checked = True Then
                     modCrearDocumentoAuto.InsertarLineaControlAlquiler(txtNumeroDoc.Text, "Factura Compra", objFunciones.Usuario, CtlBarraMtoGestion1.ModoBarra)
                 End If

@@ -150,7 +150,7 @@ Public Class frmSaldoClientes
 
         If e.KeyCode = Keys.Delete AndAlso grdApuntesView.GetFocusedRowCellValue("numId") IsNot Nothing Then
             nResp = objMsgBoxVoz.Show("¿Desea Eliminar el Apunte?", False, True, False, "", "")
-            If nResp = 6 Then
+            If nResp = MsgBoxResult.Yes Then
                 cSQL = "DELETE FROM SaldoClientes WHERE numId=" & grdApuntesView.GetFocusedRowCellValue("numId")
                 objFunciones.ExecuteSql(cSQL)
                 CargarSaldosCli()

@@ -143,7 +143,7 @@ Public Class frmSaldoProveedores
         Dim sSql As String, nResp As Integer
         If e.KeyCode = Keys.Delete Then
             nResp = CInt(objMsgBoxVoz.Show("¿Desea Eliminar el Apunte?", False, True, False, "", ""))
-            If nResp = 6 AndAlso Me.grdApuntesView.GetFocusedRowCellValue("numId") IsNot Nothing Then
+            If nResp = MsgBoxResult.Yes AndAlso Me.grdApuntesView.GetFocusedRowCellValue("numId") IsNot Nothing Then
                 sSql = "DELETE FROM SaldoProveedores WHERE numId=" & Me.grdApuntesView.GetFocusedRowCellValue("numId")
                 objFunciones.ExecuteSql(sSql)
                 CargarSaldosProve()
