@@ -17,7 +17,7 @@ Partial Public Class frmContratos
         objDisenoGrid = New Funciones.DiseñoGrid
         sSql = "SELECT Contratos_Partidas.numID, Contratos_Partidas.strPartida, Contratos_Partidas.fecFechaInicio, Contratos_Partidas.fecFechaFin, Contratos_Partidas.numBaseImp, Contratos_Partidas.numIva, Contratos_Partidas.numTotal, SUM(FacClientes.numTotalFactura) AS numTot " &
                "FROM Contratos_Partidas LEFT OUTER JOIN FacClientes ON Contratos_Partidas.numID = FacClientes.numCdPartida " &
-               "WHERE Contratos_Partidas.numIDContrato =" & objFunciones.QuitarNuloN(CType(grdContratosView, BandedGridView).GetFocusedRowCellValue("numID")) & " GROUP BY Contratos_Partidas.numID, Contratos_Partidas.strPartida, Contratos_Partidas.fecFechaInicio, Contratos_Partidas.fecFechaFin, Contratos_Partidas.numBaseImp, Contratos_Partidas.numIva, Contratos_Partidas.numTotal " &
+               "WHERE Contratos_Partidas.numIDContrato =" & objFunciones.QuitarNuloN(grdContratosView.GetFocusedRowCellValue("numID")) & " GROUP BY Contratos_Partidas.numID, Contratos_Partidas.strPartida, Contratos_Partidas.fecFechaInicio, Contratos_Partidas.fecFechaFin, Contratos_Partidas.numBaseImp, Contratos_Partidas.numIva, Contratos_Partidas.numTotal " &
                "ORDER BY Contratos_Partidas.fecFechaInicio  "
 
         objDisenoGrid.sDatosGridView = {{"ID", "numID", "50", "Entero"}, {"Contrato", "strPartida", "240", "Texto"}, {"Fecha Inicio", "fecFechaInicio", "80", "Fecha"},

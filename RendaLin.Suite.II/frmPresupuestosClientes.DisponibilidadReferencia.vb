@@ -229,7 +229,7 @@ Partial Public Class frmPresupuestosClientes
 
 
             If bNoCalcuPresuDispoActual Then
-                objFunciones.CrearGrupoGRIDView(grdDisponibilidad, CType(grdDisponibilidadView, GridView), "nIdAlmacen", False, 1)
+                objFunciones.CrearGrupoGRIDView(grdDisponibilidad, grdDisponibilidadView, "nIdAlmacen", False, 1)
                 grdDisponibilidadView.ExpandAllGroups()
             End If
 
