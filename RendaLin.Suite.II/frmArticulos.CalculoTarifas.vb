@@ -3,7 +3,6 @@ Imports System.IO
 Imports System.Drawing
 Imports System.Data.SqlClient
 Imports System.Windows.Forms
-Imports clsSQL = Funciones.clsFunciones
 Imports Funciones
 Imports Google.Apis.Drive.v3
 Imports clsFunciones = Funciones.clsFunciones
@@ -99,8 +98,8 @@ Partial Public Class frmArticulos
 
     'Si no viene de otra pantalla enviando la referencia cargamos la referencia con la que carga y arrancamos 
     If Me.CtlBarraMtoArticulos1.ModoBarra = "CONSULTAS" Then
-      If clsSQL.sItemBuscarKeyDown <> "" Then
-        Me.txtReferencia.Text = clsSQL.sItemBuscarKeyDown
+      If clsFunciones.sItemBuscarKeyDown <> "" Then
+        Me.txtReferencia.Text = clsFunciones.sItemBuscarKeyDown
 
         If CtlBarraMtoArticulos1.ModoBarra = "CONSULTAS" Then
           picImage.Image = Nothing
