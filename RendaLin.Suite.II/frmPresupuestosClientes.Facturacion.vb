@@ -290,8 +290,7 @@ Partial Public Class frmPresupuestosClientes
     Private Sub InsertaConversa(ComentariosSeg As String, strNumDocNew As String, sTipo As String)
         Dim strCampos As String = "numID"
         Dim strValores As String
-        Dim IdRty As Long = objFunciones.ContadorPorMaximo("Documentos_Seg", "numId")
-        strValores = IdRty
+        strValores = objFunciones.ContadorPorMaximo("Documentos_Seg", "numId")
 
         strCampos &= ",Hora"
         strValores &= ",'" & Format(Now, "HH:mm") & "'"
