@@ -14,7 +14,7 @@ Partial Public Class ctlResumenIva
     ''' Fills at most four VAT groups, one per row; any fifth or later row is read but not shown,
     ''' saved or added to the totals.
     ''' </summary>
-    Public Sub CalcularResumenIva(ByVal sNombreCampoImpTotal As String, ByVal sTipoDoc As String, ByVal sNumDoc As String, ByVal sTabla As String, ByVal sTablaCon As String, ByVal sNomCampo As String, ByVal nPortes As Single, ByVal bIvaCliPro As Boolean, ByVal nPorGastosGestion As Single, ByVal nMinGC As Single, ByVal nMaxGC As Single, ByVal nPorDtoComercial As Single, ByVal bAlquiler As Boolean, ByVal sNombrePrecio As String, Optional ByVal nPorRecargoFin As Single = 0, Optional ByVal nPorRetencion As Single = 0, Optional ByVal nPorIrpf As Single = 0, Optional ByVal bDtoPorImporte As Boolean = False, Optional ByVal mportePorDto As Single = 0)
+    Public Sub CalcularResumenIva(ByVal sNombreCampoImpTotal As String, ByVal sTipoDoc As String, ByVal sNumDoc As String, ByVal sTabla As String, ByVal sTablaCon As String, ByVal sNomCampo As String, ByVal nPortes As Single, ByVal bIvaCliPro As Boolean, ByVal nPorGastosGestion As Single, ByVal nMinGC As Single, ByVal nMaxGC As Single, ByVal nPorDtoComercial As Single, ByVal bAlquiler As Boolean, ByVal sNombrePrecio As String, Optional ByVal nPorRecargoFin As Single = 0, Optional ByVal nPorRetencion As Single = 0, Optional ByVal nPorIrpf As Single = 0, Optional ByVal bDtoPorImporte As Boolean = False, Optional ByVal nImportePorDto As Single = 0)
         Dim sSQL As String
         Dim nCont As Integer
         ' Changing this does not affect the per-group Redondear calls, which use a literal 2.
@@ -93,10 +93,10 @@ Partial Public Class ctlResumenIva
                             txtImporteTotal1.EditValue = objFunciones.QuitarNuloN(txtBaseImponible1.EditValue) + objFunciones.QuitarNuloN(txtImporteIva1.EditValue) + objFunciones.QuitarNuloN(txtImporteRe1.EditValue)
                         End If
                     Else
-                        If mportePorDto <> 0 Then
-                            ' In amount mode mportePorDto is shared between the groups in proportion
+                        If nImportePorDto <> 0 Then
+                            ' In amount mode nImportePorDto is shared between the groups in proportion
                             ' to their base. txtPorDtoComer is only set in percentage mode.
-                            txtImporteDtoComer1.EditValue = If(nBaseDto <> 0, mportePorDto * CDbl(objFunciones.QuitarNuloN(dr("BI"))) / nBaseDto, 0)
+                            txtImporteDtoComer1.EditValue = If(nBaseDto <> 0, nImportePorDto * CDbl(objFunciones.QuitarNuloN(dr("BI"))) / nBaseDto, 0)
                             txtBaseImponible1.EditValue = txtBaseImponible1.EditValue - txtImporteDtoComer1.EditValue
                             txtImporteIva1.EditValue = txtBaseImponible1.EditValue * txtPorIva1.EditValue / 100
                             txtImporteTotal1.EditValue = objFunciones.QuitarNuloN(txtBaseImponible1.EditValue) + objFunciones.QuitarNuloN(txtImporteIva1.EditValue) + objFunciones.QuitarNuloN(txtImporteRe1.EditValue)
@@ -121,8 +121,8 @@ Partial Public Class ctlResumenIva
                             txtImporteTotal2.EditValue = objFunciones.QuitarNuloN(txtBaseImponible2.EditValue) + objFunciones.QuitarNuloN(txtImporteIva2.EditValue) + objFunciones.QuitarNuloN(txtImporteRe2.EditValue)
                         End If
                     Else
-                        If mportePorDto <> 0 Then
-                            txtImporteDtoComer2.EditValue = If(nBaseDto <> 0, mportePorDto * CDbl(objFunciones.QuitarNuloN(dr("BI"))) / nBaseDto, 0)
+                        If nImportePorDto <> 0 Then
+                            txtImporteDtoComer2.EditValue = If(nBaseDto <> 0, nImportePorDto * CDbl(objFunciones.QuitarNuloN(dr("BI"))) / nBaseDto, 0)
                             txtBaseImponible2.EditValue = txtBaseImponible2.EditValue - txtImporteDtoComer2.EditValue
                             txtImporteIva2.EditValue = txtBaseImponible2.EditValue * txtPorIva2.EditValue / 100
                             txtImporteTotal2.EditValue = objFunciones.QuitarNuloN(txtBaseImponible2.EditValue) + objFunciones.QuitarNuloN(txtImporteIva2.EditValue) + objFunciones.QuitarNuloN(txtImporteRe2.EditValue)
@@ -147,8 +147,8 @@ Partial Public Class ctlResumenIva
                             txtImporteTotal3.EditValue = objFunciones.QuitarNuloN(txtBaseImponible3.EditValue) + objFunciones.QuitarNuloN(txtImporteIva3.EditValue) + objFunciones.QuitarNuloN(txtImporteRe3.EditValue)
                         End If
                     Else
-                        If mportePorDto <> 0 Then
-                            txtImporteDtoComer3.EditValue = If(nBaseDto <> 0, mportePorDto * CDbl(objFunciones.QuitarNuloN(dr("BI"))) / nBaseDto, 0)
+                        If nImportePorDto <> 0 Then
+                            txtImporteDtoComer3.EditValue = If(nBaseDto <> 0, nImportePorDto * CDbl(objFunciones.QuitarNuloN(dr("BI"))) / nBaseDto, 0)
                             txtBaseImponible3.EditValue = txtBaseImponible3.EditValue - txtImporteDtoComer3.EditValue
                             txtImporteIva3.EditValue = txtBaseImponible3.EditValue * txtPorIva3.EditValue / 100
                             txtImporteTotal3.EditValue = objFunciones.QuitarNuloN(txtBaseImponible3.EditValue) + objFunciones.QuitarNuloN(txtImporteIva3.EditValue) + objFunciones.QuitarNuloN(txtImporteRe3.EditValue)
@@ -173,8 +173,8 @@ Partial Public Class ctlResumenIva
                             txtImporteTotal4.EditValue = objFunciones.QuitarNuloN(txtBaseImponible4.EditValue) + objFunciones.QuitarNuloN(txtImporteIva4.EditValue) + objFunciones.QuitarNuloN(txtImporteRe4.EditValue)
                         End If
                     Else
-                        If mportePorDto <> 0 Then
-                            txtImporteDtoComer4.EditValue = If(nBaseDto <> 0, mportePorDto * CDbl(objFunciones.QuitarNuloN(dr("BI"))) / nBaseDto, 0)
+                        If nImportePorDto <> 0 Then
+                            txtImporteDtoComer4.EditValue = If(nBaseDto <> 0, nImportePorDto * CDbl(objFunciones.QuitarNuloN(dr("BI"))) / nBaseDto, 0)
                             txtBaseImponible4.EditValue = txtBaseImponible4.EditValue - txtImporteDtoComer4.EditValue
                             txtImporteIva4.EditValue = txtBaseImponible4.EditValue * txtPorIva4.EditValue / 100
                             txtImporteTotal4.EditValue = objFunciones.QuitarNuloN(txtBaseImponible4.EditValue) + objFunciones.QuitarNuloN(txtImporteIva4.EditValue) + objFunciones.QuitarNuloN(txtImporteRe4.EditValue)
