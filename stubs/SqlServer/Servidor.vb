@@ -50,8 +50,7 @@ Module Programa
     End Sub
 
     Public Function RutaBD(strNombre As String) As String
-        Dim f = Directory.GetFiles(strDirDatos, "*.db").FirstOrDefault(Function(x) Path.GetFileNameWithoutExtension(x).Equals(strNombre, StringComparison.OrdinalIgnoreCase))
-        Return f
+        Return Directory.GetFiles(strDirDatos, "*.db").FirstOrDefault(Function(x) Path.GetFileNameWithoutExtension(x).Equals(strNombre, StringComparison.OrdinalIgnoreCase))
     End Function
 
     ' Creates the database file and runs its T-SQL script (batches split at GO) when it does not exist yet.
