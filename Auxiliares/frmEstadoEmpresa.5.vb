@@ -306,8 +306,7 @@ Partial Public Class frmEstadoEmpresa
         Dim sum As Double = System.Convert.ToDouble(item.SummaryValue)
         ' This gives, for example, "Sum Enero = " followed by the total as currency with two
         ' decimals in the current culture's format.
-        Dim text As String = String.Format("{0} {1} = {2:c2}", item.SummaryType, e.Column.GetCaption(), sum)
-        e.Info.DisplayText = text
+        e.Info.DisplayText = String.Format("{0} {1} = {2:c2}", item.SummaryType, e.Column.GetCaption(), sum)
     End Sub
 
 End Class
