@@ -36,8 +36,7 @@ Partial Public Class frmAuxiliar
     ''' tracked.
     ''' </summary>
     Private Function CellExists(ByVal sourceRowIndex As Integer, ByVal col As GridColumn) As Boolean
-        Dim cell As GridCell = modifiedCells.Where(Function(fd) fd.RowHandle = sourceRowIndex AndAlso fd.Column Is col).FirstOrDefault()
-        Return cell IsNot Nothing
+        Return modifiedCells.Where(Function(fd) fd.RowHandle = sourceRowIndex AndAlso fd.Column Is col).FirstOrDefault() IsNot Nothing
     End Function
 
 
