@@ -114,7 +114,7 @@ Partial Public Class clsFunciones
     ' Valor de la clave según su tipo: un número que llega como texto se pasa como número.
     Private Shared Function ValorClave(ByVal valor As Object, ByVal tipo As Object) As Object
         If IsDBNull(valor) Then Return Nothing
-        If Familia(tipo) = 0 AndAlso TypeOf valor Is String AndAlso IsNumeric(valor) Then Return CDec(valor)
+        If Familia(tipo) = NumTipoDato.Numerico AndAlso TypeOf valor Is String AndAlso IsNumeric(valor) Then Return CDec(valor)
         If TypeOf valor Is Boolean Then Return If(CBool(valor), 1, 0)
         Return valor
     End Function
@@ -128,10 +128,10 @@ Partial Public Class clsFunciones
         Dim sSql As String = "SELECT TOP 1 " & sCampo & " FROM " & sTabla & " WHERE " & sCampoClave & "=@p0 " & sCondicion
         Dim v As Object = Escalar(sSql, ValorClave(vClave, tipoClave))
         Select Case Familia(tipoDato)
-            Case 0 : Return If(v Is Nothing, 0, v)
-            Case 1 : Return If(v Is Nothing, Nothing, If(TypeOf v Is String, v, CStr(v)))
-            Case 3 : Return v IsNot Nothing AndAlso CBool(v)
-            Case 4 : Return If(TypeOf v Is Byte(), BytesAImagen(v), Nothing)
+            Case NumTipoDato.Numerico : Return If(v Is Nothing, 0, v)
+            Case NumTipoDato.Texto : Return If(v Is Nothing, Nothing, If(TypeOf v Is String, v, CStr(v)))
+            Case NumTipoDato.Booleano : Return v IsNot Nothing AndAlso CBool(v)
+            Case NumTipoDato.Imagen : Return If(TypeOf v Is Byte(), BytesAImagen(v), Nothing)
         End Select
         Return v
     End Function
