@@ -1,4 +1,4 @@
-' Stand-in for DevExpress (area Editors): the XtraEditors controls that part 003 adds (spin, time, color, font, rating,
+' Stand-in for DevExpress (area Editors): the XtraEditors controls that the program adds (spin, time, color, font, rating,
 ' progress and zoom editors, split container, tiles, drop-down button, hyperlink label, bar code), on Windows Forms controls.
 Imports System.ComponentModel
 Imports System.Globalization

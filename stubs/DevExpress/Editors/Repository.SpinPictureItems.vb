@@ -1,4 +1,4 @@
-' Stand-in for DevExpress (area Editors): the XtraEditors.Repository settings that part 003 adds (advanced mode, spin,
+' Stand-in for DevExpress (area Editors): the XtraEditors.Repository settings that the program adds (advanced mode, spin,
 ' time, font, rating, progress, zoom, grid lookup, picture and calendar options).
 Imports DevExpress.Utils
 Imports DevExpress.XtraEditors.Controls

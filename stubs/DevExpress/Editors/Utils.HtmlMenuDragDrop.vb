@@ -1,4 +1,4 @@
-' Stand-in for DevExpress (area Editors): what part 003 adds from DevExpress.Utils (Html, VisualEffects, DragDrop, Behaviors,
+' Stand-in for DevExpress (area Editors): what the program adds from DevExpress.Utils (Html, VisualEffects, DragDrop, Behaviors,
 ' tool tips, svg collections, auto scroll), Data.Filtering, XtraTab, XtraWaitForm, XtraSplashScreen, DirectXForm and the demo bases.
 Imports System.ComponentModel
 Imports System.Reflection

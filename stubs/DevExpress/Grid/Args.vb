@@ -1,4 +1,4 @@
-' Stand-in for DevExpress (area Grid): event args and hit info of the grid views that part 003 handles.
+' Stand-in for DevExpress (area Grid): event args and hit info of the grid views that the program handles.
 Imports System.ComponentModel
 Imports DevExpress.Data
 Imports DevExpress.Utils

@@ -1,4 +1,4 @@
-' Stand-in for DevExpress (area Grid): members of GridControl and the views that part 003 and Funciones call.
+' Stand-in for DevExpress (area Grid): members of GridControl and the views that the program and Funciones call.
 Imports System.ComponentModel
 Imports DevExpress.Data
 Imports DevExpress.Utils

@@ -1,4 +1,4 @@
-' Stand-in for DevExpress (area Grid): DevExpress.XtraTreeList, the types that part 003 names (the gantt chart's tree cells).
+' Stand-in for DevExpress (area Grid): DevExpress.XtraTreeList, the types that the program names (the gantt chart's tree cells).
 Imports DevExpress.Utils
 
 Namespace DevExpress.XtraTreeList
