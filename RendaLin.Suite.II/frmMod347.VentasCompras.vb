@@ -206,13 +206,13 @@ Partial Public Class frmMod347
                         "FacClientes.numCdCliente = " & rCliente("numCdCliente") & " AND (FacClientes.bolUtilPREesp = 1) " &
                         "GROUP BY FacClientes.numCdCliente ORDER BY FacClientes.numCdCliente"
 
-                Dim tsJ68 As DataTable = objFunciones.LlenarDataTable(sSql)
-                Dim drJ68 As DataRow
+                Dim tsImporteEsp As DataTable = objFunciones.LlenarDataTable(sSql)
+                Dim drImporteEsp As DataRow
                 ' Same as above: with no bolUtilPREesp = 1 invoices, st stays at the first query's
                 ' sum.
-                If tsJ68.Rows.Count > 0 Then
-                    drJ68 = tsJ68.Rows(0)
-                    st = st + drJ68("TOTAL")
+                If tsImporteEsp.Rows.Count > 0 Then
+                    drImporteEsp = tsImporteEsp.Rows(0)
+                    st = st + drImporteEsp("TOTAL")
                 End If
                 'Miramos si el total de la operación > 3005,06
                 If st > 3005.06 Then
@@ -320,11 +320,11 @@ Partial Public Class frmMod347
                         "FacProveedores.numCdProvedor = " & rProveedor("numCdProvedor") & " AND (FacProveedores.bolUtilPREesp = 1) " &
                         "GROUP BY FacProveedores.numCdProvedor ORDER BY FacProveedores.numCdProvedor"
 
-                Dim tsJ68 As DataTable = objFunciones.LlenarDataTable(sSql)
-                Dim drJ68 As DataRow
-                If tsJ68.Rows.Count > 0 Then
-                    drJ68 = tsJ68.Rows(0)
-                    st = st + drJ68("TOTAL")
+                Dim tsImporteEsp As DataTable = objFunciones.LlenarDataTable(sSql)
+                Dim drImporteEsp As DataRow
+                If tsImporteEsp.Rows.Count > 0 Then
+                    drImporteEsp = tsImporteEsp.Rows(0)
+                    st = st + drImporteEsp("TOTAL")
                 End If
                 'Miramos si el total de la operación > 3005,06
                 If st > 3005.06 Then
