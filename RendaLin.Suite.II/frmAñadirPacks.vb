@@ -59,15 +59,15 @@ Public Class frmAñadirPacks
         Dim dt1 As DataTable
         Dim dt2 As DataTable
 
-        Dim Fundi As New Funciones.DiseñoGrid
-        Fundi = New Funciones.DiseñoGrid
+        Dim objDiseñoGrid As New Funciones.DiseñoGrid
+        objDiseñoGrid = New Funciones.DiseñoGrid
 
         dsLotes = New DataSet
 
         ' todos los kits 
         sSelect = "SELECT DISTINCT Articulos.numCdAlmacen, Articulos.strReferencia, Articulos.strDescripcion, Articulos.fecAlta, Articulos.fecUltActu,numCoste, numPVP, numTarifa1, numTarifa2, numTarifa3, numTarifa4 " &
                         "FROM Articulos WHERE Articulos.bolPack=1"
-        Fundi.sDatosGridView = {
+        objDiseñoGrid.sDatosGridView = {
                                     {"Lote", "strReferencia", "95", "Texto"},
                                     {" ", "imgImagenes", "25", "Object"},
                                     {"Descripción Lote", "strDescripcion", "400", "Memo"},
@@ -80,7 +80,7 @@ Public Class frmAñadirPacks
                                     {"Tarifa 4", "numTarifa4", "100", "Importe"},
                                     {"Almacen", "numCdAlmacen", "100", "Entero"}
                                    }
-        GridLotes.DataSource = objDesignerGridBand.CrearColumnasGrid(GridLotes, GridLotesView, "Lotes / Kits", Fundi.sDatosGridView, "Listado de Lotes", "Articulos", sSelect, False, False, False, False, False, Nothing)
+        GridLotes.DataSource = objDesignerGridBand.CrearColumnasGrid(GridLotes, GridLotesView, "Lotes / Kits", objDiseñoGrid.sDatosGridView, "Listado de Lotes", "Articulos", sSelect, False, False, False, False, False, Nothing)
         dt1 = GridLotes.DataSource
         dsLotes.Tables.Add(dt1)
 
@@ -91,7 +91,7 @@ Public Class frmAñadirPacks
 
         ' composición del kit
         sSelect = "SELECT strReferencia, strDescripcion, numCoste, numCdAlmacen, numCantidad, numDto, numPrecio, numImporte, strLote, strEan FROM Lotes ORDER BY nNumLineaDocumento"
-        Fundi.sDatosGridView = {
+        objDiseñoGrid.sDatosGridView = {
                                {"Referencia", "strReferencia", "100", "Texto"},
                                {" ", "imgImagenes", "25", "Object"},
                                {"Lote", "strLote", "100", "Texto"},
@@ -103,7 +103,7 @@ Public Class frmAñadirPacks
                                {"Importe", "numImporte", "100", "Importe"},
                                {"Almacen", "numCdAlmacen", "150", "Entero"}
                                }
-        dt2 = objDesignerGridBand.CrearColumnasGrid(GridLotes, GridRefeView, "Lotes", Fundi.sDatosGridView, "Composición del Lote", "Lotes", sSelect, False, False, False, False, False, Nothing)
+        dt2 = objDesignerGridBand.CrearColumnasGrid(GridLotes, GridRefeView, "Lotes", objDiseñoGrid.sDatosGridView, "Composición del Lote", "Lotes", sSelect, False, False, False, False, False, Nothing)
         dsLotes.Tables.Add(dt2)
         dsLotes.Relations.Add("Referencias", dsLotes.Tables(dt1.TableName).Columns("strReferencia"), dsLotes.Tables(dt2.TableName).Columns("strLote"), False)
 
