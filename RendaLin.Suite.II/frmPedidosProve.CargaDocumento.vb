@@ -4,7 +4,6 @@ Imports DevExpress.XtraEditors
 
 Imports DevExpress.XtraPrinting.Native.ExportOptionsPropertiesNames
 Imports Google.Apis.Drive.v3.Data
-Imports St = Funciones.clsFunciones
 Imports Funciones
 
 Imports DevExpress.XtraGrid.Views.Base
@@ -15,16 +14,16 @@ Partial Public Class frmPedidosProve
 
     Public Sub CargarDocumento()
 
-        If St.sItemBuscarKeyDown = Nothing Then
-            St.sItemBuscarKeyDown = ""
+        If clsFunciones.sItemBuscarKeyDown = Nothing Then
+            clsFunciones.sItemBuscarKeyDown = ""
             NavigationFrameDetalle.SelectedPageIndex = 0
             NavigationFramePie.SelectedPageIndex = 0
         End If
 
-        If St.sItemBuscarKeyDown <> "" Then
+        If clsFunciones.sItemBuscarKeyDown <> "" Then
             If CtlBarraMtoGestion1.ModoBarra = "CONSULTAS" Then
 
-                obRegistros = objFunciones.ConsultarRegistroNew("PedProveedores", "strNumPedido", St.sItemBuscarKeyDown, 1)
+                obRegistros = objFunciones.ConsultarRegistroNew("PedProveedores", "strNumPedido", clsFunciones.sItemBuscarKeyDown, 1)
 
 
                 If Not obRegistros.dsDatos Is Nothing Then
@@ -107,7 +106,7 @@ Partial Public Class frmPedidosProve
             End If
         Else
 
-            If St.sItemBuscarKeyDown <> "" Then
+            If clsFunciones.sItemBuscarKeyDown <> "" Then
                 objMsgBoxVoz.Show("El Pedido no Existe")
             End If
             objFunciones.BorrarPantalla(Me)
@@ -118,7 +117,7 @@ Partial Public Class frmPedidosProve
             CargarDatosVinculados()
             txtCodigo.Focus()
         End If
-        St.sItemBuscarKeyDown = ""
+        clsFunciones.sItemBuscarKeyDown = ""
     End Sub
 
 

@@ -1,4 +1,3 @@
-Imports St = Funciones.clsFunciones
 
 ' Presupuestos de proveedores (compras): cabecera en PreProveedores y líneas en ConPreProveedores,
 ' con la barra de gestión de los documentos (altas, edición, eliminación, búsqueda con F7).
@@ -59,8 +58,8 @@ Public Class frmPresupuestosProve
 
     ' Carga el presupuesto que la búsqueda deja en sItemBuscarKeyDown.
     Public Sub CargarDocumento()
-        Dim sNum As String = If(St.sItemBuscarKeyDown, "")
-        St.sItemBuscarKeyDown = ""
+        Dim sNum As String = If(clsFunciones.sItemBuscarKeyDown, "")
+        clsFunciones.sItemBuscarKeyDown = ""
         Dim dt As DataTable = If(sNum = "", Nothing, TablaPar("SELECT * FROM PreProveedores WHERE strNumPresupuesto=@p0", sNum))
         If dt Is Nothing OrElse dt.Rows.Count = 0 Then
             If sNum <> "" Then objMsgBoxVoz.Show("El Presupuesto no Existe")
@@ -173,7 +172,7 @@ Public Class frmPresupuestosProve
         ctlIva.CalcularResumenIva("numTotalPresupuesto", "Pre Com", sNum, "PreProveedores", "ConPreProveedores", "strNumPresupuesto", 0, False, 0, 0, 0, 0, False, "numCoste", 0, 0, 0, False, 0)
         EjecutarPar("UPDATE PreProveedores SET numImpBruto=@p1, numTotalImporte=@p2, numTotalIva=@p3, numTotalPresupuesto=@p4 WHERE strNumPresupuesto=@p0",
                     sNum, ctlIva.TotalBruto, ctlIva.BaseImponible, ctlIva.TotalIva, ctlIva.TotalDocumento)
-        St.sItemBuscarKeyDown = sNum
+        clsFunciones.sItemBuscarKeyDown = sNum
         CtlBarraMtoGestion1.ControlModo("CONSULTAS")
         CargarDocumento()
     End Sub
@@ -199,7 +198,7 @@ Public Class frmPresupuestosProve
         frmB.nbNuevo.Caption = "PRESUPUESTOS PROVEEDORES"
         frmB.nbNuevo.Visible = False
         frmB.ShowDialog()
-        If St.sItemBuscarKeyDown <> "" Then CargarDocumento()
+        If clsFunciones.sItemBuscarKeyDown <> "" Then CargarDocumento()
     End Sub
 
     Private Sub CtlBarraMtoGestion1_ClickAltas() Handles CtlBarraMtoGestion1.ClickAltas
@@ -223,7 +222,7 @@ Public Class frmPresupuestosProve
 
     ' Cancelar vuelve a mostrar el presupuesto guardado, o deja la pantalla vacía si era un alta.
     Private Sub CtlBarraMtoGestion1_ClickCancelar() Handles CtlBarraMtoGestion1.ClickCancelar
-        St.sItemBuscarKeyDown = If(CtlBarraMtoGestion1.ModoBarra = "ALTAS", "", txtNumeroDoc.Text)
+        clsFunciones.sItemBuscarKeyDown = If(CtlBarraMtoGestion1.ModoBarra = "ALTAS", "", txtNumeroDoc.Text)
         CtlBarraMtoGestion1.ControlModo("CONSULTAS")
         CargarDocumento()
     End Sub
