@@ -128,7 +128,7 @@ Public Class TrabajosOperariosTests
                    Return True
                End Function)
         p.Cuando(Function(f)
-                   If f.Name <> "frmLlamamientosOperarios" OrElse p.Mensajes.Count < n0 + 2 Then Return False
+                   If f.Name <> "frmLlamamientosOperarios" OrElse p.Mensajes.Count < n0 + 2 OrElse CInt(p.Sql("SELECT COUNT(*) FROM Operarios_Llamamientos WHERE numCodigo=9802")) = 0 Then Return False
                    nListados = Programa.Tabla(f, "GridLlamamientos").Select("numCodigo=9802").Length
                    Return True
                End Function)
