@@ -61,8 +61,8 @@ Partial Public Class clsFunciones
         If Not bNoMensaje Then MessageBox.Show(ex.Message & vbCrLf & vbCrLf & sSql, "Error SQL", MessageBoxButtons.OK, MessageBoxIcon.Error)
     End Sub
 
-    Public Function ExecuteSql(ByVal sSql As String) As Boolean
-        Return Ejecutar(sSql) >= 0
+    Public Function ExecuteSql(ByVal sSql As String, ByVal ParamArray valores() As Object) As Boolean
+        Return Ejecutar(sSql, valores) >= 0
     End Function
 
     ' Ejecuta con parámetros y devuelve las filas afectadas, o -1 si falla.

@@ -482,7 +482,7 @@ Public Class frmImportadorTarifas
         End If
 
         If Microsoft.VisualBasic.Left(SqlCampos, 1) = "," Then SqlCampos = Replace(SqlCampos, ",", "", , 1)
-        If SqlCampos <> "" Then objFunciones.ExecuteSql("UPDATE Articulos SET " & SqlCampos & " WHERE strReferencia='" & sReferencia & "'")
+        If SqlCampos <> "" Then objFunciones.ExecuteSql("UPDATE Articulos SET " & SqlCampos & " WHERE strReferencia=@p0", sReferencia)
 
         If SqlCampos <> "" Then
             objControlcambios.IncidenciaDirecta(objFunciones.Usuario, "ARTICULOS", sReferencia, sMsgLog)
@@ -512,7 +512,7 @@ Public Class frmImportadorTarifas
             sReferencia = txtInicio.Text + txtSeparador.Text + objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText) + txtFinal.Text
         Else
             If objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText) <> "" Then
-                sReferencia = objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText)
+                sReferencia = objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText)
             End If
         End If
 
@@ -528,7 +528,7 @@ Public Class frmImportadorTarifas
         If txtEli4.Text <> "" Then sReferencia = Replace(sReferencia, txtEli4.Text, "")
 
         SqlCampos1 = "strReferencia"
-        SqlCampos2 = "'" & sReferencia & "'"
+        SqlCampos2 = "@p0"
 
         If objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText) <> "" Then
             SqlCampos1 = SqlCampos1 & ",strRefProve"
@@ -655,7 +655,7 @@ Public Class frmImportadorTarifas
         If Microsoft.VisualBasic.Left(SqlCampos2, 1) = "," Then SqlCampos2 = Replace(SqlCampos2, ",", "", , 1)
         If Microsoft.VisualBasic.Left(SqlCampos1, 1) = "," Then SqlCampos2 = Replace(SqlCampos1, ",", "", , 1)
 
-        objFunciones.ExecuteSql("INSERT INTO Articulos (" & SqlCampos1 & ") VALUES (" & SqlCampos2 & ")")
+        objFunciones.ExecuteSql("INSERT INTO Articulos (" & SqlCampos1 & ") VALUES (" & SqlCampos2 & ")", sReferencia)
 
         If Not chkNoUsarComposicion.Checked Then
             objFunciones.AltaAlmacen(slueAlmacen.EditValue, objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText))

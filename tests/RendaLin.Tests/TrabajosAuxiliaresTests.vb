@@ -218,6 +218,32 @@ Public Class TrabajosAuxiliaresTests
         Assert.Equal(1L, CLng(p.Sql("SELECT COUNT(*) FROM Almacen1 WHERE IdArticulo='T17-P17050'")))
     End Sub
 
+    ' A start with an apostrophe is kept in the new reference; then, with the own reference taken from the sheet, an
+    ' apostrophe there is dropped as the update of that article drops it, so the article and its stock row share it.
+    <Fact>
+    Public Sub LaTarifaImportadaGuardaLaReferenciaConApostrofo()
+        p.Sql("INSERT INTO Proveedores (numCdProveedor, strNombre) VALUES (17052, 'Proveedor 17052')")
+        p.Sql("INSERT INTO TiposIva (numCodigo, strDescripcion, numTpcIva) VALUES (17054, 'IVA 17054', 21)")
+        For Each bComposicion In {True, False}
+            p.EnVentana(Of frmImportadorTarifas)("btnImportarTarifas", Sub(f)
+                                                                         Dim hoja = f.SpreadsheetControl1.ActiveWorksheet
+                                                                         hoja.Cells(1, 0).Value = "L'ORE17"
+                                                                         hoja.Cells(1, 1).Value = If(bComposicion, "P17052", "P17053")
+                                                                         M(f, "slueAlmacen").EditValue = 1
+                                                                         M(f, "slueProveedor").EditValue = 17052
+                                                                         M(f, "slueTipoIva").EditValue = 17054
+                                                                         M(f, "chkUsarFam").Checked = False
+                                                                         M(f, "chkNoUsarComposicion").Checked = bComposicion
+                                                                         M(f, "txtInicio").EditValue = "D'17"
+                                                                         M(f, "cmdImportar").PerformClick()
+                                                                     End Sub)
+        Next
+        Assert.Equal("D'17-P17052", p.Sql("SELECT strReferencia FROM Articulos WHERE strRefProve='P17052'"))
+        Assert.Equal(1L, CLng(p.Sql("SELECT COUNT(*) FROM Almacen1 WHERE IdArticulo='D''17-P17052'")))
+        Assert.Equal("LORE17", p.Sql("SELECT strReferencia FROM Articulos WHERE strRefProve='P17053'"))
+        Assert.Equal(1L, CLng(p.Sql("SELECT COUNT(*) FROM Almacen1 WHERE IdArticulo='LORE17'")))
+    End Sub
+
     ' Tipos de I.V.A.: two types with decimal rates keep their rates and each account in its own column.
     <Fact>
     Public Sub DosTiposDeIvaConDecimalesSeGuardan()
