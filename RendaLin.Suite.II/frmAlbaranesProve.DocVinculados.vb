@@ -47,7 +47,7 @@ Partial Public Class frmAlbaranesProve
 
         If objFunciones.QuitarNulo(GridDetallesView.GetRowCellValue(nRow, "sNumPedido")) = "" And objFunciones.QuitarNuloN(GridDetallesView.GetRowCellValue(nRow, "nIdConPedProve")) = 0 Then
             If GridDetallesView.GetRowCellValue(nRow, "bolLote") = True Then
-                sql1 = "SELECT numCantidad, nIdConAlbProve FROM ConAlbProveedores WHERE nIdConAlbProve= " & GridDetallesView.GetRowCellValue(nRow, "nIdConAlbCliente") & " AND strNumAlbaran ='" & TextoSql(txtNumeroDoc.Text) & "'"
+                sql1 = "SELECT numCantidad, nIdConAlbProve FROM ConAlbProveedores WHERE nIdConAlbProve= " & GridDetallesView.GetRowCellValue(nRow, "nIdConAlbProve") & " AND strNumAlbaran ='" & TextoSql(txtNumeroDoc.Text) & "'"
                 dc1 = objFunciones.LlenarDataTable(sql1)
                 For Each dr1 In dc1.Rows
                     nCantiVinculado = objFunciones.QuitarNuloN(dr1.Item("numCantidad"))

@@ -110,6 +110,29 @@ Public Class TrabajosComprasTests
             p.Recoger()
         End Try
     End Sub
+    ' Albarán de proveedor: the quantity of a lot line with no order, changed on editing, is taken with no SQL error
+    ' and carries its piece along.
+    <Fact>
+    Public Sub LaCantidadDeUnLoteDeAlbaranDeProveedorSeCambia()
+        Datos(12070)
+        p.Sql("UPDATE Articulos SET bolLote=1 WHERE strReferencia='R12071'")
+        p.Sql("INSERT INTO Lotes (nIdLote, nNumLineaDocumento, strLote, strReferencia, strDescripcion, numCantidad, numCdAlmacen, numCoste) VALUES (12071, 1, 'R12071', 'R12072', 'R12072', 1, 1, 5)")
+        Dim f = p.Nuevo(Of frmAlbaranesProve)("btnAlbaranesC")
+        Try
+            p.Ejecutar(Sub()
+                           Elegir(f, "Proveedor 12070")
+                           Programa.Linea(f, "R12071", 2, 10)
+                           Barra(f, "aceValidar")
+                           Barra(f, "aceEditar")
+                           f.GridDetallesView.SetRowCellValue(f.GridDetallesView.LocateByValue("strReferencia", "R12071"), "numCantidad", 4)
+                           Barra(f, "aceValidar")
+                       End Sub)
+            SinErrores()
+            Assert.Equal(4.0, CDbl(p.Sql("SELECT numCantidad FROM ConAlbProveedores WHERE strReferencia='R12072'")))
+        Finally
+            p.Recoger()
+        End Try
+    End Sub
     ' Factura de proveedor: without lines it is refused; with two lines it is saved with its total, its due and the
     ' stock they bring.
     <Fact>
