@@ -66,17 +66,15 @@ Partial Public Class ctlResumenIva
         ' at 4.
         strValores = strValores & "," & objFunciones.PuntosXComas(CSng(txtBaseImponiblePortes.EditValue), False)
         strCampos = strCampos & ",Iva1"
-        ' Only the VAT rates pass through Val, which reads a period as the decimal point and stops
-        ' at the first other character. For example, Val("21.5") is 21.5 and Val("21,5") is 21.
-        strValores = strValores & "," & Val(objFunciones.PuntosXComas(CSng(txtPorIva1.EditValue), False))
+        strValores = strValores & "," & objFunciones.PuntosXComas(CSng(txtPorIva1.EditValue), False)
         strCampos = strCampos & ",Iva2"
-        strValores = strValores & "," & Val(objFunciones.PuntosXComas(CSng(txtPorIva2.EditValue), False))
+        strValores = strValores & "," & objFunciones.PuntosXComas(CSng(txtPorIva2.EditValue), False)
         strCampos = strCampos & ",Iva3"
-        strValores = strValores & "," & Val(objFunciones.PuntosXComas(CSng(txtPorIva3.EditValue), False))
+        strValores = strValores & "," & objFunciones.PuntosXComas(CSng(txtPorIva3.EditValue), False)
         strCampos = strCampos & ",Iva4"
-        strValores = strValores & "," & Val(objFunciones.PuntosXComas(CSng(txtPorIva4.EditValue), False))
+        strValores = strValores & "," & objFunciones.PuntosXComas(CSng(txtPorIva4.EditValue), False)
         strCampos = strCampos & ",Iva5"
-        strValores = strValores & "," & Val(objFunciones.PuntosXComas(CSng(txtPorIvaPortes.EditValue), False))
+        strValores = strValores & "," & objFunciones.PuntosXComas(CSng(txtPorIvaPortes.EditValue), False)
         strCampos = strCampos & ",ImpoIva1"
         txtImporteIva1.EditValue = objFunciones.Redondear(CDbl(txtImporteIva1.EditValue), intDecimales)
         strValores = strValores & "," & objFunciones.PuntosXComas(CSng(txtImporteIva1.EditValue), False)
@@ -88,7 +86,6 @@ Partial Public Class ctlResumenIva
         strValores = strValores & "," & objFunciones.PuntosXComas(CSng(txtImporteIva4.EditValue), False)
         strCampos = strCampos & ",ImpoIva5"
         strValores = strValores & "," & objFunciones.PuntosXComas(CSng(txtImporteIvaPortes.EditValue), False)
-        ' Surcharge rates are saved without Val, unlike the VAT rates above.
         strCampos = strCampos & ",Re1"
         strValores = strValores & "," & objFunciones.PuntosXComas(CSng(txtPorRe1.EditValue), False)
         strCampos = strCampos & ",Re2"

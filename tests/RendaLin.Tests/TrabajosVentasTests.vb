@@ -110,6 +110,20 @@ Public Class TrabajosVentasTests
         Assert.Equal(36.3, CDbl(p.Sql("SELECT SUM(numImporteVto) FROM VtosClientes WHERE numCdCliente=11001")), 2)
     End Sub
 
+    ' Un presupuesto con un IVA de 10,5 %: its VAT summary keeps the rate with its decimals.
+    <Fact>
+    Public Sub ElResumenDeIvaGuardaUnTipoConDecimales()
+        Datos(11005, 11005)
+        p.Sql("UPDATE TiposIva SET numTpcIva=10.5 WHERE numCodigo=11005")
+        Nuevo(Of frmPresupuestosClientes)("btnPresupuestosV", Sub(f)
+                                                                   Cliente(f, 11005)
+                                                                   Lineas(f, {"REF11005", 1, 10})
+                                                                   Barra(f, "aceValidar")
+                                                               End Sub)
+        Dim sNum = CStr(p.Sql("SELECT strNumPresupuesto FROM PreClientes WHERE numCdCliente=11005"))
+        Assert.Equal(10.5, CDbl(p.Sql("SELECT Iva1 FROM ResumenIva WHERE strNumDocumento=@p0 AND strTipoDocumento='Pre Ven'", sNum)), 2)
+    End Sub
+
     ' Factura de un albarán (aceDocDeDoc): without a customer it asks for one; with it, the customer's delivery note
     ' marked becomes the invoice's lines (no second stock movement), the note is invoiced, and "Imprimir" shows
     ' the invoice through its report.
