@@ -308,8 +308,8 @@ Public Class frm2FactuPresu
         strCampos = strCampos & ",strObserva"
         strValores = strValores & ",'" & objFunciones.CaracterNoValido(memObservaciones.Text) & "'"
 
-        strCamposLin = strCamposLin & ",numIdEvento"
-        strValoresLin = strValoresLin & "," & objFunciones.QuitarNuloN(nIdEvento)
+        strCampos = strCampos & ",numIdEvento"
+        strValores = strValores & "," & objFunciones.QuitarNuloN(nIdEvento)
 
 
         strSql = "SELECT * FROM Clientes WHERE numCdCliente=" & nNumCdCli

@@ -100,6 +100,29 @@ Public Class TrabajosPresupuestosTests
         Assert.Equal(6, CInt(p.Sql("SELECT COUNT(*) FROM ConFacClientes c JOIN FacClientes f ON f.strNumFactura=c.strNumFactura WHERE f.strNumPresupuesto=@p0", sPresu)))
         Assert.Equal(30.0, CDbl(p.Sql("SELECT SUM(numImporte) FROM ConFacClientes c JOIN FacClientes f ON f.strNumFactura=c.strNumFactura WHERE f.strNumPresupuesto=@p0", sPresu)), 2)
     End Sub
+
+    ' Dos facturas de un presupuesto de un evento: both invoices keep the quote's event.
+    <Fact>
+    Public Sub LasDosFacturasDelPresupuestoGuardanSuEvento()
+        Datos(20050, 20051, 20052)
+        Presupuesto(20050, Sub(f)
+                               p.Sql("UPDATE SeriesCli SET bolAlquiler=1 WHERE sIdSerie='A'")
+                               Programa.Buscar(Of BaseEdit)(f, "txtIdEvento").EditValue = 20050
+                               Programa.Clic(f, "cmdCrear2FacDePresu")
+                           End Sub,
+            Function(f)
+                If f.GetType() IsNot GetType(frm2FactuPresu) Then Return False
+                Dim fp = CType(f, frm2FactuPresu)
+                Elegir(f, "slueNombre1", "numCdCliente", 20050, "Cliente 20050")
+                Elegir(f, "slueNombre2", "numCdCliente", 20050, "Cliente 20050")
+                fp.txtLineaDetalle1.Text = "Primer pago"
+                fp.txtLineaDetalle2.Text = "Segundo pago"
+                Programa.Clic(f, "cmdCrear", False)
+                Return True
+            End Function)
+        p.Sql("UPDATE SeriesCli SET bolAlquiler=0 WHERE sIdSerie='A'")
+        Assert.Equal(2, CInt(p.Sql("SELECT COUNT(*) FROM FacClientes WHERE numCdCliente=20050 AND numIdEvento=20050")))
+    End Sub
     ' The order window the ribbon opens (the program's default instance).
     Private Shared ReadOnly Property Pedido As frmPedidosClientes
         Get
