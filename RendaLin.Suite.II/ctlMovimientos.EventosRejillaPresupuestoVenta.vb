@@ -90,17 +90,16 @@ Partial Public Class ctlMovimientos
 
                     Case "Presupuestos"
 
-                        ' PuntosXComas formats the value for the SQL text. CSng needs a numeric
-                        ' cell value.
-                        objFunciones.ExecuteSql("UPDATE PreClientes SET numOrdenAvisosAlq=" & objFunciones.PuntosXComas(CSng(BandedGridView1.GetRowCellValue(e.RowHandle, "numOrdenAvisosAlq")), False) & " WHERE strNumPresupuesto='" & Replace(Convert.ToString(BandedGridView1.GetRowCellValue(e.RowHandle, "strNumPresupuesto")), "'", "''") & "'")
+                        ' PuntosXComas formats the value for the SQL text; an empty cell gives 0.
+                        objFunciones.ExecuteSql("UPDATE PreClientes SET numOrdenAvisosAlq=" & objFunciones.PuntosXComas(BandedGridView1.GetRowCellValue(e.RowHandle, "numOrdenAvisosAlq"), False) & " WHERE strNumPresupuesto='" & Replace(Convert.ToString(BandedGridView1.GetRowCellValue(e.RowHandle, "strNumPresupuesto")), "'", "''") & "'")
 
                     Case "Pedidos"
 
-                        objFunciones.ExecuteSql("UPDATE PedClientes SET numOrdenAvisosAlq=" & objFunciones.PuntosXComas(CSng(BandedGridView1.GetRowCellValue(e.RowHandle, "numOrdenAvisosAlq")), False) & " WHERE strNumPedido='" & Replace(Convert.ToString(BandedGridView1.GetRowCellValue(e.RowHandle, "strNumPedido")), "'", "''") & "'")
+                        objFunciones.ExecuteSql("UPDATE PedClientes SET numOrdenAvisosAlq=" & objFunciones.PuntosXComas(BandedGridView1.GetRowCellValue(e.RowHandle, "numOrdenAvisosAlq"), False) & " WHERE strNumPedido='" & Replace(Convert.ToString(BandedGridView1.GetRowCellValue(e.RowHandle, "strNumPedido")), "'", "''") & "'")
 
                     Case "Albaranes"
 
-                        objFunciones.ExecuteSql("UPDATE AlbClientes SET numOrdenAvisosAlq=" & objFunciones.PuntosXComas(CSng(BandedGridView1.GetRowCellValue(e.RowHandle, "numOrdenAvisosAlq")), False) & " WHERE strNumAlbaran='" & Replace(Convert.ToString(BandedGridView1.GetRowCellValue(e.RowHandle, "strNumAlbaran")), "'", "''") & "'")
+                        objFunciones.ExecuteSql("UPDATE AlbClientes SET numOrdenAvisosAlq=" & objFunciones.PuntosXComas(BandedGridView1.GetRowCellValue(e.RowHandle, "numOrdenAvisosAlq"), False) & " WHERE strNumAlbaran='" & Replace(Convert.ToString(BandedGridView1.GetRowCellValue(e.RowHandle, "strNumAlbaran")), "'", "''") & "'")
 
                 End Select
 
