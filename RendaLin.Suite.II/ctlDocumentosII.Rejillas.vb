@@ -53,13 +53,13 @@ Partial Public Class ctlDocumentosII
                 If ssTipoComprasVentas = "Ventas" Then
                     Select Case sTipoDoc
                         Case "Presupuestos"
-                            objFunciones.ExecuteSql("UPDATE PreClientes SET numOrdenAvisosAlq=" & objFunciones.PuntosXComas(CSng(BandedGridView1.GetRowCellValue(e.RowHandle, "numOrdenAvisosAlq")), False) & " WHERE strNumPresupuesto='" & Convert.ToString(BandedGridView1.GetRowCellValue(e.RowHandle, "strNumPresupuesto")).Replace("'", "''") & "'")
+                            objFunciones.ExecuteSql("UPDATE PreClientes SET numOrdenAvisosAlq=" & objFunciones.PuntosXComas(BandedGridView1.GetRowCellValue(e.RowHandle, "numOrdenAvisosAlq"), False) & " WHERE strNumPresupuesto='" & Convert.ToString(BandedGridView1.GetRowCellValue(e.RowHandle, "strNumPresupuesto")).Replace("'", "''") & "'")
 
                         Case "Pedidos"
-                            objFunciones.ExecuteSql("UPDATE PedClientes SET numOrdenAvisosAlq=" & objFunciones.PuntosXComas(CSng(BandedGridView1.GetRowCellValue(e.RowHandle, "numOrdenAvisosAlq")), False) & " WHERE strNumPedido='" & Convert.ToString(BandedGridView1.GetRowCellValue(e.RowHandle, "strNumPedido")).Replace("'", "''") & "'")
+                            objFunciones.ExecuteSql("UPDATE PedClientes SET numOrdenAvisosAlq=" & objFunciones.PuntosXComas(BandedGridView1.GetRowCellValue(e.RowHandle, "numOrdenAvisosAlq"), False) & " WHERE strNumPedido='" & Convert.ToString(BandedGridView1.GetRowCellValue(e.RowHandle, "strNumPedido")).Replace("'", "''") & "'")
 
                         Case "Albaranes"
-                            objFunciones.ExecuteSql("UPDATE AlbClientes SET numOrdenAvisosAlq=" & objFunciones.PuntosXComas(CSng(BandedGridView1.GetRowCellValue(e.RowHandle, "numOrdenAvisosAlq")), False) & " WHERE strNumAlbaran='" & Convert.ToString(BandedGridView1.GetRowCellValue(e.RowHandle, "strNumAlbaran")).Replace("'", "''") & "'")
+                            objFunciones.ExecuteSql("UPDATE AlbClientes SET numOrdenAvisosAlq=" & objFunciones.PuntosXComas(BandedGridView1.GetRowCellValue(e.RowHandle, "numOrdenAvisosAlq"), False) & " WHERE strNumAlbaran='" & Convert.ToString(BandedGridView1.GetRowCellValue(e.RowHandle, "strNumAlbaran")).Replace("'", "''") & "'")
 
                     End Select
                 End If

@@ -164,6 +164,26 @@ Public Class TrabajosVentasTests
         Assert.Equal(100.0, CDbl(p.Sql("SELECT numStock FROM Almacen1 WHERE IdArticulo='REF11010'")))
         Assert.Equal(60.5, CDbl(p.Sql("SELECT SUM(numImporteVto) FROM VtosClientes WHERE numCdCliente=11010")), 2)
     End Sub
+
+    ' Factura de un albarán (aceDocDeDoc): the rental-notice order cleared in the delivery notes' grid is saved as 0.
+    <Fact>
+    Public Sub ElOrdenDeAvisosBorradoEnLaRejillaSeGuardaACero()
+        Datos(11015, 11015)
+        p.Sql("INSERT INTO AlbClientes (strNumAlbaran, strSerie, fecFecha, numCdCliente, strNomCliente, strRegiIva, numOrdenAvisosAlq) VALUES ('AL11015', 'A', @p0, 11015, 'Cliente 11015', 'General', 5)", Now.Date)
+        p.Sql("INSERT INTO ConAlbClientes (nIdConAlbCliente, nNumLineaDocumento, strNumAlbaran, strReferencia, strDescripcion, numCdAlmacen, numCantidad, numPrecio, numImporte, numTipoIVA) VALUES (11015, 1, 'AL11015', 'REF11015', 'Articulo 11015', 1, 1, 10, 10, 21)")
+        Nuevo(Of frmFacturasClientes)("btnFacturasV", Sub(f)
+                                                          Cliente(f, 11015)
+                                                          f.BeginInvoke(Sub() Barra(f, "aceDocDeDoc"))
+                                                      End Sub,
+            Function(f)
+                If f.GetType() IsNot GetType(frmCrearDocDeDocNew) Then Return False
+                Dim v = CType(f, frmCrearDocDeDocNew).CtlDocumentosII1.BandedGridView1
+                v.SetRowCellValue(v.LocateByValue("strNumAlbaran", "AL11015"), "numOrdenAvisosAlq", DBNull.Value)
+                f.Close()
+                Return True
+            End Function)
+        Assert.Equal(0.0, CDbl(p.Sql("SELECT numOrdenAvisosAlq FROM AlbClientes WHERE strNumAlbaran='AL11015'")))
+    End Sub
     ' Impresión automática (btnImprimirAuto): a start date after the end lists nothing; the two invoices of the dates and customers ticked are shown
     ' through the invoice format, then mailed as PDF to their customers through the SMTP stand-in and marked as sent.
     <Fact>
