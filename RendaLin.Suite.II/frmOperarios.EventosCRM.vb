@@ -268,7 +268,7 @@ Partial Public Class frmOperarios
         End Select
 
         If e.Column.FieldName = "numGastos" Then
-            strConsulta = "UPDATE CRM_HojasRuta_Operarios SET numImporteDia=" & objFunciones.PuntosXComas(e.Value, False) & " WHERE strNumHojaRuta ='" & objFunciones.CaracterNoValido(GridEventosView.GetRowCellValue(e.RowHandle, "strNumHojaRuta")) & "' AND numCdOperario=" & GridEventosView.GetRowCellValue(e.RowHandle, "numCdOperario")
+            strConsulta = "UPDATE CRM_HojasRuta_Operarios SET numImporteDia=" & objFunciones.PuntosXComas(e.Value, False) & " WHERE strNumHojaRuta ='" & objFunciones.CaracterNoValido(GridEventosView.GetRowCellValue(e.RowHandle, "strNumHojaRuta")) & "' AND numCdOperario=" & GridEventosView.GetRowCellValue(e.RowHandle, "numCdOperario") & " AND numId=" & GridEventosView.GetRowCellValue(e.RowHandle, "numIdHROperario")
             objFunciones.ExecuteSql(strConsulta)
         End If
 

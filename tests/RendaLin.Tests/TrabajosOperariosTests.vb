@@ -642,6 +642,28 @@ Public Class TrabajosOperariosTests
         Next
     End Sub
 
+    ' Pagos de eventos del operario: el importe escrito en un día de una hoja de ruta de dos días queda en ese día
+    ' de la hoja de ruta, y el otro día guarda el suyo.
+    <Fact>
+    Public Sub ElImporteDeUnDiaDeLaHojaDeRutaQuedaSoloEnEseDia()
+        Operario(36325, "Lidia")
+        EventoCRM(36325, "Boda 36325")
+        For Each n In {36325, 36326}
+            p.Sql("INSERT INTO CRM_HojasRuta_Operarios (numID, strNumHojaRuta, numCdOperario, numIdEvento, fecFechaDia, numImporteDia) VALUES (@p0, 'HR36325', 36325, 36325, @p1, 60)", n, New Date(2027, 3, n - 36315))
+            p.Sql("INSERT INTO CRM_GastosEvento (numID, numIdEvento, numCdOperario, numIdHROperario, strNumHojaRuta, fDiaEvento, numGastos, bolPagado) VALUES (@p0, 36325, 36325, @p0, 'HR36325', @p1, 60, 0)", n, New Date(2027, 3, n - 36315))
+        Next
+        p.EnVentana(Of frmOperarios)("btnOperarios", Sub(f)
+                                                         AbrirOperario(f, 36325)
+                                                         f.nbPagosEventos.PerformClick()
+                                                         Dim v = f.GridEventosView
+                                                         v.FocusedRowHandle = v.LocateByValue("numID", 36326)
+                                                         v.SetRowCellValue(v.FocusedRowHandle, "numGastos", 80D)
+                                                     End Sub)
+        Assert.Equal("", String.Join(" | ", p.Mensajes))
+        Assert.Equal(60D, CDec(p.Sql("SELECT numImporteDia FROM CRM_HojasRuta_Operarios WHERE numID=36325")))
+        Assert.Equal(80D, CDec(p.Sql("SELECT numImporteDia FROM CRM_HojasRuta_Operarios WHERE numID=36326")))
+    End Sub
+
     ' Las ventanas abiertas que se ven, por su tipo (menos la principal).
     Private Shared Function Ventanas() As String
         Return String.Join(",", Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible AndAlso Not TypeOf f Is frmMain).Select(Function(f) f.GetType().Name))
