@@ -315,14 +315,13 @@ Public Class frmNominaServAlqCRM
                     sSql = "UPDATE CRM_GastosEvento SET fecFechaPago='" & Format(Now(), "dd/MM/yyyy") & "' WHERE numID =" & view.GetRowCellValue(e.RowHandle, "numID")
                     objFunciones.ExecuteSql(sSql)
 
+                    bCanceloCambio = True
                     view.SetFocusedRowCellValue("fecFechaPago", Format(Now(), "dd/MM/yyyy"))
 
                 Else
                     'Como ahora el dia está pendiente borramos el campo fePago
                     view.SetFocusedRowCellValue("fecFechaPago", Nothing)
                 End If
-
-                bCanceloCambio = True
 
             End If
 

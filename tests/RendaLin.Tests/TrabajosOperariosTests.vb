@@ -610,6 +610,31 @@ Public Class TrabajosOperariosTests
         Assert.Equal(80D, CDec(p.Sql($"SELECT {sMes} FROM CRM_Nomina_Operarios WHERE numCdOperario=36311")))
     End Sub
 
+    ' Nómina de servicios con la rejilla en edición: tras desmarcar un día pagado en el detalle del operario, que
+    ' pierde su fecha de pago, la nota escrita luego en otro día también se guarda.
+    <Fact>
+    Public Sub LaNotaTrasMarcarPagadoUnDiaSeGuarda()
+        Operario(36315, "Nomina 36315")
+        EventoCRM(36315, "Boda 36315")
+        For Each n In {36315, 36316}
+            p.Sql("INSERT INTO CRM_HojasRuta_Operarios (numID, strNumHojaRuta, numCdOperario, numIdEvento, fecFechaDia, numImporteDia) VALUES (@p0, 'HR36315', 36315, 36315, @p1, 60)", n, New Date(Now.Year, Now.Month, n - 36310))
+            p.Sql("INSERT INTO CRM_GastosEvento (numID, numIdEvento, numCdOperario, numIdHROperario, strNumHojaRuta, fDiaEvento, numGastos, bolPagado, fecFechaPago) VALUES (@p0, 36315, 36315, @p0, 'HR36315', @p1, 60, @p2, @p1)", n, New Date(Now.Year, Now.Month, n - 36310), n = 36315)
+        Next
+        p.EnVentana(Of frmNominaServAlqCRM)("btnNominaServAlqCRM", Sub(f)
+                                                                       f.nbEditarRejilla.PerformClick()
+                                                                       f.grdNominaView.ExpandMasterRow(f.grdNominaView.LocateByValue("numCdOperario", 36315))
+                                                                       Dim v = f.grdHojasView
+                                                                       v.FocusedRowHandle = v.LocateByValue("numID", 36315)
+                                                                       v.SetRowCellValue(v.FocusedRowHandle, "bolPagado", False)
+                                                                       v.FocusedRowHandle = v.LocateByValue("numID", 36316)
+                                                                       v.SetRowCellValue(v.FocusedRowHandle, "strNotas", "Nota 36316")
+                                                                   End Sub)
+        Assert.Equal("", String.Join(" | ", p.Mensajes))
+        Assert.False(CBool(p.Sql("SELECT bolPagado FROM CRM_GastosEvento WHERE numID=36315")))
+        Assert.True(IsDBNull(p.Sql("SELECT fecFechaPago FROM CRM_GastosEvento WHERE numID=36315")))
+        Assert.Equal("Nota 36316", p.Sql("SELECT strNotas FROM CRM_GastosEvento WHERE numID=36316").ToString())
+    End Sub
+
     ' Pagos de eventos del operario: en un día con las dietas ya pagadas pregunta y, con No, no las cambia; en otro,
     ' las dietas escritas (columna real) quedan en su gasto y en su día de la hoja de ruta.
     <Fact>
