@@ -136,7 +136,7 @@ Partial Class ctlOperariosCRM
         '
         'rgOpciones
         '
-        Me.rgOpciones.EditValue = True
+        Me.rgOpciones.EditValue = 1
         Me.rgOpciones.Location = New System.Drawing.Point(8, 69)
         Me.rgOpciones.Name = "rgOpciones"
         Me.rgOpciones.Properties.AllowFocused = False
@@ -145,7 +145,7 @@ Partial Class ctlOperariosCRM
         Me.rgOpciones.Properties.Appearance.Options.UseFont = True
         Me.rgOpciones.Properties.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
         Me.rgOpciones.Properties.Columns = 1
-        Me.rgOpciones.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(False, "Todos", True, "todos"), New DevExpress.XtraEditors.Controls.RadioGroupItem(True, "Pendientes"), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Pagados"), New DevExpress.XtraEditors.Controls.RadioGroupItem(False, "Anteriores", True, "anterior"), New DevExpress.XtraEditors.Controls.RadioGroupItem(True, "Posteriores", True, "posterior"), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Pendientes Anteriores"), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Pendientes Posteriores"), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Pagados Anteriores"), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Pagados Posteriores")})
+        Me.rgOpciones.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(0, "Todos", True, "todos"), New DevExpress.XtraEditors.Controls.RadioGroupItem(1, "Pendientes"), New DevExpress.XtraEditors.Controls.RadioGroupItem(2, "Pagados"), New DevExpress.XtraEditors.Controls.RadioGroupItem(3, "Anteriores", True, "anterior"), New DevExpress.XtraEditors.Controls.RadioGroupItem(4, "Posteriores", True, "posterior"), New DevExpress.XtraEditors.Controls.RadioGroupItem(5, "Pendientes Anteriores"), New DevExpress.XtraEditors.Controls.RadioGroupItem(6, "Pendientes Posteriores"), New DevExpress.XtraEditors.Controls.RadioGroupItem(7, "Pagados Anteriores"), New DevExpress.XtraEditors.Controls.RadioGroupItem(8, "Pagados Posteriores")})
         Me.rgOpciones.Size = New System.Drawing.Size(161, 335)
         Me.rgOpciones.TabIndex = 107
         '
