@@ -116,14 +116,14 @@ Partial Public Class frmPresupuestosClientes
             Next
         End If
 
-        ' This runs after the loop however many dates were accepted. The quote is marked
-        ' Finalizado even when every prompt is declined or no pending lines exist.
+        ' If no order was created, because every prompt is declined or no pending lines exist, the
+        ' quote keeps its status, no summary is shown and no order form opens.
+        If sDocGenerado = "" Then Exit Sub
+
+        ' This runs after the loop however many dates were accepted, once at least one order exists.
         objFunciones.ExecuteSql("UPDATE PreClientes SET strEstado='Finalizado' WHERE strNumPresupuesto='" & Replace(txtNumeroDoc.Text, "'", "''") & "'")
         cboEstado.Text = "Finalizado"
 
-        ' If no order was created, the status change above still applies, but no summary is shown
-        ' and no order form opens.
-        If sDocGenerado = "" Then Exit Sub
         objMsgBoxVoz.Show("Se han Creado los siguientes Pedidos: ", , , , sMensaje)
         ' sItemBuscarKeyDown is set before the order form opens, the same hand-off used by
         ' cmdFicha and txtNumero_KeyDown.

@@ -397,6 +397,21 @@ Public Class TrabajosVentasTests
         SinTemporales("ConPedClientes", "strNumPedido")
     End Sub
 
+    ' The same with every line served already: no order is made, so the quote is not finished.
+    <Fact>
+    Public Sub UnPresupuestoSinLineasPendientesNoSeFinaliza()
+        Datos(11075, 11076, 11077)
+        Nuevo(Of frmPresupuestosClientes)("btnPresupuestosV", Sub(f)
+                                                                  Cliente(f, 11075)
+                                                                  Lineas(f, {"REF11076", 1, 10})
+                                                                  Barra(f, "aceValidar")
+                                                                  p.Sql("UPDATE ConPreClientes SET numServidas=numCantidad WHERE strNumPresupuesto=@p0", f.txtNumeroDoc.Text)
+                                                                  f.nbCrearVariosPed.PerformClick()
+                                                              End Sub)
+        Assert.Equal(0, CInt(p.Sql("SELECT COUNT(*) FROM PedClientes WHERE numCdCliente=11075")))
+        Assert.NotEqual("Finalizado", CStr(p.Sql("SELECT strEstado FROM PreClientes WHERE numCdCliente=11075")))
+    End Sub
+
     ' The same passing on, of a supplier's order (with its dates) and then its delivery note, in a rental company
     ' (invoicing before the return allowed): "Crear Albarán" and "Factura" each make their document, of the two lines.
     <Fact>
