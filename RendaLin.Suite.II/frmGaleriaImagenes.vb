@@ -123,8 +123,8 @@ Public Class frmGaleriaImagenes
             bmp.Save("c:/temp/img.jpg")
             Dim fs As New FileStream("c:\temp\img.jpg", FileMode.Open)
             img = Image.FromStream(fs)
-            fs.Close()
             objFunciones.GuardarImagen("ImagenesLineasDoc", "nID", "imgFoto", 0, img, nId, "Open")
+            fs.Close()
         End If
         If picImage2.Image IsNot Nothing Then
             Dim bmp As Drawing.Bitmap
@@ -133,8 +133,8 @@ Public Class frmGaleriaImagenes
             bmp.Save("c:/temp/img.jpg")
             Dim fs As New FileStream("c:\temp\img.jpg", FileMode.Open)
             img = Image.FromStream(fs)
-            fs.Close()
             objFunciones.GuardarImagen("ImagenesLineasDoc", "nID", "imgFoto2", 0, img, nId, "Open")
+            fs.Close()
         End If
         If picImage3.Image IsNot Nothing Then
             Dim bmp As Drawing.Bitmap
@@ -143,8 +143,8 @@ Public Class frmGaleriaImagenes
             bmp.Save("c:/temp/img.jpg")
             Dim fs As New FileStream("c:\temp\img.jpg", FileMode.Open)
             img = Image.FromStream(fs)
-            fs.Close()
             objFunciones.GuardarImagen("ImagenesLineasDoc", "nID", "imgFoto3", 0, img, nId, "Open")
+            fs.Close()
         End If
         If picImage4.Image IsNot Nothing Then
             Dim bmp As Drawing.Bitmap
@@ -153,8 +153,8 @@ Public Class frmGaleriaImagenes
             bmp.Save("c:/temp/img.jpg")
             Dim fs As New FileStream("c:\temp\img.jpg", FileMode.Open)
             img = Image.FromStream(fs)
-            fs.Close()
             objFunciones.GuardarImagen("ImagenesLineasDoc", "nID", "imgFoto4", 0, img, nId, "Open")
+            fs.Close()
         End If
         ' The temporary file is missing when every slot is empty. The delete error is ignored for
         ' that reason.
