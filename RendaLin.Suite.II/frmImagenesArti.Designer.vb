@@ -392,14 +392,14 @@ Partial Class frmImagenesArti
         '
         'rgOpciones
         '
-        Me.rgOpciones.EditValue = True
+        Me.rgOpciones.EditValue = 0
         Me.rgOpciones.Location = New System.Drawing.Point(3, 87)
         Me.rgOpciones.Name = "rgOpciones"
         Me.rgOpciones.Properties.Appearance.BorderColor = System.Drawing.Color.Gainsboro
         Me.rgOpciones.Properties.Appearance.Options.UseBorderColor = True
         Me.rgOpciones.Properties.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
         Me.rgOpciones.Properties.GlyphAlignment = DevExpress.Utils.HorzAlignment.[Default]
-        Me.rgOpciones.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(True, "Referencia", True, "todos"), New DevExpress.XtraEditors.Controls.RadioGroupItem(False, "Descripción", True, "traspasados"), New DevExpress.XtraEditors.Controls.RadioGroupItem(False, "Referencia + Descripción", True, "pendientes")})
+        Me.rgOpciones.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(0, "Referencia", True, "todos"), New DevExpress.XtraEditors.Controls.RadioGroupItem(1, "Descripción", True, "traspasados"), New DevExpress.XtraEditors.Controls.RadioGroupItem(2, "Referencia + Descripción", True, "pendientes")})
         Me.rgOpciones.Size = New System.Drawing.Size(397, 26)
         Me.rgOpciones.TabIndex = 1485
         '
