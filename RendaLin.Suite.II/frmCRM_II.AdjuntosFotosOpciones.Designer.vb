@@ -30,7 +30,7 @@ Partial Class frmCRM_II
         rgAvisos.Properties.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
         rgAvisos.Properties.Columns = 4
         rgAvisos.Properties.GlyphAlignment = DevExpress.Utils.HorzAlignment.[Default]
-        rgAvisos.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "7 Días"), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "15 Días")})
+        rgAvisos.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "7 Días"), New DevExpress.XtraEditors.Controls.RadioGroupItem(1, "15 Días")})
         rgAvisos.Size = New System.Drawing.Size(150, 23)
         rgAvisos.TabIndex = 1807
         cmdConversacion.ImageOptions.SvgImage = CType(resources.GetObject("cmdConversacion.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
@@ -189,7 +189,7 @@ Partial Class frmCRM_II
         rgBeneficio.Properties.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
         rgBeneficio.Properties.Columns = 2
         rgBeneficio.Properties.GlyphAlignment = DevExpress.Utils.HorzAlignment.[Default]
-        rgBeneficio.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Presupuestos"), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Pedidos"), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Albaranes"), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Facturas")})
+        rgBeneficio.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Presupuestos"), New DevExpress.XtraEditors.Controls.RadioGroupItem(1, "Pedidos"), New DevExpress.XtraEditors.Controls.RadioGroupItem(2, "Albaranes"), New DevExpress.XtraEditors.Controls.RadioGroupItem(3, "Facturas")})
         rgBeneficio.Size = New System.Drawing.Size(203, 49)
         rgBeneficio.TabIndex = 1611
         chkPEspecial.EnterMoveNextControl = True
