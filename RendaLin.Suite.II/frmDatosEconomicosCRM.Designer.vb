@@ -570,7 +570,7 @@ Partial Class frmDatosEconomicosCRM
         Me.rgGrafico.Properties.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
         Me.rgGrafico.Properties.Columns = 1
         Me.rgGrafico.Properties.GlyphAlignment = DevExpress.Utils.HorzAlignment.[Default]
-        Me.rgGrafico.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Mensual"), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Anual"), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Diaria")})
+        Me.rgGrafico.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Mensual"), New DevExpress.XtraEditors.Controls.RadioGroupItem(1, "Anual"), New DevExpress.XtraEditors.Controls.RadioGroupItem(2, "Diaria")})
         Me.rgGrafico.Size = New System.Drawing.Size(170, 77)
         Me.rgGrafico.TabIndex = 1612
         '
@@ -617,7 +617,7 @@ Partial Class frmDatosEconomicosCRM
         Me.RadioGroup1.Properties.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
         Me.RadioGroup1.Properties.Columns = 1
         Me.RadioGroup1.Properties.GlyphAlignment = DevExpress.Utils.HorzAlignment.[Default]
-        Me.RadioGroup1.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Presupuestos"), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Pedidos"), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Albaranes"), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Facturas")})
+        Me.RadioGroup1.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Presupuestos"), New DevExpress.XtraEditors.Controls.RadioGroupItem(1, "Pedidos"), New DevExpress.XtraEditors.Controls.RadioGroupItem(2, "Albaranes"), New DevExpress.XtraEditors.Controls.RadioGroupItem(3, "Facturas")})
         Me.RadioGroup1.Size = New System.Drawing.Size(109, 135)
         Me.RadioGroup1.TabIndex = 1736
         '
