@@ -1092,7 +1092,7 @@ Partial Class frmAlmacenEAN2
         Me.rgOpciones.Properties.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
         Me.rgOpciones.Properties.Columns = 1
         Me.rgOpciones.Properties.GlyphAlignment = DevExpress.Utils.HorzAlignment.[Default]
-        Me.rgOpciones.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Articulos con Códigos de Barras Unitarios"), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Articulos de ""Confirmar Cantidad"""), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Articulos de Compra Venta")})
+        Me.rgOpciones.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Articulos con Códigos de Barras Unitarios"), New DevExpress.XtraEditors.Controls.RadioGroupItem(1, "Articulos de ""Confirmar Cantidad"""), New DevExpress.XtraEditors.Controls.RadioGroupItem(2, "Articulos de Compra Venta")})
         Me.rgOpciones.Size = New System.Drawing.Size(255, 108)
         Me.rgOpciones.TabIndex = 1653
         '
