@@ -234,7 +234,7 @@ Partial Class frmListadoDocumentos
         Me.RadioGroup1.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.RadioGroup1.Properties.Appearance.Options.UseFont = True
         Me.RadioGroup1.Properties.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
-        Me.RadioGroup1.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Facturas"), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Albaranes"), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Pedidos"), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Presup."), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Cobros"), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Pagos")})
+        Me.RadioGroup1.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Facturas"), New DevExpress.XtraEditors.Controls.RadioGroupItem(1, "Albaranes"), New DevExpress.XtraEditors.Controls.RadioGroupItem(2, "Pedidos"), New DevExpress.XtraEditors.Controls.RadioGroupItem(3, "Presup."), New DevExpress.XtraEditors.Controls.RadioGroupItem(4, "Cobros"), New DevExpress.XtraEditors.Controls.RadioGroupItem(5, "Pagos")})
         Me.RadioGroup1.Size = New System.Drawing.Size(479, 36)
         Me.RadioGroup1.TabIndex = 1735
         '
