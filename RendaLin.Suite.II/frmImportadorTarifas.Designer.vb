@@ -582,7 +582,7 @@ Partial Class frmImportadorTarifas
         '
         Me.rgOpciones.Location = New System.Drawing.Point(965, 3)
         Me.rgOpciones.Name = "rgOpciones"
-        Me.rgOpciones.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Dar de Alta y Actualizar"), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Sólo Dar de Alta"), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Sólo Actualizar")})
+        Me.rgOpciones.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Dar de Alta y Actualizar"), New DevExpress.XtraEditors.Controls.RadioGroupItem(1, "Sólo Dar de Alta"), New DevExpress.XtraEditors.Controls.RadioGroupItem(2, "Sólo Actualizar")})
         Me.rgOpciones.Size = New System.Drawing.Size(181, 107)
         Me.rgOpciones.TabIndex = 1305
         '
