@@ -123,7 +123,7 @@ Partial Class frmSeguimiento
         Me.rgAvisos.Properties.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
         Me.rgAvisos.Properties.Columns = 4
         Me.rgAvisos.Properties.GlyphAlignment = DevExpress.Utils.HorzAlignment.[Default]
-        Me.rgAvisos.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "7 Días"), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "15 Días"), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "30 Días")})
+        Me.rgAvisos.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "7 Días"), New DevExpress.XtraEditors.Controls.RadioGroupItem(1, "15 Días"), New DevExpress.XtraEditors.Controls.RadioGroupItem(2, "30 Días")})
         Me.rgAvisos.Size = New System.Drawing.Size(220, 29)
         Me.rgAvisos.TabIndex = 1612
         Me.rgAvisos.Visible = False
