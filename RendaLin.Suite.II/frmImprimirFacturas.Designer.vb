@@ -542,7 +542,7 @@ Partial Class frmImprimirFacturas
         Me.RadioGroup1.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.RadioGroup1.Properties.Appearance.Options.UseFont = True
         Me.RadioGroup1.Properties.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
-        Me.RadioGroup1.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Facturas"), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Presupuestos"), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Albaranes con Factura")})
+        Me.RadioGroup1.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Facturas"), New DevExpress.XtraEditors.Controls.RadioGroupItem(1, "Presupuestos"), New DevExpress.XtraEditors.Controls.RadioGroupItem(2, "Albaranes con Factura")})
         Me.RadioGroup1.Size = New System.Drawing.Size(459, 29)
         Me.RadioGroup1.TabIndex = 1701
         '
