@@ -64,7 +64,7 @@ Partial Class frmFacturasSinVtos
         CType(rgOptions.Properties, DevExpress.XtraEditors.Repository.RepositoryItemRadioGroup).Appearance.Options.UseBorderColor = True
         CType(rgOptions.Properties, DevExpress.XtraEditors.Repository.RepositoryItemRadioGroup).BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
         rgOptions.Properties.Columns = 2
-        rgOptions.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Facturas Clientes"), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Facturas Proveedores")})
+        rgOptions.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Facturas Clientes"), New DevExpress.XtraEditors.Controls.RadioGroupItem(1, "Facturas Proveedores")})
         rgOptions.Size = New Size(283, 32)
         rgOptions.TabIndex = 1305
         ' 
