@@ -550,7 +550,7 @@ Partial Class frmConfiGeneral
         Me.rgContadores.Properties.Appearance.Options.UseFont = True
         Me.rgContadores.Properties.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
         Me.rgContadores.Properties.Columns = 2
-        Me.rgContadores.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Ventas"), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Compras")})
+        Me.rgContadores.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Ventas"), New DevExpress.XtraEditors.Controls.RadioGroupItem(1, "Compras")})
         Me.rgContadores.Size = New System.Drawing.Size(183, 37)
         Me.rgContadores.TabIndex = 1415
         '
