@@ -513,7 +513,7 @@ Partial Class frmAuxiliar
         Me.rgOpcionTamañoCRM.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!)
         Me.rgOpcionTamañoCRM.Properties.Appearance.Options.UseFont = True
         Me.rgOpcionTamañoCRM.Properties.Columns = 2
-        Me.rgOpcionTamañoCRM.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Tamaño Pequeño"), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Tamaño Grande")})
+        Me.rgOpcionTamañoCRM.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "Tamaño Pequeño"), New DevExpress.XtraEditors.Controls.RadioGroupItem(1, "Tamaño Grande")})
         Me.rgOpcionTamañoCRM.Size = New System.Drawing.Size(279, 37)
         Me.rgOpcionTamañoCRM.TabIndex = 1633
         '
