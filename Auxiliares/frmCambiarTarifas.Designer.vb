@@ -213,7 +213,7 @@ Partial Class frmCambiarTarifas
         Me.RadioGroup0.Location = New System.Drawing.Point(0, 0)
         Me.RadioGroup0.Name = "RadioGroup0"
         Me.RadioGroup0.Properties.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
-        Me.RadioGroup0.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "+"), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "-")})
+        Me.RadioGroup0.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "+"), New DevExpress.XtraEditors.Controls.RadioGroupItem(1, "-")})
         Me.RadioGroup0.Size = New System.Drawing.Size(73, 26)
         Me.RadioGroup0.TabIndex = 1704
         '
@@ -232,7 +232,7 @@ Partial Class frmCambiarTarifas
         Me.RadioGroup1.Location = New System.Drawing.Point(0, 0)
         Me.RadioGroup1.Name = "RadioGroup1"
         Me.RadioGroup1.Properties.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
-        Me.RadioGroup1.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "+"), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "-")})
+        Me.RadioGroup1.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "+"), New DevExpress.XtraEditors.Controls.RadioGroupItem(1, "-")})
         Me.RadioGroup1.Size = New System.Drawing.Size(73, 26)
         Me.RadioGroup1.TabIndex = 1704
         '
@@ -267,7 +267,7 @@ Partial Class frmCambiarTarifas
         Me.RadioGroup2.Location = New System.Drawing.Point(0, 0)
         Me.RadioGroup2.Name = "RadioGroup2"
         Me.RadioGroup2.Properties.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
-        Me.RadioGroup2.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "+"), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "-")})
+        Me.RadioGroup2.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "+"), New DevExpress.XtraEditors.Controls.RadioGroupItem(1, "-")})
         Me.RadioGroup2.Size = New System.Drawing.Size(73, 26)
         Me.RadioGroup2.TabIndex = 1704
         '
@@ -302,7 +302,7 @@ Partial Class frmCambiarTarifas
         Me.RadioGroup3.Location = New System.Drawing.Point(0, 0)
         Me.RadioGroup3.Name = "RadioGroup3"
         Me.RadioGroup3.Properties.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
-        Me.RadioGroup3.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "+"), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "-")})
+        Me.RadioGroup3.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "+"), New DevExpress.XtraEditors.Controls.RadioGroupItem(1, "-")})
         Me.RadioGroup3.Size = New System.Drawing.Size(73, 26)
         Me.RadioGroup3.TabIndex = 1704
         '
@@ -337,7 +337,7 @@ Partial Class frmCambiarTarifas
         Me.RadioGroup4.Location = New System.Drawing.Point(0, 0)
         Me.RadioGroup4.Name = "RadioGroup4"
         Me.RadioGroup4.Properties.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
-        Me.RadioGroup4.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "+"), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "-")})
+        Me.RadioGroup4.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "+"), New DevExpress.XtraEditors.Controls.RadioGroupItem(1, "-")})
         Me.RadioGroup4.Size = New System.Drawing.Size(73, 26)
         Me.RadioGroup4.TabIndex = 1704
         '
@@ -385,7 +385,7 @@ Partial Class frmCambiarTarifas
         Me.RadioGroup5.Location = New System.Drawing.Point(0, 0)
         Me.RadioGroup5.Name = "RadioGroup5"
         Me.RadioGroup5.Properties.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
-        Me.RadioGroup5.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "+"), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "-")})
+        Me.RadioGroup5.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "+"), New DevExpress.XtraEditors.Controls.RadioGroupItem(1, "-")})
         Me.RadioGroup5.Size = New System.Drawing.Size(73, 26)
         Me.RadioGroup5.TabIndex = 1704
         '
