@@ -115,14 +115,14 @@ Partial Class frmDiario
         '
         'rgOpciones
         '
-        Me.rgOpciones.EditValue = CType(True, Object)
+        Me.rgOpciones.EditValue = CType(2, Object)
         Me.rgOpciones.Location = New System.Drawing.Point(3, 3)
         Me.rgOpciones.Name = "rgOpciones"
         Me.rgOpciones.Properties.Appearance.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.rgOpciones.Properties.Appearance.Options.UseFont = True
         Me.rgOpciones.Properties.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
         Me.rgOpciones.Properties.GlyphAlignment = DevExpress.Utils.HorzAlignment.[Default]
-        Me.rgOpciones.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(False, "Todos", True, CType("todos", Object)), New DevExpress.XtraEditors.Controls.RadioGroupItem(False, "Traspasados", True, CType("traspasados", Object)), New DevExpress.XtraEditors.Controls.RadioGroupItem(True, "Pendientes", True, CType("pendientes", Object))})
+        Me.rgOpciones.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(0, "Todos", True, CType("todos", Object)), New DevExpress.XtraEditors.Controls.RadioGroupItem(1, "Traspasados", True, CType("traspasados", Object)), New DevExpress.XtraEditors.Controls.RadioGroupItem(2, "Pendientes", True, CType("pendientes", Object))})
         Me.rgOpciones.Size = New System.Drawing.Size(123, 120)
         Me.rgOpciones.TabIndex = 106
         '
