@@ -294,8 +294,9 @@ Public Class frmGaleriaImagenes
     End Sub
     Private Sub cmdImage1menos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdImage1menos.Click
         Dim imagen As Image = Nothing
-        ' Requires an imported file in sRuta1. For an image loaded from the database the path is
-        ' empty, and this constructor throws.
+        ' Resizes the imported file in sRuta1. An image loaded from the database has no file, so
+        ' the click leaves it as it is.
+        If sRuta1 = "" Then Exit Sub
         Dim fs As FileStream = New FileStream(sRuta1, FileMode.Open, FileAccess.Read, FileShare.Read)
         imagen = Image.FromFile(sRuta1)
         ' Changes the target height before it is used below, so the first click already shows 95
@@ -319,6 +320,7 @@ Public Class frmGaleriaImagenes
     End Sub
     Private Sub cmdImage1mas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdImage1mas.Click
         Dim imagen As Image = Nothing
+        If sRuta1 = "" Then Exit Sub
         Dim fs As FileStream = New FileStream(sRuta1, FileMode.Open, FileAccess.Read, FileShare.Read)
         imagen = Image.FromFile(sRuta1)
         ' Unlike the smaller button, this slot's larger button puts the resized image straight
@@ -372,6 +374,7 @@ Public Class frmGaleriaImagenes
     End Sub
     Private Sub cmdImage2menos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdImage2menos.Click
         Dim imagen As Image = Nothing
+        If sRuta2 = "" Then Exit Sub
         Dim fs As FileStream = New FileStream(sRuta2, FileMode.Open, FileAccess.Read, FileShare.Read)
         imagen = Image.FromFile(sRuta2)
         nCoef2 = nCoef2 - 5
@@ -393,6 +396,7 @@ Public Class frmGaleriaImagenes
     End Sub
     Private Sub cmdImage2mas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdImage2mas.Click
         Dim imagen As Image = Nothing
+        If sRuta2 = "" Then Exit Sub
         Dim fs As FileStream = New FileStream(sRuta2, FileMode.Open, FileAccess.Read, FileShare.Read)
         imagen = Image.FromFile(sRuta2)
         nCoef2 = nCoef2 + 5
@@ -447,6 +451,7 @@ Public Class frmGaleriaImagenes
     End Sub
     Private Sub cmdImage3menos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdImage3menos.Click
         Dim imagen As Image = Nothing
+        If sRuta3 = "" Then Exit Sub
         Dim fs As FileStream = New FileStream(sRuta3, FileMode.Open, FileAccess.Read, FileShare.Read)
         imagen = Image.FromFile(sRuta3)
         nCoef3 = nCoef3 - 5
@@ -468,6 +473,7 @@ Public Class frmGaleriaImagenes
     End Sub
     Private Sub cmdImage3mas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdImage3mas.Click
         Dim imagen As Image = Nothing
+        If sRuta3 = "" Then Exit Sub
         Dim fs As FileStream = New FileStream(sRuta3, FileMode.Open, FileAccess.Read, FileShare.Read)
         imagen = Image.FromFile(sRuta3)
         nCoef3 = nCoef3 + 5
@@ -522,6 +528,7 @@ Public Class frmGaleriaImagenes
     End Sub
     Private Sub cmdImage4menos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdImage4menos.Click
         Dim imagen As Image = Nothing
+        If sRuta4 = "" Then Exit Sub
         Dim fs As FileStream = New FileStream(sRuta4, FileMode.Open, FileAccess.Read, FileShare.Read)
         imagen = Image.FromFile(sRuta4)
         nCoef4 = nCoef4 - 5
@@ -543,6 +550,7 @@ Public Class frmGaleriaImagenes
     End Sub
     Private Sub cmdImage4mas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdImage4mas.Click
         Dim imagen As Image = Nothing
+        If sRuta4 = "" Then Exit Sub
         Dim fs As FileStream = New FileStream(sRuta4, FileMode.Open, FileAccess.Read, FileShare.Read)
         imagen = Image.FromFile(sRuta4)
         nCoef4 = nCoef4 + 5

@@ -704,7 +704,8 @@ Public Class TrabajosOperariosTests
     ' El doble clic abre lo que nombra la celda en la tabla de su rejilla (filas de prueba 39050-39099): el código de un
     ' operario del listado abre ese operario y no la ficha de proveedores; el albarán de la agenda de devoluciones
     ' pendientes abre el del cliente y no el del proveedor; la imagen de una línea de una factura de cliente abre la
-    ' galería de esa línea, y la imagen importada en ella se guarda al cerrarla. Ninguno avisa.
+    ' galería de esa línea, y la imagen importada en ella se guarda al cerrarla; abierta de nuevo, el botón de agrandar
+    ' deja la imagen guardada como está. Ninguno avisa.
     <Fact>
     Public Sub ElDobleClicAbreLoQueNombraLaCelda()
         Operario(39050, "Lucas")
@@ -784,6 +785,7 @@ Public Class TrabajosOperariosTests
         p.Cuando(abrirGaleria)
         p.Cuando(Function(f)
                    If Not TypeOf f Is frmGaleriaImagenes Then Return False
+                   Programa.Clic(f, "cmdImage1mas", False)
                    Dim img = CType(Programa.Buscar(Of PictureEdit)(f, "picImage1").Image, Drawing.Bitmap)
                    Dim px = If(img Is Nothing, Drawing.Color.Empty, img.GetPixel(img.Width \ 2, img.Height \ 2))
                    sReabierta = If(px.R > 200 AndAlso px.G < 60 AndAlso px.B < 60, "roja", px.ToString())
