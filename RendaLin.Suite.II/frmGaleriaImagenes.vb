@@ -8,7 +8,7 @@ Imports System.Drawing.Imaging
 ''' <summary>
 ''' Dialog holding four image slots for one document line. Each slot has a picture box, an import
 ''' button, a larger and a smaller button, and a remove button. Whatever the slots show when the
-''' form closes replaces the stored row for the line.
+''' form closes replaces the stored row for the line, unless loading that row failed.
 ''' </summary>
 Public Class frmGaleriaImagenes
     Public strReferencia As String
@@ -36,9 +36,14 @@ Public Class frmGaleriaImagenes
     Private nCoef3 As Long = 100
     Private nCoef4 As Long = 100
     ''' <summary>
+    ''' Set when CargaImagenes fails, so that closing keeps the stored row instead of rewriting it
+    ''' from slots that were not loaded.
+    ''' </summary>
+    Private bErrorCarga As Boolean
+    ''' <summary>
     ''' sFiltro is appended right after the table name, so the caller passes the whole clause,
-    ''' including WHERE. Only the first returned row is shown. Any exception is swallowed, which
-    ''' leaves the slots as they were.
+    ''' including WHERE. Only the first returned row is shown. An error is shown, and the slots
+    ''' not yet loaded stay empty.
     ''' </summary>
     Public Sub CargaImagenes(ByVal sFiltro As String)
         Dim sSql As String
@@ -81,6 +86,8 @@ Public Class frmGaleriaImagenes
                 End If
             End If
         Catch exc As Exception
+            bErrorCarga = True
+            MessageBox.Show(exc.Message, " Atención !", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     ''' <summary>
@@ -164,11 +171,11 @@ Public Class frmGaleriaImagenes
         End Try
     End Sub
     ''' <summary>
-    ''' Saving runs on every close, however the form is closed. The line's row is therefore always
-    ''' deleted and rewritten, even when nothing changed.
+    ''' Saving runs on every close, however the form is closed, unless loading failed. The line's
+    ''' row is therefore deleted and rewritten, even when nothing changed.
     ''' </summary>
     Private Sub frmGaleriaImagenes_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Closed
-        GuardarImage(strReferencia, nIdLinea, sTipoDoc, sNumDocumento)
+        If Not bErrorCarga Then GuardarImage(strReferencia, nIdLinea, sTipoDoc, sNumDocumento)
     End Sub
 
     Private Sub frmGaleriaImagenes_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
