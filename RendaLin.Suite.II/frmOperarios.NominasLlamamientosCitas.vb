@@ -363,8 +363,8 @@ Partial Public Class frmOperarios
         If grdCitasView.RowCount = 0 Then Exit Sub
         Dim lResu As Byte
         If e.KeyCode = Keys.Delete Then
-            ' Appointments that carry a route-sheet number cannot be deleted from this screen.
-            If objFunciones.QuitarNulo(grdCitasView.GetFocusedRowCellValue("strNumHojaRuta")) <> "" Then
+            ' Appointments put by a route sheet (type OPERARIO EVENTO) cannot be deleted from this screen.
+            If objFunciones.QuitarNulo(grdCitasView.GetFocusedRowCellValue("sTipoCita")) = "OPERARIO EVENTO" Then
                 objMsgBoxVoz.Show("No se Permite Eliminar Citas que Vengan de una Hoja de Ruta", False, False, False, "", "")
                 Exit Sub
             End If

@@ -819,4 +819,20 @@ Public Class TrabajosOperariosTests
         Assert.Equal(1, CInt(p.Sql("SELECT COUNT(*) FROM CRM_HojasRuta_Operarios WHERE numID=49800")))
     End Sub
 
+    ' La cita que puso la hoja de ruta al asignar el operario a un día del evento (filas de prueba 49820-49839) no se
+    ' borra con Supr: se avisa y sigue en el calendario.
+    <Fact>
+    Public Sub LaCitaDeUnaHojaDeRutaNoSeBorra()
+        Operario(49820, "Olga")
+        p.Sql("INSERT INTO CalendarioGeneral (numId, fFechaIni, fFechaFin, numCdOperario, strTitulo, strDescripcion, sTipoCita, nIdDocumento) VALUES (49820, @p0, @p0, 49820, 'Olga', 'Evento 49820', 'OPERARIO EVENTO', '49820')", New Date(2027, 4, 7))
+        p.EnVentana(Of frmOperarios)("btnOperarios", Sub(f)
+                                                         AbrirOperario(f, 49820)
+                                                         f.nbCitas.PerformClick()
+                                                         f.grdCitasView.FocusedRowHandle = f.grdCitasView.LocateByValue("numId", 49820)
+                                                         GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.grdCitas.Controls.OfType(Of DataGridView)().First(), {New KeyEventArgs(Keys.Delete)})
+                                                     End Sub)
+        Assert.Equal("No se Permite Eliminar Citas que Vengan de una Hoja de Ruta", String.Join(" | ", p.Mensajes))
+        Assert.Equal(1, CInt(p.Sql("SELECT COUNT(*) FROM CalendarioGeneral WHERE numId=49820")))
+    End Sub
+
 End Class
