@@ -161,13 +161,28 @@ Public Class frmControlHorario
         ' though the column is hidden.
         objFunciones.CrearGrupoGRID(GridDetalles, GridDetallesView, "strNombre", True, 1)
         '----------------------------------------------------------- 
-        objFunciones.CrearSumatorioGrupoGRID(GridDetalles, GridDetallesView, "nHorasTotalDia", "{0:n2}", SummaryItemType.Sum)
+        ' Both totals are Custom, added up in hours and minutes by GridDetallesView_CustomSummaryCalculate.
+        objFunciones.CrearSumatorioGrupoGRID(GridDetalles, GridDetallesView, "nHorasTotalDia", "{0:n2}", SummaryItemType.Custom)
         ' This gives the grand total of nHorasTotalDia for the whole range.
         GridDetallesView.Columns("nHorasTotalDia").Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {
-          New DevExpress.XtraGrid.GridColumnSummaryItem(SummaryItemType.Sum, "nHorasTotalDia", "{0:n2}")})
+          New DevExpress.XtraGrid.GridColumnSummaryItem(SummaryItemType.Custom, "nHorasTotalDia", "{0:n2}")})
         ' Groups are expanded after every reload, so all rows are visible.
         GridDetallesView.ExpandAllGroups()
         '----------------------------------------------------------- 
+    End Sub
+
+    ''' <summary>
+    ''' Each day total is hours plus minutes/100, so the minutes are added apart and every 60 of
+    ''' them carried into the hours: two days of 8.45 give 17.30, not 16.90.
+    ''' </summary>
+    Private Sub GridDetallesView_CustomSummaryCalculate(sender As Object, e As DevExpress.Data.CustomSummaryEventArgs) Handles GridDetallesView.CustomSummaryCalculate
+        Dim dH As Single
+        If e.SummaryProcess = DevExpress.Data.CustomSummaryProcess.Start Then e.TotalValue = 0
+        If e.SummaryProcess = DevExpress.Data.CustomSummaryProcess.Calculate Then
+            dH = objFunciones.QuitarNuloN(GridDetallesView.GetRowCellValue(e.RowHandle, "nHorasTotalDia"))
+            e.TotalValue += Fix(dH) * 60 + Math.Round((dH - Fix(dH)) * 100)
+        End If
+        If e.SummaryProcess = DevExpress.Data.CustomSummaryProcess.Finalize Then e.TotalValue = e.TotalValue \ 60 + (e.TotalValue Mod 60) / 100
     End Sub
 
     Private Sub chkHuella_CheckedChanged(sender As Object, e As EventArgs) Handles chkHuella.CheckedChanged

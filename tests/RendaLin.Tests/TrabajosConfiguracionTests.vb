@@ -115,6 +115,27 @@ Public Class TrabajosConfiguracionTests
         Assert.Equal(1, CInt(p.Sql("SELECT COUNT(*) FROM HorarioLaboral WHERE strNombre='Operario Uno' AND sHoraSalida IS NOT NULL")))
     End Sub
 
+    ' The old attendance window (the attendance window's "Antiguo" button) totals an operator's days in hours and
+    ' minutes: two days of 8:45 each make 17:30 (rows 9510-9511).
+    <Fact>
+    Public Sub ElControlHorarioSumaHorasYMinutos()
+        p.Sql("INSERT INTO Operarios (numCodigo, strNombre) VALUES (9510, 'Operario 9510')")
+        For Each n In {10, 11}
+            p.Sql("INSERT INTO ControlHorario (numID, numCdOperario, strNombre, fDia, sHoraEntradaMa, sHoraSalidaMa) VALUES (@p0, 9510, 'Operario 9510', @p1, @p2, @p3)", 9500 + n, New Date(2031, 3, n), New Date(2031, 3, n, 8, 0, 0), New Date(2031, 3, n, 16, 45, 0))
+        Next
+        Dim nTotal As Object = Nothing
+        Abrir("cmdAsistenciaPersonal", "frmControlHorarioNew", Sub(f)
+                                                                   Programa.Clic(f, "SimpleButton1", False)
+                                                                   Dim h = Application.OpenForms.OfType(Of RendaLin.Suite.II.frmControlHorario)().First()
+                                                                   h.dtDeFecha.EditValue = #3/10/2031# : h.dtAFecha.EditValue = #3/11/2031#
+                                                                   h.btnAceptar.PerformClick()
+                                                                   nTotal = h.GridDetallesView.Columns("nHorasTotalDia").SummaryItem.SummaryValue
+                                                                   h.Close()
+                                                                   f.Close()
+                                                               End Sub)
+        Assert.Equal(17.3, CDbl(nTotal), 2)
+    End Sub
+
     ' Each window opens for a user whose settings allow it: a lock password, the finance access, a linked operator.
     <Fact>
     Public Sub AbreLasVentanasQueElUsuarioTienePermitidas()
