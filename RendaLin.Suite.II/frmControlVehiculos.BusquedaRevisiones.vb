@@ -351,13 +351,13 @@ Partial Public Class frmControlVehiculos
             nbFacturasC.Appearance.ForeColor = Color.White
         End If
 
-        ' Activation shows page 0 and deactivation shows page 1, the reverse of the other buttons.
+        ' Activation shows page 1, the Drive panel, and deactivation goes back to page 0.
         If nbGoogleDrive.Appearance.BackColor <> Color.LimeGreen Then
-            NavigationUtilidades.SelectedPageIndex = 0
+            NavigationUtilidades.SelectedPageIndex = 1
             nbGoogleDrive.Appearance.BackColor = Color.LimeGreen
             nbGoogleDrive.Appearance.ForeColor = Color.White
         Else
-            NavigationUtilidades.SelectedPageIndex = 1
+            NavigationUtilidades.SelectedPageIndex = 0
             If DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveSvgPaletteName = "Calmness" Then
                 nbGoogleDrive.Appearance.BackColor = Color.WhiteSmoke
                 nbGoogleDrive.Appearance.ForeColor = Color.Black

@@ -118,6 +118,26 @@ Public Class TrabajosGoogleTests
         End Try
     End Sub
 
+    ' The vehicles window with the user's Drive on: its Drive button shows the Drive panel and, pressed again, the
+    ' revisions list.
+    <Fact>
+    Public Sub ElBotonDeDriveDeVehiculosMuestraSuPanel()
+        Dim sPaginas = ""
+        p.Ejecutar(Sub() objConfiguracion.struConfiUsuarios.bGoogleDrive = True)
+        Try
+            p.EnVentana(Of frmControlVehiculos)("btnControlVehiculos", Sub(f)
+                                                                            f.nbGoogleDrive.PerformClick()
+                                                                            sPaginas = CStr(f.NavigationUtilidades.SelectedPageIndex)
+                                                                            f.nbGoogleDrive.PerformClick()
+                                                                            sPaginas &= " " & f.NavigationUtilidades.SelectedPageIndex
+                                                                        End Sub)
+        Finally
+            p.Ejecutar(Sub() objConfiguracion.struConfiUsuarios.bGoogleDrive = False)
+        End Try
+        Assert.Equal("1 0", sPaginas)
+        Assert.Equal("", String.Join(" | ", p.Mensajes))
+    End Sub
+
     ' CRM events (new from the events view, the user's Google calendar on): two saved, one with no place, are listed
     ' in the view and written to their event type's calendar.
     <Fact>
