@@ -262,10 +262,10 @@ Partial Public Class frmTraspasoAsientos
             Dim sSQL2 As String
 
             If bFacVenta = True Then
-                ' Sales take the first account starting with "700" and purchases the first
+                ' Sales take the first account starting with "70" and purchases the first
                 ' starting with "6". If none is found, the account and title fields are not
                 ' written.
-                sSQL2 = "SELECT * FROM XDiario WHERE bolSeleccionTMP=1 AND BOLTRAS=0 AND ASIEN=" & sAsiento & " AND LEFT(SUBCTA, 3) = '700' ORDER BY SUBCTA ASC"
+                sSQL2 = "SELECT * FROM XDiario WHERE bolSeleccionTMP=1 AND BOLTRAS=0 AND ASIEN=" & sAsiento & " AND LEFT(SUBCTA, 2) = '70' ORDER BY SUBCTA ASC"
             Else
                 sSQL2 = "SELECT * FROM XDiario WHERE bolSeleccionTMP=1 AND BOLTRAS=0 AND ASIEN=" & sAsiento & " AND LEFT(SUBCTA, 1) = '6' ORDER BY SUBCTA ASC"
             End If

@@ -232,8 +232,8 @@ Public Class TrabajosTesoreriaTests
     End Sub
 
     ' Traspaso de asientos (A3): the accounting path and company code set in the settings window; without an entry
-    ' number nothing is selected; the selected invoice entry is written to SUENLACE.DAT with its date and amount,
-    ' and marked as transferred.
+    ' number nothing is selected; the selected invoice entries are written to SUENLACE.DAT with their date, amount
+    ' and income account, and marked as transferred.
     <Fact>
     Public Sub ElTraspasoEscribeElAsientoEnElFicheroDeEnlace()
         Dim sRuta = IO.Path.Combine(IO.Path.GetTempPath(), "conta-" & Guid.NewGuid().ToString("N"))
@@ -242,6 +242,11 @@ Public Class TrabajosTesoreriaTests
         For Each a In {({"43013070", "121", "0", "0", "0"}), ({"70000000", "0", "100", "0", "0"}), ({"47700000", "0", "21", "21", "100"})}
             p.Sql("INSERT INTO XDiario (ASIEN, FECHA, sDOCUMENTO, SUBCTA, TITULO, CONCEPTO, EURODEBE, EUROHABER, IVA, BASEEURO, BOLTRAS, sCLAVE, TABLA) VALUES (13070, @p0, 'A013070', @p1, 'Titulo', 'Fra. 13070', @p2, @p3, @p4, @p5, 0, 'A', 'FacClientes')",
                   New Date(2013, 7, 5), a(0), CDbl(a(1)), CDbl(a(2)), CDbl(a(3)), CDbl(a(4)))
+        Next
+        ' A services invoice, whose income account is in group 70 but is not 700.
+        For Each a In {({"13071", "43013070", "121", "0", "0", "0", "FacClientes"}), ({"13071", "70500000", "0", "100", "0", "0", "FacClientes"}), ({"13071", "47700000", "0", "21", "21", "100", "FacClientes"})}
+            p.Sql("INSERT INTO XDiario (ASIEN, FECHA, sDOCUMENTO, SUBCTA, TITULO, CONCEPTO, EURODEBE, EUROHABER, IVA, BASEEURO, BOLTRAS, sCLAVE, TABLA) VALUES (@p0, @p1, 'A0' + @p0, @p2, 'Titulo', 'Fra. ' + @p0, @p3, @p4, @p5, @p6, 0, 'A', @p7)",
+                  a(0), New Date(2013, 7, 5), a(1), CDbl(a(2)), CDbl(a(3)), CDbl(a(4)), CDbl(a(5)), a(6))
         Next
         p.Cuando(Function(f)
                      If f.Name <> "frmConfiGeneral" Then Return False
@@ -260,7 +265,7 @@ Public Class TrabajosTesoreriaTests
                 c("txtAsienDesde").EditValue = 0 : c("txtAsienHasta").EditValue = 0
                 Programa.Clic(f, "btnSeleccionar", False)
                 Assert.Contains("Seleccione un Nº de Asiento Inicial", p.Mensajes)
-                c("txtAsienDesde").EditValue = 13070 : c("txtAsienHasta").EditValue = 13070
+                c("txtAsienDesde").EditValue = 13070 : c("txtAsienHasta").EditValue = 13071
                 c("dtFechaDesde").EditValue = New Date(2013, 7, 1) : c("dtFechaHasta").EditValue = New Date(2013, 7, 31)
                 CType(c("chkTodasSeries"), CheckEdit).Checked = True
                 Programa.Clic(f, "btnSeleccionar", False)
@@ -270,6 +275,8 @@ Public Class TrabajosTesoreriaTests
         Assert.Contains("20130705", sFichero)
         Assert.Contains("+0000000121.00", sFichero)
         Assert.DoesNotContain("yyyyMMdd", sFichero)
+        ' The services invoice's VAT line carries its income account and that account's title.
+        Assert.Contains("41307201307059705000000000Titulo", sFichero)
         Assert.Equal(3, CInt(p.Sql("SELECT COUNT(*) FROM XDiario WHERE ASIEN=13070 AND BOLTRAS=1")))
     End Sub
 
