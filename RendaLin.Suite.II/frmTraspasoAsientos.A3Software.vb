@@ -312,7 +312,8 @@ Partial Public Class frmTraspasoAsientos
                 sCadena = sCadena & sImporteBase
             End If
 
-            ' The VAT rate comes from the first row of the entry with a nonzero IVA.
+            ' The VAT rate comes from the first row of the entry with a nonzero IVA. Without one,
+            ' the rate is written as "00.00".
             Dim sSQL3 As String = "SELECT * FROM XDiario WHERE bolSeleccionTMP=1 AND BOLTRAS=0 AND ASIEN=" & sAsiento & " AND IVA <> 0  ORDER BY SUBCTA ASC"
             Dim dt3 As DataTable = objFunciones.LlenarDataTable(sSQL3)
             Dim dr3 As DataRow
@@ -322,10 +323,12 @@ Partial Public Class frmTraspasoAsientos
             If dt3.Rows.Count > 0 Then
                 dr3 = dt3.Rows(0)
 
-                ' A rate of 21 is written as "21.00".
-                sPorcentajeIVA = dr3.Item("IVA") & ".00"
+                ' A rate of 21 is written as "21.00" and a rate of 4 as "04.00".
+                sPorcentajeIVA = Replace(Format(dr3.Item("IVA"), "00.00"), ",", ".")
                 sCadena = sCadena & sPorcentajeIVA
 
+            Else
+                sCadena = sCadena & "00.00"
             End If
 
             If bFacVenta = True Then
@@ -349,8 +352,8 @@ Partial Public Class frmTraspasoAsientos
 
                 If dt4.Rows.Count > 0 Then
                     dr4 = dt4.Rows(0)
-                    ' A rate of 15 is written as "15.00".
-                    sPorcIRPF = dr4.Item("numPorIrpf") & ".00"
+                    ' A rate of 15 is written as "15.00" and a rate of 7 as "07.00".
+                    sPorcIRPF = Replace(Format(dr4.Item("numPorIrpf"), "00.00"), ",", ".")
                     sCadena = sCadena & sPorcIRPF
                     ' In this format the "3" and "S" are literal characters after three decimal
                     ' places, so the output has the same shape as the default written below. For

@@ -232,8 +232,8 @@ Public Class TrabajosTesoreriaTests
     End Sub
 
     ' Traspaso de asientos (A3): the accounting path and company code set in the settings window; without an entry
-    ' number nothing is selected; the selected invoice entries are written to SUENLACE.DAT with their date, amount
-    ' and income account, and marked as transferred.
+    ' number nothing is selected; the selected invoice entries are written to SUENLACE.DAT with their date, amount,
+    ' income account and VAT and withholding rates, and marked as transferred.
     <Fact>
     Public Sub ElTraspasoEscribeElAsientoEnElFicheroDeEnlace()
         Dim sRuta = IO.Path.Combine(IO.Path.GetTempPath(), "conta-" & Guid.NewGuid().ToString("N"))
@@ -243,11 +243,15 @@ Public Class TrabajosTesoreriaTests
             p.Sql("INSERT INTO XDiario (ASIEN, FECHA, sDOCUMENTO, SUBCTA, TITULO, CONCEPTO, EURODEBE, EUROHABER, IVA, BASEEURO, BOLTRAS, sCLAVE, TABLA) VALUES (13070, @p0, 'A013070', @p1, 'Titulo', 'Fra. 13070', @p2, @p3, @p4, @p5, 0, 'A', 'FacClientes')",
                   New Date(2013, 7, 5), a(0), CDbl(a(1)), CDbl(a(2)), CDbl(a(3)), CDbl(a(4)))
         Next
-        ' A services invoice, whose income account is in group 70 but is not 700.
-        For Each a In {({"13071", "43013070", "121", "0", "0", "0", "FacClientes"}), ({"13071", "70500000", "0", "100", "0", "0", "FacClientes"}), ({"13071", "47700000", "0", "21", "21", "100", "FacClientes"})}
+        ' A services invoice, whose income account is in group 70 but is not 700, an invoice at 4% VAT and a supplier's
+        ' invoice with a 7% withholding.
+        For Each a In {({"13071", "43013070", "121", "0", "0", "0", "FacClientes"}), ({"13071", "70500000", "0", "100", "0", "0", "FacClientes"}), ({"13071", "47700000", "0", "21", "21", "100", "FacClientes"}),
+                       ({"13072", "43013070", "104", "0", "0", "0", "FacClientes"}), ({"13072", "70000000", "0", "100", "0", "0", "FacClientes"}), ({"13072", "47700000", "0", "4", "4", "100", "FacClientes"}),
+                       ({"13073", "40013073", "0", "114", "0", "0", "FacProveedores"}), ({"13073", "60000000", "100", "0", "0", "0", "FacProveedores"}), ({"13073", "47200000", "21", "0", "21", "100", "FacProveedores"}), ({"13073", "47510000", "0", "7", "0", "0", "FacProveedores"})}
             p.Sql("INSERT INTO XDiario (ASIEN, FECHA, sDOCUMENTO, SUBCTA, TITULO, CONCEPTO, EURODEBE, EUROHABER, IVA, BASEEURO, BOLTRAS, sCLAVE, TABLA) VALUES (@p0, @p1, 'A0' + @p0, @p2, 'Titulo', 'Fra. ' + @p0, @p3, @p4, @p5, @p6, 0, 'A', @p7)",
                   a(0), New Date(2013, 7, 5), a(1), CDbl(a(2)), CDbl(a(3)), CDbl(a(4)), CDbl(a(5)), a(6))
         Next
+        p.Sql("INSERT INTO FacProveedores (strNumFactura, numCdProvedor, numPorIrpf, numImporteIrpf) VALUES ('A013073', 13073, 7, 7)")
         p.Cuando(Function(f)
                      If f.Name <> "frmConfiGeneral" Then Return False
                      Programa.Teclear(Programa.Buscar(Of Control)(f, "txtClaveAdmin"), "1")
@@ -265,7 +269,7 @@ Public Class TrabajosTesoreriaTests
                 c("txtAsienDesde").EditValue = 0 : c("txtAsienHasta").EditValue = 0
                 Programa.Clic(f, "btnSeleccionar", False)
                 Assert.Contains("Seleccione un Nº de Asiento Inicial", p.Mensajes)
-                c("txtAsienDesde").EditValue = 13070 : c("txtAsienHasta").EditValue = 13071
+                c("txtAsienDesde").EditValue = 13070 : c("txtAsienHasta").EditValue = 13073
                 c("dtFechaDesde").EditValue = New Date(2013, 7, 1) : c("dtFechaHasta").EditValue = New Date(2013, 7, 31)
                 CType(c("chkTodasSeries"), CheckEdit).Checked = True
                 Programa.Clic(f, "btnSeleccionar", False)
@@ -277,6 +281,9 @@ Public Class TrabajosTesoreriaTests
         Assert.DoesNotContain("yyyyMMdd", sFichero)
         ' The services invoice's VAT line carries its income account and that account's title.
         Assert.Contains("41307201307059705000000000Titulo", sFichero)
+        ' The 4% VAT rate and the 7% withholding rate fill their five positions.
+        Assert.Contains("01+0000000100.0004.00+0000000004.00", sFichero)
+        Assert.Contains("+0000000000.0007.00+0000000007.0003S", sFichero)
         Assert.Equal(3, CInt(p.Sql("SELECT COUNT(*) FROM XDiario WHERE ASIEN=13070 AND BOLTRAS=1")))
     End Sub
 
