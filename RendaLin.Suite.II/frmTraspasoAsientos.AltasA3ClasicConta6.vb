@@ -200,11 +200,15 @@ Partial Public Class frmTraspasoAsientos
                     AsientoCC6(drReg("ASIEN"), FsFich, False)
                     CtaCC6(FsCta, "Proveedores")
                 Case "CajaMovi"
+                    Continue For
                 Case "RemesasCli"
+                    Continue For
+                Case Else
+                    Continue For
             End Select
 
-            ' This runs for every header row, including the CajaMovi and RemesasCli cases that
-            ' write nothing.
+            ' Only invoice entries, whose lines were written above, are marked. The cases that
+            ' write nothing leave their entries to be transferred.
             objFunciones.ExecuteSql("UPDATE XDiario SET BOLTRAS=1 WHERE ASIEN=" & drReg("ASIEN"))
         Next
         Finally
