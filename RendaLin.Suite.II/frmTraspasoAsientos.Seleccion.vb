@@ -298,8 +298,8 @@ Partial Public Class frmTraspasoAsientos
 
         For Each drAsientosSeleccionados In dtAsientosSeleccionados.Rows
 
-            ' Entries whose TABLA matches none of these cases write no lines but are still marked
-            ' transferred below.
+            ' Entries whose TABLA matches none of these cases write no lines and are left to be
+            ' transferred.
             Select Case drAsientosSeleccionados("TABLA")
                 Case "FacClientes"
                     A3AsesorAsientosFACTURAS(drAsientosSeleccionados("ASIEN"), oSWArchivoEnlace, True)
@@ -309,6 +309,8 @@ Partial Public Class frmTraspasoAsientos
                     CobroVtoA3SOFTWARE(drAsientosSeleccionados("ASIEN"), oSWArchivoEnlace)
                 Case "RemesasCli"
                     RemesaCliente(drAsientosSeleccionados("ASIEN"), oSWArchivoEnlace)
+                Case Else
+                    Continue For
             End Select
 
             ' Each entry is marked right after its lines are written. If an error occurs midway,

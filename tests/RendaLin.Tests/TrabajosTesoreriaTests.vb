@@ -274,6 +274,11 @@ Public Class TrabajosTesoreriaTests
                 c("txtAsienDesde").EditValue = 13070 : c("txtAsienHasta").EditValue = 13073
                 c("dtFechaDesde").EditValue = New Date(2013, 7, 1) : c("dtFechaHasta").EditValue = New Date(2013, 7, 31)
                 CType(c("chkTodasSeries"), CheckEdit).Checked = True
+                ' The A3 export writes nothing for a manual entry, so it leaves it to be transferred.
+                c("txtAsienDesde").EditValue = 13075 : c("txtAsienHasta").EditValue = 13075
+                Programa.Clic(f, "btnSeleccionar", False)
+                f.nbAceptarA3Software.PerformClick()
+                c("txtAsienDesde").EditValue = 13070 : c("txtAsienHasta").EditValue = 13073
                 Programa.Clic(f, "btnSeleccionar", False)
                 f.nbAceptarA3Software.PerformClick()
                 ' The Clasic Conta 6 export writes nothing for a cash movement or a manual entry, so it leaves them to
