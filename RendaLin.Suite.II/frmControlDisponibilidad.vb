@@ -92,12 +92,12 @@ Public Class frmControlDisponibilidad
                 fecFecha = row("fecFecha")
                 Dim sIdDia As String = fecFecha.Year.ToString & fecFecha.Month.ToString("00") & fecFecha.Day.ToString("00")
 
-                ' The summary keeps one row per reference, year and month for this user. The
-                ' warehouse is not part of the lookup, so quantities from different warehouses for
-                ' the same reference and month fold into the same row.
+                ' The summary keeps one row per reference, warehouse, year and month for this user, so
+                ' each row's quantities sit beside the stock of its own warehouse.
                 sSql = "SELECT strReferencia FROM MaterialPedido_tmp WHERE strReferencia='" & Replace(row("strReferencia") & "", "'", "''") _
                                             & "' AND numAño=" & fecFecha.Year.ToString _
                                             & " AND numMes=" & fecFecha.Month.ToString _
+                                            & " AND numCdAlma=" & nCdAlmacen _
                                             & " AND nIdUsuario = " & objFunciones.UsuarioNum
                 Dim dttDia As DataTable
 
@@ -113,6 +113,7 @@ Public Class frmControlDisponibilidad
                                                 & " WHERE strReferencia='" & Replace(row("strReferencia") & "", "'", "''") _
                                                 & "' AND numAño=" & fecFecha.Year.ToString _
                                                 & " AND numMes=" & fecFecha.Month.ToString _
+                                                & " AND numCdAlma=" & nCdAlmacen _
                                                 & " AND nIdUsuario = " & objFunciones.UsuarioNum
                     objFunciones.ExecuteSql(sSql)
 
@@ -168,7 +169,7 @@ Public Class frmControlDisponibilidad
     End Sub
     ''' <summary>
     ''' Writes one detail row per order and day into MaterialPedidoDocs_tmp, keyed by strIdDia,
-    ''' reference and user. These are the same fields the click handler filters on.
+    ''' reference, warehouse and user. These are the same fields the click handler filters on.
     ''' </summary>
     Private Sub InsertarInfoPedido(sRef As String, strIdDia As String, nCPedidas As Integer, strNumPedido As String, nCdalma As Integer)
 
@@ -326,7 +327,7 @@ Public Class frmControlDisponibilidad
         Dim strRef As String = objFunciones.QuitarNulo(grdResumenRefView.GetRowCellValue(e.RowHandle, "strReferencia"))
         Dim sSql As String = "SELECT strIdDia, numCantidad, strEvento, strNomCliente, strNumPedido, fFecha, fFechaInicio, fFechaFin, numCdAlma " _
                     & "FROM MaterialPedidoDocs_tmp  WHERE strIdDia='" & Replace(strIdDia, "'", "''") & "' AND strReferencia='" & Replace(strRef, "'", "''") _
-                    & "' AND nIdUsuario=" & objFunciones.UsuarioNum & " ORDER BY strNumPedido"
+                    & "' AND numCdAlma=" & objFunciones.QuitarNuloN(grdResumenRefView.GetRowCellValue(e.RowHandle, "numCdAlma")) & " AND nIdUsuario=" & objFunciones.UsuarioNum & " ORDER BY strNumPedido"
 
         Dim TDGrid As Funciones.DiseñoGrid
 

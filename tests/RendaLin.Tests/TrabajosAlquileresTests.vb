@@ -197,6 +197,35 @@ Public Class TrabajosAlquileresTests
         Assert.Equal(0L, CLng(p.Sql("SELECT COUNT(*) FROM Disponibilidad_Incid WHERE strReferencia='R19151'")))
     End Sub
 
+    ' Resumen de disponibilidad de pedidos: one article ordered on the same day from warehouse 1 (stock 10, 2 units) and
+    ' from warehouse 19190 (stock 1, 3 units) gives a row for each warehouse, with its own stock and units; the day's
+    ' cell of the second row lists only its own order.
+    <Fact>
+    Public Sub CadaAlmacenTieneSuFilaEnElResumen()
+        p.Sql("INSERT INTO Almacenes (numCdAlmacen, strNomAlmacen) VALUES (19190, 'Almacén 19190')")
+        p.Sql("CREATE TABLE Almacen19190 (IdArticulo nvarchar(50) NOT NULL PRIMARY KEY, numIdAlmacen smallint DEFAULT 0, strUbica1 nvarchar(20), strUbica2 nvarchar(20), strUbica3 nvarchar(20), strUbica4 nvarchar(20), " &
+            "numStock money DEFAULT 0, nDisponibleEans real DEFAULT 0, numAlquiladasVen real DEFAULT 0, numAlquiladasCom real DEFAULT 0, nReparaciones real DEFAULT 0, nAgendaPend real DEFAULT 0, numEnRevision real DEFAULT 0)")
+        p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES ('R19191', 'Foco 19191')")
+        p.Sql("INSERT INTO Almacen1 (IdArticulo, numIdAlmacen, numStock) VALUES ('R19191', 1, 10)")
+        p.Sql("INSERT INTO Almacen19190 (IdArticulo, numStock) VALUES ('R19191', 1)")
+        For Each l In {({19191, 1, 2}), ({19192, 19190, 3})}
+            p.Sql("INSERT INTO ControlDisponibles (numID, fecFecha, strReferencia, nIdAlmacen, strNumPedido, numPedidas) VALUES (@p0, @p1, 'R19191', @p2, @p3, @p4)", l(0), New Date(2041, 5, 10), l(1), "A" & l(0), l(2))
+        Next
+        Dim filas As List(Of String) = Nothing, pedidos As List(Of String) = Nothing
+        p.EnVentana(Of frmControlDisponibilidad)("btnResumenDispoPed", Sub(f)
+                                                                          f.dtDeFecha.EditValue = New Date(2041, 5, 1)
+                                                                          f.dtAFecha.EditValue = New Date(2041, 5, 31)
+                                                                          f.btnFiltrar.PerformClick()
+                                                                          filas = Programa.Tabla(f, "grdResumenRef").Select("strReferencia='R19191'", "numCdAlma").Select(Function(r) CStr(r("numCdAlma") & " " & r("numStock") & " " & r("numDia10"))).ToList()
+                                                                          Dim v = f.grdResumenRefView, t = f.grdResumenRef.Controls.OfType(Of DataGridView)().First()
+                                                                          Dim h As Integer = v.LocateByValue("numCdAlma", 19190)
+                                                                          GetType(DataGridView).GetMethod("OnCellMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(t, {New DataGridViewCellMouseEventArgs(t.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.DataPropertyName = "numDia10").Index, h, 1, 1, New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))})
+                                                                          pedidos = Programa.Tabla(f, "grdInfoPedidos").AsEnumerable().Select(Function(r) CStr(r("strNumPedido"))).ToList()
+                                                                      End Sub)
+        Assert.Equal({"1 10 2", "19190 1 3"}, filas)
+        Assert.Equal({"A19192"}, pedidos)
+    End Sub
+
     ' Agrupaciones: two free EANs go into a grouping; a quantity EAN with quantity 0 is refused.
     <Fact>
     Public Sub DosEansSeAgrupan()
