@@ -61,7 +61,9 @@ Public Class frmSalidaArtVentas
                 objFunciones.ExecuteSql(sql)
                 sSql = "SELECT strEan FROM Articulos_Ean WHERE strReferencia='" & TextoSql(lblRef.Text) & "' AND numCdAlmacen=" & slueAlmacen.EditValue
                 dt = objFunciones.LlenarDataTable(sSql)
-                If dt.Rows.Count = 1 Then
+                ' With several bar codes the first one takes the whole quantity, so their stock still
+                ' adds up to the warehouse's.
+                If dt.Rows.Count > 0 Then
                     dr = dt.Rows.Item(0)
                     EAN = dr("strEan")
                 sql = "UPDATE Articulos_Ean SET numStock=numStock-(" & objFunciones.PuntosXComas(CSng(txtCantidad.EditValue), False) & ") " &

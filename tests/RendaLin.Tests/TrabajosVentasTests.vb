@@ -110,6 +110,28 @@ Public Class TrabajosVentasTests
         Assert.Equal(36.3, CDbl(p.Sql("SELECT SUM(numImporteVto) FROM VtosClientes WHERE numCdCliente=11001")), 2)
     End Sub
 
+    ' Factura with bar codes in sales (bEanVencom): a line of 2 units of a confirm-quantity article that has two bar codes
+    ' of 5 units in the warehouse takes the 2 units out of the warehouse and out of its bar codes alike.
+    <Fact>
+    Public Sub LaLineaDeUnArticuloDeConfirmarCantidadBajaSusCodigosDeBarras()
+        Datos(11110, 11110)
+        p.Sql("UPDATE Articulos SET bolCompraVenta=0, bolConfirCantLaser=1 WHERE strReferencia='REF11110'")
+        For Each n In {11110, 11111}
+            p.Sql("INSERT INTO Articulos_Ean (numID, strReferencia, strDescripcion, strEan, numCdAlmacen, numStock, bolConfirCantLaser) VALUES (@p0, 'REF11110', 'Articulo 11110', @p1, 1, 5, 1)", n, "E" & n)
+        Next
+        p.Ejecutar(Sub() modInicio.objConfiguracion.struConfiGeneral.bEanVencom = True)
+        Try
+            Nuevo(Of frmFacturasClientes)("btnFacturasV", Sub(f)
+                                                              Cliente(f, 11110)
+                                                              Lineas(f, {"REF11110", 2, 10})
+                                                          End Sub)
+        Finally
+            p.Ejecutar(Sub() modInicio.objConfiguracion.struConfiGeneral.bEanVencom = False)
+        End Try
+        Assert.Equal(98.0, CDbl(p.Sql("SELECT numStock FROM Almacen1 WHERE IdArticulo='REF11110'")))
+        Assert.Equal(8.0, CDbl(p.Sql("SELECT SUM(numStock) FROM Articulos_Ean WHERE strReferencia='REF11110'")))
+    End Sub
+
     ' Un presupuesto con un IVA de 10,5 %: its VAT summary keeps the rate with its decimals.
     <Fact>
     Public Sub ElResumenDeIvaGuardaUnTipoConDecimales()
