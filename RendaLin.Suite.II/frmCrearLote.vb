@@ -52,6 +52,12 @@ Public Class frmCrearLote
         Dim blnResultado As Boolean = AltaLote()
         If blnResultado = True Then
             blnResultado = CrearComposicionLote()
+            ' A bundle whose lines were not all stored is taken out again, lines and article, so
+            ' that the user can create it anew.
+            If blnResultado = False Then
+                objFunciones.ExecuteSql("DELETE FROM Lotes WHERE strLote=@p0", txtReferencia.Text)
+                objFunciones.ExecuteSql("DELETE FROM Articulos WHERE strReferencia=@p0", txtReferencia.Text)
+            End If
         End If
         If blnResultado = True Then
             objMsgBoxVoz.Show("El lote se ha creado con exito.", False, False, False, "", "")
@@ -145,7 +151,7 @@ Public Class frmCrearLote
                 strSqlGenerado = "INSERT INTO Lotes " &
                        "(" & strCampos & ")" &
                        " VALUES (" & strValores & ")"
-                objFunciones.ExecuteSql(strSqlGenerado)
+                If Not objFunciones.ExecuteSql(strSqlGenerado) Then Return False
             Next
             'Calcular el precio del lote
             Dim numPrecio As Single
@@ -157,7 +163,7 @@ Public Class frmCrearLote
                 numPrecio = objDr("PrecioLote")
             End If
             ' Every line of the bundle gets the same total, e.g. 10 + 5 + 2.5 = 17.5.
-            objFunciones.ExecuteSql("UPDATE Lotes SET numPrecioLote=" & objFunciones.PuntosXComas(numPrecio, False) & " WHERE strLote='" & TextoSql(txtReferencia.Text) & "'")
+            If Not objFunciones.ExecuteSql("UPDATE Lotes SET numPrecioLote=" & objFunciones.PuntosXComas(numPrecio, False) & " WHERE strLote='" & TextoSql(txtReferencia.Text) & "'") Then Return False
             Return True
         Catch ex As Exception
             Return False
