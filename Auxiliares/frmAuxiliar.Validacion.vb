@@ -145,7 +145,7 @@ Partial Public Class frmAuxiliar
 
                 sValores = sValores & "," & objFunciones.PuntosXComas(txtUltValorDiv.EditValue, False)
 
-                lSql = "INSERT INTO " & sTabla & " (numCdDivisa, strNombre, numValor, fecFecha, fecUltFecha) VALUES (" & sValores & ")"
+                lSql = "INSERT INTO " & sTabla & " (numCdDivisa, strNombre, numValor, fecFecha, fecUltFecha, numUltValor) VALUES (" & sValores & ")"
                 strAcciones = "ALTA" & vbCrLf & "Divisa: " & vbCrLf & txtDivisa.Text
             Case "Tecnicos"
                 sValores = txtCodigo.EditValue

@@ -3446,6 +3446,7 @@ CREATE TABLE [dbo].[Divisas](
 [fecFecha] datetime,
 [fecUltFecha] datetime,
 [numCdDivisa] int NOT NULL,
+[numUltValor] float DEFAULT 0,
 [numValor] float DEFAULT 0,
 [strNombre] nvarchar(255),
  CONSTRAINT [PK_Divisas] PRIMARY KEY CLUSTERED ([numCdDivisa] ASC)) ON [PRIMARY]
