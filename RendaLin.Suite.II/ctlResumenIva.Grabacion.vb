@@ -53,13 +53,13 @@ Partial Public Class ctlResumenIva
         ' Only the first line of each group is rounded. The rounded value is written back into the
         ' control, so the screen shows what is saved. The other lines are saved as they stand.
         txtBaseImponible1.EditValue = objFunciones.Redondear(CDbl(txtBaseImponible1.EditValue), intDecimales)
-        strValores = strValores & "," & objFunciones.PuntosXComas(CSng(txtBaseImponible1.EditValue), False)
+        strValores = strValores & "," & objFunciones.PuntosXComas(CDbl(txtBaseImponible1.EditValue), False)
         strCampos = strCampos & ",Base2"
-        strValores = strValores & "," & objFunciones.PuntosXComas(CSng(txtBaseImponible2.EditValue), False)
+        strValores = strValores & "," & objFunciones.PuntosXComas(CDbl(txtBaseImponible2.EditValue), False)
         strCampos = strCampos & ",Base3"
-        strValores = strValores & "," & objFunciones.PuntosXComas(CSng(txtBaseImponible3.EditValue), False)
+        strValores = strValores & "," & objFunciones.PuntosXComas(CDbl(txtBaseImponible3.EditValue), False)
         strCampos = strCampos & ",Base4"
-        strValores = strValores & "," & objFunciones.PuntosXComas(CSng(txtBaseImponible4.EditValue), False)
+        strValores = strValores & "," & objFunciones.PuntosXComas(CDbl(txtBaseImponible4.EditValue), False)
         strCampos = strCampos & ",Base5"
         ' Column suffix 5 holds the shipping line (the Portes controls). Bases, VAT rates, VAT
         ' amounts and totals have a fifth column, but surcharge, gross and discount columns stop
@@ -77,13 +77,13 @@ Partial Public Class ctlResumenIva
         strValores = strValores & "," & objFunciones.PuntosXComas(CSng(txtPorIvaPortes.EditValue), False)
         strCampos = strCampos & ",ImpoIva1"
         txtImporteIva1.EditValue = objFunciones.Redondear(CDbl(txtImporteIva1.EditValue), intDecimales)
-        strValores = strValores & "," & objFunciones.PuntosXComas(CSng(txtImporteIva1.EditValue), False)
+        strValores = strValores & "," & objFunciones.PuntosXComas(CDbl(txtImporteIva1.EditValue), False)
         strCampos = strCampos & ",ImpoIva2"
-        strValores = strValores & "," & objFunciones.PuntosXComas(CSng(txtImporteIva2.EditValue), False)
+        strValores = strValores & "," & objFunciones.PuntosXComas(CDbl(txtImporteIva2.EditValue), False)
         strCampos = strCampos & ",ImpoIva3"
-        strValores = strValores & "," & objFunciones.PuntosXComas(CSng(txtImporteIva3.EditValue), False)
+        strValores = strValores & "," & objFunciones.PuntosXComas(CDbl(txtImporteIva3.EditValue), False)
         strCampos = strCampos & ",ImpoIva4"
-        strValores = strValores & "," & objFunciones.PuntosXComas(CSng(txtImporteIva4.EditValue), False)
+        strValores = strValores & "," & objFunciones.PuntosXComas(CDbl(txtImporteIva4.EditValue), False)
         strCampos = strCampos & ",ImpoIva5"
         strValores = strValores & "," & objFunciones.PuntosXComas(CSng(txtImporteIvaPortes.EditValue), False)
         strCampos = strCampos & ",Re1"
@@ -96,45 +96,45 @@ Partial Public Class ctlResumenIva
         strValores = strValores & "," & objFunciones.PuntosXComas(CSng(txtPorRe4.EditValue), False)
         strCampos = strCampos & ",ImpoRe1"
         txtImporteRe1.EditValue = objFunciones.Redondear(CDbl(txtImporteRe1.EditValue), intDecimales)
-        strValores = strValores & "," & objFunciones.PuntosXComas(CSng(txtImporteRe1.EditValue), False)
+        strValores = strValores & "," & objFunciones.PuntosXComas(CDbl(txtImporteRe1.EditValue), False)
         strCampos = strCampos & ",ImpoRe2"
-        strValores = strValores & "," & objFunciones.PuntosXComas(CSng(txtImporteRe2.EditValue), False)
+        strValores = strValores & "," & objFunciones.PuntosXComas(CDbl(txtImporteRe2.EditValue), False)
         strCampos = strCampos & ",ImpoRe3"
-        strValores = strValores & "," & objFunciones.PuntosXComas(CSng(txtImporteRe3.EditValue), False)
+        strValores = strValores & "," & objFunciones.PuntosXComas(CDbl(txtImporteRe3.EditValue), False)
         strCampos = strCampos & ",ImpoRe4"
-        strValores = strValores & "," & objFunciones.PuntosXComas(CSng(txtImporteRe4.EditValue), False)
+        strValores = strValores & "," & objFunciones.PuntosXComas(CDbl(txtImporteRe4.EditValue), False)
         strCampos = strCampos & ",TotalBase1"
         ' TotalBase1 is rounded on its own, not recomputed from the rounded Base1, ImpoIva1 and
         ' ImpoRe1.
         txtImporteTotal1.EditValue = objFunciones.Redondear(CDbl(txtImporteTotal1.EditValue), intDecimales)
-        strValores = strValores & "," & objFunciones.PuntosXComas(CSng(txtImporteTotal1.EditValue), False)
+        strValores = strValores & "," & objFunciones.PuntosXComas(CDbl(txtImporteTotal1.EditValue), False)
         strCampos = strCampos & ",TotalBase2"
-        strValores = strValores & "," & objFunciones.PuntosXComas(CSng(txtImporteTotal2.EditValue), False)
+        strValores = strValores & "," & objFunciones.PuntosXComas(CDbl(txtImporteTotal2.EditValue), False)
         strCampos = strCampos & ",TotalBase3"
-        strValores = strValores & "," & objFunciones.PuntosXComas(CSng(txtImporteTotal3.EditValue), False)
+        strValores = strValores & "," & objFunciones.PuntosXComas(CDbl(txtImporteTotal3.EditValue), False)
         strCampos = strCampos & ",TotalBase4"
-        strValores = strValores & "," & objFunciones.PuntosXComas(CSng(txtImporteTotal4.EditValue), False)
+        strValores = strValores & "," & objFunciones.PuntosXComas(CDbl(txtImporteTotal4.EditValue), False)
         strCampos = strCampos & ",TotalBase5"
         strValores = strValores & "," & objFunciones.PuntosXComas(CSng(txtImporteTotalPortes.EditValue), False)
         strCampos = strCampos & ",TotalBruto1"
         txtImporteBruto1.EditValue = objFunciones.Redondear(CDbl(txtImporteBruto1.EditValue), intDecimales)
-        strValores = strValores & "," & objFunciones.PuntosXComas(CSng(txtImporteBruto1.EditValue), False)
+        strValores = strValores & "," & objFunciones.PuntosXComas(CDbl(txtImporteBruto1.EditValue), False)
         strCampos = strCampos & ",TotalBruto2"
-        strValores = strValores & "," & objFunciones.PuntosXComas(CSng(txtImporteBruto2.EditValue), False)
+        strValores = strValores & "," & objFunciones.PuntosXComas(CDbl(txtImporteBruto2.EditValue), False)
         strCampos = strCampos & ",TotalBruto3"
-        strValores = strValores & "," & objFunciones.PuntosXComas(CSng(txtImporteBruto3.EditValue), False)
+        strValores = strValores & "," & objFunciones.PuntosXComas(CDbl(txtImporteBruto3.EditValue), False)
         strCampos = strCampos & ",TotalBruto4"
-        strValores = strValores & "," & objFunciones.PuntosXComas(CSng(txtImporteBruto4.EditValue), False)
+        strValores = strValores & "," & objFunciones.PuntosXComas(CDbl(txtImporteBruto4.EditValue), False)
         strCampos = strCampos & ",ImporteDtoPP1"
         ' ImporteDtoPP columns take the discount amount controls txtImporteDto1 to txtImporteDto4.
         txtImporteDto1.EditValue = objFunciones.Redondear(CDbl(txtImporteDto1.EditValue), intDecimales)
-        strValores = strValores & "," & objFunciones.PuntosXComas(CSng(txtImporteDto1.EditValue), False)
+        strValores = strValores & "," & objFunciones.PuntosXComas(CDbl(txtImporteDto1.EditValue), False)
         strCampos = strCampos & ",ImporteDtoPP2"
-        strValores = strValores & "," & objFunciones.PuntosXComas(CSng(txtImporteDto2.EditValue), False)
+        strValores = strValores & "," & objFunciones.PuntosXComas(CDbl(txtImporteDto2.EditValue), False)
         strCampos = strCampos & ",ImporteDtoPP3"
-        strValores = strValores & "," & objFunciones.PuntosXComas(CSng(txtImporteDto3.EditValue), False)
+        strValores = strValores & "," & objFunciones.PuntosXComas(CDbl(txtImporteDto3.EditValue), False)
         strCampos = strCampos & ",ImporteDtoPP4"
-        strValores = strValores & "," & objFunciones.PuntosXComas(CSng(txtImporteDto4.EditValue), False)
+        strValores = strValores & "," & objFunciones.PuntosXComas(CDbl(txtImporteDto4.EditValue), False)
 
         ' The column and value lists are joined only here. Adding a field means appending to both
         ' lists above in the same order.

@@ -146,6 +146,20 @@ Public Class TrabajosVentasTests
         Assert.Equal(10.5, CDbl(p.Sql("SELECT Iva1 FROM ResumenIva WHERE strNumDocumento=@p0 AND strTipoDocumento='Pre Ven'", sNum)), 2)
     End Sub
 
+    ' Un presupuesto de dos líneas de 61.728,39 a 21 %: its VAT summary keeps the cents of the base of 123.456,78 and of its total.
+    <Fact>
+    Public Sub ElResumenDeIvaGuardaLosCentimosDeUnImporteGrande()
+        Datos(11008, 11008, 11009)
+        Nuevo(Of frmPresupuestosClientes)("btnPresupuestosV", Sub(f)
+                                                                   Cliente(f, 11008)
+                                                                   Lineas(f, {"REF11008", 1, 61728.39}, {"REF11009", 1, 61728.39})
+                                                                   Barra(f, "aceValidar")
+                                                               End Sub)
+        Dim sNum = CStr(p.Sql("SELECT strNumPresupuesto FROM PreClientes WHERE numCdCliente=11008"))
+        Assert.Equal(123456.78, CDbl(p.Sql("SELECT Base1 FROM ResumenIva WHERE strNumDocumento=@p0 AND strTipoDocumento='Pre Ven'", sNum)), 2)
+        Assert.Equal(149382.7, CDbl(p.Sql("SELECT TotalBase1 FROM ResumenIva WHERE strNumDocumento=@p0 AND strTipoDocumento='Pre Ven'", sNum)), 2)
+    End Sub
+
     ' Factura de un albarán (aceDocDeDoc): without a customer it asks for one; with it, the customer's delivery note
     ' marked becomes the invoice's lines (no second stock movement), the note is invoiced, and "Imprimir" shows
     ' the invoice through its report.
