@@ -90,13 +90,13 @@ Public Class frm2FactuPresu
             Exit Sub
         End If
 
-        If slueNombre1.Text = "" Then
+        If slueNombre1.Text = "" OrElse slueNombre1.Properties.GetRowByKeyValue(slueNombre1.EditValue) Is Nothing Then
             objMsgBoxVoz.Show("Seleccione un Cliente", False, False, False, "", "")
             slueNombre1.ShowPopup()
             Exit Sub
         End If
 
-        If slueNombre2.Text = "" Then
+        If slueNombre2.Text = "" OrElse slueNombre2.Properties.GetRowByKeyValue(slueNombre2.EditValue) Is Nothing Then
             objMsgBoxVoz.Show("Seleccione un Cliente", False, False, False, "", "")
             slueNombre2.ShowPopup()
             Exit Sub

@@ -123,6 +123,31 @@ Public Class TrabajosPresupuestosTests
         p.Sql("UPDATE SeriesCli SET bolAlquiler=0 WHERE sIdSerie='A'")
         Assert.Equal(2, CInt(p.Sql("SELECT COUNT(*) FROM FacClientes WHERE numCdCliente=20050 AND numIdEvento=20050")))
     End Sub
+
+    ' Dos facturas de un presupuesto with a name typed in the client box and no client picked from its list:
+    ' it asks for the client, and no invoice line or header is written.
+    <Fact>
+    Public Sub SinClienteElegidoNoSeEmpiezaNingunaFactura()
+        Datos(20060, 20061, 20062)
+        Presupuesto(20060, Sub(f)
+                               p.Sql("UPDATE SeriesCli SET bolAlquiler=1 WHERE sIdSerie='A'")
+                               Programa.Clic(f, "cmdCrear2FacDePresu")
+                           End Sub,
+            Function(f)
+                If f.GetType() IsNot GetType(frm2FactuPresu) Then Return False
+                Dim fp = CType(f, frm2FactuPresu)
+                fp.slueNombre1.Controls.OfType(Of ComboBox)().First().Text = "Cliente 2006"
+                fp.slueNombre2.Controls.OfType(Of ComboBox)().First().Text = "Cliente 2006"
+                fp.txtLineaDetalle1.Text = "Primer pago 20060"
+                fp.txtLineaDetalle2.Text = "Segundo pago 20060"
+                Programa.Clic(f, "cmdCrear", False)
+                f.Close()
+                Return True
+            End Function)
+        p.Sql("UPDATE SeriesCli SET bolAlquiler=0 WHERE sIdSerie='A'")
+        Assert.Contains("Seleccione un Cliente", p.Mensajes)
+        Assert.Equal(0, CInt(p.Sql("SELECT COUNT(*) FROM ConFacClientes WHERE strDescripcion LIKE '%pago 20060'")))
+    End Sub
     ' The order window the ribbon opens (the program's default instance).
     Private Shared ReadOnly Property Pedido As frmPedidosClientes
         Get
