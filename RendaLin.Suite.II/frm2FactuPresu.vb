@@ -160,12 +160,12 @@ Public Class frm2FactuPresu
         ' A disabled Panel1 means an invoice for this quote already exists and stands as the first
         ' invoice, so only the second one is created.
         If Panel1.Enabled = True Then
-            ' CrearCabeceraFactura reads the nNumCdCli field, so it is reset from the focused
-            ' client row before each invoice.
-            nNumCdCli = slueNombre1View.GetFocusedRowCellValue("numCdCliente")
+            ' CrearCabeceraFactura reads the nNumCdCli field, so it is reset from the chosen
+            ' client's row before each invoice.
+            nNumCdCli = slueNombre1.Properties.GetRowByKeyValue(slueNombre1.EditValue)("numCdCliente")
             CrearCabeceraFactura(dtFecha1.EditValue, txtLineaDetalle1.Text, txtBi1.EditValue, slueSerie1.Text)
         End If
-        nNumCdCli = slueNombre2View.GetFocusedRowCellValue("numCdCliente")
+        nNumCdCli = slueNombre2.Properties.GetRowByKeyValue(slueNombre2.EditValue)("numCdCliente")
         CrearCabeceraFactura(dtFecha2.EditValue, txtLineaDetalle2.Text, txtBi2.EditValue, slueSerie2.Text)
         Me.Close()
 
