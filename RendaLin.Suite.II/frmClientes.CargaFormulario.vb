@@ -38,8 +38,9 @@ Partial Public Class frmClientes
         End If
 
         ' This is set after the assigned customer, so a pending search value takes precedence over
-        ' ClienteAsignado.
-        If sItemBuscarKeyDown <> "" Then
+        ' ClienteAsignado. It is applied only while viewing, so a customer being added or edited
+        ' keeps its own code.
+        If CtlBarraMto.ModoBarra = "CONSULTAS" AndAlso sItemBuscarKeyDown <> "" Then
             txtCodigo.EditValue = sItemBuscarKeyDown
         End If
 

@@ -35,9 +35,9 @@ Partial Public Class frmProveedores
         ' While this shared flag is set, activation does nothing more, and the current record and
         ' page are kept.
         If modInicio.bNoActivatedForm = True Then Exit Sub
-        ' The shared code overwrites txtCodigo before the mode check, so it is applied in every
-        ' bar mode.
-        If Funciones.clsFunciones.sItemBuscarKeyDown <> "" Then txtCodigo.EditValue = Funciones.clsFunciones.sItemBuscarKeyDown
+        ' The shared code is put into txtCodigo only while viewing, so a supplier being added or
+        ' edited keeps its own code.
+        If CtlBarraMto.ModoBarra = "CONSULTAS" AndAlso Funciones.clsFunciones.sItemBuscarKeyDown <> "" Then txtCodigo.EditValue = Funciones.clsFunciones.sItemBuscarKeyDown
 
         If CtlBarraMto.ModoBarra <> "CONSULTAS" Then Exit Sub
 

@@ -32,8 +32,9 @@ Partial Public Class frmWeddingPlanner
         If bNoActivatedForm Then Exit Sub
 
         ' A code handed over through sItemBuscarKeyDown is put into the code box first, so the
-        ' check below sees it.
-        If clsFunciones.sItemBuscarKeyDown <> "" Then txtCodigo.EditValue = clsFunciones.sItemBuscarKeyDown
+        ' check below sees it; only while viewing, so a record being added or edited keeps its own
+        ' code.
+        If CtlBarraMto.ModoBarra = "CONSULTAS" AndAlso clsFunciones.sItemBuscarKeyDown <> "" Then txtCodigo.EditValue = clsFunciones.sItemBuscarKeyDown
         txtWeddingPlanner.Focus()
 
         If CtlBarraMto.ModoBarra = "CONSULTAS" Then

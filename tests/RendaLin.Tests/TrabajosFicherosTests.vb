@@ -109,6 +109,35 @@ Public Class TrabajosFicherosTests
         Assert.DoesNotContain(p.Mensajes.Skip(n0), Function(m) m.Contains("SQL") OrElse m.Contains("column"))
     End Sub
 
+    ' A supplier being added while another window asks for supplier 10020 (a note's Ficha button, or a double-click on a
+    ' supplier's code): the card is refused with a message; back in it, the new supplier keeps its own code and is saved.
+    <Fact>
+    Public Sub UnProveedorEnAltaNoTomaElCodigoDeOtraVentana()
+        p.Sql("INSERT INTO Proveedores (numCdProveedor, strNombre) VALUES (10020, 'Proveedor 10020')")
+        Dim sCodigo = ""
+        p.EnVentana(Of frmProveedores)("btnProveedores", Sub(f)
+                                                             f.CtlBarraMto.aceAltas.PerformClick()
+                                                             For Each c In {"txtCodigo", "txtNombre", "txtCif", "txtDomicilio", "txtCodPos", "txtPoblacion", "txtProvincia"}.Zip(
+                                                                           {"10021", "Proveedor 10021", "B10021000", "Calle 10021", "28021", "Madrid", "Madrid"}, Function(a, b) {a, b})
+                                                                 Poner(f, c(0), c(1))
+                                                             Next
+                                                             For Each sCampo In {"slueTipoIva", "slueFormaPago", "slueTransportista", "slueRepresentante"}
+                                                                 Poner(f, sCampo, 1)
+                                                             Next
+                                                             ' The customers' window in front; from there supplier 10020 is asked for.
+                                                             p.Principal.RibbonControl1.Items("btnClientes").PerformClick()
+                                                             Funciones.clsFunciones.sItemBuscarKeyDown = "10020"
+                                                             AbrirProveedores(f, True)
+                                                             ' The user goes back to the supplier being added.
+                                                             f.Activate()
+                                                             Application.DoEvents()
+                                                             sCodigo = CStr(Programa.Buscar(Of DevExpress.XtraEditors.BaseEdit)(f, "txtCodigo").EditValue)
+                                                             f.CtlBarraMto.aceValidar.PerformClick()
+                                                         End Sub)
+        Assert.Equal("Proveedor 10020", p.Sql("SELECT strNombre FROM Proveedores WHERE numCdProveedor=10020"))
+        Assert.True("Proveedor 10021" = Convert.ToString(p.Sql("SELECT strNombre FROM Proveedores WHERE numCdProveedor=10021")), sCodigo & " " & String.Join(" | ", p.Mensajes))
+    End Sub
+
     ' Each table of Auxiliares.frmAuxiliar opened from the ribbon: a cell changed in the grid and the Delete key
     ' reach that row alone (the key that ColClavePrincipal finds). FormasPago and TiposIva are left out: their
     ' branches of frmAuxiliar belong to another job.
