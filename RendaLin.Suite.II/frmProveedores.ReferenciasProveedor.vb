@@ -106,10 +106,10 @@ Partial Public Class frmProveedores
 
         If chkCuentaEditable.Checked = True Then
             txtCtaContable.Enabled = True
-            txtCtaContable.ReadOnly = True
+            txtCtaContable.ReadOnly = False
         Else
             txtCtaContable.Enabled = False
-            txtCtaContable.ReadOnly = False
+            txtCtaContable.ReadOnly = True
         End If
 
     End Sub

@@ -138,6 +138,21 @@ Public Class TrabajosFicherosTests
         Assert.True("Proveedor 10021" = Convert.ToString(p.Sql("SELECT strNombre FROM Proveedores WHERE numCdProveedor=10021")), sCodigo & " " & String.Join(" | ", p.Mensajes))
     End Sub
 
+    ' The supplier card with "Cuenta Editable" ticked: its account box takes what the user types; unticked, it does
+    ' not.
+    <Fact>
+    Public Sub LaCuentaEditableDeUnProveedorSeEscribe()
+        Dim bEscribe As New List(Of Boolean)
+        p.EnVentana(Of frmProveedores)("btnProveedores", Sub(f)
+                                                             Dim cta = Programa.Buscar(Of DevExpress.XtraEditors.TextEdit)(f, "txtCtaContable")
+                                                             For Each b In {True, False}
+                                                                 Programa.Buscar(Of DevExpress.XtraEditors.CheckEdit)(f, "chkCuentaEditable").Checked = b
+                                                                 bEscribe.Add(cta.Enabled AndAlso Not cta.Properties.ReadOnly)
+                                                             Next
+                                                         End Sub)
+        Assert.Equal({True, False}, bEscribe.ToArray())
+    End Sub
+
     ' Each table of Auxiliares.frmAuxiliar opened from the ribbon: a cell changed in the grid and the Delete key
     ' reach that row alone (the key that ColClavePrincipal finds). FormasPago and TiposIva are left out: their
     ' branches of frmAuxiliar belong to another job.
