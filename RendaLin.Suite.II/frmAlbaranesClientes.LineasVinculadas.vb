@@ -93,21 +93,21 @@ Partial Public Class frmAlbaranesClientes
             ' Availability is refreshed only when the general setting is on, the reference is not
             ' "." and the note is a rental.
             If objConfiguracion.struConfiGeneral.ControlDisponibilidad And drConAlbClientes("strReferencia") <> "." And chkAlquiler.Checked Then
-                ' The order line's availability is recreated from a fresh read both before and
-                ' after the note's availability is modified. Each read is used only when exactly
-                ' one order line matches.
+                ' The order line's availability is rewritten (not added again) from a fresh read
+                ' both before and after the note's availability is modified. Each read is used only
+                ' when exactly one order line matches.
                 strSql = "SELECT  strReferencia, numCantidad, numServidas, numCdAlmacen, fecFechaInicio, fecFechaFin, strNumPedido, nIdConPedCliente FROM ConPedClientes WHERE strNumPedido = '" & Replace(Convert.ToString(drConAlbClientes("sNumPedido")), "'", "''") & "' AND nIdConPedCliente=" & drConAlbClientes("nIdConPedCliente")
                 dtConAlbCliente = objFunciones.LlenarDataTable(strSql)
                 If dtConAlbCliente.Rows.Count = 1 Then
                     drConPedClientes = dtConAlbCliente.Rows(0)
-                    objDisponibilidad.CrearDisponibilidad("Pedido", drConPedClientes("strNumPedido"), drConPedClientes("strReferencia"), drConPedClientes("nIdConPedCliente"), drConPedClientes("numCdAlmacen"), drConPedClientes("fecFechaInicio"), drConPedClientes("fecFechaFin"), drConPedClientes("numCantidad") - drConPedClientes("numServidas"), "CREAR", lstProcesos)
+                    objDisponibilidad.CrearDisponibilidad("Pedido", drConPedClientes("strNumPedido"), drConPedClientes("strReferencia"), drConPedClientes("nIdConPedCliente"), drConPedClientes("numCdAlmacen"), drConPedClientes("fecFechaInicio"), drConPedClientes("fecFechaFin"), drConPedClientes("numCantidad") - drConPedClientes("numServidas"), "MODIFICAR", lstProcesos)
                 End If
                 objDisponibilidad.CrearDisponibilidad("Albarán", txtNumeroDoc.Text, drConAlbClientes("strReferencia"), drConAlbClientes("nIdConAlbCliente"), drConAlbClientes("numCdAlmacen"), drConAlbClientes("fecFechaInicio"), drConAlbClientes("fecFechaFin"), nCantiNueva - drConAlbClientes("numServidas"), "MODIFICAR", lstProcesos)
                 strSql = "SELECT  strReferencia, numCantidad, numServidas, numCdAlmacen, fecFechaInicio, fecFechaFin, strNumPedido, nIdConPedCliente FROM ConPedClientes WHERE strNumPedido = '" & Replace(Convert.ToString(drConAlbClientes("sNumPedido")), "'", "''") & "' AND nIdConPedCliente=" & drConAlbClientes("nIdConPedCliente")
                 dtConAlbCliente = objFunciones.LlenarDataTable(strSql)
                 If dtConAlbCliente.Rows.Count = 1 Then
                     drConPedClientes = dtConAlbCliente.Rows(0)
-                    objDisponibilidad.CrearDisponibilidad("Pedido", drConPedClientes("strNumPedido"), drConPedClientes("strReferencia"), drConPedClientes("nIdConPedCliente"), drConPedClientes("numCdAlmacen"), drConPedClientes("fecFechaInicio"), drConPedClientes("fecFechaFin"), drConPedClientes("numCantidad") - drConPedClientes("numServidas"), "CREAR", lstProcesos)
+                    objDisponibilidad.CrearDisponibilidad("Pedido", drConPedClientes("strNumPedido"), drConPedClientes("strReferencia"), drConPedClientes("nIdConPedCliente"), drConPedClientes("numCdAlmacen"), drConPedClientes("fecFechaInicio"), drConPedClientes("fecFechaFin"), drConPedClientes("numCantidad") - drConPedClientes("numServidas"), "MODIFICAR", lstProcesos)
                 End If
             End If
         Next

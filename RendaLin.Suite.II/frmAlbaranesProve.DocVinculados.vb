@@ -122,16 +122,16 @@ Partial Public Class frmAlbaranesProve
                 dcresult11 = objFunciones.LlenarDataTable(sqlSelectalb1)
                 If dcresult11.Rows.Count = 1 Then
                     drPedido = dcresult11.Rows(0)
-                    objDisponibilidad.CrearDisponibilidad("PedidoCompra", drPedido("strNumPedido"), drPedido("strReferencia"), drPedido("nIdConPedProve"), drPedido("numCdAlmacen"), drPedido("fecFechaInicio"), drPedido("fecFechaFin"), drPedido("numCantidad") - drPedido("numServidas"), "CREAR", lstProcesos)
+                    objDisponibilidad.CrearDisponibilidad("PedidoCompra", drPedido("strNumPedido"), drPedido("strReferencia"), drPedido("nIdConPedProve"), drPedido("numCdAlmacen"), drPedido("fecFechaInicio"), drPedido("fecFechaFin"), drPedido("numCantidad") - drPedido("numServidas"), "MODIFICAR", lstProcesos)
                 End If
-                objDisponibilidad.CrearDisponibilidad("AlbaránCompra", txtNumeroDoc.Text, dr1("strReferencia"), dr1("nIdConAlbProve"), dr1("numCdAlmacen"), dr1("fecFechaInicio"), dr1("fecFechaFin"), dr1("numCantidad") - dr1("numServidas"), "MODIFICAR", lstProcesos)
+                objDisponibilidad.CrearDisponibilidad("AlbaránCompra", txtNumeroDoc.Text, dr1("strReferencia"), dr1("nIdConAlbProve"), dr1("numCdAlmacen"), dr1("fecFechaInicio"), dr1("fecFechaFin"), numCantidad - dr1("numServidas"), "MODIFICAR", lstProcesos)
 
                 '  VINCULO 
                 sqlSelectalb1 = "SELECT  strReferencia, numCantidad, numServidas, numCdAlmacen, fecFechaInicio, fecFechaFin, strNumPedido, nIdConPedProve FROM ConPedProveedores WHERE strNumPedido = '" & TextoSql(dr1("sNumPedido")) & "' AND nIdConPedProve=" & dr1("nIdConPedProve")
                 dcresult11 = objFunciones.LlenarDataTable(sqlSelectalb1)
                 If dcresult11.Rows.Count = 1 Then
                     drPedido = dcresult11.Rows(0)
-                    objDisponibilidad.CrearDisponibilidad("PedidoCompra", drPedido("strNumPedido"), drPedido("strReferencia"), drPedido("nIdConPedProve"), drPedido("numCdAlmacen"), drPedido("fecFechaInicio"), drPedido("fecFechaFin"), drPedido("numCantidad") - drPedido("numServidas"), "CREAR", lstProcesos)
+                    objDisponibilidad.CrearDisponibilidad("PedidoCompra", drPedido("strNumPedido"), drPedido("strReferencia"), drPedido("nIdConPedProve"), drPedido("numCdAlmacen"), drPedido("fecFechaInicio"), drPedido("fecFechaFin"), drPedido("numCantidad") - drPedido("numServidas"), "MODIFICAR", lstProcesos)
                 End If
 
             End If

@@ -133,6 +133,34 @@ Public Class TrabajosComprasTests
             p.Recoger()
         End Try
     End Sub
+    ' Albarán de proveedor de alquiler with availability control on: when the lot's quantity is changed on editing,
+    ' its piece's availability is rewritten with the piece's new quantity.
+    <Fact>
+    Public Sub LaDisponibilidadDeLaPiezaDeUnLoteDeAlquilerTomaSuNuevaCantidad()
+        Datos(12080)
+        p.Sql("UPDATE Articulos SET bolLote=1 WHERE strReferencia='R12081'")
+        p.Sql("INSERT INTO Lotes (nIdLote, nNumLineaDocumento, strLote, strReferencia, strDescripcion, numCantidad, numCdAlmacen, numCoste) VALUES (12081, 1, 'R12081', 'R12082', 'R12082', 1, 1, 5)")
+        p.Sql("UPDATE SeriesPro SET bolAlquiler=1 WHERE sIdSerie='A'")
+        p.Ejecutar(Sub() modInicio.objConfiguracion.struConfiGeneral.ControlDisponibilidad = True)
+        Try
+            Dim f = p.Nuevo(Of frmAlbaranesProve)("btnAlbaranesC")
+            p.Ejecutar(Sub()
+                           Elegir(f, "Proveedor 12080")
+                           Programa.Linea(f, "R12081", 2, 10)
+                           Barra(f, "aceValidar")
+                           Barra(f, "aceEditar")
+                           f.GridDetallesView.SetRowCellValue(f.GridDetallesView.LocateByValue("strReferencia", "R12081"), "numCantidad", 4)
+                           Barra(f, "aceValidar")
+                       End Sub)
+            SinErrores()
+            Dim sAlb = CStr(p.Sql("SELECT strNumAlbaran FROM AlbProveedores WHERE numCdProvedor=12080"))
+            Assert.Equal(4.0, CDbl(p.Sql("SELECT SUM(numAlquiladasProve) FROM ControlDisponibles WHERE strNumAlbaranProve=@p0 AND strReferencia='R12082'", sAlb)))
+        Finally
+            p.Recoger()
+            p.Ejecutar(Sub() modInicio.objConfiguracion.struConfiGeneral.ControlDisponibilidad = False)
+            p.Sql("UPDATE SeriesPro SET bolAlquiler=0 WHERE sIdSerie='A'")
+        End Try
+    End Sub
     ' Factura de proveedor: without lines it is refused; with two lines it is saved with its total, its due and the
     ' stock they bring.
     <Fact>
