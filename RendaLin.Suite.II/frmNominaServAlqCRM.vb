@@ -612,6 +612,7 @@ Public Class frmNominaServAlqCRM
             If vResp = vbNo Then Exit Sub
             objFunciones.ExecuteSql("UPDATE CRM_Nomina_Operarios SET " & sColName & "=0 WHERE numCdOperario =" & view.GetFocusedRowCellValue("numCdOperario"))
             CargarRejilla()
+            MarcarCeldasPagadas()
         End If
     End Sub
     Private Sub grdNominaView_CellValueChanged(sender As Object, e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles grdNominaView.CellValueChanged

@@ -635,6 +635,28 @@ Public Class TrabajosOperariosTests
         Assert.Equal("Nota 36316", p.Sql("SELECT strNotas FROM CRM_GastosEvento WHERE numID=36316").ToString())
     End Sub
 
+    ' Nómina de servicios: tras anular con Supr el pago del mes de un operario, la rejilla recargada sigue
+    ' mostrando pagado el día pagado de su detalle, y sin pagar el otro.
+    <Fact>
+    Public Sub AlAnularElPagoDelMesLosDiasPagadosSiguenMarcados()
+        Operario(36317, "Nomina 36317")
+        EventoCRM(36317, "Boda 36317")
+        For Each n In {36317, 36318}
+            p.Sql("INSERT INTO CRM_HojasRuta_Operarios (numID, strNumHojaRuta, numCdOperario, numIdEvento, fecFechaDia, numImporteDia) VALUES (@p0, 'HR36317', 36317, 36317, @p1, 60)", n, New Date(Now.Year, Now.Month, n - 36310))
+            p.Sql("INSERT INTO CRM_GastosEvento (numID, numIdEvento, numCdOperario, numIdHROperario, strNumHojaRuta, fDiaEvento, numGastos, bolPagado) VALUES (@p0, 36317, 36317, @p0, 'HR36317', @p1, 60, @p2)", n, New Date(Now.Year, Now.Month, n - 36310), n = 36317)
+        Next
+        Dim sDias As String = ""
+        p.EnVentana(Of frmNominaServAlqCRM)("btnNominaServAlqCRM", Sub(f)
+                                                                       Dim v = f.grdNominaView
+                                                                       v.FocusedRowHandle = v.LocateByValue("numCdOperario", 36317)
+                                                                       GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.grdNomina.Controls.OfType(Of DataGridView)().First(), {New KeyEventArgs(Keys.Delete)})
+                                                                       Dim h = v.LocateByValue("numCdOperario", 36317)
+                                                                       sDias = v.GetRowCellValue(h, "bolPagado7") & " " & v.GetRowCellValue(h, "bolPagado8")
+                                                                   End Sub)
+        Assert.StartsWith("¿Desea Anular el Pago de ", String.Join(" | ", p.Mensajes))
+        Assert.Equal("pagado sinpa", sDias)
+    End Sub
+
     ' Pagos de eventos del operario: en un día con las dietas ya pagadas pregunta y, con No, no las cambia; en otro,
     ' las dietas escritas (columna real) quedan en su gasto y en su día de la hoja de ruta.
     <Fact>
