@@ -427,56 +427,56 @@ Public Class frmImportadorTarifas
         If objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 7).DisplayText) <> "" Then
             sCodAnt = objFunciones.Vinculo("Articulos", "numAnchura", "strReferencia", sReferencia, NumTipoDato.Texto, NumTipoDato.Texto, "")
             If objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 7).DisplayText) <> sCodAnt Then
-                SqlCampos = SqlCampos & ",numAnchura=" & objFunciones.PuntosXComas(CSng(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 7).DisplayText), False)
+                SqlCampos = SqlCampos & ",numAnchura=" & objFunciones.PuntosXComas(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 7).DisplayText, False)
                 sMsgLog = sMsgLog & "Cambio del Campo Ancho: " & sCodAnt & " por " & objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 7).DisplayText) & vbCrLf
             End If
         End If
         If objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 8).DisplayText) <> "" Then
             sCodAnt = objFunciones.Vinculo("Articulos", "numAltura", "strReferencia", sReferencia, NumTipoDato.Texto, NumTipoDato.Texto, "")
             If objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 8).DisplayText) <> sCodAnt Then
-                SqlCampos = SqlCampos & ",numAltura=" & objFunciones.PuntosXComas(CSng(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 8).DisplayText), False)
+                SqlCampos = SqlCampos & ",numAltura=" & objFunciones.PuntosXComas(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 8).DisplayText, False)
                 sMsgLog = sMsgLog & "Cambio del Campo Largo: " & sCodAnt & " por " & objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 8).DisplayText) & vbCrLf
             End If
         End If
         If objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 9).DisplayText) <> "" Then
             sCodAnt = objFunciones.Vinculo("Articulos", "numProfundo", "strReferencia", sReferencia, NumTipoDato.Texto, NumTipoDato.Texto, "")
             If objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 9).DisplayText) <> sCodAnt Then
-                SqlCampos = SqlCampos & ",numProfundo=" & objFunciones.PuntosXComas(CSng(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 9).DisplayText), False)
+                SqlCampos = SqlCampos & ",numProfundo=" & objFunciones.PuntosXComas(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 9).DisplayText, False)
                 sMsgLog = sMsgLog & "Cambio del Campo Profundo: " & sCodAnt & " por " & objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 9).DisplayText) & vbCrLf
             End If
         End If
         If objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 10).DisplayText) <> "" Then
             sCodAnt = objFunciones.Vinculo("Articulos", "numPeso", "strReferencia", sReferencia, NumTipoDato.Texto, NumTipoDato.Texto, "")
             If objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 10).DisplayText) <> sCodAnt Then
-                SqlCampos = SqlCampos & ",numPeso=" & objFunciones.PuntosXComas(CSng(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 10).DisplayText), False)
+                SqlCampos = SqlCampos & ",numPeso=" & objFunciones.PuntosXComas(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 10).DisplayText, False)
                 sMsgLog = sMsgLog & "Cambio del Campo Peso: " & sCodAnt & " por " & objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 10).DisplayText) & vbCrLf
             End If
         End If
         If objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 11).DisplayText) <> "" Then
             sCodAnt = objFunciones.Vinculo("Articulos", "numTarifaCoste", "strReferencia", sReferencia, NumTipoDato.Texto, NumTipoDato.Texto, "")
             If objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 11).DisplayText) <> sCodAnt Then
-                SqlCampos = SqlCampos & ",numTarifaCoste=" & objFunciones.PuntosXComas(CSng(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 11).DisplayText), False)
+                SqlCampos = SqlCampos & ",numTarifaCoste=" & objFunciones.PuntosXComas(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 11).DisplayText, False)
                 sMsgLog = sMsgLog & "Cambio del Campo P. Tarifa Prove: " & sCodAnt & " por " & objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 11).DisplayText) & vbCrLf
             End If
         End If
         If objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 12).DisplayText) <> "" Then
             sCodAnt = objFunciones.Vinculo("Articulos", "numDtoTarifaCoste", "strReferencia", sReferencia, NumTipoDato.Texto, NumTipoDato.Texto, "")
             If objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 12).DisplayText) <> sCodAnt Then
-                SqlCampos = SqlCampos & ",numDtoTarifaCoste=" & objFunciones.PuntosXComas(CSng(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 12).DisplayText), False)
+                SqlCampos = SqlCampos & ",numDtoTarifaCoste=" & objFunciones.PuntosXComas(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 12).DisplayText, False)
                 sMsgLog = sMsgLog & "Cambio del Campo Dto. Prove: " & sCodAnt & " por " & objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 12).DisplayText) & vbCrLf
             End If
         End If
         If objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 13).DisplayText) <> "" Then
             sCodAnt = objFunciones.Vinculo("Articulos", "numCoste", "strReferencia", sReferencia, NumTipoDato.Texto, NumTipoDato.Texto, "")
             If objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 13).DisplayText) <> sCodAnt Then
-                SqlCampos = SqlCampos & ",numCoste=" & objFunciones.PuntosXComas(CSng(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 13).DisplayText), False)
+                SqlCampos = SqlCampos & ",numCoste=" & objFunciones.PuntosXComas(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 13).DisplayText, False)
                 sMsgLog = sMsgLog & "Cambio del Campo Dto. Prove: " & sCodAnt & " por " & objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 13).DisplayText) & vbCrLf
             End If
         End If
         If objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 14).DisplayText) <> "" Then
             sCodAnt = objFunciones.Vinculo("Articulos", "numTarifa1", "strReferencia", sReferencia, NumTipoDato.Texto, NumTipoDato.Texto, "")
             If objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 14).DisplayText) <> sCodAnt Then
-                SqlCampos = SqlCampos & ",numTarifa1=" & objFunciones.PuntosXComas(CSng(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 14).DisplayText), False)
+                SqlCampos = SqlCampos & ",numTarifa1=" & objFunciones.PuntosXComas(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 14).DisplayText, False)
                 sMsgLog = sMsgLog & "Cambio del Campo Dto. Prove: " & sCodAnt & " por " & objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 14).DisplayText) & vbCrLf
             End If
         End If
@@ -582,42 +582,42 @@ Public Class frmImportadorTarifas
         End If
         If objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 7).DisplayText) <> "" Then
             SqlCampos1 = SqlCampos1 & ",numAnchura"
-            SqlCampos2 = SqlCampos2 & ",'" & objFunciones.PuntosXComas(CSng(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 7).DisplayText), False) & "'"
+            SqlCampos2 = SqlCampos2 & ",'" & objFunciones.PuntosXComas(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 7).DisplayText, False) & "'"
             sMsgLog = sMsgLog & "Ancho: " & objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 7).DisplayText) & vbCrLf
         End If
         If objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 8).DisplayText) <> "" Then
             SqlCampos1 = SqlCampos1 & ",numAltura"
-            SqlCampos2 = SqlCampos2 & ",'" & objFunciones.PuntosXComas(CSng(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 8).DisplayText), False) & "'"
+            SqlCampos2 = SqlCampos2 & ",'" & objFunciones.PuntosXComas(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 8).DisplayText, False) & "'"
             sMsgLog = sMsgLog & "Largo: " & objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 8).DisplayText) & vbCrLf
         End If
         If objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 9).DisplayText) <> "" Then
             SqlCampos1 = SqlCampos1 & ",numProfundo"
-            SqlCampos2 = SqlCampos2 & ",'" & objFunciones.PuntosXComas(CSng(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 9).DisplayText), False) & "'"
+            SqlCampos2 = SqlCampos2 & ",'" & objFunciones.PuntosXComas(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 9).DisplayText, False) & "'"
             sMsgLog = sMsgLog & "Profundo: " & objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 9).DisplayText) & vbCrLf
         End If
         If objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 10).DisplayText) <> "" Then
             SqlCampos1 = SqlCampos1 & ",numPeso"
-            SqlCampos2 = SqlCampos2 & ",'" & objFunciones.PuntosXComas(CSng(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 10).DisplayText), False) & "'"
+            SqlCampos2 = SqlCampos2 & ",'" & objFunciones.PuntosXComas(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 10).DisplayText, False) & "'"
             sMsgLog = sMsgLog & "Peso: " & objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 10).DisplayText) & vbCrLf
         End If
         If objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 11).DisplayText) <> "" Then
             SqlCampos1 = SqlCampos1 & ",numTarifaCoste"
-            SqlCampos2 = SqlCampos2 & ",'" & objFunciones.PuntosXComas(CSng(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 11).DisplayText), False) & "'"
+            SqlCampos2 = SqlCampos2 & ",'" & objFunciones.PuntosXComas(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 11).DisplayText, False) & "'"
             sMsgLog = sMsgLog & "P. Tarifa Prove: " & objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 11).DisplayText) & vbCrLf
         End If
         If objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 12).DisplayText) <> "" Then
             SqlCampos1 = SqlCampos1 & ",numDtoTarifaCoste"
-            SqlCampos2 = SqlCampos2 & ",'" & objFunciones.PuntosXComas(CSng(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 12).DisplayText), False) & "'"
+            SqlCampos2 = SqlCampos2 & ",'" & objFunciones.PuntosXComas(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 12).DisplayText, False) & "'"
             sMsgLog = sMsgLog & "Dto. Prove: " & objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 12).DisplayText) & vbCrLf
         End If
         If objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 13).DisplayText) <> "" Then
             SqlCampos1 = SqlCampos1 & ",numCoste"
-            SqlCampos2 = SqlCampos2 & ",'" & objFunciones.PuntosXComas(CSng(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 13).DisplayText), False) & "'"
+            SqlCampos2 = SqlCampos2 & ",'" & objFunciones.PuntosXComas(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 13).DisplayText, False) & "'"
             sMsgLog = sMsgLog & "P. Coste: " & objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 13).DisplayText) & vbCrLf
         End If
         If objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 14).DisplayText) <> "" Then
             SqlCampos1 = SqlCampos1 & ",numTarifa1"
-            SqlCampos2 = SqlCampos2 & ",'" & objFunciones.PuntosXComas(CSng(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 14).DisplayText), False) & "'"
+            SqlCampos2 = SqlCampos2 & ",'" & objFunciones.PuntosXComas(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 14).DisplayText, False) & "'"
             sMsgLog = sMsgLog & "PVP: " & objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 14).DisplayText) & vbCrLf
         End If
 

@@ -244,6 +244,31 @@ Public Class TrabajosAuxiliaresTests
         Assert.Equal(1L, CLng(p.Sql("SELECT COUNT(*) FROM Almacen1 WHERE IdArticulo='LORE17'")))
     End Sub
 
+    ' Text in a numeric column counts as 0 and the rows after it are still imported: an article updated, a new one and
+    ' another with its PVP.
+    <Fact>
+    Public Sub LaTarifaConTextoEnUnaColumnaNumericaSigueImportando()
+        p.Sql("INSERT INTO Proveedores (numCdProveedor, strNombre) VALUES (17055, 'Proveedor 17055')")
+        p.Sql("INSERT INTO TiposIva (numCodigo, strDescripcion, numTpcIva) VALUES (17056, 'IVA 17056', 21)")
+        p.Sql("INSERT INTO Articulos (strReferencia, strRefProve, numTarifaCoste) VALUES ('N17-P17055', 'P17055', 5)")
+        p.EnVentana(Of frmImportadorTarifas)("btnImportarTarifas", Sub(f)
+                                                                     Dim hoja = f.SpreadsheetControl1.ActiveWorksheet
+                                                                     hoja.Cells(1, 1).Value = "P17055" : hoja.Cells(1, 11).Value = "consultar"
+                                                                     hoja.Cells(2, 1).Value = "P17056" : hoja.Cells(2, 14).Value = "consultar"
+                                                                     hoja.Cells(3, 1).Value = "P17057" : hoja.Cells(3, 14).Value = 12.5
+                                                                     M(f, "slueAlmacen").EditValue = 1
+                                                                     M(f, "slueProveedor").EditValue = 17055
+                                                                     M(f, "slueTipoIva").EditValue = 17056
+                                                                     M(f, "chkUsarFam").Checked = False
+                                                                     M(f, "chkNoUsarComposicion").Checked = True
+                                                                     M(f, "txtInicio").EditValue = "N17"
+                                                                     M(f, "cmdImportar").PerformClick()
+                                                                 End Sub)
+        Assert.Equal(0.0, CDbl(p.Sql("SELECT numTarifaCoste FROM Articulos WHERE strRefProve='P17055'")))
+        Assert.Equal(0.0, CDbl(p.Sql("SELECT numTarifa1 FROM Articulos WHERE strRefProve='P17056'")))
+        Assert.Equal(12.5, CDbl(p.Sql("SELECT numTarifa1 FROM Articulos WHERE strReferencia='N17-P17057'")))
+    End Sub
+
     ' Tipos de I.V.A.: two types with decimal rates keep their rates and each account in its own column.
     <Fact>
     Public Sub DosTiposDeIvaConDecimalesSeGuardan()
