@@ -347,6 +347,7 @@ Public Class frmImportadorTarifas
         Else
             sReferencia = objFunciones.CaracterNoValido(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText)
         End If
+        If sReferencia = "" Then Exit Sub
 
         Dim SqlCampos As String = ""
         Dim sMsgLog As String
@@ -526,6 +527,7 @@ Public Class frmImportadorTarifas
         If txtEli2.Text <> "" Then sReferencia = Replace(sReferencia, txtEli2.Text, "")
         If txtEli3.Text <> "" Then sReferencia = Replace(sReferencia, txtEli3.Text, "")
         If txtEli4.Text <> "" Then sReferencia = Replace(sReferencia, txtEli4.Text, "")
+        If sReferencia = "" Then Exit Sub
 
         SqlCampos1 = "strReferencia"
         SqlCampos2 = "@p0"

@@ -269,6 +269,30 @@ Public Class TrabajosAuxiliaresTests
         Assert.Equal(12.5, CDbl(p.Sql("SELECT numTarifa1 FROM Articulos WHERE strReferencia='N17-P17057'")))
     End Sub
 
+    ' With the own reference taken from the sheet, a row with none is neither added nor logged as updated; the next row
+    ' is added under its own reference.
+    <Fact>
+    Public Sub LaTarifaSinReferenciaPropiaNoSeImporta()
+        p.Sql("INSERT INTO Proveedores (numCdProveedor, strNombre) VALUES (17058, 'Proveedor 17058')")
+        p.Sql("INSERT INTO TiposIva (numCodigo, strDescripcion, numTpcIva) VALUES (17059, 'IVA 17059', 21)")
+        p.Sql("INSERT INTO Articulos (strReferencia, strRefProve, strDescripcion) VALUES ('R17058', 'P17058C', 'Antes 17058')")
+        p.EnVentana(Of frmImportadorTarifas)("btnImportarTarifas", Sub(f)
+                                                                     Dim hoja = f.SpreadsheetControl1.ActiveWorksheet
+                                                                     hoja.Cells(1, 1).Value = "P17058A"
+                                                                     hoja.Cells(2, 1).Value = "P17058C" : hoja.Cells(2, 2).Value = "Nueva 17058"
+                                                                     hoja.Cells(3, 0).Value = "R17059" : hoja.Cells(3, 1).Value = "P17058B"
+                                                                     M(f, "slueAlmacen").EditValue = 1
+                                                                     M(f, "slueProveedor").EditValue = 17058
+                                                                     M(f, "slueTipoIva").EditValue = 17059
+                                                                     M(f, "chkUsarFam").Checked = False
+                                                                     M(f, "chkNoUsarComposicion").Checked = False
+                                                                     M(f, "cmdImportar").PerformClick()
+                                                                 End Sub)
+        Assert.Equal(0L, CLng(p.Sql("SELECT COUNT(*) FROM Articulos WHERE strRefProve='P17058A'")))
+        Assert.Equal(0L, CLng(p.Sql("SELECT COUNT(*) FROM Inciden WHERE strDatos LIKE '%Nueva 17058%'")))
+        Assert.Equal("R17059", p.Sql("SELECT strReferencia FROM Articulos WHERE strRefProve='P17058B'"))
+    End Sub
+
     ' Tipos de I.V.A.: two types with decimal rates keep their rates and each account in its own column.
     <Fact>
     Public Sub DosTiposDeIvaConDecimalesSeGuardan()
