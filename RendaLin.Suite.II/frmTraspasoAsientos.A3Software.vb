@@ -121,9 +121,9 @@ Partial Public Class frmTraspasoAsientos
 
             sCadena = sCadena & sTipoFico
 
-            ' Takes the first five and the last five characters of the document number. A
-            ' ten-character number passes unchanged. A longer one loses its middle characters.
-            sCadena = sCadena & Microsoft.VisualBasic.Left(dr.Item("sDOCUMENTO"), 5) & Microsoft.VisualBasic.Right(dr.Item("sDOCUMENTO"), 5)
+            ' The document number fills ten positions: a number of ten characters or fewer is written
+            ' once, padded with spaces. A longer one keeps its first five and last five characters.
+            sCadena = sCadena & objFunciones.AsignarLongitudCadena(If(Len(dr.Item("sDOCUMENTO")) > 10, Microsoft.VisualBasic.Left(dr.Item("sDOCUMENTO"), 5) & Microsoft.VisualBasic.Right(dr.Item("sDOCUMENTO"), 5), dr.Item("sDOCUMENTO")), 10, False, False)
 
             sInstruc = "I"
 
@@ -294,7 +294,7 @@ Partial Public Class frmTraspasoAsientos
 
             sCadena = sCadena & sTipoFico
 
-            sCadena = sCadena & Microsoft.VisualBasic.Left(dr.Item("sDOCUMENTO"), 5) & Microsoft.VisualBasic.Right(dr.Item("sDOCUMENTO"), 5)
+            sCadena = sCadena & objFunciones.AsignarLongitudCadena(If(Len(dr.Item("sDOCUMENTO")) > 10, Microsoft.VisualBasic.Left(dr.Item("sDOCUMENTO"), 5) & Microsoft.VisualBasic.Right(dr.Item("sDOCUMENTO"), 5), dr.Item("sDOCUMENTO")), 10, False, False)
 
             sInstruc = "U"
 
@@ -483,7 +483,7 @@ Partial Public Class frmTraspasoAsientos
 
             sCadena = sCadena & sTipoFico
 
-            sCadena = sCadena & Microsoft.VisualBasic.Left(dr.Item("sDOCUMENTO"), 5) & Microsoft.VisualBasic.Right(dr.Item("sDOCUMENTO"), 5)
+            sCadena = sCadena & objFunciones.AsignarLongitudCadena(If(Len(dr.Item("sDOCUMENTO")) > 10, Microsoft.VisualBasic.Left(dr.Item("sDOCUMENTO"), 5) & Microsoft.VisualBasic.Right(dr.Item("sDOCUMENTO"), 5), dr.Item("sDOCUMENTO")), 10, False, False)
 
             sInstruc = " "
 

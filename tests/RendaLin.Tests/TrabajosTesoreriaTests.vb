@@ -233,8 +233,8 @@ Public Class TrabajosTesoreriaTests
 
     ' Traspaso de asientos (A3): the accounting path and company code set in the settings window; without an entry
     ' number nothing is selected; the selected invoice entries are written to SUENLACE.DAT with their date, amount,
-    ' income account and VAT and withholding rates, and marked as transferred; Clasic Conta 6 leaves the entries it
-    ' does not write untransferred.
+    ' income account and VAT and withholding rates and a short document number written once, and marked as transferred;
+    ' Clasic Conta 6 writes an invoice's short document number once and leaves the entries it does not write untransferred.
     <Fact>
     Public Sub ElTraspasoEscribeElAsientoEnElFicheroDeEnlace()
         Dim sRuta = IO.Path.Combine(IO.Path.GetTempPath(), "conta-" & Guid.NewGuid().ToString("N"))
@@ -249,7 +249,8 @@ Public Class TrabajosTesoreriaTests
         For Each a In {({"13071", "43013070", "121", "0", "0", "0", "FacClientes"}), ({"13071", "70500000", "0", "100", "0", "0", "FacClientes"}), ({"13071", "47700000", "0", "21", "21", "100", "FacClientes"}),
                        ({"13072", "43013070", "104", "0", "0", "0", "FacClientes"}), ({"13072", "70000000", "0", "100", "0", "0", "FacClientes"}), ({"13072", "47700000", "0", "4", "4", "100", "FacClientes"}),
                        ({"13073", "40013073", "0", "114", "0", "0", "FacProveedores"}), ({"13073", "60000000", "100", "0", "0", "0", "FacProveedores"}), ({"13073", "47200000", "21", "0", "21", "100", "FacProveedores"}), ({"13073", "47510000", "0", "7", "0", "0", "FacProveedores"}),
-                       ({"13074", "57000000", "50", "0", "0", "0", "CajaMovi"}), ({"13074", "43013070", "0", "50", "0", "0", "CajaMovi"}), ({"13075", "62900000", "30", "0", "0", "0", "Manual"}), ({"13075", "57000000", "0", "30", "0", "0", "Manual"})}
+                       ({"13074", "57000000", "50", "0", "0", "0", "CajaMovi"}), ({"13074", "43013070", "0", "50", "0", "0", "CajaMovi"}), ({"13075", "62900000", "30", "0", "0", "0", "Manual"}), ({"13075", "57000000", "0", "30", "0", "0", "Manual"}),
+                       ({"13076", "43013070", "121", "0", "0", "0", "FacClientes"})}
             p.Sql("INSERT INTO XDiario (ASIEN, FECHA, sDOCUMENTO, SUBCTA, TITULO, CONCEPTO, EURODEBE, EUROHABER, IVA, BASEEURO, BOLTRAS, sCLAVE, TABLA) VALUES (@p0, @p1, 'A0' + @p0, @p2, 'Titulo', 'Fra. ' + @p0, @p3, @p4, @p5, @p6, 0, 'A', @p7)",
                   a(0), New Date(2013, 7, 5), a(1), CDbl(a(2)), CDbl(a(3)), CDbl(a(4)), CDbl(a(5)), a(6))
         Next
@@ -283,16 +284,17 @@ Public Class TrabajosTesoreriaTests
                 f.nbAceptarA3Software.PerformClick()
                 ' The Clasic Conta 6 export writes nothing for a cash movement or a manual entry, so it leaves them to
                 ' be transferred.
-                c("txtAsienDesde").EditValue = 13074 : c("txtAsienHasta").EditValue = 13075
+                c("txtAsienDesde").EditValue = 13074 : c("txtAsienHasta").EditValue = 13076
                 Programa.Clic(f, "btnSeleccionar", False)
                 f.nbClasicConta6.PerformClick()
             End Sub)
-        Assert.True(IO.File.Exists(IO.Path.Combine(sRuta, "Xdiario.txt")))
+        Assert.Contains(New String(" "c, 50) & "A013076   " & New String(" "c, 99), IO.File.ReadAllText(IO.Path.Combine(sRuta, "Xdiario.txt")))
         Assert.Equal(0, CInt(p.Sql("SELECT COUNT(*) FROM XDiario WHERE ASIEN IN (13074, 13075) AND BOLTRAS=1")))
         Dim sFichero = IO.File.ReadAllText(IO.Path.Combine(sRuta, "SUENLACE.DAT"))
         Assert.Contains("20130705", sFichero)
         Assert.Contains("+0000000121.00", sFichero)
         Assert.DoesNotContain("yyyyMMdd", sFichero)
+        Assert.Contains("1A013070   IFra. 13070", sFichero)
         ' The services invoice's VAT line carries its income account and that account's title.
         Assert.Contains("41307201307059705000000000Titulo", sFichero)
         ' The 4% VAT rate and the 7% withholding rate fill their five positions.
