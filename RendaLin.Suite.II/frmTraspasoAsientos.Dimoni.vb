@@ -71,7 +71,7 @@ Partial Public Class frmTraspasoAsientos
     ''' </summary>
     Private Sub DIMONICAPTE(ByVal sAsiento As Long, ByVal sw As StreamWriter, ByVal sTabla As String)
         Dim strSql As String, sLin As String, sDHCL As String
-        Dim strSoloFactura As String
+        Dim strSoloFactura As String = "#"
 
 
         ' ORDER BY SUBCTA fixes which row counts as the first line of the entry.
@@ -83,8 +83,8 @@ Partial Public Class frmTraspasoAsientos
         For Each drwAsientos As DataRow In dwdDatos.Rows
 
             ' strSoloFactura is set from the 43 or 40/41 prefix and kept for the rest of the
-            ' entry. Rows are ordered by SUBCTA, so an account starting 40, 41 or 43 sorts ahead
-            ' of a 5xx account and sets the flag before that row is built.
+            ' entry; with neither it stays an empty field. Rows are ordered by SUBCTA, so an account
+            ' starting 40, 41 or 43 sorts ahead of a 5xx account and sets the flag before that row is built.
             If Strings.Left(drwAsientos("SUBCTA"), 2) = "43" Then strSoloFactura = "C#"
             If Strings.Left(drwAsientos("SUBCTA"), 2) = "40" Or Strings.Left(drwAsientos("SUBCTA"), 2) = "41" Then strSoloFactura = "P#"
 
@@ -98,7 +98,8 @@ Partial Public Class frmTraspasoAsientos
             Else
                 sLin = sLin & "0#"
             End If
-            ' Cash movements take C# or P# from the account prefix seen, not from the table name.
+            ' Cash movements take C# or P# from the account prefix seen, not from the table name, and
+            ' an empty field when the entry has no customer or supplier account.
             If sTabla = "FacClientes" Then sLin = sLin & "C#"
             If sTabla = "FacProveedores" Then sLin = sLin & "P#"
             If sTabla = "CajaMovi" Then sLin = sLin & strSoloFactura
@@ -157,7 +158,8 @@ Partial Public Class frmTraspasoAsientos
 
             ' For cash movements, a customer entry (C#) writes 43 on the credit side and every
             ' other account on the debit side. A supplier entry reverses this: 40/41 on the debit
-            ' side, every other account on the credit side.
+            ' side, every other account on the credit side. An entry with neither, such as a cash
+            ' expense, writes each row on its own side.
             If sTabla = "CajaMovi" Then
                 'FECHA Y REFERENCIA CV / QTOS NO
                 If strSoloFactura = "C#" Then
@@ -168,7 +170,7 @@ Partial Public Class frmTraspasoAsientos
                         sLin = sLin & drwAsientos("EURODEBE") & "#"
                         sDHCL = "D"
                     End If
-                Else
+                ElseIf strSoloFactura = "P#" Then
                     If Strings.Left(drwAsientos("SUBCTA"), 2) = "40" Or Strings.Left(drwAsientos("SUBCTA"), 2) = "41" Then
                         sLin = sLin & drwAsientos("EURODEBE") & "#"
                         sDHCL = "D"
@@ -176,6 +178,12 @@ Partial Public Class frmTraspasoAsientos
                         sLin = sLin & drwAsientos("EUROHABER") & "#"
                         sDHCL = "H"
                     End If
+                ElseIf drwAsientos("EURODEBE") <> 0 Then
+                    sLin = sLin & drwAsientos("EURODEBE") & "#"
+                    sDHCL = "D"
+                Else
+                    sLin = sLin & drwAsientos("EUROHABER") & "#"
+                    sDHCL = "H"
                 End If
             End If
 

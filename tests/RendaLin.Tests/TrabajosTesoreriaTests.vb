@@ -234,7 +234,8 @@ Public Class TrabajosTesoreriaTests
     ' Traspaso de asientos (A3): the accounting path and company code set in the settings window; without an entry
     ' number nothing is selected; the selected invoice entries are written to SUENLACE.DAT with their date, amount,
     ' income account and VAT and withholding rates and a short document number written once, and marked as transferred;
-    ' Clasic Conta 6 writes an invoice's short document number once and leaves the entries it does not write untransferred.
+    ' Clasic Conta 6 writes an invoice's short document number once and leaves the entries it does not write untransferred;
+    ' Dimoni writes a customer's cash receipt and a cash expense with no customer or supplier on their sides.
     <Fact>
     Public Sub ElTraspasoEscribeElAsientoEnElFicheroDeEnlace()
         Dim sRuta = IO.Path.Combine(IO.Path.GetTempPath(), "conta-" & Guid.NewGuid().ToString("N"))
@@ -250,7 +251,7 @@ Public Class TrabajosTesoreriaTests
                        ({"13072", "43013070", "104", "0", "0", "0", "FacClientes"}), ({"13072", "70000000", "0", "100", "0", "0", "FacClientes"}), ({"13072", "47700000", "0", "4", "4", "100", "FacClientes"}),
                        ({"13073", "40013073", "0", "114", "0", "0", "FacProveedores"}), ({"13073", "60000000", "100", "0", "0", "0", "FacProveedores"}), ({"13073", "47200000", "21", "0", "21", "100", "FacProveedores"}), ({"13073", "47510000", "0", "7", "0", "0", "FacProveedores"}),
                        ({"13074", "57000000", "50", "0", "0", "0", "CajaMovi"}), ({"13074", "43013070", "0", "50", "0", "0", "CajaMovi"}), ({"13075", "62900000", "30", "0", "0", "0", "Manual"}), ({"13075", "57000000", "0", "30", "0", "0", "Manual"}),
-                       ({"13076", "43013070", "121", "0", "0", "0", "FacClientes"})}
+                       ({"13076", "43013070", "121", "0", "0", "0", "FacClientes"}), ({"13077", "57000000", "0", "30", "0", "0", "CajaMovi"}), ({"13077", "62900000", "30", "0", "0", "0", "CajaMovi"})}
             p.Sql("INSERT INTO XDiario (ASIEN, FECHA, sDOCUMENTO, SUBCTA, TITULO, CONCEPTO, EURODEBE, EUROHABER, IVA, BASEEURO, BOLTRAS, sCLAVE, TABLA) VALUES (@p0, @p1, 'A0' + @p0, @p2, 'Titulo', 'Fra. ' + @p0, @p3, @p4, @p5, @p6, 0, 'A', @p7)",
                   a(0), New Date(2013, 7, 5), a(1), CDbl(a(2)), CDbl(a(3)), CDbl(a(4)), CDbl(a(5)), a(6))
         Next
@@ -287,9 +288,17 @@ Public Class TrabajosTesoreriaTests
                 c("txtAsienDesde").EditValue = 13074 : c("txtAsienHasta").EditValue = 13076
                 Programa.Clic(f, "btnSeleccionar", False)
                 f.nbClasicConta6.PerformClick()
+                Assert.Equal(0, CInt(p.Sql("SELECT COUNT(*) FROM XDiario WHERE ASIEN IN (13074, 13075) AND BOLTRAS=1")))
+                c("txtAsienHasta").EditValue = 13077
+                Programa.Clic(f, "btnSeleccionar", False)
+                f.nbDimoni.PerformClick()
             End Sub)
         Assert.Contains(New String(" "c, 50) & "A013076   " & New String(" "c, 99), IO.File.ReadAllText(IO.Path.Combine(sRuta, "Xdiario.txt")))
-        Assert.Equal(0, CInt(p.Sql("SELECT COUNT(*) FROM XDiario WHERE ASIEN IN (13074, 13075) AND BOLTRAS=1")))
+        ' The cash expense has no customer or supplier account: its type field is empty and each row keeps its side.
+        Dim sCapte = IO.File.ReadAllText(IO.Path.Combine(sRuta, "CAPTE.FXD")).Replace(New String(" "c, 20) & "#", "#")
+        Assert.Contains("#43013070#1#C#AAA###Fra. 13074#50#H#", sCapte)
+        Assert.Contains("#57000000#1##AAA###Fra. 13077#30#H#", sCapte)
+        Assert.Contains("#62900000#0##AAA###Fra. 13077#30#D#", sCapte)
         Dim sFichero = IO.File.ReadAllText(IO.Path.Combine(sRuta, "SUENLACE.DAT"))
         Assert.Contains("20130705", sFichero)
         Assert.Contains("+0000000121.00", sFichero)
