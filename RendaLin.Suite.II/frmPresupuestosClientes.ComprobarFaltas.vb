@@ -103,6 +103,10 @@ Partial Public Class frmPresupuestosClientes
             sSql = "UPDATE ConPreClientes SET numDto =0 " &
                 " WHERE strNumPresupuesto = '" & txtNumeroDoc.Text.Replace("'", "''") & "' AND numPrecio<>0"
             objFunciones.ExecuteSql(sSql)
+            ' The commercial discount itself is removed from the header and the screen, so the totals
+            ' below and the dialog's base no longer take it off.
+            objFunciones.ExecuteSql("UPDATE PreClientes SET numPorDtoPP=0, numDescuentoPP=0 WHERE strNumPresupuesto=@p0", txtNumeroDoc.Text)
+            txtPorDtoComerial.EditValue = 0 : txtImpDtoComercial.EditValue = 0
 
             MostrarDetalles()
             MostrarTotales()

@@ -304,4 +304,27 @@ Public Class TrabajosPresupuestosTests
             Assert.Equal(2, CInt(p.Sql($"SELECT COUNT(*) FROM Con{d(3)} WHERE {d(4)}=@p0", d(0))))
         Next
     End Sub
+
+    ' Descuento sobre la base imponible (cmdBaseImpDto) while editing a quote of base 30 with a 10% commercial discount,
+    ' its removal confirmed and 24 asked for: the commercial discount is gone and the lines carry the cut, 24 + VAT.
+    <Fact>
+    Public Sub ElDescuentoSobreLaBaseQuitaElDescuentoComercial()
+        Datos(20500, 20501, 20502)
+        Dim dialogo As Func(Of Form, Boolean) = Function(d)
+                                                    If d.GetType() IsNot GetType(frmCalculoDtoBaseImp) Then Return False
+                                                    Programa.Buscar(Of BaseEdit)(d, "txtNuevaBI").EditValue = 24
+                                                    Programa.Clic(d, "cmdBaseImpDto", False)
+                                                    Return True
+                                                End Function
+        Dim sPresu = Documento(Of frmPresupuestosClientes)("btnPresupuestosV", 20500, "A", Sub(f)
+                                                                                               p.Cuando(dialogo)
+                                                                                               Campo(Campo(f, "CtlBarraMtoGestion1"), "aceEditar").PerformClick()
+                                                                                               Programa.Buscar(Of BaseEdit)(f, "txtPorDtoComerial").EditValue = 10
+                                                                                               Programa.Clic(f, "cmdBaseImpDto", False)
+                                                                                               Campo(Campo(f, "CtlBarraMtoGestion1"), "aceValidar").PerformClick()
+                                                                                           End Sub)
+        Assert.Contains(p.Mensajes, Function(m) m.StartsWith("Se ha Detectado un Descuento Comercial"))
+        Assert.Equal(0.0, CDbl(p.Sql("SELECT numPorDtoPP + numDescuentoPP FROM PreClientes WHERE strNumPresupuesto=@p0", sPresu)), 2)
+        Assert.Equal(29.04, CDbl(p.Sql("SELECT numTotalPresupuesto FROM PreClientes WHERE strNumPresupuesto=@p0", sPresu)), 2)
+    End Sub
 End Class
