@@ -55,6 +55,31 @@ Public Class TrabajosTesoreriaTests
         Assert.Equal(363.0, CDbl(p.Sql("SELECT SUM(EURODEBE) FROM XDiario WHERE SUBCTA='43013010' AND TABLA='FacClientes'")), 2)
     End Sub
 
+    ' Facturas sin vencimientos, customer and supplier side, with one invoice of each that has no VAT summary (as an
+    ' invoice made from delivery notes): the other gets its journal entry, and the one without a summary none.
+    <Fact>
+    Public Sub LaFacturaSinResumenDeIvaNoDetieneLosVencimientos()
+        p.Sql("INSERT INTO FormasPago (numCdFormaPago, strNombre, numVtos, num1erVto) VALUES (13015, 'CONTADO 13015', 1, '0')")
+        Facturas("FacClientes", 13015, "A013015", New Date(2013, 5, 2), 100, "A013016", New Date(2013, 5, 3), 200)
+        Facturas("FacProveedores", 13015, "P013015", New Date(2013, 5, 2), 100, "P013016", New Date(2013, 5, 3), 200)
+        p.Sql("DELETE FROM ResumenIva WHERE strNumDocumento IN ('A013016', 'P013016')")
+        p.EnVentana(Of frmFacturasSinVtos)("btnFacturasSinVtos",
+            Sub(f)
+                f.dtDeFecha.EditValue = New Date(2013, 5, 1) : f.dtAFecha.EditValue = New Date(2013, 5, 31)
+                For Each o In {({0, "numCdCliente"}), ({1, "numCdProvedor"})}
+                    f.rgOptions.SelectedIndex = CInt(o(0))
+                    Programa.Clic(f, "cmdSeleccionar", False)
+                    For Each r As DataRow In CType(f.CtlDocumentosII1.GridControl.DataSource, DataTable).Select(o(1) & "=13015")
+                        r("bolSelected") = True
+                    Next
+                    Programa.Clic(f, "cmdGenerar", False)
+                Next
+            End Sub)
+        Assert.Equal(121.0, CDbl(p.Sql("SELECT SUM(EURODEBE) FROM XDiario WHERE SUBCTA='43013015' AND TABLA='FacClientes'")), 2)
+        Assert.Equal(106.0, CDbl(p.Sql("SELECT SUM(EUROHABER) FROM XDiario WHERE SUBCTA='40013015' AND TABLA='FacProveedores'")), 2)
+        Assert.Equal(0, CInt(p.Sql("SELECT COUNT(*) FROM XDiario WHERE sDOCUMENTO IN ('A013016', 'P013016')")))
+    End Sub
+
     ' Diario: all entries (an invoice's and a manual one) are listed; the invoices' option lists the invoice's
     ' alone; a title changed in the grid is saved; a posted cash entry deleted with the Delete key is un-posted
     ' with its cash movement.
