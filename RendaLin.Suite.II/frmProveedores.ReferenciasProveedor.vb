@@ -56,7 +56,7 @@ Partial Public Class frmProveedores
             Case Type.GetType("System.String"), Type.GetType("System.DateTime")
                 sSql = "UPDATE Proveedores_Ref SET " & e.Column.FieldName & "='" & objFunciones.CaracterNoValido(e.Value) & "' WHERE numID =" & View.GetRowCellValue(e.RowHandle, "numID")
             Case Type.GetType("System.Single"), Type.GetType("System.Decimal"), Type.GetType("System.Int32")
-                sSql = "UPDATE Proveedores_Ref SET " & e.Column.FieldName & "=" & objFunciones.PuntosXComas(CSng(e.Value), False) & " WHERE numID =" & View.GetRowCellValue(e.RowHandle, "numID")
+                sSql = "UPDATE Proveedores_Ref SET " & e.Column.FieldName & "=" & objFunciones.PuntosXComas(e.Value, False) & " WHERE numID =" & View.GetRowCellValue(e.RowHandle, "numID")
         End Select
 
         objFunciones.ExecuteSql(sSql)

@@ -153,6 +153,35 @@ Public Class TrabajosFicherosTests
         Assert.Equal({True, False}, bEscribe.ToArray())
     End Sub
 
+    ' The supplier's references (nbReferenciasProv): a quantity cleared in the grid is saved as 0, and one changed
+    ' is saved as typed.
+    <Fact>
+    Public Sub LaCantidadBorradaDeUnaReferenciaDelProveedorSeGuardaACero()
+        p.Sql("INSERT INTO Proveedores (numCdProveedor, strNombre) VALUES (10025, 'Proveedor 10025')")
+        For Each n In {10025, 10026}
+            p.Sql("INSERT INTO Proveedores_Ref (numID, numCdProveedor, strRefProve, strDescripcion, numCantidad) VALUES (@p0, 10025, @p1, 'Ref', 4)", n, "P" & n)
+        Next
+        p.Cuando(Function(f)
+                     If f.GetType() IsNot GetType(frmProveedores) Then Return False
+                     Dim b = Programa.Buscar(Of ctlBusquedas)(f, "CtlBusquedas1")
+                     b.grdBuscarView.FocusedRowHandle = b.grdBuscarView.LocateByValue(b.grdBuscarView.Columns(0).FieldName, "10025")
+                     Programa.DobleClic(b.grdBuscar)
+                     Return True
+                 End Function)
+        p.Cuando(Function(f)
+                     Dim fp = TryCast(f, frmProveedores)
+                     If fp Is Nothing OrElse CStr(Programa.Buscar(Of DevExpress.XtraEditors.BaseEdit)(f, "txtCodigo").EditValue) <> "10025" Then Return False
+                     fp.nbReferenciasProv.PerformClick()
+                     Dim v = fp.grdRefProveView
+                     v.SetRowCellValue(v.LocateByValue("numID", 10025), "numCantidad", DBNull.Value)
+                     v.SetRowCellValue(v.LocateByValue("numID", 10026), "numCantidad", 2.5)
+                     Return Cerrar(f)
+                 End Function)
+        p.Pulsar("btnProveedores")
+        Dim valores = {10025, 10026}.Select(Function(n) CDbl(p.Sql("SELECT numCantidad FROM Proveedores_Ref WHERE numID=@p0", n))).ToArray()
+        Assert.True({0.0, 2.5}.SequenceEqual(valores), String.Join(", ", valores) & " " & String.Join(" | ", p.Mensajes))
+    End Sub
+
     ' Each table of Auxiliares.frmAuxiliar opened from the ribbon: a cell changed in the grid and the Delete key
     ' reach that row alone (the key that ColClavePrincipal finds). FormasPago and TiposIva are left out: their
     ' branches of frmAuxiliar belong to another job.
