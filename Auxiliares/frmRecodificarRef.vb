@@ -85,11 +85,12 @@ Public Class frmRecodificarRef
     ''' Renames the reference in row nRow across every table below. Columns are read by position: A
     ''' is the old code, B the new code, C the family, D the subfamily and E the description. Data
     ''' comes from the active worksheet, so the caller's checks apply to the same row only while
-    ''' that sheet is the first one. Statements are sent one at a time, and no transaction is opened
-    ''' in this method.
+    ''' that sheet is the first one. Statements are sent one at a time in one transaction: if any
+    ''' fails, the row's changes are rolled back and False is returned.
     ''' </summary>
-    Private Sub RecodificarReferencia(ByVal nRow As Integer)
+    Private Function RecodificarReferencia(ByVal nRow As Integer) As Boolean
         Dim sSql As String
+        Dim bCorrecto As Boolean = objFunciones.ExecuteSql("BEGIN TRANSACTION")
 
         ' Family and subfamily (columns C and D) are written only to Articulos. The other tables
         ' receive at most the new code and the description.
@@ -97,13 +98,13 @@ Public Class frmRecodificarRef
              & "', strCodFamilia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 2).DisplayText)) _
              & "', strCodSubFamilia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 3).DisplayText)) _
              & "' WHERE strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText)) & "'"
-        objFunciones.ExecuteSql(sSql)
+        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
 
         sSql = "UPDATE ArticulosImagen SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' WHERE strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText)) & "'"
-        objFunciones.ExecuteSql(sSql)
+        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
 
         sSql = "UPDATE AliasRef SET sReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' WHERE sReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText)) & "'"
-        objFunciones.ExecuteSql(sSql)
+        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
 
         sSql = "SELECT numCdAlmacen FROM Almacenes"
         Dim dtAlmacenes As DataTable = objFunciones.LlenarDataTable(sSql)
@@ -114,7 +115,7 @@ Public Class frmRecodificarRef
                 ' numCdAlmacen, so warehouse 3 gives Almacen3. In those tables the key column is
                 ' idArticulo rather than strReferencia.
                 sSql = "UPDATE Almacen" & dr("numCdAlmacen") & " SET idArticulo='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' WHERE idArticulo='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText)) & "'"
-                objFunciones.ExecuteSql(sSql)
+                bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
             Next
         End If
 
@@ -124,121 +125,122 @@ Public Class frmRecodificarRef
         sSql = "UPDATE ConPreProveedores SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strRefFabricante='" & SqlTexto(objFunciones.QuitarNulo(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText))) _
          & "',strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) _
          & "' WHERE strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText)) & "'"
-        objFunciones.ExecuteSql(sSql)
+        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
 
         sSql = "UPDATE ConPedProveedores SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strRefFabricante='" & SqlTexto(objFunciones.QuitarNulo(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText))) _
          & "',strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) _
          & "' WHERE strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText)) & "'"
-        objFunciones.ExecuteSql(sSql)
+        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
 
         sSql = "UPDATE ConAlbProveedores SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strRefFabricante='" & SqlTexto(objFunciones.QuitarNulo(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText))) _
          & "',strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) _
          & "' WHERE strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText)) & "'"
-        objFunciones.ExecuteSql(sSql)
+        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
 
         sSql = "UPDATE ConFacProveedores SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strRefFabricante='" & SqlTexto(objFunciones.QuitarNulo(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText))) _
          & "',strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) _
          & "' WHERE strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText)) & "'"
-        objFunciones.ExecuteSql(sSql)
+        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
 
         sSql = "UPDATE ConPedClientes SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strRefFabricante='" & SqlTexto(objFunciones.QuitarNulo(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText))) _
          & "',strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) _
          & "' WHERE strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText)) & "'"
-        objFunciones.ExecuteSql(sSql)
+        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
 
         sSql = "UPDATE ConAlbClientes SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strRefFabricante='" & SqlTexto(objFunciones.QuitarNulo(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText))) _
          & "',strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) _
          & "' WHERE strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText)) & "'"
-        objFunciones.ExecuteSql(sSql)
+        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
 
         sSql = "UPDATE ConFacClientes SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strRefFabricante='" & SqlTexto(objFunciones.QuitarNulo(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText))) _
          & "',strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) _
          & "' WHERE strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText)) & "'"
-        objFunciones.ExecuteSql(sSql)
+        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
 
         sSql = "UPDATE ConPreClientes SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strRefFabricante='" & SqlTexto(objFunciones.QuitarNulo(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText))) _
          & "',strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) _
          & "' WHERE strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText)) & "'"
-        objFunciones.ExecuteSql(sSql)
+        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
 
         sSql = "UPDATE ConPreClientes_Versiones SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strRefFabricante='" & SqlTexto(objFunciones.QuitarNulo(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText))) _
          & "',strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) _
          & "' WHERE strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText)) & "'"
-        objFunciones.ExecuteSql(sSql)
+        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
 
         sSql = "UPDATE DtosEspeciales SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "',strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) & "' WHERE strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText)) & "'"
-        objFunciones.ExecuteSql(sSql)
+        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
 
         sSql = "UPDATE Lotes SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) _
          & "' WHERE strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText)) & "'"
-        objFunciones.ExecuteSql(sSql)
+        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
 
         ' Lotes can also be keyed by a lot code equal to the reference. This second pass renames
         ' the lot code and lot description, apart from the strReferencia update just above.
         sSql = "UPDATE Lotes SET strLote='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "',strDescriLote='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) & "' WHERE strLote='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText)) & "'"
-        objFunciones.ExecuteSql(sSql)
+        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
 
         sSql = "UPDATE OrdenReparacion SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' WHERE strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText)) & "'"
-        objFunciones.ExecuteSql(sSql)
+        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
 
         sSql = "UPDATE ConAlbClientes_Dev SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) & "' WHERE strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText)) & "'"
-        objFunciones.ExecuteSql(sSql)
+        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
 
         sSql = "UPDATE Alma_Regula SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' WHERE strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText)) & "'"
-        objFunciones.ExecuteSql(sSql)
+        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
 
         sSql = "UPDATE Articulos_Ean SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) & "' WHERE strReferencia='" & SqlTexto(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText) & "'"
-        objFunciones.ExecuteSql(sSql)
+        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
 
         sSql = "UPDATE Arti_Prove SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' WHERE strReferencia='" & SqlTexto(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText) & "'"
-        objFunciones.ExecuteSql(sSql)
+        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
 
         sSql = "UPDATE ArticulosImagen SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' WHERE strReferencia='" & SqlTexto(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText) & "'"
-        objFunciones.ExecuteSql(sSql)
+        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
 
         sSql = "UPDATE ConAlbClientes_Seg SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' WHERE strReferencia='" & SqlTexto(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText) & "'"
-        objFunciones.ExecuteSql(sSql)
+        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
 
         sSql = "UPDATE OrdenesCargaEAN SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) & "' WHERE strReferencia='" & SqlTexto(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText) & "'"
-        objFunciones.ExecuteSql(sSql)
+        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
 
         sSql = "UPDATE ArticulosAgrupacionEanDetail SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) & "' WHERE strReferencia='" & SqlTexto(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText) & "'"
-        objFunciones.ExecuteSql(sSql)
+        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
 
         sSql = "UPDATE ClientesArticulos SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) & "' WHERE strReferencia='" & SqlTexto(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText) & "'"
-        objFunciones.ExecuteSql(sSql)
+        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
 
         sSql = "UPDATE ConAlbClientes_Pendientes_Dev SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' WHERE strReferencia='" & SqlTexto(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText) & "'"
-        objFunciones.ExecuteSql(sSql)
+        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
 
         sSql = "UPDATE ConAlbProveedores_Dev SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' WHERE strReferencia='" & SqlTexto(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText) & "'"
-        objFunciones.ExecuteSql(sSql)
+        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
 
         sSql = "UPDATE ConAlbProveedores_Seg SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) & "' WHERE strReferencia='" & SqlTexto(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText) & "'"
-        objFunciones.ExecuteSql(sSql)
+        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
 
         sSql = "UPDATE ControlDisponibles SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) & "' WHERE strReferencia='" & SqlTexto(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText) & "'"
-        objFunciones.ExecuteSql(sSql)
+        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
 
         sSql = "UPDATE CRM_Material SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) & "' WHERE strReferencia='" & SqlTexto(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText) & "'"
-        objFunciones.ExecuteSql(sSql)
+        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
 
         sSql = "UPDATE Disponibilidad_Incid SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) & "' WHERE strReferencia='" & SqlTexto(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText) & "'"
-        objFunciones.ExecuteSql(sSql)
+        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
 
         sSql = "UPDATE Lotes_Eans_Relacion SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) & "' WHERE strReferencia='" & SqlTexto(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText) & "'"
-        objFunciones.ExecuteSql(sSql)
+        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
 
         sSql = "UPDATE MaterialPedido_tmp SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) & "' WHERE strReferencia='" & SqlTexto(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText) & "'"
-        objFunciones.ExecuteSql(sSql)
+        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
 
         sSql = "UPDATE Operarios_Material SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) & "' WHERE strReferencia='" & SqlTexto(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText) & "'"
-        objFunciones.ExecuteSql(sSql)
+        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
 
         sSql = "UPDATE Repre_Muestras SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) & "' WHERE strReferencia='" & SqlTexto(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText) & "'"
-        objFunciones.ExecuteSql(sSql)
+        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
 
-    End Sub
+        Return objFunciones.ExecuteSql(If(bCorrecto, "COMMIT TRANSACTION", "ROLLBACK TRANSACTION")) AndAlso bCorrecto
+    End Function
     Private Sub aceAbrir_Click(ByVal sender As Object, ByVal e As EventArgs) Handles aceAbrir.Click
         Dim openFileDialog1 As New OpenFileDialog
         openFileDialog1.InitialDirectory = "c:\"
@@ -305,8 +307,8 @@ Public Class frmRecodificarRef
                 sRef = objFunciones.Vinculo("Articulos", "strReferencia", "strReferencia", objWorksheet.Cells(j, 0).DisplayText, NumTipoDato.tpCadena, NumTipoDato.tpCadena, "")
                 sNewRef = objWorksheet.Cells(j, 1).DisplayText
 
-                ' Column F gets one of four outcomes: old code missing, new code missing, reference
-                ' renamed, or new code already in use.
+                ' Column F gets one of five outcomes: old code missing, new code missing, reference
+                ' renamed, rename failed and undone, or new code already in use.
                 If sRef = "" Then
                     objWorksheet.Cells(j, 5).Value = "No Existe la Referencia"
                 ElseIf sNewRef = "" Then
@@ -317,8 +319,7 @@ Public Class frmRecodificarRef
                     ' skipped and marked instead.
                     sNewRef = objFunciones.Vinculo("Articulos", "strReferencia", "strReferencia", objWorksheet.Cells(j, 1).DisplayText, NumTipoDato.tpCadena, NumTipoDato.tpCadena, "")
                     If sNewRef = "" Then
-                        RecodificarReferencia(j)
-                        objWorksheet.Cells(j, 5).Value = "Referencia Recodificada"
+                        objWorksheet.Cells(j, 5).Value = If(RecodificarReferencia(j), "Referencia Recodificada", "No se puede Recodificar, error al actualizar la Referencia")
                         ' Lets the sheet repaint the outcome after each row. It also lets queued
                         ' clicks run during the loop, which is why the user is warned beforehand
                         ' not to touch anything.

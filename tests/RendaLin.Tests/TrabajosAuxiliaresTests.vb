@@ -404,4 +404,39 @@ Public Class TrabajosAuxiliaresTests
         Assert.Contains("Agrupación 17063", agrupaciones)
         Assert.Equal(1, formatos)  ' the schema's grouping label
     End Sub
+
+    ' Recodificar referencias: three rows of the sheet. The first's new code still has a stock row of a deleted article,
+    ' so its stock cannot take it: none of its tables is renamed and the row says so. The second is renamed; the third's
+    ' old code does not exist.
+    <Fact>
+    Public Sub UnaReferenciaQueNoSePuedeRecodificarQuedaEntera()
+        For Each n In {17090, 17092}
+            p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES (@p0, 'Artículo')", "R" & n)
+        Next
+        For Each n In {17090, 17091, 17092}
+            p.Sql("INSERT INTO Almacen1 (IdArticulo, numIdAlmacen, numStock) VALUES (@p0, 1, 1)", "R" & n)
+        Next
+        p.Sql("INSERT INTO ConPedClientes (nIdConPedCliente, strNumPedido, strReferencia, numCantidad) VALUES (17090, 'P17090', 'R17090', 1)")
+        Dim estados As String() = Nothing
+        p.Cuando(Function(f)
+                     If f.Name <> "frmRecodificarRef" Then Return False
+                     Dim hoja = M(f, "SpreadsheetControl1").ActiveWorksheet
+                     For i = 1 To 3
+                         hoja.Cells(i, 0).Value = "R" & (17088 + 2 * i)
+                         hoja.Cells(i, 1).Value = "R" & (17089 + 2 * i)
+                     Next
+                     f.BeginInvoke(Sub()
+                                       M(f, "aceRecodificar").PerformClick()
+                                       estados = {1, 2, 3}.Select(Function(i) CStr(hoja.Cells(i, 5).DisplayText)).ToArray()
+                                       f.Close()
+                                   End Sub)
+                     Return True
+                 End Function)
+        p.Pulsar("btnRecodificarRef")
+        Assert.True({"No se puede Recodificar, error al actualizar la Referencia", "Referencia Recodificada", "No Existe la Referencia"}.SequenceEqual(estados), String.Join(", ", estados))
+        Assert.Equal(1, CInt(p.Sql("SELECT COUNT(*) FROM Articulos WHERE strReferencia='R17090'")))
+        Assert.Equal("R17090", p.Sql("SELECT strReferencia FROM ConPedClientes WHERE nIdConPedCliente=17090"))
+        Assert.Equal(1, CInt(p.Sql("SELECT COUNT(*) FROM Almacen1 WHERE IdArticulo='R17093'")))
+        Assert.Equal(1, CInt(p.Sql("SELECT COUNT(*) FROM Articulos WHERE strReferencia='R17093'")))
+    End Sub
 End Class
