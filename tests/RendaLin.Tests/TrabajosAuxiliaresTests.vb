@@ -439,4 +439,34 @@ Public Class TrabajosAuxiliaresTests
         Assert.Equal(1, CInt(p.Sql("SELECT COUNT(*) FROM Almacen1 WHERE IdArticulo='R17093'")))
         Assert.Equal(1, CInt(p.Sql("SELECT COUNT(*) FROM Articulos WHERE strReferencia='R17093'")))
     End Sub
+
+    ' Renombrar referencia, the same for one reference: the first new code's stock row is taken, so nothing is renamed;
+    ' the second is renamed everywhere.
+    <Fact>
+    Public Sub UnaReferenciaQueNoSePuedeRenombrarQuedaEntera()
+        p.Sql("INSERT INTO Articulos (strReferencia, strDescripcion) VALUES ('R17095', 'Artículo 17095')")
+        For Each n In {17095, 17096}
+            p.Sql("INSERT INTO Almacen1 (IdArticulo, numIdAlmacen, numStock) VALUES (@p0, 1, 1)", "R" & n)
+        Next
+        p.Sql("INSERT INTO ConPedClientes (nIdConPedCliente, strNumPedido, strReferencia, numCantidad) VALUES (17095, 'P17095', 'R17095', 1)")
+        Dim nueva = ""
+        p.Cuando(Function(f)
+                     If f.Name <> "frmRenomRef" Then Return False
+                     f.BeginInvoke(Sub()
+                                       For Each s In {"R17096", "R17097"}
+                                           Programa.Elegir(f, "slueReferencia", "strReferencia", "R17095")
+                                           M(f, "txtNuevaRef").Text = s
+                                           M(f, "cmdComprobarCod").PerformClick()
+                                           M(f, "nbRenombrar").PerformClick()
+                                           nueva = CStr(p.Sql("SELECT strReferencia FROM ConPedClientes WHERE nIdConPedCliente=17095")) & nueva
+                                       Next
+                                       f.Close()
+                                   End Sub)
+                     Return True
+                 End Function)
+        p.Pulsar("btnRenombrarRef")
+        Assert.Equal("R17097R17095", nueva)
+        Assert.Equal(1, CInt(p.Sql("SELECT COUNT(*) FROM Almacen1 WHERE IdArticulo='R17097'")))
+        Assert.Equal(1, CInt(p.Sql("SELECT COUNT(*) FROM Articulos WHERE strReferencia='R17097'")))
+    End Sub
 End Class
