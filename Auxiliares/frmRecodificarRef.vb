@@ -90,7 +90,8 @@ Public Class frmRecodificarRef
     ''' </summary>
     Private Function RecodificarReferencia(ByVal nRow As Integer) As Boolean
         Dim sSql As String
-        Dim bCorrecto As Boolean = objFunciones.ExecuteSql("BEGIN TRANSACTION")
+        Dim nErrores As Integer = clsFunciones.ErroresSql
+        objFunciones.ExecuteSql("BEGIN TRANSACTION")
 
         ' Family and subfamily (columns C and D) are written only to Articulos. The other tables
         ' receive at most the new code and the description.
@@ -98,13 +99,13 @@ Public Class frmRecodificarRef
              & "', strCodFamilia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 2).DisplayText)) _
              & "', strCodSubFamilia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 3).DisplayText)) _
              & "' WHERE strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText)) & "'"
-        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(sSql)
 
         sSql = "UPDATE ArticulosImagen SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' WHERE strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText)) & "'"
-        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(sSql)
 
         sSql = "UPDATE AliasRef SET sReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' WHERE sReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText)) & "'"
-        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(sSql)
 
         sSql = "SELECT numCdAlmacen FROM Almacenes"
         Dim dtAlmacenes As DataTable = objFunciones.LlenarDataTable(sSql)
@@ -115,7 +116,7 @@ Public Class frmRecodificarRef
                 ' numCdAlmacen, so warehouse 3 gives Almacen3. In those tables the key column is
                 ' idArticulo rather than strReferencia.
                 sSql = "UPDATE Almacen" & dr("numCdAlmacen") & " SET idArticulo='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' WHERE idArticulo='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText)) & "'"
-                bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
+                objFunciones.ExecuteSql(sSql)
             Next
         End If
 
@@ -125,120 +126,121 @@ Public Class frmRecodificarRef
         sSql = "UPDATE ConPreProveedores SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strRefFabricante='" & SqlTexto(objFunciones.QuitarNulo(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText))) _
          & "',strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) _
          & "' WHERE strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText)) & "'"
-        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(sSql)
 
         sSql = "UPDATE ConPedProveedores SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strRefFabricante='" & SqlTexto(objFunciones.QuitarNulo(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText))) _
          & "',strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) _
          & "' WHERE strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText)) & "'"
-        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(sSql)
 
         sSql = "UPDATE ConAlbProveedores SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strRefFabricante='" & SqlTexto(objFunciones.QuitarNulo(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText))) _
          & "',strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) _
          & "' WHERE strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText)) & "'"
-        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(sSql)
 
         sSql = "UPDATE ConFacProveedores SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strRefFabricante='" & SqlTexto(objFunciones.QuitarNulo(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText))) _
          & "',strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) _
          & "' WHERE strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText)) & "'"
-        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(sSql)
 
         sSql = "UPDATE ConPedClientes SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strRefFabricante='" & SqlTexto(objFunciones.QuitarNulo(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText))) _
          & "',strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) _
          & "' WHERE strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText)) & "'"
-        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(sSql)
 
         sSql = "UPDATE ConAlbClientes SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strRefFabricante='" & SqlTexto(objFunciones.QuitarNulo(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText))) _
          & "',strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) _
          & "' WHERE strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText)) & "'"
-        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(sSql)
 
         sSql = "UPDATE ConFacClientes SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strRefFabricante='" & SqlTexto(objFunciones.QuitarNulo(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText))) _
          & "',strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) _
          & "' WHERE strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText)) & "'"
-        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(sSql)
 
         sSql = "UPDATE ConPreClientes SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strRefFabricante='" & SqlTexto(objFunciones.QuitarNulo(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText))) _
          & "',strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) _
          & "' WHERE strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText)) & "'"
-        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(sSql)
 
         sSql = "UPDATE ConPreClientes_Versiones SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strRefFabricante='" & SqlTexto(objFunciones.QuitarNulo(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText))) _
          & "',strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) _
          & "' WHERE strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText)) & "'"
-        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(sSql)
 
         sSql = "UPDATE DtosEspeciales SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "',strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) & "' WHERE strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText)) & "'"
-        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(sSql)
 
         sSql = "UPDATE Lotes SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) _
          & "' WHERE strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText)) & "'"
-        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(sSql)
 
         ' Lotes can also be keyed by a lot code equal to the reference. This second pass renames
         ' the lot code and lot description, apart from the strReferencia update just above.
         sSql = "UPDATE Lotes SET strLote='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "',strDescriLote='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) & "' WHERE strLote='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText)) & "'"
-        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(sSql)
 
         sSql = "UPDATE OrdenReparacion SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' WHERE strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText)) & "'"
-        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(sSql)
 
         sSql = "UPDATE ConAlbClientes_Dev SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) & "' WHERE strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText)) & "'"
-        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(sSql)
 
         sSql = "UPDATE Alma_Regula SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' WHERE strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText)) & "'"
-        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(sSql)
 
         sSql = "UPDATE Articulos_Ean SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) & "' WHERE strReferencia='" & SqlTexto(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText) & "'"
-        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(sSql)
 
         sSql = "UPDATE Arti_Prove SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' WHERE strReferencia='" & SqlTexto(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText) & "'"
-        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(sSql)
 
         sSql = "UPDATE ArticulosImagen SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' WHERE strReferencia='" & SqlTexto(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText) & "'"
-        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(sSql)
 
         sSql = "UPDATE ConAlbClientes_Seg SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' WHERE strReferencia='" & SqlTexto(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText) & "'"
-        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(sSql)
 
         sSql = "UPDATE OrdenesCargaEAN SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) & "' WHERE strReferencia='" & SqlTexto(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText) & "'"
-        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(sSql)
 
         sSql = "UPDATE ArticulosAgrupacionEanDetail SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) & "' WHERE strReferencia='" & SqlTexto(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText) & "'"
-        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(sSql)
 
         sSql = "UPDATE ClientesArticulos SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) & "' WHERE strReferencia='" & SqlTexto(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText) & "'"
-        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(sSql)
 
         sSql = "UPDATE ConAlbClientes_Pendientes_Dev SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' WHERE strReferencia='" & SqlTexto(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText) & "'"
-        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(sSql)
 
         sSql = "UPDATE ConAlbProveedores_Dev SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' WHERE strReferencia='" & SqlTexto(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText) & "'"
-        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(sSql)
 
         sSql = "UPDATE ConAlbProveedores_Seg SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) & "' WHERE strReferencia='" & SqlTexto(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText) & "'"
-        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(sSql)
 
         sSql = "UPDATE ControlDisponibles SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) & "' WHERE strReferencia='" & SqlTexto(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText) & "'"
-        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(sSql)
 
         sSql = "UPDATE CRM_Material SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) & "' WHERE strReferencia='" & SqlTexto(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText) & "'"
-        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(sSql)
 
         sSql = "UPDATE Disponibilidad_Incid SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) & "' WHERE strReferencia='" & SqlTexto(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText) & "'"
-        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(sSql)
 
         sSql = "UPDATE Lotes_Eans_Relacion SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) & "' WHERE strReferencia='" & SqlTexto(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText) & "'"
-        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(sSql)
 
         sSql = "UPDATE MaterialPedido_tmp SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) & "' WHERE strReferencia='" & SqlTexto(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText) & "'"
-        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(sSql)
 
         sSql = "UPDATE Operarios_Material SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) & "' WHERE strReferencia='" & SqlTexto(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText) & "'"
-        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(sSql)
 
         sSql = "UPDATE Repre_Muestras SET strReferencia='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 1).DisplayText)) & "' ,strDescripcion='" & SqlTexto(objFunciones.QuitarNulo(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 4).DisplayText)) & "' WHERE strReferencia='" & SqlTexto(SpreadsheetControl1.ActiveWorksheet.Cells(nRow, 0).DisplayText) & "'"
-        bCorrecto = objFunciones.ExecuteSql(sSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(sSql)
 
+        Dim bCorrecto As Boolean = clsFunciones.ErroresSql = nErrores
         Return objFunciones.ExecuteSql(If(bCorrecto, "COMMIT TRANSACTION", "ROLLBACK TRANSACTION")) AndAlso bCorrecto
     End Function
     Private Sub aceAbrir_Click(ByVal sender As Object, ByVal e As EventArgs) Handles aceAbrir.Click

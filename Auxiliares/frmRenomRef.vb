@@ -102,15 +102,16 @@ Public Class frmRenomRef
         Dim dtsAlm As DataTable
         Dim dtrAlm As DataRow
         Dim strSql As String
-        Dim bCorrecto As Boolean = objFunciones.ExecuteSql("BEGIN TRANSACTION")
+        Dim nErrores As Integer = clsFunciones.ErroresSql
+        objFunciones.ExecuteSql("BEGIN TRANSACTION")
 
         ' The product row keeps the old code in strNotas and takes the description from
         ' txtDescripcion, which overwrites it even when empty.
         strSql = "UPDATE Articulos SET strReferencia='" & TextoSql(txtNuevaRef.Text) & "' ,strNotas='Se Renombro la Referencia " & TextoSql(objFunciones.QuitarNulo(slueReferencia.Text)) & " por la Referencia Actual',strDescripcion='" & TextoSql(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSql(slueReferencia.Text) & "'"
-        bCorrecto = objFunciones.ExecuteSql(strSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(strSql)
 
         strSql = "UPDATE AliasRef SET sReferencia='" & TextoSql(txtNuevaRef.Text) & "' WHERE sReferencia='" & TextoSql(slueReferencia.Text) & "'"
-        bCorrecto = objFunciones.ExecuteSql(strSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(strSql)
 
         ' Stock is held in one table per warehouse, named "Almacen" plus numCdAlmacen, for example
         ' warehouse 3 gives Almacen3. With no warehouses the loop does nothing.
@@ -121,107 +122,107 @@ Public Class frmRenomRef
             For Each dtrAlm In dtsAlm.Rows
                 ' Warehouse tables use idArticulo instead of strReferencia.
                 strSql = "UPDATE Almacen" & dtrAlm.Item("numCdAlmacen") & " SET idArticulo='" & TextoSql(txtNuevaRef.Text) & "' WHERE idArticulo='" & TextoSql(slueReferencia.Text) & "'"
-                bCorrecto = objFunciones.ExecuteSql(strSql) AndAlso bCorrecto
+                objFunciones.ExecuteSql(strSql)
             Next
         End If
 
         ' On quote, order, delivery note and invoice lines, strRefFabricante is set to the old
         ' code, so existing documents still show it.
         strSql = "UPDATE ConPreProveedores SET strReferencia='" & TextoSql(txtNuevaRef.Text) & "' ,strRefFabricante='" & TextoSql(objFunciones.QuitarNulo(slueReferencia.Text)) & "',strDescripcion='" & TextoSql(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSql(slueReferencia.Text) & "'"
-        bCorrecto = objFunciones.ExecuteSql(strSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(strSql)
 
         strSql = "UPDATE ConPedProveedores SET strReferencia='" & TextoSql(txtNuevaRef.Text) & "' ,strRefFabricante='" & TextoSql(objFunciones.QuitarNulo(slueReferencia.Text)) & "',strDescripcion='" & TextoSql(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSql(slueReferencia.Text) & "'"
-        bCorrecto = objFunciones.ExecuteSql(strSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(strSql)
 
         strSql = "UPDATE ConAlbProveedores SET strReferencia='" & TextoSql(txtNuevaRef.Text) & "' ,strRefFabricante='" & TextoSql(objFunciones.QuitarNulo(slueReferencia.Text)) & "',strDescripcion='" & TextoSql(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSql(slueReferencia.Text) & "'"
-        bCorrecto = objFunciones.ExecuteSql(strSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(strSql)
 
         strSql = "UPDATE ConFacProveedores SET strReferencia='" & TextoSql(txtNuevaRef.Text) & "' ,strRefFabricante='" & TextoSql(objFunciones.QuitarNulo(slueReferencia.Text)) & "',strDescripcion='" & TextoSql(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSql(slueReferencia.Text) & "'"
-        bCorrecto = objFunciones.ExecuteSql(strSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(strSql)
 
         strSql = "UPDATE ConPedClientes SET strReferencia='" & TextoSql(txtNuevaRef.Text) & "' ,strRefFabricante='" & TextoSql(objFunciones.QuitarNulo(slueReferencia.Text)) & "',strDescripcion='" & TextoSql(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSql(slueReferencia.Text) & "'"
-        bCorrecto = objFunciones.ExecuteSql(strSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(strSql)
 
         strSql = "UPDATE ConAlbClientes SET strReferencia='" & TextoSql(txtNuevaRef.Text) & "' ,strRefFabricante='" & TextoSql(objFunciones.QuitarNulo(slueReferencia.Text)) & "',strDescripcion='" & TextoSql(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSql(slueReferencia.Text) & "'"
-        bCorrecto = objFunciones.ExecuteSql(strSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(strSql)
 
         strSql = "UPDATE ConFacClientes SET strReferencia='" & TextoSql(txtNuevaRef.Text) & "' ,strRefFabricante='" & TextoSql(objFunciones.QuitarNulo(slueReferencia.Text)) & "',strDescripcion='" & TextoSql(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSql(slueReferencia.Text) & "'"
-        bCorrecto = objFunciones.ExecuteSql(strSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(strSql)
 
         strSql = "UPDATE ConPreClientes SET strReferencia='" & TextoSql(txtNuevaRef.Text) & "' ,strRefFabricante='" & TextoSql(objFunciones.QuitarNulo(slueReferencia.Text)) & "',strDescripcion='" & TextoSql(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSql(slueReferencia.Text) & "'"
-        bCorrecto = objFunciones.ExecuteSql(strSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(strSql)
 
         strSql = "UPDATE ConPreClientes_Versiones SET strReferencia='" & TextoSql(txtNuevaRef.Text) & "' ,strRefFabricante='" & TextoSql(objFunciones.QuitarNulo(slueReferencia.Text)) & "',strDescripcion='" & TextoSql(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSql(slueReferencia.Text) & "'"
-        bCorrecto = objFunciones.ExecuteSql(strSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(strSql)
 
         strSql = "UPDATE DtosEspeciales SET strReferencia='" & TextoSql(txtNuevaRef.Text) & "',strDescripcion='" & TextoSql(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSql(slueReferencia.Text) & "'"
-        bCorrecto = objFunciones.ExecuteSql(strSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(strSql)
 
         strSql = "UPDATE Lotes SET strReferencia='" & TextoSql(txtNuevaRef.Text) & "' ,strDescripcion='" & TextoSql(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSql(slueReferencia.Text) & "'"
-        bCorrecto = objFunciones.ExecuteSql(strSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(strSql)
 
         ' Lots whose lot code equals the old reference are renamed too, along with their lot
         ' description. This is separate from the strReferencia update above.
         strSql = "UPDATE Lotes SET strLote='" & TextoSql(txtNuevaRef.Text) & "',strDescriLote='" & TextoSql(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strLote='" & TextoSql(slueReferencia.Text) & "'"
-        bCorrecto = objFunciones.ExecuteSql(strSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(strSql)
 
         strSql = "UPDATE OrdenReparacion SET strReferencia='" & TextoSql(txtNuevaRef.Text) & "' WHERE strReferencia='" & TextoSql(slueReferencia.Text) & "'"
-        bCorrecto = objFunciones.ExecuteSql(strSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(strSql)
 
         strSql = "UPDATE ConAlbClientes_Dev SET strReferencia='" & TextoSql(txtNuevaRef.Text) & "' ,strDescripcion='" & TextoSql(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSql(slueReferencia.Text) & "'"
-        bCorrecto = objFunciones.ExecuteSql(strSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(strSql)
 
         strSql = "UPDATE Alma_Regula SET strReferencia='" & TextoSql(txtNuevaRef.Text) & "' WHERE strReferencia='" & TextoSql(slueReferencia.Text) & "'"
-        bCorrecto = objFunciones.ExecuteSql(strSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(strSql)
 
         strSql = "UPDATE Articulos_Ean SET strReferencia='" & TextoSql(txtNuevaRef.Text) & "' ,strDescripcion='" & TextoSql(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSql(slueReferencia.Text) & "'"
-        bCorrecto = objFunciones.ExecuteSql(strSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(strSql)
 
         strSql = "UPDATE ControlDisponibles SET strReferencia='" & TextoSql(txtNuevaRef.Text) & "' ,strDescripcion='" & TextoSql(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSql(slueReferencia.Text) & "'"
-        bCorrecto = objFunciones.ExecuteSql(strSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(strSql)
 
         strSql = "UPDATE Lotes_Eans_Relacion SET strReferencia='" & TextoSql(txtNuevaRef.Text) & "' ,strDescripcion='" & TextoSql(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSql(slueReferencia.Text) & "'"
-        bCorrecto = objFunciones.ExecuteSql(strSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(strSql)
 
         strSql = "UPDATE MaterialPedido_tmp SET strReferencia='" & TextoSql(txtNuevaRef.Text) & "' ,strDescripcion='" & TextoSql(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSql(slueReferencia.Text) & "'"
-        bCorrecto = objFunciones.ExecuteSql(strSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(strSql)
 
         strSql = "UPDATE MaterialPedidoDocs_tmp SET strReferencia='" & TextoSql(txtNuevaRef.Text) & "' WHERE strReferencia='" & TextoSql(slueReferencia.Text) & "'"
-        bCorrecto = objFunciones.ExecuteSql(strSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(strSql)
 
         strSql = "UPDATE Operarios_Material SET strReferencia='" & TextoSql(txtNuevaRef.Text) & "' ,strDescripcion='" & TextoSql(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSql(slueReferencia.Text) & "'"
-        bCorrecto = objFunciones.ExecuteSql(strSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(strSql)
 
         strSql = "UPDATE Repre_Muestras SET strReferencia='" & TextoSql(txtNuevaRef.Text) & "' ,strDescripcion='" & TextoSql(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSql(slueReferencia.Text) & "'"
-        bCorrecto = objFunciones.ExecuteSql(strSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(strSql)
 
         strSql = "UPDATE SAT_Clientes_MatUtil SET strReferencia='" & TextoSql(txtNuevaRef.Text) & "' ,strDescripcion='" & TextoSql(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSql(slueReferencia.Text) & "'"
-        bCorrecto = objFunciones.ExecuteSql(strSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(strSql)
 
         strSql = "UPDATE Arti_Prove SET strReferencia='" & TextoSql(txtNuevaRef.Text) & "' WHERE strReferencia='" & TextoSql(slueReferencia.Text) & "'"
-        bCorrecto = objFunciones.ExecuteSql(strSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(strSql)
 
         strSql = "UPDATE ArticulosImagen SET strReferencia='" & TextoSql(txtNuevaRef.Text) & "' WHERE strReferencia='" & TextoSql(slueReferencia.Text) & "'"
-        bCorrecto = objFunciones.ExecuteSql(strSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(strSql)
 
         strSql = "UPDATE ConAlbClientes_Seg SET strReferencia='" & TextoSql(txtNuevaRef.Text) & "' WHERE strReferencia='" & TextoSql(slueReferencia.Text) & "'"
-        bCorrecto = objFunciones.ExecuteSql(strSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(strSql)
 
         strSql = "UPDATE ConAlbProveedores_Dev SET strReferencia='" & TextoSql(txtNuevaRef.Text) & "' WHERE strReferencia='" & TextoSql(slueReferencia.Text) & "'"
-        bCorrecto = objFunciones.ExecuteSql(strSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(strSql)
 
         strSql = "UPDATE ConAlbProveedores_Seg SET strReferencia='" & TextoSql(txtNuevaRef.Text) & "' WHERE strReferencia='" & TextoSql(slueReferencia.Text) & "'"
-        bCorrecto = objFunciones.ExecuteSql(strSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(strSql)
 
         strSql = "UPDATE OrdenesCargaEAN SET strReferencia='" & TextoSql(objFunciones.QuitarNulo(txtNuevaRef.Text)) & "' ,strDescripcion='" & TextoSql(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSql(slueReferencia.Text) & "'"
-        bCorrecto = objFunciones.ExecuteSql(strSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(strSql)
 
         strSql = "UPDATE CRM_Material SET strReferencia='" & TextoSql(objFunciones.QuitarNulo(txtNuevaRef.Text)) & "' ,strDescripcion='" & TextoSql(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSql(slueReferencia.Text) & "'"
-        bCorrecto = objFunciones.ExecuteSql(strSql) AndAlso bCorrecto
+        objFunciones.ExecuteSql(strSql)
 
         strSql = "UPDATE Disponibilidad_Incid SET strReferencia='" & TextoSql(objFunciones.QuitarNulo(txtNuevaRef.Text)) & "' ,strDescripcion='" & TextoSql(objFunciones.QuitarNulo(txtDescripcion.Text)) & "' WHERE strReferencia='" & TextoSql(slueReferencia.Text) & "'"
-        bCorrecto = objFunciones.ExecuteSql(strSql) AndAlso bCorrecto
-        objFunciones.ExecuteSql(If(bCorrecto, "COMMIT TRANSACTION", "ROLLBACK TRANSACTION"))
+        objFunciones.ExecuteSql(strSql)
+        objFunciones.ExecuteSql(If(clsFunciones.ErroresSql = nErrores, "COMMIT TRANSACTION", "ROLLBACK TRANSACTION"))
 
         ' Clearing txtMensaje forces a new code check before the next rename.
         txtNuevaRef.Text = ""

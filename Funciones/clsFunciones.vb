@@ -18,6 +18,8 @@ Partial Public Class clsFunciones
     Public Shared Property NombreEmpresa As String = ""
     ' Con bNoMensaje a True los errores de SQL no se muestran (p. ej. al actualizar la base de datos).
     Public Shared Property bNoMensaje As Boolean
+    ' Sentencias que han fallado en Ejecutar: quien abre una transacción compara la cuenta al terminarla.
+    Public Shared Property ErroresSql As Integer
 
     Public Sub Conexion(ByVal cn As SqlConnection, ByVal sCadena As String)
         cnConexion = cn
@@ -72,6 +74,7 @@ Partial Public Class clsFunciones
                 Return Math.Max(cmd.ExecuteNonQuery(), 0)
             End Using
         Catch ex As Exception
+            ErroresSql += 1
             MostrarError(ex, sSql)
             Return -1
         End Try
