@@ -450,8 +450,7 @@ Module modContabilidad
         dt = objFunciones.LlenarDataTable(sSql)
         ' Every amount below is read from Fila. Without a ResumenIva row of type 'Fac Ven' nothing is
         ' posted (the old lines are already deleted), as in AsientoFacturaVentaPreEsp.
-        If dt.Rows.Count > 0 Then Fila = dt.Rows(0)
-        If Fila Is Nothing Then Exit Sub
+        If dt.Rows.Count > 0 Then Fila = dt.Rows(0) Else Exit Sub
 
         ' Example: a sum of TotalBase1..5 of 1210, a financial surcharge of 10 and a withholding
         ' of 150 give a customer debit of 1050.
@@ -702,9 +701,8 @@ Module modContabilidad
 
         sSql = "SELECT * FROM ResumenIva WHERE strNumDocumento='" & TextoSql(sNumDoc) & "' AND strTipoDocumento='Fac Com'"
         dt = objFunciones.LlenarDataTable(sSql)
-        If dt.Rows.Count > 0 Then Fila = dt.Rows(0)
         ' As on the sales side: without a 'Fac Com' summary row nothing is posted.
-        If Fila Is Nothing Then Exit Sub
+        If dt.Rows.Count > 0 Then Fila = dt.Rows(0) Else Exit Sub
 
         ' Example: a sum of TotalBase1..5 of 1210, a financial surcharge of 10 and numImporteIrpf
         ' of 150 give a supplier credit of 1050.
