@@ -121,9 +121,7 @@ Partial Public Class frmTraspasoAsientos
 
             sCadena = sCadena & sTipoFico
 
-            ' The document number fills ten positions: a number of ten characters or fewer is written
-            ' once, padded with spaces. A longer one keeps its first five and last five characters.
-            sCadena = sCadena & objFunciones.AsignarLongitudCadena(If(Len(dr.Item("sDOCUMENTO")) > 10, Microsoft.VisualBasic.Left(dr.Item("sDOCUMENTO"), 5) & Microsoft.VisualBasic.Right(dr.Item("sDOCUMENTO"), 5), dr.Item("sDOCUMENTO")), 10, False, False)
+            sCadena = sCadena & NumeroDocumento10(dr.Item("sDOCUMENTO"))
 
             sInstruc = "I"
 
@@ -294,7 +292,7 @@ Partial Public Class frmTraspasoAsientos
 
             sCadena = sCadena & sTipoFico
 
-            sCadena = sCadena & objFunciones.AsignarLongitudCadena(If(Len(dr.Item("sDOCUMENTO")) > 10, Microsoft.VisualBasic.Left(dr.Item("sDOCUMENTO"), 5) & Microsoft.VisualBasic.Right(dr.Item("sDOCUMENTO"), 5), dr.Item("sDOCUMENTO")), 10, False, False)
+            sCadena = sCadena & NumeroDocumento10(dr.Item("sDOCUMENTO"))
 
             sInstruc = "U"
 
@@ -483,7 +481,7 @@ Partial Public Class frmTraspasoAsientos
 
             sCadena = sCadena & sTipoFico
 
-            sCadena = sCadena & objFunciones.AsignarLongitudCadena(If(Len(dr.Item("sDOCUMENTO")) > 10, Microsoft.VisualBasic.Left(dr.Item("sDOCUMENTO"), 5) & Microsoft.VisualBasic.Right(dr.Item("sDOCUMENTO"), 5), dr.Item("sDOCUMENTO")), 10, False, False)
+            sCadena = sCadena & NumeroDocumento10(dr.Item("sDOCUMENTO"))
 
             sInstruc = " "
 
@@ -674,5 +672,12 @@ Partial Public Class frmTraspasoAsientos
     End Sub
 
 #End Region
+
+    ' The document number in ten positions: one of ten characters or fewer is written once, padded
+    ' with spaces; a longer one keeps its first five and last five characters.
+    Private Function NumeroDocumento10(ByVal vDoc As Object) As String
+        Dim sDoc As String = objFunciones.QuitarNulo(vDoc)
+        Return objFunciones.AsignarLongitudCadena(If(Len(sDoc) > 10, Strings.Left(sDoc, 5) & Strings.Right(sDoc, 5), sDoc), 10, False, False)
+    End Function
 
 End Class

@@ -238,9 +238,8 @@ Partial Public Class frmTraspasoAsientos
             sLinea = sLinea & objFunciones.AsignarLongitudCadena("", 28, False, False)                                                            'Col 27 a 54
             sLinea = sLinea & objFunciones.AsignarLongitudCadena(drReg("CONCEPTO"), 25, False, False)                                             'Col 55 a 79
             sLinea = sLinea & objFunciones.AsignarLongitudCadena("", 50, False, False)                                                            'Col 80 a 129
-            ' A number longer than 10 keeps its first 5 and last 5 characters, e.g. "AB-01/000123"
-            ' becomes "AB-0100123". A shorter one is written once and padded, e.g. "FAC12" gives "FAC12     ".
-            sLinea = sLinea & objFunciones.AsignarLongitudCadena(If(Len(drReg("sDOCUMENTO")) > 10, Strings.Left(drReg("sDOCUMENTO"), 5) & Strings.Right(drReg("sDOCUMENTO"), 5), drReg("sDOCUMENTO")), 10, False, False) 'Col 130 a 139
+            ' NumeroDocumento10: "AB-01/000123" becomes "AB-0100123", and "FAC12" gives "FAC12     ".
+            sLinea = sLinea & NumeroDocumento10(drReg("sDOCUMENTO")) 'Col 130 a 139
             sLinea = sLinea & objFunciones.AsignarLongitudCadena("", 3, False, False)                                                             'Col 140 a 142
             sLinea = sLinea & objFunciones.AsignarLongitudCadena("", 6, False, False)                                                             'Col 143 a 148
             sLinea = sLinea & objFunciones.AsignarLongitudCadena("", 90, False, False)                                                            'Col 149 a 238
